@@ -1,0 +1,49 @@
+Partial Class Druck
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PGB As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel8 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents panPGMargin As System.Windows.Forms.Panel
+    Friend WithEvents RR As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents RL As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents panPGM2 As System.Windows.Forms.Panel
+    Friend WithEvents RU As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents RO As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents GridFS As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UNumFontSize As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents TrackZoom As Infragistics.Win.UltraWinEditors.UltraTrackBar
+    Friend WithEvents UltraToolTipManager1 As Infragistics.Win.UltraWinToolTip.UltraToolTipManager
+    Friend WithEvents PanZoom As System.Windows.Forms.Panel
+    Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraLabel7 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents SplitContainerTXB As System.Windows.Forms.SplitContainer
+    Friend WithEvents TextControlTXB As TXTextControl.TextControl
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents UltraGridTXB As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents LabelTXB As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents cmdCloseTXB As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents UltraGroupBoxArchiv As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents LabelArchiv As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraCheckArchiv As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents DokNameArchiv As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraComboTXB As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents popComboTXB As Infragistics.Win.Misc.UltraPopupControlContainer
+    Friend WithEvents UltraExplorerBar1 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
+    Friend WithEvents UltraExplorerBarContainerControl1 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+    Friend WithEvents UltraExplorerBarContainerControl2 As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl
+    Friend WithEvents SdsTextTemplateSelector1 As ElroVio.sdsTextTemplateSelector
+    Friend WithEvents UltraDropDownButton1 As Infragistics.Win.Misc.UltraDropDownButton
+    Friend WithEvents LabelInArchiv As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents SdsSpecialCharSelector1 As ElroVio.sdsSpecialCharSelector
+    Friend WithEvents SdsPrintCopiesDialog1 As ElroVio.sdsPrintCopiesDialog
+    Friend WithEvents panPrintCopies As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+End Class

@@ -1,0 +1,52 @@
+Partial Class FListe
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents _FListeUnpinnedTabAreaBottom As Infragistics.Win.UltraWinDock.UnpinnedTabArea
+    Friend WithEvents _FListeAutoHideControl As Infragistics.Win.UltraWinDock.AutoHideControl
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraToolTipManager1 As Infragistics.Win.UltraWinToolTip.UltraToolTipManager
+    Friend WithEvents UltraToolbarsManager1 As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents ImgTypRechnung As System.Windows.Forms.ImageList
+    Friend WithEvents ImagesOption As System.Windows.Forms.ImageList
+    Friend WithEvents UltraTabData As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage3 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl6 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl7 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraGroupBoxProgress As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents UltraTilePanel1 As Infragistics.Win.Misc.UltraTilePanel
+    Friend WithEvents UltraTileA As Infragistics.Win.Misc.UltraTile
+    Friend WithEvents UltraTileAB As Infragistics.Win.Misc.UltraTile
+    Friend WithEvents UltraTileR As Infragistics.Win.Misc.UltraTile
+    Friend WithEvents SdsInvoiceGridA As sdsInvoiceGrid
+    Friend WithEvents SdsInvoiceGridR As sdsInvoiceGrid
+    Friend WithEvents SdsInvoiceGridAB As sdsInvoiceGrid
+    Friend WithEvents UltraNumericEditor1 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents PanelProject As System.Windows.Forms.Panel
+    Friend WithEvents _PanelProject_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents UltraToolbarsManager2 As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _PanelProject_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _PanelProject_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _PanelProject_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents MasterPanel As System.Windows.Forms.Panel
+    Friend WithEvents _MasterPanel_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _MasterPanel_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _MasterPanel_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _MasterPanel_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _FListe_UltraFormManager_Dock_Area_Left As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents UltraFormManager1 As Infragistics.Win.UltraWinForm.UltraFormManager
+    Friend WithEvents _FListe_UltraFormManager_Dock_Area_Right As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents _FListe_UltraFormManager_Dock_Area_Top As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents _FListe_UltraFormManager_Dock_Area_Bottom As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
+    Friend WithEvents TemplateTaskListProjects As templateTaskList
+    Friend WithEvents UltraTileT As Infragistics.Win.Misc.UltraTile
+    Friend WithEvents UGridArchiv As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents LabelAnzahl As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraToolbarsManager3 As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents SplitContainerArchiv As System.Windows.Forms.SplitContainer
+    Friend WithEvents Panel1_Fill_Panel As System.Windows.Forms.Panel
+    Friend WithEvents _Panel1_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Panel1_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Panel1_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+End Class

@@ -1,0 +1,55 @@
+Partial Class Kasse
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UltraStatusBar1 As Infragistics.Win.UltraWinStatusBar.UltraStatusBar
+    Friend WithEvents UltraToolTipManager1 As Infragistics.Win.UltraWinToolTip.UltraToolTipManager
+    Friend WithEvents UltraCalendarInfo1 As Infragistics.Win.UltraWinSchedule.UltraCalendarInfo
+    Friend WithEvents UltraCalendarLook1 As Infragistics.Win.UltraWinSchedule.UltraCalendarLook
+    Friend WithEvents Kasse_Fill_Panel As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents _Kasse_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents UltraToolbarsManager1 As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _Kasse_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Kasse_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _Kasse_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents UltraPanel1 As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Buchungstext As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel8 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents SK As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Datum As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Einnahme As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Ausgabe As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents cmdAdd As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraTabControl2 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraGrid1 As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraGridRowEditTemplate1 As Infragistics.Win.UltraWinGrid.UltraGridRowEditTemplate
+    Friend WithEvents UltraGroupBox3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraLabel14 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraGroupBox2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents cmdOK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdCancel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents EditBuchungstext As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents LabelEditDatum As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents EditDatum As Infragistics.Win.UltraWinSchedule.UltraCalendarCombo
+    Friend WithEvents EditSK As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents UltraLabel9 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel12 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents EditAusgabe As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel10 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel11 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents EditEinnahme As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents LabelBelegNr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TAnfang As Infragistics.Win.Misc.UltraLabel
+End Class

@@ -1,0 +1,52 @@
+Partial Class dlgEditA
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UltraLabel10 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTabControl1 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage3 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents cmdResetPrice As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents lblME As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblSpanne As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Netto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents pDiffNetto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel12 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents pStückNetto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents prozNetto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents prozBrutto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Brutto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents pDiffBrutto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents pStückBrutto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents MWST As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraGroupBoxAufmass As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents Höhe As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Breite As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UGroupCMD As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents cmdCl As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdOK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdNext As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents FLg As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents FL As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Ug As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents U As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel11 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents txME As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Anzahl As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents LabelAufmass As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents optAufmass As Infragistics.Win.UltraWinEditors.UltraOptionSet
+    Friend WithEvents UltraToolTipManager1 As Infragistics.Win.UltraWinToolTip.UltraToolTipManager
+    Friend WithEvents SdsTemplateSimpleTX1 As ElroVio.sdsTemplateSimpleTX
+    Friend WithEvents optPlainText As Infragistics.Win.UltraWinEditors.UltraOptionSet
+    Friend WithEvents UltraGroupBoxText As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents checkSpanne As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents dlgEditA_Fill_Panel As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents _dlgEditA_UltraFormManager_Dock_Area_Left As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents UltraFormManager1 As Infragistics.Win.UltraWinForm.UltraFormManager
+    Friend WithEvents _dlgEditA_UltraFormManager_Dock_Area_Right As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents _dlgEditA_UltraFormManager_Dock_Area_Top As Infragistics.Win.UltraWinForm.UltraFormDockArea
+End Class

@@ -1,0 +1,56 @@
+Partial Class dlgEinstellungen
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UltraLabel53 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdElmeliaOF2 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdElmeliaOF1 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdElmeliaOF3 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraLabel22 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel23 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel24 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel79 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel26 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel25 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel27 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel29 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents stammMWST As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents stammZZ1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel10 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents stammAnrede As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents stammKatA As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents stammTitel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents stammMV1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents stammBank As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents stammMV2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents stammZZ2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel14 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents stammSK As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel11 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTabPageControl13 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraToolTipManager1 As Infragistics.Win.UltraWinToolTip.UltraToolTipManager
+    Friend WithEvents H1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents H5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents H3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents H2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents H6 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents H7 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents H9 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents H8 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents InfoThema As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents optMahnverfahren As Infragistics.Win.UltraWinEditors.UltraOptionSet
+    Friend WithEvents Mahnlauf As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents showAufmass As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents cmdPrintDel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents printGrid As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents printDocType As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents GridPapierzufuhr As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents printersCombo As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents cmdPrintAdd As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraLabel12 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel15 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel13 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents panMahnIntervall As System.Windows.Forms.Panel
+    Friend WithEvents checkFirmenAnrede As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel28 As Infragistics.Win.Misc.UltraLabel
+End Class

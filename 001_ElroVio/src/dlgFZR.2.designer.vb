@@ -1,0 +1,53 @@
+Partial Class dlgFZR
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblHöhe As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents checkR As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents lblBreite As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents checkL As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents Panel15 As System.Windows.Forms.Panel
+    Friend WithEvents Panel19 As System.Windows.Forms.Panel
+    Friend WithEvents Panel18 As System.Windows.Forms.Panel
+    Friend WithEvents Panel17 As System.Windows.Forms.Panel
+    Friend WithEvents Panel16 As System.Windows.Forms.Panel
+    Friend WithEvents checkU As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents checkO As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel9 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Panel13 As System.Windows.Forms.Panel
+    Friend WithEvents Panel14 As System.Windows.Forms.Panel
+    Friend WithEvents Panel21 As System.Windows.Forms.Panel
+    Friend WithEvents Panel22 As System.Windows.Forms.Panel
+    Friend WithEvents Panel23 As System.Windows.Forms.Panel
+    Friend WithEvents Panel24 As System.Windows.Forms.Panel
+    Friend WithEvents UltraLabel11 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Ku As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Ko As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Kr As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Kl As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LabelDF As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel17 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel15 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Dicke As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents cmdCloseBezug1 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraTabPageControl10 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UEGBEinstellungen As Infragistics.Win.Misc.UltraExpandableGroupBox
+    Friend WithEvents Einstellungen As Infragistics.Win.Misc.UltraExpandableGroupBoxPanel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents comboTypeCalc As Infragistics.Win.UltraWinEditors.UltraComboEditor
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents UltraLabel13 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel14 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents setFläche As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents setFG As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents setUmfang As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraLabel16 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdInfo As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents txInfo2 As System.Windows.Forms.Label
+    Friend WithEvents LabelInstanceMarge As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents InstanceMarge As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents TriDivide As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraDropDownButton1 As Infragistics.Win.Misc.UltraDropDownButton
+    Friend WithEvents _dlgFZR_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+End Class

@@ -1,0 +1,52 @@
+Partial Class dlgZV
+	Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UltraToolbarsManager1 As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents dlgZV_Fill_Panel As System.Windows.Forms.Panel
+    Friend WithEvents _dlgZV_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _dlgZV_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _dlgZV_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _dlgZV_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents LabelID As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents checkVorlage As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents cmdOK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents MWST As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel10 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LabelLieferant As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LabelRNR As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LabelR As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents MWSTproz As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents SK As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Bank As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Betrag As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents RDatum As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents RNummer As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Vermerk As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Lieferant As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents cmdNext As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdClose As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraGroupBox4 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraToolTipManager1 As Infragistics.Win.UltraWinToolTip.UltraToolTipManager
+    Friend WithEvents Betrag2 As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Betrag2Label As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents inputNetto As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraTabControl1 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents LabelRDat As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraGrid1 As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents Datum As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents DockableWindow1 As Infragistics.Win.UltraWinDock.DockableWindow
+    Friend WithEvents UltraLabel11 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraGroupBox5 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ddV As Infragistics.Win.Misc.UltraDropDownButton
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents cmdExpand As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdCollapse As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents SdsCalculator1 As sdsCalculator
+End Class

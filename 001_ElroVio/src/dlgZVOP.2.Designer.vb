@@ -1,0 +1,55 @@
+Partial Class dlgZVOP
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UltraFormManager1 As Infragistics.Win.UltraWinForm.UltraFormManager
+    Friend WithEvents dlgZVOP_Fill_Panel As Infragistics.Win.Misc.UltraPanel
+    Friend WithEvents _dlgZVOP_UltraFormManager_Dock_Area_Left As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents _dlgZVOP_UltraFormManager_Dock_Area_Right As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents _dlgZVOP_UltraFormManager_Dock_Area_Top As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents _dlgZVOP_UltraFormManager_Dock_Area_Bottom As Infragistics.Win.UltraWinForm.UltraFormDockArea
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents UltraToolTipManager1 As Infragistics.Win.UltraWinToolTip.UltraToolTipManager
+    Friend WithEvents UltraGroupBox2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents lblKunde As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblZZInfo As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblSKInfo As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblZZDat As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents KLID As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents RNR As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents FID As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraGroupBox8 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents cmdExit As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UGroupInfoZV As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraLabel8 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents labelÜberzahlung As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdZE As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents labelROP As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents labelRBrutto As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel16 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents lblRDat As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel9 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraGrid2 As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents cmdDel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdOKZ As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraGrid3 As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents Brutto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents OP As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents sumZV As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraGrid1 As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UltraTabControl1 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraPictureBox1 As Infragistics.Win.UltraWinEditors.UltraPictureBox
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraOptionRNR As Infragistics.Win.UltraWinEditors.UltraOptionSet
+    Friend WithEvents UltraLabel10 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Datum As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents lblAccount As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Konto As Infragistics.Win.UltraWinGrid.UltraCombo
+End Class

@@ -1,0 +1,55 @@
+Partial Class dlgZVOP
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ZE As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel12 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents SK As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents SkontoProz As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblSkonto As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Skonto As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel14 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents MWST As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents lblBank As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Vermerk As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents lblMWST As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraGridRowEditTemplate1 As Infragistics.Win.UltraWinGrid.UltraGridRowEditTemplate
+    Friend WithEvents DatumZ As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents KontoZ As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents BetragZ As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents SKZ As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents SkontoZ As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents VermerkZ As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel20 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LabelSKZ As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel7 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LabelSkontoZ As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel18 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LabelKontoZ As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdCancelZ As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdEdit As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdCloseZ As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents LabelZID As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraGroupListMain As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraGroupBoxCMDList As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents cmdTabNext As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdTabPrev As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraDropDownList As Infragistics.Win.Misc.UltraDropDownButton
+    Friend WithEvents UltraTabControl2 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl5 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraOptionList As Infragistics.Win.UltraWinEditors.UltraOptionSet
+    Friend WithEvents UltraPopupControlContainerList As Infragistics.Win.Misc.UltraPopupControlContainer
+    Friend WithEvents UltraLabel21 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraDropDownKunde As Infragistics.Win.Misc.UltraDropDownButton
+    Friend WithEvents UltraPopupControlContainerKunde As Infragistics.Win.Misc.UltraPopupControlContainer
+    Friend WithEvents cmdGetZV As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdGetRechnung As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraGroupCMD1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraGroupCMD2 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraGroupCMD3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraLabel22 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel23 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents LabelOffeneR As Infragistics.Win.Misc.UltraLabel
+End Class

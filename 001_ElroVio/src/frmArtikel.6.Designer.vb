@@ -1,0 +1,66 @@
+Partial Class frmArtikel
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents checkList As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents checkWork As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraTabPageControl7 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl8 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraLabel13 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents RW As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents closePanPG As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents cmdDelPG As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents exitPanPG As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraTabPageControl10 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents GridRW As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents GridArtikelRW As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents lblRwInfo As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents comboPG As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents infoAnzahlRWP As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents _frmArtikel_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmArtikel_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmArtikel_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmArtikel_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents optDelPG As Infragistics.Win.UltraWinEditors.UltraOptionSet
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents UltraPopupControlContainer3 As Infragistics.Win.Misc.UltraPopupControlContainer
+    Friend WithEvents GroupDelPG As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraTabPageControl11 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraGridRowEditTemplatePG As Infragistics.Win.UltraWinGrid.UltraGridRowEditTemplate
+    Friend WithEvents UltraGridCellProxyPG As Infragistics.Win.UltraWinGrid.UltraGridCellProxy
+    Friend WithEvents cmdPgOK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents cmdPgCancel As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraGroupBox13 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents UltraGroupBox6 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents LabelListArtikel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents SplitContainer3 As System.Windows.Forms.SplitContainer
+    Friend WithEvents SdsHelpRW As ElroVio.sdsHelpButton
+    Friend WithEvents UltraGroupBox1 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraTabPageControl12 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents PanArtikelData As System.Windows.Forms.Panel
+    Friend WithEvents panEK As System.Windows.Forms.Panel
+    Friend WithEvents panRW As System.Windows.Forms.Panel
+    Friend WithEvents panMWST As System.Windows.Forms.Panel
+    Friend WithEvents panProz As System.Windows.Forms.Panel
+    Friend WithEvents panVK As System.Windows.Forms.Panel
+    Friend WithEvents UltraGroupBox3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents SplitContainer5 As System.Windows.Forms.SplitContainer
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents optKeyS As Infragistics.Win.UltraWinEditors.UltraOptionSet
+    Friend WithEvents UltraTabPricing As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl13 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl14 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraTabPageControl15 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents dropDownPricing As Infragistics.Win.Misc.UltraDropDownButton
+    Friend WithEvents UltraPopupControlContainer4 As Infragistics.Win.Misc.UltraPopupControlContainer
+    Friend WithEvents optKeyA As Infragistics.Win.UltraWinEditors.UltraOptionSet
+    Friend WithEvents UltraLabel14 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Bemerkung As ElroVio.sdsUltraTextEditor
+    Friend WithEvents UltraLabel8 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel15 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel12 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Splitter1 As System.Windows.Forms.Splitter
+
+End Class

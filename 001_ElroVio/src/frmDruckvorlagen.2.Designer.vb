@@ -1,0 +1,4 @@
+Partial Class frmDruckvorlagen
+    Inherits System.Windows.Forms.Form
+
+End Class

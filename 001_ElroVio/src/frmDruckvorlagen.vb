@@ -1,0 +1,4 @@
+Partial Public Class frmDruckvorlagen
+  Inherits System.Windows.Forms.Form
+
+End Class

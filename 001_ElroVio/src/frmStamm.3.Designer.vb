@@ -1,0 +1,4 @@
+Partial Class frmStamm
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,53 @@
+Partial Class templateKontakt
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents UltraTabControl2 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage2 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl3 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel20 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Zusatz As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Firma As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraTabPageControl4 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents UltraLabel18 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel17 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel16 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Titel As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents AnrID As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents Vorname As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Nachname As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents Strasse As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents LabelStrasse As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Ort As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents LabelOrt As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents PLZ As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents cmdOK As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents UltraToolTipManager1 As Infragistics.Win.UltraWinToolTip.UltraToolTipManager
+    Friend WithEvents UltraLabel21 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Bemerkung As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents MS As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents UltraLabel8 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ZZID As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel15 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents USID As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents PF As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents Land As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents ZuAb As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel7 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel10 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel9 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents PG As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Debitor As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents Kreditor As Infragistics.Win.UltraWinEditors.UltraNumericEditor
+    Friend WithEvents UltraLabel13 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel12 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents KatA As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents KatB As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabelGeburtstag As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents Geburtstag As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+End Class
