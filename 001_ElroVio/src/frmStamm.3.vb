@@ -203,7 +203,7 @@ Partial Public Class frmStamm
                 Dim jpgEG As New SDSFileExplorerDialog.CustomFileType("JPEG Grafik", ".jpeg")
 
                 If sdsFileDialog.showOpenFileDialog(jpgI, jpgJG, jpgEG) = Windows.Forms.DialogResult.OK Then
-                    Dim bin As New SDS.FTPManager.BinaryHandler
+                    Dim bin As New priveVio.sdsHandler.BinaryHandler
                     ' IVal stores the index of the chosen file filter, and BVal stores the file's
                     ' raw bytes unconverted.
                     gae.EditRow.Cells("IVal").Value = sdsFileDialog.SelectedFilterIndex

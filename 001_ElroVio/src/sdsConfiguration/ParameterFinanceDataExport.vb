@@ -315,7 +315,7 @@ Public Class ParameterFinanceDataExport
                 Dim accProceedbA As Byte() = Nothing
                 accProceedbA = CType(getByteValue("accproceed", Nothing), Byte())
                 If IsNothing(accProceedbA) = True Then Return Me.GetProceedAccountListSKR04
-                Dim BinaryHandler As New BinaryHandler
+                Dim BinaryHandler As New priveVio.sdsHandler.BinaryHandler
                 Return CType(BinaryHandler.BinaryObjectFromByte(accProceedbA), DataTable)
             Catch ex As Exception
                 MsgBox(ex.Message)
@@ -324,7 +324,7 @@ Public Class ParameterFinanceDataExport
         End Get
         Set(ByVal value As DataTable)
             Try
-                Dim BinaryHandler As New BinaryHandler
+                Dim BinaryHandler As New priveVio.sdsHandler.BinaryHandler
                 setValue("accproceed", BinaryHandler.BinaryObjectToByte(value))
             Catch ex As Exception
                 MsgBox(ex.Message)

@@ -59,7 +59,7 @@ Public Class ParameterVolumeCalculation
                 End If
 
 
-                Dim bh As New BinaryHandler
+                Dim bh As New priveVio.sdsHandler.BinaryHandler
 
                 Return CType(bh.BinaryObjectFromByte(CType(rt, Byte())), DataTable)
 
@@ -75,7 +75,7 @@ Public Class ParameterVolumeCalculation
         End Get
         Set(ByVal v As DataTable)
             Try
-                Dim bh As New BinaryHandler
+                Dim bh As New priveVio.sdsHandler.BinaryHandler
                 HS.setValue("template", bh.BinaryObjectToByte(v))
 
             Catch ex As Exception

@@ -1,0 +1,285 @@
+// Stands in for Infragistics WinForms 11.1 (Infragistics.Win.UltraWinDock). The designer code already places the
+// docked controls in WindowDockingArea/DockableWindow controls; here the panes just host their controls and
+// keep what the code reads back. Written from the callers in ElroVio.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Drawing;
+using System.IO;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinDock
+{
+    public enum DockedLocation { Floating = 0, DockedLeft = 1, DockedRight = 2, DockedTop = 3, DockedBottom = 4 }
+    public enum DockedSide { Left = 0, Right = 1, Top = 2, Bottom = 3 }
+    public enum ChildPaneStyle { Default = 0, HorizontalSplit = 1, VerticalSplit = 2, TabGroup = 3, SlidingGroup = 4 }
+    public enum DragWindowStyle { Default = 0, Standard = 1, LayeredWindow = 2, SemiTransparentWithBorder = 3, OutlineWithBorder = 4 }
+    public enum DragIndicatorStyle { Default = 0, None = 1, VisualStudio2005 = 2, VisualStudio2008 = 3, Office2010 = 4 }
+    public enum CaptionStyle { Default = 0, Standard = 1, Office2003 = 2, VisualStudio2005 = 3, VisualStudio2008 = 4, WindowsVista = 5, Office2007 = 6, VisualStudio2010 = 7 }
+
+    public class PaneEventArgs : EventArgs
+    {
+        public PaneEventArgs(DockablePaneBase pane) { Pane = pane; }
+        public DockablePaneBase Pane { get; private set; }
+    }
+
+    public delegate void PaneEventHandler(object sender, PaneEventArgs e);
+
+    public class DockablePaneSettings
+    {
+        public object AllowClose { get; set; }
+        public object AllowDockTop { get; set; }
+        public object AllowDockBottom { get; set; }
+        public object AllowDockLeft { get; set; }
+        public object AllowDockRight { get; set; }
+        public object AllowDragging { get; set; }
+        public object AllowFloating { get; set; }
+        public object AllowPin { get; set; }
+        public object AllowMaximize { get; set; }
+        public object AllowMinimize { get; set; }
+        public object ShowCaption { get; set; }
+        public Infragistics.Win.Appearance Appearance { get; set; }
+        public Infragistics.Win.Appearance CaptionAppearance { get; set; }
+        public Infragistics.Win.Appearance ActiveCaptionAppearance { get; set; }
+        public Infragistics.Win.Appearance TabAppearance { get; set; }
+    }
+
+    public abstract class DockablePaneBase
+    {
+        public Size Size { get; set; }
+        public string Key { get; set; }
+        public string Text { get; set; }
+        public DockablePaneSettings Settings { get; } = new DockablePaneSettings();
+        public DockableGroupPane Parent { get; internal set; }
+        public UltraDockManager Manager { get { return DockAreaPane?.manager; } }
+        public bool Closed { get; set; }
+        public object Tag { get; set; }
+
+        public DockAreaPane DockAreaPane
+        {
+            get
+            {
+                DockablePaneBase p = this;
+                while (p != null && !(p is DockAreaPane)) p = p.Parent;
+                return p as DockAreaPane;
+            }
+        }
+
+        public void Close() { Closed = true; }
+        public void Show() { Closed = false; }
+        public void Activate() { }
+    }
+
+    public class DockablePanesCollection : IEnumerable<DockablePaneBase>
+    {
+        private readonly List<DockablePaneBase> list = new List<DockablePaneBase>();
+        private readonly DockableGroupPane owner;
+        internal DockablePanesCollection(DockableGroupPane o) { owner = o; }
+        public int Count { get { return list.Count; } }
+        public DockablePaneBase this[int index] { get { return list[index]; } }
+        public DockablePaneBase this[string key] { get { return list.Find(p => p.Key == key); } }
+        public void AddRange(DockablePaneBase[] panes) { foreach (var p in panes) Add(p); }
+        public DockablePaneBase Add(DockablePaneBase p) { p.Parent = owner; list.Add(p); return p; }
+        public IEnumerator<DockablePaneBase> GetEnumerator() { return list.GetEnumerator(); }
+        IEnumerator IEnumerable.GetEnumerator() { return list.GetEnumerator(); }
+    }
+
+    public class DockableGroupPane : DockablePaneBase
+    {
+        public DockableGroupPane() { Panes = new DockablePanesCollection(this); }
+        public DockableGroupPane(Guid id) : this() { Id = id; }
+        public Guid Id { get; private set; }
+        public DockablePanesCollection Panes { get; private set; }
+        public ChildPaneStyle ChildPaneStyle { get; set; }
+        public int SelectedTabIndex { get; set; }
+
+        internal IEnumerable<DockableControlPane> AllControlPanes()
+        {
+            foreach (var p in Panes)
+            {
+                if (p is DockableControlPane cp) yield return cp;
+                else if (p is DockableGroupPane g) foreach (var x in g.AllControlPanes()) yield return x;
+            }
+        }
+    }
+
+    public class DockAreaPane : DockableGroupPane
+    {
+        internal UltraDockManager manager;
+        public DockAreaPane(DockedLocation location) { DockedLocation = location; }
+        public DockAreaPane(DockedLocation location, Guid id) : base(id) { DockedLocation = location; }
+        public DockedLocation DockedLocation { get; private set; }
+        public Point FloatingLocation { get; set; }
+        public Guid DockedBefore { get; set; }
+
+        public void Dock(DockedSide side)
+        {
+            switch (side)
+            {
+                case DockedSide.Left: DockedLocation = DockedLocation.DockedLeft; break;
+                case DockedSide.Right: DockedLocation = DockedLocation.DockedRight; break;
+                case DockedSide.Top: DockedLocation = DockedLocation.DockedTop; break;
+                default: DockedLocation = DockedLocation.DockedBottom; break;
+            }
+            manager?.ApplyLocation(this);
+        }
+
+        public void Float()
+        {
+            DockedLocation = DockedLocation.Floating;
+            manager?.ApplyLocation(this);
+        }
+    }
+
+    public class DockableControlPane : DockablePaneBase
+    {
+        public DockableControlPane() { }
+        public DockableControlPane(Control control) { Control = control; }
+        public DockableControlPane(Guid id, Guid floatingParentId, int floatingIndex, Guid dockedParentId, int dockedIndex) { Id = id; }
+        public DockableControlPane(string key, string text, Control control) { Key = key; Text = text; Control = control; }
+        public Guid Id { get; private set; }
+        public Control Control { get; set; }
+        public Rectangle OriginalControlBounds { get; set; }
+        public Size FlyoutSize { get; set; }
+        public bool Pinned { get; set; } = true;
+        public bool IsVisible { get { return Control != null && Control.Visible; } }
+    }
+
+    public class DockAreasCollection : IEnumerable<DockAreaPane>
+    {
+        private readonly List<DockAreaPane> list = new List<DockAreaPane>();
+        private readonly UltraDockManager manager;
+        internal DockAreasCollection(UltraDockManager m) { manager = m; }
+        public int Count { get { return list.Count; } }
+        public DockAreaPane this[int index] { get { return list[index]; } }
+        public void AddRange(DockAreaPane[] panes) { foreach (var p in panes) Add(p); }
+        public DockAreaPane Add(DockAreaPane p) { p.manager = manager; list.Add(p); return p; }
+        public IEnumerator<DockAreaPane> GetEnumerator() { return list.GetEnumerator(); }
+        IEnumerator IEnumerable.GetEnumerator() { return list.GetEnumerator(); }
+    }
+
+    public class UltraDockManager : Component, ISupportInitialize
+    {
+        public UltraDockManager() { DockAreas = new DockAreasCollection(this); }
+        public UltraDockManager(IContainer container) : this() { container?.Add(this); }
+
+        public DockAreasCollection DockAreas { get; private set; }
+        public DockablePaneSettings DefaultPaneSettings { get; } = new DockablePaneSettings();
+        public Control HostControl { get; set; }
+        public bool ShowCloseButton { get; set; } = true;
+        public DragWindowStyle DragWindowStyle { get; set; }
+        public object UseOsThemes { get; set; }
+        public CaptionStyle CaptionStyle { get; set; }
+        public bool CompressUnpinnedTabs { get; set; }
+        public DragIndicatorStyle DragIndicatorStyle { get; set; }
+        public int SplitterBarWidth { get; set; } = 5;
+        public bool UseAppStyling { get; set; } = true;
+        public object WindowStyle { get; set; }
+        public object AnimationEnabled { get; set; }
+
+        public event PaneEventHandler AfterDockChange;
+
+        public DockableControlPane PaneFromControl(Control control)
+        {
+            foreach (var a in DockAreas)
+                foreach (var p in a.AllControlPanes())
+                    if (p.Control == control) return p;
+            return null;
+        }
+
+        internal void ApplyLocation(DockAreaPane pane)
+        {
+            AfterDockChange?.Invoke(this, new PaneEventArgs(pane));
+        }
+
+        /// <summary>Saves the layout (the pane locations and sizes) to a stream.</summary>
+        public void SaveAsBinary(Stream stream)
+        {
+            var w = new BinaryWriter(stream);
+            w.Write("UDM1");
+            w.Write(DockAreas.Count);
+            foreach (var a in DockAreas) { w.Write((int)a.DockedLocation); w.Write(a.Size.Width); w.Write(a.Size.Height); }
+            w.Flush();
+        }
+
+        public void SaveAsBinary(string fileName) { using (var f = File.Create(fileName)) SaveAsBinary(f); }
+
+        public void LoadFromBinary(Stream stream)
+        {
+            try
+            {
+                var r = new BinaryReader(stream);
+                if (r.ReadString() != "UDM1") return;
+                int n = r.ReadInt32();
+                for (int i = 0; i < n && i < DockAreas.Count; i++)
+                {
+                    r.ReadInt32();
+                    DockAreas[i].Size = new Size(r.ReadInt32(), r.ReadInt32());
+                }
+            }
+            catch (EndOfStreamException) { }
+        }
+
+        public void LoadFromBinary(string fileName) { using (var f = File.OpenRead(fileName)) LoadFromBinary(f); }
+
+        public void LoadFromBinary(byte[] data) { if (data != null) using (var m = new MemoryStream(data)) LoadFromBinary(m); }
+
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    /// <summary>The side area that holds docked windows.</summary>
+    [ToolboxItem(false)]
+    public class WindowDockingArea : Panel
+    {
+        public UltraDockManager Owner { get; set; }
+
+        protected override void OnLayout(LayoutEventArgs levent)
+        {
+            base.OnLayout(levent);
+            var wins = new List<DockableWindow>();
+            foreach (Control c in Controls) if (c is DockableWindow w && w.Visible) wins.Add(w);
+            if (wins.Count != 1) return;
+            var r = ClientRectangle;
+            int s = 5;
+            switch (Dock)
+            {
+                case DockStyle.Left: r.Width = Math.Max(0, r.Width - s); break;
+                case DockStyle.Right: r.X += s; r.Width = Math.Max(0, r.Width - s); break;
+                case DockStyle.Top: r.Height = Math.Max(0, r.Height - s); break;
+                case DockStyle.Bottom: r.Y += s; r.Height = Math.Max(0, r.Height - s); break;
+            }
+            wins[0].Bounds = r;
+        }
+
+        protected override void OnResize(EventArgs eventargs) { base.OnResize(eventargs); PerformLayout(); }
+    }
+
+    /// <summary>A docked window; its control fills it.</summary>
+    [ToolboxItem(false)]
+    public class DockableWindow : Panel
+    {
+        public UltraDockManager Owner { get; set; }
+
+        protected override void OnLayout(LayoutEventArgs levent)
+        {
+            base.OnLayout(levent);
+            if (Controls.Count == 1 && Controls[0].Dock == DockStyle.None) Controls[0].Bounds = ClientRectangle;
+        }
+
+        protected override void OnResize(EventArgs eventargs) { base.OnResize(eventargs); PerformLayout(); }
+    }
+
+    [ToolboxItem(false)]
+    public class UnpinnedTabArea : Control
+    {
+        public UltraDockManager Owner { get; set; }
+    }
+
+    [ToolboxItem(false)]
+    public class AutoHideControl : Control
+    {
+        public UltraDockManager Owner { get; set; }
+    }
+}

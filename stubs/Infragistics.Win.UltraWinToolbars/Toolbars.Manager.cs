@@ -1,0 +1,508 @@
+// Stands in for Infragistics WinForms 11.1 (Infragistics.Win.UltraWinToolbars): the toolbars manager, toolbars,
+// ribbon, dock areas and event arguments. Written from the callers in ElroVio, on System.Windows.Forms.
+using System;
+using System.Collections;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinToolbars
+{
+    // ---------------------------------------------------------------- event args
+
+    public class ToolClickEventArgs : EventArgs
+    {
+        public ToolClickEventArgs(ToolBase tool, ListToolItem listToolItem) { Tool = tool; ListToolItem = listToolItem; }
+        public ToolBase Tool { get; private set; }
+        public ListToolItem ListToolItem { get; private set; }
+    }
+
+    public class ListToolItem
+    {
+        public string Key { get; set; }
+        public string Text { get; set; }
+    }
+
+    public class ToolEventArgs : EventArgs
+    {
+        public ToolEventArgs(ToolBase tool) { Tool = tool; }
+        public ToolBase Tool { get; private set; }
+    }
+
+    public class CancelableToolEventArgs : CancelEventArgs
+    {
+        public CancelableToolEventArgs(ToolBase tool) { Tool = tool; }
+        public ToolBase Tool { get; private set; }
+    }
+
+    public class BeforeToolDropdownEventArgs : CancelableToolEventArgs
+    {
+        public BeforeToolDropdownEventArgs(ToolBase tool) : base(tool) { }
+    }
+
+    public class ToolDropdownEventArgs : ToolEventArgs
+    {
+        public ToolDropdownEventArgs(ToolBase tool) : base(tool) { }
+    }
+
+    public class BeforeDisplayCustomizeDialogEventArgs : CancelEventArgs
+    {
+        public BeforeDisplayCustomizeDialogEventArgs() { }
+        public Form Dialog { get; set; }
+    }
+
+    public class RibbonTabEventArgs : EventArgs
+    {
+        public RibbonTabEventArgs(RibbonTab tab) { Tab = tab; }
+        public RibbonTab Tab { get; private set; }
+    }
+
+    public class GalleryToolItemEventArgs : EventArgs
+    {
+        public GalleryToolItemEventArgs(PopupGalleryTool tool, GalleryToolItem item) { GalleryTool = tool; Item = item; }
+        public PopupGalleryTool GalleryTool { get; private set; }
+        public GalleryToolItem Item { get; private set; }
+    }
+
+    public delegate void ToolClickEventHandler(object sender, ToolClickEventArgs e);
+    public delegate void ToolEventHandler(object sender, ToolEventArgs e);
+    public delegate void BeforeToolDropdownEventHandler(object sender, BeforeToolDropdownEventArgs e);
+    public delegate void ToolDropdownEventHandler(object sender, ToolDropdownEventArgs e);
+    public delegate void BeforeDisplayCustomizeDialogEventHandler(object sender, BeforeDisplayCustomizeDialogEventArgs e);
+    public delegate void RibbonTabEventHandler(object sender, RibbonTabEventArgs e);
+    public delegate void GalleryToolItemEventHandler(object sender, GalleryToolItemEventArgs e);
+
+    // ---------------------------------------------------------------- settings (set only)
+
+    public class ToolbarSettings
+    {
+        public GrabHandleStyle GrabHandleStyle { get; set; }
+        public ToolDisplayStyle ToolDisplayStyle { get; set; }
+        public object AllowCustomize { get; set; }
+        public object AllowHiding { get; set; }
+        public object AllowFloating { get; set; }
+        public object AllowDockRight { get; set; }
+        public object AllowDockLeft { get; set; }
+        public object AllowDockBottom { get; set; }
+        public object AllowDockTop { get; set; }
+        public object FillEntireRow { get; set; }
+        public int PaddingBottom { get; set; }
+        public int PaddingTop { get; set; }
+        public int PaddingLeft { get; set; }
+        public int PaddingRight { get; set; }
+        public object CaptionPlacement { get; set; }
+        public int ToolSpacing { get; set; }
+        public Infragistics.Win.Appearance Appearance { get; set; }
+        public object UseLargeImages { get; set; }
+        public object ShowToolTips { get; set; }
+    }
+
+    public class MenuSettings
+    {
+        public ToolDisplayStyle ToolDisplayStyle { get; set; }
+        public object IsSideStripVisible { get; set; }
+        public object UseLargeImages { get; set; }
+        public Infragistics.Win.Appearance Appearance { get; set; }
+    }
+
+    public class RibbonGroupSettings
+    {
+        public object CanCollapse { get; set; }
+        public Infragistics.Win.Appearance Appearance { get; set; }
+    }
+
+    public class ApplicationMenuAreaSettings
+    {
+        public object UseLargeImages { get; set; }
+        public ToolDisplayStyle ToolDisplayStyle { get; set; }
+        public Infragistics.Win.Appearance Appearance { get; set; }
+        public int PaddingTop { get; set; }
+        public int PaddingBottom { get; set; }
+        public int PaddingLeft { get; set; }
+        public int PaddingRight { get; set; }
+        public object CaptionPlacement { get; set; }
+        public object FillEntireRow { get; set; }
+        public object AllowCustomize { get; set; }
+        public GrabHandleStyle GrabHandleStyle { get; set; }
+    }
+
+    // ---------------------------------------------------------------- toolbars
+
+    public class UltraToolbar : IToolsOwner
+    {
+        private bool visible = true;
+        internal UltraToolbarsManager manager;
+        internal ToolStrip Strip;
+
+        public UltraToolbar(string key)
+        {
+            Key = key;
+            Text = key;
+            NonInheritedTools = new ToolsCollection(this);
+        }
+
+        UltraToolbarsManager IToolsOwner.Manager { get { return manager; } }
+
+        public string Key { get; private set; }
+        public string Text { get; set; }
+        public bool Visible
+        {
+            get { return visible; }
+            set { visible = value; if (Strip != null && !Strip.IsDisposed) { Strip.Visible = value; manager?.RelayoutHost(); } }
+        }
+        public ToolsCollection NonInheritedTools { get; private set; }
+        public ToolsCollection Tools { get { return NonInheritedTools; } }
+        public ToolbarSettings Settings { get; } = new ToolbarSettings();
+        public int DockedColumn { get; set; }
+        public int DockedRow { get; set; }
+        public DockedPosition DockedPosition { get; set; }
+        public bool IsMainMenuBar { get; set; }
+        public bool ShowInToolbarList { get; set; } = true;
+        public Size FloatingSize { get; set; }
+        public Point FloatingLocation { get; set; }
+        public object Tag { get; set; }
+    }
+
+    public class UltraTaskPaneToolbar : UltraToolbar
+    {
+        public UltraTaskPaneToolbar(string key) : base(key) { }
+        public int DockedContentExtent { get; set; }
+        public Size FloatingContentSize { get; set; }
+        public string HomeTaskPaneToolKey { get; set; }
+        public NavigationButtonStyle NavigationButtonStyle { get; set; }
+        public string SelectedTaskPaneToolKey { get; set; }
+        public object ShowHomeButton { get; set; }
+    }
+
+    public class UltraToolbarsCollection : IEnumerable<UltraToolbar>
+    {
+        private readonly List<UltraToolbar> list = new List<UltraToolbar>();
+        private readonly UltraToolbarsManager manager;
+        internal UltraToolbarsCollection(UltraToolbarsManager m) { manager = m; }
+        public int Count { get { return list.Count; } }
+        public UltraToolbar this[int index] { get { return list[index]; } }
+        public UltraToolbar this[string key]
+        {
+            get
+            {
+                var t = list.Find(x => x.Key == key) ?? list.Find(x => string.Equals(x.Key, key, StringComparison.OrdinalIgnoreCase));
+                if (t == null) throw new ArgumentException("Key not found: " + key, "key");
+                return t;
+            }
+        }
+        public bool Exists(string key) { return list.Exists(x => x.Key == key); }
+        public void AddRange(UltraToolbar[] toolbars) { foreach (var t in toolbars) { t.manager = manager; list.Add(t); } manager.StructureChanged(); }
+        public UltraToolbar Add(UltraToolbar t) { t.manager = manager; list.Add(t); manager.StructureChanged(); return t; }
+        public UltraToolbar Add(string key) { return Add(new UltraToolbar(key)); }
+        public void Remove(UltraToolbar t) { list.Remove(t); manager.StructureChanged(); }
+        public IEnumerator<UltraToolbar> GetEnumerator() { return list.GetEnumerator(); }
+        IEnumerator IEnumerable.GetEnumerator() { return list.GetEnumerator(); }
+    }
+
+    // ---------------------------------------------------------------- ribbon
+
+    public class RibbonGroup : IToolsOwner
+    {
+        internal RibbonTab tab;
+        public RibbonGroup(string key) { Key = key; Caption = key; Tools = new ToolsCollection(this); }
+        public RibbonGroup(string key, string caption) : this(key) { Caption = caption; }
+        UltraToolbarsManager IToolsOwner.Manager { get { return tab?.ribbon?.manager; } }
+        public string Key { get; private set; }
+        public string Caption { get; set; }
+        public ToolsCollection Tools { get; private set; }
+        public RibbonGroupSettings Settings { get; } = new RibbonGroupSettings();
+        public RibbonToolSize PreferredToolSize { get; set; }
+        public RibbonGroupLayoutAlignment LayoutAlignment { get; set; }
+        public int MergeOrder { get; set; }
+        public bool Visible { get; set; } = true;
+        public RibbonTab Tab { get { return tab; } }
+    }
+
+    public class RibbonGroupCollection : IEnumerable<RibbonGroup>
+    {
+        private readonly List<RibbonGroup> list = new List<RibbonGroup>();
+        private readonly RibbonTab tab;
+        internal RibbonGroupCollection(RibbonTab t) { tab = t; }
+        public int Count { get { return list.Count; } }
+        public RibbonGroup this[int index] { get { return list[index]; } }
+        public RibbonGroup this[string key]
+        {
+            get
+            {
+                var g = list.Find(x => x.Key == key);
+                if (g == null) throw new ArgumentException("Key not found: " + key, "key");
+                return g;
+            }
+        }
+        public bool Exists(string key) { return list.Exists(x => x.Key == key); }
+        public void AddRange(RibbonGroup[] groups) { foreach (var g in groups) { g.tab = tab; list.Add(g); } tab.ribbon?.manager?.StructureChanged(); }
+        public RibbonGroup Add(RibbonGroup g) { g.tab = tab; list.Add(g); tab.ribbon?.manager?.StructureChanged(); return g; }
+        public RibbonGroup Add(string key) { return Add(new RibbonGroup(key)); }
+        public IEnumerator<RibbonGroup> GetEnumerator() { return list.GetEnumerator(); }
+        IEnumerator IEnumerable.GetEnumerator() { return list.GetEnumerator(); }
+    }
+
+    public class RibbonTab
+    {
+        private bool visible = true;
+        internal Ribbon ribbon;
+        public RibbonTab(string key) { Key = key; Caption = key; Groups = new RibbonGroupCollection(this); }
+        public RibbonTab(string key, string caption) : this(key) { Caption = caption; }
+        public string Key { get; private set; }
+        public string Caption { get; set; }
+        public bool Visible { get { return visible; } set { visible = value; ribbon?.manager?.StructureChanged(); } }
+        public RibbonGroupCollection Groups { get; private set; }
+        public int MergeOrder { get; set; }
+        public object Tag { get; set; }
+        public bool Selected { get { return ribbon != null && ribbon.SelectedTab == this; } }
+        public int Index { get { return ribbon == null ? -1 : ribbon.Tabs.IndexOf(this); } }
+    }
+
+    public class RibbonTabCollection : IEnumerable<RibbonTab>
+    {
+        private readonly List<RibbonTab> list = new List<RibbonTab>();
+        private readonly Ribbon ribbon;
+        internal RibbonTabCollection(Ribbon r) { ribbon = r; }
+        public int Count { get { return list.Count; } }
+        public RibbonTab this[int index] { get { return list[index]; } }
+        public RibbonTab this[string key]
+        {
+            get
+            {
+                var t = list.Find(x => x.Key == key) ?? list.Find(x => string.Equals(x.Key, key, StringComparison.OrdinalIgnoreCase));
+                if (t == null) throw new ArgumentException("Key not found: " + key, "key");
+                return t;
+            }
+        }
+        public int IndexOf(RibbonTab t) { return list.IndexOf(t); }
+        public bool Exists(string key) { return list.Exists(x => x.Key == key); }
+        public void AddRange(RibbonTab[] tabs) { foreach (var t in tabs) { t.ribbon = ribbon; list.Add(t); } ribbon.manager?.StructureChanged(); }
+        public RibbonTab Add(RibbonTab t) { t.ribbon = ribbon; list.Add(t); ribbon.manager?.StructureChanged(); return t; }
+        public RibbonTab Add(string key) { return Add(new RibbonTab(key)); }
+        public IEnumerator<RibbonTab> GetEnumerator() { return list.GetEnumerator(); }
+        IEnumerator IEnumerable.GetEnumerator() { return list.GetEnumerator(); }
+    }
+
+    /// <summary>A tools area of the ribbon (quick access toolbar, tab item toolbar, application menu areas...).</summary>
+    public class ToolsArea : IToolsOwner
+    {
+        internal UltraToolbarsManager manager;
+        internal ToolsArea(UltraToolbarsManager m) { manager = m; NonInheritedTools = new ToolsCollection(this); }
+        UltraToolbarsManager IToolsOwner.Manager { get { return manager; } }
+        public ToolsCollection NonInheritedTools { get; private set; }
+        public ToolsCollection Tools { get { return NonInheritedTools; } }
+    }
+
+    public class QuickAccessToolbar : ToolsArea
+    {
+        private bool visible = true;
+        internal QuickAccessToolbar(UltraToolbarsManager m) : base(m) { }
+        public bool Visible { get { return visible; } set { visible = value; manager?.StructureChanged(); } }
+        public QuickAccessToolbarLocation Location { get; set; }
+    }
+
+    public class TabItemToolbar : ToolsArea
+    {
+        internal TabItemToolbar(UltraToolbarsManager m) : base(m) { }
+        public ApplicationMenuAreaSettings Settings { get; } = new ApplicationMenuAreaSettings();
+    }
+
+    public class ApplicationMenuArea : ToolsArea
+    {
+        internal ApplicationMenuArea(UltraToolbarsManager m) : base(m) { }
+        public ApplicationMenuAreaSettings Settings { get; } = new ApplicationMenuAreaSettings();
+        public int MaxWidth { get; set; }
+        public int MinWidth { get; set; }
+    }
+
+    public class ApplicationMenuFooterToolbar : ToolsArea
+    {
+        internal ApplicationMenuFooterToolbar(UltraToolbarsManager m) : base(m) { }
+        public ApplicationMenuAreaSettings Settings { get; } = new ApplicationMenuAreaSettings();
+    }
+
+    public class ApplicationMenu2010NavigationMenu : ToolsArea
+    {
+        internal ApplicationMenu2010NavigationMenu(UltraToolbarsManager m) : base(m) { }
+        public ApplicationMenuAreaSettings Settings { get; } = new ApplicationMenuAreaSettings();
+    }
+
+    public class ApplicationMenu
+    {
+        internal UltraToolbarsManager manager;
+        internal ApplicationMenu(UltraToolbarsManager m)
+        {
+            manager = m;
+            ToolAreaLeft = new ApplicationMenuArea(m);
+            ToolAreaRight = new ApplicationMenuArea(m);
+            FooterToolbar = new ApplicationMenuFooterToolbar(m);
+        }
+        public ApplicationMenuArea ToolAreaLeft { get; private set; }
+        public ApplicationMenuArea ToolAreaRight { get; private set; }
+        public ApplicationMenuFooterToolbar FooterToolbar { get; private set; }
+        public bool IsOpen { get { return manager.appMenuItem != null && manager.appMenuItem.DropDown.Visible; } }
+        public void CloseUp() { try { manager.appMenuItem?.DropDown.Close(); } catch { } }
+    }
+
+    public class ApplicationMenu2010
+    {
+        internal ApplicationMenu2010(UltraToolbarsManager m) { NavigationMenu = new ApplicationMenu2010NavigationMenu(m); }
+        public ApplicationMenu2010NavigationMenu NavigationMenu { get; private set; }
+    }
+
+    public class Ribbon
+    {
+        private bool visible;
+        private RibbonTab selectedTab;
+        internal UltraToolbarsManager manager;
+
+        internal Ribbon(UltraToolbarsManager m)
+        {
+            manager = m;
+            NonInheritedRibbonTabs = new RibbonTabCollection(this);
+            ApplicationMenu = new ApplicationMenu(m);
+            ApplicationMenu2010 = new ApplicationMenu2010(m);
+            QuickAccessToolbar = new QuickAccessToolbar(m);
+            TabItemToolbar = new TabItemToolbar(m);
+        }
+
+        public bool Visible { get { return visible; } set { visible = value; manager.StructureChanged(); } }
+        public string Caption { get; set; }
+        public string FileMenuButtonCaption { get; set; }
+        public FileMenuStyle FileMenuStyle { get; set; }
+        public bool IsMinimized { get; set; }
+        public RibbonTabCollection NonInheritedRibbonTabs { get; private set; }
+        public RibbonTabCollection Tabs { get { return NonInheritedRibbonTabs; } }
+        public ApplicationMenu ApplicationMenu { get; private set; }
+        public ApplicationMenu2010 ApplicationMenu2010 { get; private set; }
+        public QuickAccessToolbar QuickAccessToolbar { get; private set; }
+        public TabItemToolbar TabItemToolbar { get; private set; }
+
+        public RibbonTab SelectedTab
+        {
+            get
+            {
+                if (selectedTab == null || !selectedTab.Visible)
+                    foreach (var t in Tabs) if (t.Visible) return t;
+                return selectedTab;
+            }
+            set
+            {
+                if (selectedTab == value) return;
+                selectedTab = value;
+                manager.OnRibbonTabSelected(value);
+            }
+        }
+    }
+
+    public class MiniToolbar : ToolsArea
+    {
+        internal MiniToolbar(UltraToolbarsManager m) : base(m) { }
+        public int ToolRowCount { get; set; }
+    }
+
+    // ---------------------------------------------------------------- dock area
+
+    /// <summary>The place on the form where the manager shows its toolbars (the top area holds the shown strips;
+    /// the others collapse).</summary>
+    [ToolboxItem(false)]
+    public class UltraToolbarsDockArea : Control
+    {
+        private DockedPosition dockedPosition;
+        private UltraToolbarsManager toolbarsManager;
+
+        public UltraToolbarsDockArea()
+        {
+            SetDockFromPosition();
+        }
+
+        public DockedPosition DockedPosition
+        {
+            get { return dockedPosition; }
+            set { dockedPosition = value; SetDockFromPosition(); }
+        }
+
+        public UltraToolbarsManager ToolbarsManager
+        {
+            get { return toolbarsManager; }
+            set { toolbarsManager = value; toolbarsManager?.DockAreaAttached(this); }
+        }
+
+        public int InitialResizeAreaExtent { get; set; }
+        public bool UseAppStyling { get; set; }
+
+        private void SetDockFromPosition()
+        {
+            switch (dockedPosition)
+            {
+                case DockedPosition.Top: Dock = DockStyle.Top; break;
+                case DockedPosition.Bottom: Dock = DockStyle.Bottom; break;
+                case DockedPosition.Left: Dock = DockStyle.Left; break;
+                case DockedPosition.Right: Dock = DockStyle.Right; break;
+            }
+            Relayout();
+        }
+
+        /// <summary>Stacks the shown strips and sizes the area to them (an empty area takes no room).</summary>
+        internal void Relayout()
+        {
+            int total = LayoutStrips();
+            if (dockedPosition == DockedPosition.Top || dockedPosition == DockedPosition.Bottom)
+            {
+                if (Height != total) Height = total;
+            }
+            else if (Width != 0) Width = 0;
+        }
+
+        private int LayoutStrips()
+        {
+            int y = 0;
+            int w = Math.Max(Width, 1);
+            if (Parent != null && (dockedPosition == DockedPosition.Top || dockedPosition == DockedPosition.Bottom)) w = Math.Max(w, Parent.ClientSize.Width);
+            foreach (Control c in Controls)
+            {
+                if (!IsStripShown(c)) continue;
+                if (c is ToolStrip ts)
+                {
+                    ts.AutoSize = false;
+                    ts.LayoutStyle = ToolStripLayoutStyle.HorizontalStackWithOverflow;
+                }
+                int h = c.GetPreferredSize(new Size(w, 0)).Height;
+                if (c is ToolStrip) h = Math.Min(Math.Max(h, 25), 40);
+                c.SetBounds(0, y, w, h);
+                y += h;
+            }
+            return y;
+        }
+
+        private static bool IsStripShown(Control c)
+        {
+            var ts = c as ToolStrip;
+            var tb = ts?.Tag as UltraToolbar;
+            if (tb != null) return tb.Visible;
+            var flag = c.Tag as string;
+            if (flag == "hidden") return false;
+            return true;
+        }
+
+        protected override void OnLayout(LayoutEventArgs levent)
+        {
+            base.OnLayout(levent);
+            LayoutStrips();
+        }
+
+        /// <summary>An area without shown strips takes no room (the designer gives it a few pixels).</summary>
+        protected override void SetBoundsCore(int x, int y, int width, int height, BoundsSpecified specified)
+        {
+            if (Controls.Count == 0)
+            {
+                if (dockedPosition == DockedPosition.Left || dockedPosition == DockedPosition.Right) width = 0;
+                else height = 0;
+            }
+            base.SetBoundsCore(x, y, width, height, specified);
+        }
+
+        protected override void OnResize(EventArgs e) { base.OnResize(e); PerformLayout(); }
+    }
+}

@@ -1,0 +1,677 @@
+// Stands in for Infragistics WinForms 11.1 (Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).
+// Shows the tools as real WinForms items (MenuStrip/ToolStrip rows for ribbon tabs, groups and toolbars,
+// ContextMenuStrip for popup menus) on its DockWithinContainer and raises ToolClick with the clicked tool.
+// Written from the callers in ElroVio.
+using System;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Drawing;
+using System.Reflection;
+using System.Windows.Forms;
+
+namespace Infragistics.Win.UltraWinToolbars
+{
+    [ProvideProperty("ContextMenuUltra", typeof(Control))]
+    public class UltraToolbarsManager : Component, ISupportInitialize, IToolsOwner
+    {
+        private bool initializing;
+        private bool built;
+        private bool rebuildPending;
+        private bool visible = true;
+        private Control dockWithinContainer;
+        private readonly List<UltraToolbarsDockArea> dockAreas = new List<UltraToolbarsDockArea>();
+        private UltraToolbarsDockArea hostArea;
+        private BindScope mainScope = new BindScope();
+        private ToolStrip ribbonGroupStrip;
+        private BindScope ribbonGroupScope = new BindScope();
+        private ToolStrip ribbonTabStrip;
+        internal ToolStripDropDownButton appMenuItem;
+        private readonly Dictionary<Control, ContextMenuStrip> contextMenus = new Dictionary<Control, ContextMenuStrip>();
+        private readonly Dictionary<Control, string> contextMenuKeys = new Dictionary<Control, string>();
+        private readonly Dictionary<ToolBase, ToolStripControlHost> hosts = new Dictionary<ToolBase, ToolStripControlHost>();
+
+        public UltraToolbarsManager()
+        {
+            Tools = new RootToolsCollection(this);
+            Toolbars = new UltraToolbarsCollection(this);
+            OptionSets = new OptionSetsCollection(this);
+            Ribbon = new Ribbon(this);
+            MiniToolbar = new MiniToolbar(this);
+        }
+
+        public UltraToolbarsManager(IContainer container) : this()
+        {
+            container?.Add(this);
+        }
+
+        UltraToolbarsManager IToolsOwner.Manager { get { return this; } }
+
+        // ------------------------------------------------------------ properties
+
+        public RootToolsCollection Tools { get; private set; }
+        public UltraToolbarsCollection Toolbars { get; private set; }
+        public OptionSetsCollection OptionSets { get; private set; }
+        public Ribbon Ribbon { get; private set; }
+        public MiniToolbar MiniToolbar { get; private set; }
+        public ToolbarSettings ToolbarSettings { get; } = new ToolbarSettings();
+        public MenuSettings MenuSettings { get; } = new MenuSettings();
+
+        public Control DockWithinContainer
+        {
+            get { return dockWithinContainer; }
+            set { dockWithinContainer = value; StructureChanged(); }
+        }
+
+        public Type DockWithinContainerBaseType { get; set; }
+        public int DesignerFlags { get; set; }
+        public int ShowFullMenusDelay { get; set; }
+        public object UseOsThemes { get; set; }
+        public FormDisplayStyle FormDisplayStyle { get; set; }
+        public object Office2007UICompatibility { get; set; }
+        public RuntimeCustomizationOptions RuntimeCustomizationOptions { get; set; }
+        public bool UseAppStyling { get; set; } = true;
+        public Size ImageSizeLarge { get; set; } = new Size(32, 32);
+        public Size ImageSizeSmall { get; set; } = new Size(16, 16);
+        public object ImageListSmall { get; set; }
+        public object ImageListLarge { get; set; }
+        public bool ShowQuickCustomizeButton { get; set; } = true;
+        public Infragistics.Win.Appearance Appearance { get; set; }
+        public object UseLargeImagesOnToolbar { get; set; }
+        public ToolbarStyle Style { get; set; }
+        public bool MdiMergeable { get; set; } = true;
+        public bool ShowShortcutsInToolTips { get; set; }
+        public bool LockToolbars { get; set; }
+        public bool AlwaysShowMenusExpanded { get; set; } = true;
+        public object MenuAnimationStyle { get; set; }
+        public bool ShowMenuShadows { get; set; }
+
+        public bool Visible
+        {
+            get { return visible; }
+            set
+            {
+                visible = value;
+                if (hostArea != null && !hostArea.IsDisposed) { hostArea.Visible = value; }
+            }
+        }
+
+        // ------------------------------------------------------------ events
+
+        public event ToolClickEventHandler ToolClick;
+        public event BeforeDisplayCustomizeDialogEventHandler BeforeDisplayCustomizeDialog;
+        public event BeforeToolDropdownEventHandler BeforeToolDropdown;
+        public event ToolDropdownEventHandler AfterToolCloseup;
+        public event RibbonTabEventHandler AfterRibbonTabSelected;
+        public event ToolEventHandler ToolValueChanged;
+        public event GalleryToolItemEventHandler GalleryToolItemClick;
+
+        internal void RaiseToolClick(ToolBase tool)
+        {
+            ToolClick?.Invoke(this, new ToolClickEventArgs(tool, null));
+        }
+
+        internal void RaiseToolValueChanged(ToolBase tool)
+        {
+            ToolValueChanged?.Invoke(this, new ToolEventArgs(tool));
+        }
+
+        internal bool RaiseBeforeToolDropdown(ToolBase tool)
+        {
+            var e = new BeforeToolDropdownEventArgs(tool);
+            BeforeToolDropdown?.Invoke(this, e);
+            return !e.Cancel;
+        }
+
+        protected virtual void OnBeforeDisplayCustomizeDialog(BeforeDisplayCustomizeDialogEventArgs e)
+        {
+            BeforeDisplayCustomizeDialog?.Invoke(this, e);
+        }
+
+        // ------------------------------------------------------------ methods
+
+        public ToolBase[] GetCategoryTools(string category)
+        {
+            var l = new List<ToolBase>();
+            foreach (ToolBase t in Tools) if (t.SharedPropsInternal.Category == category) l.Add(t);
+            return l.ToArray();
+        }
+
+        public string[] GetCategories()
+        {
+            var l = new List<string>();
+            foreach (ToolBase t in Tools)
+            {
+                var c = t.SharedPropsInternal.Category;
+                if (!string.IsNullOrEmpty(c) && !l.Contains(c)) l.Add(c);
+            }
+            return l.ToArray();
+        }
+
+        public void ShowPopup(string key) { ShowPopup(key, Cursor.Position); }
+
+        public void ShowPopup(string key, Control owner)
+        {
+            ShowPopup(key, Cursor.Position);
+        }
+
+        /// <summary>Shows the popup menu (or popup container) with this key at a point in screen coordinates.</summary>
+        public void ShowPopup(string key, Point screenLocation)
+        {
+            var tool = Tools.Find(key) as PopupToolBase;
+            if (tool == null) throw new ArgumentException("No popup tool with key " + key);
+            if (tool is PopupMenuTool pm)
+            {
+                var cms = CreateContextMenu(pm);
+                cms.Closed += (s, e) => { var c = (ContextMenuStrip)s; if (c.SourceControl == null) { } };
+                cms.Show(screenLocation);
+            }
+            else if (tool is PopupControlContainerTool pc)
+            {
+                if (!RaiseBeforeToolDropdown(pc)) return;
+                var dd = new ToolStripDropDown();
+                var host = GetHost(pc, pc.Control);
+                if (host == null) return;
+                dd.Items.Add(host);
+                host.Control.Visible = true;
+                dd.Opened += (s, e) => pc.OpenDropDowns.Add(dd);
+                dd.Closed += (s, e) => { pc.OpenDropDowns.Remove(dd); AfterToolCloseup?.Invoke(this, new ToolDropdownEventArgs(pc)); };
+                dd.Show(screenLocation);
+            }
+        }
+
+        /// <summary>Gives a control the popup menu with this key as its context menu.</summary>
+        public void SetContextMenuUltra(Control control, string key)
+        {
+            if (control == null) return;
+            if (contextMenus.TryGetValue(control, out var old))
+            {
+                if (control.ContextMenuStrip == old) control.ContextMenuStrip = null;
+                contextMenus.Remove(control);
+                contextMenuKeys.Remove(control);
+            }
+            if (string.IsNullOrEmpty(key)) return;
+            contextMenuKeys[control] = key;
+            var cms = new ContextMenuStrip();
+            cms.Items.Add(new ToolStripMenuItem(" "));
+            cms.Opening += (s, e) =>
+            {
+                var pm = Tools.Find(key) as PopupMenuTool;
+                if (pm == null) { e.Cancel = true; return; }
+                if (!RaiseBeforeToolDropdown(pm)) { e.Cancel = true; return; }
+                FillContextMenu(cms, pm);
+                if (cms.Items.Count == 0) e.Cancel = true;
+            };
+            cms.Opened += (s, e) => { var pm = Tools.Find(key) as PopupToolBase; pm?.OpenDropDowns.Add(cms); };
+            cms.Closed += (s, e) => { var pm = Tools.Find(key) as PopupToolBase; pm?.OpenDropDowns.Remove(cms); };
+            contextMenus[control] = cms;
+            control.ContextMenuStrip = cms;
+        }
+
+        public string GetContextMenuUltra(Control control)
+        {
+            return control != null && contextMenuKeys.TryGetValue(control, out var k) ? k : null;
+        }
+
+        public void BeginInit() { initializing = true; }
+
+        public void EndInit()
+        {
+            initializing = false;
+            Build();
+        }
+
+        public void Refresh() { Build(); }
+
+        protected override void Dispose(bool disposing)
+        {
+            if (disposing)
+            {
+                foreach (var c in contextMenus.Values) { try { c.Dispose(); } catch { } }
+                contextMenus.Clear();
+            }
+            base.Dispose(disposing);
+        }
+
+        // ------------------------------------------------------------ internals
+
+        internal void DockAreaAttached(UltraToolbarsDockArea area)
+        {
+            if (!dockAreas.Contains(area)) dockAreas.Add(area);
+            if (built && !initializing) StructureChanged();
+        }
+
+        internal Control FindControl(string name)
+        {
+            if (string.IsNullOrEmpty(name)) return null;
+            var root = dockWithinContainer;
+            if (root == null) return null;
+            var top = root.FindForm() as Control ?? root;
+            foreach (var r in new[] { root, top })
+            {
+                var found = r.Controls.Find(name, true);
+                if (found.Length > 0) return found[0];
+            }
+            foreach (var r in new[] { root, top })
+            {
+                var t = r.GetType();
+                const BindingFlags bf = BindingFlags.Instance | BindingFlags.Public | BindingFlags.NonPublic | BindingFlags.IgnoreCase;
+                while (t != null && t != typeof(Control))
+                {
+                    try
+                    {
+                        var p = t.GetProperty(name, bf | BindingFlags.DeclaredOnly);
+                        if (p != null && typeof(Control).IsAssignableFrom(p.PropertyType) && p.GetIndexParameters().Length == 0)
+                        { var v = p.GetValue(r, null) as Control; if (v != null) return v; }
+                        var f = t.GetField(name, bf | BindingFlags.DeclaredOnly) ?? t.GetField("_" + name, bf | BindingFlags.DeclaredOnly);
+                        if (f != null) { var v = f.GetValue(r) as Control; if (v != null) return v; }
+                    }
+                    catch (AmbiguousMatchException) { }
+                    t = t.BaseType;
+                }
+            }
+            return null;
+        }
+
+        internal void StructureChanged()
+        {
+            if (initializing || !built) return;
+            if (rebuildPending) return;
+            var c = dockWithinContainer;
+            if (c != null && c.IsHandleCreated && !c.IsDisposed)
+            {
+                rebuildPending = true;
+                try
+                {
+                    c.BeginInvoke((MethodInvoker)(() => { rebuildPending = false; Build(); }));
+                }
+                catch { rebuildPending = false; Build(); }
+            }
+            else Build();
+        }
+
+        internal void RelayoutHost()
+        {
+            if (hostArea != null && !hostArea.IsDisposed) hostArea.Relayout();
+        }
+
+        internal void OnRibbonTabSelected(RibbonTab tab)
+        {
+            if (built && ribbonGroupStrip != null && !ribbonGroupStrip.IsDisposed)
+            {
+                FillRibbonGroups();
+                UpdateRibbonTabButtons();
+                RelayoutHost();
+            }
+            AfterRibbonTabSelected?.Invoke(this, new RibbonTabEventArgs(tab));
+        }
+
+        private UltraToolbarsDockArea FindHostArea()
+        {
+            dockAreas.RemoveAll(a => a.IsDisposed);
+            foreach (var a in dockAreas) if (a.DockedPosition == DockedPosition.Top && a.ToolbarsManager == this) return a;
+            if (dockWithinContainer != null)
+                foreach (Control c in dockWithinContainer.Controls)
+                    if (c is UltraToolbarsDockArea a && a.ToolbarsManager == this && a.DockedPosition == DockedPosition.Top) return a;
+            return null;
+        }
+
+        private bool HasAnythingToShow()
+        {
+            if (Toolbars.Count > 0) return true;
+            if (Ribbon.Visible && Ribbon.Tabs.Count > 0) return true;
+            return false;
+        }
+
+        /// <summary>Builds the shown strips from the toolbars and the ribbon.</summary>
+        internal void Build()
+        {
+            built = true;
+            if (dockWithinContainer == null || dockWithinContainer.IsDisposed) return;
+            var area = FindHostArea();
+            if (area == null)
+            {
+                if (!HasAnythingToShow()) return;
+                area = new UltraToolbarsDockArea { DockedPosition = DockedPosition.Top, Name = "_" + dockWithinContainer.Name + "_Toolbars_Dock_Area_Top" };
+                area.ToolbarsManager = this;
+                dockWithinContainer.Controls.Add(area);
+            }
+            hostArea = area;
+            area.SuspendLayout();
+            try
+            {
+                mainScope.Unbind();
+                ribbonGroupScope.Unbind();
+                var old = new List<Control>();
+                foreach (Control c in area.Controls) old.Add(c);
+                area.Controls.Clear();
+                foreach (var c in old) { try { DetachHosts(c as ToolStrip); c.Dispose(); } catch { } }
+                ribbonTabStrip = null;
+                ribbonGroupStrip = null;
+                appMenuItem = null;
+
+                if (Ribbon.Visible && Ribbon.Tabs.Count > 0) BuildRibbon(area);
+
+                var bars = new List<UltraToolbar>(Toolbars);
+                bars.Sort((a, b) => a.DockedRow != b.DockedRow ? a.DockedRow.CompareTo(b.DockedRow) : a.DockedColumn.CompareTo(b.DockedColumn));
+                foreach (var tb in bars)
+                {
+                    ToolStrip strip = tb.IsMainMenuBar ? new MenuStrip() : new ToolStrip();
+                    strip.Tag = tb;
+                    strip.Dock = DockStyle.None;
+                    strip.GripStyle = ToolStripGripStyle.Hidden;
+                    strip.ShowItemToolTips = true;
+                    strip.CanOverflow = true;
+                    strip.Name = "toolbar_" + tb.Key;
+                    AddToolItems(strip.Items, tb.NonInheritedTools, true, tb.IsMainMenuBar, mainScope, 0);
+                    tb.Strip = strip;
+                    strip.Visible = tb.Visible;
+                    area.Controls.Add(strip);
+                }
+            }
+            finally
+            {
+                area.ResumeLayout(false);
+            }
+            area.Visible = visible;
+            area.Relayout();
+        }
+
+        private void DetachHosts(ToolStrip strip)
+        {
+            if (strip == null) return;
+            foreach (var h in hosts.Values)
+                if (h.Owner == strip) strip.Items.Remove(h);
+        }
+
+        // ------------------------------------------------------------ ribbon
+
+        private void BuildRibbon(UltraToolbarsDockArea area)
+        {
+            var tabStrip = new ToolStrip { Dock = DockStyle.None, GripStyle = ToolStripGripStyle.Hidden, Name = "ribbonTabs", ShowItemToolTips = true };
+            tabStrip.Tag = "ribbon";
+            var appTools = new List<ToolsCollection>
+            {
+                Ribbon.ApplicationMenu.ToolAreaLeft.NonInheritedTools,
+                Ribbon.ApplicationMenu.ToolAreaRight.NonInheritedTools,
+                Ribbon.ApplicationMenu2010.NavigationMenu.NonInheritedTools,
+                Ribbon.ApplicationMenu.FooterToolbar.NonInheritedTools,
+            };
+            int n = 0;
+            foreach (var tc in appTools) n += tc.Count;
+            if (n > 0)
+            {
+                var caption = string.IsNullOrEmpty(Ribbon.FileMenuButtonCaption) ? "Datei" : Ribbon.FileMenuButtonCaption;
+                appMenuItem = new ToolStripDropDownButton(caption) { Name = "ribbonApplicationMenu" };
+                bool first = true;
+                foreach (var tc in appTools)
+                {
+                    if (tc.Count == 0) continue;
+                    if (!first) appMenuItem.DropDownItems.Add(new ToolStripSeparator());
+                    first = false;
+                    AddToolItems(appMenuItem.DropDownItems, tc, false, false, mainScope, 0);
+                }
+                tabStrip.Items.Add(appMenuItem);
+            }
+            foreach (var tab in Ribbon.Tabs)
+            {
+                var t = tab;
+                var b = new ToolStripButton(string.IsNullOrEmpty(tab.Caption) ? tab.Key : tab.Caption) { Tag = tab, Name = "ribbonTab_" + tab.Key };
+                b.Available = tab.Visible;
+                b.Click += (s, e) => { Ribbon.SelectedTab = t; };
+                tabStrip.Items.Add(b);
+            }
+            if (Ribbon.QuickAccessToolbar.Visible && Ribbon.QuickAccessToolbar.NonInheritedTools.Count > 0)
+            {
+                var tmp = new List<ToolStripItem>();
+                var coll = new ToolStrip().Items;
+                AddToolItems(coll, Ribbon.QuickAccessToolbar.NonInheritedTools, true, false, mainScope, 0);
+                foreach (ToolStripItem i in coll) tmp.Add(i);
+                foreach (var i in tmp) { i.Alignment = ToolStripItemAlignment.Right; tabStrip.Items.Add(i); }
+            }
+            if (Ribbon.TabItemToolbar.NonInheritedTools.Count > 0)
+            {
+                var tmp = new List<ToolStripItem>();
+                var coll = new ToolStrip().Items;
+                AddToolItems(coll, Ribbon.TabItemToolbar.NonInheritedTools, true, false, mainScope, 0);
+                foreach (ToolStripItem i in coll) tmp.Add(i);
+                tmp.Reverse();
+                foreach (var i in tmp) { i.Alignment = ToolStripItemAlignment.Right; tabStrip.Items.Add(i); }
+            }
+            ribbonTabStrip = tabStrip;
+            area.Controls.Add(tabStrip);
+
+            ribbonGroupStrip = new ToolStrip { Dock = DockStyle.None, GripStyle = ToolStripGripStyle.Hidden, Name = "ribbonGroups", ShowItemToolTips = true };
+            ribbonGroupStrip.Tag = "ribbon";
+            area.Controls.Add(ribbonGroupStrip);
+            FillRibbonGroups();
+            UpdateRibbonTabButtons();
+        }
+
+        private void UpdateRibbonTabButtons()
+        {
+            if (ribbonTabStrip == null) return;
+            var sel = Ribbon.SelectedTab;
+            foreach (ToolStripItem i in ribbonTabStrip.Items)
+                if (i is ToolStripButton b && b.Tag is RibbonTab t)
+                {
+                    b.Checked = t == sel;
+                    b.Available = t.Visible;
+                }
+        }
+
+        private void FillRibbonGroups()
+        {
+            if (ribbonGroupStrip == null) return;
+            ribbonGroupScope.Unbind();
+            DetachHosts(ribbonGroupStrip);
+            var old = new List<ToolStripItem>();
+            foreach (ToolStripItem i in ribbonGroupStrip.Items) old.Add(i);
+            ribbonGroupStrip.Items.Clear();
+            foreach (var i in old) { if (!(i is ToolStripControlHost)) i.Dispose(); }
+            var tab = Ribbon.SelectedTab;
+            if (tab == null) return;
+            bool first = true;
+            foreach (var g in tab.Groups)
+            {
+                if (!g.Visible) continue;
+                if (!first) ribbonGroupStrip.Items.Add(new ToolStripSeparator());
+                first = false;
+                if (!string.IsNullOrEmpty(g.Caption))
+                {
+                    var lbl = new ToolStripLabel(g.Caption + ":") { ForeColor = SystemColors.GrayText, Name = "ribbonGroup_" + g.Key };
+                    ribbonGroupStrip.Items.Add(lbl);
+                }
+                AddToolItems(ribbonGroupStrip.Items, g.Tools, true, false, ribbonGroupScope, 0);
+            }
+        }
+
+        // ------------------------------------------------------------ items
+
+        private void AddToolItems(ToolStripItemCollection items, ToolsCollection tools, bool onBar, bool inMenuStrip, BindScope scope, int depth)
+        {
+            bool first = true;
+            foreach (ToolBase inst in tools)
+            {
+                if (inst.InstanceProps.IsFirstInGroup && !first) items.Add(new ToolStripSeparator());
+                var item = CreateItem(inst, onBar, inMenuStrip, scope, depth);
+                if (item == null) continue;
+                items.Add(item);
+                first = false;
+            }
+        }
+
+        private ToolStripItem CreateItem(ToolBase inst, bool onBar, bool inMenuStrip, BindScope scope, int depth)
+        {
+            var root = inst.Root;
+            var sp = inst.SharedProps;
+            bool barButton = onBar && !inMenuStrip;
+            ToolStripItem item;
+
+            if (root is StateButtonTool sbt)
+            {
+                item = barButton ? (ToolStripItem)new ToolStripButton() : new ToolStripMenuItem();
+                item.Click += (s, e) =>
+                {
+                    sbt.SetChecked(!sbt.Checked, inst, false);
+                    RaiseToolClick(inst);
+                };
+            }
+            else if (root is PopupMenuTool pm)
+            {
+                ToolStripDropDownItem dd = barButton ? (ToolStripDropDownItem)new ToolStripDropDownButton() : new ToolStripMenuItem();
+                if (depth < 8) AddToolItems(dd.DropDownItems, pm.EffectiveTools, false, false, scope, depth + 1);
+                if (dd.DropDownItems.Count == 0) dd.DropDownItems.Add(new ToolStripMenuItem(" ") { Enabled = false });
+                dd.DropDown.Opening += (s, e) => { if (!RaiseBeforeToolDropdown(inst)) e.Cancel = true; };
+                dd.DropDown.Opened += (s, e) => pm.OpenDropDowns.Add(dd.DropDown);
+                dd.DropDown.Closed += (s, e) => { pm.OpenDropDowns.Remove(dd.DropDown); AfterToolCloseup?.Invoke(this, new ToolDropdownEventArgs(inst)); };
+                item = dd;
+            }
+            else if (root is PopupControlContainerTool pc)
+            {
+                ToolStripDropDownItem dd = barButton ? (ToolStripDropDownItem)new ToolStripDropDownButton() : new ToolStripMenuItem();
+                var drop = new ToolStripDropDown();
+                drop.Items.Add(new ToolStripLabel(" "));
+                dd.DropDown = drop;
+                drop.Opening += (s, e) =>
+                {
+                    if (!RaiseBeforeToolDropdown(inst)) { e.Cancel = true; return; }
+                    var host = GetHost(pc, pc.Control);
+                    if (host == null) { e.Cancel = true; return; }
+                    drop.Items.Clear();
+                    drop.Items.Add(host);
+                    host.Control.Visible = true;
+                };
+                drop.Opened += (s, e) => pc.OpenDropDowns.Add(drop);
+                drop.Closed += (s, e) => { pc.OpenDropDowns.Remove(drop); AfterToolCloseup?.Invoke(this, new ToolDropdownEventArgs(inst)); };
+                item = dd;
+            }
+            else if (root is PopupGalleryTool pg)
+            {
+                ToolStripDropDownItem dd = barButton ? (ToolStripDropDownItem)new ToolStripDropDownButton() : new ToolStripMenuItem();
+                dd.DropDownItems.Add(new ToolStripMenuItem(" ") { Enabled = false });
+                dd.DropDown.Opening += (s, e) =>
+                {
+                    if (!RaiseBeforeToolDropdown(inst)) { e.Cancel = true; return; }
+                    dd.DropDownItems.Clear();
+                    foreach (var gi in pg.Items)
+                    {
+                        var g = gi;
+                        var mi = new ToolStripMenuItem(string.IsNullOrEmpty(g.Title) ? g.Key : g.Title);
+                        mi.Click += (s2, e2) => GalleryToolItemClick?.Invoke(this, new GalleryToolItemEventArgs(pg, g));
+                        dd.DropDownItems.Add(mi);
+                    }
+                    if (dd.DropDownItems.Count == 0) e.Cancel = true;
+                };
+                item = dd;
+            }
+            else if (root is PopupColorPickerTool pcp)
+            {
+                item = barButton ? (ToolStripItem)new ToolStripButton() : new ToolStripMenuItem();
+                item.Click += (s, e) => pcp.PickFromUser(inst);
+            }
+            else if (root is FontListTool fl)
+            {
+                var cb = new ToolStripComboBox { DropDownStyle = ComboBoxStyle.DropDown, AutoSize = false, Width = 150 };
+                try { foreach (var ff in FontFamily.Families) cb.Items.Add(ff.Name); } catch { }
+                cb.Text = fl.Text;
+                cb.SelectedIndexChanged += (s, e) => fl.SetTextFromUser(cb.Text, inst);
+                cb.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter) fl.SetTextFromUser(cb.Text, inst); };
+                cb.Leave += (s, e) => fl.SetTextFromUser(cb.Text, inst);
+                item = cb;
+            }
+            else if (root is ControlContainerTool cct)
+            {
+                var host = GetHost(cct, cct.Control);
+                if (host != null) item = host;
+                else item = new ToolStripLabel();
+            }
+            else if (root is MdiWindowListTool)
+            {
+                var mi = new ToolStripMenuItem();
+                mi.DropDownItems.Add(new ToolStripMenuItem(" ") { Enabled = false });
+                mi.DropDownOpening += (s, e) =>
+                {
+                    mi.DropDownItems.Clear();
+                    var f = dockWithinContainer?.FindForm();
+                    if (f != null && f.IsMdiContainer)
+                        foreach (var child in f.MdiChildren)
+                        {
+                            var ch = child;
+                            var ci = new ToolStripMenuItem(ch.Text) { Checked = f.ActiveMdiChild == ch };
+                            ci.Click += (s2, e2) => { ch.Activate(); };
+                            mi.DropDownItems.Add(ci);
+                        }
+                    if (mi.DropDownItems.Count == 0) mi.DropDownItems.Add(new ToolStripMenuItem("-") { Enabled = false });
+                };
+                item = mi;
+            }
+            else if (root is LabelTool || root is TaskPaneTool)
+            {
+                item = new ToolStripLabel();
+            }
+            else
+            {
+                item = barButton ? (ToolStripItem)new ToolStripButton() : new ToolStripMenuItem();
+                item.Click += (s, e) => RaiseToolClick(inst);
+            }
+
+            if (string.IsNullOrEmpty(item.Name)) item.Name = inst.Key;
+            item.Tag = new ToolItemInfo { Tool = inst, OnBar = onBar };
+            scope.Bind(sp, item);
+            return item;
+        }
+
+        private ToolStripControlHost GetHost(ToolBase root, Control control)
+        {
+            if (control == null) return null;
+            if (hosts.TryGetValue(root, out var h) && !h.IsDisposed && h.Control == control) return h;
+            if (control.Parent != null) control.Parent.Controls.Remove(control);
+            h = new ToolStripControlHost(control) { AutoSize = true };
+            hosts[root] = h;
+            return h;
+        }
+
+        private ContextMenuStrip CreateContextMenu(PopupMenuTool pm)
+        {
+            var cms = new ContextMenuStrip();
+            cms.Items.Add(new ToolStripMenuItem(" "));
+            cms.Opening += (s, e) =>
+            {
+                if (!RaiseBeforeToolDropdown(pm)) { e.Cancel = true; return; }
+                FillContextMenu(cms, pm);
+                if (cms.Items.Count == 0) e.Cancel = true;
+            };
+            cms.Opened += (s, e) => pm.OpenDropDowns.Add(cms);
+            cms.Closed += (s, e) => { pm.OpenDropDowns.Remove(cms); AfterToolCloseup?.Invoke(this, new ToolDropdownEventArgs(pm)); };
+            return cms;
+        }
+
+        private readonly Dictionary<ContextMenuStrip, BindScope> contextScopes = new Dictionary<ContextMenuStrip, BindScope>();
+
+        private void FillContextMenu(ContextMenuStrip cms, PopupMenuTool pm)
+        {
+            if (contextScopes.TryGetValue(cms, out var scope)) scope.Unbind();
+            else { scope = new BindScope(); contextScopes[cms] = scope; }
+            foreach (var h in hosts.Values) if (h.Owner == cms) cms.Items.Remove(h);
+            cms.Items.Clear();
+            AddToolItems(cms.Items, pm.EffectiveTools, false, false, scope, 0);
+        }
+
+        /// <summary>Items bound to shared properties by one build, so a rebuild can let go of them.</summary>
+        internal class BindScope
+        {
+            private readonly List<KeyValuePair<SharedProps, ToolStripItem>> bindings = new List<KeyValuePair<SharedProps, ToolStripItem>>();
+            public void Bind(SharedProps sp, ToolStripItem item)
+            {
+                sp.Items.Add(item);
+                bindings.Add(new KeyValuePair<SharedProps, ToolStripItem>(sp, item));
+                sp.Apply(item);
+            }
+            public void Unbind()
+            {
+                foreach (var b in bindings) b.Key.Items.Remove(b.Value);
+                bindings.Clear();
+            }
+        }
+    }
+}
