@@ -25,8 +25,6 @@ Partial Public Class Adressen
 
     Dim MergeKLID As Long = 0
 
-    Dim ContactColumnChooser As New ElroVio.IGGrid.ColumnChooser
-
     ''' <summary>
     ''' Managed components are released only when disposing is True, meaning the call came from
     ''' Dispose() and not from the finalizer. components may be Nothing when the designer added no

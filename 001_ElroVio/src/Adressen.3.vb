@@ -36,8 +36,8 @@ Partial Public Class Adressen
         Try
             With Me
                 loadDataCombo(.MS, "StmMahnverfahren", 1, "MS")
-                loadDataCombo(.KatA, "StmKatA", 1)
-                loadDataCombo(.Land, "StmLKZ", 1)
+                loadDataCombo(.KatA, "StmKatA", 1, "ID")
+                loadDataCombo(.Land, "StmLKZ", 1, "ID")
                 loadDataCombo(.ZZID, "StmZahlungsziel", 2, "ZZID", True)
             End With
 
@@ -392,11 +392,11 @@ Partial Public Class Adressen
                 tmpCombination.AnsprechpartnerID = ToContact.AnsprechpartnerID
 
                 If CFG.Globale.TaskArchivEnabled Then
-                    Dim newLetter As Druck = getLetterNew(tmpCombination, ToContact.getAnschrift(sdsDeclarations.typAnschrift.Postfach_bevorzugt), ToContact.Anrede, , ToContact.KurzBezeichung)
+                    Dim newLetter As Druck = getLetterNew(tmpCombination, ToContact.getAnschrift(sdsDeclarations.typAnschrift.Postfach_bevorzugt), ToContact.Anrede, "", ToContact.KurzBezeichung)
                     Dim taskItem As New clsDataTask.clsTaskItem(clsDataTask.TypTask.Brief, ToContact.AdressID, clsDataTask.typTaskOwner.Kontakt)
                     newLetter.enableArchiv(ToContact.KurzBezeichung, taskItem)
                 Else
-                    getLetterNew(tmpCombination, ToContact.getAnschrift(sdsDeclarations.typAnschrift.Postfach_bevorzugt), ToContact.Anrede, , ToContact.KurzBezeichung)
+                    getLetterNew(tmpCombination, ToContact.getAnschrift(sdsDeclarations.typAnschrift.Postfach_bevorzugt), ToContact.Anrede, "", ToContact.KurzBezeichung)
                 End If
 
             End If
@@ -479,12 +479,12 @@ Partial Public Class Adressen
                     UltraGrid1.Selected.Rows.Clear()
                     suchRow(UltraGrid1, "KLID", ShowKontakt.KLID.ValueLong.ToString, True)
                 Else
-                    If ShowKontakt.DataChanged Then
+                    If ShowKontakt.HasChanged Then
                         readKontaktDetails()
 
                         ' A changed name can move the row in a list ordered by Bezeichnung, so it
                         ' is scrolled back into view.
-                        If ShowKontakt.DataChangedName Then
+                        If ShowKontakt.HasNameChanged Then
                             GridRowBringToView(UltraGrid1)
                         End If
                     End If

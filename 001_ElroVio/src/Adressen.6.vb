@@ -6,7 +6,6 @@ Imports Infragistics.Win.UltraWinCalcManager
 Partial Public Class Adressen
     Inherits System.Windows.Forms.Form
 
-    Private activeKLID As Long
     Enum typeVzClient
         ProjectContact
     End Enum

@@ -17,7 +17,7 @@ Partial Public Class Adressen
     ''' instance, and setting it to Nothing detaches them. Keep a single instance per form so events
     ''' are not lost or left on an old object.
     ''' </summary>
-    Private WithEvents ContactColumnChooser As IGGrid.ColumnChooser
+    Private WithEvents ContactColumnChooser As New IGGrid.ColumnChooser
     ''' <summary>
     ''' The same WithEvents rule applies here. Replacing or clearing the favourites handler changes
     ''' which object raises events into this form.

@@ -61,8 +61,8 @@ Partial Class Druck
         Me.RulerBar1 = New TXTextControl.RulerBar()
         Me.UltraTabPageControl2 = New Infragistics.Win.UltraWinTabControl.UltraTabPageControl()
         Me.panPrintCopies = New Infragistics.Win.Misc.UltraPanel()
-        Me.DrabetroPrintCopiesDialog1 = New ElroVio.drabetroPrintCopiesDialog()
-        Me.DrabetroSpecialCharSelector1 = New ElroVio.drabetroSpecialCharSelector()
+        Me.SdsPrintCopiesDialog1 = New ElroVio.sdsPrintCopiesDialog()
+        Me.SdsSpecialCharSelector1 = New ElroVio.sdsSpecialCharSelector()
         Me.UltraComboTXB = New Infragistics.Win.UltraWinGrid.UltraCombo()
         Me.panPGSize = New System.Windows.Forms.Panel()
         Me.PGH = New Infragistics.Win.UltraWinEditors.UltraNumericEditor()
@@ -425,8 +425,6 @@ Partial Class Druck
     Friend WithEvents RulerBar2 As TXTextControl.RulerBar
     Friend WithEvents RulerBar1 As TXTextControl.RulerBar
     Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
-    Friend WithEvents DrabetroPrintCopiesDialog1 As ElroVio.drabetroPrintCopiesDialog
-    Friend WithEvents DrabetroSpecialCharSelector1 As ElroVio.drabetroSpecialCharSelector
     Friend WithEvents panPGSize As System.Windows.Forms.Panel
     Friend WithEvents PGH As Infragistics.Win.UltraWinEditors.UltraNumericEditor
     Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel

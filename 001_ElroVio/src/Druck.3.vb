@@ -7,7 +7,6 @@ Imports ElroVio.priveVio
 Partial Public Class Druck
     Inherits System.Windows.Forms.Form
 
-    Public Overridable Property DocProperties As TextDocumentProperties
 #Region "Events"
 
     Private Sub showErrorPageMargins(ByVal s As String, ByVal n As Infragistics.Win.UltraWinEditors.UltraNumericEditor, ByVal OldVal As Double)

@@ -13,7 +13,7 @@ Partial Public Class Druck
 #Region "Vorgänge"
     Public Sub Importieren()
         Try
-            Dim OeffnenHandler = New priveVio.sdsHandler.OpenTextFileHandler(TextControl1, DocProperties.DocumentFileType)
+            Dim OeffnenHandler = New priveVio.drabetroHandler.OpenTextFileHandler(TextControl1, DocProperties.DocumentFileType)
             With OeffnenHandler
                 If .Fileparameters.LoadSaveResult = True Then
                     DocProperties.DocumentStreamType = .Fileparameters.LoadSettings.LoadedStreamType

@@ -22,7 +22,7 @@ Partial Public Class Druck
         addDoc = 2
     End Enum
 
-    Private Delegate Sub TableCreated1EventHandler(ByVal e As TXTextControl.TableEventArgs)
+    Public Delegate Sub TableCreated1EventHandler(ByVal e As TXTextControl.TableEventArgs)
 
     ''' <summary>
     ''' Dispatches toolbar clicks by key or category. Two separate If chains run one after the

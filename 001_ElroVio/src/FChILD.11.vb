@@ -28,11 +28,11 @@ Partial Public Class FChild
                         ' Deleting a section also removes the articles under it, one call per PID.
                         ' Deleting an article removes its surcharges, one call per AID. Rows in
                         ' the ZuAb band have nothing below them.
-                        clsP.delete_DurchgriffArtikelebene(Cell_Long(e.Rows(fC), "PID"))
+                        clsP.delete_DurchgriffArtikelebene(get_Cell_Long(e.Rows(fC), "PID"))
                     Next
                 ElseIf band = "Artikel" Then
                     For fC = 0 To e.Rows.Length - 1
-                        clsP.delete_DurchgriffZuschlagsebene(Cell_Long(e.Rows(fC), "AID"))
+                        clsP.delete_DurchgriffZuschlagsebene(get_Cell_Long(e.Rows(fC), "AID"))
                     Next
                 End If
             Else
@@ -54,7 +54,7 @@ Partial Public Class FChild
             If CurCell.Band.Key = "Position" Then Exit Sub
             ' keyP selects the price tier type: by size, by quantity or by long side. Any other
             ' value leaves Stückpreis unchanged.
-            pr = Cell_Integer(CurCell.Row, "keyP")
+            pr = get_Cell_Integer(CurCell.Row, "keyP")
             If CurCell.Column.Key = "Breite" Or CurCell.Column.Key = "Höhe" Then
                 'Aufmass
                 calcAufmass(e.Cell.Row)

@@ -218,7 +218,7 @@ Partial Public Class FChild
                     If IsDBNull(rw.Cells("plID").Value) Or IsDBNull(rw.Cells("plTyp").Value) Or IsDBNull(rw.Cells("aTyp").Value) Then
                         activeArtikelPos = New clsArtikelPosBase(0, typPreisliste.Zentral, 0, clsArtikelPosBase.typArtikelParameter.Allgemein, 0)
                     Else
-                        activeArtikelPos = New clsArtikelPosBase(rw.Cells("plID").Value, rw.Cells("plTyp").Value, rw.Cells("plVersion").Value, rw.Cells("aTyp").Value, SGrid.Cell_Long(arw, "ArtID"))
+                        activeArtikelPos = New clsArtikelPosBase(rw.Cells("plID").Value, rw.Cells("plTyp").Value, rw.Cells("plVersion").Value, rw.Cells("aTyp").Value, SGrid.get_Cell_Long(arw, "ArtID"))
                         ' Article parameters are read only when aData holds a value.
                         If Not rw.Cells("aData").Value Is DBNull.Value Then activeArtikelPos.readArtikelParameter(CType(rw.Cells("aData").Value, Byte()))
                     End If
@@ -345,7 +345,7 @@ Partial Public Class FChild
                 .valNetto = CDbl(gesNetto.Text)
                 .valBrutto = CDbl(gesBrutto.Text)
                 .workGesamt.Text = gesNetto.Text & " EUR"
-                If Me(True) Then
+                If MWST_hatBelegVorgabe(True) Then
                     .workMWST.Value = MWST_BelegVorgabeSatz
                 Else
                     .workMWST.Value = CFG.Globale.MWST

@@ -13,7 +13,7 @@ Partial Public Class FChild
         Public GridCell As UltraGridCell
         Public Bezug As Double
     End Structure
-    Private Delegate Sub TableCreated1EventHandler(ByVal e As TableEventArgs)
+    Public Delegate Sub TableCreated1EventHandler(ByVal e As TableEventArgs)
 
     Public Delegate Sub DataStoredEventHandler()
 

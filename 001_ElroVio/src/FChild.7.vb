@@ -556,7 +556,7 @@ Partial Public Class FChild
                 .addHelpData("Vorschau", "Die aktuelle Auswahl wird im jeweiligen Datumsformat in der Fußzeile angezeigt.")
                 .addHelpData("Mehrere Datumsangaben", "Mit Doppelklick können Sie nacheinander mehrere Datumsangaben auswählen und übernehmen. Dabei wird automatisch ein Verbindungszeichen zwischen den Einträgen eingefügt.")
                 .addHelpData("Verbindungszeichen festlegen", "Sie können einen Eintrag aus der Liste wählen oder den Eintrag mit einer beliebigen Zeichenfolge überschreiben (bis zu 8 Zeichen).")
-                .selectHelp()
+                .selectHelp(0)
             End With
         Catch ex As Exception
             sdsMessage(ex.Message, MsgBoxStyle.OkOnly)

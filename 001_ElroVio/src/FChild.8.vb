@@ -433,7 +433,7 @@ Partial Public Class FChild
                     rw.Cells("Brutto").Value = calcNettoBrutto(CDbl(.MWST.Value), CDbl(.Netto.Value), 2)
                 End If
 
-                rw.Cells("StückPreis").Value = .StückPreisNetto
+                rw.Cells("StückPreis").Value = .get_StückPreisNetto
                 rw.Cells("Bezeichnung").Value = .SdsTemplateSimpleTX1.getValuePlainText
 
                 ' Formatted text is stored only when plain text is not selected; otherwise TextBT

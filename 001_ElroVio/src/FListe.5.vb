@@ -10,8 +10,6 @@ Partial Public Class FListe
     Inherits System.Windows.Forms.Form
 
 #Region "Properties"
-    Private Property IsInProjectMode As Boolean
-    Public Property activeProjectID As Long
 
     Private Overloads Sub SdsDateRangeEditor1_DateRangeChanged(e As sdsDateRangeEditor.sdsDateRangeEventArgs) Handles SdsDateRangeEditor1.DateRangeChanged
         Try
@@ -204,7 +202,7 @@ Partial Public Class FListe
                             Dim newTask As New clsDataTask.clsTaskItem(clsDataTask.TypTask.Brief, 0, clsDataTask.typTaskOwner.Archiv)
                             Bf.enableArchiv(.DocName, newTask)
                         Else
-                            modDruck.getLetterNew(.SdsTextTemplateSelector1.selectedTemplateValue, .Anschrift, .Anrede, .Betreff)
+                            modDruck.getLetterNew(.SdsTextTemplateSelector1.selectedTemplateValue, .Anschrift, .Anrede, .Betreff, .DocName)
                         End If
                     End If
                 End If

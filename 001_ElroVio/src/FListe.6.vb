@@ -208,7 +208,7 @@ Partial Public Class FListe
                                 Stg.sdsMessage("Rechnung " & GRow.Cells("FID").Value.ToString & _
                                                ": bitte verwenden Sie für Abschlagsrechnungen den Dialog 'Zahlungseingang erfassen' (Zahlung).", MsgBoxStyle.Exclamation)
                             Else
-                                Dim R As New priveVio.sdsZahlungsverkehr.RechnungsOP(GRow, False)
+                                Dim R As New priveVio.drabetroZahlungsverkehr.RechnungsOP(GRow, False)
                                 R.setCompletePayed(DLG.Datum.Value, DLG.ValBankkonto, DLG.Vermerk.Text)
                             End If
                         End If

@@ -54,7 +54,7 @@ Partial Public Class FListe
 
                     ' A KLID of 0 or below means the project has no address, so no customer is set
                     ' on the new document.
-                    Dim KLID As Long = SGrid.Cell_Long(myProjectRow, "KLID")
+                    Dim KLID As Long = SGrid.get_Cell_Long(myProjectRow, "KLID")
                     Dim initialized As Boolean = False
                     ' The result is kept so the ribbon is activated only after the child form is
                     ' shown.
@@ -470,7 +470,7 @@ Partial Public Class FListe
     ''' Declared Default, so Me(row) reads a row's task type. On a read error it shows the message
     ''' and treats the row as a letter.
     ''' </summary>
-    Private Default ReadOnly Property TypeTaskRow(ByVal rw As UltraGridRow) As TypTask
+    Friend Default ReadOnly Property TypeTaskRow(ByVal rw As UltraGridRow) As TypTask
         Get
             Dim sv As TypTask
             Try

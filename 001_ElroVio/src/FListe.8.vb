@@ -39,7 +39,7 @@ Partial Public Class FListe
             With UGridArchiv
                 If Not IsNothing(.ActiveRow) Then
                     If .ActiveRow.IsDataRow Then
-                        If e.Tool.Key = "open" Then
+                        If e.Tool.Key = "edit" Then
                             TaskArchivRowEdit(.ActiveRow)
                         ElseIf e.Tool.Key = "mail_pdf" Then
                             ' The file extension passed here must match the stream type: PDF with

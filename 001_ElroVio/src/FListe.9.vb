@@ -157,7 +157,7 @@ Partial Public Class FListe
             End If
 
             If e.Tool.Key = "confSN" Then
-                showActivation(String.Empty)
+                MyStartOperations.showActivation(String.Empty)
                 Exit Sub
             End If
 

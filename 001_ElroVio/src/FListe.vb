@@ -42,10 +42,6 @@ Partial Public Class FListe
     Friend WithEvents _FListeUnpinnedTabAreaLeft As Infragistics.Win.UltraWinDock.UnpinnedTabArea
     Friend WithEvents _FListeUnpinnedTabAreaRight As Infragistics.Win.UltraWinDock.UnpinnedTabArea
     Friend WithEvents _FListeUnpinnedTabAreaTop As Infragistics.Win.UltraWinDock.UnpinnedTabArea
-    Friend WithEvents DrabetroInvoiceGridA As drabetroInvoiceGrid
-    Friend WithEvents DrabetroInvoiceGridR As drabetroInvoiceGrid
-    Friend WithEvents DrabetroInvoiceGridAB As drabetroInvoiceGrid
-    Friend WithEvents DrabetroDateRangeEditor1 As drabetroDateRangeEditor
 
     ''' <summary>
     ''' Every FListe instance creates its own FMDI during construction, before InitializeComponent
@@ -67,7 +63,7 @@ Partial Public Class FListe
     ''' As a field initializer this runs before the constructor body, so the message manager already
     ''' exists when the Catch block in New needs it.
     ''' </summary>
-    Private MSG As New drabetroMessageManager("Faktura")
+    Private MSG As New sdsMessageManager("Faktura")
     ''' <summary>
     ''' Starts empty. Code that uses it has to expect Nothing until a task is assigned.
     ''' </summary>

@@ -107,9 +107,9 @@ Partial Public Class FMDI
                 R_A.Cells("ME").Value = CStr(.ActiveRow.Cells("ME").Value.ToString)
               End If
 
-              ' MWSt is copied from the article only when frmA(True) is False. Otherwise the new
+              ' MWSt is copied from the article only when the document sets no VAT rate of its own. Otherwise the new
               ' row keeps the value it was created with.
-              If frmA(True) = False Then
+              If frmA.MWST_hatBelegVorgabe(True) = False Then
                 R_A.Cells("MWSt").Value = CType(.ActiveRow, UltraGridRow).get_Cell_Double("MWST")
               End If
 
@@ -231,7 +231,7 @@ Partial Public Class FMDI
           ' with Dicke1 4 gives {4, 20}.
           Dim wa() As Double = {da!Dicke1, da!Dicke - da!Dicke1}
           With dlgFG
-            .showElmeliaIsolierglasKombination(da!Bezeichnung.ToString, da!Einheit.ToString, wa, PreisListe(False, False))
+            .showElmeliaIsolierglasKombination(da!Bezeichnung.ToString, da!Einheit.ToString, wa, PreisListe.viewElmeliaKombinationsGlas(False, False))
             If .ShowDialog(Me) = DialogResult.OK Then
               If Not Me.ActiveMdiChild Is Nothing Then
                 Dim frmA As FChild = CType(Me.ActiveMdiChild, FChild)

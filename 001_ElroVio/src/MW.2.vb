@@ -87,8 +87,8 @@ Partial Public Class MW
             Try
                 ' OPL is tested before MVL. If neither is checked, the list counts as stopped. On
                 ' error, the open-items list is assumed.
-                If ToolBarStateButtenChecked(UltraToolbarsManager1.Tools("OPL")) Then Return TypeDemandListing.OP
-                If ToolBarStateButtenChecked(UltraToolbarsManager1.Tools("MVL")) Then Return TypeDemandListing.MV
+                If IGMisc.ToolBarStateButtenChecked(UltraToolbarsManager1.Tools("OPL")) Then Return TypeDemandListing.OP
+                If IGMisc.ToolBarStateButtenChecked(UltraToolbarsManager1.Tools("MVL")) Then Return TypeDemandListing.MV
                 Return TypeDemandListing.Stopped
             Catch ex As Exception
                 sdsMessage(ex.Message)

@@ -199,7 +199,7 @@ Module SGrid
             e.AutoFitStyle = autofit
             With e.Override
                 .CellClickAction = CellClickAction.RowSelect
-                .SelectTypeRow = SelectType.Single
+                .SelectTypeRow = Infragistics.Win.UltraWinGrid.SelectType.Single
                 .ColumnSizingArea = CType(3, ColumnSizingArea)
                 .RowSelectors = Infragistics.Win.DefaultableBoolean.[True]
                 .AllowColSizing = AllowColSizing.Free
@@ -260,7 +260,7 @@ Module SGrid
                 .BorderStyleRow = CType(1, UIElementBorderStyle)
                 .BorderStyleCell = CType(1, UIElementBorderStyle)
                 .BorderStyleFilterCell = CType(4, UIElementBorderStyle)
-                .SelectTypeRow = SelectType.Single
+                .SelectTypeRow = Infragistics.Win.UltraWinGrid.SelectType.Single
                 .CellClickAction = CellClickAction.RowSelect
                 ' Normal, selected and active rows share one appearance, so selecting a row does
                 ' not change its look. Only hot tracking highlights a row.
@@ -1231,6 +1231,7 @@ gehtNICHT:
             Return "Fehler: " & cellKey
         End Try
     End Function
+    <System.Runtime.CompilerServices.Extension()>
     Public Function get_Cell_Double(ByVal rw As UltraGridRow, ByVal cellKey As String, _
                 Optional ByVal mask As Infragistics.Win.UltraWinMaskedEdit.MaskMode = Infragistics.Win.UltraWinMaskedEdit.MaskMode.IncludeBoth, _
                 Optional ByVal mit_symbol As String = "", _
@@ -1276,6 +1277,7 @@ gehtNICHT:
             Return "Fehler: " & cellKey
         End Try
     End Function
+    <System.Runtime.CompilerServices.Extension()>
     Public Function get_Cell_Integer(ByVal rw As UltraGridRow, ByVal cellKey As String) As Integer
         Try
             If IsDBNull(rw.Cells(cellKey).Value) Then Return 0

@@ -13,7 +13,7 @@ Partial Public Class ZV
         Try
             SdsDateRangeEditor1.CMDButtonNavImage = CFG.User.DateRangeEditorNavigatorImage
 
-            sizeFormular(Me)
+            priveVio.sdsDesign.sizeFormular(Me)
 
             ' All three grids share one calc manager so that summaries and formulas are evaluated
             ' in one place.

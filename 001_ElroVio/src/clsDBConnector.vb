@@ -345,7 +345,7 @@ Public Class clsDbConnector
             Dim FIL As String = BackupDir & "\" & Me.ServerDatenbank & ".bak"
             Dim dt As New clsDataOperator
             dt.executeCommand("ALTER DATABASE [" & Replace(Me.ServerDatenbank, "]", "]]") & "] SET RECOVERY SIMPLE", True)
-            dt.executeCommand("BACKUP DATABASE  [" & Replace(Me.ServerDatenbank, "]", "]]") & "] FROM DISK = '" & Replace(FIL, "'", "''") & "'  WITH FILE=1, NORECOVERY", True)
+            dt.executeCommand("RESTORE DATABASE  [" & Replace(Me.ServerDatenbank, "]", "]]") & "] FROM DISK = '" & Replace(FIL, "'", "''") & "'  WITH FILE=1, RECOVERY", True)
 
 
             Return True
@@ -359,7 +359,7 @@ Public Class clsDbConnector
         Try
             Dim dt As New clsDataOperator
             dt.executeCommand("ALTER DATABASE [" & Replace(DataBaseName, "]", "]]") & "] SET RECOVERY SIMPLE", True)
-            dt.executeCommand("BACKUP DATABASE  [" & Replace(DataBaseName, "]", "]]") & "] FROM DISK = '" & Replace(BackUpFile, "'", "''") & "'  WITH FILE=1, NORECOVERY", True)
+            dt.executeCommand("RESTORE DATABASE  [" & Replace(DataBaseName, "]", "]]") & "] FROM DISK = '" & Replace(BackUpFile, "'", "''") & "'  WITH FILE=1, RECOVERY", True)
             Return True
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "SDS - SQL Server Sicherung")

@@ -1027,7 +1027,7 @@ Public Class clsDataArtikelliste
     ''' <summary>
     ''' The settings are saved right away, so each call causes a separate save.
     ''' </summary>
-    Public Sub addDefinitionRow(ByVal colname As String, ByVal colcaption As String, ByVal hidden As typHideCol, ByVal isbool As Boolean, ByVal isbasic As Boolean, Optional ByVal colinfo As String = "", Optional ByVal inmask As String = "")
+    Public Sub addDefinitionRow(ByVal colname As String, ByVal colcaption As String, Optional ByVal hidden As typHideCol = typHideCol.manual, Optional ByVal isbool As Boolean = False, Optional ByVal isbasic As Boolean = False, Optional ByVal colinfo As String = "", Optional ByVal inmask As String = "")
         Try
             Dim rw As DataRow = TableASettings.NewRow
             rw("colname") = colname

@@ -97,7 +97,7 @@ Public Class clsDataBank
     End Property
 
 
-    Public Function speichern() As Boolean
+    Public Overloads Function speichern() As Boolean
         Try
 
             Return Me.speichern(TBL, IDFeld, True)

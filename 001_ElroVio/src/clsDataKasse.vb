@@ -225,7 +225,7 @@ Public Class clsDataKasse
     ''' </summary>
     Public Function ColumnSumFromTax(ByVal index As TypeValueCol, ByVal MWST As Double) As Double
         Try
-            Dim objT As Object = TableKasse.Compute("sum(" & index.ToString & ")", "MWST=" & drabetroCalculation.CalulationFunctions.DoubleToFilterExpression(MWST))
+            Dim objT As Object = TableKasse.Compute("sum(" & index.ToString & ")", "MWST=" & sdsCalculation.CalulationFunctions.DoubleToFilterExpression(MWST))
             ' No matching rows yields DBNull from Compute, so 0 is returned.
             If IsNumeric(objT) Then Return objT
             Return 0
@@ -240,7 +240,7 @@ Public Class clsDataKasse
     ''' </summary>
     Public Function ColumnSumFromTax(ByVal index As TypeValueCol, ByVal MWST As Double, ByVal ReferenceDay As Date) As Double
         Try
-            Dim objT As Object = TableKasse.Compute("sum(" & index.ToString & ")", "Datum=#" & convertDatumSQL(ReferenceDay) & "# and MWST=" & drabetroCalculation.CalulationFunctions.DoubleToFilterExpression(MWST))
+            Dim objT As Object = TableKasse.Compute("sum(" & index.ToString & ")", "Datum=#" & convertDatumSQL(ReferenceDay) & "# and MWST=" & sdsCalculation.CalulationFunctions.DoubleToFilterExpression(MWST))
             If IsNumeric(objT) Then Return objT
             Return 0
         Catch ex As Exception

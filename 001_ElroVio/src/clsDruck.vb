@@ -59,7 +59,7 @@ Public Class clsDruck
                     End With
                     If PrinttmpT.isTemplateLoaded = True Then
                         strV = PrinttmpT.Vorlage
-                        VZeilen = DataRow_Text(PrinttmpT.TemplateRow, "Zeilen")
+                        VZeilen = get_DataRow_Text(PrinttmpT.TemplateRow, "Zeilen")
                         TxT.loadTXT(T, strV)
                     End If
                     ' Page format and standard placeholders are applied even when no template

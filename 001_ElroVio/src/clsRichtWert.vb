@@ -35,7 +35,7 @@ Public Class clsRichtWert
         Get
             Try
                 If (Not IsNothing(R)) Then
-                    Return Fkts.DataRow_Double(R, "MWST")
+                    Return Fkts.get_DataRow_Double(R, "MWST")
                 Else
                     Return 0.0
                 End If
@@ -48,7 +48,7 @@ Public Class clsRichtWert
         Get
             Try
                 If (Not IsNothing(R)) Then
-                    Return Fkts.DataRow_Double(R, "Netto")
+                    Return Fkts.get_DataRow_Double(R, "Netto")
                 Else
                     Return 0.0
                 End If

@@ -84,7 +84,7 @@ Public Class dlgCash
 
             ' Only cash-box mode passes the debtor number and the cash note.
             If pMode = priveVio.sdsZahlungsverkehr.TypePaymentMode.CashBox Then
-                Dim Pay As New priveVio.sdsZahlungsverkehr.CashPayment(
+                Dim Pay As New priveVio.drabetroZahlungsverkehr.CashPayment(
                                          CLng(rw.Item("FID")),
                                          CD.listOPnachMWST(),
                                          KID,
@@ -94,7 +94,7 @@ Public Class dlgCash
 
 
             Else
-                Dim Pay As New priveVio.sdsZahlungsverkehr.CashPayment(
+                Dim Pay As New priveVio.drabetroZahlungsverkehr.CashPayment(
                                                                 CLng(rw.Item("FID")),
                                                                 CD.listOPnachMWST(),
                                                                 KID

@@ -160,10 +160,10 @@ Public Class dlgEMailConfirm
 
 
             ' Konto festlegen
-            rowKonto = Stg.MailTransfer.MailDataLists.get_rowKonto(CType(comboMailKonto.Value, Long))
+            rowKonto = Stg.MailTransfer.MailDataLists.rowKonto(CType(comboMailKonto.Value, Long))
 
             '[sdsMailSendingPackage]
-            Dim pack As New priveVio.sdsMail.sdsMailSendingPackage(rowKonto, CLng(newRow.Item("id")), Res)
+            Dim pack As New priveVio.drabetroMail.drabetroMailSendingPackage(rowKonto, CLng(newRow.Item("id")), Res)
 
             Dim eMailDetail As New ElroVio.clsDataEMail
 

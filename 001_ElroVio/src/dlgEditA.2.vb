@@ -67,7 +67,7 @@ Partial Public Class dlgEditA
             Else
                 ' Outside ElroVio the thickness field holds a depth with two decimals that may
                 ' be negative.
-                If Stg.AppFeatures.ApplicationType <> TypeSDSFaktura.ElroVio Then
+                If Stg.AppFeatures.ApplicationType <> sdsFakturaModule.TypeSDSFaktura.ElroVio Then
                     LabelDicke.Text = "Tiefe:"
                     Dicke.NumericType = Infragistics.Win.UltraWinEditors.NumericType.Double
                     Dicke.MaskInput = "-n,nnn,nnn.nn"

@@ -12,7 +12,7 @@ Partial Public Class dlgEditA
                 Anzahl.Value = rwEdit.Cells("Anzahl").Value
                 txME.Text = CType(rwEdit.Cells("ME").Value, String)
 
-                Dim iA As Integer = SGrid.Cell_Integer(rwEdit, "keyA")
+                Dim iA As Integer = SGrid.get_Cell_Integer(rwEdit, "keyA")
                 ' Only values 1 to 3 are taken; any other keyA keeps the option set's current
                 ' value.
                 If iA > 0 And iA < 4 Then
@@ -20,7 +20,7 @@ Partial Public Class dlgEditA
                 End If
                 Breite.Value = rwEdit.Cells("Breite").Value
                 Höhe.Value = rwEdit.Cells("Höhe").Value
-                Dicke.Value = SGrid.Cell_Integer(rwEdit, "Dicke")
+                Dicke.Value = SGrid.get_Cell_Integer(rwEdit, "Dicke")
                 ' The measurement group is only ever shown here, never hidden, when width or
                 ' height is nonzero.
                 If Höhe.Value <> 0 Or Breite.Value <> 0 Then
@@ -29,8 +29,8 @@ Partial Public Class dlgEditA
                 End If
 
                 MWST.Value = rwEdit.Cells("MWSt").Value
-                Brutto.Value = SGrid.Cell_Double(rwEdit, "Brutto", Infragistics.Win.UltraWinMaskedEdit.MaskMode.IncludeBoth, "", True)
-                Netto.Value = SGrid.Cell_Double(rwEdit, "Netto", Infragistics.Win.UltraWinMaskedEdit.MaskMode.IncludeBoth, "", True)
+                Brutto.Value = SGrid.get_Cell_Double(rwEdit, "Brutto", Infragistics.Win.UltraWinMaskedEdit.MaskMode.IncludeBoth, "", True)
+                Netto.Value = SGrid.get_Cell_Double(rwEdit, "Netto", Infragistics.Win.UltraWinMaskedEdit.MaskMode.IncludeBoth, "", True)
 
                 ' Runs only after Anzahl, MWST, Brutto and Netto hold the row's values, so keep it
                 ' below those assignments.

@@ -10,6 +10,17 @@ Partial Public Class dlgKontakt
 #Region "Standard-Funktionen"
 
     ''' <summary>
+    ''' Opens the contact with the given KLID; 0 opens a new contact, a company when IstFirma is set.
+    ''' The third argument (False at every caller) is accepted; the form reads nothing from it.
+    ''' </summary>
+    Public Sub New(Optional ByVal ID As Long = 0, Optional ByVal IstFirma As Boolean = True, Optional ByVal Option3 As Boolean = False)
+        InitializeComponent()
+        KLID = New clsNumeric
+        KLID.ValueLong = ID
+        If ID = 0 Then IsCompany = IstFirma
+    End Sub
+
+    ''' <summary>
     ''' Loads the contact identified by KLID into the controls. KLID 0 means a new record, so fields
     ''' are cleared and filled with configured defaults. With getNext set, the category already
     ''' chosen is kept for the next entry.

@@ -147,8 +147,8 @@ Partial Public Class dlgKontakt
   ''' <summary>
   ''' Kept apart from HasNameChanged, so a name edit can be told apart from other company edits.
   ''' </summary>
-  Private HasChanged As Boolean       ' Flag für Änderungen der Company-Infos
-  Private HasNameChanged As Boolean   ' Flag für Namensänderungen der Company-Infos
+  Friend HasChanged As Boolean        ' Flag für Änderungen der Company-Infos
+  Friend HasNameChanged As Boolean    ' Flag für Namensänderungen der Company-Infos
   ''' <summary>
   ''' Both contact-type flags also start as False and are independent of HasChanged.
   ''' </summary>

@@ -10,7 +10,12 @@ Partial Public Class dlgSDSREG
     Inherits System.Windows.Forms.Form
 
     Private CustID As Int64 = 0      'wird beim Start gesetzt .. CustomerID = 0 => Kunde erfassen (neu)
-    Private IsValidCustomerData = False       'wird beim Activate gesetzt. true  => alle notwendigen Daten sind eingegeben
+    ''' <summary>
+    ''' Because this starts as False, any check against it fails until the customer data has been
+    ''' validated and the flag is set. Once True, the next OK click in edit mode sends the changes
+    ''' instead of authorizing again.
+    ''' </summary>
+    Private IsValidCustomerData As Boolean = False 'wird beim Activate gesetzt. true  => alle notwendigen Daten sind eingegeben
     Private VersionDigs As Integer = 1           'gibt die zu prüfende Anzahl an Ziffern in der Versionnsnummer an
     Public Res As DialogResult = DialogResult.Cancel
 

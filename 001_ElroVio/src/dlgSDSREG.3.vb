@@ -13,11 +13,6 @@ Partial Public Class dlgSDSREG
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Once True, the next OK click in edit mode sends the changes instead of authorizing again.
-    ''' </summary>
-    Private IsValidCustomerData As Boolean
-
-    ''' <summary>
     ''' Registers a new customer. Only when UltraOptionFTP is 0 is anything sent; any other value
     ''' leaves CustomerLC unchanged and shows no message.
     ''' </summary>

@@ -57,12 +57,6 @@ Partial Public Class dlgSDSREG
 #Region "Declarations/Objects/Vars"
 
 
-    ''' <summary>
-    ''' Because this starts as False, any check against it fails until the customer data has been
-    ''' validated and the flag is set.
-    ''' </summary>
-    Private IsValidCustomerData As Boolean
-
     'Holds the checked information for SDSLC 
     Private ApplicationType As TypSdsApplication
 

@@ -14,7 +14,7 @@ Public Class dlgSuche
 
   
 
-    Sub New(ByVal Liste As typListe, ByVal sqlFelder As String, ByVal SuchFeldCollection As String, ByVal typFeldcollection As String, ByVal SuchFeldNameCollection As String, Optional ByVal GridDisplay As UltraGridDisplayLayout = Nothing)
+    Sub New(ByVal Liste As typListe, ByVal sqlFelder As String, ByVal SuchFeldCollection As String, ByVal typFeldcollection As String, ByVal SuchFeldNameCollection As String, Optional ByVal GridDisplay As UltraGridLayout = Nothing)
 
         ' Dieser Aufruf ist für den Windows Form-Designer erforderlich.
         InitializeComponent()
@@ -108,7 +108,7 @@ Public Class dlgSuche
         OPZE
         Zahlungen
     End Enum
-    Dim display As UltraGridDisplayLayout
+    Dim display As UltraGridLayout
 
     Private Sub UltraGrid1_InitializeLayout(ByVal sender As Object, ByVal e As InitializeLayoutEventArgs) Handles UltraGrid1.InitializeLayout
         Try

@@ -439,7 +439,7 @@ Partial Public Class dlgWizzard
         Fkts.click_NumericButton(fldID, e)
     End Sub
 
-    Private Sub Geb_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Geb.ValueChanged
+    Private Sub Geb_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Geb.ValueChanged, Zins.ValueChanged, Anmerkung.ValueChanged
         ' Any change to Geb marks the result as OK.
         dlgR = Windows.Forms.DialogResult.OK
     End Sub

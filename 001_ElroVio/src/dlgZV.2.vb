@@ -14,8 +14,8 @@ Imports sds.Win.Globals.CFG
 Partial Public Class dlgZV
     Inherits System.Windows.Forms.Form
 
-    Dim newID As Long = 0
-    Dim hasStored As Boolean = False
+    Friend newID As Long = 0
+    Friend hasStored As Boolean = False
 
     Dim typZV As typZahlungsVerkehr = typZahlungsVerkehr.Zahlungseingang
     Dim ID As Long = 0

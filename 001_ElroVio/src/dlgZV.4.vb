@@ -111,7 +111,10 @@ Partial Public Class dlgZV
 
 #Region "Properties"
 
-    Public WriteOnly Property FormularParameters() As sdsConfiguration.ParametersDLGZahlung
+    Public Property FormularParameters() As sdsConfiguration.ParametersDLGZahlung
+        Get
+            Return Me.FParameters
+        End Get
         Set(ByVal value As sdsConfiguration.ParametersDLGZahlung)
             Try
                 Me.FParameters = value

@@ -24,7 +24,7 @@ Partial Public Class dlgZVOP
             lblZZDat.Text = ""
             lblZZInfo.Text = ""
             With TZID
-                .DataSource = priveVio.sdsZahlungsverkehr.PaymentFunctions.InvoiceCompensationTypeToTable()
+                .DataSource = priveVio.drabetroZahlungsverkehr.PaymentFunctions.InvoiceCompensationTypeToTable()
                 .ValueMember = "id"
                 .DisplayMember = "Bezeichnung"
                 .Value = 4
@@ -204,13 +204,13 @@ Partial Public Class dlgZVOP
                         MWST = 100 * .Rows(i)("Satz")
                         ' Entries with TZID 3 are left out here, just as they are for the open
                         ' amount.
-                        .Rows(i)("ZE") = clsZE("TZID<>3 and(MWST * 100)=" & MWST.ToString)
+                        .Rows(i)("ZE") = clsZE.GesamtAusgleich("TZID<>3 and(MWST * 100)=" & MWST.ToString)
                     Next
                 End If
             End With
 
             ' offene Posten berechnen
-            dZV = clsRechnung.Brutto - clsZE("TZID<>3")
+            dZV = clsRechnung.Brutto - clsZE.GesamtAusgleich("TZID<>3")
             ' Truncates to whole cents, rounding down rather than to nearest: 12.349 gives 12.34,
             ' and a negative balance of -0.005 gives -0.01.
             OP.Value = Math.Floor(CDec(dZV * 100)) / 100

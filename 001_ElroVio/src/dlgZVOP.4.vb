@@ -352,7 +352,7 @@ Partial Public Class dlgZVOP
                 clsMahn = New clsDataMahn(typDataRange.idRechnung, SGrid.get_Cell_Integer(UltraGrid1.ActiveRow, "FID"))
 
             End If
-            UltraGrid3.DataSource = clsZE.get_ViewAlle(False, True)
+            UltraGrid3.DataSource = clsZE.ViewAlle(False, True)
 
             clsRPos = Nothing
             clsRPos = New clsDataPositionen(SGrid.get_Cell_Integer(UltraGrid1.ActiveRow, "FID"), typFaktura.Rechnung, SGrid.get_Cell_Integer(UltraGrid1.ActiveRow, "KzGlp"))
@@ -366,10 +366,10 @@ Partial Public Class dlgZVOP
             OPData = Nothing
             OPData = clsRPos.listOPnachMWST()
             Dim mk As Double
-            ' Only the first dunning entry is read as the fee. The label is written only for a
+            ' The fee is interest plus charges of all loaded dunning entries. The label is written only for a
             ' positive fee and is otherwise left as it was.
             If clsMahn.AnzahlBelege > 0 Then
-                mk = clsMahn(0)
+                mk = clsMahn.GesamtZinsPlusGebühr(0)
                 If mk > 0.0 Then
                     LabelMK.Text = Format(mk, "n")
                 End If

@@ -91,6 +91,17 @@ Partial Public Class frmArtikel
     ''' </summary>
     Public WgpID As Long
     Public PreislistenName As String
+    Public PreislistenTyp As typPreisliste
+
+    ''' <summary>
+    ''' Opens the articles of the price list WgpID (its name and type as mdiArtikel passes them).
+    ''' </summary>
+    Public Sub New(ByVal ID As Long, ByVal Name As String, ByVal Typ As typPreisliste)
+        InitializeComponent()
+        WgpID = ID
+        PreislistenName = Name
+        PreislistenTyp = Typ
+    End Sub
 
     ''' <summary>
     ''' Only holds a reference to a DataRow; changes made through it act on the table the row

@@ -140,7 +140,7 @@ Partial Public Class frmDruckvorlagen
                 If e.Tool.Key = "Neu" Then
                     edit_Vorlage(True)
                 ElseIf e.Tool.Key = "Open" Then
-                    Dim x As New priveVio.sdsHandler.OpenTextFileHandler(TextControl1)
+                    Dim x As New priveVio.drabetroHandler.OpenTextFileHandler(TextControl1)
                 ElseIf e.Tool.Key = "Save" Then
                     speichern()
                 ElseIf e.Tool.Key = "VSaveTo" Then

@@ -1,7 +1,7 @@
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinToolbars
-Imports ElroVio.priveVio.sdsMail
+Imports ElroVio.priveVio.drabetroMail
 Imports ElroVio.sdsAppointment.sdsAppointmentClass
 Imports ElroVio.Stg
 Partial Public Class frmMailinglist
@@ -80,7 +80,7 @@ Partial Public Class frmMailinglist
         End Try
     End Sub
     Private Sub CheckArchiving()
-        Dim sender As sdsMailSender
+        Dim sender As drabetroMailSender
         Try
             sender = Stg.MailTransfer
             ' The row count is tested first, so the attachment folder is only measured when the
@@ -122,7 +122,7 @@ Partial Public Class frmMailinglist
             ' Outside archive mode a range change is ignored. In archive mode the list is rebuilt
             ' from a new sdsMailSender.
             If UseArchiv = True Then
-                Stg.MailTransfer = New sdsMailSender
+                Stg.MailTransfer = New drabetroMailSender
                 ListSelection(activeList)
             End If
         Catch ex As Exception
@@ -159,7 +159,7 @@ Partial Public Class frmMailinglist
 
                 ' The new sender must be in place before ListSelection, so the list loads through
                 ' it.
-                Stg.MailTransfer = New sdsMailSender
+                Stg.MailTransfer = New drabetroMailSender
 
                 ListSelection(activeList)
 

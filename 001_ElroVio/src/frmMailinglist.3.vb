@@ -1,5 +1,5 @@
 Imports ElroVio.Stg
-Imports ElroVio.priveVio.sdsMail
+Imports ElroVio.priveVio.drabetroMail
 Imports SDS.Net.Mime
 Imports System.Net.Mail
 Partial Public Class frmMailinglist
@@ -186,7 +186,7 @@ Partial Public Class frmMailinglist
             Me.UltraProgressBar1.Maximum = 4
             Me.GroupSearch.Visible = False : Me.txSearch.Text = ""
             setProgressInfo("Daten aktualisieren:")
-            Stg.MailTransfer = New ElroVio.priveVio.sdsMail.sdsMailSender
+            Stg.MailTransfer = New ElroVio.priveVio.drabetroMail.drabetroMailSender
             Me.cdEingang = Nothing
 
             setProgressInfo("Stammdaten:")

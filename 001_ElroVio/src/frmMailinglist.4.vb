@@ -117,7 +117,7 @@ Partial Public Class frmMailinglist
             If IsNumeric(rw.Cells("dn").Value) Then _isBulk = True
 
             'Emailversand Paket  erstallen und in Collection Übertragen
-            Dim eBme As New priveVio.sdsMail.sdsMailSendingPackage(srow, CLng(rw.Cells("id").Value), _isBulk)
+            Dim eBme As New priveVio.drabetroMail.drabetroMailSendingPackage(srow, CLng(rw.Cells("id").Value), _isBulk)
 
             'clsData initialisieren für Adressen an facCollectionEmail übergeben
             Dim EMData As New clsDataEMail

@@ -183,7 +183,7 @@ Partial Class frmMailinglist
         UltraDropDownButton1 = New Infragistics.Win.Misc.UltraDropDownButton()
         UltraToolbarsManager1 = New Infragistics.Win.UltraWinToolbars.UltraToolbarsManager(components)
         UltraPictureBox1 = New Infragistics.Win.UltraWinEditors.UltraPictureBox()
-        DrabetroDateRangeEditor1 = New drabetroDateRangeEditor()
+        SdsDateRangeEditor1 = New sdsDateRangeEditor()
         _frmMailinglist_Toolbars_Dock_Area_Left = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
         _frmMailinglist_Toolbars_Dock_Area_Right = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
         _frmMailinglist_Toolbars_Dock_Area_Top = New Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea()
@@ -712,7 +712,7 @@ Partial Class frmMailinglist
         Me.DrabetroDateRangeEditor1.CMDButtonPadding = New System.Drawing.Size(1, 1)
         Me.DrabetroDateRangeEditor1.CMDButtonWidth = 40
         Me.DrabetroDateRangeEditor1.CMDWheelEnablead = True
-        Me.DrabetroDateRangeEditor1.DateRangeType = drabetroDateRangeEditor.TypeDateRange.Jahr
+        Me.DrabetroDateRangeEditor1.DateRangeType = sdsDateRangeEditor.TypeDateRange.Jahr
         Me.DrabetroDateRangeEditor1.Dock = System.Windows.Forms.DockStyle.Left
         Me.DrabetroDateRangeEditor1.Location = New System.Drawing.Point(0, 0)
         Me.DrabetroDateRangeEditor1.Name = "DrabetroDateRangeEditor1"

@@ -74,6 +74,11 @@ Partial Public Class frmMailinglist
     Friend WithEvents UltraDropDownButton1 As Infragistics.Win.Misc.UltraDropDownButton
     Friend WithEvents UltraPictureBox1 As Infragistics.Win.UltraWinEditors.UltraPictureBox
     Friend WithEvents SdsDateRangeEditor1 As sdsDateRangeEditor
+    Friend ReadOnly Property DrabetroDateRangeEditor1 As sdsDateRangeEditor
+        Get
+            Return SdsDateRangeEditor1
+        End Get
+    End Property
     Friend WithEvents UltraPanelArchiv As Infragistics.Win.Misc.UltraPanel
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
 
@@ -81,7 +86,7 @@ Partial Public Class frmMailinglist
     ''' Field initializers run before the constructor body, so the handler exists before
     ''' InitializeComponent runs.
     ''' </summary>
-    Private AttachmentHandler As priveVio.sdsMail.sdsMailAttachmentHandler = New ElroVio.priveVio.sdsMail.sdsMailAttachmentHandler
+    Private AttachmentHandler As priveVio.drabetroMail.drabetroMailAttachmentHandler = New ElroVio.priveVio.drabetroMail.drabetroMailAttachmentHandler
     ''' <summary>
     ''' The form starts on the outgoing list until another list is chosen.
     ''' </summary>

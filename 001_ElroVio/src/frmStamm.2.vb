@@ -119,7 +119,7 @@ Partial Public Class frmStamm
                 End If
 
                 ' Creates the "PMD" list that the "keyPM" column uses further down.
-                priveVio.sdsZahlungsverkehr.PaymentFunctions.ValueListGetPaymentMode(e.Layout, "PMD")
+                priveVio.drabetroZahlungsverkehr.PaymentFunctions.ValueListGetPaymentMode(e.Layout, "PMD")
                 l.Override.CellPadding = 3
 
 

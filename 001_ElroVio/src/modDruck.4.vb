@@ -18,8 +18,8 @@ Partial Module modDruck
         Dim Z_TextAktuell As String
         Dim SummeBR As Double
         Dim SummeAusgebucht As Double
-        Dim formRechVor As drabetroConfiguration.InvoiceNumberFormat
-        Dim ZahlungsartE As priveVio.drabetroZahlungsverkehr.InvoiceCompensationType
+        Dim formRechVor As sdsConfiguration.InvoiceNumberFormat
+        Dim ZahlungsartE As priveVio.sdsZahlungsverkehr.InvoiceCompensationType
         Dim i2 As Integer
         Dim mwst_wert, Zbrt As Double
         Dim z_abzug As String
@@ -64,7 +64,7 @@ Partial Module modDruck
                                 zz = "Zahlung"
                             Else
                                 '### 3.0.0.77 Text durch enum, Fallback auf Zahlung, dann Status aus Enum-Wert ermitteln und Text einsetzen
-                                ZahlungsartE = CType(ZVex.Rows(i).Item("TZID"), priveVio.drabetroZahlungsverkehr.InvoiceCompensationType)
+                                ZahlungsartE = CType(ZVex.Rows(i).Item("TZID"), priveVio.sdsZahlungsverkehr.InvoiceCompensationType)
                                 zz = ZahlungsartE.ToString
                             End If
                             '###
@@ -216,7 +216,7 @@ Partial Module modDruck
         Dim zz As String
         Dim zz1 As String
         Dim Zbrt, mwst_wert As Double
-        Dim formRechVor As drabetroConfiguration.InvoiceNumberFormat
+        Dim formRechVor As sdsConfiguration.InvoiceNumberFormat
         Dim sumBR As Object
         Dim SummeBR As Double
         Dim sMwSt As modFaktura.MergeMWST
@@ -336,7 +336,7 @@ Partial Module modDruck
         Dim SummeBR, SummeSK As Double
         Dim sMwSt As modFaktura.MergeMWST
         Dim i As Integer
-        Dim formRechVor As drabetroConfiguration.InvoiceNumberFormat
+        Dim formRechVor As sdsConfiguration.InvoiceNumberFormat
         Dim ausgebucht_Zus As String
         Dim DTX As DataTable
 

@@ -250,10 +250,10 @@ Partial Module modDruck
                         TxT.PlatzhalterFill(.T, "RNR", myRNRf.NumberToFormattedString(CLng(rw.Cells("FID").Value), RDat.BelegDatum), False, False)
                         TxT.PlatzhalterFill(.T, "Skonto", SGrid.get_Cell_EURO(rw, "Skonto", MaskMode.IncludeBoth, formatEURO.EUR), False, False)
                         TxT.PlatzhalterFill(.T, "MWSTS", SGrid.get_Cell_Double(rw, "MWST", MaskMode.IncludeBoth, "", True) & " %", False, False)
-                        TxT.PlatzhalterFill(.T, "MWST", Währung(calcMWST_Anteil_fromBrutto(CDbl(rw.Cells("MWST").Value), CDbl(rw.Cells("Betrag").Value), 2), formatEURO.Standard), False, False)
+                        TxT.PlatzhalterFill(.T, "MWST", get_Währung(calcMWST_Anteil_fromBrutto(CDbl(rw.Cells("MWST").Value), CDbl(rw.Cells("Betrag").Value), 2), formatEURO.Standard), False, False)
 
                         TxT.PlatzhalterFill(.T, "Objekt", RDat.ObjektBeschreibung, False, False)
-                        TxT.PlatzhalterFill(.T, "Brutto", Währung(RDat.Brutto, formatEURO.Standard), False, False)
+                        TxT.PlatzhalterFill(.T, "Brutto", get_Währung(RDat.Brutto, formatEURO.Standard), False, False)
                         TxT.PlatzhalterFill(.T, "KLID", CStr(RDat.IDKunde), False, False)
                         ' CStr of a date follows the current culture, unlike the fixed format used
                         ' for the invoice templates.
@@ -268,7 +268,7 @@ Partial Module modDruck
                             TxT.PlatzhalterFill(.T, "Zahlungsart", "Zahlungseingang", False, True)
                             TxT.PlatzhalterFill(.T, "ID", CStr(rw.Cells("ZID").Value), False, False)
                             TxT.PlatzhalterFill(.T, "MWSTS", SGrid.get_Cell_Double(rw, "MWST", MaskMode.IncludeBoth, "", True) & " %", False, False)
-                            TxT.PlatzhalterFill(.T, "MWST", Währung(calcMWST_Anteil_fromBrutto(CDbl(rw.Cells("MWST").Value), CDbl(rw.Cells("Betrag").Value), 2), formatEURO.Standard), False, False)
+                            TxT.PlatzhalterFill(.T, "MWST", get_Währung(calcMWST_Anteil_fromBrutto(CDbl(rw.Cells("MWST").Value), CDbl(rw.Cells("Betrag").Value), 2), formatEURO.Standard), False, False)
                         Else
                             TxT.PlatzhalterFill(.T, "Zahlungsart", "Zahlungsausgang", False, True)
                             TxT.PlatzhalterFill(.T, "ID", CStr(rw.Cells("Beleg").Value), False, False)

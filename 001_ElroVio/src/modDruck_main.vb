@@ -13,7 +13,7 @@ Partial Module modDruck
     ''' bereitet neuen Brief zur Anzeige vor.
     ''' </summary>
     Public Function getLetterNew(ByVal TemplateValue As String, _
-                                 ByVal cKunde As ElroVio.priveVio.drabetroAdressen.AdressCombination, _
+                                 ByVal cKunde As ElroVio.priveVio.sdsAdressen.AdressCombination, _
                                  ByVal Address As String, _
                                  ByVal Anrede As String, _
                                  ByVal Betreff As String, _
@@ -44,7 +44,7 @@ Partial Module modDruck
             Else
                 Dim myTemplate As New PrintingTemplates
                 With myTemplate
-                    .getTemplate(CFG.Globale.DefaultPrintingTemplates.getVorlageID(drabetroConfiguration.ParameterDruckVorlagen.TypDruckDokument.Brief))
+                    .getTemplate(CFG.Globale.DefaultPrintingTemplates.getVorlageID(sdsConfiguration.ParameterDruckVorlagen.TypDruckDokument.Brief))
                     If Not .isTemplateLoaded Then
                         lTemplateID = 1
                         .getDefaultTemplate(typDruckBeleg.Brief)
@@ -76,7 +76,7 @@ Partial Module modDruck
                 '----------------------------------------------------------------------------------------------
                 ' neue Kontaktfelder ergänzen 
                 '----------------------------------------------------------------------------------------------
-                Dim FMngr As New drabetroFormularBaustein.clsFieldManager()
+                Dim FMngr As New sdsFormularBaustein.clsFieldManager()
                 FMngr.fillContactFileds(.TextControl1, cKunde)
 
                 Dim myFld As TextField = TxT.PlatzhalterGetField(.TextControl1, "Anrede")
@@ -167,7 +167,7 @@ Partial Module modDruck
             End With
 
             With myTemplate
-                .getTemplate(CFG.Globale.DefaultPrintingTemplates.getVorlageID(drabetroConfiguration.ParameterDruckVorlagen.TypDruckDokument.Blanko))
+                .getTemplate(CFG.Globale.DefaultPrintingTemplates.getVorlageID(sdsConfiguration.ParameterDruckVorlagen.TypDruckDokument.Blanko))
                 If .isTemplateLoaded Then
                     TxT.loadTXT(myDoc.TextControl1, .Vorlage)
                 End If
@@ -350,7 +350,7 @@ Partial Module modDruck
     ''' <summary>
     '''Create a mail from open txdocument 
     ''' </summary>
-    Public Sub TxtContentToMail(ByVal AttachmentValue As IO.MemoryStream, ByVal ext As String, ByVal cContact As ElroVio.priveVio.drabetroAdressen.AdressCombination, ByVal DocName As String)
+    Public Sub TxtContentToMail(ByVal AttachmentValue As IO.MemoryStream, ByVal ext As String, ByVal cContact As ElroVio.priveVio.sdsAdressen.AdressCombination, ByVal DocName As String)
         Try
             If MailTransfer.MailDataLists.checkMailDB(False) Then
                 Dim eMail As New frmMail(0)
@@ -578,7 +578,7 @@ Partial Module modDruck
                                 TxT.PlatzhalterFill(T, "isCopy", CFG.Globale.DefaultFormattings.PrintCopyFieldCaption, False, True)
                             End If
 
-                            Dim sP As New priveVio.drabetroHandler.PrintDocHandler(rwD.Item(i).Row)
+                            Dim sP As New priveVio.sdsHandler.PrintDocHandler(rwD.Item(i).Row)
                             T.Print(sP.myPrintDocument)
 
                         Next
@@ -599,7 +599,7 @@ Partial Module modDruck
 
     End Sub
 
-    Public Sub printTextControl(ByVal T As TextControl, ByVal PrintOptions As drabetroPrintCopiesDialog.drabetroPrintCopiesEventArgs, Optional ByVal docName As String = "Dokument1")
+    Public Sub printTextControl(ByVal T As TextControl, ByVal PrintOptions As sdsPrintCopiesDialog.sdsPrintCopiesEventArgs, Optional ByVal docName As String = "Dokument1")
         Try
             Dim d As New PrintDocument
             TxT.adjustLandscapeSettings(T)
@@ -633,7 +633,7 @@ Partial Module modDruck
                     Else
                         ' A new handler is built for every pass from the selected printer
                         ' parameters.
-                        Dim sP As New priveVio.drabetroHandler.PrintDocHandler(PrintOptions.SelectedPrinterParameters)
+                        Dim sP As New priveVio.sdsHandler.PrintDocHandler(PrintOptions.SelectedPrinterParameters)
                         T.Print(sP.myPrintDocument)
                     End If
 

@@ -160,10 +160,10 @@ Public Class sdsArtikelVKS
                         ' The cell text is read rather than Value, because Value is not committed
                         ' while the editor is open.
                         .Row.Cells("VKB").Value = _
-                            calcNettoBrutto(MWST, SGrid.CellText_Double(.Row, "Preis", Infragistics.Win.UltraWinMaskedEdit.MaskMode.IncludeBoth, "", True), 2)
+                            calcNettoBrutto(MWST, SGrid.get_CellText_Double(.Row, "Preis", Infragistics.Win.UltraWinMaskedEdit.MaskMode.IncludeBoth, "", True), 2)
                     ElseIf .Column.Key = "VKB" Then
                         .Row.Cells("Preis").Value = _
-                            calcBruttoNetto(MWST, SGrid.CellText_Double(.Row, "VKB", Infragistics.Win.UltraWinMaskedEdit.MaskMode.IncludeBoth, "", True), 2)
+                            calcBruttoNetto(MWST, SGrid.get_CellText_Double(.Row, "VKB", Infragistics.Win.UltraWinMaskedEdit.MaskMode.IncludeBoth, "", True), 2)
                     End If
                 End With
             End If

@@ -383,7 +383,7 @@ Partial Public Class sdsInvoiceGrid
             End With
 
             'Codes
-            priveVio.sdsZahlungsverkehr.PaymentFunctions.ValueListGetCompensationType(e, "CMPT", "Zahlung")
+            priveVio.drabetroZahlungsverkehr.PaymentFunctions.ValueListGetCompensationType(e, "CMPT", "Zahlung")
 
 
             For Each co As Infragistics.Win.UltraWinGrid.UltraGridColumn In e.Bands(0).Columns

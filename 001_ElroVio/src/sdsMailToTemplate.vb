@@ -4,19 +4,19 @@ Imports System.Data.SqlClient
 Imports System.Windows.Forms
 Imports Infragistics.Win
 Imports Infragistics.Win.Misc
-Imports ElroVio.priveVio.sdsMail
+Imports ElroVio.priveVio.drabetroMail
 
 Public Class sdsMailToTemplate
 
     ''' <summary>
     ''' The tag selected by the last click, or Nothing when no tag is selected.
     ''' </summary>
-    Private activeLabel As sdsUltraLabelMailAdress = Nothing
+    Private activeLabel As drabetroUltraLabelMailAdress = Nothing
     Private isLocked As Boolean = False
 
     Public Sub addTo(ByVal adress As String)
         Try
-            Dim newAdressLabel As sdsUltraLabelMailAdress = New sdsUltraLabelMailAdress()
+            Dim newAdressLabel As drabetroUltraLabelMailAdress = New drabetroUltraLabelMailAdress()
             With newAdressLabel
                 .UseAppStyling = False
                 .AutoSize = True
@@ -39,7 +39,7 @@ Public Class sdsMailToTemplate
 
     Public Sub addTo(ByVal adress As String, ByVal aliasname As String)
         Try
-            Dim newAdressLabel As sdsUltraLabelMailAdress = New sdsUltraLabelMailAdress()
+            Dim newAdressLabel As drabetroUltraLabelMailAdress = New drabetroUltraLabelMailAdress()
             With newAdressLabel
                 .UseAppStyling = False
                 .AutoSize = True
@@ -61,7 +61,7 @@ Public Class sdsMailToTemplate
 
     Public Sub addTo(ByVal adress As String, ByVal aliasname As String, ByVal ID As Long)
         Try
-            Dim newAdressLabel As sdsUltraLabelMailAdress = New sdsUltraLabelMailAdress()
+            Dim newAdressLabel As drabetroUltraLabelMailAdress = New drabetroUltraLabelMailAdress()
             With newAdressLabel
                 .UseAppStyling = False
                 .AutoSize = True
@@ -89,14 +89,14 @@ Public Class sdsMailToTemplate
     ''' </summary>
     Public Sub addTo(ByVal template As sdsMailToTemplate)
         Dim counter As Integer
-        Dim oldLabel As sdsUltraLabelMailAdress
-        Dim newAdressLabel As sdsUltraLabelMailAdress
+        Dim oldLabel As drabetroUltraLabelMailAdress
+        Dim newAdressLabel As drabetroUltraLabelMailAdress
         Try
             With template.Panel1
                 If .Controls.Count > 0 Then
                     For counter = 0 To .Controls.Count - 1
-                        oldLabel = CType(.Controls(counter), sdsUltraLabelMailAdress)
-                        newAdressLabel = New sdsUltraLabelMailAdress()
+                        oldLabel = CType(.Controls(counter), drabetroUltraLabelMailAdress)
+                        newAdressLabel = New drabetroUltraLabelMailAdress()
                         With newAdressLabel
                             .UseAppStyling = False
                             .AutoSize = True
@@ -120,20 +120,20 @@ Public Class sdsMailToTemplate
         End Try
     End Sub
 
-    Public Function getAdressCollection() As System.Collections.ObjectModel.Collection(Of sdsMailAdress)
+    Public Function getAdressCollection() As System.Collections.ObjectModel.Collection(Of drabetroMailAdress)
         Dim counter As Integer = 0
-        Dim actAdresses As System.Collections.ObjectModel.Collection(Of sdsMailAdress)
-        Dim actAdr As sdsMailAdress
-        Dim actMailToLabel As sdsUltraLabelMailAdress
+        Dim actAdresses As System.Collections.ObjectModel.Collection(Of drabetroMailAdress)
+        Dim actAdr As drabetroMailAdress
+        Dim actMailToLabel As drabetroUltraLabelMailAdress
         Try
             If Me.Panel1.Controls.Count > 0 Then
-                actAdresses = New System.Collections.ObjectModel.Collection(Of sdsMailAdress)
+                actAdresses = New System.Collections.ObjectModel.Collection(Of drabetroMailAdress)
                 For counter = 0 To Me.Panel1.Controls.Count - 1
                     ' Panel1 holds only address labels, because cmdDelete sits on the control
                     ' itself and not in the panel. Any other control here would make the cast
                     ' throw.
-                    actMailToLabel = CType(Me.Panel1.Controls(counter), sdsUltraLabelMailAdress)
-                    actAdr = New sdsMailAdress
+                    actMailToLabel = CType(Me.Panel1.Controls(counter), drabetroUltraLabelMailAdress)
+                    actAdr = New drabetroMailAdress
                     actAdr.Adress = actMailToLabel.Text
                     actAdr.DisplayName = actMailToLabel.ValueString
                     actAdresses.Add(actAdr)
@@ -155,12 +155,12 @@ Public Class sdsMailToTemplate
     Public Function getAdressCollectionNet() As System.Collections.ObjectModel.Collection(Of System.Net.Mail.MailAddress)
         Dim i As Integer = 0
         Dim _MailAdressCollection As System.Collections.ObjectModel.Collection(Of System.Net.Mail.MailAddress)
-        Dim _MailLabel As sdsUltraLabelMailAdress
+        Dim _MailLabel As drabetroUltraLabelMailAdress
         Try
             If Me.Panel1.Controls.Count > 0 Then
                 _MailAdressCollection = New System.Collections.ObjectModel.Collection(Of System.Net.Mail.MailAddress)
                 For i = 0 To Me.Panel1.Controls.Count - 1
-                    _MailLabel = CType(Me.Panel1.Controls(i), sdsUltraLabelMailAdress)
+                    _MailLabel = CType(Me.Panel1.Controls(i), drabetroUltraLabelMailAdress)
                     ' A tag with no alias (an empty or Nothing ValueString) becomes an
                     ' address-only MailAddress.
                     If _MailLabel.ValueString = "" Then
@@ -204,7 +204,7 @@ Public Class sdsMailToTemplate
                 End If
 
 
-                activeLabel = CType(sender, sdsUltraLabelMailAdress)
+                activeLabel = CType(sender, drabetroUltraLabelMailAdress)
                 activeLabel.BorderStyleOuter = UIElementBorderStyle.Dotted
 
                 activeLabel.Appearance.BorderAlpha = Alpha.Opaque

@@ -2,7 +2,7 @@ Public Class templateMailPreview
 
     Private activeMail As clsDataEMail
     Private MailID As Long
-    Private AttmachmentHandler As New ElroVio.priveVio.sdsMail.sdsMailAttachmentHandler
+    Private AttmachmentHandler As New ElroVio.priveVio.drabetroMail.drabetroMailAttachmentHandler
     Public IncomingMail As Boolean = False
     Public AttachmentArchive As String = String.Empty
 
@@ -481,9 +481,9 @@ Public Class templateMailPreview
             ' ---------------------------------------------------------------------
             Dim dvTo As DataView = Nothing
             If IncomingMail Then  ' Maileingang
-                dvTo = activeMail.get_MailInTo(MailID)
+                dvTo = activeMail.MailInTo(MailID)
             Else  ' Mailausgang
-                dvTo = activeMail.get_MailOutTo(MailID)
+                dvTo = activeMail.MailOutTo(MailID)
             End If
 
 
@@ -513,9 +513,9 @@ Public Class templateMailPreview
             ' Datatable mit Anlagen anzeigen
             Dim dvAnl As DataView = Nothing
             If IncomingMail Then
-                dvAnl = activeMail.get_MailInAttachmentsPreview(MailID)
+                dvAnl = activeMail.MailInAttachmentsPreview(MailID)
             Else
-                dvAnl = activeMail.get_MailOutAttachmentsPreview(MailID)
+                dvAnl = activeMail.MailOutAttachmentsPreview(MailID)
             End If
             GridAnlagen.DataSource = dvAnl
             DropDownAnlagen.Visible = dvAnl.Count > 0

@@ -60,8 +60,8 @@ Partial Public Class templateTextControl
     ''' <summary>
     ''' The host subscribes to these to be told about new tables and text edits.
     ''' </summary>
-    Public Event TableCreated1 As TableCreated1EventHandler
-    Public Event TextEdited As TextEditedEventHandler
+    Public Event TableCreated1(ByVal e As TableEventArgs)
+    Public Event TextEdited(ByVal sender As Object, ByVal e As System.EventArgs)
 
     ''' <summary>
     ''' Every WithEvents control field stays Nothing until InitializeComponent has run.

@@ -123,7 +123,7 @@ Namespace SQLEngine
             Try
                 ' The parts are not zero-padded, so 9:05:07 is written as 9:5:7. Hour gives 0 to
                 ' 23.
-                Return "#" & Month(Value) & "/" & Day(Value) & "/" & Year(Value) & " " & Hour(Value) & ":" & Minute(Value) & ":" & Second(Value) & "#"
+                Return "#" & Month(Value) & "/" & DateAndTime.Day(Value) & "/" & Year(Value) & " " & Hour(Value) & ":" & Minute(Value) & ":" & Second(Value) & "#"
             Catch ex As Exception
                 MsgBox(ex.Message)
                 Return String.Empty

@@ -162,7 +162,7 @@ Namespace SQLEngine
             ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
                 Return (" GesamtPreis + sum(isnull(Zins,0)) + sum(isnull(Geb,0)) - (sum(isnull(Betrag,0)) + sum(isnull(Skonto,0))) ")
             Else
-                Return ("((GesamtPreis + sum(if(is null(Zins),0,Zins)) + sum(if(is null(Geb),0,Geb))) - (sum(if(is null(Betrag),0,Betrag)) + sum(if(is null(Skonto),0,Skonto))))")
+                Return ("((GesamtPreis + sum(if(isnull(Zins),0,Zins)) + sum(if(isnull(Geb),0,Geb))) - (sum(if(isnull(Betrag),0,Betrag)) + sum(if(isnull(Skonto),0,Skonto))))")
             End If
         End Function
 
@@ -195,7 +195,7 @@ Namespace SQLEngine
             ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
                 Return "sum(isnull(Zins,0)) + sum(isnull(Geb,0))"
             Else
-                Return "(sum(if(is null(Zins),0,Zins)) + sum(if(is null(Geb),0,Geb)))"
+                Return "(sum(if(isnull(Zins),0,Zins)) + sum(if(isnull(Geb),0,Geb)))"
             End If
         End Function
         Public Function Mahnkosten_Sum(ByVal FID As Long) As String
@@ -208,7 +208,7 @@ Namespace SQLEngine
             ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
                 Return "select sum(isnull(Zins,0)) + sum(isnull(Geb,0)) as MK from OPMahn where FID=" & FID.ToString
             Else
-                Return ("select (sum(if(is null(Zins),0,Zins)) + sum(if(is null(Geb),0,Geb))) as MK from OPMahn where FID=" & FID.ToString)
+                Return ("select (sum(if(isnull(Zins),0,Zins)) + sum(if(isnull(Geb),0,Geb))) as MK from OPMahn where FID=" & FID.ToString)
             End If
         End Function
 
@@ -221,7 +221,7 @@ Namespace SQLEngine
             ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
                 Return "sum(isnull(Betrag,0)) + sum(isnull(Skonto,0))"
             Else
-                Return "(sum(if(is null(Betrag),0,Betrag)) + sum(if(is null(Skonto),0,Skonto)))"
+                Return "(sum(if(isnull(Betrag),0,Betrag)) + sum(if(isnull(Skonto),0,Skonto)))"
             End If
         End Function
 
@@ -262,6 +262,11 @@ Namespace SQLEngine
                         " from R " & _
                         " left join (select FID, sum( Betrag+Skonto) as ZE from OPZE where TZID<>3 group by FID) as qryZE " & _
                         " on R.FID=qryZE.FID where storniert = 0 and Status < 4")
+            ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+                Return ("select sum(GesamtPreis-ifnull(ZE,0)) as OP " & _
+                        " from R " & _
+                        " left join (select FID, sum( Betrag+Skonto) as ZE from OPZE where TZID<>3 group by FID) as qryZE " & _
+                        " on R.FID=qryZE.FID where storniert = 0 and Status < 4")
             Else
                 Return String.Empty
             End If
@@ -272,6 +277,8 @@ Namespace SQLEngine
                 ' DateFilter is inserted verbatim after "where" and must be a complete condition.
                 ' Only payments with TZID=3 count into ZE. ZEM.ZE is grouped because it is one
                 ' value per FID.
+                Return "select OPMahn.FID, R.YNR, sum(Zins) as Zins, sum(Geb) as Geb, sum(Zins + Geb) as Gesamt, ZEM.ZE, R.Datum, KLID, Kunde from (OPMahn inner join R on OPMahn.FID=R.FID) left join (select FID, sum(Betrag) as ZE from OPZE where TZID=3 group by FID) as ZEM on OPMahn.FID=ZEM.FID where " & DateFilter & " group by OPMahn.FID, R.YNR, R.Datum, KLID, Kunde, ZEM.ZE"
+            ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
                 Return "select OPMahn.FID, R.YNR, sum(Zins) as Zins, sum(Geb) as Geb, sum(Zins + Geb) as Gesamt, ZEM.ZE, R.Datum, KLID, Kunde from (OPMahn inner join R on OPMahn.FID=R.FID) left join (select FID, sum(Betrag) as ZE from OPZE where TZID=3 group by FID) as ZEM on OPMahn.FID=ZEM.FID where " & DateFilter & " group by OPMahn.FID, R.YNR, R.Datum, KLID, Kunde, ZEM.ZE"
             Else
                 ' Databases other than Access and SQL Server get an empty string.
@@ -704,6 +711,8 @@ Namespace SQLEngine
             Try
                 If CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
                     Return "DELETE KasseTop.uname, * FROM (SELECT TOP 1 KasseUser.uname FROM KasseUser) as KasseTop WHERE (kasseTop.uname='" & My.Computer.Name & "')"
+                ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+                    Return "DELETE from KasseUser where uname='" & My.Computer.Name & "' LIMIT 1"
                 Else
                     ' Removes a single row for this machine, not all of them.
                     Return "DELETE top(1) from KasseUser where uname='" & My.Computer.Name & "'"

@@ -119,7 +119,7 @@ Public Structure sdsDateSpan
         Try
             ' Builds month/day/year without leading zeros, so 24 Feb 1999 gives "2/24/1999". The
             ' callers wrap it in # so Access reads it in that order. The time part is dropped.
-            Return CStr(Month(Datum)) & "/" & CStr(Day(Datum)) & "/" & CStr(Year(Datum))
+            Return CStr(Month(Datum)) & "/" & CStr(DateAndTime.Day(Datum)) & "/" & CStr(Year(Datum))
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, , "SQL-Zeitraumkonvertierung")
             Return ""

@@ -210,7 +210,7 @@ Namespace priveVio
             Try
                 ' Access date literals between # signs are read month first whatever the locale,
                 ' so the 3rd of month 7 becomes 7/3/yyyy.
-                Return Month(Datum) & "/" & Day(Datum) & "/" & Year(Datum)
+                Return Month(Datum) & "/" & DateAndTime.Day(Datum) & "/" & Year(Datum)
             Catch ex As Exception
                 Stg.sdsMessage(ex.Message, , "SQL-Zeitraumkonvertierung")
                 Return ""

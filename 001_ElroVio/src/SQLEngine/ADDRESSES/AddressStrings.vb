@@ -122,6 +122,8 @@ Module AddressStrings
                     Return "IIf([KzFirma]=0,[Nachname],[Firma]), Vorname"
                 Case typDatenbank.MSSQL
                     Return "case KzFirma when 0 then Nachname else Firma end, Vorname"
+                Case typDatenbank.MySQL
+                    Return "if(KzFirma=0,Nachname,Firma), Vorname"
                 Case Else
                     MsgBox("Sortierung NNVN fehlt")
                     Return String.Empty

@@ -15,6 +15,9 @@ Namespace SQLEngine.FAKTURA
                     ' Access IsNull takes one argument and returns a Boolean, hence the iif; a
                     ' missing predecessor subtracts 0.
                     BruttoMWST = "GesamtPreis-iif(isnull(PBRUTTO),0,PBRUTTO) as Brutto , MWSTBetrag-iif(isnull(PMWST),0,PMWST) as MWST,"
+                ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+                    Anschrift = "Anschrift as Anschrift,"
+                    BruttoMWST = "GesamtPreis-ifnull(PBRUTTO,0) as Brutto , MWSTBetrag-ifnull(PMWST,0) as MWST,"
                 Else '.SQL
                     Anschrift = "convert(nvarchar(2500), Anschrift) as Anschrift,"
                     BruttoMWST = "GesamtPreis-isnull(PBRUTTO,0) as Brutto , MWSTBetrag-isnull(PMWST,0) as MWST,"
@@ -81,6 +84,23 @@ Namespace SQLEngine.FAKTURA
                             "left join (select FID, sum(Zins+Geb) as MK, count(MID) as Anzahl, max(Stufe) as MaxS, datediff('d',max(OPMahn.Datum),date()) as MLF from OPMahn group by FID) as OPM on R.FID=OPM.FID) " & _
                             "left join KL on R.KLID=KL.KLID"
 
+                ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+                    If UseStatistik Then
+                        FIELDS = "select R.FID as NR, R.RNR as iRNR, R.YNR as JNR, R.PRID, R.KLID as KNR, Debitor, Kunde, Anschrift, GesamtPreis-ifnull(Ausgleich,0) as OP, GesamtPreis as Brutto, MWSTBetrag as MWST, R.Datum, ZZ as Fällig, keyB "
+                    Else
+                        FIELDS = "select M, R.FID as FID, R.RNR as RNR, R.YNR as YNR, R.PRID, GesamtPreis-ifnull(Ausgleich,0) as OP, ifnull(MK,0) as MK, GesamtPreis, " & _
+                                    "DATE_ADD(ZZ, INTERVAL " & Mahnvorlauf & " DAY) as Mahnbeginn, ZZ, R.Datum, Anzahl, MLF, ifnull(maxS,0) as maxS, MS, R.KLID, Kunde, R.WorkflowID "
+                    End If
+
+                    Return FIELDS & _
+                            "from R left join (select FID, ifnull(sum(Zins+Geb),0) as MK, count(MID) as Anzahl, max(Stufe) as maxS, datediff(curdate(),max(OPMahn.Datum)) as MLF from OPMahn group by FID) as OPM on R.FID=OPM.FID " & _
+                            "left join (select FID, sum(Betrag+Skonto) as Ausgleich from OPZE where TZID<>3 group by FID) as OPZ on R.FID=OPZ.FID " & _
+                            "left join KL on R.KLID=KL.KLID where storniert = 0 and Status < 4 and WorkflowID is null " & _
+                            "union " & FIELDS & _
+                            "from (((R inner join (select max(FID) as LastID, WorkflowID as WID from R where storniert=0 and WorkflowID is not null and Status<4 group by WorkflowID) as LASTR on R.FID = LASTR.LastID) " & _
+                            "left join (select  FID, sum(Betrag+Skonto) as Ausgleich from OPZE where TZID<>3 group by FID) as OP on R.FID=OP.FID) " & _
+                            "left join (select FID, sum(Zins+Geb) as MK, count(MID) as Anzahl, max(Stufe) as MaxS, datediff(curdate(),max(OPMahn.Datum)) as MLF from OPMahn group by FID) as OPM on R.FID=OPM.FID) " & _
+                            "left join KL on R.KLID=KL.KLID"
                 Else
                     'SQL-----------------------------
                     If UseStatistik Then
@@ -137,6 +157,19 @@ Namespace SQLEngine.FAKTURA
                     "left join (select  FID, sum(Betrag+Skonto) as Ausgleich from OPZE where TZID<>3 group by FID) as OP on RLAST.LFID=OP.FID) " & _
                     "left join (select FID, sum(Zins+Geb) as sumMAHN, count(MID) as Anzahl, max(Stufe) as mxMAHN, datediff('d',max(OPMahn.Datum),date()) as MLF from OPMahn group by FID) as OPM on R.FID=OPM.FID) " & _
                     "left join KL on R.KLID=KL.KLID where R.storniert=0 and GesamtPreis-iif(Ausgleich is null,0,Ausgleich)>0"
+                ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+                    Dim Fields As String = "select M, R.FID as FID, R.RNR as RNR, R.YNR as YNR, R.PRID, GesamtPreis-ifnull(Ausgleich,0) as OP, ifnull(MK,0) as MK, GesamtPreis, " & _
+                            "DATE_ADD(ZZ, INTERVAL " & Mahnvorlauf & " DAY) as Mahnbeginn, ZZ, R.Datum, Anzahl, MLF, ifnull(maxS,0) as maxS, MS, R.KLID, Kunde, R.WorkflowID "
+                    Return Fields & _
+                    "from R left join (select FID, ifnull(sum(Zins+Geb),0) as MK, count(MID) as Anzahl, max(Stufe) as maxS, datediff(curdate(),max(OPMahn.Datum)) as MLF from OPMahn group by FID) as OPM on R.FID=OPM.FID " & _
+                    "left join (select FID, sum(Betrag+Skonto) as Ausgleich from OPZE where TZID<>3 group by FID) as OPZ on R.FID=OPZ.FID " & _
+                    "left join KL on R.KLID=KL.KLID where DATE_ADD(ZZ, INTERVAL " & Mahnvorlauf & " DAY) <= curdate() and storniert = 0 and Status < 4 and WorkflowID is null " & _
+                    "union " & Fields & _
+                    "from ((((R inner join (select max(FID) as zFID, WorkflowID as zWID from R where storniert=0 and DATE_ADD(ZZ, INTERVAL " & Mahnvorlauf & " DAY) <=curdate() group by WorkflowID) as zRL on (R.WorkflowID=zRL.zWID and R.FID=zRL.zFID)) " & _
+                    "inner join (select max(FID) as LFID, WorkflowID as WID from R where storniert=0 and Status<4 group by WorkflowID) as RLAST on R.WorkflowID=RLAST.WID) " & _
+                    "left join (select  FID, sum(Betrag+Skonto) as Ausgleich from OPZE where TZID<>3 group by FID) as OP on RLAST.LFID=OP.FID) " & _
+                    "left join (select FID, sum(Zins+Geb) as MK, count(MID) as Anzahl, max(Stufe) as MaxS, datediff(curdate(),max(OPMahn.Datum)) as MLF from OPMahn group by FID) as OPM on R.FID=OPM.FID) " & _
+                    "left join KL on R.KLID=KL.KLID where R.storniert=0 and GesamtPreis-ifnull(Ausgleich,0)>0"
                 Else
                     'SQL-----------------------------
                     Dim Fields As String = "select M, R.FID as FID, R.RNR as RNR, R.YNR as YNR, R.PRID, GesamtPreis-isnull(Ausgleich,0) as OP, isnull(MK,0) as MK, GesamtPreis, " & _
@@ -171,6 +204,9 @@ Namespace SQLEngine.FAKTURA
                 If CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
                     Anschrift = "CStr(Anschrift) as Anschrift,"
                     BruttoMWST = "GesamtPreis-iif(isnull(PBRUTTO),0,PBRUTTO) as Brutto , MWSTBetrag-iif(isnull(PMWST),0,PMWST) as MWST,"
+                ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+                    Anschrift = "Anschrift as Anschrift,"
+                    BruttoMWST = "GesamtPreis-ifnull(PBRUTTO,0) as Brutto , MWSTBetrag-ifnull(PMWST,0) as MWST,"
                 Else '.SQL
                     Anschrift = "convert(nvarchar(2500), Anschrift) as Anschrift,"
                     BruttoMWST = "GesamtPreis-isnull(PBRUTTO,0) as Brutto , MWSTBetrag-isnull(PMWST,0) as MWST,"
@@ -201,6 +237,8 @@ Namespace SQLEngine.FAKTURA
                 Dim BruttoMWST As String = ""
                 If CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
                     BruttoMWST = " R.GesamtPreis - iif(PGP is null,0,PGP) as Brutto"
+                ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+                    BruttoMWST = " R.GesamtPreis - ifnull(PGP,0) as Brutto"
                 Else
                     BruttoMWST = " R.GesamtPreis - ISNULL(PGP,0) as Brutto"
                 End If

@@ -11,6 +11,8 @@ Module DataPayments
 
         ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
             ExcludeSKZ = "case when TZID=4 then 'Erlös' when TZID=3 then 'Mahnkosten' when TZID=7 then 'Forderungsverlust' when TZID=20 then 'Gutschrift' else STMSK.Bezeichnung end"
+        ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+            ExcludeSKZ = "case when TZID=4 then 'Erlös' when TZID=3 then 'Mahnkosten' when TZID=7 then 'Forderungsverlust' when TZID=20 then 'Gutschrift' else STMSK.Bezeichnung end"
         End If
 
         ' Grouping drops duplicate Konto/Bezeichnung pairs so the join does not repeat a payment.

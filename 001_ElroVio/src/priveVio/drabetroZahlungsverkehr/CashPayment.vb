@@ -21,8 +21,8 @@ Namespace priveVio.drabetroZahlungsverkehr
                         For i As Integer = 0 To .Rows.Count - 1
                             ' Pays the full Brutto of each rate. In FromOP, Satz is the rate and
                             ' MWST the tax amount; in OPZE and Kasse the rate goes into MWST.
-                            Dim ze As Double = DataRow_Double(.Rows(i), "Brutto")
-                            Dim m As Double = DataRow_Double(.Rows(i), "Satz")
+                            Dim ze As Double = get_DataRow_Double(.Rows(i), "Brutto")
+                            Dim m As Double = get_DataRow_Double(.Rows(i), "Satz")
 
                             addZahlung(ze, m, Bank)
                         Next
@@ -48,8 +48,8 @@ Namespace priveVio.drabetroZahlungsverkehr
                 With FromOP
                     If .Rows.Count > 0 Then
                         For i As Integer = 0 To .Rows.Count - 1
-                            Dim ze As Double = DataRow_Double(.Rows(i), "Brutto")
-                            Dim m As Double = DataRow_Double(.Rows(i), "Satz")
+                            Dim ze As Double = get_DataRow_Double(.Rows(i), "Brutto")
+                            Dim m As Double = get_DataRow_Double(.Rows(i), "Satz")
 
                             addZahlung(ze, m, Bank)
                             ' Runs after the payment row is saved. Both helpers catch their own
@@ -75,7 +75,7 @@ Namespace priveVio.drabetroZahlungsverkehr
 
                 row = DataSet1.Tables("OPZE").NewRow
                 row("FID") = ID
-                row("TZID") = drabetroDeclarations.typeStateInvoice.Zahlung
+                row("TZID") = sdsDeclarations.typeStateInvoice.Zahlung
                 row("Betrag") = ZE
                 row("Skonto") = 0
                 ' Booking date is today; ErstDat also holds the time.

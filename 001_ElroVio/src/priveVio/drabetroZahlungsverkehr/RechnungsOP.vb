@@ -24,16 +24,16 @@ Namespace priveVio.drabetroZahlungsverkehr
                 ' Invoices at status Erledigt or above are not loaded, so OpData stays Nothing for
                 ' them.
                 If IsReadyToPay Then
-                    Dim KzGlp As Integer = SGrid.Cell_Long(rw, "KzGlp")
+                    Dim KzGlp As Integer = SGrid.get_Cell_Long(rw, "KzGlp")
                     DataPos = New clsDataPositionen(ID, typFaktura.Rechnung, KzGlp, True, True)
                     OpData = DataPos.listOPnachMWST()
 
-                    DataMahn = New clsDataMahn(drabetroDeclarations.typDataRange.idRechnung, ID, "", 0)
+                    DataMahn = New clsDataMahn(sdsDeclarations.typDataRange.idRechnung, ID, "", 0)
 
                     ' Mahnkosten
                     If IncludeMahnKosten Then
                         If DataMahn.AnzahlBelege > 0 Then
-                            Dim mValue As Double = DataMahn(0)
+                            Dim mValue As Double = DataMahn.GesamtZinsPlusGebühr(0)
 
                             ' Dunning fees carry no tax. They go onto the zero-rate row, in the
                             ' Netto or Brutto column that matches how the positions are valued. If
@@ -92,8 +92,8 @@ Namespace priveVio.drabetroZahlungsverkehr
             Get
                 Try
                     If Not IsNothing(rw) Then
-                        Dim Status As Integer = SGrid.Cell_Integer(rw, "Status")
-                        Return Status < drabetroDeclarations.StatusBeleg.Erledigt
+                        Dim Status As Integer = SGrid.get_Cell_Integer(rw, "Status")
+                        Return Status < sdsDeclarations.StatusBeleg.Erledigt
                     End If
 
                 Catch ex As Exception
@@ -116,8 +116,8 @@ Namespace priveVio.drabetroZahlungsverkehr
                     With OpData
                         If .Rows.Count > 0 Then
                             For i As Integer = 0 To .Rows.Count - 1
-                                Dim ze As Double = DataRow_Double(.Rows(i), "Saldo")
-                                Dim m As Double = DataRow_Double(.Rows(i), "Satz")
+                                Dim ze As Double = get_DataRow_Double(.Rows(i), "Saldo")
+                                Dim m As Double = get_DataRow_Double(.Rows(i), "Satz")
                                 ' Each payment is saved on its own and addZahlung catches its own
                                 ' errors. If a later one fails, the earlier ones stay saved and
                                 ' the status is still set.
@@ -126,7 +126,7 @@ Namespace priveVio.drabetroZahlungsverkehr
                         End If
                     End With
 
-                    Dim n As drabetroDeclarations.StatusBeleg = drabetroDeclarations.StatusBeleg.Erledigt
+                    Dim n As sdsDeclarations.StatusBeleg = sdsDeclarations.StatusBeleg.Erledigt
                     With rw
                         .Cells("Status").Value = n
                         .Update()
@@ -150,7 +150,7 @@ Namespace priveVio.drabetroZahlungsverkehr
 
                 row = DataSet1.Tables("OPZE").NewRow
                 row("FID") = ID
-                row("TZID") = drabetroDeclarations.typeStateInvoice.Zahlung
+                row("TZID") = sdsDeclarations.typeStateInvoice.Zahlung
                 row("Betrag") = ZE
                 row("Skonto") = 0
                 row("Datum") = Datum

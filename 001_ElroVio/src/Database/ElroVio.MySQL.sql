@@ -1,0 +1,1041 @@
+-- ElroVio: schema of the main database for MariaDB / MySQL (typDatenbank.MySQL).
+-- Load it into an empty database chosen by the caller (the script creates no database):
+--   mariadb -h127.0.0.1 -uroot <db> < ElroVio.MySQL.sql
+-- Server prerequisite: lower_case_table_names=1 (the code mixes StmMWSt/StmMWST, OPZE/opze, ...).
+-- Conventions: the first column of every table is its AUTO_INCREMENT key (clsDataOperator writes
+-- SELECT @@IDENTITY into Row(0) after an insert); Access booleans are -1/0 in signed SMALLINT;
+-- amounts DOUBLE, dates DATETIME, memos LONGTEXT, binary LONGBLOB.
+-- The last part inserts the rows the program needs to start and run (Stm* lookups, settings,
+-- default print templates).
+
+SET NAMES utf8mb4;
+-- CREATE DATABASE IF NOT EXISTS elrovio CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci; USE elrovio;
+
+-- ===================== Faktura =====================
+-- R: Invoices. Brutto/PGP/PMWST are query aliases (Rechnungsliste), not columns; MS/Debitor/Status-like names must not collide with KL (unqualified in joins).
+-- ev: Cloning/CloneFunctions.vb:91-265; FChild.5.vb:330-380; FChild.6.vb:21-140; SQLEngine/FAKTURA/DataFAKTURA.vb:28-212; SQLEngine/DATEV/DatevStrings.vb:14-23; clsDataFBeleg.vb:42-99
+CREATE TABLE IF NOT EXISTS `R` (
+  `FID`            INT NOT NULL AUTO_INCREMENT,  -- PK, autonumber; dlgConfID reseeds it
+  `RNR`            INT NULL,  -- internal invoice no. (InvoiceGetNextInternRNR)
+  `YNR`            INT NULL,  -- yearly no. (InvoiceGetNextYearIndex)
+  `ANR`            INT NULL,  -- link to A.FID (0/-1 = none)
+  `ABNR`           INT NULL,  -- link to AB.FID
+  `PRID`           INT NULL,  -- Projekte.ID
+  `KLID`           INT NULL,  -- KL.KLID
+  `KLPID`          INT NULL,  -- contact person KL.KLID
+  `Kunde`          VARCHAR(255) NULL,
+  `Anschrift`      LONGTEXT NULL,  -- memo (MSSQL branch converts nvarchar(2500))
+  `Ort`            VARCHAR(255) NULL,
+  `Zusatz`         VARCHAR(255) NULL,
+  `Objekt`         VARCHAR(255) NULL,
+  `Lieferung`      VARCHAR(255) NULL,
+  `Datum`          DATETIME NULL,
+  `Erstelldatum`   DATETIME NULL,  -- set to Now
+  `ZZ`             DATETIME NULL,  -- due date
+  `ZZID`           INT NULL,  -- StmZahlungsziel.ZZID
+  `ZZSFrist`       INT NULL,  -- Skonto days
+  `ZZSSatz`        DOUBLE NULL,  -- Skonto %
+  `ZZBez`          VARCHAR(255) NULL,
+  `ZuAb`           DOUBLE NULL,  -- document mark-up %
+  `ZAunsichtbar`   SMALLINT NULL,
+  `setmwst`        DOUBLE NULL,  -- VAT override, NULL = none
+  `calcnetto`      SMALLINT NULL,
+  `KzFa`           SMALLINT NULL,  -- copied from master row, meaning unknown
+  `KS`             INT NULL,  -- copied from master row, meaning unknown
+  `KzGlp`          SMALLINT NULL,  -- 0 = flat, -1 = chaptered (Position rows)
+  `GesamtPreis`    DOUBLE NULL,  -- gross total
+  `MWSTBetrag`     DOUBLE NULL,  -- VAT amount
+  `Status`         INT NULL,  -- 1..5, <4 = open, 5 = storno
+  `storniert`      SMALLINT NULL,
+  `gebucht`        SMALLINT NULL,
+  `M`              SMALLINT NULL,  -- dunning allowed flag (-1)
+  `V`              INT NULL,  -- StmVorlagen.ID print template
+  `Kopftext`       LONGTEXT NULL,  -- TX text (TxT.storeTXT)
+  `Fusstext`       LONGTEXT NULL,
+  `keyB`           INT NULL,  -- invoice kind (typeInvoice); code checks Columns.Contains -> maybe R only
+  `mData`          LONGBLOB NULL,  -- metaInvoiceAccount.ToByte
+  `mType`          INT NULL,
+  `WorkflowID`     INT NULL,  -- FID of first progressive invoice
+  `arfze`          DOUBLE NULL,  -- legacy, in notCopy list / Brutto expression
+  `arfmwst`        DOUBLE NULL,  -- legacy
+  `ncost`          VARCHAR(50) NULL,  -- cost centre (<=8 chars in UI)
+  PRIMARY KEY (`FID`),
+  KEY `ix_R_KLID` (`KLID`),
+  KEY `ix_R_WorkflowID` (`WorkflowID`),
+  KEY `ix_R_PRID` (`PRID`),
+  KEY `ix_R_Datum` (`Datum`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- A: Quotes (Angebote). Column set = R (CloneInvoice copies by name, FChild.6 writes the same fields).
+-- ev: same as R; SQLEngine/SQLStrings.vb:289; Adressen.5.vb:115; dlgConfID.vb:38
+CREATE TABLE IF NOT EXISTS `A` (
+  `FID`            INT NOT NULL AUTO_INCREMENT,  -- PK, autonumber; dlgConfID reseeds it
+  `RNR`            INT NULL,  -- internal invoice no. (InvoiceGetNextInternRNR)
+  `YNR`            INT NULL,  -- yearly no. (InvoiceGetNextYearIndex)
+  `ANR`            INT NULL,  -- link to A.FID (0/-1 = none)
+  `ABNR`           INT NULL,  -- link to AB.FID
+  `PRID`           INT NULL,  -- Projekte.ID
+  `KLID`           INT NULL,  -- KL.KLID
+  `KLPID`          INT NULL,  -- contact person KL.KLID
+  `Kunde`          VARCHAR(255) NULL,
+  `Anschrift`      LONGTEXT NULL,  -- memo (MSSQL branch converts nvarchar(2500))
+  `Ort`            VARCHAR(255) NULL,
+  `Zusatz`         VARCHAR(255) NULL,
+  `Objekt`         VARCHAR(255) NULL,
+  `Lieferung`      VARCHAR(255) NULL,
+  `Datum`          DATETIME NULL,
+  `Erstelldatum`   DATETIME NULL,  -- set to Now
+  `ZZ`             DATETIME NULL,  -- due date
+  `ZZID`           INT NULL,  -- StmZahlungsziel.ZZID
+  `ZZSFrist`       INT NULL,  -- Skonto days
+  `ZZSSatz`        DOUBLE NULL,  -- Skonto %
+  `ZZBez`          VARCHAR(255) NULL,
+  `ZuAb`           DOUBLE NULL,  -- document mark-up %
+  `ZAunsichtbar`   SMALLINT NULL,
+  `setmwst`        DOUBLE NULL,  -- VAT override, NULL = none
+  `calcnetto`      SMALLINT NULL,
+  `KzFa`           SMALLINT NULL,  -- copied from master row, meaning unknown
+  `KS`             INT NULL,  -- copied from master row, meaning unknown
+  `KzGlp`          SMALLINT NULL,  -- 0 = flat, -1 = chaptered (Position rows)
+  `GesamtPreis`    DOUBLE NULL,  -- gross total
+  `MWSTBetrag`     DOUBLE NULL,  -- VAT amount
+  `Status`         INT NULL,  -- 1..5, <4 = open, 5 = storno
+  `storniert`      SMALLINT NULL,
+  `gebucht`        SMALLINT NULL,
+  `M`              SMALLINT NULL,  -- dunning allowed flag (-1)
+  `V`              INT NULL,  -- StmVorlagen.ID print template
+  `Kopftext`       LONGTEXT NULL,  -- TX text (TxT.storeTXT)
+  `Fusstext`       LONGTEXT NULL,
+  `keyB`           INT NULL,  -- invoice kind (typeInvoice); code checks Columns.Contains -> maybe R only
+  `mData`          LONGBLOB NULL,  -- metaInvoiceAccount.ToByte
+  `mType`          INT NULL,
+  `WorkflowID`     INT NULL,  -- FID of first progressive invoice
+  `arfze`          DOUBLE NULL,  -- legacy, in notCopy list / Brutto expression
+  `arfmwst`        DOUBLE NULL,  -- legacy
+  `ncost`          VARCHAR(50) NULL,  -- cost centre (<=8 chars in UI)
+  PRIMARY KEY (`FID`),
+  KEY `ix_A_KLID` (`KLID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- AB: Order confirmations. Column set = R.
+-- ev: same as R; SQLEngine/SQLStrings.vb:302; Adressen.5.vb:117; dlgConfID.vb:40
+CREATE TABLE IF NOT EXISTS `AB` (
+  `FID`            INT NOT NULL AUTO_INCREMENT,  -- PK, autonumber; dlgConfID reseeds it
+  `RNR`            INT NULL,  -- internal invoice no. (InvoiceGetNextInternRNR)
+  `YNR`            INT NULL,  -- yearly no. (InvoiceGetNextYearIndex)
+  `ANR`            INT NULL,  -- link to A.FID (0/-1 = none)
+  `ABNR`           INT NULL,  -- link to AB.FID
+  `PRID`           INT NULL,  -- Projekte.ID
+  `KLID`           INT NULL,  -- KL.KLID
+  `KLPID`          INT NULL,  -- contact person KL.KLID
+  `Kunde`          VARCHAR(255) NULL,
+  `Anschrift`      LONGTEXT NULL,  -- memo (MSSQL branch converts nvarchar(2500))
+  `Ort`            VARCHAR(255) NULL,
+  `Zusatz`         VARCHAR(255) NULL,
+  `Objekt`         VARCHAR(255) NULL,
+  `Lieferung`      VARCHAR(255) NULL,
+  `Datum`          DATETIME NULL,
+  `Erstelldatum`   DATETIME NULL,  -- set to Now
+  `ZZ`             DATETIME NULL,  -- due date
+  `ZZID`           INT NULL,  -- StmZahlungsziel.ZZID
+  `ZZSFrist`       INT NULL,  -- Skonto days
+  `ZZSSatz`        DOUBLE NULL,  -- Skonto %
+  `ZZBez`          VARCHAR(255) NULL,
+  `ZuAb`           DOUBLE NULL,  -- document mark-up %
+  `ZAunsichtbar`   SMALLINT NULL,
+  `setmwst`        DOUBLE NULL,  -- VAT override, NULL = none
+  `calcnetto`      SMALLINT NULL,
+  `KzFa`           SMALLINT NULL,  -- copied from master row, meaning unknown
+  `KS`             INT NULL,  -- copied from master row, meaning unknown
+  `KzGlp`          SMALLINT NULL,  -- 0 = flat, -1 = chaptered (Position rows)
+  `GesamtPreis`    DOUBLE NULL,  -- gross total
+  `MWSTBetrag`     DOUBLE NULL,  -- VAT amount
+  `Status`         INT NULL,  -- 1..5, <4 = open, 5 = storno
+  `storniert`      SMALLINT NULL,
+  `gebucht`        SMALLINT NULL,
+  `M`              SMALLINT NULL,  -- dunning allowed flag (-1)
+  `V`              INT NULL,  -- StmVorlagen.ID print template
+  `Kopftext`       LONGTEXT NULL,  -- TX text (TxT.storeTXT)
+  `Fusstext`       LONGTEXT NULL,
+  `keyB`           INT NULL,  -- invoice kind (typeInvoice); code checks Columns.Contains -> maybe R only
+  `mData`          LONGBLOB NULL,  -- metaInvoiceAccount.ToByte
+  `mType`          INT NULL,
+  `WorkflowID`     INT NULL,  -- FID of first progressive invoice
+  `arfze`          DOUBLE NULL,  -- legacy, in notCopy list / Brutto expression
+  `arfmwst`        DOUBLE NULL,  -- legacy
+  `ncost`          VARCHAR(50) NULL,  -- cost centre (<=8 chars in UI)
+  PRIMARY KEY (`FID`),
+  KEY `ix_AB_KLID` (`KLID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- ===================== Faktura lines =====================
+-- RPosition: Chapters/positions of a document (KzGlp<>0).
+-- ev: Cloning/InvoiceBundleCloneOperator.vb:34-38; FChild.8.vb:128-150; sdsInvoiceGrid.4.vb:467
+CREATE TABLE IF NOT EXISTS `RPosition` (
+  `PID`            INT NOT NULL AUTO_INCREMENT,  -- PK
+  `RID`            INT NULL,  -- document FID
+  `Nr`             INT NULL,  -- order
+  `Bezeichnung`    VARCHAR(255) NULL,
+  `Beschreibung`   LONGTEXT NULL,  -- string body
+  PRIMARY KEY (`PID`),
+  KEY `ix_RPosition_RID` (`RID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- RArtikel: Article lines. Grid also shows NettoA/BruttoA/Img/Bild (computed or from qryimg view).
+-- ev: Cloning/InvoiceBundleCloneOperator.vb:34-38; FChild.8.vb:267-318; FChild.9.vb:126-218; modDruck.3.vb
+CREATE TABLE IF NOT EXISTS `RArtikel` (
+  `AID`           INT NOT NULL AUTO_INCREMENT,  -- PK
+  `FNr`           INT NULL,  -- document FID
+  `PID`           INT NULL,  -- {T}Position.PID, 0 = none
+  `Nr`            INT NULL,
+  `ArtID`         INT NULL,  -- catalogue article id
+  `Bezeichnung`   LONGTEXT NULL,
+  `TextBT`        LONGBLOB NULL,  -- TX text bytes
+  `ME`            VARCHAR(50) NULL,  -- unit
+  `Anzahl`        DOUBLE NULL,
+  `Breite`        DOUBLE NULL,
+  `Höhe`          DOUBLE NULL,
+  `Dicke`         DOUBLE NULL,
+  `StückPreis`    DOUBLE NULL,
+  `Netto`         DOUBLE NULL,
+  `Brutto`        DOUBLE NULL,
+  `MWSt`          DOUBLE NULL,  -- VAT %
+  `keyA`          INT NULL,  -- quantity calc type
+  `keyP`          INT NULL,  -- price scheme
+  `azeit`         DOUBLE NULL,  -- working time
+  `BMin`          DOUBLE NULL,  -- minimum billing
+  `PG`            INT NULL,  -- price group
+  `PGrp`          INT NULL,
+  `plID`          INT NULL,  -- price list directory
+  `plTyp`         INT NULL,  -- typPreisliste
+  `plVersion`     INT NULL,
+  `aTyp`          INT NULL,
+  `aData`         LONGBLOB NULL,  -- article parameter bytes
+  `ErstDat`       DATETIME NULL,
+  PRIMARY KEY (`AID`),
+  KEY `ix_RArtikel_FNr` (`FNr`),
+  KEY `ix_RArtikel_PID` (`PID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- RZuAb: Surcharges/discounts per article line.
+-- ev: Cloning/InvoiceBundleCloneOperator.vb:34-38; FChild.6.vb:390-401; FChild.9.vb:209-218; clsClipBeleg.vb:32
+CREATE TABLE IF NOT EXISTS `RZuAb` (
+  `ZAID`          INT NOT NULL AUTO_INCREMENT,  -- PK
+  `FNr`           INT NULL,  -- document FID
+  `AID`           INT NULL,  -- {T}Artikel.AID
+  `Bezeichnung`   VARCHAR(255) NULL,
+  `zData`         INT NULL,  -- zuabData enum
+  `Anzahl`        DOUBLE NULL,  -- % or qty
+  `StückPreis`    DOUBLE NULL,
+  `Netto`         DOUBLE NULL,
+  `Brutto`        DOUBLE NULL,
+  `MWSt`          DOUBLE NULL,
+  `keyP`          INT NULL,  -- typPreis
+  `ME`            VARCHAR(50) NULL,
+  `plID`          INT NULL,
+  `plIDS`         INT NULL,
+  `plTyp`         INT NULL,
+  `ErstDat`       DATETIME NULL,
+  PRIMARY KEY (`ZAID`),
+  KEY `ix_RZuAb_FNr` (`FNr`),
+  KEY `ix_RZuAb_AID` (`AID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- imgR: Images per article line.
+-- ev: Cloning/InvoiceBundleCloneOperator.vb:34-38; Cloning/InvoiceBundleCloneOperator.vb:290-301; clsClipBeleg.vb:142-188
+CREATE TABLE IF NOT EXISTS `imgR` (
+  `id`     INT NOT NULL AUTO_INCREMENT,  -- PK
+  `refa`   INT NULL,  -- {T}Artikel.AID
+  `img`    LONGBLOB NULL,  -- image bytes
+  PRIMARY KEY (`id`),
+  KEY `ix_imgR_refa` (`refa`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- APosition: Chapters/positions of a document (KzGlp<>0).
+-- ev: SQLEngine/SQLStrings.vb:480; FChild.8.vb:128-150; sdsInvoiceGrid.4.vb:467
+CREATE TABLE IF NOT EXISTS `APosition` (
+  `PID`            INT NOT NULL AUTO_INCREMENT,  -- PK
+  `RID`            INT NULL,  -- document FID
+  `Nr`             INT NULL,  -- order
+  `Bezeichnung`    VARCHAR(255) NULL,
+  `Beschreibung`   LONGTEXT NULL,  -- string body
+  PRIMARY KEY (`PID`),
+  KEY `ix_APosition_RID` (`RID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- AArtikel: Article lines. Grid also shows NettoA/BruttoA/Img/Bild (computed or from qryimg view).
+-- ev: SQLEngine/SQLStrings.vb:480; FChild.8.vb:267-318; FChild.9.vb:126-218; modDruck.3.vb
+CREATE TABLE IF NOT EXISTS `AArtikel` (
+  `AID`           INT NOT NULL AUTO_INCREMENT,  -- PK
+  `FNr`           INT NULL,  -- document FID
+  `PID`           INT NULL,  -- {T}Position.PID, 0 = none
+  `Nr`            INT NULL,
+  `ArtID`         INT NULL,  -- catalogue article id
+  `Bezeichnung`   LONGTEXT NULL,
+  `TextBT`        LONGBLOB NULL,  -- TX text bytes
+  `ME`            VARCHAR(50) NULL,  -- unit
+  `Anzahl`        DOUBLE NULL,
+  `Breite`        DOUBLE NULL,
+  `Höhe`          DOUBLE NULL,
+  `Dicke`         DOUBLE NULL,
+  `StückPreis`    DOUBLE NULL,
+  `Netto`         DOUBLE NULL,
+  `Brutto`        DOUBLE NULL,
+  `MWSt`          DOUBLE NULL,  -- VAT %
+  `keyA`          INT NULL,  -- quantity calc type
+  `keyP`          INT NULL,  -- price scheme
+  `azeit`         DOUBLE NULL,  -- working time
+  `BMin`          DOUBLE NULL,  -- minimum billing
+  `PG`            INT NULL,  -- price group
+  `PGrp`          INT NULL,
+  `plID`          INT NULL,  -- price list directory
+  `plTyp`         INT NULL,  -- typPreisliste
+  `plVersion`     INT NULL,
+  `aTyp`          INT NULL,
+  `aData`         LONGBLOB NULL,  -- article parameter bytes
+  `ErstDat`       DATETIME NULL,
+  PRIMARY KEY (`AID`),
+  KEY `ix_AArtikel_FNr` (`FNr`),
+  KEY `ix_AArtikel_PID` (`PID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- AZuAb: Surcharges/discounts per article line.
+-- ev: SQLEngine/SQLStrings.vb:480; FChild.6.vb:390-401; FChild.9.vb:209-218; clsClipBeleg.vb:32
+CREATE TABLE IF NOT EXISTS `AZuAb` (
+  `ZAID`          INT NOT NULL AUTO_INCREMENT,  -- PK
+  `FNr`           INT NULL,  -- document FID
+  `AID`           INT NULL,  -- {T}Artikel.AID
+  `Bezeichnung`   VARCHAR(255) NULL,
+  `zData`         INT NULL,  -- zuabData enum
+  `Anzahl`        DOUBLE NULL,  -- % or qty
+  `StückPreis`    DOUBLE NULL,
+  `Netto`         DOUBLE NULL,
+  `Brutto`        DOUBLE NULL,
+  `MWSt`          DOUBLE NULL,
+  `keyP`          INT NULL,  -- typPreis
+  `ME`            VARCHAR(50) NULL,
+  `plID`          INT NULL,
+  `plIDS`         INT NULL,
+  `plTyp`         INT NULL,
+  `ErstDat`       DATETIME NULL,
+  PRIMARY KEY (`ZAID`),
+  KEY `ix_AZuAb_FNr` (`FNr`),
+  KEY `ix_AZuAb_AID` (`AID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- imgA: Images per article line.
+-- ev: SQLEngine/SQLStrings.vb:480; Cloning/InvoiceBundleCloneOperator.vb:290-301; clsClipBeleg.vb:142-188
+CREATE TABLE IF NOT EXISTS `imgA` (
+  `id`     INT NOT NULL AUTO_INCREMENT,  -- PK
+  `refa`   INT NULL,  -- {T}Artikel.AID
+  `img`    LONGBLOB NULL,  -- image bytes
+  PRIMARY KEY (`id`),
+  KEY `ix_imgA_refa` (`refa`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- ABPosition: Chapters/positions of a document (KzGlp<>0).
+-- ev: Cloning/InvoiceBundleCloneOperator.vb:51-63; FChild.8.vb:128-150; sdsInvoiceGrid.4.vb:467
+CREATE TABLE IF NOT EXISTS `ABPosition` (
+  `PID`            INT NOT NULL AUTO_INCREMENT,  -- PK
+  `RID`            INT NULL,  -- document FID
+  `Nr`             INT NULL,  -- order
+  `Bezeichnung`    VARCHAR(255) NULL,
+  `Beschreibung`   LONGTEXT NULL,  -- string body
+  PRIMARY KEY (`PID`),
+  KEY `ix_ABPosition_RID` (`RID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- ABArtikel: Article lines. Grid also shows NettoA/BruttoA/Img/Bild (computed or from qryimg view).
+-- ev: Cloning/InvoiceBundleCloneOperator.vb:51-63; FChild.8.vb:267-318; FChild.9.vb:126-218; modDruck.3.vb
+CREATE TABLE IF NOT EXISTS `ABArtikel` (
+  `AID`           INT NOT NULL AUTO_INCREMENT,  -- PK
+  `FNr`           INT NULL,  -- document FID
+  `PID`           INT NULL,  -- {T}Position.PID, 0 = none
+  `Nr`            INT NULL,
+  `ArtID`         INT NULL,  -- catalogue article id
+  `Bezeichnung`   LONGTEXT NULL,
+  `TextBT`        LONGBLOB NULL,  -- TX text bytes
+  `ME`            VARCHAR(50) NULL,  -- unit
+  `Anzahl`        DOUBLE NULL,
+  `Breite`        DOUBLE NULL,
+  `Höhe`          DOUBLE NULL,
+  `Dicke`         DOUBLE NULL,
+  `StückPreis`    DOUBLE NULL,
+  `Netto`         DOUBLE NULL,
+  `Brutto`        DOUBLE NULL,
+  `MWSt`          DOUBLE NULL,  -- VAT %
+  `keyA`          INT NULL,  -- quantity calc type
+  `keyP`          INT NULL,  -- price scheme
+  `azeit`         DOUBLE NULL,  -- working time
+  `BMin`          DOUBLE NULL,  -- minimum billing
+  `PG`            INT NULL,  -- price group
+  `PGrp`          INT NULL,
+  `plID`          INT NULL,  -- price list directory
+  `plTyp`         INT NULL,  -- typPreisliste
+  `plVersion`     INT NULL,
+  `aTyp`          INT NULL,
+  `aData`         LONGBLOB NULL,  -- article parameter bytes
+  `ErstDat`       DATETIME NULL,
+  PRIMARY KEY (`AID`),
+  KEY `ix_ABArtikel_FNr` (`FNr`),
+  KEY `ix_ABArtikel_PID` (`PID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- ABZuAb: Surcharges/discounts per article line.
+-- ev: Cloning/InvoiceBundleCloneOperator.vb:51-63; FChild.6.vb:390-401; FChild.9.vb:209-218; clsClipBeleg.vb:32
+CREATE TABLE IF NOT EXISTS `ABZuAb` (
+  `ZAID`          INT NOT NULL AUTO_INCREMENT,  -- PK
+  `FNr`           INT NULL,  -- document FID
+  `AID`           INT NULL,  -- {T}Artikel.AID
+  `Bezeichnung`   VARCHAR(255) NULL,
+  `zData`         INT NULL,  -- zuabData enum
+  `Anzahl`        DOUBLE NULL,  -- % or qty
+  `StückPreis`    DOUBLE NULL,
+  `Netto`         DOUBLE NULL,
+  `Brutto`        DOUBLE NULL,
+  `MWSt`          DOUBLE NULL,
+  `keyP`          INT NULL,  -- typPreis
+  `ME`            VARCHAR(50) NULL,
+  `plID`          INT NULL,
+  `plIDS`         INT NULL,
+  `plTyp`         INT NULL,
+  `ErstDat`       DATETIME NULL,
+  PRIMARY KEY (`ZAID`),
+  KEY `ix_ABZuAb_FNr` (`FNr`),
+  KEY `ix_ABZuAb_AID` (`AID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- imgAB: Images per article line.
+-- ev: Cloning/InvoiceBundleCloneOperator.vb:51-63; Cloning/InvoiceBundleCloneOperator.vb:290-301; clsClipBeleg.vb:142-188
+CREATE TABLE IF NOT EXISTS `imgAB` (
+  `id`     INT NOT NULL AUTO_INCREMENT,  -- PK
+  `refa`   INT NULL,  -- {T}Artikel.AID
+  `img`    LONGBLOB NULL,  -- image bytes
+  PRIMARY KEY (`id`),
+  KEY `ix_imgAB_refa` (`refa`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- IVCRate: Whole-document rates; Betrag/Art shown in grid are presumably computed by the (missing) clsDataPositionen.
+-- ev: sdsInvoiceGrid.4.vb:468; dlgFChildRates.vb:168-225; modDruck.2.vb:218-230
+CREATE TABLE IF NOT EXISTS `IVCRate` (
+  `ID`            INT NOT NULL AUTO_INCREMENT,  -- PK (assumed)
+  `FID`           INT NULL,
+  `TPIVC`         INT NULL,  -- typFaktura index
+  `Bezeichnung`   VARCHAR(255) NULL,
+  `Satz`          DOUBLE NULL,  -- rate %, negative = discount
+  PRIMARY KEY (`ID`),
+  KEY `ix_IVCRate_FID` (`FID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- ===================== Faktura =====================
+-- RStorno: Cancellation date per invoice.
+-- ev: clsStorno.vb:7-36; SQLEngine/DATEV/DatevStrings.vb:187; SQLEngine/FAKTURA/DataFAKTURA.vb:181
+CREATE TABLE IF NOT EXISTS `RStorno` (
+  `ID`      INT NOT NULL AUTO_INCREMENT,  -- PK (assumed; single-arg speichern writes @@IDENTITY into column 0)
+  `FID`     INT NULL,  -- R.FID
+  `Datum`   DATETIME NULL,
+  PRIMARY KEY (`ID`),
+  KEY `ix_RStorno_FID` (`FID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- ===================== Payments =====================
+-- OPZE: Incoming payments. Kontobezeichnung/SKNR/FIDF/JNR/RNRF are aliases or computed columns.
+-- ev: SQLEngine/SQLStrings.vb:725 (TableColumnsOPZE); priveVio/drabetroZahlungsverkehr/CashPayment.vb:70-90; priveVio/drabetroZahlungsverkehr/RechnungsOP.vb:151-166
+CREATE TABLE IF NOT EXISTS `OPZE` (
+  `ZID`       INT NOT NULL AUTO_INCREMENT,  -- PK
+  `TZID`      INT NULL,  -- kind: 3 dunning fee, 4 revenue, 7 write-off, 20 credit, 21 deduction
+  `FID`       INT NULL,  -- R.FID
+  `ARFID`     INT NULL,  -- R.FID of partial invoice
+  `Konto`     INT NULL,  -- StmBank.BID
+  `Betrag`    DOUBLE NULL,
+  `SK`        VARCHAR(50) NULL,  -- ledger account (StmKasseSK.Konto, text)
+  `Skonto`    DOUBLE NULL,
+  `Datum`     DATETIME NULL,
+  `MWST`      DOUBLE NULL,  -- VAT %
+  `Vermerk`   VARCHAR(255) NULL,
+  `ErstDat`   DATETIME NULL,
+  PRIMARY KEY (`ZID`),
+  KEY `ix_OPZE_FID` (`FID`),
+  KEY `ix_OPZE_ARFID` (`ARFID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- OPMahn: Dunning letters.
+-- ev: clsDataMahn.vb:72-146; modDruck.6.vb:21-48; MW.2.vb:119-135
+CREATE TABLE IF NOT EXISTS `OPMahn` (
+  `MID`         INT NOT NULL AUTO_INCREMENT,  -- PK
+  `FID`         INT NULL,  -- R.FID
+  `ARFID`       INT NULL,
+  `MKey`        INT NULL,  -- StmMahnverfahren.MS
+  `Stufe`       INT NULL,
+  `Datum`       DATETIME NULL,
+  `Zins`        DOUBLE NULL,
+  `Geb`         DOUBLE NULL,
+  `Satz`        DOUBLE NULL,
+  `OP`          DOUBLE NULL,
+  `MGeb`        DOUBLE NULL,
+  `MZins`       DOUBLE NULL,
+  `ZE`          DOUBLE NULL,
+  `ZESk`        DOUBLE NULL,
+  `ZEA`         DOUBLE NULL,
+  `ZEM`         DOUBLE NULL,
+  `Anschrift`   LONGTEXT NULL,
+  `Anmerkung`   LONGTEXT NULL,
+  PRIMARY KEY (`MID`),
+  KEY `ix_OPMahn_FID` (`FID`),
+  KEY `ix_OPMahn_ARFID` (`ARFID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- Zahlungen: Outgoing payments (Zahlungsausgang).
+-- ev: dlgZV.3.vb:81-169; SQLEngine/DATEV/DatevStrings.vb:270-400; ZV.4.vb:100-105
+CREATE TABLE IF NOT EXISTS `Zahlungen` (
+  `Beleg`              INT NOT NULL AUTO_INCREMENT,  -- PK (dlgZV.3 reads rw("Beleg") after save)
+  `Datum`              DATETIME NULL,
+  `RDatum`             DATETIME NULL,  -- supplier invoice date
+  `RNR`                VARCHAR(255) NULL,  -- supplier invoice no. (text)
+  `Lieferant`          VARCHAR(255) NULL,
+  `LFNR`               VARCHAR(50) NULL,  -- creditor no. as text (len(), clng(), convert(bigint))
+  `Betrag`             DOUBLE NULL,
+  `MWST`               DOUBLE NULL,  -- VAT amount (MwSt = same column)
+  `Konto`              INT NULL,  -- StmBank.BID
+  `SK`                 VARCHAR(50) NULL,
+  `Kontobezeichnung`   VARCHAR(255) NULL,  -- uncertain: dlgZV.3 writes it, may be an alias
+  `Vermerk`            VARCHAR(255) NULL,
+  `ncost`              VARCHAR(50) NULL,
+  `ErstDat`            DATETIME NULL,
+  PRIMARY KEY (`Beleg`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- Kasse: Cash book.
+-- ev: priveVio/drabetroZahlungsverkehr/CashPayment.vb:98-121; clsDataKasse.vb:65-178; SQLEngine/DATEV/DatevStrings.vb:474; modDruck.6.vb:294-383
+CREATE TABLE IF NOT EXISTS `Kasse` (
+  `Beleg`          INT NOT NULL AUTO_INCREMENT,  -- PK (speichern(..,"Beleg"))
+  `Datum`          DATETIME NULL,
+  `Einnahme`       DOUBLE NULL,
+  `Ausgabe`        DOUBLE NULL,
+  `Buchungstext`   VARCHAR(255) NULL,
+  `MWST`           DOUBLE NULL,  -- VAT %
+  `UST`            DOUBLE NULL,
+  `VST`            DOUBLE NULL,
+  `Konto`          INT NULL,  -- StmKasseSK.ID
+  `ID`             INT NULL,  -- R.FID of paid invoice
+  PRIMARY KEY (`Beleg`),
+  KEY `ix_Kasse_Datum` (`Datum`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- KasseUser: Cash-book login registry.
+-- ev: SQLEngine/SQLStrings.vb:696-709; clsDataKasse.vb:495-505
+CREATE TABLE IF NOT EXISTS `KasseUser` (
+  `ID`      INT NOT NULL AUTO_INCREMENT,  -- PK (added; code only inserts uname)
+  `uname`   VARCHAR(255) NULL,  -- machine name
+  PRIMARY KEY (`ID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- ===================== Addresses =====================
+-- KL: Customers/suppliers/persons. "Bezeichnung" is a computed column added by the missing clsFakturaBaseData.
+-- ev: clsKontakt.vb:85-490; templateKontakt.3.vb:90-310; SQLEngine/ADDRESSES/AddressStrings.vb:11-105; SQLEngine/DATEV/DatevStrings.vb:229-250
+CREATE TABLE IF NOT EXISTS `KL` (
+  `KLID`         INT NOT NULL AUTO_INCREMENT,  -- PK, dlgConfID reseeds
+  `KNR`          INT NULL,  -- customer flag/number (-1/0; "KNR>0")
+  `LFNr`         INT NULL,  -- supplier flag/number (LFNR in DATEV)
+  `KzFirma`      SMALLINT NULL,
+  `AnrID`        INT NULL,  -- StmAnrede.AnrID
+  `Titel`        VARCHAR(100) NULL,
+  `Firma`        VARCHAR(255) NULL,
+  `Zusatz`       VARCHAR(255) NULL,
+  `Nachname`     VARCHAR(255) NULL,
+  `Vorname`      VARCHAR(255) NULL,
+  `Strasse`      VARCHAR(255) NULL,  -- (Access/MSSQL FirmenKunden query says Straße)
+  `PF`           VARCHAR(50) NULL,  -- P.O. box
+  `PLZ`          VARCHAR(20) NULL,
+  `Ort`          VARCHAR(255) NULL,
+  `Land`         VARCHAR(100) NULL,  -- StmLKZ via combo, stored as value/text
+  `Geburtstag`   DATETIME NULL,
+  `Bemerkung`    LONGTEXT NULL,
+  `Debitor`      INT NULL,
+  `Kreditor`     INT NULL,
+  `KatA`         INT NULL,  -- StmKatA.ID
+  `KatB`         VARCHAR(255) NULL,
+  `USID`         VARCHAR(50) NULL,  -- VAT id
+  `ZuAb`         DOUBLE NULL,
+  `PG`           INT NULL,  -- price group
+  `ZZID`         INT NULL,  -- StmZahlungsziel.ZZID
+  `MS`           INT NULL,  -- StmMahnverfahren.MS
+  `kStatus`      INT NULL,  -- StmEinstellungen.ID of contact status
+  `KzAktiv`      SMALLINT NULL,
+  `KzR`          SMALLINT NULL,
+  `ErstDat`      DATETIME NULL,
+  `datevdeb`     INT NULL,  -- DATEV export flag
+  `datevcred`    INT NULL,
+  PRIMARY KEY (`KLID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- vzkontakt: Contact-person links.
+-- ev: templateKontakt.3.vb:162-382; sdsProxyAnsprechpartner.vb:199-265; Adressen.5.vb:132-136
+CREATE TABLE IF NOT EXISTS `vzkontakt` (
+  `ID`          INT NOT NULL AUTO_INCREMENT,  -- PK (assumed)
+  `KID`         INT NULL,  -- person KL.KLID
+  `RID`         INT NULL,  -- company KL.KLID
+  `TypR`        INT NULL,  -- 1 = contact person
+  `Anmerkung`   VARCHAR(255) NULL,
+  PRIMARY KEY (`ID`),
+  KEY `ix_vzkontakt_KID` (`KID`),
+  KEY `ix_vzkontakt_RID` (`RID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- vzbank: Bank accounts of contacts.
+-- ev: clsKontakt.vb:56-66; sdsProxyBank.vb:59-110; Adressen.5.vb:140
+CREATE TABLE IF NOT EXISTS `vzbank` (
+  `ID`            INT NOT NULL AUTO_INCREMENT,  -- PK (assumed)
+  `KID`           INT NULL,  -- KL.KLID
+  `Bank`          VARCHAR(255) NULL,
+  `BLZ`           VARCHAR(50) NULL,
+  `Konto`         VARCHAR(50) NULL,
+  `Bemerkungen`   VARCHAR(255) NULL,
+  PRIMARY KEY (`ID`),
+  KEY `ix_vzbank_KID` (`KID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- Verbindungen: Phone numbers/e-mail. LVN/LVNB are computed display columns.
+-- ev: SQLEngine/ADDRESSES/AddressStrings.vb:68-80; sdsProxyPhones.vb; dlgKontakt.3.vb:90-240
+CREATE TABLE IF NOT EXISTS `Verbindungen` (
+  `ID`            INT NOT NULL AUTO_INCREMENT,  -- PK
+  `KID`           INT NULL,  -- KL.KLID
+  `Typ`           INT NULL,  -- phone/fax/mail/...
+  `Vorwahl`       VARCHAR(50) NULL,
+  `Nummer`        VARCHAR(255) NULL,
+  `Bezeichnung`   VARCHAR(255) NULL,
+  `Internet`      VARCHAR(255) NULL,
+  `DW`            VARCHAR(50) NULL,
+  `LV`            VARCHAR(50) NULL,
+  PRIMARY KEY (`ID`),
+  KEY `ix_Verbindungen_KID` (`KID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- vzclient: Project participants (ProjectClients, class missing).
+-- ev: Adressen.5.vb:123-124; FListe.6.vb:415-419; FListe.7.vb:301; dlgProjekt.vb:61-69
+CREATE TABLE IF NOT EXISTS `vzclient` (
+  `ID`          INT NOT NULL AUTO_INCREMENT,  -- PK (assumed)
+  `PRID`        INT NULL,  -- Projekte.ID (assumed)
+  `pid`         INT NULL,  -- KL.KLID
+  `kid`         INT NULL,  -- contact KL.KLID
+  `anmerkung`   VARCHAR(255) NULL,
+  PRIMARY KEY (`ID`),
+  KEY `ix_vzclient_PRID` (`PRID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- libphonefavs: Phone favourites.
+-- ev: clsDataPhoneFavorites.vb:5-75
+CREATE TABLE IF NOT EXISTS `libphonefavs` (
+  `ID`    INT NOT NULL AUTO_INCREMENT,  -- PK (assumed)
+  `gid`   INT NULL,  -- group = StmEinstellungen.ID
+  `cid`   INT NULL,  -- KL.KLID
+  PRIMARY KEY (`ID`),
+  KEY `ix_libphonefavs_gid` (`gid`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- Projekte: Projects.
+-- ev: dlgProjekt.vb:208-289; SQLEngine/SQLStrings.vb:539-544; Adressen.5.vb:121
+CREATE TABLE IF NOT EXISTS `Projekte` (
+  `ID`             INT NOT NULL AUTO_INCREMENT,  -- PK, dlgConfID reseeds
+  `Projekt`        VARCHAR(255) NULL,
+  `Beschreibung`   LONGTEXT NULL,
+  `KLID`           INT NULL,
+  `KLPID`          INT NULL,
+  `Status`         SMALLINT NULL,  -- checkbox
+  `erstellt`       DATETIME NULL,
+  `Plan`           DOUBLE NULL,
+  `nPlan`          DOUBLE NULL,
+  `Von`            DATETIME NULL,
+  `Bis`            DATETIME NULL,
+  `TP`             INT NULL,  -- always 0
+  `ncost`          VARCHAR(50) NULL,
+  PRIMARY KEY (`ID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- TSK: Correspondence/task archive (clsDataTask missing: more columns likely).
+-- ev: DataBaseUpdate/SpecialUpdates/modSpecialUpdate.vb:41-59; FListe.8.vb:103-334; Adressen.5.vb:127
+CREATE TABLE IF NOT EXISTS `TSK` (
+  `id`            INT NOT NULL AUTO_INCREMENT,  -- PK
+  `TPTSK`         INT NULL,  -- task type
+  `TPVZ`          INT NULL,  -- owner type
+  `IDVZ`          INT NULL,  -- owner id
+  `Bezeichnung`   VARCHAR(255) NULL,
+  `BT`            LONGBLOB NULL,  -- letter bytes
+  `Erstellt`      DATETIME NULL,
+  PRIMARY KEY (`id`),
+  KEY `ix_TSK_IDVZ` (`IDVZ`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- ===================== Price list =====================
+-- Wgp: Price-list registry; a tp=0 row ("Eigene Artikel") is expected.
+-- ev: clsDataPreislisten.vb:30-110,267,372-450
+-- seed needed: 1 row tp=0
+CREATE TABLE IF NOT EXISTS `Wgp` (
+  `WgpID`         INT NOT NULL AUTO_INCREMENT,  -- PK
+  `Warengruppe`   VARCHAR(255) NULL,
+  `Sort`          INT NULL,
+  `list`          SMALLINT NULL,
+  `tp`            SMALLINT NULL,  -- 0 own, 1 local .art, 2 extern
+  `Stand`         DATETIME NULL,
+  `btinfo`        LONGBLOB NULL,
+  `Version`       INT NULL,
+  `Revision`      VARCHAR(255) NULL,  -- (files spell it Revison)
+  PRIMARY KEY (`WgpID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- Produkt: Product groups.
+-- ev: clsDataPreislisten.vb:268; SQLEngine/SQLStrings.vb:555
+CREATE TABLE IF NOT EXISTS `Produkt` (
+  `ProID`        INT NOT NULL AUTO_INCREMENT,  -- PK
+  `Produkt`      VARCHAR(255) NULL,
+  `Zusatztext`   VARCHAR(255) NULL,
+  `Gruppe`       VARCHAR(255) NULL,
+  `keyS`         INT NULL,
+  PRIMARY KEY (`ProID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- Artikel: Central articles (same layout as .art files). EKB/VKB are computed.
+-- ev: clsDataPreislisten.vb:263,280-300; clsDataArtikelliste.vb:382-1009; Fkts.vb:1108
+CREATE TABLE IF NOT EXISTS `Artikel` (
+  `AID`           INT NOT NULL AUTO_INCREMENT,  -- PK
+  `WgpID`         INT NULL,
+  `ProID`         INT NULL,
+  `Bezeichnung`   LONGTEXT NULL,
+  `MWST`          DOUBLE NULL,
+  `ME`            VARCHAR(255) NULL,
+  `EK`            DOUBLE NULL,
+  `VK`            DOUBLE NULL,
+  `keyP`          VARCHAR(50) NULL,  -- text: update sets keyP='2'
+  `keyA`          SMALLINT NULL,
+  `keyS`          SMALLINT NULL,
+  `VKRW`          SMALLINT NULL,  -- ArtikelRWP.ID
+  `keyZ`          SMALLINT NULL,
+  `EAN`           VARCHAR(30) NULL,
+  `DIN`           VARCHAR(50) NULL,
+  `Dicke`         DOUBLE NULL,
+  `Lieferant`     INT NULL,
+  `ANr`           VARCHAR(255) NULL,
+  `BestellNr`     VARCHAR(255) NULL,
+  `Bemerkung`     LONGTEXT NULL,
+  `Datum`         DATETIME NULL,
+  `gelistet`      SMALLINT NULL,
+  `BestellMin`    DOUBLE NULL,  -- only in ArtikelSettings defaults
+  `VKKZ`          SMALLINT NULL,  -- legacy, Fkts.vb:1108 XML export
+  PRIMARY KEY (`AID`),
+  KEY `ix_Artikel_ProID` (`ProID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- ArtikelSettings: Grid column settings; loaded at price-list open.
+-- ev: clsDataPreislisten.vb:266; clsDataArtikelliste.vb:410-421,1030-1041
+-- seed needed: rows per addDefinitionRow list
+CREATE TABLE IF NOT EXISTS `ArtikelSettings` (
+  `ID`           INT NOT NULL AUTO_INCREMENT,  -- PK
+  `colname`      VARCHAR(255) NULL,
+  `colcaption`   VARCHAR(255) NULL,
+  `colinfo`      VARCHAR(255) NULL,
+  `colhide`      SMALLINT NULL,
+  `isbool`       SMALLINT NULL,
+  `isbasic`      SMALLINT NULL,
+  `inmask`       VARCHAR(255) NULL,
+  PRIMARY KEY (`ID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- ArtikelVKS: Price scales.
+-- ev: clsDataPreislisten.vb:271; clsPreislistenBase.vb:139-290; sdsArtikelVKS.vb
+CREATE TABLE IF NOT EXISTS `ArtikelVKS` (
+  `ID`      INT NOT NULL AUTO_INCREMENT,  -- PK
+  `AID`     INT NULL,
+  `B`       DOUBLE NULL,
+  `H`       DOUBLE NULL,
+  `K`       DOUBLE NULL,
+  `PG`      INT NULL,
+  `Preis`   DOUBLE NULL,
+  `Datum`   DATETIME NULL,
+  PRIMARY KEY (`ID`),
+  KEY `ix_ArtikelVKS_AID` (`AID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- ArtikelRWP: Guide-value prices.
+-- ev: clsDataPreislisten.vb:272; clsDataArtikelliste.vb:717
+CREATE TABLE IF NOT EXISTS `ArtikelRWP` (
+  `ID`             INT NOT NULL AUTO_INCREMENT,  -- PK
+  `Preiseinheit`   VARCHAR(255) NULL,
+  `Bezeichnung`    VARCHAR(255) NULL,
+  `Netto`          DOUBLE NULL,
+  PRIMARY KEY (`ID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- Bilder: Article pictures.
+-- ev: clsDataPreislisten.vb:265; clsDataArtikelliste.vb:849-949
+CREATE TABLE IF NOT EXISTS `Bilder` (
+  `ID`          INT NOT NULL AUTO_INCREMENT,  -- PK
+  `AID`         INT NULL,
+  `Bild`        LONGBLOB NULL,
+  `Bemerkung`   LONGTEXT NULL,
+  PRIMARY KEY (`ID`),
+  KEY `ix_Bilder_AID` (`AID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- ZuAbschlag: Surcharge catalogue (extern lists add TID).
+-- ev: clsDataPreislisten.vb:270; clsDataArtikelliste.vb:267
+CREATE TABLE IF NOT EXISTS `ZuAbschlag` (
+  `ID`            INT NOT NULL AUTO_INCREMENT,  -- PK
+  `Bezeichnung`   LONGTEXT NULL,
+  `Bemerkung`     LONGTEXT NULL,
+  `Betrag`        DOUBLE NULL,
+  `keyz`          SMALLINT NULL,
+  PRIMARY KEY (`ID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- ===================== Master data =====================
+-- StmEinstellungen: Global settings (CFG.Globale.TBL), cost centres, contact status, phone groups.
+-- ev: clsDataKasse.vb:44-52,562-682; frmStamm.3.vb:62-240; MyStartOperations/modActivation.vb:21; sdsConfiguration/MiscFunctions.vb:16-95
+-- seed needed: settings rows (unknown full list)
+CREATE TABLE IF NOT EXISTS `StmEinstellungen` (
+  `ID`            INT NOT NULL AUTO_INCREMENT,  -- PK
+  `K`             INT NULL,  -- setting kind (typConfiguration / listen enum)
+  `Bezeichnung`   VARCHAR(255) NULL,  -- key name e.g. KassenAnfangsBestand, fixKasse
+  `Wert`          VARCHAR(255) NULL,
+  `IVal`          INT NULL,
+  `SVal`          VARCHAR(255) NULL,  -- assumed (twin of mail-DB table)
+  `DTVal`         DATETIME NULL,  -- assumed
+  `MVal`          LONGTEXT NULL,  -- assumed
+  `BVal`          LONGBLOB NULL,  -- K=-1: licence limits; contact-status icons
+  PRIMARY KEY (`ID`),
+  KEY `ix_StmEinstellungen_K` (`K`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- StmVorlagen: Print templates; printing needs them.
+-- ev: frmDruckvorlagen.3.vb:27-378; frmLabelPrint.vb:114-220; DataBaseUpdate/SpecialUpdates/modSpecialUpdate.vb:16-26
+-- seed needed: print templates (content not in repo)
+CREATE TABLE IF NOT EXISTS `StmVorlagen` (
+  `ID`             INT NOT NULL AUTO_INCREMENT,  -- PK
+  `Bezeichnung`    VARCHAR(255) NULL,
+  `Typ`            INT NULL,  -- 0 = manufacturer template, 4/5 special
+  `TypCopy`        INT NULL,
+  `S`              INT NULL,
+  `Spalten`        VARCHAR(255) NULL,
+  `Zeilen`         VARCHAR(255) NULL,
+  `Format1`        VARCHAR(255) NULL,
+  `TypSumme`       VARCHAR(255) NULL,
+  `Beschreibung`   LONGTEXT NULL,
+  `Vorlage`        LONGTEXT NULL,  -- TX Text Control document
+  `TmplData`       LONGBLOB NULL,  -- label raster
+  PRIMARY KEY (`ID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- StmZahlungsziel: Payment terms.
+-- ev: FChild.6.vb:84-90,327; FChild.7.vb:154-168; clsDataFBeleg.vb:340; SGrid loadDataCombo(...,2,"ZZID")
+-- seed needed: >=1 row (default ZZID)
+CREATE TABLE IF NOT EXISTS `StmZahlungsziel` (
+  `ZZID`               INT NOT NULL AUTO_INCREMENT,  -- PK
+  `Zahlungsziel`       INT NULL,  -- days
+  `ZahlungszielText`   VARCHAR(255) NULL,  -- display column #2
+  `Skontofrist`        INT NULL,
+  `Skontosatz`         DOUBLE NULL,
+  `Berechnung`         INT NULL,
+  `keyPM`              INT NULL,  -- payment mode
+  PRIMARY KEY (`ZZID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- StmMahnverfahren: Dunning procedures; MS<=1 is the system "none" row (filter MS>1).
+-- ev: clsDataMahn.vb:104-115; frmStamm.2.vb:433-455; templateKontakt.2.vb:290
+-- seed needed: MS=1 system row
+CREATE TABLE IF NOT EXISTS `StmMahnverfahren` (
+  `MS`              INT NOT NULL AUTO_INCREMENT,  -- PK
+  `Mahnverfahren`   VARCHAR(255) NULL,  -- display column #1
+  `ZinsStufe`       INT NULL,
+  PRIMARY KEY (`MS`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- StmMahnStufen: Dunning levels.
+-- ev: clsDataMahn.vb:28-103,466-473; modDruck.6.vb:66-80; frmStamm.vb:327-372
+CREATE TABLE IF NOT EXISTS `StmMahnStufen` (
+  `ID`          INT NOT NULL AUTO_INCREMENT,  -- PK
+  `MS`          INT NULL,
+  `Stufe`       INT NULL,
+  `Mahnstufe`   VARCHAR(255) NULL,
+  `Betrag`      DOUBLE NULL,  -- fee
+  `Frist`       INT NULL,  -- days
+  `Kopf`        LONGTEXT NULL,
+  `Fuss`        LONGTEXT NULL,
+  PRIMARY KEY (`ID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- StmKasseSK: Ledger accounts (SachKonten).
+-- ev: SQLEngine/Payments/DataPayments.vb:17; SQLEngine/DATEV/DatevStrings.vb:133,414,474; frmStamm.3.vb:137-160; clsDataKasse.vb:706-722
+CREATE TABLE IF NOT EXISTS `StmKasseSK` (
+  `ID`            INT NOT NULL AUTO_INCREMENT,  -- PK
+  `Konto`         VARCHAR(50) NULL,  -- account no. (text, compared with OPZE.SK)
+  `Bezeichnung`   VARCHAR(255) NULL,
+  `MWST`          DOUBLE NULL,
+  `aktiv`         SMALLINT NULL,
+  `Vorgang`       INT NULL,  -- NULL/-1 = misc; else invoice kind
+  `keyauto`       INT NULL,
+  PRIMARY KEY (`ID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- StmMWSt: VAT rates (queries spell StmMWSt and StmMWST).
+-- ev: frmStamm.3.vb:7-60; SQLEngine/DATEV/DatevStrings.vb:414,474
+-- seed needed: 19 / 7 / 0
+CREATE TABLE IF NOT EXISTS `StmMWSt` (
+  `MWID`   INT NOT NULL AUTO_INCREMENT,  -- PK, hidden
+  `MWST`   DOUBLE NULL,  -- rate, display column #1
+  `dtks`   INT NULL,  -- DATEV key input tax
+  `dtkh`   INT NULL,  -- DATEV key output tax
+  PRIMARY KEY (`MWID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- StmBank: Own bank accounts; BID<=1 hidden system row.
+-- ev: clsDataBank.vb:4-30; frmStamm.vb:188-191; ZV.2.vb:32
+-- seed needed: BID=1 system row
+CREATE TABLE IF NOT EXISTS `StmBank` (
+  `BID`     INT NOT NULL AUTO_INCREMENT,  -- PK
+  `Bank`    VARCHAR(255) NULL,
+  `Konto`   VARCHAR(50) NULL,
+  `BLZ`     VARCHAR(50) NULL,  -- assumed
+  `aktiv`   SMALLINT NULL,
+  PRIMARY KEY (`BID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- StmAnrede: Salutations; AnrID<5 are system rows.
+-- ev: frmStamm.2.vb:460-470; Adressen.3.vb:43; templateKontakt.3.vb:423
+-- seed needed: AnrID 1-4
+CREATE TABLE IF NOT EXISTS `StmAnrede` (
+  `AnrID`    INT NOT NULL AUTO_INCREMENT,  -- PK
+  `Anrede`   VARCHAR(255) NULL,  -- display column #1
+  `keyF`     SMALLINT NULL,  -- company salutation flag
+  PRIMARY KEY (`AnrID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- StmTitel: Academic titles.
+-- ev: templateKontakt.2.vb:294; frmStamm.vb:214
+CREATE TABLE IF NOT EXISTS `StmTitel` (
+  `ID`      INT NOT NULL AUTO_INCREMENT,  -- PK
+  `Kurz`    VARCHAR(50) NULL,  -- column #1 name unknown
+  `Titel`   VARCHAR(100) NULL,  -- display column #2
+  PRIMARY KEY (`ID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- StmKatA: Contact category A.
+-- ev: templateKontakt.2.vb:291; frmStamm.vb:195
+CREATE TABLE IF NOT EXISTS `StmKatA` (
+  `ID`            INT NOT NULL AUTO_INCREMENT,  -- PK
+  `Bezeichnung`   VARCHAR(255) NULL,  -- display column #1, name unknown
+  PRIMARY KEY (`ID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- StmLKZ: Countries.
+-- ev: templateKontakt.2.vb:292; dlgEinstellungen_Allgemein.vb:132
+CREATE TABLE IF NOT EXISTS `StmLKZ` (
+  `ID`     INT NOT NULL AUTO_INCREMENT,  -- PK
+  `Land`   VARCHAR(255) NULL,  -- display column #1, name unknown
+  `LKZ`    VARCHAR(10) NULL,  -- assumed
+  PRIMARY KEY (`ID`)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
+
+-- ===================== Views (Access saved queries the code joins) =====================
+-- qryimgR: clsClipBeleg.vb:35 joins qryimgR.refa, filters Bild>0
+CREATE OR REPLACE VIEW `qryimgR` AS select refa, count(*) as Bild from imgR group by refa;
+-- qryimgA: assumed twin for quotes
+CREATE OR REPLACE VIEW `qryimgA` AS select refa, count(*) as Bild from imgA group by refa;
+-- qryimgAB: assumed twin for orders
+CREATE OR REPLACE VIEW `qryimgAB` AS select refa, count(*) as Bild from imgAB group by refa;
+
+
+-- ===================== Rows the program needs =====================
+-- Salutations: AnrID 1-4 are system rows (frmStamm keeps them); keyF = company salutation.
+INSERT INTO `StmAnrede` (`AnrID`, `Anrede`, `keyF`) VALUES
+  (1, 'Firma', -1), (2, 'Herr', 0), (3, 'Frau', 0), (4, 'Familie', 0);
+
+INSERT INTO `StmTitel` (`ID`, `Kurz`, `Titel`) VALUES
+  (1, 'Dr.', 'Dr.'), (2, 'Prof.', 'Prof.'), (3, 'Prof. Dr.', 'Prof. Dr.'), (4, 'Dipl.-Ing.', 'Dipl.-Ing.');
+
+-- Contact categories (KL.KatA)
+INSERT INTO `StmKatA` (`ID`, `Bezeichnung`) VALUES
+  (1, 'Kunde'), (2, 'Lieferant'), (3, 'Interessent'), (4, 'Sonstige');
+
+INSERT INTO `StmLKZ` (`ID`, `Land`, `LKZ`) VALUES
+  (1, 'Deutschland', 'D'), (2, 'Österreich', 'A'), (3, 'Schweiz', 'CH'), (4, 'Niederlande', 'NL'),
+  (5, 'Belgien', 'B'), (6, 'Frankreich', 'F'), (7, 'Luxemburg', 'L'), (8, 'Polen', 'PL'),
+  (9, 'Tschechien', 'CZ'), (10, 'Dänemark', 'DK'), (11, 'Italien', 'I');
+
+-- VAT rates (DATEV keys for input/output tax)
+INSERT INTO `StmMWSt` (`MWID`, `MWST`, `dtks`, `dtkh`) VALUES
+  (1, 19, 9, 3), (2, 7, 8, 2), (3, 0, 0, 0);
+
+-- Payment terms (ZZID 1 = default CFG.Globale.kontaktDefaultZahlungsZiel)
+INSERT INTO `StmZahlungsziel` (`ZZID`, `Zahlungsziel`, `ZahlungszielText`, `Skontofrist`, `Skontosatz`, `Berechnung`, `keyPM`) VALUES
+  (1, 14, 'zahlbar innerhalb von 14 Tagen ohne Abzug', 0, 0, 0, 0),
+  (2, 30, 'zahlbar innerhalb von 30 Tagen ohne Abzug', 0, 0, 0, 0),
+  (3, 30, 'zahlbar innerhalb von 10 Tagen mit 2 % Skonto oder 30 Tagen ohne Abzug', 10, 2, 0, 0),
+  (4, 0, 'zahlbar sofort ohne Abzug', 0, 0, 0, 0),
+  (5, 0, 'Barzahlung', 0, 0, 0, 1);
+
+-- Dunning procedures: MS 1 is the hidden system row "no dunning" (filter MS>1)
+INSERT INTO `StmMahnverfahren` (`MS`, `Mahnverfahren`, `ZinsStufe`) VALUES
+  (1, 'kein Mahnverfahren', 0), (2, 'Standard-Mahnverfahren', 3), (3, 'Mahnverfahren ohne Gebühren', 0);
+
+INSERT INTO `StmMahnStufen` (`ID`, `MS`, `Stufe`, `Mahnstufe`, `Betrag`, `Frist`, `Kopf`, `Fuss`) VALUES
+  (1, 2, 1, 'Zahlungserinnerung', 0, 10, NULL, NULL),
+  (2, 2, 2, '1. Mahnung', 5, 10, NULL, NULL),
+  (3, 2, 3, '2. Mahnung', 10, 7, NULL, NULL),
+  (4, 2, 4, 'Letzte Mahnung', 15, 7, NULL, NULL),
+  (5, 3, 1, 'Zahlungserinnerung', 0, 10, NULL, NULL),
+  (6, 3, 2, 'Mahnung', 0, 10, NULL, NULL);
+
+-- Banks: BID 1 is the hidden system row (cash, filter BID>1)
+INSERT INTO `StmBank` (`BID`, `Bank`, `Konto`, `BLZ`, `aktiv`) VALUES
+  (1, 'Kasse', '1000', '', -1), (2, 'Hausbank', '1200', '', -1);
+
+-- Ledger accounts (SachKonten): Vorgang set = revenue accounts for invoices (by VAT), NULL = other
+INSERT INTO `StmKasseSK` (`ID`, `Konto`, `Bezeichnung`, `MWST`, `aktiv`, `Vorgang`, `keyauto`) VALUES
+  (1, '8400', 'Erlöse 19 % USt', 19, -1, 0, 0),
+  (2, '8300', 'Erlöse 7 % USt', 7, -1, 0, 0),
+  (3, '8100', 'Steuerfreie Umsätze', 0, -1, 0, 0),
+  (4, '1000', 'Kasse', 0, -1, NULL, 0),
+  (5, '1360', 'Geldtransit', 0, -1, NULL, 0),
+  (6, '1800', 'Privatentnahmen', 0, -1, NULL, 0),
+  (7, '1890', 'Privateinlagen', 0, -1, NULL, 0),
+  (8, '3400', 'Wareneingang 19 % Vorsteuer', 19, -1, NULL, 0),
+  (9, '4910', 'Porto', 0, -1, NULL, 0),
+  (10, '4930', 'Bürobedarf', 19, -1, NULL, 0),
+  (11, '4530', 'Kfz-Betriebskosten', 19, -1, NULL, 0),
+  (12, '4900', 'Sonstige betriebliche Aufwendungen', 19, -1, NULL, 0);
+
+-- Settings (StmEinstellungen, column K = CFG.clsConfiguration.typConfiguration):
+-- K=10 contact states (ID = KL.kStatus, Wert = caption), K=11 cost centres (IVal=-1 = default);
+-- named cash book rows; single settings not listed here fall back to their defaults in CFG.
+INSERT INTO `StmEinstellungen` (`ID`, `K`, `Bezeichnung`, `Wert`, `IVal`, `SVal`, `DTVal`, `MVal`, `BVal`) VALUES
+  (1, 10, 'Kontaktstatus', 'Aktiver Kunde', 0, NULL, NULL, NULL, NULL),
+  (2, 10, 'Kontaktstatus', 'Interessent', 0, NULL, NULL, NULL, NULL),
+  (3, 10, 'Kontaktstatus', 'Gesperrt', 0, NULL, NULL, NULL, NULL),
+  (4, 11, 'Kostenstelle', '100', -1, NULL, NULL, NULL, NULL),
+  (5, 11, 'Kostenstelle', '200', 0, NULL, NULL, NULL, NULL),
+  (6, 101, 'MWST', '19', NULL, NULL, NULL, NULL, NULL),
+  (7, 119, 'kontaktDefaultZahlungsZiel', '1', NULL, NULL, NULL, NULL, NULL),
+  (8, 120, 'kontaktDefaultMahnverfahren', '2', NULL, NULL, NULL, NULL, NULL),
+  (9, 123, 'MahnVorlaufTage', '0', NULL, NULL, NULL, NULL, NULL),
+  (10, 0, 'KassenAnfangsBestand', '0', NULL, NULL, NULL, NULL, NULL);
+
+-- Default print templates, one per document type (S = typDruckBeleg, Typ 0 = manufacturer
+-- template). The document text (Vorlage) is empty; the templates are designed in the program.
+INSERT INTO `StmVorlagen` (`ID`, `Bezeichnung`, `Typ`, `TypCopy`, `S`, `Spalten`, `Zeilen`, `Format1`, `TypSumme`, `Beschreibung`, `Vorlage`, `TmplData`) VALUES
+  (1, 'Brief', 0, 0, 0, NULL, NULL, NULL, NULL, 'Standard-Briefvorlage', NULL, NULL),
+  (2, 'Rechnung', 0, 0, 1, 'p;a;m;e;n', NULL, '#,##0.00;#,##0.00', '1', 'Standard-Rechnung', NULL, NULL),
+  (3, 'Angebot', 0, 0, 2, 'p;a;m;e;n', NULL, '#,##0.00;#,##0.00', '1', 'Standard-Angebot', NULL, NULL),
+  (4, 'Auftragsbestätigung', 0, 0, 3, 'p;a;m;e;n', NULL, '#,##0.00;#,##0.00', '1', 'Standard-Auftragsbestätigung', NULL, NULL),
+  (5, 'Storno', 0, 0, 4, 'p;a;m;e;n', NULL, '#,##0.00;#,##0.00', '1', 'Standard-Stornobeleg', NULL, NULL),
+  (6, 'Lieferschein', 0, 0, 5, 'p;a;m', NULL, '#,##0.00;#,##0.00', '0', 'Standard-Lieferschein', NULL, NULL),
+  (7, 'Kassenjournal', 0, 0, 6, NULL, NULL, NULL, NULL, 'Standard-Kassenjournal', NULL, NULL),
+  (8, 'Mahnung', 0, 0, 7, NULL, NULL, NULL, NULL, 'Standard-Mahnung', NULL, NULL),
+  (9, 'Zahlungsverkehr', 0, 0, 8, NULL, NULL, NULL, NULL, 'Standard-Zahlungsverkehr', NULL, NULL),
+  (10, 'Kassenbeleg', 0, 0, 9, NULL, NULL, NULL, NULL, 'Standard-Kassenbeleg', NULL, NULL),
+  (11, 'Zahlungsverkehr andere', 0, 0, 10, NULL, NULL, NULL, NULL, 'Standard-Zahlungsverkehr (andere)', NULL, NULL),
+  (12, 'Abschlagsrechnung', 0, 0, 11, 'p;a;m;e;n', NULL, '#,##0.00;#,##0.00', '1', 'Standard-Abschlagsrechnung', NULL, NULL),
+  (13, 'Bildschirmliste', 0, 0, 12, NULL, NULL, NULL, NULL, 'Standard-Bildschirmliste', NULL, NULL),
+  (14, 'Schlussrechnung', 0, 0, 13, 'p;a;m;e;n', NULL, '#,##0.00;#,##0.00', '1', 'Standard-Schlussrechnung', NULL, NULL),
+  (15, 'Projektblatt', 0, 0, 14, NULL, NULL, NULL, NULL, 'Standard-Projektblatt', NULL, NULL);
+
+-- Central price list: the own articles group (tp=0) must exist
+INSERT INTO `Wgp` (`WgpID`, `Warengruppe`, `Sort`, `list`, `tp`) VALUES (1, 'Eigene Artikel', 0, 0, 0);

@@ -1,0 +1,954 @@
+// Stands in for Infragistics WinForms 11.1 (Infragistics.Win.UltraWinGrid.UltraGrid): the grid control. Written
+// from the callers in ElroVio. It shows the rows of band 0 in a DataGridView in virtual mode and, when the data has
+// child bands, the child rows of the active row in a second DataGridView below; clicks, double clicks, keys, edits,
+// sorting by header click and deleting raise the grid's own events with its rows and cells.
+using System;
+using System.Collections.Generic;
+using System.ComponentModel;
+using System.Drawing;
+using System.Drawing.Printing;
+using System.Linq;
+using System.Windows.Forms;
+using Infragistics.Win;
+
+namespace Infragistics.Win.UltraWinGrid
+{
+    public class UltraGrid : UltraGridBase
+    {
+        private readonly BandView _main;
+        private BandView _detail;
+        private Splitter _splitter;
+
+        internal bool programmaticEdit;
+        private readonly Panel _filterPanel;
+        private readonly List<TextBox> _filterBoxes = new List<TextBox>();
+        private bool _fillingFilters;
+
+        public UltraGrid()
+        {
+            _main = new BandView(this, () => Rows) { Dock = DockStyle.Fill };
+            _filterPanel = new Panel { Dock = DockStyle.Top, Height = 22, Visible = false };
+            Controls.Add(_main);
+            Controls.Add(_filterPanel);
+            _main.ColumnWidthChanged += (s, e) => PlaceFilterBoxes();
+            _main.ColumnDisplayIndexChanged += (s, e) => PlaceFilterBoxes();
+            _main.Scroll += (s, e) => PlaceFilterBoxes();
+            _main.Resize += (s, e) => PlaceFilterBoxes();
+            _main.RowHeadersWidthChanged += (s, e) => PlaceFilterBoxes();
+            Size = new Size(300, 200);
+        }
+
+        // ------------------------------------------------------------ filter row (FilterUIType.FilterRow)
+
+        private bool FilterRowWanted(UltraGridBand band)
+        {
+            var ui = band.Override.FilterUIType != FilterUIType.Default ? band.Override.FilterUIType : DisplayLayout.Override.FilterUIType;
+            var allow = band.Override.AllowRowFiltering != DefaultableBoolean.Default ? band.Override.AllowRowFiltering : DisplayLayout.Override.AllowRowFiltering;
+            return ui == FilterUIType.FilterRow && allow == DefaultableBoolean.True;
+        }
+
+        private void RefreshFilterRow()
+        {
+            var band = DisplayLayout.Bands.Count > 0 ? DisplayLayout.Bands[0] : null;
+            bool want = band != null && FilterRowWanted(band);
+            _filterPanel.Visible = want;
+            if (!want) return;
+            int n = _main.ColumnCount;
+            _fillingFilters = true;
+            try
+            {
+                while (_filterBoxes.Count < n)
+                {
+                    var tb = new TextBox { BorderStyle = BorderStyle.FixedSingle, BackColor = SystemColors.Info };
+                    int index = _filterBoxes.Count;
+                    tb.TextChanged += (s, e) => FilterBoxChanged(index);
+                    _filterBoxes.Add(tb);
+                    _filterPanel.Controls.Add(tb);
+                }
+                for (int i = 0; i < _filterBoxes.Count; i++)
+                {
+                    var tb = _filterBoxes[i];
+                    var col = i < n ? _main.ColumnAt(i) : null;
+                    tb.Visible = col != null && col.AllowRowFiltering != DefaultableBoolean.False;
+                    if (col == null) continue;
+                    var cond = band.ColumnFilters[col].FilterConditions.FirstOrDefault(c => c.matchText);
+                    var text = cond != null ? Convert.ToString(cond.CompareValue) : "";
+                    if (tb.Text != text) tb.Text = text;
+                }
+            }
+            finally { _fillingFilters = false; }
+            PlaceFilterBoxes();
+        }
+
+        private void PlaceFilterBoxes()
+        {
+            if (!_filterPanel.Visible) return;
+            for (int i = 0; i < _filterBoxes.Count && i < _main.ColumnCount; i++)
+            {
+                var r = _main.GetColumnDisplayRectangle(i, false);
+                var tb = _filterBoxes[i];
+                if (r.Width <= 0) { tb.Left = -1000; continue; }
+                tb.SetBounds(r.Left, 0, r.Width, _filterPanel.Height);
+            }
+        }
+
+        private void FilterBoxChanged(int index)
+        {
+            if (_fillingFilters) return;
+            var col = _main.ColumnAt(index);
+            if (col == null) return;
+            var text = _filterBoxes[index].Text;
+            FilterCondition cond = null;
+            if (text.Length > 0)
+            {
+                var op = FilterComparisionOperator.StartsWith;
+                if (col.filterOperatorSet)
+                {
+                    FilterComparisionOperator parsed;
+                    if (Enum.TryParse(col.FilterOperatorDefaultValue.ToString(), out parsed)) op = parsed;
+                }
+                cond = new FilterCondition(op, text) { matchText = true };
+            }
+            col.band.ColumnFilters[col].FilterConditions.SetFromFilterRow(cond);
+        }
+
+        // ------------------------------------------------------------ events only the grid has
+
+        public event DoubleClickRowEventHandler DoubleClickRow;
+        public event DoubleClickCellEventHandler DoubleClickCell;
+        public event ClickCellEventHandler ClickCell;
+        public event CellEventHandler ClickCellButton;
+        public event CellEventHandler CellChange;
+        public event CellEventHandler AfterCellUpdate;
+        public event BeforeCellUpdateEventHandler BeforeCellUpdate;
+        public event CancelableRowEventHandler BeforeRowUpdate;
+        public event RowEventHandler AfterRowUpdate;
+        public event BeforeRowsDeletedEventHandler BeforeRowsDeleted;
+        public event EventHandler AfterRowsDeleted;
+        public event AfterRowFilterChangedEventHandler AfterRowFilterChanged;
+        public event BeforeRowFilterDropDownEventHandler BeforeRowFilterDropDown;
+        public event BandEventHandler AfterSortChange;
+        public event BeforeSortChangeEventHandler BeforeSortChange;
+        public event CancelEventHandler BeforeEnterEditMode;
+        public event EventHandler AfterEnterEditMode;
+        public event CancelEventHandler BeforeExitEditMode;
+        public event EventHandler AfterExitEditMode;
+        public event UIElementEventHandler MouseEnterElement;
+        public event UIElementEventHandler MouseLeaveElement;
+        public event RowEventHandler AfterRowInsert;
+        public event EventHandler AfterSelectChange;
+        public event RowEventHandler AfterRowCancelUpdate;
+        public event CellEventHandler AfterCellActivate;
+        public event CellEventHandler AfterCellListCloseUp;
+        public event RowEventHandler AfterRowExpanded;
+        public event RowEventHandler AfterRowCollapsed;
+
+        internal override bool RaiseBeforeRowUpdate(UltraGridRow row)
+        {
+            var e = new CancelableRowEventArgs(row);
+            BeforeRowUpdate?.Invoke(this, e);
+            return !e.Cancel;
+        }
+        internal override void RaiseAfterRowUpdate(UltraGridRow row) { AfterRowUpdate?.Invoke(this, new RowEventArgs(row)); }
+        internal override bool RaiseBeforeRowsDeleted(UltraGridRow[] rows, ref bool displayPrompt)
+        {
+            var e = new BeforeRowsDeletedEventArgs(rows, displayPrompt);
+            BeforeRowsDeleted?.Invoke(this, e);
+            displayPrompt = e.DisplayPromptMsg;
+            return !e.Cancel;
+        }
+        internal override void RaiseAfterRowsDeleted() { AfterRowsDeleted?.Invoke(this, EventArgs.Empty); }
+        internal override void RaiseAfterCellUpdate(UltraGridCell cell) { AfterCellUpdate?.Invoke(this, new CellEventArgs(cell)); }
+        internal override bool RaiseBeforeCellUpdate(UltraGridCell cell, object newValue)
+        {
+            var e = new BeforeCellUpdateEventArgs(cell, newValue);
+            BeforeCellUpdate?.Invoke(this, e);
+            return !e.Cancel;
+        }
+        internal override void RaiseAfterRowFilterChanged(UltraGridBand band, UltraGridColumn column)
+        {
+            AfterRowFilterChanged?.Invoke(this, new AfterRowFilterChangedEventArgs(column, column != null ? band.ColumnFilters[column] : null));
+        }
+        internal override void RaiseAfterSortChange(UltraGridBand band) { AfterSortChange?.Invoke(this, new BandEventArgs(band)); }
+        internal override void RaiseAfterRowInsert(UltraGridRow row) { AfterRowInsert?.Invoke(this, new RowEventArgs(row)); }
+
+        // ------------------------------------------------------------ printing
+
+        public void Print() { using (var doc = CreatePrintDocument()) doc.Print(); }
+        public void Print(UltraGridLayout layout) { Print(); }
+        public void PrintPreview()
+        {
+            using (var doc = CreatePrintDocument())
+            using (var dlg = new PrintPreviewDialog { Document = doc, Width = 900, Height = 700 })
+                dlg.ShowDialog(FindForm());
+        }
+        public void PrintPreview(UltraGridLayout layout) { PrintPreview(); }
+
+        internal PrintDocument CreatePrintDocument()
+        {
+            var doc = new PrintDocument();
+            int next = 0;
+            doc.BeginPrint += (s, e) => next = 0;
+            doc.PrintPage += (s, e) => { next = GridPrinter.PrintPage(this, e, next); };
+            return doc;
+        }
+
+        // ------------------------------------------------------------ view
+
+        internal override void RefreshView()
+        {
+            suppressViewEvents++;
+            try
+            {
+                _main.Rebuild();
+                RefreshFilterRow();
+                var childBand = DetailBand();
+                if (childBand != null)
+                {
+                    if (_detail == null)
+                    {
+                        _detail = new BandView(this, DetailRows) { Dock = DockStyle.Bottom, Height = Math.Max(80, Height * 2 / 5) };
+                        _splitter = new Splitter { Dock = DockStyle.Bottom, Height = 4 };
+                        Controls.Add(_splitter);
+                        Controls.Add(_detail);
+                        _main.BringToFront();
+                        _detail.ContextMenuStrip = ContextMenuStrip;
+                    }
+                    _detail.Visible = _splitter.Visible = true;
+                    _detail.Rebuild();
+                }
+                else if (_detail != null) _detail.Visible = _splitter.Visible = false;
+                SyncCurrentCellCore();
+                SyncSelectionCore();
+            }
+            finally { suppressViewEvents--; }
+        }
+
+        private UltraGridBand DetailBand()
+        {
+            if (DisplayLayout.ViewStyle == ViewStyle.SingleBand || DisplayLayout.Bands.Count < 2) return null;
+            return DisplayLayout.Bands[0].ChildBandsOf().FirstOrDefault(b => !b.Hidden);
+        }
+
+        private RowsCollection DetailRows()
+        {
+            var band = DetailBand();
+            var r = ActiveRow;
+            while (r != null && r.ParentRow != null) r = r.ParentRow;
+            if (band == null || r == null) return null;
+            return r.ChildRows(band);
+        }
+
+        internal override void SyncViewCurrentCell()
+        {
+            if (!IsHandleCreated) return;
+            suppressViewEvents++;
+            try
+            {
+                if (_detail != null && _detail.Visible) _detail.Rebuild();
+                SyncCurrentCellCore();
+                SyncSelectionCore();
+            }
+            finally { suppressViewEvents--; }
+        }
+
+        private void SyncCurrentCellCore()
+        {
+            var row = ActiveRow;
+            foreach (var v in Views())
+            {
+                int i = row != null ? v.RowIndexOf(row) : -1;
+                try
+                {
+                    if (i < 0) { if (v.CurrentCell != null) v.CurrentCell = null; continue; }
+                    int ci = 0;
+                    if (ActiveCell != null && ActiveCell.Row == row) ci = Math.Max(0, v.ColumnIndexOf(ActiveCell.Column));
+                    else if (v.CurrentCell != null && v.CurrentCell.RowIndex == i) ci = v.CurrentCell.ColumnIndex;
+                    else ci = v.FirstVisibleColumnIndex();
+                    if (ci < 0 || ci >= v.ColumnCount) continue;
+                    if (v.CurrentCell == null || v.CurrentCell.RowIndex != i || v.CurrentCell.ColumnIndex != ci)
+                        v.CurrentCell = v.Rows[i].Cells[ci];
+                }
+                catch { }
+            }
+        }
+
+        internal override void SyncViewSelection()
+        {
+            if (!IsHandleCreated) return;
+            suppressViewEvents++;
+            try { SyncSelectionCore(); }
+            finally { suppressViewEvents--; }
+        }
+
+        private void SyncSelectionCore()
+        {
+            var sel = Selected.Rows.items;
+            foreach (var v in Views())
+            {
+                try
+                {
+                    for (int i = 0; i < v.RowCount; i++)
+                    {
+                        bool want = sel.Contains(v.RowAt(i));
+                        if (v.Rows[i].Selected != want) v.Rows[i].Selected = want;
+                    }
+                }
+                catch { }
+            }
+        }
+
+        private IEnumerable<BandView> Views()
+        {
+            yield return _main;
+            if (_detail != null && _detail.Visible) yield return _detail;
+        }
+
+        private BandView ViewOf(UltraGridRow row) => Views().FirstOrDefault(v => v.RowIndexOf(row) >= 0);
+
+        internal override bool BeginViewEdit()
+        {
+            var cell = ActiveCell;
+            if (cell == null) return false;
+            var v = ViewOf(cell.Row);
+            if (v == null) return false;
+            SyncViewCurrentCell();
+            programmaticEdit = true;
+            try { return v.BeginEdit(true); } catch { return false; }
+            finally { programmaticEdit = false; }
+        }
+
+        internal override bool EndViewEdit()
+        {
+            bool ok = true;
+            foreach (var v in Views())
+                if (v.IsCurrentCellInEditMode) { try { ok &= v.EndEdit(); } catch { ok = false; } }
+            return ok;
+        }
+
+        internal override bool IsCellInEditMode(UltraGridCell cell)
+        {
+            var v = ViewOf(cell.Row);
+            return v != null && v.IsCurrentCellInEditMode && v.CurrentCell != null &&
+                   v.RowAt(v.CurrentCell.RowIndex) == cell.Row && v.ColumnAt(v.CurrentCell.ColumnIndex) == cell.Column;
+        }
+
+        internal override void SelectAllInEditor(UltraGridCell cell)
+        {
+            var v = ViewOf(cell.Row);
+            if (v?.EditingControl is TextBoxBase tb) tb.SelectAll();
+        }
+
+        internal override void ScrollRowIntoView(UltraGridRow row, bool toTop)
+        {
+            var v = row != null ? ViewOf(row) : null;
+            if (v == null) return;
+            int i = v.RowIndexOf(row);
+            try
+            {
+                if (toTop) v.FirstDisplayedScrollingRowIndex = i;
+                else if (i < v.FirstDisplayedScrollingRowIndex || i >= v.FirstDisplayedScrollingRowIndex + v.DisplayedRowCount(false))
+                    v.FirstDisplayedScrollingRowIndex = i;
+            }
+            catch { }
+        }
+
+        internal override UltraGridRow FirstDisplayedRow()
+        {
+            try { return _main.RowAt(_main.FirstDisplayedScrollingRowIndex); } catch { return null; }
+        }
+
+        internal override void AutoResizeColumns(UltraGridBand band)
+        {
+            foreach (var v in Views().Where(x => x.Band == band))
+            {
+                try { v.AutoResizeColumns(DataGridViewAutoSizeColumnsMode.DisplayedCells); } catch { }
+            }
+        }
+
+        internal override UIElement HitTest(Point p)
+        {
+            var main = new UltraGridUIElement(this);
+            foreach (var v in Views())
+            {
+                if (!v.Bounds.Contains(p)) continue;
+                var vp = new Point(p.X - v.Left, p.Y - v.Top);
+                var ht = v.HitTest(vp.X, vp.Y);
+                var row = ht.RowIndex >= 0 ? v.RowAt(ht.RowIndex) : null;
+                if (row == null)
+                {
+                    if (ht.Type == DataGridViewHitTestType.ColumnHeader && ht.ColumnIndex >= 0)
+                        return new HeaderUIElement(main, RectOf(v, v.GetCellDisplayRectangle(ht.ColumnIndex, -1, false)), v.ColumnAt(ht.ColumnIndex).Header);
+                    return main;
+                }
+                var rowElem = new RowUIElement(main, RectOf(v, v.GetRowDisplayRectangle(ht.RowIndex, false)), row);
+                if (ht.Type == DataGridViewHitTestType.RowHeader)
+                    return new RowSelectorUIElement(rowElem, RectOf(v, v.GetCellDisplayRectangle(-1, ht.RowIndex, false)), row);
+                if (ht.ColumnIndex >= 0)
+                {
+                    var cell = row.Cells[v.ColumnAt(ht.ColumnIndex)];
+                    return new CellUIElement(rowElem, RectOf(v, v.GetCellDisplayRectangle(ht.ColumnIndex, ht.RowIndex, false)), cell);
+                }
+                return rowElem;
+            }
+            return main;
+        }
+
+        private static Rectangle RectOf(Control v, Rectangle r) { r.Offset(v.Left, v.Top); return r; }
+
+        internal override UIElement GetCellUIElement(UltraGridCell cell)
+        {
+            var main = new UltraGridUIElement(this);
+            var v = ViewOf(cell.Row);
+            if (v == null) return new CellUIElement(main, Rectangle.Empty, cell);
+            int ri = v.RowIndexOf(cell.Row), ci = v.ColumnIndexOf(cell.Column);
+            var rowElem = new RowUIElement(main, RectOf(v, v.GetRowDisplayRectangle(ri, false)), cell.Row);
+            return new CellUIElement(rowElem, ci >= 0 ? RectOf(v, v.GetCellDisplayRectangle(ci, ri, false)) : Rectangle.Empty, cell);
+        }
+
+        protected override void OnContextMenuStripChanged(EventArgs e)
+        {
+            base.OnContextMenuStripChanged(e);
+            foreach (var v in new[] { _main, _detail }) if (v != null) v.ContextMenuStrip = ContextMenuStrip;
+        }
+
+        protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); }
+
+        protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); _main.Focus(); }
+
+        protected override void OnLeave(EventArgs e)
+        {
+            base.OnLeave(e);
+            if (UpdateMode == UpdateMode.OnRowChangeOrLostFocus || UpdateMode == UpdateMode.OnCellChangeOrLostFocus)
+            {
+                EndViewEdit();
+                var r = ActiveRow;
+                if (r != null && r.DataChanged) CommitRow(r);
+            }
+        }
+
+        // ------------------------------------------------------------ user actions from the views
+
+        private void UserActivate(BandView v, int rowIndex, int colIndex)
+        {
+            var row = v.RowAt(rowIndex);
+            if (row == null) return;
+            SetActiveRow(row, false);
+            var col = v.ColumnAt(colIndex);
+            if (col != null && ActiveRow == row)
+            {
+                var cell = row.Cells[col];
+                if (ActiveCellInternalDiffers(cell))
+                {
+                    base.ActiveCell = cell;
+                    AfterCellActivate?.Invoke(this, new CellEventArgs(cell));
+                }
+            }
+        }
+
+        private bool ActiveCellInternalDiffers(UltraGridCell cell) => base.ActiveCell != cell;
+
+        private void UserSelectionChanged(BandView v)
+        {
+            var items = Selected.Rows.items;
+            var inView = new HashSet<UltraGridRow>();
+            for (int i = 0; i < v.RowCount; i++) inView.Add(v.RowAt(i));
+            var keep = items.Where(r => !inView.Contains(r) && r.band != v.Band).ToList();
+            var now = v.SelectedRows.Cast<DataGridViewRow>().Select(r => v.RowAt(r.Index)).Where(r => r != null).OrderBy(r => v.RowIndexOf(r)).ToList();
+            bool changed = !items.SequenceEqual(keep.Concat(now));
+            items.Clear();
+            items.AddRange(keep);
+            items.AddRange(now);
+            if (changed) AfterSelectChange?.Invoke(this, EventArgs.Empty);
+        }
+
+        private void UserDoubleClick(BandView v, int rowIndex, int colIndex)
+        {
+            var row = v.RowAt(rowIndex);
+            if (row == null) return;
+            if (ActiveRow != row) SetActiveRow(row, false);
+            var col = v.ColumnAt(colIndex);
+            if (col != null) DoubleClickCell?.Invoke(this, new DoubleClickCellEventArgs(row.Cells[col]));
+            DoubleClickRow?.Invoke(this, new DoubleClickRowEventArgs(row, col != null ? "Cell" : "RowSelector"));
+            var ui = row.band.Override.RowEditTemplateUIType;
+            if (ui == RowEditTemplateUIType.Default) ui = DisplayLayout.Override.RowEditTemplateUIType;
+            if (ui == RowEditTemplateUIType.OnDoubleClickRow && row.band.RowEditTemplate != null) ShowEditTemplate(row);
+        }
+
+        private void UserHeaderClick(BandView v, int colIndex, bool control)
+        {
+            var col = v.ColumnAt(colIndex);
+            if (col == null) return;
+            var band = col.band;
+            var action = band.Override.HeaderClickAction;
+            if (action == HeaderClickAction.Default) action = DisplayLayout.Override.HeaderClickAction;
+            if (action == HeaderClickAction.Select || action == HeaderClickAction.ExternalSortSingle || action == HeaderClickAction.ExternalSortMulti) return;
+            var be = new BeforeSortChangeEventArgs(band);
+            BeforeSortChange?.Invoke(this, be);
+            if (be.Cancel) return;
+            bool desc = band.SortedColumns.Contains(col) && !band.SortedColumns.IsDescending(col);
+            if (!(action == HeaderClickAction.SortMulti && control)) band.SortedColumns.List.Clear();
+            band.SortedColumns.Add(col, desc);
+            RaiseAfterSortChange(band);
+        }
+
+        private void UserDelete()
+        {
+            var ad = DisplayLayout.Override.AllowDelete;
+            var row = ActiveRow;
+            if (row != null && row.band.Override.AllowDelete != DefaultableBoolean.Default) ad = row.band.Override.AllowDelete;
+            if (ad == DefaultableBoolean.False) return;
+            DeleteSelectedRows(true);
+        }
+
+        // ------------------------------------------------------------ the view of one band's rows
+
+        internal sealed class BandView : DataGridView
+        {
+            private readonly UltraGrid _owner;
+            private readonly Func<RowsCollection> _source;
+            private List<UltraGridRow> _rows = new List<UltraGridRow>();
+            private List<UltraGridColumn> _cols = new List<UltraGridColumn>();
+            private string _signature;
+            private UltraGridCell _hoverCell;
+            private UIElement _hoverElement;
+
+            public BandView(UltraGrid owner, Func<RowsCollection> source)
+            {
+                _owner = owner;
+                _source = source;
+                VirtualMode = true;
+                AllowUserToAddRows = false;
+                AllowUserToDeleteRows = false;
+                AllowUserToResizeRows = false;
+                AllowUserToOrderColumns = true;
+                ReadOnly = false;
+                SelectionMode = DataGridViewSelectionMode.FullRowSelect;
+                EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2;
+                RowHeadersWidth = 24;
+                BackgroundColor = SystemColors.Window;
+                BorderStyle = BorderStyle.None;
+                ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.AutoSize;
+                StandardTab = true;
+                ShowCellToolTips = true;
+            }
+
+            public UltraGridBand Band { get; private set; }
+            public UltraGridRow RowAt(int i) => i >= 0 && i < _rows.Count ? _rows[i] : null;
+            public UltraGridColumn ColumnAt(int i) => i >= 0 && i < _cols.Count ? _cols[i] : null;
+            public int RowIndexOf(UltraGridRow r) => _rows.IndexOf(r);
+            public int ColumnIndexOf(UltraGridColumn c) => _cols.IndexOf(c);
+            public int FirstVisibleColumnIndex() => _cols.Count > 0 ? Columns.Cast<DataGridViewColumn>().OrderBy(c => c.DisplayIndex).First().Index : -1;
+
+            public void Rebuild()
+            {
+                var rc = _source();
+                Band = rc?.band;
+                var cols = Band != null ? Band.VisibleColumnsOrdered().ToList() : new List<UltraGridColumn>();
+                var sig = string.Join("|", cols.Select(c => c.Key + ":" + KindOf(c) + ":" + (c.ValueList != null ? c.ValueList.GetHashCode() : 0)));
+                if (Band == null && rc == null) sig = "";
+                if (sig != _signature || cols.Count != ColumnCount)
+                {
+                    _signature = sig;
+                    if (IsCurrentCellInEditMode) CancelEdit();
+                    RowCount = 0;
+                    Columns.Clear();
+                    _cols = cols;
+                    foreach (var c in cols) Columns.Add(MakeColumn(c));
+                }
+                _cols = cols;
+                var layout = _owner.DisplayLayout;
+                for (int i = 0; i < _cols.Count; i++)
+                {
+                    var c = _cols[i];
+                    var gc = Columns[i];
+                    gc.HeaderText = c.Header.Caption;
+                    gc.ToolTipText = c.Header.ToolTipText;
+                    gc.ReadOnly = c.ReadOnly || c.Style == ColumnStyle.Button;
+                    gc.SortMode = DataGridViewColumnSortMode.Programmatic;
+                    gc.HeaderCell.SortGlyphDirection = c.SortIndicator == SortIndicator.Ascending ? SortOrder.Ascending :
+                        c.SortIndicator == SortIndicator.Descending ? SortOrder.Descending : SortOrder.None;
+                    if (layout.AutoFitStyle == AutoFitStyle.ResizeAllColumns)
+                    {
+                        gc.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill;
+                        gc.FillWeight = Math.Max(1, Math.Min(c.Width, 60000));
+                        if (c.MinWidth > 0) gc.MinimumWidth = Math.Max(2, c.MinWidth);
+                    }
+                    else if (layout.AutoFitStyle == AutoFitStyle.ExtendLastColumn && i == _cols.Count - 1)
+                    {
+                        gc.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill;
+                    }
+                    else
+                    {
+                        gc.AutoSizeMode = DataGridViewAutoSizeColumnMode.None;
+                        gc.Width = Math.Max(5, c.Width);
+                    }
+                }
+                ColumnHeadersVisible = Band == null || Band.ColHeadersVisible;
+                var rso = _owner.DisplayLayout.Override.RowSelectors;
+                if (Band != null && Band.Override.RowSelectors != DefaultableBoolean.Default) rso = Band.Override.RowSelectors;
+                RowHeadersVisible = rso != DefaultableBoolean.False;
+                var cca = Band != null && Band.Override.CellClickAction != CellClickAction.Default ? Band.Override.CellClickAction : _owner.DisplayLayout.Override.CellClickAction;
+                EditMode = cca == CellClickAction.RowSelect || cca == CellClickAction.CellSelect ? DataGridViewEditMode.EditProgrammatically : DataGridViewEditMode.EditOnKeystrokeOrF2;
+                MultiSelect = Band == null || _owner.RowSelectType(Band) == SelectType.Extended || _owner.RowSelectType(Band) == SelectType.ExtendedAutoDrag;
+                var rows = rc != null ? rc.Rows.Where(r => !r.HiddenResolved).ToList() : new List<UltraGridRow>();
+                bool same = rows.Count == _rows.Count && rows.SequenceEqual(_rows);
+                _rows = rows;
+                if (!same)
+                {
+                    if (IsCurrentCellInEditMode) CancelEdit();
+                    if (RowCount != rows.Count)
+                    {
+                        if (rows.Count < RowCount) { RowCount = 0; }
+                        RowCount = rows.Count;
+                    }
+                }
+                Invalidate();
+            }
+
+            private static string KindOf(UltraGridColumn c)
+            {
+                if (c.Style == ColumnStyle.Button || c.Style == ColumnStyle.EditButton) return "button";
+                if (c.Style == ColumnStyle.CheckBox || c.Style == ColumnStyle.TriStateCheckBox) return "check";
+                if (c.Style == ColumnStyle.Image || c.Style == ColumnStyle.ImageWithShadow) return "image";
+                if (c.Style == ColumnStyle.Default && (c.DataType == typeof(bool) || c.DataType == typeof(bool?))) return "check";
+                if (c.Style == ColumnStyle.Default && (c.DataType == typeof(byte[]) || typeof(Image).IsAssignableFrom(c.DataType))) return "image";
+                return "text";
+            }
+
+            private DataGridViewColumn MakeColumn(UltraGridColumn c)
+            {
+                DataGridViewColumn gc;
+                switch (KindOf(c))
+                {
+                    case "button": gc = new DataGridViewButtonColumn { UseColumnTextForButtonValue = false, FlatStyle = FlatStyle.Standard }; break;
+                    case "check": gc = new DataGridViewCheckBoxColumn { ThreeState = c.Style == ColumnStyle.TriStateCheckBox }; break;
+                    case "image": gc = new DataGridViewImageColumn { ImageLayout = DataGridViewImageCellLayout.Zoom, ValuesAreIcons = false }; break;
+                    default: gc = new DataGridViewTextBoxColumn(); break;
+                }
+                gc.Name = c.Key;
+                gc.DefaultCellStyle.NullValue = KindOf(c) == "image" ? null : gc.DefaultCellStyle.NullValue;
+                return gc;
+            }
+
+            protected override void OnCellValueNeeded(DataGridViewCellValueEventArgs e)
+            {
+                base.OnCellValueNeeded(e);
+                var row = RowAt(e.RowIndex);
+                var col = ColumnAt(e.ColumnIndex);
+                if (row == null || col == null || row.removed) return;
+                object v;
+                try { v = row.GetCellValue(col); } catch { return; }
+                switch (KindOf(col))
+                {
+                    case "check":
+                        if (v is bool) e.Value = v;
+                        else if (v == null || v is DBNull) e.Value = col.Style == ColumnStyle.TriStateCheckBox ? (object)CheckState.Indeterminate : false;
+                        else { try { e.Value = Convert.ToDouble(v) != 0; } catch { e.Value = false; } }
+                        break;
+                    case "image":
+                        if (v is Image) e.Value = v;
+                        else if (v is byte[] bytes && bytes.Length > 0)
+                        {
+                            try { using (var ms = new System.IO.MemoryStream(bytes)) e.Value = new Bitmap(Image.FromStream(ms)); } catch { e.Value = null; }
+                        }
+                        else if (row.CellAppearance?.Image is Image ri) e.Value = ri;
+                        else e.Value = null;
+                        break;
+                    default:
+                        e.Value = FormatCellText(col, v);
+                        break;
+                }
+            }
+
+            protected override void OnCellValuePushed(DataGridViewCellValueEventArgs e)
+            {
+                base.OnCellValuePushed(e);
+                var row = RowAt(e.RowIndex);
+                var col = ColumnAt(e.ColumnIndex);
+                if (row == null || col == null) return;
+                var cell = row.Cells[col];
+                object value = e.Value;
+                if (KindOf(col) == "text" && col.ValueList != null && value is string s)
+                {
+                    var lv = ValueListValue(col.ValueList, s, out bool found);
+                    if (found) value = lv;
+                }
+                if (KindOf(col) == "check" && value is CheckState cs) value = cs == CheckState.Indeterminate ? (object)DBNull.Value : cs == CheckState.Checked;
+                if (KindOf(col) == "check" && col.descriptor != null && col.DataType != typeof(bool) && value is bool bv)
+                {
+                    try { value = Convert.ChangeType(bv ? 1 : 0, System.Nullable.GetUnderlyingType(col.DataType) ?? col.DataType); } catch { }
+                }
+                if (Equals(FormatCellText(col, row.GetCellValue(col)), value as string)) return;
+                _owner.SetCellValue(cell, value, true);
+                if (_owner.UpdateMode == UpdateMode.OnCellChange || _owner.UpdateMode == UpdateMode.OnCellChangeOrLostFocus) _owner.CommitRow(row);
+            }
+
+            protected override void OnCellFormatting(DataGridViewCellFormattingEventArgs e)
+            {
+                base.OnCellFormatting(e);
+                var row = RowAt(e.RowIndex);
+                var col = ColumnAt(e.ColumnIndex);
+                if (row == null || col == null) return;
+                try
+                {
+                    AppearanceBase a = null;
+                    if (row.Cells.Exists(col.Key)) a = row.Cells[col].Appearance;
+                    ApplyAppearance(e.CellStyle, col.CellAppearance);
+                    ApplyAppearance(e.CellStyle, row.Appearance);
+                    ApplyAppearance(e.CellStyle, a);
+                    var tip = row.Cells[col].ToolTipText ?? row.ToolTipText;
+                    if (!string.IsNullOrEmpty(tip)) Rows[e.RowIndex].Cells[e.ColumnIndex].ToolTipText = tip;
+                }
+                catch { }
+            }
+
+            private static void ApplyAppearance(DataGridViewCellStyle style, AppearanceBase a)
+            {
+                if (a == null) return;
+                if (!a.BackColor.IsEmpty && a.BackColor.A > 0) style.BackColor = a.BackColor;
+                if (!a.ForeColor.IsEmpty) style.ForeColor = a.ForeColor;
+            }
+
+            protected override void OnCurrentCellChanged(EventArgs e)
+            {
+                base.OnCurrentCellChanged(e);
+                if (_owner.suppressViewEvents > 0 || CurrentCell == null) return;
+                _owner.UserActivate(this, CurrentCell.RowIndex, CurrentCell.ColumnIndex);
+            }
+
+            protected override void OnSelectionChanged(EventArgs e)
+            {
+                base.OnSelectionChanged(e);
+                if (_owner.suppressViewEvents > 0) return;
+                _owner.UserSelectionChanged(this);
+            }
+
+            protected override void OnCellClick(DataGridViewCellEventArgs e)
+            {
+                base.OnCellClick(e);
+                var row = RowAt(e.RowIndex);
+                var col = ColumnAt(e.ColumnIndex);
+                if (row == null || col == null) return;
+                _owner.ClickCell?.Invoke(_owner, new ClickCellEventArgs(row.Cells[col]));
+            }
+
+            protected override void OnCellContentClick(DataGridViewCellEventArgs e)
+            {
+                base.OnCellContentClick(e);
+                var row = RowAt(e.RowIndex);
+                var col = ColumnAt(e.ColumnIndex);
+                if (row == null || col == null) return;
+                if (KindOf(col) == "button")
+                {
+                    if (_owner.ActiveRow != row) _owner.SetActiveRow(row, false);
+                    _owner.ClickCellButton?.Invoke(_owner, new CellEventArgs(row.Cells[col]));
+                }
+                else if (KindOf(col) == "check" && !col.ReadOnly)
+                {
+                    CommitEdit(DataGridViewDataErrorContexts.Commit);
+                }
+            }
+
+            protected override void OnCellDoubleClick(DataGridViewCellEventArgs e)
+            {
+                base.OnCellDoubleClick(e);
+                if (e.RowIndex < 0) return;
+                _owner.UserDoubleClick(this, e.RowIndex, e.ColumnIndex);
+            }
+
+            protected override void OnColumnHeaderMouseClick(DataGridViewCellMouseEventArgs e)
+            {
+                base.OnColumnHeaderMouseClick(e);
+                if (e.Button != MouseButtons.Left) return;
+                _owner.UserHeaderClick(this, e.ColumnIndex, (ModifierKeys & Keys.Control) != 0);
+            }
+
+            protected override void OnCellBeginEdit(DataGridViewCellCancelEventArgs e)
+            {
+                base.OnCellBeginEdit(e);
+                var ccol = ColumnAt(e.ColumnIndex);
+                if (ccol != null && (ccol.CellClickAction == CellClickAction.RowSelect || ccol.CellClickAction == CellClickAction.CellSelect) && !_owner.programmaticEdit)
+                {
+                    e.Cancel = true;
+                    return;
+                }
+                var ce = new CancelEventArgs();
+                _owner.BeforeEnterEditMode?.Invoke(_owner, ce);
+                if (ce.Cancel) { e.Cancel = true; return; }
+                BeginInvoke((MethodInvoker)(() => _owner.AfterEnterEditMode?.Invoke(_owner, EventArgs.Empty)));
+            }
+
+            protected override void OnCellEndEdit(DataGridViewCellEventArgs e)
+            {
+                base.OnCellEndEdit(e);
+                _owner.AfterExitEditMode?.Invoke(_owner, EventArgs.Empty);
+            }
+
+            protected override void OnCellValidating(DataGridViewCellValidatingEventArgs e)
+            {
+                base.OnCellValidating(e);
+                if (!IsCurrentCellInEditMode) return;
+                var ce = new CancelEventArgs();
+                _owner.BeforeExitEditMode?.Invoke(_owner, ce);
+                if (ce.Cancel) e.Cancel = true;
+            }
+
+            protected override void OnCurrentCellDirtyStateChanged(EventArgs e)
+            {
+                base.OnCurrentCellDirtyStateChanged(e);
+                if (!IsCurrentCellDirty || CurrentCell == null) return;
+                var row = RowAt(CurrentCell.RowIndex);
+                var col = ColumnAt(CurrentCell.ColumnIndex);
+                if (row == null || col == null) return;
+                if (KindOf(col) == "check") CommitEdit(DataGridViewDataErrorContexts.Commit);
+                _owner.CellChange?.Invoke(_owner, new CellEventArgs(row.Cells[col]));
+            }
+
+            protected override void OnDataError(bool displayErrorDialogIfNoHandler, DataGridViewDataErrorEventArgs e)
+            {
+                e.ThrowException = false;
+                var row = RowAt(e.RowIndex);
+                var col = ColumnAt(e.ColumnIndex);
+                var cell = row != null && col != null ? row.Cells[col] : null;
+                var ee = new ErrorEventArgs(ErrorType.Data, e.Exception?.Message, new DataErrorInfo(cell, e.Exception));
+                _owner.OnError(ee);
+            }
+
+            protected override void OnCellMouseEnter(DataGridViewCellEventArgs e)
+            {
+                base.OnCellMouseEnter(e);
+                var row = RowAt(e.RowIndex);
+                var col = ColumnAt(e.ColumnIndex);
+                UIElement elem;
+                var main = new UltraGridUIElement(_owner);
+                if (row != null && col != null)
+                {
+                    _hoverCell = row.Cells[col];
+                    var rowElem = new RowUIElement(main, RectOf(this, GetRowDisplayRectangle(e.RowIndex, false)), row);
+                    var r = RectOf(this, GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, false));
+                    elem = KindOf(col) == "button" ? (UIElement)new CellButtonUIElement(new CellUIElement(rowElem, r, _hoverCell), r, _hoverCell)
+                                                   : new CellUIElement(rowElem, r, _hoverCell);
+                }
+                else if (row != null)
+                    elem = new RowSelectorUIElement(new RowUIElement(main, RectOf(this, GetRowDisplayRectangle(e.RowIndex, false)), row), Rectangle.Empty, row);
+                else if (col != null)
+                    elem = new HeaderUIElement(main, RectOf(this, GetCellDisplayRectangle(e.ColumnIndex, -1, false)), col.Header);
+                else return;
+                _hoverElement = elem;
+                _owner.MouseEnterElement?.Invoke(_owner, new UIElementEventArgs(elem));
+            }
+
+            protected override void OnCellMouseLeave(DataGridViewCellEventArgs e)
+            {
+                base.OnCellMouseLeave(e);
+                if (_hoverElement == null) return;
+                var elem = _hoverElement;
+                _hoverElement = null;
+                _hoverCell = null;
+                _owner.MouseLeaveElement?.Invoke(_owner, new UIElementEventArgs(elem));
+            }
+
+            protected override bool ProcessDialogKey(Keys keyData)
+            {
+                if (keyData == Keys.Enter && !IsCurrentCellInEditMode)
+                {
+                    var ke = new KeyEventArgs(keyData);
+                    _owner.OnKeyDown(ke);
+                    if (ke.Handled) return true;
+                }
+                return base.ProcessDialogKey(keyData);
+            }
+
+            protected override void OnKeyDown(KeyEventArgs e)
+            {
+                _owner.OnKeyDown(e);
+                if (e.Handled) return;
+                if (e.KeyCode == Keys.Delete && !IsCurrentCellInEditMode)
+                {
+                    _owner.UserDelete();
+                    e.Handled = true;
+                    return;
+                }
+                base.OnKeyDown(e);
+            }
+
+            protected override void OnKeyUp(KeyEventArgs e) { _owner.OnKeyUp(e); if (!e.Handled) base.OnKeyUp(e); }
+            protected override void OnKeyPress(KeyPressEventArgs e) { _owner.OnKeyPress(e); if (!e.Handled) base.OnKeyPress(e); }
+            private MouseEventArgs Shift(MouseEventArgs e) => new MouseEventArgs(e.Button, e.Clicks, e.X + Left, e.Y + Top, e.Delta);
+            protected override void OnMouseDown(MouseEventArgs e) { base.OnMouseDown(e); _owner.OnMouseDown(Shift(e)); }
+            protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); _owner.OnMouseUp(Shift(e)); }
+            protected override void OnMouseMove(MouseEventArgs e) { base.OnMouseMove(e); _owner.OnMouseMove(Shift(e)); }
+            protected override void OnMouseClick(MouseEventArgs e) { base.OnMouseClick(e); _owner.OnMouseClick(Shift(e)); }
+            protected override void OnMouseDoubleClick(MouseEventArgs e) { base.OnMouseDoubleClick(e); _owner.OnMouseDoubleClick(Shift(e)); }
+            protected override void OnClick(EventArgs e) { base.OnClick(e); _owner.OnClick(e); }
+            protected override void OnDoubleClick(EventArgs e) { base.OnDoubleClick(e); _owner.OnDoubleClick(e); }
+            protected override void OnMouseEnter(EventArgs e) { base.OnMouseEnter(e); _owner.OnMouseEnter(e); }
+            protected override void OnMouseLeave(EventArgs e) { base.OnMouseLeave(e); _owner.OnMouseLeave(e); }
+            protected override void OnDragEnter(DragEventArgs e) { base.OnDragEnter(e); _owner.OnDragEnter(e); }
+            protected override void OnDragOver(DragEventArgs e) { base.OnDragOver(e); _owner.OnDragOver(e); }
+            protected override void OnDragDrop(DragEventArgs e) { base.OnDragDrop(e); _owner.OnDragDrop(e); }
+            protected override void OnDragLeave(EventArgs e) { base.OnDragLeave(e); _owner.OnDragLeave(e); }
+            protected override void OnEnter(EventArgs e) { AllowDrop = _owner.AllowDrop; base.OnEnter(e); }
+            protected override void OnParentChanged(EventArgs e) { base.OnParentChanged(e); AllowDrop = _owner.AllowDrop; }
+        }
+
+        protected override void OnParentChanged(EventArgs e) { base.OnParentChanged(e); }
+
+        public new bool AllowDrop
+        {
+            get => base.AllowDrop;
+            set
+            {
+                base.AllowDrop = value;
+                _main.AllowDrop = value;
+                if (_detail != null) _detail.AllowDrop = value;
+            }
+        }
+    }
+
+    /// <summary>Prints the visible columns and rows of band 0 as a table.</summary>
+    internal static class GridPrinter
+    {
+        public static int PrintPage(UltraGrid grid, PrintPageEventArgs e, int startRow)
+        {
+            var band = grid.DisplayLayout.Bands[0];
+            var cols = band.VisibleColumnsOrdered().ToList();
+            var rows = grid.Rows.Rows.Where(r => !r.HiddenResolved).ToList();
+            var g = e.Graphics;
+            var area = e.MarginBounds;
+            using (var font = new Font("Arial", 8f))
+            using (var bold = new Font("Arial", 8f, FontStyle.Bold))
+            {
+                float total = Math.Max(1, cols.Sum(c => Math.Max(20, c.Width)));
+                float scale = area.Width / total;
+                float lineH = font.GetHeight(g) + 4;
+                float y = area.Top;
+                float x = area.Left;
+                foreach (var c in cols)
+                {
+                    float w = Math.Max(20, c.Width) * scale;
+                    g.DrawString(c.Header.Caption, bold, Brushes.Black, new RectangleF(x, y, w, lineH));
+                    x += w;
+                }
+                y += lineH;
+                g.DrawLine(Pens.Black, area.Left, y - 2, area.Right, y - 2);
+                int i = startRow;
+                for (; i < rows.Count; i++)
+                {
+                    if (y + lineH > area.Bottom) break;
+                    x = area.Left;
+                    foreach (var c in cols)
+                    {
+                        float w = Math.Max(20, c.Width) * scale;
+                        g.DrawString(rows[i].Cells[c].Text, font, Brushes.Black, new RectangleF(x, y, w, lineH));
+                        x += w;
+                    }
+                    y += lineH;
+                }
+                e.HasMorePages = i < rows.Count;
+                return i;
+            }
+        }
+    }
+}

@@ -1,0 +1,458 @@
+// Stands in for TX Text Control (TXTextControl): the TextControl word-processing control, built on RichTextBox.
+// Written from the ElroVio callers: text, selection, fields, tables, sections, load/save, print and the events handled.
+using System;
+using System.ComponentModel;
+using System.Drawing;
+using System.Drawing.Printing;
+using System.Windows.Forms;
+
+namespace TXTextControl
+{
+    public delegate void TableEventHandler(object sender, TableEventArgs e);
+    public delegate void TextFieldEventHandler(object sender, TextFieldEventArgs e);
+    public delegate void TextFrameEventHandler(object sender, TextFrameEventArgs e);
+    public delegate void HeaderFooterEventHandler(object sender, HeaderFooterEventArgs e);
+    public delegate void ImageEventHandler(object sender, ImageEventArgs e);
+    public delegate void HypertextLinkEventHandler(object sender, HypertextLinkEventArgs e);
+
+    public class TableEventArgs : EventArgs
+    {
+        public TableEventArgs(Table table) { Table = table; }
+        public Table Table { get; private set; }
+    }
+    public class TextFieldEventArgs : EventArgs
+    {
+        public TextFieldEventArgs(TextField field) { TextField = field; }
+        public TextField TextField { get; private set; }
+    }
+    public class TextFrameEventArgs : EventArgs
+    {
+        public TextFrameEventArgs(TextFrame frame) { TextFrame = frame; }
+        public TextFrame TextFrame { get; private set; }
+    }
+    public class HeaderFooterEventArgs : EventArgs
+    {
+        public HeaderFooterEventArgs(HeaderFooter hf) { HeaderFooter = hf; }
+        public HeaderFooter HeaderFooter { get; private set; }
+    }
+    public class ImageEventArgs : EventArgs
+    {
+        public ImageEventArgs(Image image) { Image = image; }
+        public Image Image { get; private set; }
+    }
+    public class HypertextLink
+    {
+        public HypertextLink() { }
+        public HypertextLink(string text, string target) { Text = text; Target = target; }
+        public string Text { get; set; }
+        public string Target { get; set; }
+        public string Name { get; set; }
+        public int ID { get; set; }
+    }
+    public class HypertextLinkEventArgs : EventArgs
+    {
+        public HypertextLinkEventArgs(HypertextLink link) { HypertextLink = link; }
+        public HypertextLink HypertextLink { get; private set; }
+    }
+
+    /// <summary>Auto sizing options (designer only).</summary>
+    public class AutoSize
+    {
+        public bool AutoExpand { get; set; }
+        public bool AutoShrink { get; set; }
+        public AutoSizeDirection AutoSizeDirection { get; set; }
+        public Size MinimumSize { get; set; }
+        public Size MaximumSize { get; set; }
+    }
+
+    /// <summary>Base of TextControl: a RichTextBox with a document model and a Selection.</summary>
+    public class TextControlBase : RichTextBox
+    {
+        internal readonly TxDocument Doc;
+        private readonly Selection _selection;
+
+        public TextControlBase()
+        {
+            Doc = new TxDocument(this, this as TextControl);
+            _selection = new Selection(Doc);
+            base.Font = new Font("Arial", 10f);
+            HideSelection = false;
+            AcceptsTab = true;
+        }
+
+        [Browsable(false), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
+        public Selection Selection { get { return _selection; } }
+    }
+
+    public class TextControl : TextControlBase
+    {
+        private readonly TableCollection _tables;
+        private readonly TextFieldCollection _fields;
+        private readonly ApplicationFieldCollection _appFields;
+        private readonly ImageCollection _images;
+        private readonly TextFrameCollection _frames;
+        private readonly HeaderFooterCollection _headers;
+        private readonly SectionCollection _sections;
+        private readonly InputPosition _input;
+        private int _zoom = 100;
+        private EditMode _editMode = EditMode.Edit;
+        private TextField _lastField;
+
+        public TextControl()
+        {
+            _tables = new TableCollection(Doc);
+            _fields = new TextFieldCollection(Doc);
+            _appFields = new ApplicationFieldCollection(Doc);
+            _images = new ImageCollection(Doc);
+            _frames = new TextFrameCollection(Doc);
+            _headers = new HeaderFooterCollection(this);
+            _sections = new SectionCollection(Doc);
+            _input = new InputPosition(this);
+            AutoControlSize = new AutoSize();
+            InsertionMode = InsertionMode.Insert;
+            ViewMode = ViewMode.PageView;
+        }
+
+        // ---- plain settings -------------------------------------------------------------
+        public new BorderStyle BorderStyle
+        {
+            get { return _border; }
+            set
+            {
+                _border = value;
+                base.BorderStyle = value == BorderStyle.None ? System.Windows.Forms.BorderStyle.None
+                    : value == BorderStyle.Fixed3D ? System.Windows.Forms.BorderStyle.Fixed3D : System.Windows.Forms.BorderStyle.FixedSingle;
+            }
+        }
+        private BorderStyle _border = BorderStyle.FixedSingle;
+
+        public new System.Windows.Forms.ScrollBars ScrollBars
+        {
+            get { return _scroll; }
+            set
+            {
+                _scroll = value;
+                try { base.ScrollBars = (RichTextBoxScrollBars)(int)value; } catch { }
+            }
+        }
+        private System.Windows.Forms.ScrollBars _scroll = System.Windows.Forms.ScrollBars.Both;
+
+        public ButtonBar ButtonBar { get; set; }
+        public RulerBar RulerBar { get; set; }
+        public RulerBar VerticalRulerBar { get; set; }
+        public StatusBar StatusBar { get; set; }
+        public BackgroundStyle BackgroundStyle { get; set; }
+        public bool ControlChars { get; set; }
+        public Color TextBackColor { get; set; }
+        public ViewMode ViewMode { get; set; }
+        public InsertionMode InsertionMode { get; set; }
+        public AutoSize AutoControlSize { get; private set; }
+        public bool IsFormatted { get; set; }
+        public bool FormattingPrinter { get; set; }
+        public string PrintDocumentName { get; set; }
+
+        public EditMode EditMode
+        {
+            get { return _editMode; }
+            set { _editMode = value; base.ReadOnly = value != EditMode.Edit; }
+        }
+
+        /// <summary>Zoom in percent.</summary>
+        public new int ZoomFactor
+        {
+            get { return _zoom; }
+            set
+            {
+                if (value < 10) value = 10;
+                if (value > 400) value = 400;
+                _zoom = value;
+                try { base.ZoomFactor = value / 100f; } catch { }
+                OnZoomed(EventArgs.Empty);
+            }
+        }
+
+        /// <summary>Page size of the (single) section, in 1/100 inch.</summary>
+        public PageSize PageSize
+        {
+            get { return Doc.Format.PageSize; }
+            set { if (value != null) { Doc.Format.PageSize = value; OnPageFormatChanged(EventArgs.Empty); } }
+        }
+
+        /// <summary>Page margins of the (single) section, in 1/100 inch.</summary>
+        public PageMargins PageMargins
+        {
+            get { return Doc.Format.PageMargins; }
+            set { if (value != null) { Doc.Format.PageMargins = value; OnPageFormatChanged(EventArgs.Empty); } }
+        }
+
+        public Point ScrollLocation
+        {
+            get { return _scrollLocation; }
+            set { _scrollLocation = value; }
+        }
+        private Point _scrollLocation = Point.Empty;
+
+        // ---- collections ---------------------------------------------------------------
+        public TableCollection Tables { get { return _tables; } }
+        public TextFieldCollection TextFields { get { return _fields; } }
+        public ApplicationFieldCollection ApplicationFields { get { return _appFields; } }
+        public ImageCollection Images { get { return _images; } }
+        public TextFrameCollection TextFrames { get { return _frames; } }
+        public HeaderFooterCollection HeadersAndFooters { get { return _headers; } }
+        public SectionCollection Sections { get { return _sections; } }
+        public InputPosition InputPosition { get { return _input; } }
+
+        /// <summary>Number of pages as laid out for printing.</summary>
+        public int Pages
+        {
+            get
+            {
+                try { return TxLayout.Build(this).Pages.Count; } catch { return 1; }
+            }
+        }
+
+        public override string Text
+        {
+            get { return base.Text; }
+            set
+            {
+                Doc.SetPlainText(value);
+            }
+        }
+
+        // ---- editing -------------------------------------------------------------------
+        public new void Clear()
+        {
+            Doc.SetPlainText("");
+        }
+
+        /// <summary>Empties the document and sets the page format back to its defaults.</summary>
+        public void ResetContents()
+        {
+            Doc.SetPlainText("");
+            _headers.ClearAll();
+            Doc.Format.PageSize = new PageSize();
+            Doc.Format.PageMargins = new PageMargins();
+        }
+
+        public new void SelectAll() { base.SelectAll(); }
+
+        public bool Find()
+        {
+            return TxDialogs.FindReplace(this, false);
+        }
+
+        public bool Replace()
+        {
+            return TxDialogs.FindReplace(this, true);
+        }
+
+        public DialogResult FontDialog() { return TxDialogs.Font(this); }
+        public DialogResult ParagraphFormatDialog() { return TxDialogs.Paragraph(this); }
+        public DialogResult ListFormatDialog() { return TxDialogs.List(this); }
+        public DialogResult TabDialog() { return DialogResult.Cancel; }
+        public DialogResult TableFormatDialog() { return DialogResult.Cancel; }
+        public DialogResult ImageAttributesDialog() { return DialogResult.Cancel; }
+        public DialogResult TextFrameAttributesDialog() { return DialogResult.Cancel; }
+        public DialogResult SectionFormatDialog() { return TxDialogs.PageSetup(this); }
+        public DialogResult SectionFormatDialog(int page) { return TxDialogs.PageSetup(this); }
+        public DialogResult PageSetupDialog() { return TxDialogs.PageSetup(this); }
+
+        // ---- load / save ---------------------------------------------------------------
+        public void Load(string fileNameOrData, StreamType streamType) { TxIO.LoadFileOrData(Doc, fileNameOrData, streamType, null); }
+        public void Load(string fileNameOrData, StreamType streamType, LoadSettings settings) { TxIO.LoadFileOrData(Doc, fileNameOrData, streamType, settings); }
+        public void Load(byte[] data, StreamType streamType) { TxIO.LoadBytes(Doc, data, TxIO.ToBinary(streamType), null, false); }
+        public void Load(byte[] data, StreamType streamType, LoadSettings settings) { TxIO.LoadBytes(Doc, data, TxIO.ToBinary(streamType), settings, false); }
+        public void Load(byte[] data, BinaryStreamType streamType) { TxIO.LoadBytes(Doc, data, streamType, null, false); }
+        public void Load(byte[] data, BinaryStreamType streamType, LoadSettings settings) { TxIO.LoadBytes(Doc, data, streamType, settings, false); }
+        public void Load(object data, BinaryStreamType streamType) { TxIO.LoadObject(Doc, data, streamType, null, false); }
+        public void Load(object data, BinaryStreamType streamType, LoadSettings settings) { TxIO.LoadObject(Doc, data, streamType, settings, false); }
+        public void Load(string data, StringStreamType streamType) { TxIO.LoadString(Doc, data, streamType, null, false); }
+        public void Load(string data, StringStreamType streamType, LoadSettings settings) { TxIO.LoadString(Doc, data, streamType, settings, false); }
+        public void Load(System.IO.Stream stream, StreamType streamType) { TxIO.LoadBytes(Doc, TxIO.ReadAll(stream), TxIO.ToBinary(streamType), null, false); }
+
+        public void Save(string fileName, StreamType streamType) { TxIO.SaveFile(Doc, fileName, streamType, null); }
+        public void Save(string fileName, StreamType streamType, SaveSettings settings) { TxIO.SaveFile(Doc, fileName, streamType, settings); }
+        public void Save(out byte[] data, BinaryStreamType streamType) { data = TxIO.SaveBytes(Doc, streamType, null, false); }
+        public void Save(out byte[] data, BinaryStreamType streamType, SaveSettings settings) { data = TxIO.SaveBytes(Doc, streamType, settings, false); }
+        public void Save(out string data, StringStreamType streamType) { data = TxIO.SaveString(Doc, streamType, null, false); }
+        public void Save(out string data, StringStreamType streamType, SaveSettings settings) { data = TxIO.SaveString(Doc, streamType, settings, false); }
+        public void Save(System.IO.Stream stream, StreamType streamType) { var b = TxIO.SaveBytes(Doc, TxIO.ToBinary(streamType), null, false); stream.Write(b, 0, b.Length); }
+
+        // ---- print ---------------------------------------------------------------------
+        /// <summary>Prints on the default printer under the given document name.</summary>
+        public void Print(string docName)
+        {
+            using (var pd = new PrintDocument())
+            {
+                pd.DocumentName = docName ?? "";
+                Print(pd);
+            }
+        }
+
+        /// <summary>Prints through the given PrintDocument (its printer, copies and page range).</summary>
+        public void Print(PrintDocument printDocument)
+        {
+            TxPrint.Print(this, printDocument);
+        }
+
+        /// <summary>Draws one page (1-based) into a PrintPage event.</summary>
+        public void Print(int page, PrintPageEventArgs e)
+        {
+            TxPrint.PrintPage(this, page, e);
+        }
+
+        public void PrintPreview(PrintDocument printDocument)
+        {
+            TxPrint.Preview(this, printDocument);
+        }
+
+        // ---- events --------------------------------------------------------------------
+        public event EventHandler Changed;
+        public event TableEventHandler TableCreated;
+        public event TableEventHandler TableDeleted;
+        public event TableEventHandler TableFormatChanged;
+        public event TextFrameEventHandler TextFrameDoubleClicked;
+        public event TextFrameEventHandler TextFrameClicked;
+        public event HeaderFooterEventHandler HeaderFooterActivated;
+        public event HeaderFooterEventHandler HeaderFooterDeactivated;
+        public event ImageEventHandler ImageRightClicked;
+        public event ImageEventHandler ImageDoubleClicked;
+        public event ImageEventHandler ImageClicked;
+        public event EventHandler PageFormatChanged;
+        public event HypertextLinkEventHandler HypertextLinkClicked;
+        public event EventHandler PageChanged;
+        public event EventHandler SectionChanged;
+        public event EventHandler InputPositionChanged;
+        public event TextFieldEventHandler TextFieldLeft;
+        public event TextFieldEventHandler TextFieldEntered;
+        public event TextFieldEventHandler TextFieldClicked;
+        public event TextFieldEventHandler TextFieldDoubleClicked;
+        public event TextFieldEventHandler TextFieldCreated;
+        public event TextFieldEventHandler TextFieldDeleted;
+        public event EventHandler Zoomed;
+
+        internal void RaiseTableCreated(Table t) { var h = TableCreated; if (h != null) h(this, new TableEventArgs(t)); }
+        internal void RaiseTableDeleted(Table t) { var h = TableDeleted; if (h != null) h(this, new TableEventArgs(t)); }
+        internal void RaiseTableFormatChanged(Table t) { var h = TableFormatChanged; if (h != null) h(this, new TableEventArgs(t)); }
+        internal void RaiseTextFieldCreated(TextField f) { var h = TextFieldCreated; if (h != null) h(this, new TextFieldEventArgs(f)); }
+        internal void RaiseTextFieldDeleted(TextField f) { var h = TextFieldDeleted; if (h != null) h(this, new TextFieldEventArgs(f)); }
+        internal void RaiseHeaderFooterActivated(HeaderFooter hf) { var h = HeaderFooterActivated; if (h != null) h(this, new HeaderFooterEventArgs(hf)); }
+        internal void RaiseHeaderFooterDeactivated(HeaderFooter hf) { var h = HeaderFooterDeactivated; if (h != null) h(this, new HeaderFooterEventArgs(hf)); }
+        internal void RaiseTextFrameDoubleClicked(TextFrame f) { var h = TextFrameDoubleClicked; if (h != null) h(this, new TextFrameEventArgs(f)); }
+        internal void RaiseImageDoubleClicked(Image i) { var h = ImageDoubleClicked; if (h != null) h(this, new ImageEventArgs(i)); }
+        internal void RaiseImageRightClicked(Image i) { var h = ImageRightClicked; if (h != null) h(this, new ImageEventArgs(i)); }
+        internal void RaiseHypertextLinkClicked(HypertextLink l) { var h = HypertextLinkClicked; if (h != null) h(this, new HypertextLinkEventArgs(l)); }
+
+        protected virtual void OnZoomed(EventArgs e) { var h = Zoomed; if (h != null) h(this, e); }
+        protected internal virtual void OnPageFormatChanged(EventArgs e) { var h = PageFormatChanged; if (h != null) h(this, e); }
+
+        protected override void OnTextChanged(EventArgs e)
+        {
+            base.OnTextChanged(e);
+            var h = Changed;
+            if (h != null) h(this, e);
+        }
+
+        protected override void OnSelectionChanged(EventArgs e)
+        {
+            base.OnSelectionChanged(e);
+            if (Doc.Suppress > 0) return;
+            var ip = InputPositionChanged;
+            if (ip != null) ip(this, e);
+            var f = Doc.FieldAt(SelectionStart);
+            if (f != _lastField)
+            {
+                var old = _lastField;
+                _lastField = f;
+                if (old != null) { var h = TextFieldLeft; if (h != null) h(this, new TextFieldEventArgs(old)); }
+                if (f != null) { var h = TextFieldEntered; if (h != null) h(this, new TextFieldEventArgs(f)); }
+            }
+        }
+
+        protected override void OnMouseClick(MouseEventArgs e)
+        {
+            base.OnMouseClick(e);
+            var f = Doc.FieldAt(SelectionStart);
+            if (f != null) { var h = TextFieldClicked; if (h != null) h(this, new TextFieldEventArgs(f)); }
+        }
+
+        protected override void OnMouseDoubleClick(MouseEventArgs e)
+        {
+            base.OnMouseDoubleClick(e);
+            var f = Doc.FieldAt(SelectionStart);
+            if (f != null) { var h = TextFieldDoubleClicked; if (h != null) h(this, new TextFieldEventArgs(f)); }
+        }
+
+        protected override void OnLinkClicked(LinkClickedEventArgs e)
+        {
+            base.OnLinkClicked(e);
+            RaiseHypertextLinkClicked(new HypertextLink(e.LinkText, e.LinkText));
+        }
+
+        protected override void OnKeyPress(KeyPressEventArgs e)
+        {
+            if (InsertionMode == InsertionMode.Overwrite && !ReadOnly && !char.IsControl(e.KeyChar) && SelectionLength == 0 && SelectionStart < TextLength)
+            {
+                string t = Doc.Sub(SelectionStart, 1);
+                if (t != "\n") SelectionLength = 1;
+            }
+            base.OnKeyPress(e);
+        }
+    }
+
+    /// <summary>Where the caret is.</summary>
+    public class InputPosition
+    {
+        private readonly TextControl _tx;
+        internal InputPosition(TextControl tx) { _tx = tx; }
+        /// <summary>0-based character position of the caret.</summary>
+        public int TextPosition { get { return _tx.SelectionStart; } }
+        public int Page
+        {
+            get
+            {
+                try { return TxLayout.Build(_tx).PageOf(_tx.SelectionStart); } catch { return 1; }
+            }
+        }
+        public int Line { get { return _tx.GetLineFromCharIndex(_tx.SelectionStart) + 1; } }
+        public int Column { get { return _tx.SelectionStart - _tx.Doc.ParagraphStart(_tx.SelectionStart); } }
+        public int Section { get { return 1; } }
+        /// <summary>Caret location in twips.</summary>
+        public Point Location
+        {
+            get
+            {
+                Point p = _tx.GetPositionFromCharIndex(_tx.SelectionStart);
+                return new Point(p.X * 15, p.Y * 15);
+            }
+        }
+    }
+
+    /// <summary>Load options; after a load it tells the file, format and page format read.</summary>
+    public class LoadSettings
+    {
+        public bool LoadImages { get; set; }
+        public bool LoadHypertextLinks { get; set; }
+        public string ImageSearchPath { get; set; }
+        public string LoadedFile { get; internal set; }
+        public StreamType LoadedStreamType { get; internal set; }
+        public PageMargins PageMargins { get; internal set; }
+        public PageSize PageSize { get; internal set; }
+        public string DocumentTitle { get; internal set; }
+        public LoadSettings() { LoadImages = true; LoadedFile = ""; }
+    }
+
+    /// <summary>Save options; after a save it tells the file written.</summary>
+    public class SaveSettings
+    {
+        public CssSaveMode CssSaveMode { get; set; }
+        public string CssFileName { get; set; }
+        public string SavedFile { get; internal set; }
+        public PageMargins PageMargins { get; set; }
+        public PageSize PageSize { get; set; }
+        public string DocumentTitle { get; set; }
+        public string Author { get; set; }
+        public SaveSettings() { SavedFile = ""; }
+    }
+}
