@@ -234,7 +234,7 @@ Partial Public Class Adressen
                 For Each band As UltraGridBand In .Bands
                     If band.Key = "KL" Then
                         For Each col As UltraGridColumn In band.Columns
-                            Dim colP = contactListColumns.item(col.Key)
+                            Dim colP = contactListColumns(col.Key)
                             ' Columns that are both unavailable and hidden by default stay hidden
                             ' even when a saved layout would show them.
                             If colP.unAvailable And colP.defaultHide Then

@@ -566,5 +566,16 @@ Partial Public Class Druck
     End Sub
 #End Region
 
+    ''' <summary>
+    ''' Rollt das Textfenster so, dass die Einfügemarke sichtbar ist (vor dem Öffnen einer Auswahl an
+    ''' der Einfügemarke).
+    ''' </summary>
+    Private Sub ScrollIntoView(ByVal T As TXTextControl.TextControl)
+        Try
+            T.ScrollToCaret()
+        Catch ex As Exception
+            sdsMessage(ex.Message)
+        End Try
+    End Sub
 
 End Class

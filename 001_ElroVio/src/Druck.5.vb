@@ -62,7 +62,7 @@ Partial Public Class Druck
             ElseIf e.Tool.Key = "Neu" Then
                 modDruck.TextDocumentNew()
             ElseIf e.Tool.Key = "addTBL" Then
-                Dim wizTbl As New dlgWizzard(priveVio.dlgWizzard.typFrmDialog.Tabelle)
+                Dim wizTbl As New dlgWizzard(dlgWizzard.typFrmDialog.Tabelle)
 
                 With wizTbl
                     If .ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
@@ -78,7 +78,7 @@ Partial Public Class Druck
 
                 'Textfeld/Marke
             ElseIf e.Tool.Key = "PLH" Then
-                Dim wizDlg As New dlgWizzard(priveVio.dlgWizzard.typFrmDialog.TextField)
+                Dim wizDlg As New dlgWizzard(dlgWizzard.typFrmDialog.TextField)
                 wizDlg.obj = Me
                 wizDlg.ShowDialog(Me)
                 wizDlg.strName.Focus()

@@ -51,6 +51,37 @@ Module Elmelia
             Return False
         End Try
     End Function
+    ''' <summary>
+    ''' überprüft, ob der Beleg Gothaer-Artikel hat (Preisliste extern, Signatur Gothaer)
+    ''' </summary>
+    Public Function BelegHatGohaerArtikel(ByVal viewArtikel As DataView) As Boolean
+        Try
+            viewArtikel.RowFilter = "plTyp=2 and plID=2"
+            Return viewArtikel.Count > 0
+        Catch ex As Exception
+            Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Prüfen: Gothaer-Artikel")
+            Return False
+        End Try
+    End Function
+    ''' <summary>
+    ''' überprüft, ob der Beleg die Gothaer-Fahrtkosten schon enthält (aData = Gothaer_Fahrtkosten,
+    ''' wie addGothaerFahrtkosten sie schreibt)
+    ''' </summary>
+    Public Function BelegHatGohaerFahrtkosten(ByVal viewArtikel As DataView) As Boolean
+        Try
+            viewArtikel.RowFilter = "plTyp=2 and plID=2 and aTyp<>1"
+            For i As Integer = 0 To viewArtikel.Count - 1
+                If Not viewArtikel.Item(i).Row.IsNull("aData") Then
+                    Dim typAAA As typElmeliaArtikel = Fkts.BinaryByteToInteger(viewArtikel.Item(i)("aData"))
+                    If typAAA = typElmeliaArtikel.Gothaer_Fahrtkosten Then Return True
+                End If
+            Next
+            Return False
+        Catch ex As Exception
+            Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Prüfen: Gothaer-Artikel")
+            Return False
+        End Try
+    End Function
     Public Function Beleg_hatElmeliaKleinstBetragsZuschlag(ByVal viewZuAb As DataView) As Boolean
         Try
             ' zData is compared as the text '2', not as a number.

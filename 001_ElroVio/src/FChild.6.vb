@@ -121,7 +121,7 @@ Partial Public Class FChild
             If IsNumeric(keyB.Value) Then .rwBeleg("keyB") = keyB.Value Else .rwBeleg("keyB") = System.DBNull.Value
           End If
 
-          If setMWST Then
+          If MWST_hatBelegVorgabe Then
             .rwBeleg("setmwst") = MWST_BelegVorgabeSatz
           Else
             .rwBeleg("setmwst") = System.DBNull.Value

@@ -400,4 +400,26 @@ Partial Public Class FMDI
       sdsMessage(ex.Message)
     End Try
   End Sub
+
+  ''' <summary>
+  ''' Die Signatur der in ComboWGP gewählten Preisliste: bei einer externen Preisliste ihre WgpID
+  ''' (wie clsArtikelPosBase.PreislistenSignatur), sonst OhneSignatur.
+  ''' </summary>
+  Private ReadOnly Property PreislistenSignatur() As PreislistenVerzeichnis
+    Get
+      Try
+        If ComboWGP.SelectedRow Is Nothing Then Return PreislistenVerzeichnis.OhneSignatur
+        With ComboWGP.SelectedRow
+          If CInt(.Cells("tp").Value) = typPreisliste.Extern Then
+            Return CType(CInt(.Cells("WgpID").Value), PreislistenVerzeichnis)
+          End If
+        End With
+        Return PreislistenVerzeichnis.OhneSignatur
+      Catch ex As Exception
+        Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Preislistensignatur")
+        Return PreislistenVerzeichnis.OhneSignatur
+      End Try
+    End Get
+  End Property
+
 End Class

@@ -253,13 +253,13 @@ Partial Public Class MW
                     ElseIf col.Key = "RNR" Or col.Key = "RNRF" Then
                         ' Visibility of the internal number follows showRechnungsNrIntern, and the
                         ' year index below follows showFakturaYearIndex.
-                        col.Hidden = Not showRechnungsNrIntern
+                        col.Hidden = Not CFG.Globale.showRechnungsNrIntern
                         col.Header.Caption = "i-RNr."
                         col.Header.ToolTipText = "Interne Rechnungsnummer"
                         col.Width = 85
                         col.CellAppearance.TextHAlign = Infragistics.Win.HAlign.Right
                     ElseIf col.Key = "YNR" Or col.Key = "JNR" Then
-                        col.Hidden = Not showFakturaYearIndex
+                        col.Hidden = Not CFG.Globale.showFakturaYearIndex
                         col.Header.Caption = "JNR"
                         col.Header.ToolTipText = "Jahreskennziffer"
                         col.Width = 85
@@ -338,12 +338,12 @@ Partial Public Class MW
 
                         ' RNR and YNR are swapped for their formatted columns only when the column
                         ' exists and its display setting is on.
-                        If .Columns.Exists("RNR") And showRechnungsNrIntern Then
+                        If .Columns.Exists("RNR") And CFG.Globale.showRechnungsNrIntern Then
                             .Columns("RNR").Hidden = True
                             .Columns("RNRF").Header.VisiblePosition = 1
                             StandardColFilterEndsWith(.Columns("RNRF"))
                         End If
-                        If .Columns.Exists("YNR") And showFakturaYearIndex Then
+                        If .Columns.Exists("YNR") And CFG.Globale.showFakturaYearIndex Then
                             .Columns("YNR").Hidden = True
                             .Columns("JNR").Header.VisiblePosition = 1
                             StandardColFilterEndsWith(.Columns("JNR"))
@@ -353,11 +353,11 @@ Partial Public Class MW
                         ' zero-filling format.
                         .Columns("FID").Format = fnrFID.ZeroFillingFormatString
                         StandardColFilterEndsWith(.Columns("FIDF"))
-                        If .Columns.Exists("RNR") And showRechnungsNrIntern Then
+                        If .Columns.Exists("RNR") And CFG.Globale.showRechnungsNrIntern Then
                             .Columns("RNR").Format = fnrFID.ZeroFillingFormatString
                             StandardColFilterEndsWith(.Columns("RNR"))
                         End If
-                        If .Columns.Exists("YNR") And showFakturaYearIndex Then
+                        If .Columns.Exists("YNR") And CFG.Globale.showFakturaYearIndex Then
                             .Columns("YNR").Format = fnrFID.ZeroFillingFormatString
                             StandardColFilterEndsWith(.Columns("YNR"))
                         End If

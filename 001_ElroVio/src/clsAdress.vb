@@ -76,9 +76,9 @@ Public Class clsAdress
         End Get
     End Property
 
-    Public ReadOnly Property DebitorNr() As String
+    Public ReadOnly Property DebitorNr() As Long
         Get
-            Return txt(rw, "Debitor")
+            Return CLng(num(rw, "Debitor"))
         End Get
     End Property
 
@@ -188,7 +188,14 @@ Public Class clsAdress
         End Get
     End Property
 
-    Public ReadOnly Property Anschrift(ByVal Typ As sdsDeclarations.typAnschrift) As String
+    Public ReadOnly Property Anschrift(Optional ByVal Typ As sdsDeclarations.typAnschrift = sdsDeclarations.typAnschrift.Brief) As String
+        Get
+            Return getAnschrift(Typ)
+        End Get
+    End Property
+
+    ''' <summary>clsA(typAnschrift): die Anschrift in der gewünschten Form</summary>
+    Default Public ReadOnly Property Item(ByVal Typ As sdsDeclarations.typAnschrift) As String
         Get
             Return getAnschrift(Typ)
         End Get

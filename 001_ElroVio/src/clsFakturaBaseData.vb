@@ -106,8 +106,8 @@ Public Class clsFakturaBaseData
     Public Function Adressen_initialInaktivData() As Boolean
         If Not DataSet1.Tables.Contains("KL") Then Adressen_loadKontaktData()
         If DataSet1.Tables("KL").ExtendedProperties.Contains("inaktiv") Then Return True
-        Dim ok As Boolean = MyBase.loadDaten("KL", AddressStrings.Adressen_InAktive, True)
-        MyBase.loadDaten("Verbindungen", AddressStrings.Phones_InAktive, True)
+        Dim ok As Boolean = MyBase.loadDaten("KL", ADDRESSES.AddressStrings.Adressen_InAktive, True)
+        MyBase.loadDaten("Verbindungen", ADDRESSES.AddressStrings.Phones_InAktive, True)
         DataSet1.Tables("KL").ExtendedProperties("inaktiv") = True
         addBezeichnung()
         Return ok

@@ -268,7 +268,7 @@ Public Class clsMeasure
     End Function
 #End Region
 #Region "Sub - Methods"
-    Public Sub fillTxtCell(ByVal txtCell As txt.TableCell)
+    Public Sub fillTxtCell(ByVal txtCell As TXTextControl.TableCell)
         Try
             If (IsDBNull(W) And IsDBNull(H)) Then
                 txtCell.Text = ""

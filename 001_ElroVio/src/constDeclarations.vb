@@ -147,6 +147,7 @@ Public Enum typElmeliaArtikel
     FahrtkostenZuschlag = 2
     KleinstBetragsZuschlag = 3
     StandardIsolierglas = 6
+    Gothaer_Fahrtkosten = 7
 End Enum
 
 Public Enum typGothaerArtikel

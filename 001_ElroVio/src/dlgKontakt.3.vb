@@ -21,6 +21,15 @@ Partial Public Class dlgKontakt
     End Sub
 
     ''' <summary>
+    ''' The dialog's contact (KLID) as the AdressCombination its callers take; no contact person.
+    ''' </summary>
+    Public ReadOnly Property IdData() As priveVio.sdsAdressen.AdressCombination
+        Get
+            Return New priveVio.sdsAdressen.AdressCombination With {.ID = KLID.ValueLong}
+        End Get
+    End Property
+
+    ''' <summary>
     ''' Loads the contact identified by KLID into the controls. KLID 0 means a new record, so fields
     ''' are cleared and filled with configured defaults. With getNext set, the category already
     ''' chosen is kept for the next entry.
@@ -389,5 +398,125 @@ Partial Public Class dlgKontakt
             sdsMessage(ex.Message)
         End Try
     End Sub
+
+#Region "Kontaktart, Details und Ansprechpartner"
+
+    ''' <summary>
+    ''' Tab index 0 is the company tab (as storeData reads it), so True means company.
+    ''' </summary>
+    Private Property IsCompany() As Boolean
+        Get
+            Try
+                Return UltraTabControl2.ActiveTab.Index = 0
+            Catch ex As Exception
+                sdsMessage(ex.Message, MsgBoxStyle.Exclamation, "Einstellung Kontaktart abfragen")
+                Return False
+            End Try
+        End Get
+        Set(ByVal value As Boolean)
+            Try
+                With UltraTabControl2
+                    If value Then
+                        .Tabs(0).Selected = True
+                    Else
+                        .Tabs(1).Selected = True
+                    End If
+                End With
+            Catch ex As Exception
+                sdsMessage(ex.Message)
+            End Try
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Binds the bank accounts and the contact persons (vzkontakt rows with RID = KLID) of the
+    ''' saved contact.
+    ''' </summary>
+    Private Sub loadDetails()
+        Try
+            GridBank.DataSource = cK.ViewBanken
+            Dim dvAP As New DataView(Stg.cdFaktura.DataSet1.Tables("vzkontakt"))
+            dvAP.RowFilter = "RID=" & KLID.ValueLong.ToString
+            GridAP.DataSource = dvAP
+            GridAP.Rows.ExpandAll(False)
+        Catch ex As Exception
+            sdsMessage(ex.Message, , "Kontaktdetails einlesen")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A new contact (KLID 0) has no phones, banks or contact persons yet: the hint labels
+    ''' ("der neue Datensatz muss zuerst gespeichert werden") take the place of the grids and tools.
+    ''' </summary>
+    Private Sub settingSaveLabels()
+        Try
+            Dim isNew As Boolean = (KLID.ValueLong = 0)
+            LabelSavePhone.Visible = isNew
+            LabelSaveBank.Visible = isNew
+            LabelSaveAP.Visible = isNew
+            GridPhone.Visible = Not isNew
+            GridBank.Visible = Not isNew
+            GridAP.Visible = Not isNew
+            GroupToolsPhone.Enabled = Not isNew
+            GroupToolsBank.Enabled = Not isNew
+            GroupToolsAP.Enabled = Not isNew
+        Catch ex As Exception
+            sdsMessage(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>The vzkontakt row of GridAP's active row (a phone row gives its parent).</summary>
+    Private Function activeAPRow() As UltraGridRow
+        Dim r As UltraGridRow = GridAP.ActiveRow
+        Do While Not IsNothing(r) AndAlso r.Band.Key <> "vzkontakt"
+            r = r.ParentRow
+        Loop
+        Return r
+    End Function
+
+    ''' <summary>
+    ''' KontaktDetails True: opens the contact person's own contact (KID) for editing; False: edits
+    ''' the assignment row in its edit template.
+    ''' </summary>
+    Private Sub editAP(ByVal KontaktDetails As Boolean)
+        Try
+            Dim r As UltraGridRow = activeAPRow()
+            If IsNothing(r) Then Exit Sub
+            If KontaktDetails Then
+                Dim dlg As New dlgKontakt(CLng(r.Cells("KID").Value), False, False)
+                dlg.ShowDialog(Me)
+                If dlg.HasChanged Then GridAP.Refresh()
+            Else
+                r.ShowEditTemplate()
+            End If
+        Catch ex As Exception
+            sdsMessage(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' KontaktLöschen False: removes only the assignment (vzkontakt row); True: deletes the
+    ''' contact person's contact completely (clsKontakt.löschen asks first, and removes the
+    ''' assignments too).
+    ''' </summary>
+    Private Sub deleteAP(ByVal KontaktLöschen As Boolean)
+        Try
+            Dim r As UltraGridRow = activeAPRow()
+            If IsNothing(r) Then Exit Sub
+            If KontaktLöschen Then
+                Dim ap As New clsKontakt(CLng(r.Cells("KID").Value))
+                If ap.löschen() Then loadDetails()
+            Else
+                If sdsMessage("Wollen Sie die Ansprechpartner-Zuordnung aufheben? Der Kontakt selbst bleibt erhalten.", MsgBoxStyle.OkCancel) = DialogResult.OK Then
+                    r.Delete(False)
+                    Stg.cdFaktura.speichernKontaktZuordnungen()
+                End If
+            End If
+        Catch ex As Exception
+            sdsMessage(ex.Message)
+        End Try
+    End Sub
+
+#End Region
 
 End Class

@@ -452,5 +452,21 @@ Partial Public Class dlgZVOP
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Das Zahlungsdatum (Veranlagungsdatum der Zahlung) liegt nicht vor dem Rechnungsdatum: ein
+    ''' früheres Datum wird auf das Rechnungsdatum gesetzt.
+    ''' </summary>
+    Private Sub checkVeranlagungsdatum()
+        Try
+            If IsNothing(clsRechnung) Then Exit Sub
+            If Not IsDate(Datum.Value) Then Exit Sub
+            Dim rDatum As Date = clsRechnung.BelegDatum
+            If rDatum <> Nothing AndAlso CDate(Datum.Value).Date < rDatum.Date Then
+                Datum.Value = rDatum.Date
+            End If
+        Catch ex As Exception
+            Stg.sdsMessage(ex.Message)
+        End Try
+    End Sub
 
 End Class

@@ -112,7 +112,7 @@ Partial Class frmArtikel
         Me.Bemerkung.ControlBoxVisible = True
         Me.Bemerkung.DefaultText = "Bemerkungen..."
         Me.Bemerkung.EditorToolTip = ""
-        Me.Bemerkung.HeaderStyle = ElroVio.sdsUltraTextEditor.headerStyles.normal
+        Me.Bemerkung.HeaderStyle = 0
         Me.Bemerkung.HeaderText = "Bemerkungen"
         Me.Bemerkung.Location = New System.Drawing.Point(5, 3)
         Me.Bemerkung.Name = "Bemerkung"

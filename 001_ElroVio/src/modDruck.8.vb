@@ -457,7 +457,7 @@ Partial Module modDruck
                 fillStandardPLH(.TextControl1)
 
                 'Set Contact Fields
-                textField = priveVio.PlatzhalterGetField(.TextControl1, "Anrede")
+                textField = TxT.PlatzhalterGetField(.TextControl1, "Anrede")
                 fldManager = New sdsFormularBaustein.clsFieldManager
                 ' This overload and the TemplateValue overload clear the contact fields. Only the
                 ' overload taking cKunde fills them.
@@ -527,7 +527,7 @@ Partial Module modDruck
                 fldManager = New sdsFormularBaustein.clsFieldManager
                 ' Contact fields are filled from cKunde after the standard placeholders.
                 fldManager.fillContactFileds(.TextControl1, cKunde)
-                textField = priveVio.PlatzhalterGetField(.TextControl1, "Anrede")
+                textField = TxT.PlatzhalterGetField(.TextControl1, "Anrede")
                 If Not IsNothing(textField) Then
                     .TextControl1.Selection.Start = textField.Start + textField.Text.Length + 1
                 End If
@@ -596,7 +596,7 @@ Partial Module modDruck
                 'Set Contact Fields
                 fldManager = New sdsFormularBaustein.clsFieldManager
                 fldManager.clearContactFileds(.TextControl1)
-                textField = priveVio.PlatzhalterGetField(.TextControl1, "Anrede")
+                textField = TxT.PlatzhalterGetField(.TextControl1, "Anrede")
                 If Not IsNothing(textField) Then
                     .TextControl1.Selection.Start = textField.Start + textField.Text.Length + 1
                 End If

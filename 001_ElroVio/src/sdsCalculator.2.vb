@@ -334,4 +334,115 @@ Partial Public Class sdsCalculator
         End Try
     End Sub
 
+#Region " Stil und Sichtbarkeit "
+
+    ''' <summary>
+    ''' Rechenmaschine: Eingabe mit Protokoll (Registerseite und Symbolleiste "master"); Taschenrechner:
+    ''' der klassische Rechner (Registerseite und Symbolleiste "classic"). Der Wert wird als Stil in
+    ''' sdsCalculatorConfiguration gespeichert.
+    ''' </summary>
+    Public Enum CalculatorStyles
+        Rechenmaschine = 0
+        Taschenrechner = 1
+    End Enum
+
+    Private _CalculatorStyle As CalculatorStyles = CalculatorStyles.Rechenmaschine
+    Private _CommandBarVisible As Boolean = True
+    Private _CloseButtonVisible As Boolean = True
+    Private _SaveButtonVisible As Boolean = True
+    Private _DruckProtokollVisible As Boolean = True
+
+    Public Property CalculatorStyle() As CalculatorStyles
+        Get
+            Return _CalculatorStyle
+        End Get
+        Set(ByVal value As CalculatorStyles)
+            _CalculatorStyle = value
+            setDesign()
+        End Set
+    End Property
+
+    ''' <summary>Die Symbolleiste des eingestellten Stils.</summary>
+    Public Property CommandBarVisible() As Boolean
+        Get
+            Return _CommandBarVisible
+        End Get
+        Set(ByVal value As Boolean)
+            _CommandBarVisible = value
+            setDesign()
+        End Set
+    End Property
+
+    ''' <summary>Die Schaltflächen "Schliessen" (beide Stile).</summary>
+    Public Property CloseButtonVisible() As Boolean
+        Get
+            Return _CloseButtonVisible
+        End Get
+        Set(ByVal value As Boolean)
+            _CloseButtonVisible = value
+            setDesign()
+        End Set
+    End Property
+
+    ''' <summary>Die Schaltflächen "OK", die den Wert übernehmen (beide Stile).</summary>
+    Public Property SaveButtonVisible() As Boolean
+        Get
+            Return _SaveButtonVisible
+        End Get
+        Set(ByVal value As Boolean)
+            _SaveButtonVisible = value
+            setDesign()
+        End Set
+    End Property
+
+    ''' <summary>Die Registerseite mit dem druckbaren Protokoll (Textfeld); sonst bleibt nur das Rasterprotokoll.</summary>
+    Public Property DruckProtokollVisible() As Boolean
+        Get
+            Return _DruckProtokollVisible
+        End Get
+        Set(ByVal value As Boolean)
+            _DruckProtokollVisible = value
+            setDesign()
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' Zeigt die Registerseite und die Symbolleiste des eingestellten Stils und setzt die Sichtbarkeit
+    ''' der Schaltflächen und des Druckprotokolls.
+    ''' </summary>
+    Public Sub setDesign()
+        Try
+            Dim isClassic As Boolean = (_CalculatorStyle = CalculatorStyles.Taschenrechner)
+            With UltraTabControl2
+                .SelectedTab = .Tabs(If(isClassic, "classic", "master"))
+            End With
+            With UltraToolbarsManager1
+                .Toolbars("master").Visible = _CommandBarVisible And Not isClassic
+                .Toolbars("classic").Visible = _CommandBarVisible And isClassic
+            End With
+            cmdClose.Visible = _CloseButtonVisible
+            cmdClassicClose.Visible = _CloseButtonVisible
+            cmdOK.Visible = _SaveButtonVisible
+            cmdClassicOK.Visible = _SaveButtonVisible
+            With UltraTabControl1
+                .Tabs(0).Visible = _DruckProtokollVisible
+                .SelectedTab = .Tabs(If(_DruckProtokollVisible, 0, 1))
+            End With
+        Catch ex As Exception
+            sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
+        End Try
+    End Sub
+
+    ''' <summary>Übernimmt den Startwert in die Eingabe und in den klassischen Rechner.</summary>
+    Public Sub setInitialValue(ByVal Wert As Double)
+        Try
+            Me.UltraNumericEditor1.Value = Wert
+            Me.UltraCalculator1.Value = Wert
+        Catch ex As Exception
+            sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
+        End Try
+    End Sub
+
+#End Region
+
 End Class

@@ -259,6 +259,24 @@ Partial Public Class sdsDateRangeEditor
     '///	Springt zu einem bestimmten Datum und lässt den Zeitraum dort enden.
     '///	</summary>
     '///	<param name="EndDate">Enddatum für neuen Zeitraum</param>
+    '///	<summary>
+    '///	Setzt den Zeitraum auf die aktuelle Spanne des eingestellten Typs (Monat, Quartal, Jahr ... bis heute) und zeigt ihn an.
+    '///	</summary>
+    Private Sub resetDateRange()
+        Try
+            If typZR = TypeDateRange.Quartal Then
+                ZRSpan = ZRSpan.getQuarterSpan(Today)
+            ElseIf typZR = TypeDateRange.Jahr Or typZR = TypeDateRange.rollJahr Then
+                ZRSpan = ZRSpan.getSpanFromDate(New Date(Today.Year, 12, 31), CInt(RangeValue))
+            ElseIf typZR <> TypeDateRange.byDatum Then
+                ZRSpan = ZRSpan.getSpanFromDate(Today, CInt(RangeValue))
+            End If
+            readDateRange()
+        Catch ex As Exception
+            sdsMessage(ex.Message)
+        End Try
+    End Sub
+
     Public Sub gotoDateRange(ByVal EndDate As Date)
         Try
             ' Years outside the year editor's limits are ignored silently. In range, the event is
@@ -547,6 +565,58 @@ Partial Public Class sdsDateRangeEditor
                 End Try
             End Get
         End Property
+
+        '///	<summary>
+        '///	Liefert die Spanne über Months Monate, die mit dem Monat von EndDate endet (vom Monatsersten bis zum Monatsletzten).
+        '///	</summary>
+        Public Function getSpanFromDate(ByVal EndDate As Date, ByVal Months As Integer) As sdsDateRange
+            Try
+                If Months < 1 Then Months = 1
+                Dim ersterBis As New Date(EndDate.Year, EndDate.Month, 1)
+                Return New sdsDateRange With {.DatumVon = ersterBis.AddMonths(1 - Months),
+                                              .DatumBis = ersterBis.AddMonths(1).AddDays(-1)}
+            Catch ex As Exception
+                sdsMessage(ex.Message)
+                Return Me
+            End Try
+        End Function
+
+        '///	<summary>
+        '///	Verschiebt die Spanne um Months Monate (negativ: zurück); Beginn und Ende bleiben auf Monatsanfang und Monatsende.
+        '///	</summary>
+        Public Function getNextSpan(ByVal Months As Integer) As sdsDateRange
+            Try
+                Dim von As New Date(DatumVon.Year, DatumVon.Month, 1)
+                Dim bis As New Date(DatumBis.Year, DatumBis.Month, 1)
+                Return New sdsDateRange With {.DatumVon = von.AddMonths(Months),
+                                              .DatumBis = bis.AddMonths(Months + 1).AddDays(-1)}
+            Catch ex As Exception
+                sdsMessage(ex.Message)
+                Return Me
+            End Try
+        End Function
+
+        '///	<summary>
+        '///	Liefert das Quartal Quartal (1 bis 4) des Jahres Jahr.
+        '///	</summary>
+        Public Function getQuarterSpan(ByVal Jahr As Integer, ByVal Quartal As Integer) As sdsDateRange
+            Try
+                If Quartal < 1 Then Quartal = 1
+                If Quartal > 4 Then Quartal = 4
+                Dim von As New Date(Jahr, (Quartal - 1) * 3 + 1, 1)
+                Return New sdsDateRange With {.DatumVon = von, .DatumBis = von.AddMonths(3).AddDays(-1)}
+            Catch ex As Exception
+                sdsMessage(ex.Message)
+                Return Me
+            End Try
+        End Function
+
+        '///	<summary>
+        '///	Liefert das Quartal, in dem Datum liegt.
+        '///	</summary>
+        Public Function getQuarterSpan(ByVal Datum As Date) As sdsDateRange
+            Return getQuarterSpan(Datum.Year, (Datum.Month - 1) \ 3 + 1)
+        End Function
     End Structure
 
 End Class

@@ -164,7 +164,7 @@ Partial Public Class sdsInvoiceGrid
                                 ' Reloads DataZE and DataMahn for the active invoice before the
                                 ' totals below are read from them.
                                 InfoInitializePayment() 'DataZE, DataMahn
-                                Dim dblMK As Double = DataMahn.OffeneMahnkosten
+                                Dim dblMK As Double = DataMahn.GesamtZinsPlusGebühr(0) - DataZE.GesamtZahlungMahnkosten
                                 Dim dblZE As Double = DataZE.GesamtZE(True)
                                 Dim dblZAB As Double = DataZE.GesamtAusbuchung
 
@@ -488,6 +488,58 @@ Partial Public Class sdsInvoiceGrid
     End Sub
 
 
+#End Region
+
+#Region "Projektfortschreibung (ARF)"
+    ''' <summary>
+    ''' Nach dem Storno der letzten Rechnung einer Fortschreibung: die vorige Rechnung (FID, an die
+    ''' PrepairStornoARF die Zahlungen gehängt hat) ist wieder die letzte, also nicht mehr gesperrt,
+    ''' und ihr Zahlungsstatus wird neu geprüft.
+    ''' </summary>
+    Private Sub RefreshStatusARF(ByVal FID As Object)
+        Try
+            If Not IsNumeric(FID) Then Exit Sub
+            modFaktura.executeParam("update R set mType=@p0 where FID=@p1 and mType=@p2", CInt(typeInvoiceMetaData.ProjektFortschreibung), CLng(FID), CInt(typeInvoiceMetaData.ProjektFortschreibungLocked))
+            Dim hinweis As String = modFaktura.checkStatusRechnung(FID)
+            refreshInvoiceRowARF(CLng(FID))
+            If hinweis <> "" Then Stg.sdsMessage(hinweis, MsgBoxStyle.Information)
+        Catch ex As Exception
+            Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Projektfortschreibung")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Die Verweise einer Fortschreibung: nur die aktuelle Rechnung (CurrentID) kann fortgeschrieben
+    ''' werden, die vorigen Rechnungen des Workflows sind gesperrt.
+    ''' </summary>
+    Private Sub RefreshReferencesARF(ByVal CurrentID As Long, ByVal WorkflowID As Long)
+        Try
+            If CurrentID <= 0 Or WorkflowID <= 0 Then Exit Sub
+            Dim vorige As DataTable = modFaktura.tableParam("R", "select FID from R where WorkflowID=@p0 and FID<@p1 and mType=@p2", WorkflowID, CurrentID, CInt(typeInvoiceMetaData.ProjektFortschreibung))
+            modFaktura.executeParam("update R set mType=@p0 where WorkflowID=@p1 and FID<@p2 and mType=@p3", CInt(typeInvoiceMetaData.ProjektFortschreibungLocked), WorkflowID, CurrentID, CInt(typeInvoiceMetaData.ProjektFortschreibung))
+            For Each r As DataRow In vorige.Rows
+                refreshInvoiceRowARF(CLng(r("FID")))
+            Next
+        Catch ex As Exception
+            Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Projektfortschreibung")
+        End Try
+    End Sub
+
+    ''' <summary>Übernimmt mType und Status einer Rechnung aus der Datenbank in die geladene Zeile von Stg.cdFaktura.</summary>
+    Private Sub refreshInvoiceRowARF(ByVal FID As Long)
+        Try
+            If IsNothing(Stg.cdFaktura) OrElse Not Stg.cdFaktura.DataSet1.Tables.Contains("R") Then Exit Sub
+            Dim t As DataTable = modFaktura.tableParam("R", "select mType, Status from R where FID=@p0", FID)
+            If t.Rows.Count = 0 Then Exit Sub
+            For Each rw As DataRow In Stg.cdFaktura.DataSet1.Tables("R").Select("FID=" & FID.ToString)
+                rw("mType") = t.Rows(0)("mType")
+                rw("Status") = t.Rows(0)("Status")
+                rw.AcceptChanges()
+            Next
+        Catch ex As Exception
+            Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Projektfortschreibung")
+        End Try
+    End Sub
 #End Region
 
 End Class

@@ -313,7 +313,7 @@ namespace Infragistics.Win.UltraWinGrid.ExcelExport
                     object v = row.GetCellValue(col);
                     object outV = v;
                     if (v is DBNull) outV = null;
-                    else if (col.ValueList != null) outV = row.Cells[col].Text;
+                    else if (col.ValueListResolved != null) outV = row.Cells[col].Text;
                     else if (v is byte[]) outV = null;
                     else if (v != null && !(v is string) && !(v is DateTime) && !(v is bool) && !IsNumber(v)) outV = row.Cells[col].Text;
                     int ci = c0 + level + i;

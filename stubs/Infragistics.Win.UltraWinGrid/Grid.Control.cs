@@ -463,9 +463,10 @@ namespace Infragistics.Win.UltraWinGrid
         internal static string FormatCellText(UltraGridColumn col, object v)
         {
             if (v == null || v is DBNull) return col.NullText ?? "";
-            if (col.ValueList != null)
+            var vl = col.ValueListResolved;
+            if (vl != null)
             {
-                var t = ValueListText(col.ValueList, v);
+                var t = ValueListText(vl, v);
                 if (t != null) return t;
             }
             if (!string.IsNullOrEmpty(col.Format) && v is IFormattable f)
@@ -489,6 +490,18 @@ namespace Infragistics.Win.UltraWinGrid
             }
             catch { }
             return null;
+        }
+
+        internal static List<string> ValueListTexts(object valueList)
+        {
+            var list = new List<string>();
+            try
+            {
+                if (valueList is ValueList vl) foreach (var it in vl.ValueListItems) list.Add(it.DisplayText ?? "");
+                else if (valueList is UltraDropDownBase dd) foreach (var r in dd.Rows.Rows) list.Add(dd.DisplayTextOf(r));
+            }
+            catch { }
+            return list;
         }
 
         internal static object ValueListValue(object valueList, string text, out bool found)
@@ -582,9 +595,9 @@ namespace Infragistics.Win.UltraWinGrid
         internal void SetCellText(UltraGridCell cell, string text)
         {
             var col = cell.Column;
-            if (col.ValueList != null)
+            if (col.ValueListResolved != null)
             {
-                var v = ValueListValue(col.ValueList, text, out bool found);
+                var v = ValueListValue(col.ValueListResolved, text, out bool found);
                 if (found) { SetCellValue(cell, v, false); return; }
             }
             SetCellValue(cell, text, false);
@@ -787,7 +800,7 @@ namespace Infragistics.Win.UltraWinGrid
         internal void FilterChanged(UltraGridBand band, UltraGridColumn column, bool raise)
         {
             RequestViewRefresh();
-            RaiseAfterRowFilterChanged(band, column);
+            if (raise) RaiseAfterRowFilterChanged(band, column);
         }
 
         internal void RowsLayoutChanged() { RequestViewRefresh(); }

@@ -73,7 +73,14 @@ namespace Infragistics.Win.UltraWinGrid
     }
 
     [Flags]
-    public enum FilterOperandDropDownItems { Default = 0, None = 1, All = 2, Blanks = 4, NonBlanks = 8, Errors = 16, NonErrors = 32, Custom = 64, CellValues = 128 }
+    public enum FilterOperandDropDownItems
+    {
+        Default = 0, None = 1, All = 2, Blanks = 4, NonBlanks = 8, Errors = 16, NonErrors = 32, Custom = 64, CellValues = 128,
+        Equals = 256, NotEquals = 512, LessThan = 1024, LessThanOrEqualTo = 2048, GreaterThan = 4096, GreaterThanOrEqualTo = 8192,
+        Like = 16384, Match = 32768, StartsWith = 65536, Contains = 131072, EndsWith = 262144
+    }
+    [Flags]
+    public enum SpecialRowSeparator { None = 0, FilterRow = 1, TemplateAddRow = 2, FixedRows = 4, SummaryRow = 8, EmptyRows = 16, Default = 32 }
     public enum FilterOperandStyle { Default = 0, None = 1, Edit = 2, Combo = 3, DropDownList = 4, FilterUIProvider = 5, UseColumnEditor = 6 }
     public enum FilterOperatorLocation { Default = 0, WithOperand = 1, AboveOperand = 2, Hidden = 3 }
     public enum FilterUIType { Default = 0, HeaderIcons = 1, FilterRow = 2 }
@@ -100,6 +107,7 @@ namespace Infragistics.Win.UltraWinGrid
     public enum UpdateMode { OnRowChange = 0, OnCellChange = 1, OnUpdate = 2, OnRowChangeOrLostFocus = 3, OnCellChangeOrLostFocus = 4 }
     public enum ViewStyle { SingleBand = 0, MultiBand = 1 }
     public enum ViewStyleBand { Vertical = 0, Horizontal = 1, OutlookGroupBy = 2 }
+    public enum SizingMode { Free = 0, Fixed = 1 }
     public enum ErrorType { Generic = 0, Data = 1, MaskValidation = 2, Printing = 3 }
     public enum DataErrorSource { Unknown = 0, CellUpdate = 1, RowUpdate = 2, RowAdd = 3, RowDelete = 4 }
     [Flags]

@@ -29,7 +29,7 @@ namespace Infragistics.Win.UltraWinGrid
             _override = new UltraGridOverride(this);
             _bands = new BandsCollection(this);
             GroupByBox = new GroupByBox();
-            ColScrollRegions = new ColScrollRegionsCollection();
+            ColScrollRegions = new ColScrollRegionsCollection(this);
             RowScrollRegions = new RowScrollRegionsCollection(this);
             ScrollBarLook = new GridScrollBarLook();
             Appearance = new Infragistics.Win.Appearance();
@@ -205,10 +205,22 @@ namespace Infragistics.Win.UltraWinGrid
         public string Prompt { get; set; }
     }
 
-    public class ColScrollRegion { public int Position { get; set; } public void Scroll(object action) { } }
+    public class ColScrollRegion
+    {
+        private readonly UltraGridLayout _layout;
+        internal ColScrollRegion(UltraGridLayout layout) { _layout = layout; }
+        public void ScrollRowIntoView(UltraGridRow row) { _layout.grid?.ScrollRowIntoView(row, false); }
+        public void ScrollCellIntoView(UltraGridCell cell) { if (cell != null) _layout.grid?.ScrollRowIntoView(cell.Row, false); }
+        public void ScrollColIntoView(UltraGridColumn column) { }
+        public int Position { get; set; }
+        public SizingMode SizingMode { get; set; }
+        public int Width { get; set; }
+        public void Scroll(object action) { }
+    }
     public class ColScrollRegionsCollection
     {
-        private readonly ColScrollRegion _first = new ColScrollRegion();
+        private readonly ColScrollRegion _first;
+        internal ColScrollRegionsCollection(UltraGridLayout layout) { _first = new ColScrollRegion(layout); }
         public ColScrollRegion this[int index] => _first;
         public int Count => 1;
     }
@@ -590,6 +602,7 @@ namespace Infragistics.Win.UltraWinGrid
 
         public bool Hidden { get => _hidden; set { _hidden = value; band.layout.Changed(); } }
         public int Width { get => _width; set { _width = value; band.layout.Changed(); } }
+        internal void WidthFromUser(int w) { _width = w; }
         public string Format { get => _format; set { _format = value; band.layout.Changed(); } }
         public object ValueList { get => _valueList; set { _valueList = value; band.layout.Changed(); } }
         public ColumnStyle Style { get => _style; set { _style = value; band.layout.Changed(); } }
@@ -658,6 +671,27 @@ namespace Infragistics.Win.UltraWinGrid
         public void ResetMaxWidth() { MaxWidth = 0; }
         public void PerformAutoResize() { band.layout.grid?.AutoResizeColumns(band); }
         public void PerformAutoResize(PerformAutoSizeType type) { PerformAutoResize(); }
+
+        // the list that translates cell values to display text: ValueList, or an editor component that has one
+        internal object ValueListResolved
+        {
+            get
+            {
+                if (_valueList != null) return _valueList;
+                var ec = EditorComponent;
+                if (ec is IValueList) return ec;
+                if (ec != null)
+                {
+                    try
+                    {
+                        var pi = ec.GetType().GetProperty("ValueList");
+                        if (pi != null && typeof(IValueList).IsAssignableFrom(pi.PropertyType)) return pi.GetValue(ec, null);
+                    }
+                    catch { }
+                }
+                return null;
+            }
+        }
 
         internal bool ReadOnly =>
             _cellActivation != Activation.AllowEdit ||
@@ -808,7 +842,8 @@ namespace Infragistics.Win.UltraWinGrid
             }
             return LogicalOperator != FilterLogicalOperator.Or || !any;
         }
-        internal void Changed() { Column.band.layout.grid?.FilterChanged(Column.band, Column, true); }
+        internal void Changed() { Column.band.layout.grid?.FilterChanged(Column.band, Column, false); }
+        internal void ChangedByUser() { Column.band.layout.grid?.FilterChanged(Column.band, Column, true); }
     }
 
     public class FilterConditionsCollection : IEnumerable<FilterCondition>, IEnumerable
@@ -828,7 +863,7 @@ namespace Infragistics.Win.UltraWinGrid
         public FilterCondition Add(FilterCondition condition) { _items.Add(condition); _filter.Changed(); return condition; }
         public void Clear() { if (_items.Count == 0) return; _items.Clear(); _filter.Changed(); }
         internal void ClearSilently() { _items.Clear(); }
-        internal void SetFromFilterRow(FilterCondition c) { _items.Clear(); if (c != null) _items.Add(c); _filter.Changed(); }
+        internal void SetFromFilterRow(FilterCondition c) { _items.Clear(); if (c != null) _items.Add(c); _filter.ChangedByUser(); }
         public IEnumerator<FilterCondition> GetEnumerator() => _items.ToList().GetEnumerator();
         IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
     }

@@ -286,6 +286,15 @@ namespace Infragistics.Win.UltraWinGrid
                 }
                 catch { return DBNull.Value; }
             }
+            if (!string.IsNullOrEmpty(col.Formula))
+            {
+                var fv = GridFormula.Evaluate(col, this);
+                if (fv is double && col.DataType != typeof(double) && col.DataType != typeof(string) && col.DataType != typeof(object))
+                {
+                    try { fv = UltraGridBase.ConvertTo(fv, col.DataType); } catch { }
+                }
+                return fv;
+            }
             if (unbound != null && unbound.TryGetValue(col, out var u)) return u;
             return col.DefaultCellValue ?? DBNull.Value;
         }

@@ -20,6 +20,43 @@ namespace Infragistics.Win.UltraWinGrid
         private Splitter _splitter;
 
         internal bool programmaticEdit;
+        private readonly Label _caption = new Label { Dock = DockStyle.Top, Height = 20, Visible = false, TextAlign = ContentAlignment.MiddleLeft, BackColor = SystemColors.ActiveCaption, ForeColor = SystemColors.ActiveCaptionText, Font = new Font(Control.DefaultFont, FontStyle.Bold) };
+
+        protected override void OnTextChanged(EventArgs e) { base.OnTextChanged(e); RequestViewRefresh(); }
+        private readonly Label _summaryFooter = new Label { Dock = DockStyle.Bottom, Height = 20, Visible = false, AutoEllipsis = true, TextAlign = ContentAlignment.MiddleRight, BorderStyle = BorderStyle.FixedSingle, Padding = new Padding(4, 0, 4, 0) };
+
+        // the summaries of band 0 (SummarySettings) over its filtered-in rows, in one footer line
+        private void RefreshSummaries()
+        {
+            var band = DisplayLayout.Bands.Count > 0 ? DisplayLayout.Bands[0] : null;
+            if (band == null || band.Summaries.Count == 0) { _summaryFooter.Visible = false; return; }
+            var rows = Rows.Rows.Where(r => !r.HiddenResolved).ToList();
+            var parts = new List<string>();
+            foreach (var sm in band.Summaries)
+            {
+                var col = sm.SourceColumn;
+                if (col == null) continue;
+                var vals = rows.Select(r => r.GetCellValue(col)).Where(v => v != null && !(v is DBNull)).ToList();
+                double Num(object o) { try { return Convert.ToDouble(o); } catch { return 0; } }
+                object result;
+                switch (sm.SummaryType)
+                {
+                    case SummaryType.Count: result = vals.Count; break;
+                    case SummaryType.Average: result = vals.Count == 0 ? 0 : vals.Average(Num); break;
+                    case SummaryType.Maximum: result = vals.Count == 0 ? 0 : vals.Max(Num); break;
+                    case SummaryType.Minimum: result = vals.Count == 0 ? 0 : vals.Min(Num); break;
+                    default: result = vals.Sum(Num); break;
+                }
+                string text;
+                var fmt = sm.DisplayFormat;
+                try { text = !string.IsNullOrEmpty(fmt) && fmt.Contains("{0") ? string.Format(fmt, result) : UltraGridBase.FormatCellText(col, result); }
+                catch { text = Convert.ToString(result); }
+                parts.Add(fmt != null && fmt.Contains("{0") ? text : col.Header.Caption + ": " + text);
+            }
+            _summaryFooter.Text = string.Join("    ", parts);
+            _summaryFooter.Visible = parts.Count > 0;
+        }
+
         private readonly Panel _filterPanel;
         private readonly List<TextBox> _filterBoxes = new List<TextBox>();
         private bool _fillingFilters;
@@ -30,6 +67,8 @@ namespace Infragistics.Win.UltraWinGrid
             _filterPanel = new Panel { Dock = DockStyle.Top, Height = 22, Visible = false };
             Controls.Add(_main);
             Controls.Add(_filterPanel);
+            Controls.Add(_summaryFooter);
+            Controls.Add(_caption);
             _main.ColumnWidthChanged += (s, e) => PlaceFilterBoxes();
             _main.ColumnDisplayIndexChanged += (s, e) => PlaceFilterBoxes();
             _main.Scroll += (s, e) => PlaceFilterBoxes();
@@ -200,8 +239,11 @@ namespace Infragistics.Win.UltraWinGrid
             suppressViewEvents++;
             try
             {
+                _caption.Text = Text;
+                _caption.Visible = !string.IsNullOrEmpty(Text) && DisplayLayout.CaptionVisible != DefaultableBoolean.False;
                 _main.Rebuild();
                 RefreshFilterRow();
+                RefreshSummaries();
                 var childBand = DetailBand();
                 if (childBand != null)
                 {
@@ -545,7 +587,7 @@ namespace Infragistics.Win.UltraWinGrid
                 var rc = _source();
                 Band = rc?.band;
                 var cols = Band != null ? Band.VisibleColumnsOrdered().ToList() : new List<UltraGridColumn>();
-                var sig = string.Join("|", cols.Select(c => c.Key + ":" + KindOf(c) + ":" + (c.ValueList != null ? c.ValueList.GetHashCode() : 0)));
+                var sig = string.Join("|", cols.Select(c => c.Key + ":" + KindOf(c) + ":" + (c.ValueListResolved != null ? c.ValueListResolved.GetHashCode() : 0)));
                 if (Band == null && rc == null) sig = "";
                 if (sig != _signature || cols.Count != ColumnCount)
                 {
@@ -565,25 +607,21 @@ namespace Infragistics.Win.UltraWinGrid
                     gc.HeaderText = c.Header.Caption;
                     gc.ToolTipText = c.Header.ToolTipText;
                     gc.ReadOnly = c.ReadOnly || c.Style == ColumnStyle.Button;
+                    if (gc is DataGridViewComboBoxColumn cbc)
+                    {
+                        var texts = ValueListTexts(c.ValueListResolved);
+                        if (!cbc.Items.Cast<object>().Select(o => o as string).SequenceEqual(texts))
+                        {
+                            cbc.Items.Clear();
+                            foreach (var t in texts.Distinct()) cbc.Items.Add(t);
+                        }
+                    }
                     gc.SortMode = DataGridViewColumnSortMode.Programmatic;
                     gc.HeaderCell.SortGlyphDirection = c.SortIndicator == SortIndicator.Ascending ? SortOrder.Ascending :
                         c.SortIndicator == SortIndicator.Descending ? SortOrder.Descending : SortOrder.None;
-                    if (layout.AutoFitStyle == AutoFitStyle.ResizeAllColumns)
-                    {
-                        gc.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill;
-                        gc.FillWeight = Math.Max(1, Math.Min(c.Width, 60000));
-                        if (c.MinWidth > 0) gc.MinimumWidth = Math.Max(2, c.MinWidth);
-                    }
-                    else if (layout.AutoFitStyle == AutoFitStyle.ExtendLastColumn && i == _cols.Count - 1)
-                    {
-                        gc.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill;
-                    }
-                    else
-                    {
-                        gc.AutoSizeMode = DataGridViewAutoSizeColumnMode.None;
-                        gc.Width = Math.Max(5, c.Width);
-                    }
+                    if (gc.AutoSizeMode != DataGridViewAutoSizeColumnMode.None) gc.AutoSizeMode = DataGridViewAutoSizeColumnMode.None;
                 }
+                FitColumns();
                 ColumnHeadersVisible = Band == null || Band.ColHeadersVisible;
                 var rso = _owner.DisplayLayout.Override.RowSelectors;
                 if (Band != null && Band.Override.RowSelectors != DefaultableBoolean.Default) rso = Band.Override.RowSelectors;
@@ -606,6 +644,66 @@ namespace Infragistics.Win.UltraWinGrid
                 Invalidate();
             }
 
+            private bool _fitting;
+
+            // AutoFitStyle: ResizeAllColumns shares the width out by the columns' widths; ExtendLastColumn
+            // gives the rest to the last column; None keeps the columns' own widths.
+            internal void FitColumns()
+            {
+                if (_fitting || _cols.Count != ColumnCount) return;
+                _fitting = true;
+                try
+                {
+                    var fit = _owner.DisplayLayout.AutoFitStyle;
+                    int avail = ClientSize.Width - (RowHeadersVisible ? RowHeadersWidth : 0) - 2;
+                    if (VerticalScrollBar.Visible) avail -= VerticalScrollBar.Width;
+                    if (fit == AutoFitStyle.ResizeAllColumns && avail > 20)
+                    {
+                        double total = _cols.Sum(c => (double)Math.Max(5, c.Width));
+                        int used = 0;
+                        for (int i = 0; i < _cols.Count; i++)
+                        {
+                            int w = i == _cols.Count - 1 ? avail - used : (int)(avail * Math.Max(5, _cols[i].Width) / total);
+                            if (_cols[i].MaxWidth > 0 && i < _cols.Count - 1) w = Math.Min(w, _cols[i].MaxWidth);
+                            if (_cols[i].MinWidth > 0) w = Math.Max(w, _cols[i].MinWidth);
+                            w = Math.Max(5, w);
+                            Columns[i].Width = w;
+                            used += w;
+                        }
+                    }
+                    else
+                    {
+                        for (int i = 0; i < _cols.Count; i++)
+                        {
+                            int w = Math.Max(5, _cols[i].Width);
+                            if (_cols[i].MaxWidth > 0) w = Math.Min(w, _cols[i].MaxWidth);
+                            if (_cols[i].MinWidth > 0) w = Math.Max(w, _cols[i].MinWidth);
+                            Columns[i].Width = w;
+                        }
+                        if (fit == AutoFitStyle.ExtendLastColumn && _cols.Count > 0)
+                        {
+                            int others = 0;
+                            for (int i = 0; i < _cols.Count - 1; i++) others += Columns[i].Width;
+                            var last = Columns.Cast<DataGridViewColumn>().OrderBy(c => c.DisplayIndex).Last();
+                            others = Columns.Cast<DataGridViewColumn>().Where(c => c != last).Sum(c => c.Width);
+                            if (avail - others > last.Width) last.Width = avail - others;
+                        }
+                    }
+                }
+                catch { }
+                finally { _fitting = false; }
+            }
+
+            protected override void OnSizeChanged(EventArgs e) { base.OnSizeChanged(e); FitColumns(); }
+
+            protected override void OnColumnWidthChanged(DataGridViewColumnEventArgs e)
+            {
+                base.OnColumnWidthChanged(e);
+                if (_fitting) return;
+                var c = ColumnAt(e.Column.Index);
+                if (c != null && _owner.DisplayLayout.AutoFitStyle == AutoFitStyle.None) c.WidthFromUser(e.Column.Width);
+            }
+
             private static string KindOf(UltraGridColumn c)
             {
                 if (c.Style == ColumnStyle.Button || c.Style == ColumnStyle.EditButton) return "button";
@@ -613,6 +711,8 @@ namespace Infragistics.Win.UltraWinGrid
                 if (c.Style == ColumnStyle.Image || c.Style == ColumnStyle.ImageWithShadow) return "image";
                 if (c.Style == ColumnStyle.Default && (c.DataType == typeof(bool) || c.DataType == typeof(bool?))) return "check";
                 if (c.Style == ColumnStyle.Default && (c.DataType == typeof(byte[]) || typeof(Image).IsAssignableFrom(c.DataType))) return "image";
+                var vl = c.ValueListResolved;
+                if ((vl is ValueList || vl is UltraDropDownBase) && !c.ReadOnly) return "combo";
                 return "text";
             }
 
@@ -624,6 +724,7 @@ namespace Infragistics.Win.UltraWinGrid
                     case "button": gc = new DataGridViewButtonColumn { UseColumnTextForButtonValue = false, FlatStyle = FlatStyle.Standard }; break;
                     case "check": gc = new DataGridViewCheckBoxColumn { ThreeState = c.Style == ColumnStyle.TriStateCheckBox }; break;
                     case "image": gc = new DataGridViewImageColumn { ImageLayout = DataGridViewImageCellLayout.Zoom, ValuesAreIcons = false }; break;
+                    case "combo": gc = new DataGridViewComboBoxColumn { DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing, FlatStyle = FlatStyle.Flat }; break;
                     default: gc = new DataGridViewTextBoxColumn(); break;
                 }
                 gc.Name = c.Key;
@@ -655,6 +756,13 @@ namespace Infragistics.Win.UltraWinGrid
                         else if (row.CellAppearance?.Image is Image ri) e.Value = ri;
                         else e.Value = null;
                         break;
+                    case "combo":
+                        {
+                            var text = FormatCellText(col, v);
+                            if (Columns[e.ColumnIndex] is DataGridViewComboBoxColumn cbc && !cbc.Items.Contains(text)) cbc.Items.Add(text);
+                            e.Value = text;
+                        }
+                        break;
                     default:
                         e.Value = FormatCellText(col, v);
                         break;
@@ -669,9 +777,9 @@ namespace Infragistics.Win.UltraWinGrid
                 if (row == null || col == null) return;
                 var cell = row.Cells[col];
                 object value = e.Value;
-                if (KindOf(col) == "text" && col.ValueList != null && value is string s)
+                if ((KindOf(col) == "text" || KindOf(col) == "combo") && col.ValueListResolved != null && value is string s)
                 {
-                    var lv = ValueListValue(col.ValueList, s, out bool found);
+                    var lv = ValueListValue(col.ValueListResolved, s, out bool found);
                     if (found) value = lv;
                 }
                 if (KindOf(col) == "check" && value is CheckState cs) value = cs == CheckState.Indeterminate ? (object)DBNull.Value : cs == CheckState.Checked;
@@ -801,7 +909,7 @@ namespace Infragistics.Win.UltraWinGrid
                 var row = RowAt(CurrentCell.RowIndex);
                 var col = ColumnAt(CurrentCell.ColumnIndex);
                 if (row == null || col == null) return;
-                if (KindOf(col) == "check") CommitEdit(DataGridViewDataErrorContexts.Commit);
+                if (KindOf(col) == "check" || KindOf(col) == "combo") CommitEdit(DataGridViewDataErrorContexts.Commit);
                 _owner.CellChange?.Invoke(_owner, new CellEventArgs(row.Cells[col]));
             }
 

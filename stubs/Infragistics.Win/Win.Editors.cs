@@ -264,6 +264,21 @@ namespace Infragistics.Win.UltraWinEditors
         /// <summary>Takes the typed text into the value (on leaving the editor).</summary>
         internal virtual void CommitText() { }
         public virtual void SelectAll() { if (TextBox != null) TextBox.SelectAll(); }
+        /// <summary>Runs a mask edit action (select all, copy, paste...) on the text part.</summary>
+        public bool PerformAction(Infragistics.Win.UltraWinMaskedEdit.MaskedEditAction action, bool shift, bool control)
+        {
+            var box = TextBox; if (box == null) return false;
+            switch (action)
+            {
+                case Infragistics.Win.UltraWinMaskedEdit.MaskedEditAction.SelectAll: SelectAll(); return true;
+                case Infragistics.Win.UltraWinMaskedEdit.MaskedEditAction.UnselectAll: box.SelectionLength = 0; return true;
+                case Infragistics.Win.UltraWinMaskedEdit.MaskedEditAction.Copy: box.Copy(); return true;
+                case Infragistics.Win.UltraWinMaskedEdit.MaskedEditAction.Cut: box.Cut(); return true;
+                case Infragistics.Win.UltraWinMaskedEdit.MaskedEditAction.Paste: box.Paste(); return true;
+                case Infragistics.Win.UltraWinMaskedEdit.MaskedEditAction.Undo: box.Undo(); return true;
+                default: return false;
+            }
+        }
         public void CloseEditorButtonDropDowns()
         {
             foreach (var b in ButtonsLeft) (b as DropDownEditorButton)?.CloseUp();
@@ -821,7 +836,7 @@ namespace Infragistics.Win.UltraWinEditors
     {
         private readonly ValueList list = new ValueList();
         private readonly List<RadioButton> radios = new List<RadioButton>();
-        private int checkedIndex = -1;
+        private int checkedIndex = -1, pendingIndex = -1;
         private bool syncing;
         public UltraOptionSet()
         {
@@ -848,6 +863,7 @@ namespace Infragistics.Win.UltraWinEditors
             get => checkedIndex;
             set
             {
+                if (value >= Items.Count && (Initializing || Items.Count == 0)) { pendingIndex = value; return; }
                 if (value < -1 || value >= Items.Count) value = -1;
                 if (value == checkedIndex) return;
                 checkedIndex = value;
@@ -889,6 +905,12 @@ namespace Infragistics.Win.UltraWinEditors
                 Controls.Add(r);
             }
             if (checkedIndex >= Items.Count) checkedIndex = -1;
+            if (pendingIndex >= 0 && pendingIndex < Items.Count)
+            {
+                checkedIndex = pendingIndex; pendingIndex = -1;
+                syncing = true;
+                try { for (int i = 0; i < radios.Count; i++) radios[i].Checked = i == checkedIndex; } finally { syncing = false; }
+            }
             ResumeLayout(false);
             LayoutItems();
         }

@@ -216,7 +216,8 @@ namespace TXTextControl
             get { return base.Text; }
             set
             {
-                Doc.SetPlainText(value);
+                if (Doc == null || Doc.Suppress > 0) base.Text = value;
+                else Doc.SetPlainText(value);
             }
         }
 
@@ -449,6 +450,7 @@ namespace TXTextControl
         public CssSaveMode CssSaveMode { get; set; }
         public string CssFileName { get; set; }
         public string SavedFile { get; internal set; }
+        public StreamType SavedStreamType { get; internal set; }
         public PageMargins PageMargins { get; set; }
         public PageSize PageSize { get; set; }
         public string DocumentTitle { get; set; }

@@ -204,7 +204,7 @@ namespace TXTextControl
                     data = SaveBytes(doc, ToBinary(type), ss, false); break;
             }
             File.WriteAllBytes(fileName, data);
-            if (ss != null) ss.SavedFile = fileName;
+            if (ss != null) { ss.SavedFile = fileName; ss.SavedStreamType = type; }
         }
 
         static string PlainText(TxDocument doc, bool sel)

@@ -26,7 +26,7 @@ Namespace priveVio
             Try
                 P = PresentationPanel
             Catch ex As Exception
-                priveVio.Stg.sdsMessage(ex.Message)
+                Stg.sdsMessage(ex.Message)
             End Try
         End Sub
 
@@ -66,7 +66,7 @@ Namespace priveVio
                     Next
                 End If
             Catch ex As Exception
-                priveVio.Stg.sdsMessage(ex.Message)
+                Stg.sdsMessage(ex.Message)
             End Try
         End Sub
 
@@ -90,7 +90,7 @@ Namespace priveVio
                 Loop
                 CA = Nothing
             Catch ex As Exception
-                priveVio.Stg.sdsMessage(ex.Message)
+                Stg.sdsMessage(ex.Message)
             End Try
         End Sub
 
@@ -109,7 +109,7 @@ Namespace priveVio
                 End If
                 Me.ActiveContact = sender
             Catch ex As Exception
-                priveVio.Stg.sdsMessage(ex.Message)
+                Stg.sdsMessage(ex.Message)
             End Try
         End Sub
         ''' <summary>
@@ -122,7 +122,7 @@ Namespace priveVio
                 ' The remove request of any profile acts on the active profile, not on the sender.
                 Me.RemoveFavorits()
             Catch ex As Exception
-                priveVio.Stg.sdsMessage(ex.Message)
+                Stg.sdsMessage(ex.Message)
             End Try
         End Sub
         ''' <summary>
@@ -132,11 +132,11 @@ Namespace priveVio
         Public Sub RemoveFavorits()
             Try
                 If IsNothing(Me.ActiveContact) Then
-                    priveVio.Stg.sdsMessage("Bitte aktivieren Sie die Favoritenzeile, die Sie entfernen möchten, indem Sie auf dem Namen klicken.")
+                    Stg.sdsMessage("Bitte aktivieren Sie die Favoritenzeile, die Sie entfernen möchten, indem Sie auf dem Namen klicken.")
                 Else
                     ' Only OK removes; Cancel leaves the profile and the active selection
                     ' unchanged.
-                    If priveVio.Stg.sdsMessage("Möchten Sie '" & Me.ActiveContact.cmdContact.Text & "' jetzt entfernen?", MsgBoxStyle.OkCancel) = System.Windows.Forms.DialogResult.OK Then
+                    If Stg.sdsMessage("Möchten Sie '" & Me.ActiveContact.cmdContact.Text & "' jetzt entfernen?", MsgBoxStyle.OkCancel) = System.Windows.Forms.DialogResult.OK Then
                         'Event verarbeiten
                         RaiseEvent RemoveContact(Me.ActiveContact.ContactID)
                         'Entfernen
@@ -151,7 +151,7 @@ Namespace priveVio
                     End If
                 End If
             Catch ex As Exception
-                priveVio.Stg.sdsMessage(ex.Message)
+                Stg.sdsMessage(ex.Message)
             End Try
         End Sub
 

@@ -55,11 +55,11 @@ Namespace priveVio.drabetroZahlungsverkehr
                     .Add("Bezeichnung")
                 End With
                 With ERG.Rows
-                    .Add(New Object() {PizCom.CompensationType.ZaEINGANG_ERLÖS, "Zahlungseingang: Erlös"})
-                    .Add(New Object() {PizCom.CompensationType.ZaEINGANG_MAHNUNG, "Zahlungseingang: Mahnkosten steuerfrei"})
-                    .Add(New Object() {PizCom.CompensationType.ZaAUSGANG_FORDERUNGSVERLUST, "Ausbuchen: Forderungsverlust"})
-                    .Add(New Object() {PizCom.CompensationType.ZaAUSGANG_ABZUG, "Ausbuchen: Abzug"})
-                    .Add(New Object() {PizCom.CompensationType.ZaAUSGANG_GUTSCHRIFT, "Ausbuchen: Gutschrift"})
+                    .Add(New Object() {sdsZahlungsverkehr.InvoiceCompensationType.Zahlungseingang, "Zahlungseingang: Erlös"})
+                    .Add(New Object() {sdsZahlungsverkehr.InvoiceCompensationType.Mahnkosten, "Zahlungseingang: Mahnkosten steuerfrei"})
+                    .Add(New Object() {sdsZahlungsverkehr.InvoiceCompensationType.Forderungsverlust, "Ausbuchen: Forderungsverlust"})
+                    .Add(New Object() {sdsZahlungsverkehr.InvoiceCompensationType.Abzug, "Ausbuchen: Abzug"})
+                    .Add(New Object() {sdsZahlungsverkehr.InvoiceCompensationType.Gutschrift, "Ausbuchen: Gutschrift"})
                 End With
                 Return ERG
 
@@ -82,11 +82,11 @@ Namespace priveVio.drabetroZahlungsverkehr
                         eVL = New ValueList
                         eVL.Key = VLKey
 
-                        eVL.ValueListItems.Add(PizCom.CompensationType.ZaEINGANG_ERLÖS, PaymentCaption)
-                        eVL.ValueListItems.Add(PizCom.CompensationType.ZaEINGANG_MAHNUNG, "Mahnkosten")
-                        eVL.ValueListItems.Add(PizCom.CompensationType.ZaAUSGANG_FORDERUNGSVERLUST, "Ausbuchung")
-                        eVL.ValueListItems.Add(PizCom.CompensationType.ZaAUSGANG_ABZUG, "Abzug")
-                        eVL.ValueListItems.Add(PizCom.CompensationType.ZaAUSGANG_GUTSCHRIFT, "Gutschrift")
+                        eVL.ValueListItems.Add(sdsZahlungsverkehr.InvoiceCompensationType.Zahlungseingang, PaymentCaption)
+                        eVL.ValueListItems.Add(sdsZahlungsverkehr.InvoiceCompensationType.Mahnkosten, "Mahnkosten")
+                        eVL.ValueListItems.Add(sdsZahlungsverkehr.InvoiceCompensationType.Forderungsverlust, "Ausbuchung")
+                        eVL.ValueListItems.Add(sdsZahlungsverkehr.InvoiceCompensationType.Abzug, "Abzug")
+                        eVL.ValueListItems.Add(sdsZahlungsverkehr.InvoiceCompensationType.Gutschrift, "Gutschrift")
 
                         .Add(eVL)
                     End If
