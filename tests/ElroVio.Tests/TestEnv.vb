@@ -1,0 +1,154 @@
+Imports System.IO
+Imports System.Threading
+Imports System.Windows.Forms
+Imports ElroVio
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Test environment: the MariaDB test database (ELROVIO_DB_PORT, ELROVIO_TEST_DB; .ci/run loads the
+''' schema), the program's start behind the licence check, a UI thread, and a watcher that answers
+''' the program's modal messages and keeps their texts.
+''' </summary>
+Public Module TestEnv
+    Public ReadOnly Property DbPort As Integer
+        Get
+            Dim p = Environment.GetEnvironmentVariable("ELROVIO_DB_PORT")
+            Return If(String.IsNullOrEmpty(p), 3306, CInt(p))
+        End Get
+    End Property
+
+    Public ReadOnly Property DbName As String
+        Get
+            Dim d = Environment.GetEnvironmentVariable("ELROVIO_TEST_DB")
+            Return If(String.IsNullOrEmpty(d), "elrovio_test", d)
+        End Get
+    End Property
+
+    ''' <summary>Texts of the modal messages shown since the last ClearMessages.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    Private _started As Boolean
+
+    ''' <summary>Runs the action on an STA thread with a message watcher; rethrows its exception.</summary>
+    Public Sub RunUI(ByVal action As Action)
+        Dim err As Exception = Nothing
+        Dim t As New Thread(Sub()
+                                Dim watch As New Windows.Forms.Timer With {.Interval = 200}
+                                AddHandler watch.Tick, AddressOf CloseModalMessages
+                                watch.Start()
+                                Try
+                                    action()
+                                Catch ex As Exception
+                                    err = ex
+                                Finally
+                                    watch.Stop()
+                                End Try
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        If Not t.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("UI action did not end")
+        If err IsNot Nothing Then Throw New Exception(err.Message, err)
+    End Sub
+
+    ''' <summary>Lets the form's events run (a short message loop).</summary>
+    Public Sub Pump(Optional ByVal ms As Integer = 300)
+        Dim until = DateTime.Now.AddMilliseconds(ms)
+        While DateTime.Now < until
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+    End Sub
+
+    Private Sub CloseModalMessages(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.Modal AndAlso (TypeOf f Is dlgMessage OrElse f.GetType.Name.Contains("MessageBox") OrElse f.GetType.Name = "dlgSDSREG") Then
+                Dim txt = String.Join(" | ", AllTexts(f))
+                SyncLock Messages
+                    Messages.Add(f.GetType.Name & ": " & txt)
+                End SyncLock
+                ' ELROVIO_TRACE=file: where each message was raised (the program's catch sites).
+                Dim trace = Environment.GetEnvironmentVariable("ELROVIO_TRACE")
+                If Not String.IsNullOrEmpty(trace) Then
+                    File.AppendAllText(trace, txt & vbLf & String.Join(vbLf, Environment.StackTrace.Split(CChar(vbLf)).Where(Function(l) l.Contains("ElroVio.")).Take(12)) & vbLf & vbLf)
+                End If
+                SyncLock Messages
+                End SyncLock
+                f.DialogResult = DialogResult.Cancel
+                f.Close()
+            End If
+        Next
+    End Sub
+
+    Private Function AllTexts(ByVal c As Control) As IEnumerable(Of String)
+        Dim l As New List(Of String)
+        If Not String.IsNullOrEmpty(c.Text) Then l.Add(c.Text)
+        For Each ch As Control In c.Controls
+            l.AddRange(AllTexts(ch))
+        Next
+        Return l
+    End Function
+
+    Public Sub ClearMessages()
+        SyncLock Messages
+            Messages.Clear()
+        End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' The program's start as Stg.Main runs it, with the settings pointing at the test database and the
+    ''' licensed state set by the test (the licence stand-in always refuses): settings, main window,
+    ''' connection, then the data behind the licence check. Call inside RunUI.
+    ''' </summary>
+    Public Sub StartBehindLicence()
+        Dim dir = Path.Combine(Path.GetTempPath(), "elrovio-test-data")
+        Directory.CreateDirectory(dir)
+        CFG.Client = New CFG.clsClientConfiguration(dir)
+        With CFG.Client.MainDB
+            .DBSystem = typDatenbank.MySQL
+            .ServerName = "127.0.0.1" & If(DbPort <> 3306, ";Port=" & DbPort, "")
+            .ServerDatenbank = DbName
+            .ServerUser = "root"
+            .ServerPWD = ""
+        End With
+        Stg.AppFeatures = New sdsFakturaModule(New Boolean() {False, True, True, True, True, True, True, True, True, True, True, True, True, True, True, True})
+        Stg.frmL = New FListe
+        Stg.cdFaktura = New clsFakturaBaseData
+        Stg.MailTransfer = New priveVio.drabetroMail.drabetroMailSender
+        If Not Stg.openConn() Then Throw New Exception("no connection to the test database")
+        Stg.frmL.Show()
+        Pump()
+        If Not Stg.startApplicationData() Then Throw New Exception("start failed: " & String.Join("; ", Messages))
+        Pump()
+        _started = True
+    End Sub
+
+    ''' <summary>Ends the started program (main window closed, connection cleared).</summary>
+    Public Sub EndProgram()
+        If Stg.frmL IsNot Nothing Then
+            Try
+                Stg.frmL.Hide()
+                Stg.frmL.Dispose()
+            Catch
+            End Try
+        End If
+        Stg.frmL = Nothing
+        Stg.clearCon()
+    End Sub
+
+    ''' <summary>Runs a query on the test database (for checks and set-up only).</summary>
+    Public Function Query(ByVal sql As String, ParamArray args() As Object) As DataTable
+        Using con As New MySql.Data.MySqlClient.MySqlConnection(String.Format("Server=127.0.0.1;Port={0};Database={1};Uid=root;Pwd=;", DbPort, DbName))
+            con.Open()
+            Using cmd As New MySql.Data.MySqlClient.MySqlCommand(sql, con)
+                For i = 0 To args.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, args(i))
+                Next
+                Dim t As New DataTable
+                Using da As New MySql.Data.MySqlClient.MySqlDataAdapter(cmd)
+                    da.Fill(t)
+                End Using
+                Return t
+            End Using
+        End Using
+    End Function
+End Module
