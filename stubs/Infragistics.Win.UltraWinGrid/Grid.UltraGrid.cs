@@ -16,8 +16,6 @@ namespace Infragistics.Win.UltraWinGrid
     public class UltraGrid : UltraGridBase
     {
         private readonly BandView _main;
-        private BandView _detail;
-        private Splitter _splitter;
 
         internal bool programmaticEdit;
         private readonly Label _caption = new Label { Dock = DockStyle.Top, Height = 20, Visible = false, TextAlign = ContentAlignment.MiddleLeft, BackColor = SystemColors.ActiveCaption, ForeColor = SystemColors.ActiveCaptionText, Font = new Font(Control.DefaultFont, FontStyle.Bold) };
@@ -244,41 +242,68 @@ namespace Infragistics.Win.UltraWinGrid
                 _main.Rebuild();
                 RefreshFilterRow();
                 RefreshSummaries();
-                var childBand = DetailBand();
-                if (childBand != null)
-                {
-                    if (_detail == null)
-                    {
-                        _detail = new BandView(this, DetailRows) { Dock = DockStyle.Bottom, Height = Math.Max(80, Height * 2 / 5) };
-                        _splitter = new Splitter { Dock = DockStyle.Bottom, Height = 4 };
-                        Controls.Add(_splitter);
-                        Controls.Add(_detail);
-                        _main.BringToFront();
-                        _detail.ContextMenuStrip = ContextMenuStrip;
-                    }
-                    _detail.Visible = _splitter.Visible = true;
-                    _detail.Rebuild();
-                }
-                else if (_detail != null) _detail.Visible = _splitter.Visible = false;
+                RefreshDetailViews();
                 SyncCurrentCellCore();
                 SyncSelectionCore();
             }
             finally { suppressViewEvents--; }
         }
 
-        private UltraGridBand DetailBand()
+        // Child bands: below the rows of band 0, one list per level shows the child rows (first visible child
+        // band) of the row chosen in the list above it.
+        private readonly List<BandView> _details = new List<BandView>();
+        private readonly List<Splitter> _splitters = new List<Splitter>();
+
+        private List<UltraGridBand> BandChain()
         {
-            if (DisplayLayout.ViewStyle == ViewStyle.SingleBand || DisplayLayout.Bands.Count < 2) return null;
-            return DisplayLayout.Bands[0].ChildBandsOf().FirstOrDefault(b => !b.Hidden);
+            var chain = new List<UltraGridBand>();
+            if (DisplayLayout.Bands.Count == 0) return chain;
+            var b = DisplayLayout.Bands[0];
+            chain.Add(b);
+            if (DisplayLayout.ViewStyle == ViewStyle.SingleBand) return chain;
+            while (chain.Count < 4)
+            {
+                b = b.ChildBandsOf().FirstOrDefault(x => !x.Hidden);
+                if (b == null) break;
+                chain.Add(b);
+            }
+            return chain;
         }
 
-        private RowsCollection DetailRows()
+        private RowsCollection DetailRows(int level)
         {
-            var band = DetailBand();
-            var r = ActiveRow;
-            while (r != null && r.ParentRow != null) r = r.ParentRow;
-            if (band == null || r == null) return null;
-            return r.ChildRows(band);
+            var chain = BandChain();
+            if (level >= chain.Count) return null;
+            var parentBand = chain[level - 1];
+            UltraGridRow parent = null;
+            for (var r = ActiveRow; r != null; r = r.ParentRow) if (r.band == parentBand) { parent = r; break; }
+            if (parent == null) return null;
+            return parent.ChildRows(chain[level]);
+        }
+
+        private void RefreshDetailViews()
+        {
+            var chain = BandChain();
+            int levels = chain.Count - 1;
+            while (_details.Count < levels)
+            {
+                int level = _details.Count + 1;
+                var v = new BandView(this, () => DetailRows(level)) { Dock = DockStyle.Bottom, Height = Math.Max(80, Height / (levels + 2)), ContextMenuStrip = ContextMenuStrip, AllowDrop = AllowDrop };
+                var sp = new Splitter { Dock = DockStyle.Bottom, Height = 4 };
+                Controls.Add(sp);
+                Controls.Add(v);
+                _details.Add(v);
+                _splitters.Add(sp);
+                // the later (deeper) list sits lowest: docked first
+                for (int i = 0; i < _details.Count; i++) { _splitters[i].SendToBack(); _details[i].SendToBack(); }
+                _main.BringToFront();
+            }
+            for (int i = 0; i < _details.Count; i++)
+            {
+                bool show = i < levels;
+                _details[i].Visible = _splitters[i].Visible = show;
+                if (show) _details[i].Rebuild();
+            }
         }
 
         internal override void SyncViewCurrentCell()
@@ -287,7 +312,7 @@ namespace Infragistics.Win.UltraWinGrid
             suppressViewEvents++;
             try
             {
-                if (_detail != null && _detail.Visible) _detail.Rebuild();
+                foreach (var d in _details) if (d.Visible) d.Rebuild();
                 SyncCurrentCellCore();
                 SyncSelectionCore();
             }
@@ -296,9 +321,10 @@ namespace Infragistics.Win.UltraWinGrid
 
         private void SyncCurrentCellCore()
         {
-            var row = ActiveRow;
             foreach (var v in Views())
             {
+                var row = ActiveRow;
+                while (row != null && row.band != v.Band) row = row.ParentRow;
                 int i = row != null ? v.RowIndexOf(row) : -1;
                 try
                 {
@@ -343,7 +369,7 @@ namespace Infragistics.Win.UltraWinGrid
         private IEnumerable<BandView> Views()
         {
             yield return _main;
-            if (_detail != null && _detail.Visible) yield return _detail;
+            foreach (var d in _details) if (d.Visible) yield return d;
         }
 
         private BandView ViewOf(UltraGridRow row) => Views().FirstOrDefault(v => v.RowIndexOf(row) >= 0);
@@ -451,7 +477,8 @@ namespace Infragistics.Win.UltraWinGrid
         protected override void OnContextMenuStripChanged(EventArgs e)
         {
             base.OnContextMenuStripChanged(e);
-            foreach (var v in new[] { _main, _detail }) if (v != null) v.ContextMenuStrip = ContextMenuStrip;
+            _main.ContextMenuStrip = ContextMenuStrip;
+            foreach (var v in _details) v.ContextMenuStrip = ContextMenuStrip;
         }
 
         protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); }
@@ -962,15 +989,20 @@ namespace Infragistics.Win.UltraWinGrid
                 if (keyData == Keys.Enter && !IsCurrentCellInEditMode)
                 {
                     var ke = new KeyEventArgs(keyData);
+                    _enterForwarded = true;
                     _owner.OnKeyDown(ke);
                     if (ke.Handled) return true;
                 }
                 return base.ProcessDialogKey(keyData);
             }
 
+            private bool _enterForwarded;
+
             protected override void OnKeyDown(KeyEventArgs e)
             {
-                _owner.OnKeyDown(e);
+                if (e.KeyCode == Keys.Enter && _enterForwarded) _enterForwarded = false;
+                else _owner.OnKeyDown(e);
+                _enterForwarded = false;
                 if (e.Handled) return;
                 if (e.KeyCode == Keys.Delete && !IsCurrentCellInEditMode)
                 {
@@ -1010,7 +1042,7 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 base.AllowDrop = value;
                 _main.AllowDrop = value;
-                if (_detail != null) _detail.AllowDrop = value;
+                foreach (var d in _details) d.AllowDrop = value;
             }
         }
     }

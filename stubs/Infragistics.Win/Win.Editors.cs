@@ -195,7 +195,6 @@ namespace Infragistics.Win.UltraWinEditors
         internal bool suppressEvents;
         public EditorButtonControlBase()
         {
-            SetStyle(ControlStyles.Selectable, true);
             ButtonsLeft = new EditorButtonsCollection(this, true);
             ButtonsRight = new EditorButtonsCollection(this, false);
             Editor = new ControlEditor(this);
@@ -303,6 +302,7 @@ namespace Infragistics.Win.UltraWinEditors
             if (p != null) p.Width = Math.Max(0, p.Width - b.ui.Width);
             b.ui = null;
         }
+        protected override Control FocusTarget => inner;
         protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); if (inner != null && inner.CanFocus) inner.Focus(); }
         protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); }
         protected override void OnBackColorChanged(EventArgs e) { base.OnBackColorChanged(e); if (inner != null) try { inner.BackColor = BackColor; } catch { } }
@@ -532,7 +532,8 @@ namespace Infragistics.Win.UltraWinEditors
         public char PromptChar { get; set; } = '_';
         public object AutoFillDate { get; set; }
         public object TabNavigation { get; set; }
-        public Infragistics.Win.ButtonDisplayStyle DropDownButtonDisplayStyle { get; set; }
+        private Infragistics.Win.ButtonDisplayStyle dropDownButtonDisplayStyle;
+        public Infragistics.Win.ButtonDisplayStyle DropDownButtonDisplayStyle { get => dropDownButtonDisplayStyle; set { dropDownButtonDisplayStyle = value; dropButton.Visible = value != Infragistics.Win.ButtonDisplayStyle.Never; } }
         public SpinButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
         public object MinDate { get; set; }
         public object MaxDate { get; set; }
@@ -615,6 +616,7 @@ namespace Infragistics.Win.UltraWinEditors
         private object dataSource; private string dataMember, valueMember, displayMember;
         private DropDownStyle dropDownStyle = DropDownStyle.DropDown;
         private bool syncing;
+        private object pendingValue;
         public UltraComboEditor()
         {
             SetInner(combo);
@@ -687,7 +689,8 @@ namespace Infragistics.Win.UltraWinEditors
         }
         private void SyncItems()
         {
-            var keep = Value;
+            var keep = pendingValue ?? Value;
+            pendingValue = null;
             syncing = true;
             try
             {
@@ -736,6 +739,7 @@ namespace Infragistics.Win.UltraWinEditors
                 if (value == null || value is DBNull) { combo.SelectedIndex = -1; if (combo.DropDownStyle != ComboBoxStyle.DropDownList) combo.Text = ""; return; }
                 if (!SelectByValue(value))
                 {
+                    if (combo.Items.Count == 0) pendingValue = value;
                     combo.SelectedIndex = -1;
                     if (combo.DropDownStyle != ComboBoxStyle.DropDownList) combo.Text = Convert.ToString(value);
                 }
@@ -815,6 +819,7 @@ namespace Infragistics.Win.UltraWinEditors
         public EditCheckStyle Style { get; set; }
         public UIElementButtonStyle ButtonStyle { get; set; }
         public bool AutoCheck { get => box.AutoCheck; set => box.AutoCheck = value; }
+        protected override Control FocusTarget => box;
         protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); box.Focus(); }
         protected override void OnForeColorChanged(EventArgs e) { base.OnForeColorChanged(e); box.ForeColor = ForeColor; }
         protected override void OnFontChanged(EventArgs e) { base.OnFontChanged(e); box.Font = Font; }
@@ -842,7 +847,6 @@ namespace Infragistics.Win.UltraWinEditors
         {
             list.ValueListItems.Changed += (s, e) => Rebuild();
             Size = new Size(120, 60);
-            SetStyle(ControlStyles.Selectable, true);
         }
         public event EventHandler ValueChanged;
         public event EventHandler CheckedIndexChanged;
@@ -927,6 +931,7 @@ namespace Infragistics.Win.UltraWinEditors
             }
         }
         protected override void OnLayout(LayoutEventArgs e) { base.OnLayout(e); LayoutItems(); }
+        protected override Control FocusTarget => checkedIndex >= 0 && checkedIndex < radios.Count ? radios[checkedIndex] : radios.Count > 0 ? radios[0] : null;
         protected override void OnGotFocus(EventArgs e)
         {
             base.OnGotFocus(e);
@@ -986,6 +991,7 @@ namespace Infragistics.Win.UltraWinEditors
             bar.DoubleClick += (s, e) => OnDoubleClick(e);
             Size = new Size(150, 30);
         }
+        protected override Control FocusTarget => bar;
         public event EventHandler ValueChanged;
         public int Value { get => bar.Value; set => bar.Value = Math.Max(bar.Minimum, Math.Min(bar.Maximum, value)); }
         public object ValueObject { get => bar.Value; set { if (value != null && !(value is DBNull)) Value = Convert.ToInt32(value); } }

@@ -48,5 +48,4 @@ namespace Infragistics.Win
     public enum ValueListDisplayStyle { Default = 0, DisplayText = 1, DataValue = 2, DisplayTextAndPicture = 3, DataValueAndPicture = 4, Picture = 5 }
     public enum ValueListSortStyle { None = 0, Ascending = 1, Descending = 2, AscendingByValue = 3, DescendingByValue = 4 }
     public enum UIElementButtonState { StateButtonDown = 1, MouseDown = 2, MouseOver = 4 }
-    public enum ImageLocation { Default = 0, Left = 1, Right = 2, Top = 3, Bottom = 4 }
 }

@@ -11,7 +11,6 @@ namespace Infragistics.Win.UltraWinForm
 {
     public enum DockedPosition { Top = 0, Bottom = 1, Left = 2, Right = 3 }
     public enum UltraFormStyle { Default = 0, Form = 1, Office2007 = 2, WindowsVista = 3, Office2003 = 4, WindowsXP = 5, Flat = 6, Office2010Ribbon = 7, Office2013 = 8 }
-    public enum FormDisplayStyle { Default = 0, Standard = 1, RoundedSizable = 2, RoundedFixed = 3 }
 
     [TypeConverter(typeof(ExpandableObjectConverter))]
     public class FormStyleSettings
