@@ -131,7 +131,7 @@ Partial Public Class FChild
     Public dPane As Infragistics.Win.UltraWinDock.DockableControlPane
     Private activeAZeit As ParameterArbeitsZeit
     Private activeGridCell As Infragistics.Win.UltraWinGrid.UltraGridCell
-    Private DesktopInfo As Infragistics.Win.Misc.UltraDesktopAlert
+    Private DesktopInfo As New Infragistics.Win.Misc.UltraDesktopAlert
     ''' <summary>
     ''' Both start at 0 until assigned and can be written from outside this form.
     ''' </summary>

@@ -493,7 +493,7 @@ Public Module Stg
                 Case typProgrammModul.Zahlungsverkehr : frm = New ZV
                 Case typProgrammModul.EMail : frm = New frmMailinglist
                 Case typProgrammModul.Rechner : frm = New dlgCalculator(0D, "", True)
-                Case Else : frm = New frmStatistik
+                Case Else : frm = New frmStatistik(Modul)
             End Select
             modForms.Add(frm)
             frm.Show()

@@ -192,6 +192,9 @@ Public Class clsDataMahn
                     If CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
                         strAnzFields = "OPMahn.*, RNR, YNR, KLID, Kunde" + _
                             " from OPMahn inner join R on iif(OPMahn.ARFID is null, OPMahn.FID, OPMahn.ARFID) = R.FID"
+                    ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+                        strAnzFields = "OPMahn.*, RNR, YNR, KLID, Kunde" + _
+                            " from OPMahn inner join R on ifnull(OPMahn.ARFID,OPMahn.FID) = R.FID"
                     Else
                         strAnzFields = "OPMahn.*, RNR, YNR, KLID, Kunde" + _
                             " from OPMahn inner join R on isnull(OPMahn.ARFID,OPMahn.FID) = R.FID"

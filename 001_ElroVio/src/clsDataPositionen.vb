@@ -325,13 +325,8 @@ Public Class clsDataPositionen
     ''' <summary>Bindet das DataSet an das Grid (Position -> Artikel -> ZuAb oder Artikel -> ZuAb)</summary>
     Public Sub setDatasource(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGrid)
         Try
-            If _einfach Then
-                grid.DataSource = DataSet1
-                grid.DataMember = "Artikel"
-            Else
-                grid.DataSource = DataSet1
-                grid.DataMember = "Position"
-            End If
+            ' DataSource und DataMember in einem Schritt, damit das Layout nur mit den richtigen Bändern entsteht
+            grid.SetDataBinding(DataSet1, If(_einfach, "Artikel", "Position"))
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, , "Belegpositionen anzeigen")
         End Try
@@ -584,6 +579,8 @@ Public Class clsDataPositionen
             For Each rw As DataRow In t.Rows
                 rw("ZE") = 0
             Next
+            ' The open amount per rate (dlgZVOP reads Saldo after filling ZE).
+            t.Columns.Add("Saldo", GetType(Double), "Brutto - ZE")
             Return t
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, , "Offene Posten nach MWST")

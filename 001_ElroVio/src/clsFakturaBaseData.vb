@@ -54,6 +54,10 @@ Public Class clsFakturaBaseData
             ok = ok And Adressen_loadKontaktData()
             ok = ok And Adressen_loadVerbindungData()
             ok = ok And MyBase.loadDaten("vzkontakt")
+            ' Die Verbindungen eines Ansprechpartners (Adressen GridAP, Band VerbindungAP)
+            With DataSet1
+                If ok AndAlso Not .Relations.Contains("VerbindungAP") Then .Relations.Add("VerbindungAP", .Tables("vzkontakt").Columns("KID"), .Tables("Verbindungen").Columns("KID"), False)
+            End With
         Finally
             multiOperation = False
             isLoadingStm = False
@@ -114,12 +118,22 @@ Public Class clsFakturaBaseData
     End Function
 
     Public Function Adressen_loadVerbindungData() As Boolean
-        Return MyBase.loadDaten("Verbindungen", "select Verbindungen.* from Verbindungen inner join KL on Verbindungen.KID=KL.KLID where KzAktiv<>0")
+        Dim ok As Boolean = MyBase.loadDaten("Verbindungen", "select Verbindungen.* from Verbindungen inner join KL on Verbindungen.KID=KL.KLID where KzAktiv<>0")
+        addVerbindungAnzeige()
+        Return ok
     End Function
+
+    ''' <summary>Die Anzeigespalten der Verbindungen: LVN (Nummer bzw. Adresse) und Verbindung (mit Bezeichnung)</summary>
+    Private Sub addVerbindungAnzeige()
+        With DataSet1.Tables("Verbindungen")
+            If Not .Columns.Contains("LVN") Then .Columns.Add("LVN", GetType(String), "IIF(ISNULL(Internet,'')<>'', Internet, TRIM(ISNULL(Vorwahl,'') + ' ' + ISNULL(Nummer,'') + IIF(ISNULL(DW,'')='', '', '-' + DW)))")
+            If Not .Columns.Contains("Verbindung") Then .Columns.Add("Verbindung", GetType(String), "LVN + IIF(ISNULL(Bezeichnung,'')='', '', '  ' + Bezeichnung)")
+        End With
+    End Sub
 
     Private Sub addBezeichnung()
         With DataSet1.Tables("KL")
-            If .PrimaryKey.Length = 0 Then .PrimaryKey = New DataColumn() {.Columns("KLID")}
+            ' Kein Primärschlüssel: ein neuer Kontakt wird mit KLID = Null angefügt (clsKontakt.speichern)
             If Not .Columns.Contains("Bezeichnung") Then
                 .Columns.Add("Bezeichnung", GetType(String), "IIF(ISNULL(KzFirma,0)<>0, ISNULL(Firma,''), ISNULL(Nachname,'') + IIF(ISNULL(Vorname,'')='', '', ', ' + Vorname))")
             End If
@@ -391,6 +405,8 @@ Public Class clsFakturaBaseData
         Dim ok As Boolean = MyBase.loadDaten("Projekte", strSQL)
         With DataSet1.Tables("Projekte")
             If .PrimaryKey.Length = 0 Then .PrimaryKey = New DataColumn() {.Columns("ID")}
+            If Not .Columns("ID").AutoIncrement Then ProjectClientsData.setKey(DataSet1.Tables("Projekte"))
+            If Not DataSet1.Relations.Contains("ProjektClients") Then DataSet1.Relations.Add("ProjektClients", .Columns("ID"), ProjectClients.ToView(0).Table.Columns("PRID"), False)
             If Not .Columns.Contains("Kunde") Then .Columns.Add("Kunde", GetType(String), "IIF(ISNULL(Firma,'')<>'', Firma, ISNULL(Nachname,'') + IIF(ISNULL(Vorname,'')='', '', ', ' + Vorname))")
         End With
         Return ok
@@ -417,6 +433,7 @@ Public Class clsFakturaBaseData
                 rw("erstellt") = Now
                 rw("Status") = 0
                 rw("TP") = 0
+                .Rows.Add(rw)
                 Return rw
             End If
             Dim rws() As DataRow = .Select("ID=" & CLng(ID).ToString)
@@ -546,7 +563,13 @@ Public Class clsFakturaBaseData
         Public ReadOnly Property Table() As DataTable
             Get
                 cd.ensureStammdaten()
-                Return cd.DataSet1.Tables("StmKasseSK")
+                Dim t As DataTable = cd.DataSet1.Tables("StmKasseSK")
+                ' The display columns that CFG.User.showColumnSachkonto and the payment dialogs name ("nk", "kn").
+                If t IsNot Nothing AndAlso Not t.Columns.Contains("nk") Then
+                    t.Columns.Add("nk", GetType(String), "trim(isnull(Konto,'') + ' - ' + isnull(Bezeichnung,''))")
+                    t.Columns.Add("kn", GetType(String), "trim(isnull(Bezeichnung,'') + ' - ' + isnull(Konto,''))")
+                End If
+                Return t
             End Get
         End Property
 
@@ -648,7 +671,7 @@ Public Class clsFakturaBaseData
             End Get
         End Property
 
-        Private Shared Sub setKey(ByVal t As DataTable)
+        Friend Shared Sub setKey(ByVal t As DataTable)
             With t.Columns("ID")
                 .AutoIncrement = True
                 .AutoIncrementSeed = -1
@@ -675,7 +698,7 @@ Public Class clsFakturaBaseData
         End Sub
 
         Public Sub deleteProjectClients(ByVal ID As Object)
-            For Each rw As DataRow In Table.Select("ID=" & CLng(ID).ToString)
+            For Each rw As DataRow In Table.Select("PRID=" & CLng(ID).ToString)
                 rw.Delete()
             Next
             save()

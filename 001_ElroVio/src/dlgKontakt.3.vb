@@ -30,6 +30,24 @@ Partial Public Class dlgKontakt
     End Property
 
     ''' <summary>
+    ''' Fills the lookup combos (as templateKontakt.initialSettings does) and reads the contact.
+    ''' </summary>
+    Private Sub dlgKontakt_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            RWH = New clsRowValueHandler
+            SGrid.loadDataCombo(MS, "StmMahnverfahren", 1, "MS")
+            SGrid.loadDataCombo(KatA, "StmKatA", 1, "ID")
+            SGrid.loadDataCombo(Land, "StmLKZ", 1, "ID")
+            SGrid.loadDataCombo(AnrID, "StmAnrede", 1, "AnrID")
+            SGrid.loadDataCombo(Titel, "StmTitel", 2, "ID")
+            SGrid.loadDataCombo(ZZID, "StmZahlungsziel", 2, "ZZID", True)
+            readData()
+        Catch ex As Exception
+            sdsMessage(ex.Message, , "Kontaktdaten einlesen")
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Loads the contact identified by KLID into the controls. KLID 0 means a new record, so fields
     ''' are cleared and filled with configured defaults. With getNext set, the category already
     ''' chosen is kept for the next entry.
@@ -229,7 +247,7 @@ Partial Public Class dlgKontakt
 #End Region
 #Region "UltraToolbarsManager1"
 
-    Private Sub UltraToolbarsManager1_BeforeToolDropdown(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs)
+    Private Sub UltraToolbarsManager1_BeforeToolDropdown(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs) Handles UltraToolbarsManager1.BeforeToolDropdown
         Try
             If e.Tool.Key = "menStatus" Then
                 Stg.cdFaktura.ContactStatus.BindDataSource(e.Tool, "kStatus", "resetStatus")
@@ -239,7 +257,7 @@ Partial Public Class dlgKontakt
         End Try
     End Sub
 
-    Private Sub UltraToolbarsManager1_ToolClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs)
+    Private Sub UltraToolbarsManager1_ToolClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles UltraToolbarsManager1.ToolClick
         Try
             If e.Tool.SharedProps.Category = "phone" Then
                 ' Anzeigefähig machen
@@ -358,7 +376,7 @@ Partial Public Class dlgKontakt
 
 #End Region
 
-    Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Try
             ' The dialog closes with OK only after a successful save. On failure it stays open
             ' with the input intact.
@@ -372,7 +390,7 @@ Partial Public Class dlgKontakt
     ''' Saves, then clears the form for another contact. IsCompany is not reset, so the next contact
     ''' starts as the same type.
     ''' </summary>
-    Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNext.Click
         Try
             If storeData() Then
                 ' Setting KLID to 0 before readData makes the reload take the new-record branch.
@@ -391,7 +409,7 @@ Partial Public Class dlgKontakt
         End Try
     End Sub
 
-    Private Sub cmdClose_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmdClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         Try
             Close()
         Catch ex As Exception

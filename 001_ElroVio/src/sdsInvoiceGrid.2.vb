@@ -553,6 +553,8 @@ Partial Public Class sdsInvoiceGrid
             With UltraGrid1.DisplayLayout.Bands(0)
                 ' Stores the Kunde and Objekt widths of the large tile so they can be set again
                 ' when the tile is enlarged.
+                ' The main window loads before its lists are bound (after the licence check).
+                If Not .Columns.Exists("Kunde") Then Exit Sub
                 ColWidthLarge.Kunde = .Columns("Kunde").Width
                 ColWidthLarge.Objekt = .Columns("Objekt").Width
             End With

@@ -178,6 +178,8 @@ Public Class sdsUltraTextEditor
   Public Overrides Property Text() As String
     Get
       Try
+        ' The base constructor (Mono) reads Text before InitializeComponent makes the editor.
+        If IsNothing(UltraTextEditor1) Then Return MyBase.Text
         With UltraTextEditor1
           ' Text that equals the placeholder reads as empty, so a user who types exactly the
           ' placeholder gets "" back.

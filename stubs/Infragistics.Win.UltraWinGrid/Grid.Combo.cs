@@ -415,7 +415,7 @@ namespace Infragistics.Win.UltraWinGrid
     }
 
     /// <summary>A panel of editors for one row; the grid shows it in a modal dialog (ShowEditTemplate).</summary>
-    public class UltraGridRowEditTemplate : UltraControlBase
+    public class UltraGridRowEditTemplate : UltraControlBase, ICustomTypeDescriptor
     {
         private UltraGridRow _row;
         private Form _dialog;
@@ -445,6 +445,7 @@ namespace Infragistics.Win.UltraWinGrid
                 var old = _row;
                 _row = value;
                 OnRowChanged(new RowEditTemplateRowChangedEventArgs(old, value));
+                foreach (var d in _cellProps.Values) d.Changed(this);
             }
         }
 
@@ -507,6 +508,49 @@ namespace Infragistics.Win.UltraWinGrid
         }
 
         public new void Show() { if (_row != null && Grid != null) ShowFor(_row, Grid); }
+
+        // Data binding: the template offers the cells of its row as properties (a control's Text bound to "Kopf").
+        private readonly Dictionary<string, CellProperty> _cellProps = new Dictionary<string, CellProperty>(StringComparer.OrdinalIgnoreCase);
+        private CellProperty CellPropertyOf(string key)
+        {
+            CellProperty d;
+            if (!_cellProps.TryGetValue(key, out d)) _cellProps[key] = d = new CellProperty(key);
+            return d;
+        }
+        AttributeCollection ICustomTypeDescriptor.GetAttributes() => TypeDescriptor.GetAttributes(this, true);
+        string ICustomTypeDescriptor.GetClassName() => TypeDescriptor.GetClassName(this, true);
+        string ICustomTypeDescriptor.GetComponentName() => TypeDescriptor.GetComponentName(this, true);
+        TypeConverter ICustomTypeDescriptor.GetConverter() => TypeDescriptor.GetConverter(this, true);
+        EventDescriptor ICustomTypeDescriptor.GetDefaultEvent() => TypeDescriptor.GetDefaultEvent(this, true);
+        PropertyDescriptor ICustomTypeDescriptor.GetDefaultProperty() => TypeDescriptor.GetDefaultProperty(this, true);
+        object ICustomTypeDescriptor.GetEditor(Type editorBaseType) => TypeDescriptor.GetEditor(this, editorBaseType, true);
+        EventDescriptorCollection ICustomTypeDescriptor.GetEvents() => TypeDescriptor.GetEvents(this, true);
+        EventDescriptorCollection ICustomTypeDescriptor.GetEvents(Attribute[] attributes) => TypeDescriptor.GetEvents(this, attributes, true);
+        PropertyDescriptorCollection ICustomTypeDescriptor.GetProperties() => new CellProperties(this, TypeDescriptor.GetProperties(this, true));
+        PropertyDescriptorCollection ICustomTypeDescriptor.GetProperties(Attribute[] attributes) => new CellProperties(this, TypeDescriptor.GetProperties(this, attributes, true));
+        object ICustomTypeDescriptor.GetPropertyOwner(PropertyDescriptor pd) => this;
+
+        private class CellProperties : PropertyDescriptorCollection
+        {
+            private readonly UltraGridRowEditTemplate _t;
+            public CellProperties(UltraGridRowEditTemplate t, PropertyDescriptorCollection own) : base(own.Cast<PropertyDescriptor>().ToArray()) { _t = t; }
+            public override PropertyDescriptor Find(string name, bool ignoreCase) => base.Find(name, ignoreCase) ?? _t.CellPropertyOf(name);
+        }
+
+        private class CellProperty : PropertyDescriptor
+        {
+            public CellProperty(string key) : base(key, null) { }
+            private UltraGridCell Cell(object c) { var r = (c as UltraGridRowEditTemplate)?.Row; return r != null && r.Cells.Exists(Name) ? r.Cells[Name] : null; }
+            public override Type ComponentType => typeof(UltraGridRowEditTemplate);
+            public override bool IsReadOnly => false;
+            public override Type PropertyType => typeof(string);
+            public override bool CanResetValue(object component) => false;
+            public override void ResetValue(object component) { }
+            public override bool ShouldSerializeValue(object component) => false;
+            public override object GetValue(object component) { var v = Cell(component)?.Value; return v == null || v is DBNull ? "" : v.ToString(); }
+            public override void SetValue(object component, object value) { var c = Cell(component); if (c != null) { c.Value = value; OnValueChanged(component, EventArgs.Empty); } }
+            internal void Changed(object component) => OnValueChanged(component, EventArgs.Empty);
+        }
     }
 
     /// <summary>An editor inside a row edit template showing one cell of the template's row.</summary>

@@ -834,6 +834,8 @@ namespace Infragistics.Win.UltraWinGrid
         internal virtual bool BeginViewEdit() => false;
         internal virtual bool EndViewEdit() => true;
         internal virtual bool IsCellInEditMode(UltraGridCell cell) => false;
+        /// <summary>The editor's text while the cell is being edited (the library's Cell.Text then shows it), else null.</summary>
+        internal virtual string EditorText(UltraGridCell cell) => null;
         internal virtual void SelectAllInEditor(UltraGridCell cell) { }
         internal virtual void ScrollRowIntoView(UltraGridRow row, bool toTop) { }
         internal virtual UltraGridRow FirstDisplayedRow() => null;

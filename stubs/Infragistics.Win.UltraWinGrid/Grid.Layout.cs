@@ -110,6 +110,8 @@ namespace Infragistics.Win.UltraWinGrid
         public void Load(Stream stream, PropertyCategories categories)
         {
             string text;
+            if (stream == null) return;
+            if (stream.CanSeek && stream.Position >= stream.Length) stream.Position = 0;
             using (var ms = new MemoryStream())
             {
                 stream.CopyTo(ms);

@@ -446,7 +446,7 @@ namespace Infragistics.Win.UltraWinGrid
 
         public string Text
         {
-            get => UltraGridBase.FormatCellText(_column, Value);
+            get => _row.grid.EditorText(this) ?? UltraGridBase.FormatCellText(_column, Value);
             set => _row.grid.SetCellText(this, value);
         }
 

@@ -394,6 +394,8 @@ namespace Infragistics.Win.UltraWinGrid
             return ok;
         }
 
+        internal override string EditorText(UltraGridCell cell) => IsCellInEditMode(cell) ? ViewOf(cell.Row).EditingControl?.Text : null;
+
         internal override bool IsCellInEditMode(UltraGridCell cell)
         {
             var v = ViewOf(cell.Row);
@@ -602,6 +604,14 @@ namespace Infragistics.Win.UltraWinGrid
                 ShowCellToolTips = true;
             }
 
+            // Mono's DataGridView reads Columns[0] for its scroll bars when the view is narrower than its
+            // row headers; a view without columns (no data source yet, collapsed panel) only paints its background.
+            protected override void OnPaint(PaintEventArgs e)
+            {
+                if (ColumnCount == 0) { using (var b = new SolidBrush(BackgroundColor)) e.Graphics.FillRectangle(b, ClientRectangle); return; }
+                base.OnPaint(e);
+            }
+
             public UltraGridBand Band { get; private set; }
             public UltraGridRow RowAt(int i) => i >= 0 && i < _rows.Count ? _rows[i] : null;
             public UltraGridColumn ColumnAt(int i) => i >= 0 && i < _cols.Count ? _cols[i] : null;
@@ -658,6 +668,8 @@ namespace Infragistics.Win.UltraWinGrid
                 MultiSelect = Band == null || _owner.RowSelectType(Band) == SelectType.Extended || _owner.RowSelectType(Band) == SelectType.ExtendedAutoDrag;
                 var rows = rc != null ? rc.Rows.Where(r => !r.HiddenResolved).ToList() : new List<UltraGridRow>();
                 bool same = rows.Count == _rows.Count && rows.SequenceEqual(_rows);
+                // the rows change under an open editor: keep what the user typed (commit it to its row first)
+                if (!same && IsCurrentCellInEditMode) { try { EndEdit(); } catch { } }
                 _rows = rows;
                 if (!same)
                 {
@@ -838,11 +850,38 @@ namespace Infragistics.Win.UltraWinGrid
                 catch { }
             }
 
-            private static void ApplyAppearance(DataGridViewCellStyle style, AppearanceBase a)
+            private void ApplyAppearance(DataGridViewCellStyle style, AppearanceBase a)
             {
                 if (a == null) return;
                 if (!a.BackColor.IsEmpty && a.BackColor.A > 0) style.BackColor = a.BackColor;
                 if (!a.ForeColor.IsEmpty) style.ForeColor = a.ForeColor;
+                if (a.TextHAlign != HAlign.Default)
+                {
+                    var v = a.TextVAlign == VAlign.Top ? 0 : a.TextVAlign == VAlign.Bottom ? 2 : 1;
+                    var h = a.TextHAlign == HAlign.Left ? 0 : a.TextHAlign == HAlign.Center ? 1 : 2;
+                    var table = new[,] {
+                        { DataGridViewContentAlignment.TopLeft, DataGridViewContentAlignment.TopCenter, DataGridViewContentAlignment.TopRight },
+                        { DataGridViewContentAlignment.MiddleLeft, DataGridViewContentAlignment.MiddleCenter, DataGridViewContentAlignment.MiddleRight },
+                        { DataGridViewContentAlignment.BottomLeft, DataGridViewContentAlignment.BottomCenter, DataGridViewContentAlignment.BottomRight } };
+                    style.Alignment = table[v, h];
+                }
+                var fd = a.FontData;
+                if (fd != null && (fd.Bold == DefaultableBoolean.True || fd.Italic == DefaultableBoolean.True || fd.Underline == DefaultableBoolean.True || fd.Strikeout == DefaultableBoolean.True))
+                {
+                    var fs = FontStyle.Regular;
+                    if (fd.Bold == DefaultableBoolean.True) fs |= FontStyle.Bold;
+                    if (fd.Italic == DefaultableBoolean.True) fs |= FontStyle.Italic;
+                    if (fd.Underline == DefaultableBoolean.True) fs |= FontStyle.Underline;
+                    if (fd.Strikeout == DefaultableBoolean.True) fs |= FontStyle.Strikeout;
+                    style.Font = StyledFont(fs);
+                }
+            }
+
+            private readonly Dictionary<FontStyle, Font> _fonts = new Dictionary<FontStyle, Font>();
+            private Font StyledFont(FontStyle fs)
+            {
+                if (!_fonts.TryGetValue(fs, out var f)) { f = new Font(Font, fs); _fonts[fs] = f; }
+                return f;
             }
 
             protected override void OnCurrentCellChanged(EventArgs e)
@@ -937,7 +976,22 @@ namespace Infragistics.Win.UltraWinGrid
                 var col = ColumnAt(CurrentCell.ColumnIndex);
                 if (row == null || col == null) return;
                 if (KindOf(col) == "check" || KindOf(col) == "combo") CommitEdit(DataGridViewDataErrorContexts.Commit);
-                _owner.CellChange?.Invoke(_owner, new CellEventArgs(row.Cells[col]));
+                if (!(EditingControl is TextBoxBase)) _owner.CellChange?.Invoke(_owner, new CellEventArgs(row.Cells[col]));
+            }
+
+            // the library raises CellChange on every keystroke of a text editor (read the editor's text through Cell.Text)
+            protected override void OnEditingControlShowing(DataGridViewEditingControlShowingEventArgs e)
+            {
+                base.OnEditingControlShowing(e);
+                if (e.Control is TextBoxBase tb) { tb.TextChanged -= EditorTextChanged; tb.TextChanged += EditorTextChanged; }
+            }
+
+            private void EditorTextChanged(object sender, EventArgs e)
+            {
+                if (!IsCurrentCellInEditMode || CurrentCell == null || !ReferenceEquals(sender, EditingControl)) return;
+                var row = RowAt(CurrentCell.RowIndex);
+                var col = ColumnAt(CurrentCell.ColumnIndex);
+                if (row != null && col != null) _owner.CellChange?.Invoke(_owner, new CellEventArgs(row.Cells[col]));
             }
 
             protected override void OnDataError(bool displayErrorDialogIfNoHandler, DataGridViewDataErrorEventArgs e)
@@ -1013,7 +1067,7 @@ namespace Infragistics.Win.UltraWinGrid
                 base.OnKeyDown(e);
             }
 
-            protected override void OnKeyUp(KeyEventArgs e) { _owner.OnKeyUp(e); if (!e.Handled) base.OnKeyUp(e); }
+            protected override void OnKeyUp(KeyEventArgs e) { _enterForwarded = false; _owner.OnKeyUp(e); if (!e.Handled) base.OnKeyUp(e); }
             protected override void OnKeyPress(KeyPressEventArgs e) { _owner.OnKeyPress(e); if (!e.Handled) base.OnKeyPress(e); }
             private MouseEventArgs Shift(MouseEventArgs e) => new MouseEventArgs(e.Button, e.Clicks, e.X + Left, e.Y + Top, e.Delta);
             protected override void OnMouseDown(MouseEventArgs e) { base.OnMouseDown(e); _owner.OnMouseDown(Shift(e)); }

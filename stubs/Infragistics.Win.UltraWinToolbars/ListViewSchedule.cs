@@ -310,6 +310,7 @@ namespace Infragistics.Win.UltraWinSchedule
 
         public UltraMonthViewMulti()
         {
+            SetStyle(ControlStyles.SupportsTransparentBackColor, true);
             cal = new MonthCalendar { MaxSelectionCount = 1, Dock = DockStyle.Fill, ShowWeekNumbers = true };
             cal.DateSelected += (s, e) =>
             {

@@ -5,6 +5,7 @@ using System.Collections;
 using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
+using System.Linq;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinToolbars
@@ -264,6 +265,7 @@ namespace Infragistics.Win.UltraWinToolbars
         private readonly List<RibbonTab> list = new List<RibbonTab>();
         private readonly Ribbon ribbon;
         internal RibbonTabCollection(Ribbon r) { ribbon = r; }
+        internal RibbonTabCollection(Ribbon r, IEnumerable<RibbonTab> merged) { ribbon = r; list.AddRange(merged); }
         public int Count { get { return list.Count; } }
         public RibbonTab this[int index] { get { return list[index]; } }
         public RibbonTab this[string key]
@@ -360,6 +362,7 @@ namespace Infragistics.Win.UltraWinToolbars
         internal Ribbon(UltraToolbarsManager m)
         {
             manager = m;
+            lock (all) { all.RemoveAll(w => !w.IsAlive); all.Add(new WeakReference(this)); }
             NonInheritedRibbonTabs = new RibbonTabCollection(this);
             ApplicationMenu = new ApplicationMenu(m);
             ApplicationMenu2010 = new ApplicationMenu2010(m);
@@ -373,7 +376,20 @@ namespace Infragistics.Win.UltraWinToolbars
         public FileMenuStyle FileMenuStyle { get; set; }
         public bool IsMinimized { get; set; }
         public RibbonTabCollection NonInheritedRibbonTabs { get; private set; }
-        public RibbonTabCollection Tabs { get { return NonInheritedRibbonTabs; } }
+        public RibbonTabCollection Tabs { get { return MergedTabs() ?? NonInheritedRibbonTabs; } }
+
+        // MDI merging: the ribbon of an MDI parent holds, after its own tabs, the tabs of the active child's ribbon.
+        private static readonly List<WeakReference> all = new List<WeakReference>();
+        private RibbonTabCollection MergedTabs()
+        {
+            var f = manager?.DockWithinContainer as Form ?? manager?.DockWithinContainer?.FindForm();
+            if (f == null || !f.IsMdiContainer || f.MdiChildren.Length == 0) return null;
+            var child = f.ActiveMdiChild ?? f.MdiChildren[f.MdiChildren.Length - 1];
+            Ribbon cr = null;
+            lock (all) foreach (var w in all) { var r = w.Target as Ribbon; if (r != null && r != this && r.manager != null && r.manager.MdiMergeable && r.manager.DockWithinContainer == child) cr = r; }
+            if (cr == null || cr.NonInheritedRibbonTabs.Count == 0) return null;
+            return new RibbonTabCollection(this, NonInheritedRibbonTabs.Concat(cr.NonInheritedRibbonTabs));
+        }
         public ApplicationMenu ApplicationMenu { get; private set; }
         public ApplicationMenu2010 ApplicationMenu2010 { get; private set; }
         public QuickAccessToolbar QuickAccessToolbar { get; private set; }
@@ -389,6 +405,7 @@ namespace Infragistics.Win.UltraWinToolbars
             }
             set
             {
+                if (value != null && value.ribbon != null && value.ribbon != this) { value.ribbon.SelectedTab = value; return; }
                 if (selectedTab == value) return;
                 selectedTab = value;
                 manager.OnRibbonTabSelected(value);
@@ -414,6 +431,7 @@ namespace Infragistics.Win.UltraWinToolbars
 
         public UltraToolbarsDockArea()
         {
+            SetStyle(ControlStyles.SupportsTransparentBackColor, true);
             SetDockFromPosition();
         }
 

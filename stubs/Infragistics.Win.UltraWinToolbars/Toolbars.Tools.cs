@@ -13,7 +13,7 @@ namespace Infragistics.Win.UltraWinToolbars
     {
         private Infragistics.Win.Appearance appearance;
         internal Action Changed;
-        public Infragistics.Win.Appearance Appearance { get { return appearance; } set { appearance = value; Changed?.Invoke(); } }
+        public Infragistics.Win.Appearance Appearance { get { return appearance ?? (appearance = new Infragistics.Win.Appearance()); } set { appearance = value; Changed?.Invoke(); } }
         public object HotTrackAppearanceOnRibbonGroup { get; set; }
     }
 

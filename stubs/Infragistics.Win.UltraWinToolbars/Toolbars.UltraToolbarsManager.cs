@@ -318,7 +318,7 @@ namespace Infragistics.Win.UltraWinToolbars
         private bool HasAnythingToShow()
         {
             if (Toolbars.Count > 0) return true;
-            if (Ribbon.Visible && Ribbon.Tabs.Count > 0) return true;
+            if (Ribbon.Visible && Ribbon.NonInheritedRibbonTabs.Count > 0) return true;
             return false;
         }
 
@@ -349,7 +349,7 @@ namespace Infragistics.Win.UltraWinToolbars
                 ribbonGroupStrip = null;
                 appMenuItem = null;
 
-                if (Ribbon.Visible && Ribbon.Tabs.Count > 0) BuildRibbon(area);
+                if (Ribbon.Visible && Ribbon.NonInheritedRibbonTabs.Count > 0) BuildRibbon(area);
 
                 var bars = new List<UltraToolbar>(Toolbars);
                 bars.Sort((a, b) => a.DockedRow != b.DockedRow ? a.DockedRow.CompareTo(b.DockedRow) : a.DockedColumn.CompareTo(b.DockedColumn));
@@ -412,7 +412,7 @@ namespace Infragistics.Win.UltraWinToolbars
                 }
                 tabStrip.Items.Add(appMenuItem);
             }
-            foreach (var tab in Ribbon.Tabs)
+            foreach (var tab in Ribbon.NonInheritedRibbonTabs)
             {
                 var t = tab;
                 var b = new ToolStripButton(string.IsNullOrEmpty(tab.Caption) ? tab.Key : tab.Caption) { Tag = tab, Name = "ribbonTab_" + tab.Key };
@@ -627,6 +627,7 @@ namespace Infragistics.Win.UltraWinToolbars
             if (hosts.TryGetValue(root, out var h) && !h.IsDisposed && h.Control == control) return h;
             if (control.Parent != null) control.Parent.Controls.Remove(control);
             h = new ToolStripControlHost(control) { AutoSize = true };
+            GC.SuppressFinalize(h); // Mono's finalizer disposes the hosted control off the UI thread (NullReference in XplatUIX11)
             hosts[root] = h;
             return h;
         }

@@ -408,7 +408,8 @@ namespace Infragistics.Win.UltraWinEditors
 
         public override object Value
         {
-            get => value;
+            // a Nullable editor without a value gives DBNull, as the library does (callers test IsDBNull)
+            get => value ?? (Nullable ? (object)DBNull.Value : null);
             set
             {
                 var v = Coerce(value);
@@ -806,7 +807,7 @@ namespace Infragistics.Win.UltraWinEditors
         public event EventHandler CheckStateChanged;
         public event EventHandler CheckedValueChanged;
         protected virtual void OnCheckedChanged(EventArgs e) { CheckedChanged?.Invoke(this, e); CheckedValueChanged?.Invoke(this, e); }
-        public bool Checked { get => box.Checked; set => box.Checked = value; }
+        public bool Checked { get => box.Checked; set => box.CheckState = value ? CheckState.Checked : CheckState.Unchecked; } // Mono's CheckBox.Checked raises no CheckStateChanged
         public CheckState CheckState { get => box.CheckState; set => box.CheckState = value; }
         public bool ThreeState { get => box.ThreeState; set => box.ThreeState = value; }
         public object CheckedValue { get => box.ThreeState && box.CheckState == CheckState.Indeterminate ? (object)DBNull.Value : box.Checked; set { if (value == null || value is DBNull) CheckState = CheckState.Indeterminate; else Checked = Convert.ToBoolean(value); } }

@@ -61,7 +61,12 @@ namespace TXTextControl
         // ---- character format -----------------------------------------------------------
         Font CurrentFont
         {
-            get { return Box.SelectionFont ?? Box.Font ?? new Font("Arial", 10f); }
+            get
+            {
+                Font f = null;
+                try { f = Box.SelectionFont; } catch (NullReferenceException) { } // Mono throws while the text is being replaced
+                return f ?? Box.Font ?? new Font("Arial", 10f);
+            }
         }
 
         /// <summary>Applies a font change to each run of the selection (so sizes and names of runs survive).</summary>

@@ -27,6 +27,8 @@ Public Module TestEnv
 
     ''' <summary>Texts of the modal messages shown since the last ClearMessages.</summary>
     Public ReadOnly Messages As New List(Of String)
+    ''' <summary>Answers for the next modal messages, in order; without one a message is cancelled.</summary>
+    Public ReadOnly Answers As New Queue(Of DialogResult)
     Private _started As Boolean
 
     ''' <summary>Runs the action on an STA thread with a message watcher; rethrows its exception.</summary>
@@ -73,7 +75,11 @@ Public Module TestEnv
                 End If
                 SyncLock Messages
                 End SyncLock
-                f.DialogResult = DialogResult.Cancel
+                Dim answer = DialogResult.Cancel
+                SyncLock Answers
+                    If Answers.Count > 0 Then answer = Answers.Dequeue()
+                End SyncLock
+                f.DialogResult = answer
                 f.Close()
             End If
         Next
@@ -91,6 +97,9 @@ Public Module TestEnv
     Public Sub ClearMessages()
         SyncLock Messages
             Messages.Clear()
+        End SyncLock
+        SyncLock Answers
+            Answers.Clear()
         End SyncLock
     End Sub
 
@@ -124,6 +133,15 @@ Public Module TestEnv
 
     ''' <summary>Ends the started program (main window closed, connection cleared).</summary>
     Public Sub EndProgram()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f IsNot Stg.frmL Then
+                Try
+                    f.Close()
+                    f.Dispose()
+                Catch
+                End Try
+            End If
+        Next
         If Stg.frmL IsNot Nothing Then
             Try
                 Stg.frmL.Hide()

@@ -559,6 +559,7 @@ Namespace SQLEngine
                 Try
                     ' The left join keeps products without articles. count(AID) ignores NULL, so
                     ' those products show countA = 0.
+                    If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then Return "select Produkt.ProID, Produkt, Zusatztext, Gruppe, Produkt.keyS as `keyS`, count(AID) as countA from Produkt left join Artikel on Produkt.ProID=Artikel.ProID group by Produkt.ProID, Produkt, Zusatztext, Gruppe, Produkt.keyS"
                     Return "select Produkt.ProID, Produkt, Zusatztext, Gruppe, Produkt.keyS as keyS, count(AID) as countA from Produkt left join Artikel on Produkt.ProID=Artikel.ProID group by Produkt.ProID, Produkt, Zusatztext, Gruppe, Produkt.keyS"
                 Catch ex As Exception
                     Call Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)

@@ -257,7 +257,7 @@ Namespace SQLEngine.DATEV
 		End Function
 
 		Private Function AbzügeKeyAuto() As String
-			If CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
+			If CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL OrElse CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
 				' Yields the tax key only when keyauto is 0, otherwise null. Other database
 				' systems get empty text.
 				Return "case when keyauto=0 then dtks end"
@@ -410,7 +410,7 @@ Namespace SQLEngine.DATEV
 		''' Looks up the tax key for one cash account and VAT rate.
 		''' </summary>
 		Public Function ZahlungsAusgangU(ByVal SK As String, ByVal MWST As Double) As String
-			If CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
+			If CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL OrElse CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
 				Return _
 					"select case when keyauto=0 then (select dtks from StmMWSt where MWST*100=" & CInt(MWST * 100) & ") else null end from StmKasseSK where Konto='" & Replace(SK, "'", "''") & "'"
 			ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.Access Then

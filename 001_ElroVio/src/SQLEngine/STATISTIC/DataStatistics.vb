@@ -30,6 +30,7 @@ Module DataStatistics
                     ExcludeSKZ = " sum(R.GesamtPreis - ISNULL(PGP,0)) as Gesamt"
                 End If
             End If
+            If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then ExcludeSKZ = ExcludeSKZ.Replace("ISNULL(", "IFNULL(")
 
             ' Datum is unqualified because only R has it among the joined sources. A further
             ' joined source with a Datum column would make it ambiguous.
@@ -67,6 +68,7 @@ Module DataStatistics
                     ExcludeSKZ = " sum(R.GesamtPreis - ISNULL(PGP,0)) as Gesamt"
                 End If
             End If
+            If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then ExcludeSKZ = ExcludeSKZ.Replace("ISNULL(", "IFNULL(")
 
             Return "select KLID as ID, " & ExcludeSKZ & " from " & _
                     "(((R inner join RStorno on R.FID=RStorno.FID) left join (select FID as RRFID, max(ID) as PVID from R " & _
@@ -103,6 +105,7 @@ Module DataStatistics
                     ExcludeSKZ = " sum(R.GesamtPreis - ISNULL(PGP,0)) as Gesamt"
                 End If
             End If
+            If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then ExcludeSKZ = ExcludeSKZ.Replace("ISNULL(", "IFNULL(")
 
             Return "select KLID as ID, " & ExcludeSKZ & " from " & _
                     "((R left join (select FID as RRFID, max(ID) as PVID from R " & _
@@ -137,6 +140,7 @@ Module DataStatistics
                     ExcludeSKZ = " sum(R.GesamtPreis - ISNULL(PGP,0)) as Gesamt"
                 End If
             End If
+            If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then ExcludeSKZ = ExcludeSKZ.Replace("ISNULL(", "IFNULL(")
 
             Return "select KLID as ID, " & ExcludeSKZ & " from " & _
                     "(((R inner join RStorno on R.FID=RStorno.FID) left join (select FID as RRFID, max(ID) as PVID from R " & _
@@ -176,6 +180,7 @@ Module DataStatistics
                     ExcludeSKZ = " sum(R.GesamtPreis - ISNULL(PGP,0)) as Gesamt"
                 End If
             End If
+            If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then ExcludeSKZ = ExcludeSKZ.Replace("ISNULL(", "IFNULL(")
 
             Return "select KLID as ID, " & ExcludeSKZ & " from " & _
                     "((R left join (select FID as RRFID, max(ID) as PVID from R " & _
@@ -210,6 +215,7 @@ Module DataStatistics
                     ExcludeSKZ = " sum(R.GesamtPreis - ISNULL(PGP,0)) as Gesamt"
                 End If
             End If
+            If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then ExcludeSKZ = ExcludeSKZ.Replace("ISNULL(", "IFNULL(")
 
             Return "select KLID as ID, " & ExcludeSKZ & " from " & _
                     "(((R inner join RStorno on R.FID=RStorno.FID) left join (select FID as RRFID, max(ID) as PVID from R " & _
@@ -246,6 +252,7 @@ Module DataStatistics
                     ExcludeSKZ = " sum(R.GesamtPreis - ISNULL(PGP,0)) as Gesamt"
                 End If
             End If
+            If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then ExcludeSKZ = ExcludeSKZ.Replace("ISNULL(", "IFNULL(")
 
             Return "select KLID as ID, " & ExcludeSKZ & " from " & _
                     "((R left join (select FID as RRFID, max(ID) as PVID from R " & _
@@ -281,6 +288,7 @@ Module DataStatistics
                     ExcludeSKZ = " sum(R.GesamtPreis - ISNULL(PGP,0)) as Gesamt"
                 End If
             End If
+            If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then ExcludeSKZ = ExcludeSKZ.Replace("ISNULL(", "IFNULL(")
 
             Return "select KLID as ID, " & ExcludeSKZ & " from " & _
                     "(((R inner join RStorno on R.FID=RStorno.FID) left join (select FID as RRFID, max(ID) as PVID from R " & _

@@ -1,0 +1,421 @@
+Imports System.Reflection
+Imports ElroVio
+Imports Infragistics.Win.UltraWinToolbars
+
+''' <summary>Articles and price lists, glass extra charge, statistics, lists and finance export.</summary>
+Public Class ListTests
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    ''' <summary>A member of the program's object, also a Friend one (designer fields, WithEvents properties).</summary>
+    Private Shared Function Member(ByVal obj As Object, ByVal name As String) As Object
+        Dim t = obj.GetType
+        While t IsNot Nothing
+            Dim p = t.GetProperty(name, Flags Or BindingFlags.DeclaredOnly)
+            If p IsNot Nothing Then Return p.GetValue(obj)
+            Dim f = t.GetField(name, Flags Or BindingFlags.DeclaredOnly)
+            If f IsNot Nothing Then Return f.GetValue(obj)
+            t = t.BaseType
+        End While
+        Throw New MissingMemberException(obj.GetType.Name, name)
+    End Function
+
+    ''' <summary>Calls a (private) method of the program's object.</summary>
+    Private Shared Function CallMethod(ByVal obj As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Return obj.GetType.GetMethod(name, Flags).Invoke(obj, args)
+    End Function
+
+    ''' <summary>Clicks the tool with this key on the owner's toolbars manager (raises its ToolClick).</summary>
+    Private Shared Sub ClickTool(ByVal owner As Object, ByVal key As String, Optional ByVal manager As String = "UltraToolbarsManager1")
+        Dim m As UltraToolbarsManager = CType(Member(owner, manager), UltraToolbarsManager)
+        Dim tool As ToolBase = m.Tools(key)
+        Assert.NotNull(tool)
+        GetType(UltraToolbarsManager).GetMethod("RaiseToolClick", Flags).Invoke(m, New Object() {tool})
+        Pump(200)
+    End Sub
+
+    Private Shared Function OpenFromRibbon(Of T As Form)(ByVal key As String) As T
+        ClickTool(Stg.frmL, key)
+        Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault()
+        Assert.True(f IsNot Nothing, key & " not open: " & String.Join("; ", Messages))
+        Return f
+    End Function
+
+    Private Shared Sub CloseAll(Of T As Form)()
+        For Each f In Application.OpenForms.OfType(Of T).ToList
+            f.Close()
+            f.Dispose()
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Test data: a new customer "Glas Meier" (SeedKLID) with an open invoice (SeedOpen: 119.00 with 19 % VAT,
+    ''' of today, paid with 2.00 Skonto) and a cancelled invoice (SeedStorno: 238.00, cancelled today).
+    ''' </summary>
+    Private Shared SeedKLID, SeedOpen, SeedStorno As Integer
+
+    Private Shared Function NewInvoice(ByVal klid As Integer, ByVal kunde As String, ByVal brutto As Double, ByVal mwst As Double, ByVal status As Integer, ByVal storniert As Integer, Optional ByVal workflow As Integer = 0) As Integer
+        Query("insert into R (KLID, Kunde, Datum, ZZ, GesamtPreis, MWSTBetrag, Status, storniert, keyB, KzGlp) values (@p0, @p1, @p2, @p2, @p3, @p4, @p5, @p6, 0, 0)", klid, kunde, Today, brutto, mwst, status, storniert)
+        Dim fid = CInt(Query("select max(FID) from R").Rows(0)(0))
+        Query("update R set RNR=@p0, YNR=@p0, WorkflowID=@p1 where FID=@p0", fid, If(workflow = 0, fid, workflow))
+        Return fid
+    End Function
+
+    Private Shared Function NewKunde(ByVal firma As String) As Integer
+        Query("insert into KL (KNR, KzAktiv, KzFirma, Firma, Debitor) values (1, -1, -1, @p0, 19001)", firma)
+        Return CInt(Query("select max(KLID) from KL").Rows(0)(0))
+    End Function
+
+    Private Shared Sub SeedInvoices()
+        SeedKLID = NewKunde("Glas Meier")
+        SeedOpen = NewInvoice(SeedKLID, "Glas Meier", 119, 19, 1, 0)
+        SeedStorno = NewInvoice(SeedKLID, "Glas Meier", 238, 38, 5, -1)
+        Query("insert into RArtikel (FNr, Bezeichnung, MWSt, Brutto) values (@p0, 'Float 4 mm', 19, 119), (@p1, 'Float 6 mm', 19, 238)", SeedOpen, SeedStorno)
+        Query("insert into RStorno (FID, Datum) values (@p0, @p1)", SeedStorno, Today)
+        Query("insert into OPZE (TZID, FID, Betrag, Skonto, Datum, MWST) values (4, @p0, 100, 2, @p1, 19)", SeedOpen, Today)
+    End Sub
+
+    Private Shared Function GridOf(ByVal f As Object, Optional ByVal name As String = "UltraGrid1") As Infragistics.Win.UltraWinGrid.UltraGrid
+        Return CType(Member(f, name), Infragistics.Win.UltraWinGrid.UltraGrid)
+    End Function
+
+    Private Shared Function ColumnValues(ByVal g As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal key As String) As List(Of String)
+        Return g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) r.Cells(key).Value.ToString).ToList
+    End Function
+
+    ''' <summary>J69: the open-items list (key OPL) shows the open invoice, not the cancelled one.</summary>
+    <Fact>
+    Public Sub OpenItemsListShown()
+        RunUI(Sub()
+                  SeedInvoices()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFromRibbon(Of frmStatistik)("OPL")
+                      Assert.Empty(Messages)
+                      Dim nr = ColumnValues(GridOf(f), "NR")
+                      Assert.Contains(SeedOpen.ToString, nr)
+                      Assert.DoesNotContain(SeedStorno.ToString, nr)
+                  Finally
+                      CloseAll(Of frmStatistik)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J70: the invoice register (key RAB) lists the invoices of the period; the cancellation list the cancelled one.</summary>
+    <Fact>
+    Public Sub InvoiceRegisterShown()
+        RunUI(Sub()
+                  SeedInvoices()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFromRibbon(Of frmStatistik)("RAB")
+                      Assert.Empty(Messages)
+                      Assert.Equal("RAB", Member(f, "activeListe").ToString)
+                      Assert.Contains(SeedOpen.ToString, ColumnValues(GridOf(f), "NR"))
+                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = CType(Member(f, "UltraExplorerListen"), Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
+                      CallMethod(f, "UltraExplorerListen_ItemClick", bar, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(bar.Groups("list").Items("Storno")))
+                      Assert.Empty(Messages)
+                      Dim st = ColumnValues(GridOf(f), "NR")
+                      Assert.Contains(SeedStorno.ToString, st)
+                      Assert.DoesNotContain(SeedOpen.ToString, st)
+                      CallMethod(f, "UltraExplorerListen_ItemClick", bar, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(bar.Groups("list").Items("Zahlungsausgang")))
+                      Assert.Empty(Messages)
+                      Assert.NotNull(GridOf(f).DataSource)
+                  Finally
+                      CloseAll(Of frmStatistik)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J68: the customer statistics (key Listen): invoice turnover and cancellations per customer, table and chart.</summary>
+    <Fact>
+    Public Sub CustomerStatisticShown()
+        RunUI(Sub()
+                  SeedInvoices()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFromRibbon(Of frmStatistik)("Listen")
+                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = CType(Member(f, "UltraExplorerStatistik"), Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
+                      Dim clickStat = Sub(st As frmStatistik.typStatistik)
+                                          CallMethod(f, "UltraExplorerStatistik_ItemClick", bar, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(bar.Groups("customer").Items(CInt(st).ToString)))
+                                      End Sub
+                      ' net amounts, not in thousands
+                      CType(Member(f, "OptionStatistikNetto"), Object).Value = True
+                      CType(Member(f, "checkStatistikTE"), Object).Checked = False
+                      clickStat(frmStatistik.typStatistik.KundenRechnungsUmsatz)
+                      Assert.Empty(Messages)
+                      Dim customer = Function() GridOf(f).Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells("ID").Value.ToString = SeedKLID.ToString)
+                      Assert.Equal("Glas Meier", customer().Cells("Kunde").Value.ToString)
+                      Assert.Equal(100.0, CDbl(customer().Cells("Gesamt").Value))
+                      clickStat(frmStatistik.typStatistik.KundenStorno)
+                      Assert.Empty(Messages)
+                      Assert.Equal(200.0, CDbl(customer().Cells("Gesamt").Value))
+                  Finally
+                      CloseAll(Of frmStatistik)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J57: the article manager opens the own article list.</summary>
+    <Fact>
+    Public Sub ArticleListOpens()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim m = OpenFromRibbon(Of mdiArtikel)("Artikel")
+                      Pump(300)
+                      Assert.Empty(Messages)
+                      Assert.True(m.MdiChildren.OfType(Of frmArtikel).Any)
+                  Finally
+                      CloseAll(Of mdiArtikel)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J57: in the own article list a product group is added and an article saved, then edited.</summary>
+    <Fact>
+    Public Sub ArticleAddedAndEdited()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim m = OpenFromRibbon(Of mdiArtikel)("Artikel")
+                      Dim f = m.MdiChildren.OfType(Of frmArtikel).First
+                      ' a new product group (the grid's add row)
+                      Dim gPG As Infragistics.Win.UltraWinGrid.UltraGrid = CType(Member(f, "GridPGP"), Infragistics.Win.UltraWinGrid.UltraGrid)
+                      Dim dvPG As DataView = CType(gPG.DataSource, DataView)
+                      Dim rPG = dvPG.AddNew()
+                      rPG("Produkt") = "Floatglas"
+                      rPG.EndEdit()
+                      CallMethod(f, "GridPGP_AfterRowUpdate", gPG, Nothing)
+                      Assert.Empty(Messages)
+                      Dim pg = Query("select ProID from Produkt where Produkt='Floatglas'")
+                      Assert.Equal(1, pg.Rows.Count)
+                      gPG.ActiveRow = gPG.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells("Produkt").Value.ToString = "Floatglas")
+                      Pump(100)
+                      ' a new article in that group
+                      CType(Member(f, "Bezeichnung"), Object).Text = "Float 4 mm"
+                      CType(Member(f, "VK"), Object).Value = 25.5
+                      CType(Member(f, "cmdArtikelOK"), Object).PerformClick()
+                      Assert.Empty(Messages)
+                      Dim a = Query("select AID, ProID, VK, WgpID from Artikel where Bezeichnung='Float 4 mm'")
+                      Assert.Equal(1, a.Rows.Count)
+                      Assert.Equal(CLng(pg.Rows(0)("ProID")), CLng(a.Rows(0)("ProID")))
+                      Assert.Equal(25.5, CDbl(a.Rows(0)("VK")))
+                      ' edited: the price changes
+                      CType(Member(f, "VK"), Object).Value = 30.0
+                      CType(Member(f, "cmdArtikelOK"), Object).PerformClick()
+                      Assert.Empty(Messages)
+                      Assert.Equal(30.0, CDbl(Query("select VK from Artikel where AID=@p0", a.Rows(0)("AID")).Rows(0)("VK")))
+                      Assert.Equal(1, Query("select AID from Artikel").Rows.Count)
+                  Finally
+                      CloseAll(Of mdiArtikel)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Runs the action once on the first open form of type T (a modal dialog the program shows).</summary>
+    Private Shared Function WhenShown(Of T As Form)(ByVal action As Action(Of T)) As Windows.Forms.Timer
+        Dim tm As New Windows.Forms.Timer With {.Interval = 150}
+        AddHandler tm.Tick, Sub()
+                                Dim f = Application.OpenForms.OfType(Of T).FirstOrDefault
+                                If f Is Nothing OrElse Not f.Visible Then Exit Sub
+                                tm.Stop()
+                                Try
+                                    action(f)
+                                Finally
+                                    If f.Visible Then f.Close()
+                                End Try
+                            End Sub
+        tm.Start()
+        Return tm
+    End Function
+
+    ''' <summary>J32 (dlgFZR): a glass extra charge (2 x 5.00 edge work) is added to an article position of an invoice.</summary>
+    <Fact>
+    Public Sub GlassExtraChargeAddedToPosition()
+        Dim klid = DocumentTests.NewCustomer("Glaserei Zuschlag")
+        RunUI(Sub()
+                  DocumentTests.GermanCulture()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = DocumentTests.NewDocument("SdsInvoiceGridR")
+                      f.setKunde(New clsAdress(klid, -1), True)
+                      DocumentTests.ClickTool(f, "Speichern")
+                      DocumentTests.AddArticle(f, "Floatglas 4 mm", 100)
+                      DocumentTests.ClickTool(f, "Speichern")
+                      Dim fid = f.BelegID
+                      ClearMessages()
+                      Dim tm = WhenShown(Of dlgFZR)(Sub(d)
+                                                        CType(Member(d, "Bezeichnung"), Object).Text = "Kantenschliff"
+                                                        CType(Member(d, "Anzahl"), Object).Value = 2
+                                                        CType(Member(d, "Stückpreis"), Object).Value = 5
+                                                        CType(Member(d, "cmdOK"), Object).PerformClick()
+                                                    End Sub)
+                      DocumentTests.ClickTool(f, "addZA")
+                      tm.Stop()
+                      Assert.Empty(Messages)
+                      Dim z = Query("select Bezeichnung, Anzahl, Netto from RZuAb where FNr=@p0", fid)
+                      Assert.Equal(1, z.Rows.Count)
+                      Assert.StartsWith("Kantenschliff", z.Rows(0)("Bezeichnung").ToString)
+                      Assert.Equal(10.0, CDbl(z.Rows(0)("Netto")), 2)
+                  Finally
+                      CloseAll(Of FChild)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J57 (frmPreislisten): the price lists are shown (openPL) and the chosen list opens in frmArtikel.</summary>
+    <Fact>
+    Public Sub PriceListChosenAndOpened()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim m = OpenFromRibbon(Of mdiArtikel)("Artikel")
+                      For Each c In m.MdiChildren.OfType(Of frmArtikel).ToList
+                          c.Close()
+                      Next
+                      Pump(100)
+                      Dim shown As New List(Of String)
+                      Dim tm = WhenShown(Of frmPreislisten)(Sub(d)
+                                                                 Dim g = GridOf(d)
+                                                                 shown.AddRange(ColumnValues(g, "Warengruppe"))
+                                                                 g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells("Warengruppe").Value.ToString = "Eigene Artikel")
+                                                                 CType(Member(d, "cmdOK"), Object).PerformClick()
+                                                             End Sub)
+                      ClickTool(m, "openPL")
+                      tm.Stop()
+                      Assert.Empty(Messages)
+                      Assert.Contains("Eigene Artikel", shown)
+                      Dim a = m.MdiChildren.OfType(Of frmArtikel).Single
+                      Assert.Equal(1L, a.WgpID)
+                      Assert.Equal(typPreisliste.Zentral, a.PreislistenTyp)
+                  Finally
+                      CloseAll(Of mdiArtikel)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J71: the finance export loads the bookings of a period (invoice, cancellation, Skonto) and writes the DATEV file.</summary>
+    <Fact>
+    Public Sub FinanceExportLoadsBookings()
+        RunUI(Sub()
+                  SeedInvoices()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      CallMethod(Stg.frmL, "cmdFiskal_Click", Nothing, EventArgs.Empty)
+                      Pump(200)
+                      Dim f = Application.OpenForms.OfType(Of frmExportFinance).FirstOrDefault
+                      Assert.NotNull(f)
+                      CType(Member(f, "dtVon"), Object).Value = Today.AddDays(-1)
+                      CType(Member(f, "dtBis"), Object).Value = Today.AddDays(1)
+                      CType(Member(f, "checkPayments"), Object).Checked = True
+                      CType(Member(f, "cmdLoad"), Object).PerformClick()
+                      Assert.Empty(Messages)
+                      Dim b As DataTable = CType(Member(f, "Buchungen"), DataTable)
+                      Assert.Equal(3, b.Select("Belegfeld1 in ('" & SeedOpen & "', '" & SeedStorno & "')").Length)
+                      Assert.Equal(1, b.Select("Belegfeld1='" & SeedOpen & "' and SH='S' and Umsatz=119").Length)
+                      Assert.Equal(1, b.Select("Belegfeld1='" & SeedOpen & "' and SH='H' and Umsatz=2").Length)
+                      Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "lists-datev.csv")
+                      CallMethod(f, "writeDatev", file)
+                      Assert.StartsWith("""EXTF"";700;21", IO.File.ReadAllLines(file, Text.Encoding.GetEncoding(1252))(0))
+                  Finally
+                      CloseAll(Of frmExportFinance)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+    ''' <summary>J71 (dlgDatevCFG): the DATEV settings entered in the export's settings dialog are stored.</summary>
+    <Fact>
+    Public Sub DatevSettingsStored()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      CallMethod(Stg.frmL, "cmdFiskal_Click", Nothing, EventArgs.Empty)
+                      Pump(200)
+                      Dim f = Application.OpenForms.OfType(Of frmExportFinance).Single
+                      Dim tm = WhenShown(Of dlgDatevCFG)(Sub(d)
+                                                             CType(Member(d, "txBerater"), Object).Text = "1234"
+                                                             CType(Member(d, "txMandant"), Object).Text = "56789"
+                                                             CType(Member(d, "cmdOK"), Object).PerformClick()
+                                                         End Sub)
+                      CType(Member(f, "cmdSettings"), Object).PerformClick()
+                      tm.Stop()
+                      Assert.Empty(Messages)
+                      Assert.Equal("1234", CFG.Globale.FinanceDataExportSettings.DatevBeraterNummer)
+                      Assert.True(CFG.Globale.FinanceDataExportSettings.DatevHasValidData)
+                      Assert.Equal(1, Query("select ID from StmEinstellungen where K=126 and BVal is not null").Rows.Count)
+                  Finally
+                      CloseAll(Of frmExportFinance)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+    ''' <summary>J34: the price info (key PI) opens a document of type Preisinfo for a quick calculation; nothing is saved.</summary>
+    <Fact>
+    Public Sub PriceInfoQuickCalculation()
+        RunUI(Sub()
+                  DocumentTests.GermanCulture()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim before = Query("select count(*) from R").Rows(0)(0)
+                      ClickTool(Stg.frmL, "PI")
+                      Dim f = Application.OpenForms.OfType(Of FChild).Last
+                      DocumentTests.AddArticle(f, "Floatglas 4 mm", 100)
+                      Assert.Empty(DocumentTests.UnexpectedMessages())
+                      Dim g = GridOf(f)
+                      Assert.Equal(100.0, CDbl(g.ActiveRow.Cells("Netto").Value), 2)
+                      Assert.Equal(before, Query("select count(*) from R").Rows(0)(0))
+                  Finally
+                      CloseAll(Of FChild)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+    ''' <summary>
+    ''' Rule of the customer statistics (SQLEngine.STATISTIC, MySQL form): a progressive invoice counts only its
+    ''' increase over the preceding invoice of its workflow; gross and net.
+    ''' </summary>
+    <Fact>
+    Public Sub CustomerStatisticCountsProgressiveInvoiceIncreaseOnly()
+        Dim klid = NewKunde("Bau Schulz")
+        Dim first = NewInvoice(klid, "Bau Schulz", 119, 19, 4, 0)
+        NewInvoice(klid, "Bau Schulz", 178.5, 28.5, 1, 0, first)
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFromRibbon(Of frmStatistik)("Listen")
+                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = CType(Member(f, "UltraExplorerStatistik"), Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
+                      Dim item = bar.Groups("customer").Items(CInt(frmStatistik.typStatistik.KundenRechnungsUmsatz).ToString)
+                      Dim total = Function() CDbl(GridOf(f).Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells("ID").Value.ToString = klid.ToString).Cells("Gesamt").Value)
+                      CType(Member(f, "checkStatistikTE"), Object).Checked = False
+                      CType(Member(f, "OptionStatistikNetto"), Object).Value = False
+                      CallMethod(f, "UltraExplorerStatistik_ItemClick", bar, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(item))
+                      Assert.Equal(178.5, total(), 2)
+                      CType(Member(f, "OptionStatistikNetto"), Object).Value = True
+                      CallMethod(f, "UltraExplorerStatistik_ItemClick", bar, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(item))
+                      Assert.Equal(150.0, total(), 2)
+                      Assert.Empty(Messages)
+                  Finally
+                      CloseAll(Of frmStatistik)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+End Class

@@ -1,0 +1,273 @@
+Imports System.IO
+Imports ElroVio
+
+''' <summary>
+''' Print templates and text: documents filled from their default template (StmVorlagen seed) and
+''' printed to a file, letters from a template, template management, mail merge and labels.
+''' </summary>
+Public Class PrintTests
+
+    ''' <summary>
+    ''' A document in the program's data: the header through the loaded list (Stg.cdFaktura) and
+    ''' its positions through clsDataPositionen, as the document window saves them. Returns the FID.
+    ''' </summary>
+    Friend Shared Function NewDocument(ByVal tbl As String, ByVal kunde As String) As Long
+        Dim t As DataTable = Stg.cdFaktura.DataSet1.Tables(tbl)
+        Dim rw As DataRow = t.NewRow
+        rw("Kunde") = kunde
+        rw("Anschrift") = kunde & vbCrLf & "Glasweg 7" & vbCrLf & "12345 Musterstadt"
+        rw("Objekt") = "Wintergarten Süd"
+        rw("Datum") = New Date(2024, 3, 15)
+        rw("KLID") = 0
+        rw("ANR") = 0
+        rw("ABNR") = 0
+        rw("YNR") = 7
+        rw("RNR") = 0
+        rw("KzGlp") = 0
+        rw("Status") = 1
+        If t.Columns.Contains("keyB") Then rw("keyB") = 0
+        rw("calcnetto") = -1
+        rw("ZZBez") = "14 Tage netto"
+        t.Rows.Add(rw)
+        Assert.True(Stg.cdFaktura.speichern(tbl), "header saved")
+        Dim fid As Long = CLng(rw("FID"))
+        Assert.True(fid > 0, "FID")
+
+        Dim typ As typFaktura = If(tbl = "A", typFaktura.Angebot, If(tbl = "AB", typFaktura.Auftrag, typFaktura.Rechnung))
+        Dim pos As New clsDataPositionen(fid.ToString, typ)
+        Dim art As DataTable = pos.DataSet1.Tables("Artikel")
+        Dim a1 = art.NewRow : a1("FNr") = fid : a1("PID") = 0 : a1("Nr") = 1 : a1("Bezeichnung") = "Isolierglas 4/16/4" : a1("ME") = "m²" : a1("Anzahl") = 2 : a1("StückPreis") = 50 : a1("Netto") = 100 : a1("Brutto") = 119 : a1("MWSt") = 19 : art.Rows.Add(a1)
+        Dim a2 = art.NewRow : a2("FNr") = fid : a2("PID") = 0 : a2("Nr") = 2 : a2("Bezeichnung") = "Montage" : a2("ME") = "Std" : a2("Anzahl") = 3 : a2("StückPreis") = 40 : a2("Netto") = 120 : a2("Brutto") = 142.8 : a2("MWSt") = 19 : art.Rows.Add(a2)
+        Assert.True(pos.speichernPos("Artikel"), "positions saved")
+        Return fid
+    End Function
+
+    ''' <summary>Makes the document the active row of the list, as a click on it does.</summary>
+    Friend Shared Sub ActivateRow(ByVal grid As Object, ByVal fid As Long)
+        Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(grid, "UltraGrid1")
+        Pump(100)
+        For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In g.Rows
+            If CLng(r.Cells("FID").Value) = fid Then g.ActiveRow = r : Exit For
+        Next
+        Pump(100)
+    End Sub
+
+    ''' <summary>Runs act on the dialog of type F as soon as the program shows it (modal dialogs block the caller).</summary>
+    Friend Shared Sub OnDialog(Of F As Form)(ByVal act As Action(Of F))
+        Dim tm As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                Dim dlg = Application.OpenForms.OfType(Of F)().FirstOrDefault(Function(x) x.Visible AndAlso x.IsHandleCreated)
+                                If dlg Is Nothing OrElse Application.OpenForms.OfType(Of dlgMessage)().Any Then Exit Sub
+                                tm.Stop()
+                                act(dlg)
+                            End Sub
+        tm.Start()
+    End Sub
+
+    ''' <summary>Fills the letter dialog (dlgLetter) as the user does and confirms it.</summary>
+    Friend Shared Sub FillLetterDialog(ByVal d As dlgLetter)
+        CType(DocumentTests.Member(d, "txAddress"), Control).Text = "Frau Erika Muster" & vbCrLf & "Fensterstr. 3" & vbCrLf & "54321 Glasstadt"
+        CType(DocumentTests.Member(d, "ComboAnrede"), Infragistics.Win.UltraWinGrid.UltraCombo).Value = 3
+        CType(DocumentTests.Member(d, "txName"), Control).Text = "Muster,"
+        CType(DocumentTests.Member(d, "txDocName"), Control).Text = "Ihre Anfrage Wintergarten"
+        CType(DocumentTests.Member(d, "checkBetreff"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
+        CType(DocumentTests.Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+    End Sub
+
+    ''' <summary>The Druck windows the program has open (previews), newest last.</summary>
+    Friend Shared Function OpenDruck() As List(Of Druck)
+        Return Application.OpenForms.OfType(Of Druck)().ToList()
+    End Function
+
+    ''' <summary>
+    ''' J35/J37: an invoice, offer or order printed from its list (preview key DruckenV) is filled from its
+    ''' default template, placeholders and positions table, and saves as PDF and RTF.
+    ''' </summary>
+    <Theory>
+    <InlineData("R", "Rechnung")>
+    <InlineData("A", "Angebot")>
+    <InlineData("AB", "Auftragsbestätigung")>
+    Public Sub DocumentPrintedFromItsTemplateAndSaved(ByVal tbl As String, ByVal titel As String)
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim fid = NewDocument(tbl, "Glaserei Test GmbH")
+                      Dim grid = DocumentTests.Member(Stg.frmL, "SdsInvoiceGrid" & tbl)
+                      ActivateRow(grid, fid)
+                      Assert.Equal(fid, CLng(CallByName(grid, "activeFID", CallType.Get)))
+                      DocumentTests.ClickTool(grid, "DruckenV")
+                      Pump()
+                      Dim T = OpenDruck().Last.TextControl1
+                      Dim doc = T.Text
+                      Dim pdf = Path.Combine(Path.GetTempPath, "print-" & tbl & ".pdf")
+                      Dim rtf = Path.Combine(Path.GetTempPath, "print-" & tbl & ".rtf")
+                      File.Delete(pdf) : File.Delete(rtf)
+                      Assert.True(TxT.saveFileT(T, pdf, 7, False).LoadSaveResult)
+                      Assert.True(TxT.saveFileT(T, rtf, 2, False).LoadSaveResult)
+                      Assert.Equal("%PDF", File.ReadAllText(pdf).Substring(0, 4))
+                      Assert.Contains("Glasweg 7", doc)
+                      Assert.Contains(titel & " Nr. " & fid, doc)
+                      Assert.Contains("Datum: 15.03.2024", doc)
+                      Assert.Contains("Wintergarten Süd", doc)
+                      Assert.Contains("Isolierglas 4/16/4", doc)
+                      Assert.Contains("Montage", doc)
+                      Assert.Contains(Format(220, "#,##0.00"), doc)
+                      Assert.Contains(Format(261.8, "#,##0.00"), doc)
+                      Assert.DoesNotContain("storniert am", doc)
+                      Assert.Equal(3, T.Tables.GetItem(98).Rows.Count)
+                      Dim back As New TXTextControl.TextControl
+                      back.Load(rtf, TXTextControl.StreamType.RichTextFormat)
+                      Assert.Contains("Isolierglas 4/16/4", back.Text)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J36: a delivery note printed from the invoice list (key DruckenLS) with the template set in the settings.</summary>
+    <Fact>
+    Public Sub DeliveryNotePrintedFromItsTemplate()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim fid = NewDocument("R", "Bau Lieferkunde KG")
+                      ' Extras - Einstellungen - Drucken: the delivery note template, stored as dlgEinstellungen stores it.
+                      Dim p = CFG.Globale.getDefaultPrintingTemplates()
+                      p.Table.Select("id=" & CInt(sdsConfiguration.ParameterDruckVorlagen.TypDruckDokument.Lieferschein))(0)("Vorlage") = 6
+                      CFG.Globale.setDefaultPrintingTemplates(p.ParameterValue)
+                      Dim grid = DocumentTests.Member(Stg.frmL, "SdsInvoiceGridR")
+                      ActivateRow(grid, fid)
+                      DocumentTests.ClickTool(grid, "DruckenLS")
+                      Pump()
+                      Dim T = OpenDruck().Last.TextControl1
+                      Dim doc = T.Text
+                      Assert.Contains("Lieferschein zu Nr. " & fid, doc)
+                      Assert.Contains("Bau Lieferkunde KG", doc)
+                      Assert.Contains("Isolierglas 4/16/4", doc)
+                      Assert.Contains("3 Std", doc)
+                      Assert.DoesNotContain(Format(261.8, "#,##0.00"), doc)
+                      Dim pdf = Path.Combine(Path.GetTempPath, "print-delivery.pdf")
+                      File.Delete(pdf)
+                      Assert.True(TxT.saveFileT(T, pdf, 7, False).LoadSaveResult)
+                      Assert.True(New FileInfo(pdf).Length > 0)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Without a delivery note template in the settings the user is told to set one, and no positions are listed.</summary>
+    <Fact>
+    Public Sub DeliveryNoteWithoutConfiguredTemplateAsksForOne()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim fid = NewDocument("R", "Ohne Vorlage AG")
+                      Dim p = CFG.Globale.getDefaultPrintingTemplates()
+                      p.Table.Select("id=" & CInt(sdsConfiguration.ParameterDruckVorlagen.TypDruckDokument.Lieferschein))(0)("Vorlage") = DBNull.Value
+                      CFG.Globale.setDefaultPrintingTemplates(p.ParameterValue)
+                      Dim grid = DocumentTests.Member(Stg.frmL, "SdsInvoiceGridR")
+                      ActivateRow(grid, fid)
+                      DocumentTests.ClickTool(grid, "DruckenLS")
+                      Pump()
+                      Assert.Contains(Messages, Function(m) m.Contains("Druckvorlage für Lieferscheine"))
+                      Assert.DoesNotContain("Isolierglas", OpenDruck().Last.TextControl1.Text)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+    ''' <summary>J47/issue 4: a letter from the main ribbon (key dlgLetterTXT) shows the letter template with its placeholders filled and saves as RTF and PDF.</summary>
+    <Fact>
+    Public Sub LetterFromTemplateFilledAndSavedAsRtfAndPdf()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      OnDialog(Of dlgLetter)(AddressOf FillLetterDialog)
+                      DocumentTests.ClickTool(Stg.frmL, "dlgLetterTXT")
+                      Pump()
+                      Dim d = OpenDruck().Last
+                      Dim T = d.TextControl1
+                      Assert.Equal("Frau Erika Muster" & vbLf & "Fensterstr. 3" & vbLf & "54321 Glasstadt", TxT.PlatzhalterRead(T, "Anschrift").Replace(vbCr, ""))
+                      Assert.Equal("Ihre Anfrage Wintergarten", TxT.PlatzhalterRead(T, "Betreff"))
+                      Assert.Equal("Sehr geehrte Frau Muster,", TxT.PlatzhalterRead(T, "Anrede"))
+                      Assert.Contains("Mit freundlichen Grüßen", T.Text)
+                      Assert.Contains("Datum: " & Format(Now, CFG.Globale.formatStringDatum), T.Text)
+                      Assert.DoesNotContain("TT.MM.JJJJ", T.Text)
+                      Dim rtf = Path.Combine(Path.GetTempPath, "print-letter.rtf")
+                      Dim pdf = Path.Combine(Path.GetTempPath, "print-letter.pdf")
+                      File.Delete(rtf) : File.Delete(pdf)
+                      Assert.True(TxT.saveFileT(T, rtf, 2, False).LoadSaveResult)
+                      Assert.True(TxT.saveFileT(T, pdf, 7, False).LoadSaveResult)
+                      Assert.StartsWith("{\rtf", File.ReadAllText(rtf))
+                      Assert.Equal("%PDF", File.ReadAllText(pdf).Substring(0, 4))
+                      Dim back As New TXTextControl.TextControl
+                      back.Load(rtf, TXTextControl.StreamType.RichTextFormat)
+                      Assert.Contains("Fensterstr. 3", back.Text)
+                      Assert.Contains("Ihre Anfrage Wintergarten", back.Text)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+    ''' <summary>Makes the row with this ID the active row of a grid (a click on it).</summary>
+    Friend Shared Sub ActivateById(ByVal g As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal id As Long)
+        g.ActiveRow = Nothing
+        For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In g.Rows
+            If CLng(r.Cells("ID").Value) = id Then g.ActiveRow = r : Exit For
+        Next
+        Pump(100)
+        Assert.Equal(id, CLng(g.ActiveRow.Cells("ID").Value))
+    End Sub
+
+    ''' <summary>
+    ''' J55/issue 9: in the template management (frmDruckvorlagen, key Druckvorlagen) the sample letter is
+    ''' copied, the copy edited and saved; a new letter then uses the saved template.
+    ''' </summary>
+    <Fact>
+    Public Sub TemplateCopiedEditedSavedAndUsedForALetter()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      DocumentTests.ClickTool(Stg.frmL, "Druckvorlagen")
+                      Dim f = Application.OpenForms.OfType(Of frmDruckvorlagen)().Last
+                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = DocumentTests.Member(f, "UltraExplorerBar1")
+                      bar.Groups(0).Items("Brief").Checked = True
+                      Pump()
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(f, "UltraGrid1")
+                      Dim T As TXTextControl.TextControl = DocumentTests.Member(f, "TextControl1")
+                      ActivateById(g, 1)
+                      Assert.Contains("Mit freundlichen Grüßen", T.Text)
+                      DocumentTests.ClickTool(f, "VSaveTo")
+                      Dim copy = Query("select ID, Typ from StmVorlagen where Bezeichnung='Kopie von Brief'")
+                      Assert.Equal(1, copy.Rows.Count)
+                      Assert.Equal(1, CInt(copy.Rows(0)("Typ")))
+                      ActivateById(g, CLng(copy.Rows(0)("ID")))
+                      T.Selection.Start = T.Text.IndexOf("Mit freundlichen")
+                      T.Selection.Text = "Wir danken Ihnen fuer Ihr Vertrauen." & vbLf & vbLf
+                      DocumentTests.ClickTool(f, "Save")
+                      Assert.Equal(1, Query("select ID from StmVorlagen where ID=@p0 and Vorlage like '%Wir danken Ihnen%'", copy.Rows(0)("ID")).Rows.Count)
+                      f.Close()
+                      Pump()
+
+                      OnDialog(Of dlgLetter)(AddressOf FillLetterDialog)
+                      DocumentTests.ClickTool(Stg.frmL, "dlgLetterTXT")
+                      Pump()
+                      Dim L = OpenDruck().Last.TextControl1
+                      Assert.Contains("Wir danken Ihnen fuer Ihr Vertrauen.", L.Text)
+                      Assert.Equal("Ihre Anfrage Wintergarten", TxT.PlatzhalterRead(L, "Betreff"))
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+End Class

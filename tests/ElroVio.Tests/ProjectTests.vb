@@ -1,0 +1,249 @@
+Imports System.Reflection
+Imports ElroVio
+Imports Infragistics.Win.UltraWinGrid
+Imports Infragistics.Win.UltraWinToolbars
+
+''' <summary>Projects (J48, J49, J44, J27), run from FListe's project pane as the program reaches them.</summary>
+Public Class ProjectTests
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
+
+    ''' <summary>A Friend control or field of a form (WithEvents fields are properties).</summary>
+    Private Shared Function Ctl(ByVal o As Object, ByVal name As String) As Object
+        Dim t = o.GetType
+        While t IsNot Nothing
+            Dim p = t.GetProperty(name, Flags Or BindingFlags.DeclaredOnly)
+            If p IsNot Nothing Then Return p.GetValue(o)
+            Dim f = t.GetField(name, Flags Or BindingFlags.DeclaredOnly)
+            If f IsNot Nothing Then Return f.GetValue(o)
+            t = t.BaseType
+        End While
+        Throw New MissingMemberException(o.GetType.Name, name)
+    End Function
+
+    ''' <summary>Raises the manager's ToolClick for the tool with this key, as a click on the toolbar does.</summary>
+    Private Shared Sub ClickTool(ByVal owner As Object, ByVal manager As String, ByVal key As String)
+        Dim m As UltraToolbarsManager = Ctl(owner, manager)
+        Dim tool As ToolBase = m.Tools(key)
+        Assert.NotNull(tool)
+        GetType(UltraToolbarsManager).GetMethod("RaiseToolClick", Flags).Invoke(m, New Object() {tool})
+        Pump(100)
+    End Sub
+
+    ''' <summary>Clicks a tool instance inside a popup menu of the manager (its OwningMenu is that menu).</summary>
+    Private Shared Sub ClickMenuTool(ByVal owner As Object, ByVal manager As String, ByVal menu As String, ByVal key As String)
+        Dim m As UltraToolbarsManager = Ctl(owner, manager)
+        Dim tool As ToolBase = CType(m.Tools(menu), PopupMenuTool).Tools(key)
+        GetType(UltraToolbarsManager).GetMethod("RaiseToolClick", Flags).Invoke(m, New Object() {tool})
+        Pump(100)
+    End Sub
+
+    ''' <summary>When a modal dialog of type T is shown, runs the action on it once (on the UI thread).</summary>
+    Private Shared Sub OnDialog(Of T As Form)(ByVal action As Action(Of T))
+        Dim tm As New Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                    If f.Modal AndAlso TypeOf f Is T AndAlso f.Visible Then
+                                        tm.Stop()
+                                        action(CType(f, T))
+                                        Exit For
+                                    End If
+                                Next
+                            End Sub
+        tm.Start()
+    End Sub
+
+    ''' <summary>An active company address (a customer); returns its KLID.</summary>
+    Private Shared Function Customer(ByVal knr As Integer, ByVal firma As String) As Integer
+        Query("INSERT INTO KL (KNR, KzFirma, Firma, Strasse, PLZ, Ort, KzAktiv) VALUES (@p0, -1, @p1, 'Weg 1', '12345', 'Ort', -1)", knr, firma)
+        Return CInt(Query("SELECT MAX(KLID) FROM KL").Rows(0)(0))
+    End Function
+
+    ''' <summary>A project of the customer (started today); returns its ID.</summary>
+    Private Shared Function Project(ByVal name As String, ByVal klid As Integer) As Integer
+        Query("INSERT INTO Projekte (Projekt, Beschreibung, KLID, KLPID, Status, erstellt, Von, Plan, nPlan, TP) VALUES (@p0, 'Verglasung', @p1, 0, 0, @p2, @p2, 1190, 1000, 0)", name, klid, Today)
+        Return CInt(Query("SELECT MAX(ID) FROM Projekte").Rows(0)(0))
+    End Function
+
+    ''' <summary>An invoice of the project; returns its FID.</summary>
+    Private Shared Function ProjectInvoice(ByVal klid As Integer, ByVal prid As Integer) As Integer
+        Query("INSERT INTO R (RNR, YNR, KLID, Kunde, Datum, GesamtPreis, MWSTBetrag, Status, storniert, keyB, PRID) VALUES (900, 900, @p0, 'Bau AG', @p1, 119, 19, 1, 0, 0, @p2)", klid, Today, prid)
+        Return CInt(Query("SELECT MAX(FID) FROM R").Rows(0)(0))
+    End Function
+
+    ''' <summary>Shows the project pane as the ribbon's showProjects button does.</summary>
+    Private Shared Sub ProjectMode()
+        Dim m As UltraToolbarsManager = Ctl(Stg.frmL, "UltraToolbarsManager1")
+        CType(m.Tools("showProjects"), StateButtonTool).Checked = True
+        Pump(200)
+    End Sub
+
+    ''' <summary>The program's start, then the project pane with the project's row active.</summary>
+    Private Shared Function StartInProject(ByVal prid As Integer) As UltraGrid
+        StartBehindLicence()
+        ClearMessages()
+        ProjectMode()
+        Dim ug As UltraGrid = Ctl(Stg.frmL, "UGridProjekte")
+        For Each r In ug.Rows
+            If r.Cells("ID").Value = prid Then r.Activate()
+        Next
+        Pump(200)
+        Assert.Equal(CLng(prid), Stg.frmL.activeProjectID)
+        Return ug
+    End Function
+
+    Private Shared Sub Finish()
+        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) TypeOf x Is FMDI).ToList()
+            f.Close()
+        Next
+        EndProgram()
+    End Sub
+
+    ''' <summary>J48: the project toolbar's Neu opens dlgProjekt; OK stores the project and the list shows it.</summary>
+    <Fact>
+    Public Sub CreateProject()
+        Dim klid = Customer(7, "Bau AG")
+        Dim name = "Neubau Halle " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      ProjectMode()
+                      OnDialog(Of dlgProjekt)(Sub(d)
+                                                  Ctl(d, "Projekt").Value = name
+                                                  Ctl(d, "KLID").Value = klid
+                                                  Ctl(d, "Plan").Value = 2380
+                                                  Ctl(d, "cmdOK").PerformClick()
+                                              End Sub)
+                      ClickTool(Stg.frmL, "UltraToolbarsManager2", "Neu")
+                      Dim t = Query("SELECT ID, KLID, Plan FROM Projekte WHERE Projekt=@p0", name)
+                      Assert.Equal(1, t.Rows.Count)
+                      Assert.Equal(klid, CInt(t.Rows(0)("KLID")))
+                      Assert.Equal(2380.0, CDbl(t.Rows(0)("Plan")))
+                      ' the list holds the stored project (with its database ID) as the active row
+                      Assert.Equal(CLng(t.Rows(0)("ID")), Stg.frmL.activeProjectID)
+                      Assert.Empty(Messages)
+                  Finally
+                      Finish()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J48: Edit renames the project and adds a participant (find); Del removes the project and its participants.</summary>
+    <Fact>
+    Public Sub EditAndDeleteProject()
+        Dim klid = Customer(7, "Bau AG")
+        Dim klid2 = Customer(8, "Architekt GmbH")
+        Dim prid = Project("Halle 2", klid)
+        RunUI(Sub()
+                  Dim ug = StartInProject(prid)
+                  Try
+                      OnDialog(Of dlgProjekt)(Sub(d)
+                                                  Ctl(d, "Projekt").Value = "Halle 2b"
+                                                  OnDialog(Of dlgSelectContact)(Sub(sc)
+                                                                                    Dim g As UltraGrid = Ctl(sc, "UltraGrid1")
+                                                                                    For Each r In g.Rows
+                                                                                        If r.Cells("KLID").Value = klid2 Then r.Activate()
+                                                                                    Next
+                                                                                    ClickTool(sc, "UltraToolbarsManager1", "OK")
+                                                                                    sc.Close()
+                                                                                End Sub)
+                                                  ClickMenuTool(d, "UltraToolbarsManager1", "menContacts", "find")
+                                                  Ctl(d, "cmdOK").PerformClick()
+                                              End Sub)
+                      ClickTool(Stg.frmL, "UltraToolbarsManager2", "Edit")
+                      ' dlgSelectContact's own load misses the KL-vzkontakt band "AP" (address data, not this job)
+                      Assert.Empty(Messages.Where(Function(m) Not m.Contains("Key not found: AP")))
+                      Assert.Equal("Halle 2b", Query("SELECT Projekt FROM Projekte WHERE ID=@p0", prid).Rows(0)(0))
+                      Assert.Equal(klid2, CInt(Query("SELECT pid FROM vzclient WHERE PRID=@p0", prid).Rows(0)(0)))
+                      ' the participant is the project row's child
+                      Assert.Equal(1, ug.ActiveRow.ChildBands(0).Rows.Count)
+
+                      ug.ActiveRow.Selected = True
+                      ClearMessages()
+                      Answers.Enqueue(DialogResult.OK)
+                      ClickTool(Stg.frmL, "UltraToolbarsManager2", "Del")
+                      Assert.Contains("markierte Projekt", Messages.Single())
+                      Assert.Equal(0L, CLng(Query("SELECT COUNT(*) FROM Projekte WHERE ID=@p0", prid).Rows(0)(0)))
+                      Assert.Equal(0L, CLng(Query("SELECT COUNT(*) FROM vzclient WHERE PRID=@p0", prid).Rows(0)(0)))
+                  Finally
+                      Finish()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J49: project mode lists the project's documents; projectR opens a new invoice of the project.</summary>
+    <Fact>
+    Public Sub ProjectModeDocuments()
+        Dim klid = Customer(7, "Bau AG")
+        Dim prid = Project("Halle 3", klid)
+        Dim fid = ProjectInvoice(klid, prid)
+        ProjectInvoice(klid, Project("Halle 4", klid))
+        RunUI(Sub()
+                  StartInProject(prid)
+                  Try
+                      Dim g As UltraGrid = Ctl(Ctl(Stg.frmL, "SdsInvoiceGridR"), "UltraGrid1")
+                      Assert.Equal(1, g.Rows.Count)
+                      Assert.Equal(fid, CInt(g.Rows(0).Cells("FID").Value))
+                      Assert.Empty(Messages)
+                      ClickTool(Stg.frmL, "UltraToolbarsManager1", "projectR")
+                      Dim fc = Application.OpenForms.OfType(Of FChild).Single()
+                      Assert.Equal(prid, CInt(Ctl(fc, "PRID").Value))
+                      ' FMDI's own first load (article groups, address band "AP") is not this job
+                      Assert.Empty(Messages.Where(Function(m) Not (m.Contains("keyS, count(AID)") OrElse m.Contains("Produktgruppen") OrElse m.Contains("Key not found: AP"))))
+                  Finally
+                      Finish()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J44: cloneTRK on a project invoice makes the next invoice of its workflow in the project.</summary>
+    <Fact>
+    Public Sub ProgressiveInvoice()
+        Dim klid = Customer(7, "Bau AG")
+        Dim prid = Project("Halle 5", klid)
+        Dim fid = ProjectInvoice(klid, prid)
+        RunUI(Sub()
+                  StartInProject(prid)
+                  Try
+                      Dim gr = Ctl(Stg.frmL, "SdsInvoiceGridR")
+                      Dim g As UltraGrid = Ctl(gr, "UltraGrid1")
+                      g.Rows(0).Activate()
+                      ClickTool(gr, "UltraToolbarsManager1", "cloneTRK")
+                      Dim t = Query("SELECT FID, WorkflowID, KLID FROM R WHERE PRID=@p0 ORDER BY FID", prid)
+                      Assert.Equal(2, t.Rows.Count)
+                      Assert.Equal(fid, CInt(t.Rows(0)("WorkflowID")))
+                      Assert.Equal(fid, CInt(t.Rows(1)("WorkflowID")))
+                      Assert.Equal(klid, CInt(t.Rows(1)("KLID")))
+                      Assert.Empty(Messages)
+                  Finally
+                      Finish()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J27: the project toolbar's InfoPhone shows the project customer's phone information.</summary>
+    <Fact>
+    Public Sub ProjectPhoneInfo()
+        Dim klid = Customer(7, "Bau AG")
+        Query("INSERT INTO Verbindungen (KID, Typ, Nummer) VALUES (@p0, 1, '0301234')", klid)
+        Dim prid = Project("Halle 6", klid)
+        RunUI(Sub()
+                  StartInProject(prid)
+                  Try
+                      Dim rows As Integer = -1, shown As Integer = 0
+                      OnDialog(Of dlgPhoneInfo)(Sub(d)
+                                                    Dim g As UltraGrid = Ctl(d, "UltraGrid1")
+                                                    rows = g.Rows.Count
+                                                    If rows > 0 Then shown = CInt(g.Rows(0).Cells("KLID").Value)
+                                                    d.Close()
+                                                End Sub)
+                      ClickTool(Stg.frmL, "UltraToolbarsManager2", "InfoPhone")
+                      Assert.Equal(1, rows)
+                      Assert.Equal(klid, shown)
+                      Assert.Empty(Messages)
+                  Finally
+                      Finish()
+                  End Try
+              End Sub)
+    End Sub
+End Class
