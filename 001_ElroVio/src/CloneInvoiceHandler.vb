@@ -16,11 +16,11 @@ Public Class CloneInvoiceHandler
             vonT = vonTabelle
             nachT = nachTabelle
             multiOperation = True
-            loadDaten("SPosition", "select * from " & vonT & "Position where RID=" & FID.ToString & " order by Nr")
-            loadDaten("SArtikel", "select * from " & vonT & "Artikel where FNr=" & FID.ToString & " order by PID, Nr")
-            loadDaten("SZuAb", "select * from " & vonT & "ZuAb where FNr=" & FID.ToString & " order by ZAID")
-            loadDaten("SImg", "select * from img" & vonT & " where refa in (select AID from " & vonT & "Artikel where FNr=" & FID.ToString & ")")
-            loadDaten("SRate", "select * from IVCRate where FID=" & FID.ToString & " and TPIVC=" & typIndex(vonT).ToString)
+            modFaktura.fillParam(DataSet1, "SPosition", "select * from " & vonT & "Position where RID=@p0 order by Nr", FID)
+            modFaktura.fillParam(DataSet1, "SArtikel", "select * from " & vonT & "Artikel where FNr=@p0 order by PID, Nr", FID)
+            modFaktura.fillParam(DataSet1, "SZuAb", "select * from " & vonT & "ZuAb where FNr=@p0 order by ZAID", FID)
+            modFaktura.fillParam(DataSet1, "SImg", "select * from img" & vonT & " where refa in (select AID from " & vonT & "Artikel where FNr=@p0)", FID)
+            modFaktura.fillParam(DataSet1, "SRate", "select * from IVCRate where FID=@p0 and TPIVC=@p1", FID, typIndex(vonT))
             ' leere Zieltabellen für die neuen Zeilen
             loadDaten("TPosition", "select * from " & nachT & "Position where PID=-1")
             loadDaten("TArtikel", "select * from " & nachT & "Artikel where AID=-1")
@@ -127,7 +127,7 @@ Public Class CloneInvoiceHandler
     ''' <summary>Kopiert den Belegkopf (alle Spalten außer FID) in die Zieltabelle; gibt die neue FID zurück</summary>
     Friend Function cloneHeader() As Long
         Try
-            loadDaten("SKopf", "select * from " & vonT & " where FID=" & SourceFID.ToString)
+            modFaktura.fillParam(DataSet1, "SKopf", "select * from " & vonT & " where FID=@p0", SourceFID)
             loadDaten("TKopf", "select * from " & nachT & " where FID=-1")
             If DataSet1.Tables("SKopf").Rows.Count = 0 Then Return 0
             Dim rw As DataRow = copyRow(DataSet1.Tables("SKopf").Rows(0), DataSet1.Tables("TKopf"))

@@ -17,6 +17,7 @@ Partial Public Class FListe
         Try
             If e.Tool.Key = "addLetter" Then
                 LetterNew()
+                Exit Sub
             ElseIf e.Tool.Key = "del" Then
                 UGridArchiv.PerformAction(UltraGridAction.DeleteRows)
             ElseIf e.Tool.Key = "first" Then

@@ -485,7 +485,7 @@ Public Class clsDataKasse
 
     Public Sub LogOutUser()
         Try
-            executeCommand(SQLStrings.KasseUserLogOut(), True)
+            If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then modFaktura.executeParam(SQLStrings.KasseUserLogOut(), My.Computer.Name) Else executeCommand(SQLStrings.KasseUserLogOut(), True)
         Catch ex As Exception
             drabetroMessage(ex.Message)
         End Try

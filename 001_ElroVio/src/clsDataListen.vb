@@ -5,8 +5,12 @@
 Public Class clsDataListen
     Inherits clsDataOperator
 
-    Public Function Liste(ByVal TableName As String, ByVal strSQL As String) As DataView
-        If Not loadDaten(TableName, strSQL) Then Return Nothing
+    Public Function Liste(ByVal TableName As String, ByVal strSQL As String, ByVal ParamArray values() As Object) As DataView
+        If values.Length > 0 Then
+            modFaktura.fillParam(DataSet1, TableName, strSQL, values)
+        ElseIf Not loadDaten(TableName, strSQL) Then
+            Return Nothing
+        End If
         Return New DataView(DataSet1.Tables(TableName))
     End Function
 

@@ -243,7 +243,7 @@ Public Class clsDataPositionen
             If ReadData And _FID > 0 And typ <> typFaktura.Preisinfo Then
                 ' Gesamtpreisberechnung netto/brutto und Aufbau aus dem Belegkopf
                 Dim kopf As New clsDataOperator
-                kopf.loadDaten("Kopf", "select FID, calcnetto, KzGlp, setmwst from " & prefix & " where FID=" & _FID.ToString)
+                modFaktura.fillParam(kopf.DataSet1, "Kopf", "select FID, calcnetto, KzGlp, setmwst from " & prefix & " where FID=@p0", _FID)
                 With kopf.DataSet1.Tables("Kopf")
                     If .Rows.Count > 0 Then
                         If Not .Rows(0).IsNull("calcnetto") Then _useNetto = (CInt(.Rows(0)("calcnetto")) <> 0)
@@ -264,11 +264,11 @@ Public Class clsDataPositionen
         Dim lFID As String = _FID.ToString
         If _typ = typFaktura.Preisinfo Then lFID = "-1"
         Try
-            loadDaten("Position", "select * from " & prefix & "Position where RID=" & lFID & " order by Nr")
-            loadDaten("Artikel", "select * from " & prefix & "Artikel where FNr=" & lFID & " order by PID, Nr")
-            loadDaten("ZuAb", "select * from " & prefix & "ZuAb where FNr=" & lFID & " order by ZAID")
-            loadDaten("IVCRates", "select * from IVCRate where FID=" & lFID & " and TPIVC=" & CInt(_typ).ToString & " order by ID")
-            loadDaten("Bilder", "select id, refa from img" & prefix & " where refa in (select AID from " & prefix & "Artikel where FNr=" & lFID & ")")
+            modFaktura.fillParam(DataSet1, "Position", "select * from " & prefix & "Position where RID=@p0 order by Nr", CLng(lFID))
+            modFaktura.fillParam(DataSet1, "Artikel", "select * from " & prefix & "Artikel where FNr=@p0 order by PID, Nr", CLng(lFID))
+            modFaktura.fillParam(DataSet1, "ZuAb", "select * from " & prefix & "ZuAb where FNr=@p0 order by ZAID", CLng(lFID))
+            modFaktura.fillParam(DataSet1, "IVCRates", "select * from IVCRate where FID=@p0 and TPIVC=@p1 order by ID", CLng(lFID), CInt(_typ))
+            modFaktura.fillParam(DataSet1, "Bilder", "select id, refa from img" & prefix & " where refa in (select AID from " & prefix & "Artikel where FNr=@p0)", CLng(lFID))
         Finally
             multiOperation = False
             Stg.closeConn()
@@ -822,9 +822,9 @@ Public Class clsDataPositionen
     Public Sub delete_DurchgriffArtikelebene(ByVal PID As Long)
         Try
             multiOperation = True
-            executeCommand("delete from img" & prefix & " where refa in (select AID from " & prefix & "Artikel where PID=" & PID.ToString & ")", False)
-            executeCommand("delete from " & prefix & "ZuAb where AID in (select AID from " & prefix & "Artikel where PID=" & PID.ToString & ")", False)
-            executeCommand("delete from " & prefix & "Artikel where PID=" & PID.ToString, False)
+            modFaktura.executeParam("delete from img" & prefix & " where refa in (select AID from " & prefix & "Artikel where PID=@p0)", PID)
+            modFaktura.executeParam("delete from " & prefix & "ZuAb where AID in (select AID from " & prefix & "Artikel where PID=@p0)", PID)
+            modFaktura.executeParam("delete from " & prefix & "Artikel where PID=@p0", PID)
         Finally
             multiOperation = False
             Stg.closeConn()
@@ -835,8 +835,8 @@ Public Class clsDataPositionen
     Public Sub delete_DurchgriffZuschlagsebene(ByVal AID As Long)
         Try
             multiOperation = True
-            executeCommand("delete from " & prefix & "ZuAb where AID=" & AID.ToString, False)
-            executeCommand("delete from img" & prefix & " where refa=" & AID.ToString, False)
+            modFaktura.executeParam("delete from " & prefix & "ZuAb where AID=@p0", AID)
+            modFaktura.executeParam("delete from img" & prefix & " where refa=@p0", AID)
         Finally
             multiOperation = False
             Stg.closeConn()
@@ -944,7 +944,7 @@ Public Class clsDataPositionen
 
     Public Sub delete_ArtikelBild(ByVal AID As Object)
         Try
-            executeCommand("delete from img" & prefix & " where refa=" & AID.ToString)
+            modFaktura.executeParam("delete from img" & prefix & " where refa=@p0", AID)
             For Each rw As DataRow In DataSet1.Tables("Bilder").Select("refa=" & AID.ToString)
                 DataSet1.Tables("Bilder").Rows.Remove(rw)
             Next
@@ -959,7 +959,7 @@ Public Class clsDataPositionen
     Public Function get_ArtikelBildByte(ByVal AID As Object) As Byte()
         Try
             Dim op As New clsDataOperator
-            op.loadDaten("img", "select * from img" & prefix & " where refa=" & AID.ToString)
+            modFaktura.fillParam(op.DataSet1, "img", "select * from img" & prefix & " where refa=@p0", AID)
             With op.DataSet1.Tables("img")
                 If .Rows.Count > 0 AndAlso Not .Rows(0).IsNull("img") Then Return CType(.Rows(0)("img"), Byte())
             End With

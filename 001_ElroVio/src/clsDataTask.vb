@@ -35,13 +35,13 @@ Public Class clsDataTask
 
     ''' <summary>Die Einträge eines Eigentümers</summary>
     Public Sub New(ByVal OwnerType As typTaskOwner, ByVal OwnerID As Long)
-        load("TPVZ=" & CInt(OwnerType).ToString & " and IDVZ=" & OwnerID.ToString)
+        load("TPVZ=@p0 and IDVZ=@p1", CInt(OwnerType), OwnerID)
     End Sub
 
-    Private Sub load(ByVal Condition As String)
+    Private Sub load(ByVal Condition As String, ByVal ParamArray values() As Object)
         Dim strSQL As String = "select * from TSK"
         If Condition <> "" Then strSQL &= " where " & Condition
-        loadDaten(TBL, strSQL)
+        If values.Length > 0 Then modFaktura.fillParam(DataSet1, TBL, strSQL, values) Else loadDaten(TBL, strSQL)
     End Sub
 
     Default Public ReadOnly Property Data(ByVal Sort As String) As DataView
@@ -157,7 +157,7 @@ Public Class clsDataTask
             Try
                 Dim op As New clsDataOperator
                 If _taskID > 0 Then
-                    op.loadDaten(TBL, "select * from TSK where id=" & _taskID.ToString)
+                    modFaktura.fillParam(op.DataSet1, TBL, "select * from TSK where id=@p0", _taskID)
                 Else
                     op.loadDaten(TBL, "select * from TSK where id=-1")
                 End If

@@ -24,13 +24,18 @@ Public Class clsDataZA
 
     Private Sub loadZA(Optional ByVal Val As Object = Nothing, Optional ByVal ID As String = "")
         If ID <> "" And IsNumeric(ID) Then
-            loadDaten(strTBL, "select * from Zahlungen where Beleg=" & CLng(ID).ToString)
+            modFaktura.fillParam(DataSet1, strTBL, "select * from Zahlungen where Beleg=@p0", CLng(ID))
         ElseIf dR = sdsDeclarations.typDataRange.fürMonat Then
             Dim von As New Date(Jahr, Monat, 1)
-            loadDaten(strTBL, "select * from Zahlungen where " & SQLDate.Zeitraum("Datum", von, von.AddMonths(1).AddDays(-1), False))
+            modFaktura.fillParam(DataSet1, strTBL, "select * from Zahlungen where Datum>=@p0 and Datum<@p1", von, von.AddMonths(1))
         Else
             loadDaten(strTBL)
         End If
+        ' Netto and the rate (mwstp) are shown and summed in the ZV list, derived as dlgZV does.
+        With DataSet1.Tables(strTBL).Columns
+            If Not .Contains("Netto") Then .Add("Netto", GetType(Double), "Betrag - ISNULL(MWST, 0)")
+            If Not .Contains("mwstp") Then .Add("mwstp", GetType(Double), "IIF(Betrag - ISNULL(MWST, 0) = 0, 0, ISNULL(MWST, 0) * 100 / (Betrag - ISNULL(MWST, 0)))")
+        End With
         With DataSet1.Tables(strTBL).Columns("Beleg")
             .AutoIncrement = True
             .AutoIncrementSeed = -1

@@ -202,6 +202,7 @@ Public Class clsFakturaBaseData
         If Not DataSet1.Tables.Contains("vzkontakt") Then MyBase.loadDaten("vzkontakt")
         Dim rw As DataRow = DataSet1.Tables("vzkontakt").NewRow
         rw("TypR") = 1
+        DataSet1.Tables("vzkontakt").Rows.Add(rw)
         Return rw
     End Function
 
@@ -421,7 +422,7 @@ Public Class clsFakturaBaseData
 
     ''' <summary>Die Rechnungen (Tabelle R) eines Projekts</summary>
     Public Function loadProjectInvoiceData(ByVal PRID As Long) As Boolean
-        Return MyBase.loadDaten("R", SQLEngine.FAKTURA.DataFAKTURA.Rechnungsliste() & " where R.PRID=" & PRID.ToString)
+        Return modFaktura.fillParam(DataSet1, "R", SQLEngine.FAKTURA.DataFAKTURA.Rechnungsliste() & " where R.PRID=@p0", PRID)
     End Function
 
     ''' <summary>Die Zeile eines Projekts oder (ohne ID) eine neue Zeile</summary>

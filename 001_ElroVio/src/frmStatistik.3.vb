@@ -106,6 +106,7 @@ Partial Public Class frmStatistik
             activeStatistik = -1
             Dim strSQL As String = ""
             Dim strHead As String = ""
+            Dim prm() As Object = {}
             Dim ZR As sdsDateRangeEditor.sdsDateRange = SdsDateRangeEditor1.activeDateSpan
             Select Case L
                 Case typListe.OPListe
@@ -118,11 +119,12 @@ Partial Public Class frmStatistik
                     strSQL = SQLEngine.FAKTURA.DataFAKTURA.STORNO(ZR)
                     strHead = "Stornierte Rechnungen " & ZR.dateRangeString
                 Case typListe.Zahlungsausgang
-                    strSQL = "select * from Zahlungen where " & ZR.sqlSelectZeitraum("Datum")
+                    strSQL = "select * from Zahlungen where Datum>=@p0 and Datum<@p1"
+                    prm = New Object() {ZR.DatumVon.Date, ZR.DatumBis.Date.AddDays(1)}
                     strHead = "Zahlungsausgang " & ZR.dateRangeString
             End Select
             UltraGrid1.DataSource = Nothing
-            If strSQL <> "" Then UltraGrid1.DataSource = cdL.Liste(L.ToString, strSQL)
+            If strSQL <> "" Then UltraGrid1.DataSource = cdL.Liste(L.ToString, strSQL, prm)
             LabelHead.Text = strHead
             UltraTabControl1.Tabs(0).Selected = True
             countListe()

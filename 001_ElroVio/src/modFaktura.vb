@@ -62,6 +62,23 @@ Public Module modFaktura
         Return t
     End Function
 
+    ''' <summary>Wie loadDaten: leert die Tabelle TableName im DataSet und füllt sie über einen Befehl mit Parametern @p0, @p1 …</summary>
+    Friend Function fillParam(ByVal ds As DataSet, ByVal TableName As String, ByVal strSQL As String, ByVal ParamArray values() As Object) As Boolean
+        Try
+            Stg.openConn()
+            If ds.Tables.Contains(TableName) Then ds.Tables(TableName).Clear()
+            Dim cmd As IDbCommand = createCommand(strSQL, values)
+            Select Case CFG.Client.MainDB.DBSystem
+                Case typDatenbank.Access : Call New OleDbDataAdapter(CType(cmd, OleDbCommand)).Fill(ds, TableName)
+                Case typDatenbank.MSSQL : Call New SqlDataAdapter(CType(cmd, SqlCommand)).Fill(ds, TableName)
+                Case Else : Call New MySqlDataAdapter(CType(cmd, MySqlCommand)).Fill(ds, TableName)
+            End Select
+            Return True
+        Finally
+            Stg.closeConn()
+        End Try
+    End Function
+
     Friend Function toDouble(ByVal o As Object) As Double
         If IsNothing(o) OrElse IsDBNull(o) OrElse Not IsNumeric(o) Then Return 0
         Return CDbl(o)

@@ -534,7 +534,8 @@ namespace Infragistics.Win.UltraWinGrid
         {
             private readonly UltraGridRowEditTemplate _t;
             public CellProperties(UltraGridRowEditTemplate t, PropertyDescriptorCollection own) : base(own.Cast<PropertyDescriptor>().ToArray()) { _t = t; }
-            public override PropertyDescriptor Find(string name, bool ignoreCase) => base.Find(name, ignoreCase) ?? _t.CellPropertyOf(name);
+            // (not the "<name>IsNull" flag that Mono's binding looks for)
+            public override PropertyDescriptor Find(string name, bool ignoreCase) => base.Find(name, ignoreCase) ?? (name.EndsWith("IsNull") ? null : _t.CellPropertyOf(name));
         }
 
         private class CellProperty : PropertyDescriptor

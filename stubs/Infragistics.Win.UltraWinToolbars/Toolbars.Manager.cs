@@ -395,6 +395,12 @@ namespace Infragistics.Win.UltraWinToolbars
         public QuickAccessToolbar QuickAccessToolbar { get; private set; }
         public TabItemToolbar TabItemToolbar { get; private set; }
 
+        internal void SelectFirstTab()
+        {
+            if (selectedTab != null) return;
+            foreach (var t in Tabs) if (t.Visible) { SelectedTab = t; return; }
+        }
+
         public RibbonTab SelectedTab
         {
             get

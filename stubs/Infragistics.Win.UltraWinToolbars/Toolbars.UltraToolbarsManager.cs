@@ -218,6 +218,8 @@ namespace Infragistics.Win.UltraWinToolbars
         {
             initializing = false;
             Build();
+            // The ribbon starts on its first visible tab and reports it (AfterRibbonTabSelected), as a tab click does.
+            if (Ribbon != null && Ribbon.Visible) Ribbon.SelectFirstTab();
         }
 
         public void Refresh() { Build(); }

@@ -126,4 +126,147 @@ Public Class DocumentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Makes a saved document of the list's type (grid SdsInvoiceGridA/AB/R) with positions of these net amounts.</summary>
+    Friend Shared Function SavedDocument(ByVal gridName As String, ByVal klid As Integer, ParamArray netto() As Double) As FChild
+        Dim f = NewDocument(gridName)
+        f.setKunde(New clsAdress(klid, -1), True)
+        ClickTool(f, "Speichern")
+        For i = 0 To netto.Length - 1
+            AddArticle(f, "Position " & (i + 1).ToString, netto(i))
+        Next
+        ClickTool(f, "Speichern")
+        Return f
+    End Function
+
+    ''' <summary>Makes this row of the list grid active and selected, as a click on it does.</summary>
+    Friend Shared Function SelectRow(ByVal gridName As String, ByVal fid As Long) As UltraGridRow
+        Dim g = ListGrid(gridName)
+        Dim row = g.Rows.Cast(Of UltraGridRow).First(Function(x) CLng(x.Cells("FID").Value) = fid)
+        g.Selected.Rows.Clear()
+        g.ActiveRow = row
+        g.Selected.Rows.Add(row)
+        Pump(100)
+        Return row
+    End Function
+
+    ''' <summary>J29: a new offer and a new order are stored with their position in A/AArtikel and AB/ABArtikel.</summary>
+    <Fact>
+    Public Sub OfferAndOrderAreStoredWithTheirPositions()
+        Dim klid = NewCustomer("Glaserei Angebot")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim a = SavedDocument("SdsInvoiceGridA", klid, 80)
+                      Dim ab = SavedDocument("SdsInvoiceGridAB", klid, 120, 30)
+                      Assert.True(a.BelegID > 0 AndAlso ab.BelegID > 0)
+                      Assert.Equal(klid, CInt(Query("SELECT KLID FROM A WHERE FID=@p0", a.BelegID).Rows(0)(0)))
+                      Assert.Equal(80.0, CDbl(Query("SELECT SUM(Netto) FROM AArtikel WHERE FNr=@p0", a.BelegID).Rows(0)(0)), 2)
+                      Assert.Equal(150.0, CDbl(Query("SELECT SUM(Netto) FROM ABArtikel WHERE FNr=@p0", ab.BelegID).Rows(0)(0)), 2)
+                      Dim mwst = CFG.Globale.MWST
+                      Assert.Equal(Math.Round(150 * (1 + mwst / 100), 2), CDbl(Query("SELECT GesamtPreis FROM AB WHERE FID=@p0", ab.BelegID).Rows(0)(0)), 2)
+                      Assert.Contains(ListGrid("SdsInvoiceGridA").Rows.Cast(Of UltraGridRow), Function(x) CLng(x.Cells("FID").Value) = a.BelegID)
+                      Assert.Contains(ListGrid("SdsInvoiceGridAB").Rows.Cast(Of UltraGridRow), Function(x) CLng(x.Cells("FID").Value) = ab.BelegID)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J30: the invoice list's addR tool "Abschlagsrechnung" (Tag 1) makes an invoice of type keyB 1.</summary>
+    <Fact>
+    Public Sub DownPaymentInvoiceKeepsItsType()
+        Dim klid = NewCustomer("Glaserei Abschlag")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridR"), "addAR")
+                      Dim f = Application.OpenForms.OfType(Of FChild).Last()
+                      f.setKunde(New clsAdress(klid, -1), True)
+                      ClickTool(f, "Speichern")
+                      AddArticle(f, "Abschlag 1", 1000)
+                      ClickTool(f, "Speichern")
+                      Assert.True(f.BelegID > 0)
+                      Assert.Equal(CInt(typeInvoice.Abschlagsrechnung), CInt(Query("SELECT keyB FROM R WHERE FID=@p0", f.BelegID).Rows(0)(0)))
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J31: a double click on a row of the invoice list opens that invoice with its positions.</summary>
+    <Fact>
+    Public Sub DoubleClickOpensTheStoredInvoice()
+        Dim klid = NewCustomer("Glaserei Oeffnen")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 70, 30)
+                      Dim fid = f.BelegID
+                      f.Close()
+                      Pump(200)
+                      Dim row = SelectRow("SdsInvoiceGridR", fid)
+                      Dim g = ListGrid("SdsInvoiceGridR")
+                      Dim view = FindControls(Of DataGridView)(g).First(Function(v) v.Rows.Cast(Of DataGridViewRow).Any(Function(r) r.Selected))
+                      Dim idx = view.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Selected).Index
+                      GetType(DataGridView).GetMethod("OnCellDoubleClick", Flags).Invoke(view, New Object() {New DataGridViewCellEventArgs(0, idx)})
+                      Pump(300)
+                      Dim opened = Application.OpenForms.OfType(Of FChild).Last()
+                      Assert.Equal(fid, opened.BelegID)
+                      Dim pos As UltraGrid = Member(opened, "UltraGrid1")
+                      Assert.Equal(2, pos.Rows.Count)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J32: in a stored invoice a position's net amount is changed, one position deleted and one moved down
+    ''' (FChild keys Delete and Ab); after Speichern the rows and the invoice totals follow.</summary>
+    <Fact>
+    Public Sub EditedPositionsAndTotalsAreStored()
+        Dim klid = NewCustomer("Glaserei Positionen")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 100, 50, 25)
+                      Dim fid = f.BelegID
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      Dim rowOf = Function(t As String) grid.Rows.Cast(Of UltraGridRow).First(Function(x) CStr(x.Cells("Bezeichnung").Value) = t)
+                      TypeIntoCell(grid, rowOf("Position 2").Cells("Netto"), "60")
+                      grid.UpdateData()
+                      Pump(50)
+                      Dim r3 = rowOf("Position 3")
+                      grid.ActiveRow = r3
+                      grid.Selected.Rows.Clear()
+                      grid.Selected.Rows.Add(r3)
+                      SyncLock Answers
+                          Answers.Enqueue(DialogResult.OK)
+                      End SyncLock
+                      ClickTool(f, "Delete")
+                      Pump(400)
+                      grid.ActiveRow = rowOf("Position 1")
+                      ClickTool(f, "Ab")
+                      ClickTool(f, "Speichern")
+                      Dim a = Query("SELECT Bezeichnung, Nr, Netto FROM RArtikel WHERE FNr=@p0 ORDER BY Nr", fid)
+                      Assert.Equal(2, a.Rows.Count)
+                      Assert.Equal("Position 2", CStr(a.Rows(0)("Bezeichnung")))
+                      Assert.Equal(60.0, CDbl(a.Rows(0)("Netto")), 2)
+                      Assert.Equal("Position 1", CStr(a.Rows(1)("Bezeichnung")))
+                      Dim mwst = CFG.Globale.MWST
+                      Assert.Equal(Math.Round(160 * (1 + mwst / 100), 2), CDbl(Query("SELECT GesamtPreis FROM R WHERE FID=@p0", fid).Rows(0)(0)), 2)
+                      Assert.Equal(1, Messages.Where(Function(m) m.Contains("1 Zeile endgültig löschen?")).Count)
+                      Assert.Empty(UnexpectedMessages().Where(Function(m) Not m.Contains("1 Zeile endgültig löschen?")))
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class

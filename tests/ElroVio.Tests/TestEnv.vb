@@ -35,6 +35,9 @@ Public Module TestEnv
     Public Sub RunUI(ByVal action As Action)
         Dim err As Exception = Nothing
         Dim t As New Thread(Sub()
+                                ' The program's users run it with German settings (dates as dd.MM.yyyy).
+                                Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+                                Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("de-DE")
                                 Dim watch As New Windows.Forms.Timer With {.Interval = 200}
                                 AddHandler watch.Tick, AddressOf CloseModalMessages
                                 watch.Start()

@@ -713,7 +713,7 @@ Namespace SQLEngine
                 If CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
                     Return "DELETE KasseTop.uname, * FROM (SELECT TOP 1 KasseUser.uname FROM KasseUser) as KasseTop WHERE (kasseTop.uname='" & My.Computer.Name & "')"
                 ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
-                    Return "DELETE from KasseUser where uname='" & My.Computer.Name & "' LIMIT 1"
+                    Return "DELETE from KasseUser where uname=@p0 LIMIT 1"
                 Else
                     ' Removes a single row for this machine, not all of them.
                     Return "DELETE top(1) from KasseUser where uname='" & My.Computer.Name & "'"

@@ -335,6 +335,9 @@ Namespace SQLEngine.FAKTURA
                 'AccessDB----------------------------
                 selCMD = "select count(MID) as Anzahl, iif(ISNULL(max(Stufe)),0,max(Stufe)) as MaxS, datediff('d',max(OPMahn.Datum),date()) as MLF " & _
                                       "from OPMahn where FID=" & FID
+            ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+                selCMD = "select count(MID) as Anzahl, ifnull(max(Stufe),0) as MaxS, datediff(now(),max(OPMahn.Datum)) as MLF " & _
+                                             "from OPMahn where FID=" & FID
             Else
                 'SQL-----------------------------
                 selCMD = "select count(MID) as Anzahl, isnull(max(Stufe),0) as MaxS, datediff(d,max(OPMahn.Datum),getdate()) as MLF " & _

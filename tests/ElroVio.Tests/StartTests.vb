@@ -1,0 +1,268 @@
+Imports System.IO
+Imports System.Reflection
+Imports ElroVio
+Imports Infragistics.Win.UltraWinGrid
+Imports Infragistics.Win.UltraWinToolbars
+
+''' <summary>
+''' The program's start and its administration jobs (J01-J03, J07-J14): the start behind the licence
+''' check, the licence check itself, connection, start values, settings, master data, refresh,
+''' About and exit, each run from FListe as the user reaches it.
+''' </summary>
+Public Class StartTests
+    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
+
+#Region "Helpers"
+    ''' <summary>A control or field of the program's object by its name (the designer fields are Friend).</summary>
+    Private Shared Function Field(ByVal obj As Object, ByVal name As String) As Object
+        Dim t = obj.GetType
+        While t IsNot Nothing
+            Dim p = t.GetProperty(name, Flags Or BindingFlags.DeclaredOnly)
+            If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
+            Dim f = t.GetField(name, Flags Or BindingFlags.DeclaredOnly)
+            If f IsNot Nothing Then Return f.GetValue(obj)
+            t = t.BaseType
+        End While
+        Throw New MissingMemberException(obj.GetType.Name, name)
+    End Function
+
+    ''' <summary>The list grid (UltraGrid1) of one of FListe's document lists (R, A, AB).</summary>
+    Private Shared Function ListGrid(ByVal list As String) As UltraGrid
+        Return DirectCast(Field(Field(Stg.frmL, "SdsInvoiceGrid" & list), "UltraGrid1"), UltraGrid)
+    End Function
+
+    Private Shared Function ListShows(ByVal list As String, ByVal kunde As String) As Boolean
+        Return ListGrid(list).Rows.Cast(Of UltraGridRow).Any(Function(r) r.Cells("Kunde").Value.ToString = kunde)
+    End Function
+
+    ''' <summary>Clicks the tool with this key on FListe's ribbon (raises its ToolClick).</summary>
+    Private Shared Sub ClickTool(ByVal key As String)
+        Dim m = DirectCast(Field(Stg.frmL, "UltraToolbarsManager1"), UltraToolbarsManager)
+        GetType(UltraToolbarsManager).GetMethod("RaiseToolClick", Flags).Invoke(m, New Object() {m.Tools(key)})
+        Pump(200)
+    End Sub
+
+    Private Shared Sub Click(ByVal obj As Object, ByVal name As String)
+        CObj(Field(obj, name)).PerformClick()
+    End Sub
+
+    ''' <summary>An error of the last WhenShown answer (rethrown by Answered).</summary>
+    Private Shared answerError As Exception
+
+    ''' <summary>
+    ''' Runs answer once on the first shown form of type T (the modal dialog the next step opens);
+    ''' a dialog the answer leaves open is closed, an error is kept for Answered.
+    ''' </summary>
+    Private Shared Sub WhenShown(Of T As Form)(ByVal answer As Action(Of T))
+        answerError = Nothing
+        Dim h As EventHandler = Nothing
+        h = Sub(s, e)
+                ' the dialog on top (not while a message of its Load is open)
+                Dim f = TryCast(Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible), T)
+                If f Is Nothing Then Exit Sub
+                RemoveHandler Application.Idle, h
+                Try
+                    answer(f)
+                Catch ex As Exception
+                    answerError = ex
+                Finally
+                    If Not f.IsDisposed AndAlso f.Visible Then f.Close()
+                End Try
+            End Sub
+        AddHandler Application.Idle, h
+    End Sub
+
+    Private Shared Sub Answered()
+        If answerError IsNot Nothing Then Throw New Exception("dialog answer failed: " & answerError.Message, answerError)
+    End Sub
+
+    ''' <summary>Starts the program behind the licence check, runs the job, ends the program.</summary>
+    Private Shared Sub InProgram(ByVal job As Action)
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      job()
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    Private Shared Function ErrorsIn(ByVal msgs As IEnumerable(Of String)) As String
+        Return String.Join(" || ", msgs)
+    End Function
+#End Region
+
+    ''' <summary>J01: behind the licence check the start loads the offer, order and invoice lists into FListe.</summary>
+    <Fact>
+    Public Sub StartLoadsTheDocumentLists()
+        For Each t In {"R", "A", "AB"}
+            Query("insert into " & t & " (Kunde, Objekt, Datum) values (@p0, 'Start', now())", "Start " & t)
+        Next
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  Try
+                      Dim ds = Stg.cdFaktura.DataSet1
+                      For Each t In {"R", "A", "AB"}
+                          Assert.True(ds.Tables.Contains(t), t)
+                          Assert.Same(ds.Tables(t), DirectCast(ListGrid(t).DataSource, DataView).Table)
+                          Assert.True(ListShows(t, "Start " & t), t)
+                      Next
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J07: the licence check refuses (the stand-in never accepts): the ribbon is locked but for exit and activation, the activation dialog opens, the licensed state stays as it was.</summary>
+    <Fact>
+    Public Sub LicenceCheckRefusesAndLocksTheMainWindow()
+        InProgram(Sub()
+                      Dim before = Stg.AppFeatures
+                      Dim m = DirectCast(Field(Stg.frmL, "UltraToolbarsManager1"), UltraToolbarsManager)
+                      Assert.True(m.Tools("Adressen").SharedProps.Enabled)
+                      GetType(FListe).Assembly.GetType("ElroVio.MyStartOperations.modActivation").GetMethod("checkAppLC", Flags).Invoke(Nothing, Nothing)
+                      Pump()
+                      Assert.Same(before, Stg.AppFeatures)
+                      Assert.False(m.Tools("Adressen").SharedProps.Enabled)
+                      Assert.True(m.Tools("Beenden").SharedProps.Enabled)
+                      Assert.True(m.Tools("confSN").SharedProps.Enabled)
+                      Assert.Contains(Messages, Function(x) x.Contains("Bitte erneuern Sie die Programmaktivierung."))
+                      Assert.Contains(Messages, Function(x) x.StartsWith("dlgSDSREG"))
+                  End Sub)
+    End Sub
+
+    ''' <summary>J07: the ribbon's activation opens dlgSDSREG; cancelling it leaves the licensed state unchanged.</summary>
+    <Fact>
+    Public Sub ActivationDialogFromTheRibbon()
+        InProgram(Sub()
+                      Dim before = Stg.AppFeatures
+                      ClickTool("confSN")
+                      Assert.Same(before, Stg.AppFeatures)
+                      Assert.NotEmpty(Messages)
+                      Assert.All(Messages, Sub(x) Assert.StartsWith("dlgSDSREG", x))
+                  End Sub)
+    End Sub
+
+    ''' <summary>J03: the connection dialog keeps the MySQL connection and restarts the program on it; the restart runs the licence check again, which locks the main window.</summary>
+    <Fact>
+    Public Sub DatabaseConnectionRestartsBehindTheLicenceCheck()
+        InProgram(Sub()
+                      Dim m = DirectCast(Field(Stg.frmL, "UltraToolbarsManager1"), UltraToolbarsManager)
+                      Dim shownDb As String = Nothing
+                      WhenShown(Of Anmeldung)(Sub(d)
+                                                  shownDb = DirectCast(Field(d, "dbName"), Control).Text
+                                                  DirectCast(Field(d, "Srv"), Control).Text = CFG.Client.MainDB.ServerName
+                                                  DirectCast(Field(d, "User"), Control).Text = "root"
+                                                  DirectCast(Field(d, "PWD"), Control).Text = ""
+                                                  Click(d, "UltraButton1")
+                                              End Sub)
+                      ClickTool("confDB")
+                      Answered()
+                      Assert.Equal(DbName, shownDb)
+                      Assert.Equal(typDatenbank.MySQL, CFG.Client.MainDB.DBSystem)
+                      Assert.Equal(DbName, CFG.Client.MainDB.ServerDatenbank)
+                      Assert.False(m.Tools("Adressen").SharedProps.Enabled)
+                      Assert.Contains(Messages, Function(x) x.StartsWith("dlgSDSREG"))
+                      Assert.DoesNotContain(Messages, Function(x) x.Contains("Verbindung konnte nicht"))
+                  End Sub)
+    End Sub
+
+    ''' <summary>J08: start values: a new start value for the invoice numbers is the FID of the next invoice.</summary>
+    <Fact>
+    Public Sub StartValueForInvoices()
+        Dim startValue As Long = CLng(Query("select ifnull(max(FID),0) + 1000 from R").Rows(0)(0))
+        InProgram(Sub()
+                      WhenShown(Of dlgConfID)(Sub(d)
+                                                  DirectCast(Field(d, "numR"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = startValue
+                                                  Click(d, "cmdR")
+                                                  Click(d, "cmdExit")
+                                              End Sub)
+                      ClickTool("confID")
+                      Answered()
+                      Assert.Equal(1, Messages.Count)
+                      Assert.Contains("Die Änderung war erfolgreich.", Messages(0))
+                  End Sub)
+        Query("insert into R (Kunde) values ('Startwert')")
+        Assert.Equal(startValue, CLng(Query("select FID from R where Kunde='Startwert'").Rows(0)(0)))
+    End Sub
+
+    ''' <summary>J09: program settings: OK stores a changed value (dunning lead days) in StmEinstellungen.</summary>
+    <Fact>
+    Public Sub SettingsAreStored()
+        Dim days = New Random().Next(3, 60)
+        InProgram(Sub()
+                      WhenShown(Of dlgEinstellungen)(Sub(d)
+                                                         DirectCast(Field(d, "MVorlauf"), Object).Value = days
+                                                         Click(d, "cmdOK")
+                                                     End Sub)
+                      ClickTool("Einstellungen")
+                      Answered()
+                      Assert.Empty(Messages)
+                  End Sub)
+        Assert.Equal(days.ToString, Query("select Wert from StmEinstellungen where K=@p0", CInt(CFG.clsConfiguration.typConfiguration.MahnVorlaufTage)).Rows(0)(0).ToString)
+    End Sub
+
+    ''' <summary>J10: master data: a salutation added in frmStamm's list is saved to StmAnrede.</summary>
+    <Fact>
+    Public Sub MasterDataRowIsSaved()
+        InProgram(Sub()
+                      WhenShown(Of frmStamm)(Sub(f)
+                                                 Dim g = DirectCast(Field(f, "GridStamm"), UltraGrid)
+                                                 Dim r = g.DisplayLayout.Bands(0).AddNew()
+                                                 r.Cells("Anrede").Value = "Frau Prof."
+                                                 r.Update()
+                                                 f.Close()
+                                             End Sub)
+                      ClickTool("Stammdaten")
+                      Answered()
+                      Assert.Empty(Messages)
+                  End Sub)
+        Assert.Equal(1, Query("select count(*) from StmAnrede where Anrede='Frau Prof.'").Rows(0)(0))
+    End Sub
+
+    ''' <summary>J12: refresh reloads the lists from the database (a new invoice appears).</summary>
+    <Fact>
+    Public Sub RefreshShowsNewInvoices()
+        InProgram(Sub()
+                      Query("insert into R (Kunde, Datum) values ('Neu nach Start', now())")
+                      Assert.False(ListShows("R", "Neu nach Start"))
+                      ClickTool("Aktualisieren")
+                      Assert.True(ListShows("R", "Neu nach Start"))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J13: About shows the program's name and version.</summary>
+    <Fact>
+    Public Sub AboutShowsTheProgram()
+        InProgram(Sub()
+                      Dim shown As String = Nothing
+                      WhenShown(Of dlgAbout)(Sub(d)
+                                                 shown = DirectCast(Field(d, "LabelApplication"), Control).Text & " " & DirectCast(Field(d, "LabelVersion"), Control).Text & "|" & DirectCast(Field(d, "LabelCompetence"), Control).Text & "|" & DirectCast(Field(d, "LabelEdition"), Control).Visible
+                                                 d.Close()
+                                             End Sub)
+                      Click(Stg.frmL, "cmdInfo")
+                      Answered()
+                      Assert.StartsWith("ElroVio Version ", shown)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J14: exit through the ribbon closes the main window and writes the workstation settings (CFG7.xml).</summary>
+    <Fact>
+    Public Sub ExitWritesTheSettings()
+        InProgram(Sub()
+                      Dim file As New FileInfo(CFG.Client.FileName)
+                      If file.Exists Then file.Delete()
+                      ClickTool("Beenden")
+                      Assert.True(Stg.frmL.IsDisposed OrElse Not Stg.frmL.Visible)
+                      Assert.True(IO.File.Exists(CFG.Client.FileName))
+                      Assert.Contains(DbName, IO.File.ReadAllText(CFG.Client.FileName))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+End Class
