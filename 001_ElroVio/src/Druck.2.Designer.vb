@@ -53,6 +53,7 @@ Partial Class Druck
         Me.LabelTXB = New Infragistics.Win.Misc.UltraLabel()
         Me.UltraExplorerBarContainerControl2 = New Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarContainerControl()
         Me.DrabetroTextTemplateSelector1 = New ElroVio.drabetroTextTemplateSelector()
+        Me.SdsTextTemplateSelector1 = Me.DrabetroTextTemplateSelector1
         Me.UltraDropDownButton1 = New Infragistics.Win.Misc.UltraDropDownButton()
         Me.UltraToolbarsManager1 = New Infragistics.Win.UltraWinToolbars.UltraToolbarsManager(Me.components)
         Me.UltraTabPageControl1 = New Infragistics.Win.UltraWinTabControl.UltraTabPageControl()

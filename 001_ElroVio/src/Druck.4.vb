@@ -280,7 +280,7 @@ Partial Public Class Druck
             UltraExplorerBar1.Groups(Tp).Selected = True
 
         Catch ex As Exception
-            IO.File.WriteAllText("/tmp/wp/ex.txt", ex.ToString) : sdsMessage(ex.Message)
+            sdsMessage(ex.Message)
         End Try
     End Sub
 

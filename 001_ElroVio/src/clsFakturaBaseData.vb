@@ -57,6 +57,8 @@ Public Class clsFakturaBaseData
             ' Die Verbindungen eines Ansprechpartners (Adressen GridAP, Band VerbindungAP)
             With DataSet1
                 If ok AndAlso Not .Relations.Contains("VerbindungAP") Then .Relations.Add("VerbindungAP", .Tables("vzkontakt").Columns("KID"), .Tables("Verbindungen").Columns("KID"), False)
+                ' Die Ansprechpartner einer Adresse (Band AP unter KL: dlgSelectContact, dlgSelectionGrid, FMDI, frmMailMerge)
+                If ok AndAlso Not .Relations.Contains("AP") Then .Relations.Add("AP", .Tables("KL").Columns("KLID"), .Tables("vzkontakt").Columns("RID"), False)
             End With
         Finally
             multiOperation = False
@@ -503,27 +505,28 @@ Public Class clsFakturaBaseData
             End Try
         End Sub
 
-        ''' <summary>Füllt ein Listen-Werkzeug der Toolbar mit den Status (Schlüssel Prefix+ID) und einem Eintrag zum Zurücksetzen</summary>
-        Public Sub BindDataSource(ByVal Tool As Object, ByVal KeyPrefix As String, ByVal ResetKey As String)
+        ''' <summary>Füllt ein Listen-Werkzeug der Toolbar mit den Status (Schlüssel "S"+ID, Kategorie Category) und einem Eintrag zum Zurücksetzen</summary>
+        Public Sub BindDataSource(ByVal Tool As Object, ByVal Category As String, ByVal ResetKey As String)
             Try
                 ' Popup-Menü der Toolbar (spät gebunden): ein Button je Status und einer zum Zurücksetzen
                 Dim mgr As Object = Tool.ToolbarsManager
                 Tool.Tools.Clear()
                 For Each drv As DataRowView In ToView
-                    addMenuTool(mgr, Tool, KeyPrefix & drv("ID").ToString, drv("Wert").ToString)
+                    addMenuTool(mgr, Tool, "S" & drv("ID").ToString, drv("Wert").ToString, Category)
                 Next
-                addMenuTool(mgr, Tool, ResetKey, "Status zurücksetzen")
+                addMenuTool(mgr, Tool, ResetKey, "Status zurücksetzen", Category)
             Catch ex As Exception
                 Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Kontaktstatus")
             End Try
         End Sub
 
-        Private Sub addMenuTool(ByVal mgr As Object, ByVal Menu As Object, ByVal Key As String, ByVal Caption As String)
+        Private Sub addMenuTool(ByVal mgr As Object, ByVal Menu As Object, ByVal Key As String, ByVal Caption As String, ByVal Category As String)
             If Not mgr.Tools.Exists(Key) Then
                 Dim b As New Infragistics.Win.UltraWinToolbars.ButtonTool(Key)
                 mgr.Tools.Add(b)
             End If
             mgr.Tools(Key).SharedProps.Caption = Caption
+            mgr.Tools(Key).SharedProps.Category = Category
             Menu.Tools.AddTool(Key)
         End Sub
 

@@ -383,7 +383,7 @@ Partial Module modDruck
             ' Textverarbeitung laden
             '----------------------------------------------------------------------------------------------
 
-            If IsNothing(mdiText) Then
+            If IsNothing(mdiText) OrElse mdiText.IsDisposed Then
                 mdiText = New mdiTextDocument()
             End If
             mdiText.Show()

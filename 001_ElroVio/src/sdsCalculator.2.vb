@@ -303,7 +303,7 @@ Partial Public Class sdsCalculator
     ''' </summary>
     Public Delegate Sub CloseButton_ClickedEventHandler(ByVal canceled As Boolean, ByVal Value As Double)
 
-    Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         Try
             RaiseEvent CloseButton_Clicked(False, Me.UltraNumericEditor1.Value)
         Catch ex As Exception
@@ -311,7 +311,7 @@ Partial Public Class sdsCalculator
         End Try
     End Sub
 
-    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click, cmdClassicClose.Click
         Try
             ' Closing reports a cancel, and 0.0 is sent in place of a value.
             RaiseEvent CloseButton_Clicked(True, 0.0)
@@ -320,7 +320,7 @@ Partial Public Class sdsCalculator
         End Try
     End Sub
 
-    Private Sub cmdClassicOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdClassicOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClassicOK.Click
         Try
             ' A display value that is not numeric is sent as 0.0, and it still counts as confirmed
             ' rather than canceled.

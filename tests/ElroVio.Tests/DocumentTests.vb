@@ -76,11 +76,9 @@ Public Class DocumentTests
         Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("de-DE")
     End Sub
 
-    ''' <summary>Messages of the FMDI frame's price-list and address panels, open items of other areas (articles: the
-    ''' reserved word KEYS in SQLStrings.ProduktGruppen; addresses: the AP band of GridAdressen). Remove when fixed.</summary>
-    Private Shared ReadOnly OtherAreas As String() = {"dlgMessage: Daten abfragen | You have an error in your SQL syntax; check the manual that corresponds to your MariaDB server version for the right syntax to use near 'keyS",
-                                                      "dlgMessage: Produktgruppen | DataTable must be set prior to using DataView.",
-                                                      "dlgMessage: Layout Adressen | Key not found: AP"}
+    ''' <summary>Messages of other areas that the document jobs may meet and that are excused here (none left: the
+    ''' price-list and address panels of the FMDI frame now open without one). Add an entry only with its cause.</summary>
+    Private Shared ReadOnly OtherAreas As String() = {}
 
     Friend Shared Function UnexpectedMessages() As List(Of String)
         SyncLock Messages
@@ -264,6 +262,311 @@ Public Class DocumentTests
                       Assert.Equal(Math.Round(160 * (1 + mwst / 100), 2), CDbl(Query("SELECT GesamtPreis FROM R WHERE FID=@p0", fid).Rows(0)(0)), 2)
                       Assert.Equal(1, Messages.Where(Function(m) m.Contains("1 Zeile endgültig löschen?")).Count)
                       Assert.Empty(UnexpectedMessages().Where(Function(m) Not m.Contains("1 Zeile endgültig löschen?")))
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Answers the program's next questions with OK.</summary>
+    Friend Shared Sub AnswerOK(ByVal count As Integer)
+        SyncLock Answers
+            For i = 1 To count
+                Answers.Enqueue(DialogResult.OK)
+            Next
+        End SyncLock
+    End Sub
+
+    ''' <summary>J39: an offer becomes an order (list key cloneA), the order an invoice (cloneR), the invoice is copied
+    ''' (copy); each new document keeps the customer and positions and links back to its source.</summary>
+    <Fact>
+    Public Sub OfferIsConvertedToOrderAndInvoiceAndCopied()
+        Dim klid = NewCustomer("Glaserei Wandeln")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim a = SavedDocument("SdsInvoiceGridA", klid, 40, 60)
+                      Dim aFid = a.BelegID
+                      a.Close()
+                      SelectRow("SdsInvoiceGridA", aFid)
+                      AnswerOK(1)
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridA"), "cloneA")
+                      Dim ab = Query("SELECT FID, KLID FROM AB WHERE ANR=@p0", aFid)
+                      Assert.Equal(1, ab.Rows.Count)
+                      Dim abFid = CLng(ab.Rows(0)("FID"))
+                      Assert.Equal(klid, CInt(ab.Rows(0)("KLID")))
+                      Assert.Equal(100.0, CDbl(Query("SELECT SUM(Netto) FROM ABArtikel WHERE FNr=@p0", abFid).Rows(0)(0)), 2)
+                      Assert.Equal(abFid, Application.OpenForms.OfType(Of FChild).Last().BelegID)
+                      SelectRow("SdsInvoiceGridAB", abFid)
+                      AnswerOK(1)
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridAB"), "cloneR")
+                      Dim r = Query("SELECT FID FROM R WHERE ABNR=@p0", abFid)
+                      Assert.Equal(1, r.Rows.Count)
+                      Dim rFid = CLng(r.Rows(0)("FID"))
+                      Assert.Equal(2L, CLng(Query("SELECT COUNT(*) FROM RArtikel WHERE FNr=@p0", rFid).Rows(0)(0)))
+                      SelectRow("SdsInvoiceGridR", rFid)
+                      AnswerOK(1)
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridR"), "copy")
+                      Dim c = Query("SELECT FID FROM R WHERE KLID=@p0 AND FID<>@p1", klid, rFid)
+                      Assert.Equal(1, c.Rows.Count)
+                      Assert.Equal(100.0, CDbl(Query("SELECT SUM(Netto) FROM RArtikel WHERE FNr=@p0", c.Rows(0)(0)).Rows(0)(0)), 2)
+                      Assert.Equal(3, Messages.Where(Function(m) m.Contains("wandeln?") OrElse m.Contains("Kopie des markierten Belegs")).Count)
+                      Assert.Empty(UnexpectedMessages().Where(Function(m) Not m.Contains("wandeln?") AndAlso Not m.Contains("Kopie des markierten Belegs")))
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Runs act on the dialog of type F as soon as the program shows it (a modal dialog blocks the caller).</summary>
+    Private Shared Sub OnDialog(Of F As Form)(ByVal act As Action(Of F))
+        Dim tm As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                Dim dlg = Application.OpenForms.OfType(Of F)().FirstOrDefault(Function(x) x.Visible AndAlso x.IsHandleCreated)
+                                If dlg Is Nothing Then Exit Sub
+                                tm.Stop()
+                                act(dlg)
+                            End Sub
+        tm.Start()
+    End Sub
+
+    ''' <summary>J41: two selected offers get the status Erledigt (4) through the list key Status and dlgFBelegStatus.</summary>
+    <Fact>
+    Public Sub StatusOfSelectedOffersIsSet()
+        Dim klid = NewCustomer("Glaserei Status")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim a1 = SavedDocument("SdsInvoiceGridA", klid, 10).BelegID
+                      Dim a2 = SavedDocument("SdsInvoiceGridA", klid, 20).BelegID
+                      Dim g = ListGrid("SdsInvoiceGridA")
+                      SelectRow("SdsInvoiceGridA", a1)
+                      g.Selected.Rows.Add(g.Rows.Cast(Of UltraGridRow).First(Function(x) CLng(x.Cells("FID").Value) = a2))
+                      OnDialog(Of dlgFBelegStatus)(Sub(d)
+                                                       CType(Member(d, "UltraOptionSetStatus"), Infragistics.Win.UltraWinEditors.UltraOptionSet).Value = CShort(4)
+                                                       CType(Member(Member(d, "SdsButtonBarStatus"), "cmdOK"), Control).Select()
+                                                       CType(Member(Member(d, "SdsButtonBarStatus"), "cmdOK"), Object).PerformClick()
+                                                   End Sub)
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridA"), "Status")
+                      Pump(200)
+                      Dim st = Query("SELECT Status FROM A WHERE FID IN (@p0, @p1)", a1, a2)
+                      Assert.Equal(2, st.Rows.Count)
+                      Assert.All(st.Rows.Cast(Of DataRow), Sub(x) Assert.Equal(4, CInt(x(0))))
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J42: the list key Storno cancels an open invoice: status 5, storniert, and an RStorno row.</summary>
+    <Fact>
+    Public Sub InvoiceIsCancelled()
+        Dim klid = NewCustomer("Glaserei Storno")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim fid = SavedDocument("SdsInvoiceGridR", klid, 90).BelegID
+                      SelectRow("SdsInvoiceGridR", fid)
+                      AnswerOK(1)
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridR"), "Storno")
+                      Dim r = Query("SELECT Status, storniert FROM R WHERE FID=@p0", fid).Rows(0)
+                      Assert.Equal(5, CInt(r("Status")))
+                      Assert.Equal(-1, CInt(r("storniert")))
+                      Assert.Equal(1L, CLng(Query("SELECT COUNT(*) FROM RStorno WHERE FID=@p0", fid).Rows(0)(0)))
+                      Assert.Equal({"dlgMessage: ElroVio | Wollen Sie die Rechnung Nr.: " & fid & "  stornieren?"}, UnexpectedMessages().Select(Function(m) m.Split({" | Ignorieren"}, StringSplitOptions.None)(0)).ToArray())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J43: the list key del deletes an open invoice with its positions after the question.</summary>
+    <Fact>
+    Public Sub InvoiceIsDeletedWithItsPositions()
+        Dim klid = NewCustomer("Glaserei Loeschen")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 90, 10)
+                      Dim fid = f.BelegID
+                      f.Close()
+                      Pump(100)
+                      SelectRow("SdsInvoiceGridR", fid)
+                      AnswerOK(1)
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridR"), "del")
+                      Pump(200)
+                      Assert.Equal(0L, CLng(Query("SELECT COUNT(*) FROM R WHERE FID=@p0", fid).Rows(0)(0)))
+                      Assert.Equal(0L, CLng(Query("SELECT COUNT(*) FROM RArtikel WHERE FNr=@p0", fid).Rows(0)(0)))
+                      Assert.DoesNotContain(ListGrid("SdsInvoiceGridR").Rows.Cast(Of UltraGridRow), Function(x) CLng(x.Cells("FID").Value) = fid)
+                      Assert.Single(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J40: two selected offers of one customer go through the list key multiCloneR into dlgInvoiceMultiClone,
+    ''' which makes one invoice holding the positions of both, with its totals stored.</summary>
+    <Fact>
+    Public Sub CollectiveInvoiceCoversSeveralOffers()
+        Dim klid = NewCustomer("Glaserei Sammel")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim a1 = SavedDocument("SdsInvoiceGridA", klid, 10, 15).BelegID
+                      Dim a2 = SavedDocument("SdsInvoiceGridA", klid, 75).BelegID
+                      Dim g = ListGrid("SdsInvoiceGridA")
+                      SelectRow("SdsInvoiceGridA", a1)
+                      g.Selected.Rows.Add(g.Rows.Cast(Of UltraGridRow).First(Function(x) CLng(x.Cells("FID").Value) = a2))
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridA"), "multiCloneR")
+                      Dim dlg = Application.OpenForms.OfType(Of dlgInvoiceMultiClone).Single()
+                      SyncLock Answers
+                          Answers.Enqueue(DialogResult.Yes)
+                      End SyncLock
+                      CType(Member(dlg, "cmdCreate"), Object).PerformClick()
+                      Pump(300)
+                      Dim r = Query("SELECT FID, GesamtPreis FROM R WHERE KLID=@p0", klid)
+                      Assert.Equal(1, r.Rows.Count)
+                      Dim a = Query("SELECT COUNT(*), SUM(Netto) FROM RArtikel WHERE FNr=@p0", r.Rows(0)("FID")).Rows(0)
+                      Assert.Equal(3L, CLng(a(0)))
+                      Assert.Equal(100.0, CDbl(a(1)), 2)
+                      Assert.Equal(Math.Round(100 * (1 + CFG.Globale.MWST / 100), 2), CDbl(r.Rows(0)("GesamtPreis")), 2)
+                      Assert.Equal({"dlgMessage: Sammelrechnung erstellen | Soll aus den 2 Belegen jetzt eine Rechnung erstellt werden?"}, UnexpectedMessages().Select(Function(m) m.Split({" | Ignorieren", " | Ja"}, StringSplitOptions.None)(0)).ToArray())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J45: the invoice list's project tools: projectNrSet (dlgInput) assigns a project number, projectNrSearch
+    ''' (dlgSelectionGrid's project list) another one, projectNrRemove clears it; each lands in R.PRID.</summary>
+    <Fact>
+    Public Sub ProjectNumberIsAssignedFoundAndRemoved()
+        Dim klid = NewCustomer("Glaserei Projekt")
+        Dim p1, p2 As Integer
+        For Each n In {"Neubau Nord", "Halle Sued"}
+            Query("INSERT INTO Projekte (Projekt, KLID, KLPID, Status, erstellt, Von, TP) VALUES (@p0, @p1, 0, 0, @p2, @p2, 0)", n, klid, Today)
+        Next
+        p1 = CInt(Query("SELECT ID FROM Projekte WHERE Projekt='Neubau Nord'").Rows(0)(0))
+        p2 = CInt(Query("SELECT ID FROM Projekte WHERE Projekt='Halle Sued'").Rows(0)(0))
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim fid = SavedDocument("SdsInvoiceGridR", klid, 55).BelegID
+                      Dim prid = Function() CLng(Query("SELECT PRID FROM R WHERE FID=@p0", fid).Rows(0)(0))
+                      SelectRow("SdsInvoiceGridR", fid)
+                      OnDialog(Of dlgInput)(Sub(d)
+                                                CType(Member(d, "Betrag"), Object).Value = p1
+                                                CType(Member(d, "cmdOK"), Object).PerformClick()
+                                            End Sub)
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridR"), "projectNrSet")
+                      Assert.Equal(CLng(p1), prid())
+                      SelectRow("SdsInvoiceGridR", fid)
+                      OnDialog(Of dlgSelectionGrid)(Sub(d)
+                                                        Pump(200)
+                                                        Dim g As UltraGrid = Member(d, "UltraGrid1")
+                                                        g.ActiveRow = g.Rows.Cast(Of UltraGridRow).First(Function(x) CInt(x.Cells("ID").Value) = p2)
+                                                        CType(Member(d, "cmdOK"), Object).PerformClick()
+                                                    End Sub)
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridR"), "projectNrSearch")
+                      Assert.Equal(CLng(p2), prid())
+                      SelectRow("SdsInvoiceGridR", fid)
+                      AnswerOK(1)
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridR"), "projectNrRemove")
+                      Assert.Equal(0L, prid())
+                      Assert.Equal({"dlgMessage: ElroVio | Möchten Sie die Projektzuordnung für 1 ausgewählte Belege jetzt endgültig entfernen?"}, UnexpectedMessages().Select(Function(m) m.Split({" | Ignorieren"}, StringSplitOptions.None)(0)).ToArray())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J46: the invoice list's exportXLS writes the list to the .xls file chosen in the save dialog, and
+    ''' druckBLall shows it as a printable list.</summary>
+    <Fact>
+    Public Sub InvoiceListIsExportedAndPrinted()
+        Dim klid = NewCustomer("Export Glaserei Kante")
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath, "docs2-rechnungen.xls")
+        IO.File.Delete(file)
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      SavedDocument("SdsInvoiceGridR", klid, 33).Close()
+                      Pump(100)
+                      TextTests.OnFileDialog(file)
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridR"), "exportXLS")
+                      Pump(300)
+                      Assert.True(IO.File.Exists(file), "xls written")
+                      Dim bytes = IO.File.ReadAllBytes(file)
+                      Assert.Equal(&HD0, CInt(bytes(0)))
+                      Assert.Contains("Export Glaserei Kante", Text.Encoding.GetEncoding(28591).GetString(bytes))
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridR"), "druckBLall")
+                      Pump(300)
+                      Dim d = Application.OpenForms.OfType(Of Druck)().Last
+                      Assert.Contains("Export Glaserei Kante", d.TextControl1.Text)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Rules the document jobs rest on: a cancelled invoice can be neither cancelled again nor deleted; an offer
+    ''' without positions is not converted; a collective invoice takes documents of one customer only; an open document
+    ''' is not opened twice (list key Edit).</summary>
+    <Fact>
+    Public Sub DocumentRulesRefuseWhatTheyMust()
+        Dim klid = NewCustomer("Glaserei Regeln")
+        Dim other = NewCustomer("Glaserei Fremd")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim gridR = Member(Stg.frmL, "SdsInvoiceGridR")
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 20)
+                      Dim fid = f.BelegID
+                      f.Close()
+                      Pump(100)
+                      SelectRow("SdsInvoiceGridR", fid)
+                      ClickTool(gridR, "Edit")
+                      SelectRow("SdsInvoiceGridR", fid)
+                      ClickTool(gridR, "Edit")
+                      Assert.Equal(1, Application.OpenForms.OfType(Of FChild).Where(Function(x) x.BelegID = fid).Count)
+                      SelectRow("SdsInvoiceGridR", fid)
+                      AnswerOK(1)
+                      ClickTool(gridR, "Storno")
+                      ClearMessages()
+                      SelectRow("SdsInvoiceGridR", fid)
+                      ClickTool(gridR, "Storno")
+                      SelectRow("SdsInvoiceGridR", fid)
+                      ClickTool(gridR, "del")
+                      Pump(200)
+                      Assert.Equal(1L, CLng(Query("SELECT COUNT(*) FROM RStorno WHERE FID=@p0", fid).Rows(0)(0)))
+                      Assert.Equal(1L, CLng(Query("SELECT COUNT(*) FROM R WHERE FID=@p0", fid).Rows(0)(0)))
+                      Dim empty = SavedDocument("SdsInvoiceGridA", klid).BelegID
+                      SelectRow("SdsInvoiceGridA", empty)
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridA"), "cloneA")
+                      Assert.Equal(0L, CLng(Query("SELECT COUNT(*) FROM AB WHERE ANR=@p0", empty).Rows(0)(0)))
+                      Dim a1 = SavedDocument("SdsInvoiceGridA", klid, 10).BelegID
+                      Dim a2 = SavedDocument("SdsInvoiceGridA", other, 10).BelegID
+                      Dim g = ListGrid("SdsInvoiceGridA")
+                      SelectRow("SdsInvoiceGridA", a1)
+                      g.Selected.Rows.Add(g.Rows.Cast(Of UltraGridRow).First(Function(x) CLng(x.Cells("FID").Value) = a2))
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridA"), "multiCloneR")
+                      Assert.Equal(1, CType(Member(Application.OpenForms.OfType(Of dlgInvoiceMultiClone).Single(), "UltraGrid1"), UltraGrid).Rows.Count)
+                      Dim texts = UnexpectedMessages().Select(Function(m) m.Split({" | Ignorieren"}, StringSplitOptions.None)(0)).ToArray()
+                      Assert.Equal({"dlgMessage: ElroVio | Die Rechnung ist bereits storniert.",
+                                    "dlgMessage: ElroVio | Der Beleg kann nicht mehr gelöscht werden (Status).",
+                                    "dlgMessage: ElroVio | Der Beleg enthält noch keine Artikelpositionen und kann nicht fortgeschrieben werden.",
+                                    "dlgMessage: Sammelrechnung erstellen | Eine Sammelrechnung kann nur Belege desselben Kunden enthalten."}, texts)
                   Finally
                       EndProgram()
                   End Try

@@ -1,0 +1,329 @@
+Imports System.IO
+Imports ElroVio
+
+''' <summary>
+''' Word processing and correspondence: text documents (mdiTextDocument / Druck), the correspondence
+''' archive, text modules, mail merge and labels.
+''' </summary>
+Public Class TextTests
+
+    ''' <summary>Answers the next file dialog (Mono's FileDialog form) with this file name, as the user types it and clicks Open/Save.</summary>
+    Friend Shared Sub OnFileDialog(ByVal fileName As String)
+        Dim tm As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                Dim dlg = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal AndAlso x.Visible AndAlso x.GetType.Name = "DialogForm")
+                                If dlg Is Nothing Then Exit Sub
+                                tm.Stop()
+                                Dim combos = DocumentTests.FindControls(Of ComboBox)(dlg).Where(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).ToList()
+                                combos.Last.Text = fileName
+                                Dim ok = DocumentTests.FindControls(Of Button)(dlg).First(Function(b) b.Text.Contains("Save") OrElse b.Text.Contains("Open"))
+                                ok.PerformClick()
+                            End Sub
+        tm.Start()
+    End Sub
+
+    ''' <summary>The text windows of the word processing (the children of mdiTextDocument), oldest first.</summary>
+    Friend Shared Function TextWindows() As List(Of Druck)
+        Dim m = Application.OpenForms.OfType(Of mdiTextDocument)().FirstOrDefault
+        If m Is Nothing Then Return New List(Of Druck)
+        Return m.MdiChildren.OfType(Of Druck)().ToList()
+    End Function
+
+    ''' <summary>J51: a new document from the ribbon (key TXT) is typed, saved to a file (Speichern unter) and opened again (Öffnen).</summary>
+    <Fact>
+    Public Sub NewDocumentTypedSavedAndOpenedAgain()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      DocumentTests.ClickTool(Stg.frmL, "TXT")
+                      Pump()
+                      Dim d = TextWindows().Last
+                      Assert.IsType(Of mdiTextDocument)(d.MdiParent)
+                      Dim T = d.TextControl1
+                      T.Selection.Text = "Angebot Glasdach Nordseite" & vbLf & "Mit freundlichen Grüßen"
+                      Dim file = Path.Combine(Path.GetTempPath, "wp-doc.rtf")
+                      IO.File.Delete(file)
+                      OnFileDialog(file)
+                      DocumentTests.ClickTool(d, "SaveTo")
+                      Pump()
+                      Assert.True(IO.File.Exists(file), "saved")
+                      Assert.StartsWith("{\rtf", IO.File.ReadAllText(file))
+                      Dim n = TextWindows().Count
+                      OnFileDialog(file)
+                      DocumentTests.ClickTool(d, "Open")
+                      Pump()
+                      Assert.Equal(n + 1, TextWindows().Count)
+                      Dim opened = TextWindows().Last(Function(w) w IsNot d)
+                      Assert.Contains("Angebot Glasdach Nordseite", opened.TextControl1.Text)
+                      Assert.Equal(file, opened.DocProperties.DocumentFileName)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' J52: with the archive switched on (Einstellungen), a letter from the archive toolbar (addLetter) is saved
+    ''' into the archive, listed there after a refresh and opened again with the "edit" tool.
+    ''' </summary>
+    <Fact>
+    Public Sub LetterSavedToArchiveAndOpenedAgain()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      CFG.Globale.TaskArchivEnabled = True
+                      Stg.frmL.TaskArchivInitialize()
+                      PrintTests.OnDialog(Of dlgLetter)(AddressOf PrintTests.FillLetterDialog)
+                      DocumentTests.ClickTool(Stg.frmL, "addLetter", "UltraToolbarsManager3")
+                      Pump()
+                      Dim d = TextWindows().Last
+                      d.TextControl1.Selection.Start = d.TextControl1.Text.IndexOf("Mit freundlichen")
+                      d.TextControl1.Selection.Text = "Das Angebot fuer die Verglasung liegt bei." & vbLf
+                      DocumentTests.ClickTool(d, "Save")
+                      Dim tsk = Query("select id, TPTSK from TSK where Bezeichnung='Ihre Anfrage Wintergarten'")
+                      Assert.Equal(1, tsk.Rows.Count)
+                      Assert.Equal(CInt(clsDataTask.TypTask.Brief), CInt(tsk.Rows(0)("TPTSK")))
+
+                      CType(DocumentTests.Member(Stg.frmL, "cmdRefresh"), Object).PerformClick()
+                      Pump()
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(Stg.frmL, "UGridArchiv")
+                      Dim row = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).FirstOrDefault(Function(r) r.IsDataRow AndAlso CLng(r.Cells("id").Value) = CLng(tsk.Rows(0)("id")))
+                      Assert.NotNull(row)
+                      g.ActiveRow = row
+                      d.Close()
+                      Pump()
+                      Dim n = TextWindows().Count
+                      DocumentTests.ClickTool(Stg.frmL, "edit", "UltraToolbarsManager3")
+                      Pump()
+                      Assert.Equal(n + 1, TextWindows().Count)
+                      Dim L = TextWindows().Last.TextControl1
+                      Assert.Contains("Das Angebot fuer die Verglasung liegt bei.", L.Text)
+                      Assert.Contains("Fensterstr. 3", L.Text)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>A double click on a grid row, as the grid's view gets it from the mouse.</summary>
+    Friend Shared Sub DoubleClickRow(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal row As Infragistics.Win.UltraWinGrid.UltraGridRow)
+        Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
+        For Each v In DocumentTests.FindControls(Of DataGridView)(grid)
+            Dim i = CInt(v.GetType.GetMethod("RowIndexOf").Invoke(v, New Object() {row}))
+            If i >= 0 Then
+                Dim col = v.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) c.Visible)
+                GetType(DataGridView).GetMethod("OnCellDoubleClick", flags).Invoke(v, New Object() {New DataGridViewCellEventArgs(If(col Is Nothing, -1, col.Index), i)})
+                Exit Sub
+            End If
+        Next
+        Throw New Exception("row not shown")
+    End Sub
+
+    ''' <summary>
+    ''' J54: text selected in a document is saved as a text module (key saveTXB, dlgInput) and inserted into a
+    ''' new document from the text module list (key TXB, double click on the module).
+    ''' </summary>
+    <Fact>
+    Public Sub SelectionSavedAsTextModuleAndInserted()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      DocumentTests.ClickTool(Stg.frmL, "TXT")
+                      Pump()
+                      Dim d = TextWindows().Last
+                      Dim T = d.TextControl1
+                      T.Selection.Text = "Vorab: Die Lieferzeit betraegt drei Wochen ab Aufmass. Danke."
+                      T.Selection.Start = T.Text.IndexOf("Die Lieferzeit")
+                      T.Selection.Length = "Die Lieferzeit betraegt drei Wochen ab Aufmass.".Length
+                      PrintTests.OnDialog(Of dlgInput)(Sub(dlg)
+                                                           CType(DocumentTests.Member(dlg, "Bezeichnung2"), Control).Text = "Lieferzeit"
+                                                           CType(DocumentTests.Member(dlg, "Beschreibung"), Control).Text = "Hinweis Lieferzeit"
+                                                           CType(DocumentTests.Member(dlg, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                       End Sub)
+                      DocumentTests.ClickTool(d, "saveTXB")
+                      Pump()
+                      Dim txb = Query("select ID, Typ, Beschreibung from StmVorlagen where Bezeichnung='Lieferzeit'")
+                      Assert.Equal(1, txb.Rows.Count)
+                      Assert.Equal(4, CInt(txb.Rows(0)("Typ")))
+                      Assert.Equal("Hinweis Lieferzeit", txb.Rows(0)("Beschreibung"))
+
+                      DocumentTests.ClickTool(Stg.frmL, "TXT")
+                      Pump()
+                      Dim d2 = TextWindows().Last(Function(w) w IsNot d)
+                      DocumentTests.ClickTool(d2, "TXB")
+                      Pump()
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(d2, "UltraGridTXB")
+                      Dim row = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Bezeichnung").Value) = "Lieferzeit")
+                      DoubleClickRow(g, row)
+                      Pump()
+                      Assert.Contains("Die Lieferzeit betraegt drei Wochen ab Aufmass.", d2.TextControl1.Text)
+                      Assert.DoesNotContain("Vorab", d2.TextControl1.Text)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' J72: in the mail merge (key MailMerge) a letter is written with the address and salutation fields
+    ''' (tools address, recepient), two addresses are taken from the contact selection (ContactSingle, OK),
+    ''' the action saved to a file (SaveAs) and opened again in a new merge window (ProjectOpen).
+    ''' </summary>
+    <Fact>
+    Public Sub MailMergeLetterWithAddressesSavedAndOpenedAgain()
+        Dim k1 = DocumentTests.NewCustomer("Serienglas Nord GmbH")
+        Dim k2 = DocumentTests.NewCustomer("Serienfenster Sued KG")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      DocumentTests.ClickTool(Stg.frmL, "MailMerge")
+                      Pump()
+                      Dim f = Application.OpenForms.OfType(Of frmMailMerge)().Last
+                      Dim T As TXTextControl.TextControl = DocumentTests.Member(f, "TextControl1")
+                      DocumentTests.ClickTool(f, "address")
+                      T.Selection.Start = T.Text.Length
+                      T.Selection.Text = vbLf & vbLf
+                      DocumentTests.ClickTool(f, "recepient")
+                      T.Selection.Start = T.Text.Length
+                      T.Selection.Text = vbLf & "zum 1. Mai aendern sich unsere Glaspreise."
+                      Assert.Equal(2, T.TextFields.Count)
+
+                      AddMergeAddresses(f, k1, k2)
+                      Dim list As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(f, "UltraGrid1")
+                      Assert.Equal(2, list.Rows.Count)
+
+                      ' Aktion speichern unter: the letter and the address list go into one file.
+                      Dim file = Path.Combine(Path.GetTempPath, "wp-aktion.dat")
+                      IO.File.Delete(file)
+                      OnFileDialog(file)
+                      DocumentTests.ClickTool(f, "SaveAs")
+                      Pump()
+                      Assert.True(IO.File.Exists(file), "action saved")
+                      f.Close()
+                      Pump()
+
+                      DocumentTests.ClickTool(Stg.frmL, "MailMerge")
+                      Pump()
+                      Dim f2 = Application.OpenForms.OfType(Of frmMailMerge)().Last
+                      Assert.NotSame(f, f2)
+                      OnFileDialog(file)
+                      DocumentTests.ClickTool(f2, "ProjectOpen")
+                      Pump()
+                      Dim list2 As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(f2, "UltraGrid1")
+                      Dim anschriften = list2.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Anschrift").Value)).ToList()
+                      Assert.Equal(2, anschriften.Count)
+                      Assert.Contains(anschriften, Function(x) x.Contains("Serienglas Nord GmbH"))
+                      Assert.Contains(anschriften, Function(x) x.Contains("Serienfenster Sued KG"))
+                      Dim T2 As TXTextControl.TextControl = DocumentTests.Member(f2, "TextControl1")
+                      Assert.Contains("zum 1. Mai aendern sich unsere Glaspreise.", T2.Text)
+                      Assert.Equal(2, T2.TextFields.Count)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Takes these addresses into the mail merge's list, as the user does in the contact selection (ContactSingle, OK per address).</summary>
+    Friend Shared Sub AddMergeAddresses(ByVal f As frmMailMerge, ParamArray klids() As Integer)
+        PrintTests.OnDialog(Of dlgSelectContact)(Sub(dlg)
+                                                     Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(dlg, "UltraGrid1")
+                                                     For Each klid In klids
+                                                         g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CInt(r.Cells("KLID").Value) = klid)
+                                                         DocumentTests.ClickTool(dlg, "OK")
+                                                     Next
+                                                     DocumentTests.ClickTool(dlg, "Close")
+                                                 End Sub)
+        DocumentTests.ClickTool(f, "ContactSingle")
+        Pump()
+    End Sub
+
+    ''' <summary>
+    ''' J73: labels for the merge's addresses (PrintLabels, frmLabelPrint): a new label format (add, dlgLabel)
+    ''' is stored as a label template and laid out as frames; the addresses fill the sheet and the test print
+    ''' shows the frames' borders.
+    ''' </summary>
+    <Fact>
+    Public Sub LabelFormatAddedAndFilledWithMergeAddresses()
+        Dim k1 = DocumentTests.NewCustomer("Etikettenglas West OHG")
+        Dim k2 = DocumentTests.NewCustomer("Etikettenrahmen Ost AG")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      DocumentTests.ClickTool(Stg.frmL, "MailMerge")
+                      Pump()
+                      Dim mm = Application.OpenForms.OfType(Of frmMailMerge)().Last
+                      AddMergeAddresses(mm, k1, k2)
+                      DocumentTests.ClickTool(mm, "PrintLabels")
+                      Pump()
+                      Dim f = Application.OpenForms.OfType(Of frmLabelPrint)().Last
+
+                      PrintTests.OnDialog(Of dlgLabel)(Sub(dlg)
+                                                           CType(DocumentTests.Member(dlg, "EtikettName"), Control).Text = "Adressetikett 2x4"
+                                                           For Each v In {"Spalten:2", "Zeilen:4", "EtikettB:99", "EtikettH:67", "PaperMarginL:5", "PaperMarginT:10", "RLeft:3", "RTop:3", "RRight:3", "RBottom:3"}
+                                                               CType(DocumentTests.Member(dlg, v.Split(":"c)(0)), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = CInt(v.Split(":"c)(1))
+                                                           Next
+                                                           CType(DocumentTests.Member(dlg, "cmdOK"), Object).PerformClick()
+                                                       End Sub)
+                      DocumentTests.ClickTool(f, "add")
+                      Pump()
+                      Dim lbl = Query("select ID, Typ, TmplData from StmVorlagen where Bezeichnung='Adressetikett 2x4'")
+                      Assert.Equal(1, lbl.Rows.Count)
+                      Assert.Equal(CInt(sdsDeclarations.DruckVorlagenStruktur.Etiketten), CInt(lbl.Rows(0)("Typ")))
+                      Assert.False(IsDBNull(lbl.Rows(0)("TmplData")))
+                      Dim T As TXTextControl.TextControl = DocumentTests.Member(f, "TextControl1")
+                      Assert.Equal(8, T.TextFrames.Count)
+
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(f, "UltraGrid1")
+                      DoubleClickRow(g, g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Bezeichnung").Value) = "Adressetikett 2x4"))
+                      Pump()
+                      Dim texts = T.TextFrames.Cast(Of TXTextControl.TextFrame).Select(Function(x) x.Text).ToList()
+                      Assert.Equal(2, texts.Where(Function(x) x.Contains("Etikett")).Count)
+                      Assert.Contains(texts, Function(x) x.Contains("Etikettenglas West OHG"))
+                      Assert.Contains(texts, Function(x) x.Contains("Etikettenrahmen Ost AG"))
+                      Assert.Equal("1 bis 2 von 2", CType(DocumentTests.Member(f, "LabelRange"), Control).Text)
+
+                      DocumentTests.ClickTool(f, "printTest")
+                      Assert.Equal(8, T.TextFrames.Count)
+                      Assert.All(T.TextFrames.Cast(Of TXTextControl.TextFrame), Sub(x) Assert.Equal(1, x.BorderWidth))
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>The word processing window closed by the user opens again with the next new document (key TXT).</summary>
+    <Fact>
+    Public Sub TextWindowClosedAndOpenedAgain()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      DocumentTests.ClickTool(Stg.frmL, "TXT")
+                      DocumentTests.ClickTool(Stg.frmL, "TXT")
+                      Pump()
+                      Dim m = Application.OpenForms.OfType(Of mdiTextDocument)().Single
+                      Assert.Equal(2, TextWindows().Count)
+                      m.Close()
+                      Pump()
+                      Assert.Empty(Application.OpenForms.OfType(Of mdiTextDocument)())
+                      DocumentTests.ClickTool(Stg.frmL, "TXT")
+                      Pump()
+                      Assert.NotSame(m, Application.OpenForms.OfType(Of mdiTextDocument)().Single)
+                      Assert.Equal(1, TextWindows().Count)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+End Class
