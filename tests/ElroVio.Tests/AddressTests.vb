@@ -118,6 +118,19 @@ Public Class AddressTests
         Return CLng(Query("SELECT MAX(KLID) FROM KL").Rows(0)(0))
     End Function
 
+    Private Shared Function NewPerson(ByVal vorname As String, ByVal nachname As String) As Long
+        Query("INSERT INTO KL (KzFirma, Vorname, Nachname, Strasse, PLZ, Ort, KzAktiv, KNR, LFNr, KzR, ZZID, MS, KatA, PG, ZuAb, ErstDat) VALUES (0, @p0, @p1, 'Nebenweg 2', '12345', 'Glasstadt', -1, 0, 0, -1, 1, 1, 1, 1, 0, NOW())", vorname, nachname)
+        Return CLng(Query("SELECT MAX(KLID) FROM KL").Rows(0)(0))
+    End Function
+
+    ''' <summary>Answers the next file dialog (Mono's DialogForm) with this file name and its Save/Open button.</summary>
+    Private Shared Sub WhenFileDialog(ByVal fileName As String)
+        WhenShown(Of Form)(fits:=Function(f) f.GetType.Name = "DialogForm", answer:=Sub(f)
+                                                                                     Descendants(f).OfType(Of ComboBox).Last(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+                                                                                     Descendants(f).OfType(Of Button).First(Function(b) b.Text.Contains("Save") OrElse b.Text.Contains("Open")).PerformClick()
+                                                                                 End Sub)
+    End Sub
+
     ''' <summary>Starts the program behind the licence check, runs the test, ends the program.</summary>
     Private Shared Sub InProgram(ByVal body As Action)
         RunUI(Sub()
@@ -227,6 +240,236 @@ Public Class AddressTests
                       Assert.Equal(1, t.Rows.Count)
                       Assert.Equal(0, CInt(t.Rows(0)("Typ")))
                       Assert.Contains("123456", t.Rows(0)("Nummer").ToString)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J17: delKontakt asks, and after OK the contact is gone from KL and from the list.</summary>
+    <Fact>
+    Public Sub DeleteContact()
+        Dim klid = NewCompany("Loesch Glas OHG")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Answers.Enqueue(DialogResult.OK)
+                      ClickTool(frm, "delKontakt")
+                      Pump()
+                      Assert.Equal(0, CInt(Query("SELECT COUNT(*) FROM KL WHERE KLID=@p0", klid).Rows(0)(0)))
+                      Assert.Null(RowOf(frm, klid))
+                      Assert.Single(Messages)
+                      Assert.Contains("endgültig löschen", Messages(0))
+                  End Sub)
+    End Sub
+
+    ''' <summary>J18: deaktivKontakt clears KzAktiv after OK; in the inactive list aktivKontakt sets it again.</summary>
+    <Fact>
+    Public Sub DeactivateAndReactivateContact()
+        Dim klid = NewCompany("Ruhe Glas GmbH")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Answers.Enqueue(DialogResult.OK)
+                      ClickTool(frm, "deaktivKontakt")
+                      Pump()
+                      Assert.Equal(0, CInt(Query("SELECT KzAktiv FROM KL WHERE KLID=@p0", klid).Rows(0)(0)))
+                      Assert.Null(RowOf(frm, klid))
+                      DirectCast(Field(frm, "optAktive"), Infragistics.Win.UltraWinEditors.UltraOptionSet).Value = 0
+                      Pump()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Answers.Enqueue(DialogResult.OK)
+                      ClickTool(frm, "aktivKontakt")
+                      Pump()
+                      Assert.NotEqual(0, CInt(Query("SELECT KzAktiv FROM KL WHERE KLID=@p0", klid).Rows(0)(0)))
+                      Assert.Equal(2, Messages.Count)
+                      Assert.Contains("deaktivieren", Messages(0))
+                      Assert.Contains("aktivieren", Messages(1))
+                  End Sub)
+    End Sub
+
+    ''' <summary>J19: addAP links a person to the active company through dlgSelectionGrid (row and note, cmdAP); GridAP shows it and cmdDelAP with Yes removes only the link.</summary>
+    <Fact>
+    Public Sub AddAndRemoveContactPerson()
+        Dim klid = NewCompany("Partner Glas AG")
+        Dim kid = NewPerson("Erika", "Muster")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Pump()
+                      WhenShown(Of dlgSelectionGrid)(Sub(d)
+                                                         Dim g As UltraGrid = Field(d, "UltraGrid1")
+                                                         g.ActiveRow = g.Rows.First(Function(r) CLng(r.Cells("KLID").Value) = kid)
+                                                         DirectCast(Field(d, "UltraTextEditor1"), Control).Text = "Einkauf"
+                                                         DirectCast(Field(d, "cmdAP"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                     End Sub)
+                      ClickTool(frm, "addAP")
+                      Pump()
+                      Dim t = Query("SELECT KID, Anmerkung FROM vzkontakt WHERE RID=@p0", klid)
+                      Assert.Equal(1, t.Rows.Count)
+                      Assert.Equal(kid, CLng(t.Rows(0)("KID")))
+                      Assert.Equal("Einkauf", t.Rows(0)("Anmerkung"))
+                      Dim ap As UltraGrid = Field(frm, "GridAP")
+                      Assert.Equal(1, ap.Rows.Count)
+                      ap.ActiveRow = ap.Rows(0)
+                      ap.ActiveRow.Selected = True
+                      Answers.Enqueue(DialogResult.Yes)
+                      DirectCast(Field(frm, "cmdDelAP"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      Pump()
+                      Assert.Equal(0, CInt(Query("SELECT COUNT(*) FROM vzkontakt WHERE RID=@p0", klid).Rows(0)(0)))
+                      Assert.Equal(1, CInt(Query("SELECT COUNT(*) FROM KL WHERE KLID=@p0", kid).Rows(0)(0)))
+                      Assert.Single(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J21: addFavGroup makes a favourite list (dlgInput); with FavEnabled a double click adds the contact; cmdFavPrint shows the phone list with it.</summary>
+    <Fact>
+    Public Sub PhoneFavouriteListAddContactAndPrint()
+        Dim klid = NewCompany("Favorit Glas KG")
+        Query("INSERT INTO Verbindungen (KID, Typ, Nummer) VALUES (@p0, 0, '0221 998877')", klid)
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      WhenShown(Of dlgInput)(Sub(d)
+                                                 DirectCast(Field(d, "Bezeichnung"), Control).Text = "Glaser Köln"
+                                                 DirectCast(Field(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                             End Sub)
+                      ClickTool(frm, "addFavGroup")
+                      Pump()
+                      Dim gid = CLng(Query("SELECT ID FROM StmEinstellungen WHERE K=12 AND Bezeichnung='Glaser Köln'").Rows(0)(0))
+                      DirectCast(Field(frm, "FavEnabled"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
+                      DoubleClickRow(Grid(frm), RowOf(frm, klid))
+                      Pump()
+                      Assert.Equal(1, CInt(Query("SELECT COUNT(*) FROM libphonefavs WHERE gid=@p0 AND cid=@p1", gid, klid).Rows(0)(0)))
+                      DirectCast(Field(frm, "cmdFavPrint"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      Pump()
+                      Dim d2 = Application.OpenForms.OfType(Of Druck)().Last
+                      Assert.Contains("Favorit Glas KG", d2.TextControl1.Text)
+                      Assert.Contains("998877", d2.TextControl1.Text)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J22: mergeDuplicate on the kept contact, a double click on the duplicate, cmdMergeNext and cmdMerge move invoices, contact persons and phones to it and delete the duplicate.</summary>
+    <Fact>
+    Public Sub MergeDuplicateContact()
+        Dim keep = NewCompany("Doppel Glas GmbH")
+        Dim dup = NewCompany("Doppel Glas GmbH alt")
+        Dim kid = NewPerson("Max", "Doppel")
+        Query("INSERT INTO R (KLID, Kunde, Datum) VALUES (@p0, 'Doppel Glas GmbH alt', NOW())", dup)
+        Query("INSERT INTO vzkontakt (KID, RID, TypR) VALUES (@p0, @p1, 1)", kid, dup)
+        Query("INSERT INTO Verbindungen (KID, Typ, Nummer) VALUES (@p0, 0, '0800 111')", dup)
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, keep)
+                      ClickTool(frm, "mergeDuplicate")
+                      Pump()
+                      DoubleClickRow(Grid(frm), RowOf(frm, dup))
+                      Pump()
+                      DirectCast(Field(frm, "cmdMergeNext"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      DirectCast(Field(frm, "cmdMerge"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      Pump()
+                      Assert.Equal(0, CInt(Query("SELECT COUNT(*) FROM KL WHERE KLID=@p0", dup).Rows(0)(0)))
+                      Assert.Equal(keep, CLng(Query("SELECT KLID FROM R WHERE Kunde='Doppel Glas GmbH alt'").Rows(0)(0)))
+                      Assert.Equal(keep, CLng(Query("SELECT RID FROM vzkontakt WHERE KID=@p0", kid).Rows(0)(0)))
+                      Assert.Equal(keep, CLng(Query("SELECT KID FROM Verbindungen WHERE Nummer='0800 111'").Rows(0)(0)))
+                      Assert.Null(RowOf(frm, dup))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J23: exportXLS writes the shown address list to the .xls file chosen in the save dialog; printList shows it as a printable list.</summary>
+    <Fact>
+    Public Sub ExportAndPrintAddressList()
+        Dim klid = NewCompany("Export Glas AG")
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath, "addr2-adressen.xls")
+        IO.File.Delete(file)
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      WhenFileDialog(file)
+                      ClickTool(frm, "exportXLS")
+                      Pump()
+                      Assert.True(IO.File.Exists(file), "xls written")
+                      Dim bytes = IO.File.ReadAllBytes(file)
+                      Assert.Equal(&HD0, CInt(bytes(0)))
+                      Assert.Contains("Export Glas AG", Text.Encoding.GetEncoding(28591).GetString(bytes))
+                      ClickTool(frm, "printList")
+                      Pump()
+                      Dim d = Application.OpenForms.OfType(Of Druck)().Last
+                      Assert.Contains("Export Glas AG", d.TextControl1.Text)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J24: the key letter writes a letter to the active contact from the letter template, its address filled in.</summary>
+    <Fact>
+    Public Sub LetterToContact()
+        Dim klid = NewCompany("Brief Glas GmbH")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Dim before = Application.OpenForms.OfType(Of Druck)().Count
+                      ClickTool(frm, "letter")
+                      Pump()
+                      Assert.Equal(before + 1, Application.OpenForms.OfType(Of Druck)().Count)
+                      Dim T = Application.OpenForms.OfType(Of Druck)().Last.TextControl1
+                      Dim anschrift = TxT.PlatzhalterRead(T, "Anschrift")
+                      Assert.Contains("Brief Glas GmbH", anschrift)
+                      Assert.Contains("Hauptstr. 1", anschrift)
+                      Assert.Contains("12345 Glasstadt", anschrift)
+                      Assert.Contains("Mit freundlichen Grüßen", T.Text)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J25: printlabel opens the label printer for the active contact; with a label layout added (dlgLabel) a double click on a label puts the address on it.</summary>
+    <Fact>
+    Public Sub PrintAddressLabel()
+        Dim klid = NewCompany("Etikett Glas OHG")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      ClickTool(frm, "printlabel")
+                      Pump()
+                      Dim lp = Application.OpenForms.OfType(Of frmLabelPrint)().Single
+                      WhenShown(Of dlgLabel)(Sub(d)
+                                                 Field(d, "EtikettName").Text = "Zweckform 2x4"
+                                                 Dim sizes As New Dictionary(Of String, Integer) From {{"PaperMarginL", 5}, {"PaperMarginT", 10}, {"Spalten", 2}, {"Zeilen", 4}, {"EtikettB", 100}, {"EtikettH", 60}, {"RTop", 3}, {"RLeft", 3}, {"RRight", 3}, {"RBottom", 3}}
+                                                 For Each kv In sizes
+                                                     Field(d, kv.Key).Value = kv.Value
+                                                 Next
+                                                 DirectCast(Field(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                             End Sub)
+                      ClickTool(lp, "add")
+                      Pump()
+                      Dim T As TXTextControl.TextControl = Field(lp, "TextControl1")
+                      Assert.Equal(8, T.TextFrames.Count)
+                      Dim frame = T.TextFrames.Cast(Of TXTextControl.TextFrame).First
+                      T.GetType.GetMethod("RaiseTextFrameDoubleClicked", Flags).Invoke(T, New Object() {frame})
+                      Assert.Contains("Etikett Glas OHG", frame.Text)
+                      Assert.Contains("12345 Glasstadt", frame.Text)
+                      Assert.Equal(1, CInt(Query("SELECT COUNT(*) FROM StmVorlagen WHERE Bezeichnung='Zweckform 2x4' AND TypCopy=3 AND TmplData IS NOT NULL").Rows(0)(0)))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J26: in the contact dialog (editKontakt) the status menu menStatus lists the contact states; a chosen state is saved to KL.kStatus by OK.</summary>
+    <Fact>
+    Public Sub ChangeCustomerStatus()
+        Dim klid = NewCompany("Status Glas KG")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Dim captions As String = Nothing
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   Dim tm As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager = Field(d, "UltraToolbarsManager1")
+                                                   Dim menu = tm.Tools("menStatus")
+                                                   d.GetType.GetMethod("UltraToolbarsManager1_BeforeToolDropdown", Flags).Invoke(d, New Object() {tm, New Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs(menu)})
+                                                   captions = String.Join("|", Enumerable.Cast(Of Infragistics.Win.UltraWinToolbars.ToolBase)(CType(CType(menu, Object).Tools, IEnumerable)).Select(Function(t) t.SharedProps.Caption))
+                                                   ClickTool(d, "S2")
+                                                   DirectCast(Field(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      ClickTool(frm, "editKontakt")
+                      Pump()
+                      Assert.Equal("Aktiver Kunde|Gesperrt|Interessent|Status zurücksetzen", captions)
+                      Assert.Equal(2, CInt(Query("SELECT kStatus FROM KL WHERE KLID=@p0", klid).Rows(0)(0)))
                       Assert.Empty(Messages)
                   End Sub)
     End Sub

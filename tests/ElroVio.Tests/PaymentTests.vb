@@ -304,4 +304,298 @@ Public Class PaymentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J59: the selected invoices are settled in full (grid key ZEComplete, dlgFBelegStatus OK).</summary>
+    <Fact>
+    Public Sub SelectedInvoicesSettled()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim fid1 = DueInvoice(595.0)
+                  Dim fid2 = DueInvoice(119.0)
+                  Dim driver = Drive(Of dlgFBelegStatus)(Sub(d)
+                                                             Ctl(Ctl(d, "SdsButtonBarZahlung"), "cmdOK").PerformClick()
+                                                         End Sub)
+                  Try
+                      Stg.frmL.InvoiceDataRefresh(clsFakturaBaseData.TableFakturaModul.R)
+                      Pump()
+                      Dim grid = Member(Of sdsInvoiceGrid)(Stg.frmL, "SdsInvoiceGridR")
+                      grid.activeFID = fid1
+                      Dim ug = Ctl(grid, "UltraGrid1")
+                      For Each r In ug.Rows
+                          r.Selected = True
+                      Next
+                      Assert.Equal(2, CInt(ug.Selected.Rows.Count))
+                      ClickTool(Member(Of UltraToolbarsManager)(grid, "UltraToolbarsManager1"), "ZEComplete")
+                      Pump()
+                      Assert.Empty(Unexpected)
+                      Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgFBelegStatus"))
+                      Dim z = Query("SELECT FID, SUM(Betrag) AS B FROM OPZE GROUP BY FID ORDER BY FID")
+                      Assert.Equal(2, z.Rows.Count)
+                      Assert.Equal(595.0, CDbl(z.Rows(0)("B")))
+                      Assert.Equal(119.0, CDbl(z.Rows(1)("B")))
+                      Assert.Equal(2, CInt(Query("SELECT COUNT(*) FROM R WHERE Status=@p0", CInt(sdsDeclarations.StatusBeleg.Erledigt)).Rows(0)(0)))
+                  Finally
+                      driver.Stop()
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J60: an invoice with the cash payment term is closed; dlgCash (OK) books its payment and marks it done.</summary>
+    <Fact>
+    Public Sub CashPaymentOnClosingInvoice()
+        Clean()
+        Dim klid = DocumentTests.NewCustomer("Barkunde")
+        RunUI(Sub()
+                  DocumentTests.GermanCulture()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim driver = Drive(Of dlgCash)(Sub(d) Ctl(Ctl(d, "SdsButtonBarBottom1"), "cmdOK").PerformClick())
+                  Try
+                      Dim f = DocumentTests.NewDocument("SdsInvoiceGridR")
+                      f.setKunde(New clsAdress(klid, -1), True)
+                      Ctl(f, "ZZID").Value = 5
+                      DocumentTests.ClickTool(f, "Speichern")
+                      DocumentTests.AddArticle(f, "Floatglas 4 mm", 100)
+                      DocumentTests.ClickTool(f, "Speichern")
+                      Dim fid = f.BelegID
+                      Assert.True(fid > 0, "FID")
+                      f.Close()
+                      Pump()
+                      Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgCash"))
+                      ' The address panel's message belongs to another area (see DocumentTests.OtherAreas).
+                      Assert.Empty(Unexpected("Layout Adressen | Key not found: AP"))
+                      Dim brutto = CDbl(Query("SELECT GesamtPreis FROM R WHERE FID=@p0", fid).Rows(0)(0))
+                      Assert.Equal(brutto, CDbl(Query("SELECT SUM(Betrag) FROM OPZE WHERE FID=@p0", fid).Rows(0)(0)), 2)
+                      Assert.Equal(4, CInt(Query("SELECT Status FROM R WHERE FID=@p0", fid).Rows(0)(0)))
+                  Finally
+                      driver.Stop()
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J61: in the payments module (key ZV) a new incoming payment (ZE, dlgZV OK) is stored and listed.</summary>
+    <Fact>
+    Public Sub PaymentsModuleIncomingPaymentStored()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim driver = Drive(Of dlgZV)(Sub(d)
+                                                   Ctl(d, "Datum").Value = Today
+                                                   Ctl(d, "Betrag").Value = 250.0
+                                                   Ctl(d, "Vermerk").Value = "Zinsgutschrift"
+                                                   Ctl(d, "cmdOK").PerformClick()
+                                               End Sub)
+                  Try
+                      Dim f = OpenForm(Of ZV)("ZV")
+                      Assert.Empty(Unexpected)
+                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "ZE")
+                      Pump()
+                      Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgZV"))
+                      Assert.Empty(Unexpected)
+                      Dim z = Query("SELECT FID, Betrag, Vermerk FROM OPZE")
+                      Assert.Equal(1, z.Rows.Count)
+                      Assert.Equal(0, CInt(z.Rows(0)("FID")))
+                      Assert.Equal(250.0, CDbl(z.Rows(0)("Betrag")))
+                      Assert.Equal("Zinsgutschrift", z.Rows(0)("Vermerk"))
+                      Assert.Equal(1, CInt(Ctl(f, "UltraGrid1").Rows.Count))
+                  Finally
+                      driver.Stop()
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J65: the invoice active in the dunning proposals is dunned alone (MW key doMLE, question answered OK).</summary>
+    <Fact>
+    Public Sub SingleInvoiceDunned()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim fid = DueInvoice(238.0)
+                  Try
+                      Dim f = OpenForm(Of MW)("MW")
+                      Dim grid = Ctl(f, "UltraGrid1")
+                      Assert.Equal(1, CInt(grid.Rows.Count))
+                      grid.Rows(0).Activate()
+                      SyncLock Answers
+                          Answers.Enqueue(DialogResult.OK)
+                      End SyncLock
+                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "doMLE")
+                      Pump()
+                      Assert.Contains(Messages, Function(x) x.Contains("einzeln mahnen?"))
+                      Assert.Empty(Unexpected("einzeln mahnen?", "Die Mahnung wurde erfolgreich erstellt."))
+                      Dim m = Query("SELECT FID, Stufe, OP FROM OPMahn")
+                      Assert.Equal(1, m.Rows.Count)
+                      Assert.Equal(fid, CInt(m.Rows(0)("FID")))
+                      Assert.Equal(1, CInt(m.Rows(0)("Stufe")))
+                      Assert.Equal(238.0, CDbl(m.Rows(0)("OP")))
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J66: a dunning notice in the MW history is previewed with the default dunning template (cmdPreview),
+    ''' edited (cmdEdit, dlgWizzard fees) and deleted (cmdDelete, question answered OK).</summary>
+    <Fact>
+    Public Sub DunningNoticePreviewedEditedDeleted()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim fid = DueInvoice(238.0)
+                  Dim driver As Timer = Nothing
+                  Try
+                      Dim f = OpenForm(Of MW)("MW")
+                      Ctl(f, "UltraGrid1").Rows(0).Activate()
+                      SyncLock Answers
+                          Answers.Enqueue(DialogResult.OK)
+                      End SyncLock
+                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "doMLE")
+                      Pump()
+                      Dim hist = Ctl(f, "UltraGrid2")
+                      Assert.Equal(1, CInt(hist.Rows.Count))
+                      ClearMessages()
+                      ' Preview
+                      hist.Rows(0).Activate()
+                      Ctl(f, "cmdPreview").PerformClick()
+                      Pump()
+                      Assert.Empty(Unexpected)
+                      Dim txt As String = Application.OpenForms.OfType(Of Druck)().Last().TextControl1.Text
+                      Assert.Contains("Glas Müller", txt)
+                      Assert.Contains("offener Betrag:", txt)
+                      Assert.Contains(Format(238.0, "##,##0.00"), txt)
+                      Assert.DoesNotContain("Mahndatum", txt)
+                      ' Edit
+                      driver = Drive(Of dlgWizzard)(Sub(d)
+                                                        Ctl(d, "Geb").Value = 5.0
+                                                        Ctl(d, "UltraButton2").PerformClick()
+                                                    End Sub)
+                      Ctl(f, "cmdEdit").PerformClick()
+                      Pump()
+                      Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgWizzard"))
+                      Assert.Empty(Unexpected)
+                      Assert.Equal(5.0, CDbl(Query("SELECT Geb FROM OPMahn WHERE FID=@p0", fid).Rows(0)(0)))
+                      ' Delete
+                      SyncLock Answers
+                          Answers.Enqueue(DialogResult.OK)
+                      End SyncLock
+                      hist.Rows(0).Activate()
+                      hist.Rows(0).Selected = True
+                      Ctl(f, "cmdDelete").PerformClick()
+                      Pump()
+                      Assert.Contains(Messages, Function(x) x.Contains("endgültig löschen?"))
+                      Assert.Empty(Unexpected("endgültig löschen?"))
+                      Assert.Equal(0, CInt(Query("SELECT COUNT(*) FROM OPMahn").Rows(0)(0)))
+                  Finally
+                      If driver IsNot Nothing Then driver.Stop()
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Clicks the key with this caption on the calculator pad (a button inside the control).</summary>
+    Private Shared Sub PressKey(ByVal c As Control, ByVal caption As String)
+        Dim b = DocumentTests.FindControls(Of Button)(c).First(Function(x) x.Text = caption)
+        b.PerformClick()
+    End Sub
+
+    ''' <summary>J62: the calculator in the amount field of a new payment (dlgZV, sdsCalculator) works a calculation
+    ''' (120 * 3 - 10) and hands its result back (OK) to the amount, which is then stored.</summary>
+    <Fact>
+    Public Sub CalculatorResultHandedBack()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim shown As Double
+                  Dim driver = Drive(Of dlgZV)(Sub(d)
+                                                   Ctl(d, "Datum").Value = Today
+                                                   Ctl(d, "Vermerk").Value = "Miete"
+                                                   Dim betrag = Ctl(d, "Betrag")
+                                                   betrag.ButtonsRight(0).DropDown()
+                                                   Pump(100)
+                                                   Dim calc As Control = Ctl(Ctl(d, "SdsCalculator1"), "UltraCalculator1")
+                                                   For Each k In {"1", "2", "0", "*", "3", "=", "-", "1", "0", "="}
+                                                       PressKey(calc, k)
+                                                   Next
+                                                   Ctl(Ctl(d, "SdsCalculator1"), "cmdClassicOK").PerformClick()
+                                                   Pump(100)
+                                                   shown = CDbl(betrag.Value)
+                                                   Ctl(d, "cmdOK").PerformClick()
+                                               End Sub)
+                  Try
+                      Dim f = OpenForm(Of ZV)("ZV")
+                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "ZE")
+                      Pump()
+                      Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgZV"))
+                      Assert.Empty(Unexpected)
+                      Assert.Equal(350.0, shown)
+                      Assert.Equal(350.0, CDbl(Query("SELECT Betrag FROM OPZE WHERE Vermerk='Miete'").Rows(0)(0)))
+                  Finally
+                      driver.Stop()
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J61: on the outgoing tab of the payments module (ribbon tab Zahlungsausgang) a supplier payment (ZA, dlgZV OK)
+    ''' is stored in Zahlungen and listed with its net amount.</summary>
+    <Fact>
+    Public Sub PaymentsModuleOutgoingPaymentStored()
+        Clean()
+        Query("DELETE FROM Zahlungen")
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim driver = Drive(Of dlgZV)(Sub(d)
+                                                   Ctl(d, "Datum").Value = Today
+                                                   Ctl(d, "Betrag").Value = 119.0
+                                                   Ctl(d, "MWST").Value = 19.0
+                                                   Ctl(d, "Lieferant").Text = "Glashütte Nord"
+                                                   Ctl(d, "Vermerk").Value = "Floatglas"
+                                                   Ctl(d, "cmdOK").PerformClick()
+                                               End Sub)
+                  Try
+                      Dim f = OpenForm(Of ZV)("ZV")
+                      Dim tools = Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1")
+                      tools.Ribbon.SelectedTab = tools.Ribbon.Tabs("Zahlungsausgang")
+                      Pump()
+                      ClickTool(tools, "ZA")
+                      Pump()
+                      Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgZV"))
+                      Assert.Empty(Unexpected)
+                      Dim z = Query("SELECT Betrag, MWST, Lieferant, Vermerk FROM Zahlungen")
+                      Assert.Equal(1, z.Rows.Count)
+                      Assert.Equal(119.0, CDbl(z.Rows(0)("Betrag")))
+                      Assert.Equal(19.0, CDbl(z.Rows(0)("MWST")))
+                      Assert.Equal("Glashütte Nord", z.Rows(0)("Lieferant"))
+                      Dim g = Ctl(f, "UltraGrid2")
+                      Assert.Equal(1, CInt(g.Rows.Count))
+                      Assert.Equal(100.0, CDbl(g.Rows(0).Cells("Netto").Value))
+                  Finally
+                      driver.Stop()
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
