@@ -4,7 +4,7 @@ Imports System.Drawing.Printing
 Partial Public Class sdsCalculator
     Inherits System.Windows.Forms.UserControl
 
-    Private Sub UltraGrid1_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs)
+    Private Sub UltraGrid1_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles UltraGrid1.InitializeLayout
         Try
             With e.Layout
                 .AutoFitStyle = Infragistics.Win.UltraWinGrid.AutoFitStyle.ResizeAllColumns
@@ -41,7 +41,7 @@ Partial Public Class sdsCalculator
         End Try
     End Sub 'UltraGrid1_InitializeLayout
 
-    Private Sub cmdResetList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdResetList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdResetList.Click
         Try
             ' This clears only the grid list. The editors and the document stay as they are.
             T.Rows.Clear()
@@ -74,7 +74,7 @@ Partial Public Class sdsCalculator
         End Try
     End Sub 'cmdReset_Click
 
-    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         Try
             UltraGrid1.Print()
         Catch ex As Exception
@@ -82,7 +82,7 @@ Partial Public Class sdsCalculator
         End Try
     End Sub 'cmdPrint_Click
 
-    Private Sub cmdPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPreview.Click
         Try
             UltraGrid1.PrintPreview()
         Catch ex As Exception
@@ -90,7 +90,7 @@ Partial Public Class sdsCalculator
         End Try
     End Sub 'cmdPreview_Click
 
-    Private Sub cmdPreviewDialog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPreviewDialog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPreviewDialog.Click
         UltraPrintPreviewDialog1.ShowDialog()
     End Sub 'cmdPreviewDialog_Click
 
@@ -145,7 +145,7 @@ Partial Public Class sdsCalculator
         End Try
     End Sub
 
-    Private Sub TextControl1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TextControl1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextControl1.DoubleClick
         Try
             getRowTXT()
         Catch ex As Exception
@@ -153,7 +153,7 @@ Partial Public Class sdsCalculator
         End Try
     End Sub
 
-    Private Sub cmdPrintTXT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPrintTXT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrintTXT.Click
         Try
             druckT(sdsDeclarations.typDruckBeleg.Blanko, TextControl1, "Dokument1")
         Catch ex As Exception
@@ -161,7 +161,7 @@ Partial Public Class sdsCalculator
         End Try
     End Sub
 
-    Private Sub cmdPrintManTXT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPrintManTXT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrintManTXT.Click
         Try
             druckT(sdsDeclarations.typDruckBeleg.Druckmanager, TextControl1, "Dokument1")
         Catch ex As Exception
@@ -169,7 +169,7 @@ Partial Public Class sdsCalculator
         End Try
     End Sub
 
-    Private Sub cmdClearTXT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdClearTXT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClearTXT.Click
         Try
             Me.TextControl1.Text = ""
         Catch ex As Exception
@@ -227,7 +227,7 @@ Partial Public Class sdsCalculator
         End Try
     End Sub
 
-    Private Sub NumDigits_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NumDigits_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumDigits.ValueChanged
         Try
             ' The Ergebnis column exists only after Load has bound T to the grid. This guard skips
             ' changes that fire before then.
@@ -333,6 +333,106 @@ Partial Public Class sdsCalculator
             sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
         End Try
     End Sub
+
+#Region " Rechenmaschine "
+
+    ''' <summary>Das Zeichen des Operators (Taste des Ziffernblocks) für die Schaltfläche und das Protokoll.</summary>
+    Private Function OperatorText(ByVal k As Keys) As String
+        Select Case k
+            Case Keys.Subtract : Return "-"
+            Case Keys.Multiply : Return "*"
+            Case Keys.Divide : Return "/"
+            Case Else : Return "+"
+        End Select
+    End Function
+
+    Private Sub setOperator(ByVal k As Keys)
+        kc = k
+        UltraDropDownButton1.Text = OperatorText(kc)
+    End Sub
+
+    ''' <summary>
+    ''' Schreibt eine Rechnung ins Raster- und ins Druckprotokoll; mit "mit Ergebnis weiterrechnen" wird
+    ''' das Ergebnis der neue Wert.
+    ''' </summary>
+    Private Sub addRow(ByVal Operation As String, ByVal Ergebnis As Double)
+        T.Rows.Add(Operation, Ergebnis)
+        addRowTXT(Operation, Format(Ergebnis, NumFormat))
+        If UltraCheckContinue.Checked Then UltraNumericEditor1.Value = Ergebnis
+    End Sub
+
+    ''' <summary>Rechnet den Wert mit dem Operator kc und der zweiten Eingabe; die Eingabe steht danach auf Null.</summary>
+    Private Sub calculate()
+        Try
+            Dim W1 As Double = CDbl(UltraNumericEditor1.Value)
+            Dim W2 As Double = CDbl(UltraNumericEditor2.Value)
+            Dim Ergebnis As Double
+            Select Case kc
+                Case Keys.Subtract : Ergebnis = W1 - W2
+                Case Keys.Multiply : Ergebnis = W1 * W2
+                Case Keys.Divide : Ergebnis = W1 / W2
+                Case Else : Ergebnis = W1 + W2
+            End Select
+            addRow(Format(W1, NumFormat) & " " & OperatorText(kc) & " " & Format(W2, NumFormat), Ergebnis)
+            UltraNumericEditor2.Value = 0
+            With UltraNumericEditor2
+                .Focus()
+                .SelectAll()
+            End With
+        Catch ex As Exception
+            sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Operatortasten des Ziffernblocks: im Wert stellen sie den Operator ein, in der zweiten Eingabe
+    ''' rechnen sie wie an der Rechenmaschine sofort; Enter rechnet mit dem eingestellten Operator.
+    ''' </summary>
+    Private Sub UltraNumericEditor_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles UltraNumericEditor1.KeyDown, UltraNumericEditor2.KeyDown
+        Try
+            Select Case e.KeyCode
+                Case Keys.Add, Keys.Subtract, Keys.Multiply, Keys.Divide, Keys.Enter
+                    e.SuppressKeyPress = True
+                    If e.KeyCode <> Keys.Enter Then setOperator(e.KeyCode)
+                    If sender Is UltraNumericEditor2 Then
+                        calculate()
+                    Else
+                        UltraNumericEditor2.Focus()
+                        UltraNumericEditor2.SelectAll()
+                    End If
+            End Select
+        Catch ex As Exception
+            sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
+        End Try
+    End Sub
+
+    Private Sub UltraToolbarsManager1_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles UltraToolbarsManager1.ToolClick
+        Try
+            Select Case e.Tool.Key
+                Case "a" : setOperator(Keys.Add)
+                Case "s" : setOperator(Keys.Subtract)
+                Case "m" : setOperator(Keys.Multiply)
+                Case "d" : setOperator(Keys.Divide)
+                Case "w" : addRow("√ " & Format(CDbl(UltraNumericEditor1.Value), NumFormat), Math.Sqrt(CDbl(UltraNumericEditor1.Value)))
+                Case "zero" : UltraNumericEditor1.Value = 0
+                Case "Reset" : resetAll()
+                Case "setClipVal"
+                    LabelClipVal.Tag = UltraNumericEditor1.Value
+                    LabelClipVal.Text = Format(CDbl(UltraNumericEditor1.Value), NumFormat)
+                    LabelClipVal.Visible = True
+                Case "getClipVal"
+                    If LabelClipVal.Visible Then UltraNumericEditor1.Value = LabelClipVal.Tag
+                Case "getRow" : getRowTXT()
+                Case "delRow" : deleteRowTXT()
+                Case "master" : CalculatorStyle = CalculatorStyles.Rechenmaschine
+                Case "classic" : CalculatorStyle = CalculatorStyles.Taschenrechner
+            End Select
+        Catch ex As Exception
+            sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
+        End Try
+    End Sub
+
+#End Region
 
 #Region " Stil und Sichtbarkeit "
 
