@@ -129,6 +129,7 @@ namespace Infragistics.Win.UltraWinEditors
             }
             popup.Items.Clear();
             var host = new ToolStripControlHost(Control) { AutoSize = false, Size = Control.Size, Margin = Padding.Empty, Padding = Padding.Empty };
+            GC.SuppressFinalize(host); // Mono's finalizer would dispose the hosted control off the UI thread
             Control.Visible = true;
             popup.Items.Add(host);
             popup.Show(Owner, new Point(0, Owner.Height));
@@ -602,7 +603,9 @@ namespace Infragistics.Win.UltraWinEditors
             if (value is DateTime d) cal.SetDate(d);
             cal.DateSelected += (s, e) => { Value = UsesTime && value is DateTime old ? e.Start.Date + old.TimeOfDay : e.Start; popup.Close(); };
             popup = new ToolStripDropDown { Padding = Padding.Empty };
-            popup.Items.Add(new ToolStripControlHost(cal) { Margin = Padding.Empty, Padding = Padding.Empty });
+            var calHost = new ToolStripControlHost(cal) { Margin = Padding.Empty, Padding = Padding.Empty };
+            GC.SuppressFinalize(calHost); // Mono's finalizer would dispose the hosted control off the UI thread
+            popup.Items.Add(calHost);
             popup.Closed += (s, e) => RaiseAfterEditorButtonCloseUp(null);
             popup.Show(this, new Point(0, Height));
         }
