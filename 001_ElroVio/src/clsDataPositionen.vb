@@ -283,6 +283,7 @@ Public Class clsDataPositionen
 
             With .Tables("IVCRates")
                 If Not .Columns.Contains("Betrag") Then .Columns.Add("Betrag", GetType(Double))
+                If Not .Columns.Contains("Art") Then .Columns.Add("Art", GetType(String), "IIF(Satz < 0, 'Abschlag', 'Zuschlag')")
                 .Columns("Satz").DefaultValue = 0
                 .Columns("FID").DefaultValue = _FID
                 .Columns("TPIVC").DefaultValue = CInt(_typ)
@@ -592,9 +593,9 @@ Public Class clsDataPositionen
     ''' Passt die Preise aller Artikel (des Belegs oder einer Position) so an, dass ihre Summe
     ''' den neuen Preis ergibt; Proz gibt alternativ einen Prozentsatz vor (wenn Preis 0 ist).
     ''' </summary>
-    Public Sub Preisanpassung(ByVal PID As String, ByVal Preis As Double, ByVal Netto As Boolean, ByVal Ebene As dpEbene, Optional ByVal Proz As Double = 0)
+    Public Sub Preisanpassung(ByVal PID As String, ByVal Preis As Double, ByVal Brutto As Boolean, ByVal Ebene As dpEbene, Optional ByVal Proz As Double = 0)
         Try
-            Dim alt As Double = ArtikelSumme(If(Ebene = dpEbene.Beleg, "", PID), Netto)
+            Dim alt As Double = ArtikelSumme(If(Ebene = dpEbene.Beleg, "", PID), Not Brutto)
             Dim faktor As Double
             If Preis = 0 And Proz <> 0 Then
                 faktor = (100 + Proz) / 100

@@ -41,7 +41,7 @@ Public Class sdsTextTemplateSelector
     End Property
 
     ''' <summary>
-    ''' Loads the templates of this kind (StmVorlagen.Typ) and activates the one with PreselectID,
+    ''' Loads the templates of this kind (StmVorlagen.TypCopy) and activates the one with PreselectID,
     ''' otherwise the first.
     ''' </summary>
     Public Sub loadTemplates(ByVal Struktur As sdsDeclarations.DruckVorlagenStruktur, Optional ByVal PreselectID As Long = 0)
@@ -51,7 +51,7 @@ Public Class sdsTextTemplateSelector
                 TemplateView = New DataView(.Tables("StmVorlagen"))
             End With
             With TemplateView
-                .RowFilter = "Typ=" & CInt(Struktur).ToString
+                .RowFilter = "TypCopy=" & CInt(Struktur).ToString
                 .Sort = "Bezeichnung"
                 .AllowDelete = False
                 .AllowEdit = False

@@ -258,7 +258,10 @@ Public Class PrintTests
                       f.Close()
                       Pump()
 
-                      OnDialog(Of dlgLetter)(AddressOf FillLetterDialog)
+                      OnDialog(Of dlgLetter)(Sub(d)
+                                                 ActivateById(DocumentTests.Member(DocumentTests.Member(d, "SdsTextTemplateSelector1"), "UltraGrid1"), CLng(copy.Rows(0)("ID")))
+                                                 FillLetterDialog(d)
+                                             End Sub)
                       DocumentTests.ClickTool(Stg.frmL, "dlgLetterTXT")
                       Pump()
                       Dim L = OpenDruck().Last.TextControl1

@@ -74,6 +74,7 @@ Public Class TextTests
                   StartBehindLicence()
                   ClearMessages()
                   Try
+                      Dim lastId = CLng(Query("select coalesce(max(id), 0) from TSK").Rows(0)(0))
                       CFG.Globale.TaskArchivEnabled = True
                       Stg.frmL.TaskArchivInitialize()
                       PrintTests.OnDialog(Of dlgLetter)(AddressOf PrintTests.FillLetterDialog)
@@ -83,7 +84,7 @@ Public Class TextTests
                       d.TextControl1.Selection.Start = d.TextControl1.Text.IndexOf("Mit freundlichen")
                       d.TextControl1.Selection.Text = "Das Angebot fuer die Verglasung liegt bei." & vbLf
                       DocumentTests.ClickTool(d, "Save")
-                      Dim tsk = Query("select id, TPTSK from TSK where Bezeichnung='Ihre Anfrage Wintergarten'")
+                      Dim tsk = Query("select id, TPTSK from TSK where id > @p0 and Bezeichnung='Ihre Anfrage Wintergarten'", lastId)
                       Assert.Equal(1, tsk.Rows.Count)
                       Assert.Equal(CInt(clsDataTask.TypTask.Brief), CInt(tsk.Rows(0)("TPTSK")))
 
@@ -104,6 +105,7 @@ Public Class TextTests
                       Assert.Contains("Fensterstr. 3", L.Text)
                       Assert.Empty(Messages)
                   Finally
+                      CFG.Globale.TaskArchivEnabled = False
                       EndProgram()
                   End Try
               End Sub)
@@ -133,6 +135,7 @@ Public Class TextTests
                   StartBehindLicence()
                   ClearMessages()
                   Try
+                      Dim name = "Lieferzeit " & Now.Ticks.ToString
                       DocumentTests.ClickTool(Stg.frmL, "TXT")
                       Pump()
                       Dim d = TextWindows().Last
@@ -141,13 +144,13 @@ Public Class TextTests
                       T.Selection.Start = T.Text.IndexOf("Die Lieferzeit")
                       T.Selection.Length = "Die Lieferzeit betraegt drei Wochen ab Aufmass.".Length
                       PrintTests.OnDialog(Of dlgInput)(Sub(dlg)
-                                                           CType(DocumentTests.Member(dlg, "Bezeichnung2"), Control).Text = "Lieferzeit"
+                                                           CType(DocumentTests.Member(dlg, "Bezeichnung2"), Control).Text = name
                                                            CType(DocumentTests.Member(dlg, "Beschreibung"), Control).Text = "Hinweis Lieferzeit"
                                                            CType(DocumentTests.Member(dlg, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                                        End Sub)
                       DocumentTests.ClickTool(d, "saveTXB")
                       Pump()
-                      Dim txb = Query("select ID, Typ, Beschreibung from StmVorlagen where Bezeichnung='Lieferzeit'")
+                      Dim txb = Query("select ID, Typ, Beschreibung from StmVorlagen where Bezeichnung=@p0", name)
                       Assert.Equal(1, txb.Rows.Count)
                       Assert.Equal(4, CInt(txb.Rows(0)("Typ")))
                       Assert.Equal("Hinweis Lieferzeit", txb.Rows(0)("Beschreibung"))
@@ -158,7 +161,7 @@ Public Class TextTests
                       DocumentTests.ClickTool(d2, "TXB")
                       Pump()
                       Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(d2, "UltraGridTXB")
-                      Dim row = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Bezeichnung").Value) = "Lieferzeit")
+                      Dim row = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Bezeichnung").Value) = name)
                       DoubleClickRow(g, row)
                       Pump()
                       Assert.Contains("Die Lieferzeit betraegt drei Wochen ab Aufmass.", d2.TextControl1.Text)
@@ -258,6 +261,7 @@ Public Class TextTests
                   StartBehindLicence()
                   ClearMessages()
                   Try
+                      Dim name = "Adressetikett 2x4 " & Now.Ticks.ToString
                       DocumentTests.ClickTool(Stg.frmL, "MailMerge")
                       Pump()
                       Dim mm = Application.OpenForms.OfType(Of frmMailMerge)().Last
@@ -267,7 +271,7 @@ Public Class TextTests
                       Dim f = Application.OpenForms.OfType(Of frmLabelPrint)().Last
 
                       PrintTests.OnDialog(Of dlgLabel)(Sub(dlg)
-                                                           CType(DocumentTests.Member(dlg, "EtikettName"), Control).Text = "Adressetikett 2x4"
+                                                           CType(DocumentTests.Member(dlg, "EtikettName"), Control).Text = name
                                                            For Each v In {"Spalten:2", "Zeilen:4", "EtikettB:99", "EtikettH:67", "PaperMarginL:5", "PaperMarginT:10", "RLeft:3", "RTop:3", "RRight:3", "RBottom:3"}
                                                                CType(DocumentTests.Member(dlg, v.Split(":"c)(0)), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = CInt(v.Split(":"c)(1))
                                                            Next
@@ -275,7 +279,7 @@ Public Class TextTests
                                                        End Sub)
                       DocumentTests.ClickTool(f, "add")
                       Pump()
-                      Dim lbl = Query("select ID, Typ, TmplData from StmVorlagen where Bezeichnung='Adressetikett 2x4'")
+                      Dim lbl = Query("select ID, Typ, TmplData from StmVorlagen where Bezeichnung=@p0", name)
                       Assert.Equal(1, lbl.Rows.Count)
                       Assert.Equal(CInt(sdsDeclarations.DruckVorlagenStruktur.Etiketten), CInt(lbl.Rows(0)("Typ")))
                       Assert.False(IsDBNull(lbl.Rows(0)("TmplData")))
@@ -283,7 +287,7 @@ Public Class TextTests
                       Assert.Equal(8, T.TextFrames.Count)
 
                       Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(f, "UltraGrid1")
-                      DoubleClickRow(g, g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Bezeichnung").Value) = "Adressetikett 2x4"))
+                      DoubleClickRow(g, g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Bezeichnung").Value) = name))
                       Pump()
                       Dim texts = T.TextFrames.Cast(Of TXTextControl.TextFrame).Select(Function(x) x.Text).ToList()
                       Assert.Equal(2, texts.Where(Function(x) x.Contains("Etikett")).Count)
