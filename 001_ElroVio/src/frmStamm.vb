@@ -34,9 +34,6 @@ Partial Public Class frmStamm
             ' selected for it.
             If typS <> typStamm.Anrede Then
                 UltraTabControl1.Tabs(CInt(typS)).Selected = True
-            Else
-                ' The first tab is already selected (no change event): load its list.
-                loadStamm(typS)
             End If
 
 

@@ -1,6 +1,7 @@
 // Stands in for Infragistics WinForms 11.1 (Infragistics.Win.UltraWinTabControl and Infragistics.Win.UltraWinTabs).
 // UltraTabControl is a WinForms control with its own strip of tab buttons above the page area; it shows the
 // page of the selected tab, selects by key or index and raises SelectedTabChanging/SelectedTabChanged.
+// The first selection, made while the control is initialized, raises the two events when the control is created (shown).
 // Written from the callers in ElroVio.
 using System;
 using System.Collections;
@@ -262,6 +263,9 @@ namespace Infragistics.Win.UltraWinTabControl
         private UltraTabControlStyle style;
         internal readonly ToolStrip Header;
         private bool rebuildingHeaders;
+        // True once SelectedTabChanged has been raised; the first selection made silently (during
+        // initialization) is announced when the control is created (shown), with no previous tab.
+        private bool selectionAnnounced;
 
         protected UltraTabControlBase()
         {
@@ -319,10 +323,24 @@ namespace Infragistics.Win.UltraWinTabControl
             UpdateHeaders();
             if (raise && !initializing)
             {
+                selectionAnnounced = true;
                 OnSelectedTabChanged(new SelectedTabChangedEventArgs(prev, tab));
                 ActiveTabChanged?.Invoke(this, new ActiveTabChangedEventArgs(prev, tab));
             }
             return true;
+        }
+
+        protected override void OnCreateControl()
+        {
+            base.OnCreateControl();
+            if (selectionAnnounced || initializing || selectedTab == null) return;
+            var tab = selectedTab;
+            var ce = new SelectedTabChangingEventArgs(tab);
+            OnSelectedTabChanging(ce);
+            if (ce.Cancel || selectedTab != tab || selectionAnnounced) return;
+            selectionAnnounced = true;
+            OnSelectedTabChanged(new SelectedTabChangedEventArgs(null, tab));
+            ActiveTabChanged?.Invoke(this, new ActiveTabChangedEventArgs(null, tab));
         }
 
         protected virtual void OnSelectedTabChanging(SelectedTabChangingEventArgs e) { SelectedTabChanging?.Invoke(this, e); }
