@@ -10,22 +10,9 @@ Public Class AddressTests
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
 
 #Region "Helpers"
-    ''' <summary>A control or field of a form by its name (the designer's Friend fields).</summary>
-    Private Shared Function Field(ByVal obj As Object, ByVal name As String) As Object
-        Dim t = obj.GetType
-        While t IsNot Nothing
-            Dim p = t.GetProperty(name, Flags Or BindingFlags.DeclaredOnly)
-            If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
-            Dim f = t.GetField(name, Flags Or BindingFlags.DeclaredOnly)
-            If f IsNot Nothing Then Return f.GetValue(obj)
-            t = t.BaseType
-        End While
-        Throw New MissingMemberException(obj.GetType.Name, name)
-    End Function
-
     ''' <summary>Clicks a tool of a form's toolbars manager: its ToolClick handler gets the tool.</summary>
     Private Shared Sub ClickTool(ByVal frm As Object, ByVal key As String)
-        Dim tm As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager = Field(frm, "UltraToolbarsManager1")
+        Dim tm As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager = Member(frm, "UltraToolbarsManager1")
         Dim tool = tm.Tools(key)
         frm.GetType.GetMethod("UltraToolbarsManager1_ToolClick", Flags).Invoke(frm, New Object() {tm, New Infragistics.Win.UltraWinToolbars.ToolClickEventArgs(tool, Nothing)})
     End Sub
@@ -106,7 +93,7 @@ Public Class AddressTests
     End Function
 
     Private Shared Function Grid(ByVal frm As Adressen) As UltraGrid
-        Return DirectCast(Field(frm, "UltraGrid1"), UltraGrid)
+        Return DirectCast(Member(frm, "UltraGrid1"), UltraGrid)
     End Function
 
     Private Shared Function RowOf(ByVal frm As Adressen, ByVal klid As Long) As UltraGridRow
@@ -170,8 +157,8 @@ Public Class AddressTests
                       Dim frm = OpenAddressList()
                       Dim shownFirma As String = Nothing
                       WhenShown(Of dlgKontakt)(Sub(d)
-                                                   shownFirma = DirectCast(Field(d, "Firma"), Control).Text
-                                                   DirectCast(Field(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                   shownFirma = DirectCast(Member(d, "Firma"), Control).Text
+                                                   DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                                End Sub)
                       DoubleClickRow(Grid(frm), RowOf(frm, klid))
                       Assert.Equal("Fenster Doppel KG", shownFirma)
@@ -185,9 +172,9 @@ Public Class AddressTests
         InProgram(Sub()
                       Dim frm = OpenAddressList()
                       WhenShown(Of dlgKontakt)(Sub(d)
-                                                   DirectCast(Field(d, "Firma"), Control).Text = "Neue Glaserei AG"
-                                                   DirectCast(Field(d, "Ort"), Control).Text = "Spiegelberg"
-                                                   DirectCast(Field(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                   DirectCast(Member(d, "Firma"), Control).Text = "Neue Glaserei AG"
+                                                   DirectCast(Member(d, "Ort"), Control).Text = "Spiegelberg"
+                                                   DirectCast(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                                End Sub)
                       ClickTool(frm, "newKontakt")
                       Pump()
@@ -209,8 +196,8 @@ Public Class AddressTests
                       Dim frm = OpenAddressList()
                       Grid(frm).ActiveRow = RowOf(frm, klid)
                       WhenShown(Of dlgKontakt)(Sub(d)
-                                                   DirectCast(Field(d, "Strasse"), Control).Text = "Neuer Weg 7"
-                                                   DirectCast(Field(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                   DirectCast(Member(d, "Strasse"), Control).Text = "Neuer Weg 7"
+                                                   DirectCast(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                                End Sub)
                       ClickTool(frm, "editKontakt")
                       Pump()
@@ -229,10 +216,10 @@ Public Class AddressTests
                       Pump()
                       WhenShown(Of Form)(fits:=Function(f) Descendants(f).OfType(Of sdsProxyPhones).Any, answer:=Sub(f)
                                              Dim proxy = Descendants(f).OfType(Of sdsProxyPhones).First
-                                             Dim nr As Control = Field(proxy, "Nummer")
-                                             Dim mask As Control = Field(proxy, "NummerMask")
+                                             Dim nr As Control = Member(proxy, "Nummer")
+                                             Dim mask As Control = Member(proxy, "NummerMask")
                                              If nr.Visible Then nr.Text = "0221 123456" Else mask.Text = "0221 123456"
-                                             DirectCast(Field(proxy, "cmdOK"), Control).GetType.GetMethod("PerformClick").Invoke(Field(proxy, "cmdOK"), Nothing)
+                                             DirectCast(Member(proxy, "cmdOK"), Control).GetType.GetMethod("PerformClick").Invoke(Member(proxy, "cmdOK"), Nothing)
                                          End Sub)
                       ClickTool(frm, "newPhone")
                       Pump()
@@ -273,7 +260,7 @@ Public Class AddressTests
                       Pump()
                       Assert.Equal(0, CInt(Query("SELECT KzAktiv FROM KL WHERE KLID=@p0", klid).Rows(0)(0)))
                       Assert.Null(RowOf(frm, klid))
-                      DirectCast(Field(frm, "optAktive"), Infragistics.Win.UltraWinEditors.UltraOptionSet).Value = 0
+                      DirectCast(Member(frm, "optAktive"), Infragistics.Win.UltraWinEditors.UltraOptionSet).Value = 0
                       Pump()
                       Grid(frm).ActiveRow = RowOf(frm, klid)
                       Answers.Enqueue(DialogResult.OK)
@@ -296,10 +283,10 @@ Public Class AddressTests
                       Grid(frm).ActiveRow = RowOf(frm, klid)
                       Pump()
                       WhenShown(Of dlgSelectionGrid)(Sub(d)
-                                                         Dim g As UltraGrid = Field(d, "UltraGrid1")
+                                                         Dim g As UltraGrid = Member(d, "UltraGrid1")
                                                          g.ActiveRow = g.Rows.First(Function(r) CLng(r.Cells("KLID").Value) = kid)
-                                                         DirectCast(Field(d, "UltraTextEditor1"), Control).Text = "Einkauf"
-                                                         DirectCast(Field(d, "cmdAP"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                         DirectCast(Member(d, "UltraTextEditor1"), Control).Text = "Einkauf"
+                                                         DirectCast(Member(d, "cmdAP"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                                      End Sub)
                       ClickTool(frm, "addAP")
                       Pump()
@@ -307,12 +294,12 @@ Public Class AddressTests
                       Assert.Equal(1, t.Rows.Count)
                       Assert.Equal(kid, CLng(t.Rows(0)("KID")))
                       Assert.Equal("Einkauf", t.Rows(0)("Anmerkung"))
-                      Dim ap As UltraGrid = Field(frm, "GridAP")
+                      Dim ap As UltraGrid = Member(frm, "GridAP")
                       Assert.Equal(1, ap.Rows.Count)
                       ap.ActiveRow = ap.Rows(0)
                       ap.ActiveRow.Selected = True
                       Answers.Enqueue(DialogResult.Yes)
-                      DirectCast(Field(frm, "cmdDelAP"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      DirectCast(Member(frm, "cmdDelAP"), Infragistics.Win.Misc.UltraButton).PerformClick()
                       Pump()
                       Assert.Equal(0, CInt(Query("SELECT COUNT(*) FROM vzkontakt WHERE RID=@p0", klid).Rows(0)(0)))
                       Assert.Equal(1, CInt(Query("SELECT COUNT(*) FROM KL WHERE KLID=@p0", kid).Rows(0)(0)))
@@ -328,17 +315,17 @@ Public Class AddressTests
         InProgram(Sub()
                       Dim frm = OpenAddressList()
                       WhenShown(Of dlgInput)(Sub(d)
-                                                 DirectCast(Field(d, "Bezeichnung"), Control).Text = "Glaser Köln"
-                                                 DirectCast(Field(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                 DirectCast(Member(d, "Bezeichnung"), Control).Text = "Glaser Köln"
+                                                 DirectCast(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                              End Sub)
                       ClickTool(frm, "addFavGroup")
                       Pump()
                       Dim gid = CLng(Query("SELECT ID FROM StmEinstellungen WHERE K=12 AND Bezeichnung='Glaser Köln'").Rows(0)(0))
-                      DirectCast(Field(frm, "FavEnabled"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
+                      DirectCast(Member(frm, "FavEnabled"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
                       DoubleClickRow(Grid(frm), RowOf(frm, klid))
                       Pump()
                       Assert.Equal(1, CInt(Query("SELECT COUNT(*) FROM libphonefavs WHERE gid=@p0 AND cid=@p1", gid, klid).Rows(0)(0)))
-                      DirectCast(Field(frm, "cmdFavPrint"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      DirectCast(Member(frm, "cmdFavPrint"), Infragistics.Win.Misc.UltraButton).PerformClick()
                       Pump()
                       Dim d2 = Application.OpenForms.OfType(Of Druck)().Last
                       Assert.Contains("Favorit Glas KG", d2.TextControl1.Text)
@@ -363,8 +350,8 @@ Public Class AddressTests
                       Pump()
                       DoubleClickRow(Grid(frm), RowOf(frm, dup))
                       Pump()
-                      DirectCast(Field(frm, "cmdMergeNext"), Infragistics.Win.Misc.UltraButton).PerformClick()
-                      DirectCast(Field(frm, "cmdMerge"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      DirectCast(Member(frm, "cmdMergeNext"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      DirectCast(Member(frm, "cmdMerge"), Infragistics.Win.Misc.UltraButton).PerformClick()
                       Pump()
                       Assert.Equal(0, CInt(Query("SELECT COUNT(*) FROM KL WHERE KLID=@p0", dup).Rows(0)(0)))
                       Assert.Equal(keep, CLng(Query("SELECT KLID FROM R WHERE Kunde='Doppel Glas GmbH alt'").Rows(0)(0)))
@@ -430,16 +417,16 @@ Public Class AddressTests
                       Pump()
                       Dim lp = Application.OpenForms.OfType(Of frmLabelPrint)().Single
                       WhenShown(Of dlgLabel)(Sub(d)
-                                                 Field(d, "EtikettName").Text = "Zweckform 2x4"
+                                                 Member(d, "EtikettName").Text = "Zweckform 2x4"
                                                  Dim sizes As New Dictionary(Of String, Integer) From {{"PaperMarginL", 5}, {"PaperMarginT", 10}, {"Spalten", 2}, {"Zeilen", 4}, {"EtikettB", 100}, {"EtikettH", 60}, {"RTop", 3}, {"RLeft", 3}, {"RRight", 3}, {"RBottom", 3}}
                                                  For Each kv In sizes
-                                                     Field(d, kv.Key).Value = kv.Value
+                                                     Member(d, kv.Key).Value = kv.Value
                                                  Next
-                                                 DirectCast(Field(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                 DirectCast(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                              End Sub)
                       ClickTool(lp, "add")
                       Pump()
-                      Dim T As TXTextControl.TextControl = Field(lp, "TextControl1")
+                      Dim T As TXTextControl.TextControl = Member(lp, "TextControl1")
                       Assert.Equal(8, T.TextFrames.Count)
                       Dim frame = T.TextFrames.Cast(Of TXTextControl.TextFrame).First
                       T.GetType.GetMethod("RaiseTextFrameDoubleClicked", Flags).Invoke(T, New Object() {frame})
@@ -459,12 +446,12 @@ Public Class AddressTests
                       Grid(frm).ActiveRow = RowOf(frm, klid)
                       Dim captions As String = Nothing
                       WhenShown(Of dlgKontakt)(Sub(d)
-                                                   Dim tm As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager = Field(d, "UltraToolbarsManager1")
+                                                   Dim tm As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager = Member(d, "UltraToolbarsManager1")
                                                    Dim menu = tm.Tools("menStatus")
                                                    d.GetType.GetMethod("UltraToolbarsManager1_BeforeToolDropdown", Flags).Invoke(d, New Object() {tm, New Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs(menu)})
                                                    captions = String.Join("|", Enumerable.Cast(Of Infragistics.Win.UltraWinToolbars.ToolBase)(CType(CType(menu, Object).Tools, IEnumerable)).Select(Function(t) t.SharedProps.Caption))
                                                    ClickTool(d, "S2")
-                                                   DirectCast(Field(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                   DirectCast(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                                End Sub)
                       ClickTool(frm, "editKontakt")
                       Pump()

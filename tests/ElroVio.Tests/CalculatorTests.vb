@@ -8,15 +8,8 @@ Imports Infragistics.Win.UltraWinToolbars
 Public Class CalculatorTests
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
 
-    ''' <summary>A Friend control of a form or user control (WithEvents fields are properties).</summary>
-    Private Shared Function Field(ByVal o As Object, ByVal name As String) As Object
-        Dim p = o.GetType.GetProperty(name, Flags)
-        If p IsNot Nothing Then Return p.GetValue(o, Nothing)
-        Return o.GetType.GetField(name, Flags).GetValue(o)
-    End Function
-
     Private Shared Sub ClickTool(ByVal m As UltraToolbarsManager, ByVal key As String)
-        GetType(UltraToolbarsManager).GetMethod("RaiseToolClick", Flags).Invoke(m, New Object() {m.Tools(key)})
+        RaiseToolClick(m, m.Tools(key))
         Pump(100)
     End Sub
 
@@ -32,19 +25,19 @@ Public Class CalculatorTests
                   StartBehindLicence()
                   ClearMessages()
                   Try
-                      ClickTool(DirectCast(Field(Stg.frmL, "UltraToolbarsManager1"), UltraToolbarsManager), "calculator")
+                      ClickTool(DirectCast(Member(Stg.frmL, "UltraToolbarsManager1"), UltraToolbarsManager), "calculator")
                       Dim dlg = Application.OpenForms.OfType(Of dlgCalculator).Single()
-                      Dim c = DirectCast(Field(dlg, "SdsCalculator1"), sdsCalculator)
+                      Dim c = DirectCast(Member(dlg, "SdsCalculator1"), sdsCalculator)
                       Assert.Equal(sdsCalculator.CalculatorStyles.Rechenmaschine, c.CalculatorStyle)
-                      Dim wert = DirectCast(Field(c, "UltraNumericEditor1"), UltraNumericEditor)
-                      Dim eingabe = DirectCast(Field(c, "UltraNumericEditor2"), UltraNumericEditor)
-                      Dim grid = DirectCast(Field(c, "UltraGrid1"), UltraGrid)
+                      Dim wert = DirectCast(Member(c, "UltraNumericEditor1"), UltraNumericEditor)
+                      Dim eingabe = DirectCast(Member(c, "UltraNumericEditor2"), UltraNumericEditor)
+                      Dim grid = DirectCast(Member(c, "UltraGrid1"), UltraGrid)
 
                       wert.Value = 100
                       eingabe.Value = 20
                       PressKey(eingabe, Keys.Add)
                       Assert.Equal(120.0, CDbl(wert.Value))
-                      ClickTool(DirectCast(Field(c, "UltraToolbarsManager1"), UltraToolbarsManager), "m")
+                      ClickTool(DirectCast(Member(c, "UltraToolbarsManager1"), UltraToolbarsManager), "m")
                       eingabe.Value = 3
                       PressKey(eingabe, Keys.Enter)
                       Assert.Equal(360.0, CDbl(wert.Value))
@@ -53,7 +46,7 @@ Public Class CalculatorTests
                       Assert.Equal(2, grid.Rows.Count)
                       Assert.Equal("120,00 * 3,00", grid.Rows(1).Cells("Operation").Value.ToString)
                       Assert.Equal(360.0, CDbl(grid.Rows(1).Cells("Ergebnis").Value))
-                      Dim tx = DirectCast(Field(c, "TextControl1"), TXTextControl.TextControl)
+                      Dim tx = DirectCast(Member(c, "TextControl1"), TXTextControl.TextControl)
                       Assert.Equal(2, tx.Tables.GetItem(100).Rows.Count)
                       Assert.Equal("360,00", tx.Tables.GetItem(100).Cells.GetItem(2, 2).Text)
 
@@ -67,12 +60,12 @@ Public Class CalculatorTests
                               p.Close()
                           End Sub
                       AddHandler Application.Idle, h
-                      DirectCast(Field(c, "cmdPreview"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      DirectCast(Member(c, "cmdPreview"), Infragistics.Win.Misc.UltraButton).PerformClick()
                       Assert.True(previewed)
 
-                      DirectCast(Field(c, "cmdResetList"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      DirectCast(Member(c, "cmdResetList"), Infragistics.Win.Misc.UltraButton).PerformClick()
                       Assert.Equal(0, grid.Rows.Count)
-                      ClickTool(DirectCast(Field(c, "UltraToolbarsManager1"), UltraToolbarsManager), "Reset")
+                      ClickTool(DirectCast(Member(c, "UltraToolbarsManager1"), UltraToolbarsManager), "Reset")
                       Assert.Equal(0.0, CDbl(wert.Value))
                       Assert.Empty(Messages)
                   Finally

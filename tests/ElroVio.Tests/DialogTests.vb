@@ -10,7 +10,7 @@ Imports Infragistics.Win.UltraWinGrid
 Public Class DialogTests
 
     Private Shared Function M(ByVal obj As Object, ByVal name As String) As Object
-        Return DocumentTests.Member(obj, name)
+        Return Member(obj, name)
     End Function
 
     Private Shared Sub OnDialog(Of F As Form)(ByVal act As Action(Of F))

@@ -6,24 +6,10 @@ Imports Infragistics.Win.UltraWinGrid
 Public Class DocumentTests
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
 
-    ''' <summary>A member of the program's object, also a Friend one (designer fields, WithEvents properties).</summary>
-    Friend Shared Function Member(ByVal obj As Object, ByVal name As String) As Object
-        Dim t = obj.GetType
-        While t IsNot Nothing
-            Dim p = t.GetProperty(name, Flags Or BindingFlags.DeclaredOnly)
-            If p IsNot Nothing Then Return p.GetValue(obj)
-            Dim f = t.GetField(name, Flags Or BindingFlags.DeclaredOnly)
-            If f IsNot Nothing Then Return f.GetValue(obj)
-            t = t.BaseType
-        End While
-        Throw New MissingMemberException(obj.GetType.Name, name)
-    End Function
-
     ''' <summary>Clicks the tool with this key on the form's or control's toolbar manager (raises its ToolClick).</summary>
     Friend Shared Sub ClickTool(ByVal owner As Object, ByVal key As String, Optional ByVal manager As String = "UltraToolbarsManager1")
         Dim m As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager = Member(owner, manager)
-        Dim raise = GetType(Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).GetMethod("RaiseToolClick", Flags)
-        raise.Invoke(m, New Object() {m.Tools(key)})
+        RaiseToolClick(m, m.Tools(key))
         Pump(100)
     End Sub
 

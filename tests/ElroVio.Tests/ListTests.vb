@@ -6,19 +6,6 @@ Imports Infragistics.Win.UltraWinToolbars
 Public Class ListTests
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
 
-    ''' <summary>A member of the program's object, also a Friend one (designer fields, WithEvents properties).</summary>
-    Private Shared Function Member(ByVal obj As Object, ByVal name As String) As Object
-        Dim t = obj.GetType
-        While t IsNot Nothing
-            Dim p = t.GetProperty(name, Flags Or BindingFlags.DeclaredOnly)
-            If p IsNot Nothing Then Return p.GetValue(obj)
-            Dim f = t.GetField(name, Flags Or BindingFlags.DeclaredOnly)
-            If f IsNot Nothing Then Return f.GetValue(obj)
-            t = t.BaseType
-        End While
-        Throw New MissingMemberException(obj.GetType.Name, name)
-    End Function
-
     ''' <summary>Calls a (private) method of the program's object.</summary>
     Private Shared Function CallMethod(ByVal obj As Object, ByVal name As String, ParamArray args() As Object) As Object
         Return obj.GetType.GetMethod(name, Flags).Invoke(obj, args)
@@ -29,7 +16,7 @@ Public Class ListTests
         Dim m As UltraToolbarsManager = CType(Member(owner, manager), UltraToolbarsManager)
         Dim tool As ToolBase = m.Tools(key)
         Assert.NotNull(tool)
-        GetType(UltraToolbarsManager).GetMethod("RaiseToolClick", Flags).Invoke(m, New Object() {tool})
+        RaiseToolClick(m, tool)
         Pump(200)
     End Sub
 

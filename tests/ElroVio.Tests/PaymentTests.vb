@@ -7,20 +7,17 @@ Public Class PaymentTests
     Private Shared Sub ClickTool(ByVal m As UltraToolbarsManager, ByVal key As String)
         Dim tool As ToolBase = m.Tools(key)
         Assert.NotNull(tool)
-        GetType(UltraToolbarsManager).GetMethod("RaiseToolClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(m, New Object() {tool})
+        RaiseToolClick(m, tool)
     End Sub
 
     ''' <summary>A Friend control or field of a form (WithEvents fields are properties).</summary>
     Private Shared Function Member(Of T)(ByVal o As Object, ByVal name As String) As T
-        Dim f = BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance
-        Dim p = o.GetType.GetProperty(name, f)
-        If p IsNot Nothing Then Return CType(p.GetValue(o), T)
-        Return CType(o.GetType.GetField(name, f).GetValue(o), T)
+        Return CType(TestEnv.Member(o, name), T)
     End Function
 
     ''' <summary>A control of a form, late bound.</summary>
     Private Shared Function Ctl(ByVal f As Object, ByVal name As String) As Object
-        Return Member(Of Object)(f, name)
+        Return TestEnv.Member(f, name)
     End Function
 
     ''' <summary>

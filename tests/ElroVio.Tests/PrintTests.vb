@@ -44,7 +44,7 @@ Public Class PrintTests
 
     ''' <summary>Makes the document the active row of the list, as a click on it does.</summary>
     Friend Shared Sub ActivateRow(ByVal grid As Object, ByVal fid As Long)
-        Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(grid, "UltraGrid1")
+        Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(grid, "UltraGrid1")
         Pump(100)
         For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In g.Rows
             If CLng(r.Cells("FID").Value) = fid Then g.ActiveRow = r : Exit For
@@ -66,12 +66,12 @@ Public Class PrintTests
 
     ''' <summary>Fills the letter dialog (dlgLetter) as the user does and confirms it.</summary>
     Friend Shared Sub FillLetterDialog(ByVal d As dlgLetter)
-        CType(DocumentTests.Member(d, "txAddress"), Control).Text = "Frau Erika Muster" & vbCrLf & "Fensterstr. 3" & vbCrLf & "54321 Glasstadt"
-        CType(DocumentTests.Member(d, "ComboAnrede"), Infragistics.Win.UltraWinGrid.UltraCombo).Value = 3
-        CType(DocumentTests.Member(d, "txName"), Control).Text = "Muster,"
-        CType(DocumentTests.Member(d, "txDocName"), Control).Text = "Ihre Anfrage Wintergarten"
-        CType(DocumentTests.Member(d, "checkBetreff"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
-        CType(DocumentTests.Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+        CType(Member(d, "txAddress"), Control).Text = "Frau Erika Muster" & vbCrLf & "Fensterstr. 3" & vbCrLf & "54321 Glasstadt"
+        CType(Member(d, "ComboAnrede"), Infragistics.Win.UltraWinGrid.UltraCombo).Value = 3
+        CType(Member(d, "txName"), Control).Text = "Muster,"
+        CType(Member(d, "txDocName"), Control).Text = "Ihre Anfrage Wintergarten"
+        CType(Member(d, "checkBetreff"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
+        CType(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
     End Sub
 
     ''' <summary>The Druck windows the program has open (previews), newest last.</summary>
@@ -93,7 +93,7 @@ Public Class PrintTests
                   ClearMessages()
                   Try
                       Dim fid = NewDocument(tbl, "Glaserei Test GmbH")
-                      Dim grid = DocumentTests.Member(Stg.frmL, "SdsInvoiceGrid" & tbl)
+                      Dim grid = Member(Stg.frmL, "SdsInvoiceGrid" & tbl)
                       ActivateRow(grid, fid)
                       Assert.Equal(fid, CLng(CallByName(grid, "activeFID", CallType.Get)))
                       DocumentTests.ClickTool(grid, "DruckenV")
@@ -138,7 +138,7 @@ Public Class PrintTests
                       Dim p = CFG.Globale.getDefaultPrintingTemplates()
                       p.Table.Select("id=" & CInt(sdsConfiguration.ParameterDruckVorlagen.TypDruckDokument.Lieferschein))(0)("Vorlage") = 6
                       CFG.Globale.setDefaultPrintingTemplates(p.ParameterValue)
-                      Dim grid = DocumentTests.Member(Stg.frmL, "SdsInvoiceGridR")
+                      Dim grid = Member(Stg.frmL, "SdsInvoiceGridR")
                       ActivateRow(grid, fid)
                       DocumentTests.ClickTool(grid, "DruckenLS")
                       Pump()
@@ -171,7 +171,7 @@ Public Class PrintTests
                       Dim p = CFG.Globale.getDefaultPrintingTemplates()
                       p.Table.Select("id=" & CInt(sdsConfiguration.ParameterDruckVorlagen.TypDruckDokument.Lieferschein))(0)("Vorlage") = DBNull.Value
                       CFG.Globale.setDefaultPrintingTemplates(p.ParameterValue)
-                      Dim grid = DocumentTests.Member(Stg.frmL, "SdsInvoiceGridR")
+                      Dim grid = Member(Stg.frmL, "SdsInvoiceGridR")
                       ActivateRow(grid, fid)
                       DocumentTests.ClickTool(grid, "DruckenLS")
                       Pump()
@@ -239,11 +239,11 @@ Public Class PrintTests
                   Try
                       DocumentTests.ClickTool(Stg.frmL, "Druckvorlagen")
                       Dim f = Application.OpenForms.OfType(Of frmDruckvorlagen)().Last
-                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = DocumentTests.Member(f, "UltraExplorerBar1")
+                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = Member(f, "UltraExplorerBar1")
                       bar.Groups(0).Items("Brief").Checked = True
                       Pump()
-                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(f, "UltraGrid1")
-                      Dim T As TXTextControl.TextControl = DocumentTests.Member(f, "TextControl1")
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(f, "UltraGrid1")
+                      Dim T As TXTextControl.TextControl = Member(f, "TextControl1")
                       ActivateById(g, 1)
                       Assert.Contains("Mit freundlichen Grüßen", T.Text)
                       DocumentTests.ClickTool(f, "VSaveTo")
@@ -259,7 +259,7 @@ Public Class PrintTests
                       Pump()
 
                       OnDialog(Of dlgLetter)(Sub(d)
-                                                 ActivateById(DocumentTests.Member(DocumentTests.Member(d, "SdsTextTemplateSelector1"), "UltraGrid1"), CLng(copy.Rows(0)("ID")))
+                                                 ActivateById(Member(Member(d, "SdsTextTemplateSelector1"), "UltraGrid1"), CLng(copy.Rows(0)("ID")))
                                                  FillLetterDialog(d)
                                              End Sub)
                       DocumentTests.ClickTool(Stg.frmL, "dlgLetterTXT")

@@ -5,35 +5,21 @@ Imports Infragistics.Win.UltraWinToolbars
 
 ''' <summary>Projects (J48, J49, J44, J27), run from FListe's project pane as the program reaches them.</summary>
 Public Class ProjectTests
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-
-    ''' <summary>A Friend control or field of a form (WithEvents fields are properties).</summary>
-    Private Shared Function Ctl(ByVal o As Object, ByVal name As String) As Object
-        Dim t = o.GetType
-        While t IsNot Nothing
-            Dim p = t.GetProperty(name, Flags Or BindingFlags.DeclaredOnly)
-            If p IsNot Nothing Then Return p.GetValue(o)
-            Dim f = t.GetField(name, Flags Or BindingFlags.DeclaredOnly)
-            If f IsNot Nothing Then Return f.GetValue(o)
-            t = t.BaseType
-        End While
-        Throw New MissingMemberException(o.GetType.Name, name)
-    End Function
 
     ''' <summary>Raises the manager's ToolClick for the tool with this key, as a click on the toolbar does.</summary>
     Private Shared Sub ClickTool(ByVal owner As Object, ByVal manager As String, ByVal key As String)
-        Dim m As UltraToolbarsManager = Ctl(owner, manager)
+        Dim m As UltraToolbarsManager = Member(owner, manager)
         Dim tool As ToolBase = m.Tools(key)
         Assert.NotNull(tool)
-        GetType(UltraToolbarsManager).GetMethod("RaiseToolClick", Flags).Invoke(m, New Object() {tool})
+        RaiseToolClick(m, tool)
         Pump(100)
     End Sub
 
     ''' <summary>Clicks a tool instance inside a popup menu of the manager (its OwningMenu is that menu).</summary>
     Private Shared Sub ClickMenuTool(ByVal owner As Object, ByVal manager As String, ByVal menu As String, ByVal key As String)
-        Dim m As UltraToolbarsManager = Ctl(owner, manager)
+        Dim m As UltraToolbarsManager = Member(owner, manager)
         Dim tool As ToolBase = CType(m.Tools(menu), PopupMenuTool).Tools(key)
-        GetType(UltraToolbarsManager).GetMethod("RaiseToolClick", Flags).Invoke(m, New Object() {tool})
+        RaiseToolClick(m, tool)
         Pump(100)
     End Sub
 
@@ -72,7 +58,7 @@ Public Class ProjectTests
 
     ''' <summary>Shows the project pane as the ribbon's showProjects button does.</summary>
     Private Shared Sub ProjectMode()
-        Dim m As UltraToolbarsManager = Ctl(Stg.frmL, "UltraToolbarsManager1")
+        Dim m As UltraToolbarsManager = Member(Stg.frmL, "UltraToolbarsManager1")
         CType(m.Tools("showProjects"), StateButtonTool).Checked = True
         Pump(200)
     End Sub
@@ -82,7 +68,7 @@ Public Class ProjectTests
         StartBehindLicence()
         ClearMessages()
         ProjectMode()
-        Dim ug As UltraGrid = Ctl(Stg.frmL, "UGridProjekte")
+        Dim ug As UltraGrid = Member(Stg.frmL, "UGridProjekte")
         For Each r In ug.Rows
             If r.Cells("ID").Value = prid Then r.Activate()
         Next
@@ -109,10 +95,10 @@ Public Class ProjectTests
                   Try
                       ProjectMode()
                       OnDialog(Of dlgProjekt)(Sub(d)
-                                                  Ctl(d, "Projekt").Value = name
-                                                  Ctl(d, "KLID").Value = klid
-                                                  Ctl(d, "Plan").Value = 2380
-                                                  Ctl(d, "cmdOK").PerformClick()
+                                                  Member(d, "Projekt").Value = name
+                                                  Member(d, "KLID").Value = klid
+                                                  Member(d, "Plan").Value = 2380
+                                                  Member(d, "cmdOK").PerformClick()
                                               End Sub)
                       ClickTool(Stg.frmL, "UltraToolbarsManager2", "Neu")
                       Dim t = Query("SELECT ID, KLID, Plan FROM Projekte WHERE Projekt=@p0", name)
@@ -138,9 +124,9 @@ Public Class ProjectTests
                   Dim ug = StartInProject(prid)
                   Try
                       OnDialog(Of dlgProjekt)(Sub(d)
-                                                  Ctl(d, "Projekt").Value = "Halle 2b"
+                                                  Member(d, "Projekt").Value = "Halle 2b"
                                                   OnDialog(Of dlgSelectContact)(Sub(sc)
-                                                                                    Dim g As UltraGrid = Ctl(sc, "UltraGrid1")
+                                                                                    Dim g As UltraGrid = Member(sc, "UltraGrid1")
                                                                                     For Each r In g.Rows
                                                                                         If r.Cells("KLID").Value = klid2 Then r.Activate()
                                                                                     Next
@@ -148,7 +134,7 @@ Public Class ProjectTests
                                                                                     sc.Close()
                                                                                 End Sub)
                                                   ClickMenuTool(d, "UltraToolbarsManager1", "menContacts", "find")
-                                                  Ctl(d, "cmdOK").PerformClick()
+                                                  Member(d, "cmdOK").PerformClick()
                                               End Sub)
                       ClickTool(Stg.frmL, "UltraToolbarsManager2", "Edit")
                       ' dlgSelectContact's own load misses the KL-vzkontakt band "AP" (address data, not this job)
@@ -181,13 +167,13 @@ Public Class ProjectTests
         RunUI(Sub()
                   StartInProject(prid)
                   Try
-                      Dim g As UltraGrid = Ctl(Ctl(Stg.frmL, "SdsInvoiceGridR"), "UltraGrid1")
+                      Dim g As UltraGrid = Member(Member(Stg.frmL, "SdsInvoiceGridR"), "UltraGrid1")
                       Assert.Equal(1, g.Rows.Count)
                       Assert.Equal(fid, CInt(g.Rows(0).Cells("FID").Value))
                       Assert.Empty(Messages)
                       ClickTool(Stg.frmL, "UltraToolbarsManager1", "projectR")
                       Dim fc = Application.OpenForms.OfType(Of FChild).Single()
-                      Assert.Equal(prid, CInt(Ctl(fc, "PRID").Value))
+                      Assert.Equal(prid, CInt(Member(fc, "PRID").Value))
                       ' FMDI's own first load (article groups, address band "AP") is not this job
                       Assert.Empty(Messages.Where(Function(m) Not (m.Contains("keyS, count(AID)") OrElse m.Contains("Produktgruppen") OrElse m.Contains("Key not found: AP"))))
                   Finally
@@ -205,8 +191,8 @@ Public Class ProjectTests
         RunUI(Sub()
                   StartInProject(prid)
                   Try
-                      Dim gr = Ctl(Stg.frmL, "SdsInvoiceGridR")
-                      Dim g As UltraGrid = Ctl(gr, "UltraGrid1")
+                      Dim gr = Member(Stg.frmL, "SdsInvoiceGridR")
+                      Dim g As UltraGrid = Member(gr, "UltraGrid1")
                       g.Rows(0).Activate()
                       ClickTool(gr, "UltraToolbarsManager1", "cloneTRK")
                       Dim t = Query("SELECT FID, WorkflowID, KLID FROM R WHERE PRID=@p0 ORDER BY FID", prid)
@@ -232,7 +218,7 @@ Public Class ProjectTests
                   Try
                       Dim rows As Integer = -1, shown As Integer = 0
                       OnDialog(Of dlgPhoneInfo)(Sub(d)
-                                                    Dim g As UltraGrid = Ctl(d, "UltraGrid1")
+                                                    Dim g As UltraGrid = Member(d, "UltraGrid1")
                                                     rows = g.Rows.Count
                                                     If rows > 0 Then shown = CInt(g.Rows(0).Cells("KLID").Value)
                                                     d.Close()

@@ -13,22 +13,9 @@ Public Class StartTests
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic
 
 #Region "Helpers"
-    ''' <summary>A control or field of the program's object by its name (the designer fields are Friend).</summary>
-    Private Shared Function Field(ByVal obj As Object, ByVal name As String) As Object
-        Dim t = obj.GetType
-        While t IsNot Nothing
-            Dim p = t.GetProperty(name, Flags Or BindingFlags.DeclaredOnly)
-            If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
-            Dim f = t.GetField(name, Flags Or BindingFlags.DeclaredOnly)
-            If f IsNot Nothing Then Return f.GetValue(obj)
-            t = t.BaseType
-        End While
-        Throw New MissingMemberException(obj.GetType.Name, name)
-    End Function
-
     ''' <summary>The list grid (UltraGrid1) of one of FListe's document lists (R, A, AB).</summary>
     Private Shared Function ListGrid(ByVal list As String) As UltraGrid
-        Return DirectCast(Field(Field(Stg.frmL, "SdsInvoiceGrid" & list), "UltraGrid1"), UltraGrid)
+        Return DirectCast(Member(Member(Stg.frmL, "SdsInvoiceGrid" & list), "UltraGrid1"), UltraGrid)
     End Function
 
     Private Shared Function ListShows(ByVal list As String, ByVal kunde As String) As Boolean
@@ -37,13 +24,13 @@ Public Class StartTests
 
     ''' <summary>Clicks the tool with this key on FListe's ribbon (raises its ToolClick).</summary>
     Private Shared Sub ClickTool(ByVal key As String)
-        Dim m = DirectCast(Field(Stg.frmL, "UltraToolbarsManager1"), UltraToolbarsManager)
-        GetType(UltraToolbarsManager).GetMethod("RaiseToolClick", Flags).Invoke(m, New Object() {m.Tools(key)})
+        Dim m = DirectCast(Member(Stg.frmL, "UltraToolbarsManager1"), UltraToolbarsManager)
+        RaiseToolClick(m, m.Tools(key))
         Pump(200)
     End Sub
 
     Private Shared Sub Click(ByVal obj As Object, ByVal name As String)
-        CObj(Field(obj, name)).PerformClick()
+        CObj(Member(obj, name)).PerformClick()
     End Sub
 
     ''' <summary>An error of the last WhenShown answer (rethrown by Answered).</summary>
@@ -122,7 +109,7 @@ Public Class StartTests
     Public Sub LicenceCheckRefusesAndLocksTheMainWindow()
         InProgram(Sub()
                       Dim before = Stg.AppFeatures
-                      Dim m = DirectCast(Field(Stg.frmL, "UltraToolbarsManager1"), UltraToolbarsManager)
+                      Dim m = DirectCast(Member(Stg.frmL, "UltraToolbarsManager1"), UltraToolbarsManager)
                       Assert.True(m.Tools("Adressen").SharedProps.Enabled)
                       GetType(FListe).Assembly.GetType("ElroVio.MyStartOperations.modActivation").GetMethod("checkAppLC", Flags).Invoke(Nothing, Nothing)
                       Pump()
@@ -151,13 +138,13 @@ Public Class StartTests
     <Fact>
     Public Sub DatabaseConnectionRestartsBehindTheLicenceCheck()
         InProgram(Sub()
-                      Dim m = DirectCast(Field(Stg.frmL, "UltraToolbarsManager1"), UltraToolbarsManager)
+                      Dim m = DirectCast(Member(Stg.frmL, "UltraToolbarsManager1"), UltraToolbarsManager)
                       Dim shownDb As String = Nothing
                       WhenShown(Of Anmeldung)(Sub(d)
-                                                  shownDb = DirectCast(Field(d, "dbName"), Control).Text
-                                                  DirectCast(Field(d, "Srv"), Control).Text = CFG.Client.MainDB.ServerName
-                                                  DirectCast(Field(d, "User"), Control).Text = "root"
-                                                  DirectCast(Field(d, "PWD"), Control).Text = ""
+                                                  shownDb = DirectCast(Member(d, "dbName"), Control).Text
+                                                  DirectCast(Member(d, "Srv"), Control).Text = CFG.Client.MainDB.ServerName
+                                                  DirectCast(Member(d, "User"), Control).Text = "root"
+                                                  DirectCast(Member(d, "PWD"), Control).Text = ""
                                                   Click(d, "UltraButton1")
                                               End Sub)
                       ClickTool("confDB")
@@ -177,7 +164,7 @@ Public Class StartTests
         Dim startValue As Long = CLng(Query("select ifnull(max(FID),0) + 1000 from R").Rows(0)(0))
         InProgram(Sub()
                       WhenShown(Of dlgConfID)(Sub(d)
-                                                  DirectCast(Field(d, "numR"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = startValue
+                                                  DirectCast(Member(d, "numR"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = startValue
                                                   Click(d, "cmdR")
                                                   Click(d, "cmdExit")
                                               End Sub)
@@ -196,7 +183,7 @@ Public Class StartTests
         Dim days = New Random().Next(3, 60)
         InProgram(Sub()
                       WhenShown(Of dlgEinstellungen)(Sub(d)
-                                                         DirectCast(Field(d, "MVorlauf"), Object).Value = days
+                                                         DirectCast(Member(d, "MVorlauf"), Object).Value = days
                                                          Click(d, "cmdOK")
                                                      End Sub)
                       ClickTool("Einstellungen")
@@ -211,7 +198,7 @@ Public Class StartTests
     Public Sub MasterDataRowIsSaved()
         InProgram(Sub()
                       WhenShown(Of frmStamm)(Sub(f)
-                                                 Dim g = DirectCast(Field(f, "GridStamm"), UltraGrid)
+                                                 Dim g = DirectCast(Member(f, "GridStamm"), UltraGrid)
                                                  Dim r = g.DisplayLayout.Bands(0).AddNew()
                                                  r.Cells("Anrede").Value = "Frau Prof."
                                                  r.Update()
@@ -242,7 +229,7 @@ Public Class StartTests
         InProgram(Sub()
                       Dim shown As String = Nothing
                       WhenShown(Of dlgAbout)(Sub(d)
-                                                 shown = DirectCast(Field(d, "LabelApplication"), Control).Text & " " & DirectCast(Field(d, "LabelVersion"), Control).Text & "|" & DirectCast(Field(d, "LabelCompetence"), Control).Text & "|" & DirectCast(Field(d, "LabelEdition"), Control).Visible
+                                                 shown = DirectCast(Member(d, "LabelApplication"), Control).Text & " " & DirectCast(Member(d, "LabelVersion"), Control).Text & "|" & DirectCast(Member(d, "LabelCompetence"), Control).Text & "|" & DirectCast(Member(d, "LabelEdition"), Control).Visible
                                                  d.Close()
                                              End Sub)
                       Click(Stg.frmL, "cmdInfo")

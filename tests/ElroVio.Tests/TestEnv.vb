@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 Imports System.Threading
 Imports System.Windows.Forms
 Imports ElroVio
@@ -154,6 +155,25 @@ Public Module TestEnv
         End If
         Stg.frmL = Nothing
         Stg.clearCon()
+    End Sub
+
+    ''' <summary>A member of the program's object, also a Friend one (designer fields, WithEvents properties).</summary>
+    Public Function Member(ByVal obj As Object, ByVal name As String) As Object
+        Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly
+        Dim t = obj.GetType
+        While t IsNot Nothing
+            Dim p = t.GetProperty(name, Flags)
+            If p IsNot Nothing Then Return p.GetValue(obj, Nothing)
+            Dim f = t.GetField(name, Flags)
+            If f IsNot Nothing Then Return f.GetValue(obj)
+            t = t.BaseType
+        End While
+        Throw New MissingMemberException(obj.GetType.Name, name)
+    End Function
+
+    ''' <summary>Raises the manager's ToolClick for the tool, as a click on the ribbon or toolbar does.</summary>
+    Public Sub RaiseToolClick(ByVal m As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager, ByVal tool As Infragistics.Win.UltraWinToolbars.ToolBase)
+        GetType(Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).GetMethod("RaiseToolClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(m, New Object() {tool})
     End Sub
 
     ''' <summary>Runs a query on the test database (for checks and set-up only).</summary>

@@ -88,9 +88,9 @@ Public Class TextTests
                       Assert.Equal(1, tsk.Rows.Count)
                       Assert.Equal(CInt(clsDataTask.TypTask.Brief), CInt(tsk.Rows(0)("TPTSK")))
 
-                      CType(DocumentTests.Member(Stg.frmL, "cmdRefresh"), Object).PerformClick()
+                      CType(Member(Stg.frmL, "cmdRefresh"), Object).PerformClick()
                       Pump()
-                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(Stg.frmL, "UGridArchiv")
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(Stg.frmL, "UGridArchiv")
                       Dim row = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).FirstOrDefault(Function(r) r.IsDataRow AndAlso CLng(r.Cells("id").Value) = CLng(tsk.Rows(0)("id")))
                       Assert.NotNull(row)
                       g.ActiveRow = row
@@ -144,9 +144,9 @@ Public Class TextTests
                       T.Selection.Start = T.Text.IndexOf("Die Lieferzeit")
                       T.Selection.Length = "Die Lieferzeit betraegt drei Wochen ab Aufmass.".Length
                       PrintTests.OnDialog(Of dlgInput)(Sub(dlg)
-                                                           CType(DocumentTests.Member(dlg, "Bezeichnung2"), Control).Text = name
-                                                           CType(DocumentTests.Member(dlg, "Beschreibung"), Control).Text = "Hinweis Lieferzeit"
-                                                           CType(DocumentTests.Member(dlg, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                           CType(Member(dlg, "Bezeichnung2"), Control).Text = name
+                                                           CType(Member(dlg, "Beschreibung"), Control).Text = "Hinweis Lieferzeit"
+                                                           CType(Member(dlg, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                                        End Sub)
                       DocumentTests.ClickTool(d, "saveTXB")
                       Pump()
@@ -160,7 +160,7 @@ Public Class TextTests
                       Dim d2 = TextWindows().Last(Function(w) w IsNot d)
                       DocumentTests.ClickTool(d2, "TXB")
                       Pump()
-                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(d2, "UltraGridTXB")
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(d2, "UltraGridTXB")
                       Dim row = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Bezeichnung").Value) = name)
                       DoubleClickRow(g, row)
                       Pump()
@@ -189,7 +189,7 @@ Public Class TextTests
                       DocumentTests.ClickTool(Stg.frmL, "MailMerge")
                       Pump()
                       Dim f = Application.OpenForms.OfType(Of frmMailMerge)().Last
-                      Dim T As TXTextControl.TextControl = DocumentTests.Member(f, "TextControl1")
+                      Dim T As TXTextControl.TextControl = Member(f, "TextControl1")
                       DocumentTests.ClickTool(f, "address")
                       T.Selection.Start = T.Text.Length
                       T.Selection.Text = vbLf & vbLf
@@ -199,7 +199,7 @@ Public Class TextTests
                       Assert.Equal(2, T.TextFields.Count)
 
                       AddMergeAddresses(f, k1, k2)
-                      Dim list As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(f, "UltraGrid1")
+                      Dim list As Infragistics.Win.UltraWinGrid.UltraGrid = Member(f, "UltraGrid1")
                       Assert.Equal(2, list.Rows.Count)
 
                       ' Aktion speichern unter: the letter and the address list go into one file.
@@ -219,12 +219,12 @@ Public Class TextTests
                       OnFileDialog(file)
                       DocumentTests.ClickTool(f2, "ProjectOpen")
                       Pump()
-                      Dim list2 As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(f2, "UltraGrid1")
+                      Dim list2 As Infragistics.Win.UltraWinGrid.UltraGrid = Member(f2, "UltraGrid1")
                       Dim anschriften = list2.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Anschrift").Value)).ToList()
                       Assert.Equal(2, anschriften.Count)
                       Assert.Contains(anschriften, Function(x) x.Contains("Serienglas Nord GmbH"))
                       Assert.Contains(anschriften, Function(x) x.Contains("Serienfenster Sued KG"))
-                      Dim T2 As TXTextControl.TextControl = DocumentTests.Member(f2, "TextControl1")
+                      Dim T2 As TXTextControl.TextControl = Member(f2, "TextControl1")
                       Assert.Contains("zum 1. Mai aendern sich unsere Glaspreise.", T2.Text)
                       Assert.Equal(2, T2.TextFields.Count)
                       Assert.Empty(Messages)
@@ -237,7 +237,7 @@ Public Class TextTests
     ''' <summary>Takes these addresses into the mail merge's list, as the user does in the contact selection (ContactSingle, OK per address).</summary>
     Friend Shared Sub AddMergeAddresses(ByVal f As frmMailMerge, ParamArray klids() As Integer)
         PrintTests.OnDialog(Of dlgSelectContact)(Sub(dlg)
-                                                     Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(dlg, "UltraGrid1")
+                                                     Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(dlg, "UltraGrid1")
                                                      For Each klid In klids
                                                          g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CInt(r.Cells("KLID").Value) = klid)
                                                          DocumentTests.ClickTool(dlg, "OK")
@@ -271,11 +271,11 @@ Public Class TextTests
                       Dim f = Application.OpenForms.OfType(Of frmLabelPrint)().Last
 
                       PrintTests.OnDialog(Of dlgLabel)(Sub(dlg)
-                                                           CType(DocumentTests.Member(dlg, "EtikettName"), Control).Text = name
+                                                           CType(Member(dlg, "EtikettName"), Control).Text = name
                                                            For Each v In {"Spalten:2", "Zeilen:4", "EtikettB:99", "EtikettH:67", "PaperMarginL:5", "PaperMarginT:10", "RLeft:3", "RTop:3", "RRight:3", "RBottom:3"}
-                                                               CType(DocumentTests.Member(dlg, v.Split(":"c)(0)), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = CInt(v.Split(":"c)(1))
+                                                               CType(Member(dlg, v.Split(":"c)(0)), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = CInt(v.Split(":"c)(1))
                                                            Next
-                                                           CType(DocumentTests.Member(dlg, "cmdOK"), Object).PerformClick()
+                                                           CType(Member(dlg, "cmdOK"), Object).PerformClick()
                                                        End Sub)
                       DocumentTests.ClickTool(f, "add")
                       Pump()
@@ -283,17 +283,17 @@ Public Class TextTests
                       Assert.Equal(1, lbl.Rows.Count)
                       Assert.Equal(CInt(sdsDeclarations.DruckVorlagenStruktur.Etiketten), CInt(lbl.Rows(0)("Typ")))
                       Assert.False(IsDBNull(lbl.Rows(0)("TmplData")))
-                      Dim T As TXTextControl.TextControl = DocumentTests.Member(f, "TextControl1")
+                      Dim T As TXTextControl.TextControl = Member(f, "TextControl1")
                       Assert.Equal(8, T.TextFrames.Count)
 
-                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = DocumentTests.Member(f, "UltraGrid1")
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(f, "UltraGrid1")
                       DoubleClickRow(g, g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Bezeichnung").Value) = name))
                       Pump()
                       Dim texts = T.TextFrames.Cast(Of TXTextControl.TextFrame).Select(Function(x) x.Text).ToList()
                       Assert.Equal(2, texts.Where(Function(x) x.Contains("Etikett")).Count)
                       Assert.Contains(texts, Function(x) x.Contains("Etikettenglas West OHG"))
                       Assert.Contains(texts, Function(x) x.Contains("Etikettenrahmen Ost AG"))
-                      Assert.Equal("1 bis 2 von 2", CType(DocumentTests.Member(f, "LabelRange"), Control).Text)
+                      Assert.Equal("1 bis 2 von 2", CType(Member(f, "LabelRange"), Control).Text)
 
                       DocumentTests.ClickTool(f, "printTest")
                       Assert.Equal(8, T.TextFrames.Count)
