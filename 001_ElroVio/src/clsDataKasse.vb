@@ -43,9 +43,7 @@ Public Class clsDataKasse
 
             loadDS("StmEinstellungen")
             loadDS("StmKasseSK")
-            ' The display columns that CFG.User.showColumnSachkonto names ("nk", "kn"), as clsDataBank has them.
-            DataSet1.Tables("StmKasseSK").Columns.Add("nk", GetType(String), "trim(isnull(Konto,'') + ' - ' + isnull(Bezeichnung,''))")
-            DataSet1.Tables("StmKasseSK").Columns.Add("kn", GetType(String), "trim(isnull(Bezeichnung,'') + ' - ' + isnull(Konto,''))")
+            clsFakturaBaseData.SachKontenData.addDisplayColumns(DataSet1.Tables("StmKasseSK"))
             loadDataKasse()
 
             Dim dvAN As New DataView(DataSet1.Tables("StmEinstellungen"))

@@ -568,14 +568,20 @@ Public Class clsFakturaBaseData
             Get
                 cd.ensureStammdaten()
                 Dim t As DataTable = cd.DataSet1.Tables("StmKasseSK")
-                ' The display columns that CFG.User.showColumnSachkonto and the payment dialogs name ("nk", "kn").
-                If t IsNot Nothing AndAlso Not t.Columns.Contains("nk") Then
-                    t.Columns.Add("nk", GetType(String), "trim(isnull(Konto,'') + ' - ' + isnull(Bezeichnung,''))")
-                    t.Columns.Add("kn", GetType(String), "trim(isnull(Bezeichnung,'') + ' - ' + isnull(Konto,''))")
-                End If
+                If t IsNot Nothing Then addDisplayColumns(t)
                 Return t
             End Get
         End Property
+
+        ''' <summary>
+        ''' The display columns of a StmKasseSK table that CFG.User.showColumnSachkonto and the payment
+        ''' dialogs name ("nk" = account - name, "kn" = name - account).
+        ''' </summary>
+        Public Shared Sub addDisplayColumns(ByVal t As DataTable)
+            If t.Columns.Contains("nk") Then Exit Sub
+            t.Columns.Add("nk", GetType(String), "trim(isnull(Konto,'') + ' - ' + isnull(Bezeichnung,''))")
+            t.Columns.Add("kn", GetType(String), "trim(isnull(Bezeichnung,'') + ' - ' + isnull(Konto,''))")
+        End Sub
 
         ''' <summary>Alle (oder nur aktive) Konten</summary>
         Public Function ToView(ByVal NurAktive As Boolean) As DataView
