@@ -112,6 +112,10 @@ Public Class dlgInvoiceMultiClone
             Else
                 op.CloneInvoiceBundleRow(fid, it.TypeI, isChaptered)
             End If
+            ' Wie die einzelne Wandlung (CloneFunctions.CloneInvoice): Quelle verweist auf die Rechnung und ist erledigt.
+            it.Row("RNR") = newFID
+            it.Row("Status") = 4
+            Stg.cdFaktura.speichern(it.Row.Table.TableName)
         Next
         Cursor.Current = Cursors.Default
 

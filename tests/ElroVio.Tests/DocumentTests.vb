@@ -423,6 +423,10 @@ Public Class DocumentTests
                       Assert.Equal(3L, CLng(a(0)))
                       Assert.Equal(100.0, CDbl(a(1)), 2)
                       Assert.Equal(Math.Round(100 * (1 + CFG.Globale.MWST / 100), 2), CDbl(r.Rows(0)("GesamtPreis")), 2)
+                      ' as a single conversion: each offer is done (Status 4) and links the invoice, so it can't be billed again
+                      Dim rfid = CLng(r.Rows(0)("FID"))
+                      Assert.Equal({4L, 4L}, ListGrid("SdsInvoiceGridA").Rows.Cast(Of UltraGridRow).Where(Function(x) CLng(x.Cells("RNR").Value) = rfid).Select(Function(x) CLng(x.Cells("Status").Value)).ToArray())
+                      Assert.Equal({4L, 4L}, Query("SELECT Status FROM A WHERE RNR=@p0", rfid).Rows.Cast(Of DataRow).Select(Function(x) CLng(x(0))).ToArray())
                       Assert.Equal({"dlgMessage: Sammelrechnung erstellen | Soll aus den 2 Belegen jetzt eine Rechnung erstellt werden?"}, UnexpectedMessages().Select(Function(m) m.Split({" | Ignorieren", " | Ja"}, StringSplitOptions.None)(0)).ToArray())
                   Finally
                       EndProgram()
