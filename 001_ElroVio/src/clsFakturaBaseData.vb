@@ -422,9 +422,11 @@ Public Class clsFakturaBaseData
         End Get
     End Property
 
-    ''' <summary>Die Rechnungen (Tabelle R) eines Projekts</summary>
+    ''' <summary>Die Belege (Tabellen R, A und AB) eines Projekts</summary>
     Public Function loadProjectInvoiceData(ByVal PRID As Long) As Boolean
-        Return modFaktura.fillParam(DataSet1, "R", SQLEngine.FAKTURA.DataFAKTURA.Rechnungsliste() & " where R.PRID=@p0", PRID)
+        Return modFaktura.fillParam(DataSet1, "R", SQLEngine.FAKTURA.DataFAKTURA.Rechnungsliste() & " where R.PRID=@p0", PRID) _
+            And modFaktura.fillParam(DataSet1, "A", SQLStrings.AngebotsListe() & " where PRID=@p0", PRID) _
+            And modFaktura.fillParam(DataSet1, "AB", SQLStrings.AuftragsListe() & " where PRID=@p0", PRID)
     End Function
 
     ''' <summary>Die Zeile eines Projekts oder (ohne ID) eine neue Zeile</summary>

@@ -50,10 +50,10 @@ Public Class ProjectTests
         Return CInt(Query("SELECT MAX(ID) FROM Projekte").Rows(0)(0))
     End Function
 
-    ''' <summary>An invoice of the project; returns its FID.</summary>
-    Private Shared Function ProjectInvoice(ByVal klid As Integer, ByVal prid As Integer) As Integer
-        Query("INSERT INTO R (RNR, YNR, KLID, Kunde, Datum, GesamtPreis, MWSTBetrag, Status, storniert, keyB, PRID) VALUES (900, 900, @p0, 'Bau AG', @p1, 119, 19, 1, 0, 0, @p2)", klid, Today, prid)
-        Return CInt(Query("SELECT MAX(FID) FROM R").Rows(0)(0))
+    ''' <summary>An invoice (or offer A, order AB) of the project; returns its FID.</summary>
+    Private Shared Function ProjectInvoice(ByVal klid As Integer, ByVal prid As Integer, Optional ByVal tbl As String = "R") As Integer
+        Query("INSERT INTO " & tbl & " (RNR, YNR, KLID, Kunde, Datum, GesamtPreis, MWSTBetrag, Status, storniert, keyB, KzGlp, PRID) VALUES (900, 900, @p0, 'Bau AG', @p1, 119, 19, 1, 0, 0, 0, @p2)", klid, Today, prid)
+        Return CInt(Query("SELECT MAX(FID) FROM " & tbl).Rows(0)(0))
     End Function
 
     ''' <summary>Shows the project pane as the ribbon's showProjects button does.</summary>
@@ -157,19 +157,24 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
-    ''' <summary>J49: project mode lists the project's documents; projectR opens a new invoice of the project.</summary>
+    ''' <summary>J49: project mode lists the project's invoices, offers and orders; projectR opens a new invoice of the project.</summary>
     <Fact>
     Public Sub ProjectModeDocuments()
         Dim klid = Customer(7, "Bau AG")
         Dim prid = Project("Halle 3", klid)
-        Dim fid = ProjectInvoice(klid, prid)
-        ProjectInvoice(klid, Project("Halle 4", klid))
+        Dim prid2 = Project("Halle 4", klid)
+        Dim fids As New Dictionary(Of String, Integer)
+        For Each tbl In {"R", "A", "AB"}
+            fids(tbl) = ProjectInvoice(klid, prid, tbl)
+            ProjectInvoice(klid, prid2, tbl)
+        Next
         RunUI(Sub()
                   StartInProject(prid)
                   Try
-                      Dim g As UltraGrid = Member(Member(Stg.frmL, "SdsInvoiceGridR"), "UltraGrid1")
-                      Assert.Equal(1, g.Rows.Count)
-                      Assert.Equal(fid, CInt(g.Rows(0).Cells("FID").Value))
+                      For Each tbl In {"R", "A", "AB"}
+                          Dim g As UltraGrid = Member(Member(Stg.frmL, "SdsInvoiceGrid" & tbl), "UltraGrid1")
+                          Assert.Equal(fids(tbl), CInt(g.Rows.Single().Cells("FID").Value))
+                      Next
                       Assert.Empty(Messages)
                       ClickTool(Stg.frmL, "UltraToolbarsManager1", "projectR")
                       Dim fc = Application.OpenForms.OfType(Of FChild).Single()
