@@ -665,7 +665,7 @@ Public Class clsFakturaBaseData
         End Function
     End Class
 
-    ''' <summary>Die weiteren Kunden eines Projekts (vzclient: PRID, pid = Kontakt, kid = Ansprechpartner)</summary>
+    ''' <summary>Die weiteren Kunden eines Projekts (vzclient: PRID, kid = Kontakt oder Ansprechpartner, pid = Firma des Ansprechpartners)</summary>
     Public Class ProjectClientsData
         Private cd As clsFakturaBaseData
 
@@ -700,8 +700,8 @@ Public Class clsFakturaBaseData
             Try
                 Dim rw As DataRow = Table.NewRow
                 rw("PRID") = PRID
-                rw("pid") = Contact.ID
-                rw("kid") = Contact.AnsprechpartnerID
+                If Contact.AnsprechpartnerID > 0 Then rw("pid") = Contact.ID
+                rw("kid") = If(Contact.AnsprechpartnerID > 0, Contact.AnsprechpartnerID, Contact.ID)
                 Table.Rows.Add(rw)
                 save()
             Catch ex As Exception

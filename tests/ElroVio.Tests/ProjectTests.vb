@@ -140,9 +140,9 @@ Public Class ProjectTests
                       ' dlgSelectContact's own load misses the KL-vzkontakt band "AP" (address data, not this job)
                       Assert.Empty(Messages.Where(Function(m) Not m.Contains("Key not found: AP")))
                       Assert.Equal("Halle 2b", Query("SELECT Projekt FROM Projekte WHERE ID=@p0", prid).Rows(0)(0))
-                      Assert.Equal(klid2, CInt(Query("SELECT pid FROM vzclient WHERE PRID=@p0", prid).Rows(0)(0)))
-                      ' the participant is the project row's child
-                      Assert.Equal(1, ug.ActiveRow.ChildBands(0).Rows.Count)
+                      Assert.Equal(klid2, CInt(Query("SELECT kid FROM vzclient WHERE PRID=@p0", prid).Rows(0)(0)))
+                      ' the participant is the project row's child, shown by its name
+                      Assert.Equal("Architekt GmbH", ug.ActiveRow.ChildBands(0).Rows.Single().Cells("kid").Text)
 
                       ug.ActiveRow.Selected = True
                       ClearMessages()
