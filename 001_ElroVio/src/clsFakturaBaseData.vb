@@ -391,6 +391,7 @@ Public Class clsFakturaBaseData
                 If Not IsNumeric(modFaktura.scalarParam("select WorkflowID from R where FID=@p0", FID)) Then
                     modFaktura.executeParam("update R set WorkflowID=@p0 where FID=@p1", FID, FID)
                 End If
+                SearchInvoiceRow(newID, TableFakturaModul.R)
             End If
             Return newID
         Catch ex As Exception

@@ -205,6 +205,9 @@ Public Class ProjectTests
                       Assert.Equal(fid, CInt(t.Rows(0)("WorkflowID")))
                       Assert.Equal(fid, CInt(t.Rows(1)("WorkflowID")))
                       Assert.Equal(klid, CInt(t.Rows(1)("KLID")))
+                      ' the next invoice is in the list and opens in its editor
+                      Assert.Contains(CLng(t.Rows(1)("FID")), g.Rows.Cast(Of UltraGridRow).Select(Function(r) CLng(r.Cells("FID").Value)))
+                      Assert.Equal("R" & t.Rows(1)("FID").ToString, Application.OpenForms.OfType(Of FChild).Single().strBeleg)
                       Assert.Empty(Messages)
                   Finally
                       Finish()
