@@ -588,7 +588,7 @@ Public Class clsDataMahn
         Get
             Try
                 If DataSet1.Tables.Contains("R") Then
-                    Dim dvMVL As New DataView(DataSet1.Tables("R"))
+                    Static dvMVL As New DataView(DataSet1.Tables("R"))
                     With dvMVL
                         .AllowDelete = False
                         .AllowNew = False

@@ -595,4 +595,32 @@ Public Class PaymentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J63: the proposal list (MVL) leaves out an invoice whose dunning is suspended (M=0); the suspended list (MLA) shows only that one.</summary>
+    <Fact>
+    Public Sub SuspendedInvoiceOnlyInSuspendedList()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim due = DueInvoice(119.0)
+                  Dim suspended = DueInvoice(238.0)
+                  Query("UPDATE R SET M=0 WHERE FID=@p0", suspended)
+                  Try
+                      Dim f = OpenForm(Of MW)("MW")
+                      Dim grid = Ctl(f, "UltraGrid1")
+                      Assert.Equal(1, CInt(grid.Rows.Count))
+                      Assert.Equal(due, CInt(grid.Rows(0).Cells("FID").Value))
+                      CType(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1").Tools("MLA"), StateButtonTool).Checked = True
+                      Pump()
+                      Assert.Equal(1, CInt(grid.Rows.Count))
+                      Assert.Equal(suspended, CInt(grid.Rows(0).Cells("FID").Value))
+                      Assert.Empty(Unexpected)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
