@@ -194,7 +194,7 @@ Partial Public Class dlgEditA
                             pStückNetto.Value = 0 : set_toNull(pStückNetto)
                         Else
 
-                            If UltraTabControl1.SelectedTab.Index = 1 Then
+                            If UltraTabControl1.SelectedTab.Index = 0 Then
 
                                 pStückNetto.Value = .ValueDouble
                                 pStückBrutto.Value = Fkts.calcNettoBrutto(MWST.Value, pStückNetto.Value, 2)

@@ -73,4 +73,52 @@ Public Class CalculatorTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J62: in a position's dlgEditA (FChild addBlankoA) the calculator (cmdCalcPrice, 200 entered, OK) hands its result to
+    ''' the unit price of the open tab: the gross price on the Brutto tab, the net price on the Netto tab; the other follows with the VAT.</summary>
+    <Fact>
+    Public Sub CalculatorResultTakenIntoThePriceOfItsTab()
+        Dim klid = DocumentTests.NewCustomer("Glaserei Rechner")
+        Dim prices As New Dictionary(Of String, Double())
+        Dim mwst As Double
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = DocumentTests.SavedDocument("SdsInvoiceGridR", klid)
+                      Dim fTabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(f, "UltraTabControl1")
+                      fTabs.SelectedTab = fTabs.Tabs(2)
+                      Pump(50)
+                      PrintTests.OnDialog(Of dlgEditA)(Sub(d)
+                                                           Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(d, "UltraTabControl1")
+                                                           mwst = CDbl(DirectCast(Member(d, "MWST"), UltraNumericEditor).Value)
+                                                           For Each key In {"Brutto", "Netto"}
+                                                               tabs.Tabs(key).Selected = True
+                                                               Pump(50)
+                                                               PrintTests.OnDialog(Of dlgCalculator)(Sub(dc)
+                                                                                                         Dim c = DirectCast(Member(dc, "SdsCalculator1"), sdsCalculator)
+                                                                                                         ClickTool(DirectCast(Member(c, "UltraToolbarsManager1"), UltraToolbarsManager), "Reset")
+                                                                                                         Dim eingabe = DirectCast(Member(c, "UltraNumericEditor2"), UltraNumericEditor)
+                                                                                                         eingabe.Value = 200
+                                                                                                         PressKey(eingabe, Keys.Add)
+                                                                                                         DirectCast(Member(c, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                                                                     End Sub)
+                                                               DirectCast(Member(d, "cmdCalcPrice"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                               Pump(50)
+                                                               prices(key) = {CDbl(DirectCast(Member(d, "pStückNetto"), UltraNumericEditor).Value), CDbl(DirectCast(Member(d, "pStückBrutto"), UltraNumericEditor).Value)}
+                                                           Next
+                                                           DirectCast(Member(d, "cmdCl"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                       End Sub)
+                      DocumentTests.ClickTool(f, "addBlankoA")
+                      Pump()
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+        Assert.Equal(200.0, prices("Brutto")(1))
+        Assert.Equal(Math.Round(200 / (1 + mwst / 100), 2), prices("Brutto")(0))
+        Assert.Equal(200.0, prices("Netto")(0))
+        Assert.Equal(Math.Round(200 * (1 + mwst / 100), 2), prices("Netto")(1))
+    End Sub
 End Class
