@@ -207,10 +207,10 @@ Partial Public Class Adressen
                     Exit Sub
                 End If
                 If action = "addFavContact" Then
-                    ' Clears the merge state so MergeKLID is 0 again before tab 3 is shown.
+                    ' Clears the merge state so MergeKLID is 0 again before the first tab is shown.
                     MergeReset()
                     optAktive.Value = 1
-                    UltraTabControl1.Tabs(3).Selected = True
+                    UltraTabControl1.Tabs(0).Selected = True
                     Exit Sub
                 End If
             End If

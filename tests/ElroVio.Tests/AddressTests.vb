@@ -118,6 +118,16 @@ Public Class AddressTests
                                                                                  End Sub)
     End Sub
 
+    ''' <summary>Makes a favourite list (FAV key addFavGroup, its name typed into dlgInput).</summary>
+    Private Shared Sub NewFavouriteList(ByVal frm As Adressen, ByVal name As String)
+        WhenShown(Of dlgInput)(Sub(d)
+                                   DirectCast(Member(d, "Bezeichnung"), Control).Text = name
+                                   DirectCast(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                               End Sub)
+        ClickTool(frm, "addFavGroup")
+        Pump()
+    End Sub
+
     ''' <summary>Starts the program behind the licence check, runs the test, ends the program.</summary>
     Private Shared Sub InProgram(ByVal body As Action)
         RunUI(Sub()
@@ -314,12 +324,7 @@ Public Class AddressTests
         Query("INSERT INTO Verbindungen (KID, Typ, Nummer) VALUES (@p0, 0, '0221 998877')", klid)
         InProgram(Sub()
                       Dim frm = OpenAddressList()
-                      WhenShown(Of dlgInput)(Sub(d)
-                                                 DirectCast(Member(d, "Bezeichnung"), Control).Text = "Glaser Köln"
-                                                 DirectCast(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
-                                             End Sub)
-                      ClickTool(frm, "addFavGroup")
-                      Pump()
+                      NewFavouriteList(frm, "Glaser Köln")
                       Dim gid = CLng(Query("SELECT ID FROM StmEinstellungen WHERE K=12 AND Bezeichnung='Glaser Köln'").Rows(0)(0))
                       DirectCast(Member(frm, "FavEnabled"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
                       DoubleClickRow(Grid(frm), RowOf(frm, klid))
@@ -458,6 +463,20 @@ Public Class AddressTests
                       Assert.Equal("Aktiver Kunde|Gesperrt|Interessent|Status zurücksetzen", captions)
                       Assert.Equal(2, CInt(Query("SELECT kStatus FROM KL WHERE KLID=@p0", klid).Rows(0)(0)))
                       Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J21: "add contacts" (addFavContact) on a favourite list shows the contacts page (first tab) with the active addresses, without an error.</summary>
+    <Fact>
+    Public Sub AddContactsToFavouriteListShowsTheContacts()
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      NewFavouriteList(frm, "Glaser Bonn")
+                      ClickTool(frm, "addFavContact")
+                      Pump()
+                      Assert.Empty(Messages)
+                      Assert.Equal(0, DirectCast(Member(frm, "UltraTabControl1"), Infragistics.Win.UltraWinTabControl.UltraTabControl).SelectedTab.Index)
+                      Assert.Equal(1, CInt(DirectCast(Member(frm, "optAktive"), Infragistics.Win.UltraWinEditors.UltraOptionSet).Value))
                   End Sub)
     End Sub
 End Class
