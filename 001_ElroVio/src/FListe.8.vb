@@ -20,6 +20,7 @@ Partial Public Class FListe
                 Exit Sub
             ElseIf e.Tool.Key = "del" Then
                 UGridArchiv.PerformAction(UltraGridAction.DeleteRows)
+                Exit Sub
             ElseIf e.Tool.Key = "first" Then
                 With UGridArchiv
                     ' Index 0 may be the filter row, so the first data row is then at index 1. The
@@ -33,8 +34,10 @@ Partial Public Class FListe
                         End If
                     End If
                 End With
+                Exit Sub
             ElseIf e.Tool.Key = "last" Then
                 UGridArchiv.PerformAction(UltraGridAction.LastRowInGrid)
+                Exit Sub
             End If
 
             With UGridArchiv

@@ -330,4 +330,36 @@ Public Class TextTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J52: a letter deleted from the archive (archive toolbar del, question answered Yes) is gone; del, first and last
+    ''' ask for no row ("Bitte markieren Sie eine Zeile.").</summary>
+    <Fact>
+    Public Sub ArchiveDeleteFirstLastAskForNoRow()
+        Query("INSERT INTO TSK (TPTSK, TPVZ, IDVZ, Bezeichnung, Erstellt) VALUES (@p0, 0, 0, 'Brief Glasdach', NOW())", CInt(clsDataTask.TypTask.Brief))
+        Dim id = CLng(Query("SELECT MAX(id) FROM TSK").Rows(0)(0))
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      CFG.Globale.TaskArchivEnabled = True
+                      Stg.frmL.TaskArchivInitialize()
+                      Pump()
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(Stg.frmL, "UGridArchiv")
+                      Dim row = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.IsDataRow AndAlso CLng(r.Cells("id").Value) = id)
+                      g.ActiveRow = row
+                      g.Selected.Rows.Add(row)
+                      Answers.Enqueue(DialogResult.Yes)
+                      DocumentTests.ClickTool(Stg.frmL, "del", "UltraToolbarsManager3")
+                      Pump()
+                      Assert.Equal(0, Query("SELECT id FROM TSK WHERE id=@p0", id).Rows.Count)
+                      DocumentTests.ClickTool(Stg.frmL, "first", "UltraToolbarsManager3")
+                      DocumentTests.ClickTool(Stg.frmL, "last", "UltraToolbarsManager3")
+                      Pump()
+                      Assert.DoesNotContain(Messages, Function(m) m.Contains("Bitte markieren Sie eine Zeile."))
+                  Finally
+                      CFG.Globale.TaskArchivEnabled = False
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
