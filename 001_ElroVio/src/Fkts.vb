@@ -135,7 +135,7 @@ Module Fkts
 
             Dim FS As New IO.FileStream(strFile, IO.FileMode.CreateNew)
             FS.Position = 0
-            FS.Write(bt, 0, bt.Length - 1)
+            FS.Write(bt, 0, bt.Length)
             FS.Position = 0
             FS.Close()
 

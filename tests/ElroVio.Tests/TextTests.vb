@@ -362,4 +362,28 @@ Public Class TextTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>A mail's attachment stored as the mail window stores it when it saves the mail (drabetroMailAttachmentHandler
+    ''' through Fkts.BinaryFileFromByte, the .moa file that sending attaches) holds every byte. The mail window's own path
+    ''' goes on into the Access mail database, which can't run here, so the test starts at the attachment store.</summary>
+    <Fact>
+    Public Sub MailAttachmentStoredWhole()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim dir = Stg.MailTransfer.MailDataLists.AttachmentDir
+                      IO.Directory.CreateDirectory(dir)
+                      Dim store As New priveVio.drabetroMail.drabetroMailAttachmentHandler
+                      Dim file = store.getAttachmentOutName(16, dir)
+                      IO.File.Delete(file)
+                      Dim pdf = Text.Encoding.ASCII.GetBytes("%PDF-1.4" & vbLf & "%%EOF")
+                      Assert.True(store.copyAttachmentTo(pdf, 16))
+                      Assert.Equal(pdf, IO.File.ReadAllBytes(file))
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
