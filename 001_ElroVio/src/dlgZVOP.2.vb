@@ -36,7 +36,7 @@ Partial Public Class dlgZVOP
             Me.RNR.Value = clsRechnung.RNRintern
             Me.YNR.Value = clsRechnung.YNR
             ' YNR1 holds the year of the invoice date.
-            Me.YNR1.Value = clsRechnung.BelegDatum.Year
+            If FID > 0 Then Me.YNR1.Value = clsRechnung.BelegDatum.Year
             readRData(FID)
 
             ' ZID arrives as a string. A non-numeric value throws here and ends in the

@@ -623,4 +623,34 @@ Public Class PaymentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J61: "Zahlung zu Rechnung" (ZV key ZER) opens dlgZVOP without an invoice, with no error and with its defaults (date today, VAT rate).</summary>
+    <Fact>
+    Public Sub PaymentToInvoiceOpensWithItsDefaults()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim datum As Object = Nothing, mwst As Object = Nothing
+                  Dim driver = Drive(Of dlgZVOP)(Sub(d)
+                                                     datum = Ctl(d, "Datum").Value
+                                                     mwst = Ctl(d, "MWST").Value
+                                                     Ctl(d, "cmdExit").PerformClick()
+                                                 End Sub)
+                  Try
+                      Dim f = OpenForm(Of ZV)("ZV")
+                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "ZER")
+                      Pump()
+                      Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgZVOP"))
+                      Assert.Empty(Unexpected)
+                      Assert.Equal(Today, CDate(datum))
+                      Assert.Equal(CFG.Globale.MWST, CDbl(mwst))
+                  Finally
+                      driver.Stop()
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
