@@ -595,4 +595,62 @@ Public Class PaymentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J63: the proposal list (MVL) leaves out an invoice whose dunning is suspended (M=0); the suspended list (MLA) shows only that one.</summary>
+    <Fact>
+    Public Sub SuspendedInvoiceOnlyInSuspendedList()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim due = DueInvoice(119.0)
+                  Dim suspended = DueInvoice(238.0)
+                  Query("UPDATE R SET M=0 WHERE FID=@p0", suspended)
+                  Try
+                      Dim f = OpenForm(Of MW)("MW")
+                      Dim grid = Ctl(f, "UltraGrid1")
+                      Assert.Equal(1, CInt(grid.Rows.Count))
+                      Assert.Equal(due, CInt(grid.Rows(0).Cells("FID").Value))
+                      CType(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1").Tools("MLA"), StateButtonTool).Checked = True
+                      Pump()
+                      Assert.Equal(1, CInt(grid.Rows.Count))
+                      Assert.Equal(suspended, CInt(grid.Rows(0).Cells("FID").Value))
+                      Assert.Empty(Unexpected)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J61: "Zahlung zu Rechnung" (ZV key ZER) opens dlgZVOP without an invoice, with no error and with its defaults (date today, VAT rate).</summary>
+    <Fact>
+    Public Sub PaymentToInvoiceOpensWithItsDefaults()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim datum As Object = Nothing, mwst As Object = Nothing
+                  Dim driver = Drive(Of dlgZVOP)(Sub(d)
+                                                     datum = Ctl(d, "Datum").Value
+                                                     mwst = Ctl(d, "MWST").Value
+                                                     Ctl(d, "cmdExit").PerformClick()
+                                                 End Sub)
+                  Try
+                      Dim f = OpenForm(Of ZV)("ZV")
+                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "ZER")
+                      Pump()
+                      Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgZVOP"))
+                      Assert.Empty(Unexpected)
+                      Assert.Equal(Today, CDate(datum))
+                      Assert.Equal(CFG.Globale.MWST, CDbl(mwst))
+                  Finally
+                      driver.Stop()
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class

@@ -330,4 +330,60 @@ Public Class TextTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J52: a letter deleted from the archive (archive toolbar del, question answered Yes) is gone; del, first and last
+    ''' ask for no row ("Bitte markieren Sie eine Zeile.").</summary>
+    <Fact>
+    Public Sub ArchiveDeleteFirstLastAskForNoRow()
+        Query("INSERT INTO TSK (TPTSK, TPVZ, IDVZ, Bezeichnung, Erstellt) VALUES (@p0, 0, 0, 'Brief Glasdach', NOW())", CInt(clsDataTask.TypTask.Brief))
+        Dim id = CLng(Query("SELECT MAX(id) FROM TSK").Rows(0)(0))
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      CFG.Globale.TaskArchivEnabled = True
+                      Stg.frmL.TaskArchivInitialize()
+                      Pump()
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(Stg.frmL, "UGridArchiv")
+                      Dim row = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.IsDataRow AndAlso CLng(r.Cells("id").Value) = id)
+                      g.ActiveRow = row
+                      g.Selected.Rows.Add(row)
+                      Answers.Enqueue(DialogResult.Yes)
+                      DocumentTests.ClickTool(Stg.frmL, "del", "UltraToolbarsManager3")
+                      Pump()
+                      Assert.Equal(0, Query("SELECT id FROM TSK WHERE id=@p0", id).Rows.Count)
+                      DocumentTests.ClickTool(Stg.frmL, "first", "UltraToolbarsManager3")
+                      DocumentTests.ClickTool(Stg.frmL, "last", "UltraToolbarsManager3")
+                      Pump()
+                      Assert.DoesNotContain(Messages, Function(m) m.Contains("Bitte markieren Sie eine Zeile."))
+                  Finally
+                      CFG.Globale.TaskArchivEnabled = False
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>A mail's attachment stored as the mail window stores it when it saves the mail (drabetroMailAttachmentHandler
+    ''' through Fkts.BinaryFileFromByte, the .moa file that sending attaches) holds every byte. The mail window's own path
+    ''' goes on into the Access mail database, which can't run here, so the test starts at the attachment store.</summary>
+    <Fact>
+    Public Sub MailAttachmentStoredWhole()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim dir = Stg.MailTransfer.MailDataLists.AttachmentDir
+                      IO.Directory.CreateDirectory(dir)
+                      Dim store As New priveVio.drabetroMail.drabetroMailAttachmentHandler
+                      Dim file = store.getAttachmentOutName(16, dir)
+                      IO.File.Delete(file)
+                      Dim pdf = Text.Encoding.ASCII.GetBytes("%PDF-1.4" & vbLf & "%%EOF")
+                      Assert.True(store.copyAttachmentTo(pdf, 16))
+                      Assert.Equal(pdf, IO.File.ReadAllBytes(file))
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
