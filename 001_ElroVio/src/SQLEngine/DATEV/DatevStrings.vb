@@ -238,7 +238,7 @@ Namespace SQLEngine.DATEV
 		''' <summary>
 		''' Must keep the same join and filter as DebitorList, so the customers marked with 2 are
 		''' exactly those listed. Access updates through a derived table, SQL Server uses
-		''' update-from. Other systems get empty text.
+		''' update-from, MySQL a multi-table update. Other systems get empty text.
 		''' </summary>
 		Public Function DebitorSetExportFlag(ByVal LoadAll As Boolean) As String
 			Try
@@ -248,6 +248,9 @@ Namespace SQLEngine.DATEV
 				ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
 					If LoadAll Then Return "update KL set datevdeb=2 from KL inner join R on KL.KLID=R.KLID"
 					Return "update KL set datevdeb=2 from KL inner join R on KL.KLID=R.KLID where datevdeb is null"
+				ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+					If LoadAll Then Return "update KL inner join R on KL.KLID=R.KLID set datevdeb=2"
+					Return "update KL inner join R on KL.KLID=R.KLID set datevdeb=2 where datevdeb is null"
 				End If
 				Return String.Empty
 			Catch ex As Exception
@@ -277,7 +280,7 @@ Namespace SQLEngine.DATEV
 			Dim SH = ""
 
 			Try
-				If CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
+				If CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL OrElse CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
 					' A positive Betrag becomes 'H' and anything else 'S'.
 					SH = "case when Betrag>0 then 'H' else 'S' end as SH"
 				ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
@@ -295,6 +298,9 @@ Namespace SQLEngine.DATEV
 						ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
 							BDatum = "iif(RDatum is null,Datum,RDatum) as BDatum"
 							Zeitraum = SQLDate.Zeitraum("iif(RDatum is null,Datum,RDatum)", FirstDate, LastDate, False)
+						ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+							BDatum = "ifnull(RDatum,Datum) as BDatum"
+							Zeitraum = SQLDate.Zeitraum("ifnull(RDatum,Datum)", FirstDate, LastDate, False)
 						End If
 					Else
 						Zeitraum = SQLDate.Zeitraum("Datum", FirstDate, LastDate, False)
@@ -314,6 +320,8 @@ Namespace SQLEngine.DATEV
 								' non-numeric LFNR makes the conversion raise an error. The left
 								' join keeps payments without a contact, with Kreditor null.
 								InnerJoinKL = " convert(bigint,Zahlungen.LFNR)=KL.KLID "
+							ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+								InnerJoinKL = " cast(Zahlungen.LFNR as signed)=KL.KLID "
 							Else
 								InnerJoinKL = " clng(Zahlungen.LFNR)=KL.KLID "
 							End If
@@ -362,6 +370,9 @@ Namespace SQLEngine.DATEV
 						ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
 							BDatum = "iif(RDatum is null,Datum,RDatum) as BDatum"
 							Zeitraum = SQLDate.Zeitraum("iif(RDatum is null,Datum,RDatum)", FirstDate, LastDate, False)
+						ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+							BDatum = "ifnull(RDatum,Datum) as BDatum"
+							Zeitraum = SQLDate.Zeitraum("ifnull(RDatum,Datum)", FirstDate, LastDate, False)
 						End If
 					Else
 						Zeitraum = SQLDate.Zeitraum("Datum", FirstDate, LastDate, False)
@@ -379,6 +390,8 @@ Namespace SQLEngine.DATEV
 							Dim InnerJoinKL As String
 							If CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
 								InnerJoinKL = " convert(bigint,Zahlungen.LFNR)=KL.KLID "
+							ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+								InnerJoinKL = " cast(Zahlungen.LFNR as signed)=KL.KLID "
 							Else
 								InnerJoinKL = " clng(Zahlungen.LFNR)=KL.KLID "
 							End If
@@ -437,6 +450,8 @@ Namespace SQLEngine.DATEV
 		Public Function CreditorListPaymentBooking() As String
 			' len()>0 skips null and empty values, so payments lacking both supplier number and
 			' name are left out.
+			If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then Return _
+				"select distinct LFNR as Kred, Lieferant from Zahlungen where char_length(LFNR)>0 or char_length(Lieferant)>0 order by Lieferant"
 			Return _
 				"select distinct LFNR as Kred, Lieferant from Zahlungen where len(LFNR)>0 or len(Lieferant)>0 order by Lieferant"
 		End Function
@@ -451,6 +466,9 @@ Namespace SQLEngine.DATEV
 				ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
 					If LoadAll Then Return "update KL set datevcred=2 from KL inner join Zahlungen on KL.KLID=convert(bigint,Zahlungen.LFNR)"
 					Return "update KL set datevcred=2 from KL inner join Zahlungen on KL.KLID=convert(bigint,Zahlungen.LFNR) where datevcred is null"
+				ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+					If LoadAll Then Return "update KL inner join Zahlungen on KL.KLID=cast(Zahlungen.LFNR as signed) set datevcred=2"
+					Return "update KL inner join Zahlungen on KL.KLID=cast(Zahlungen.LFNR as signed) set datevcred=2 where datevcred is null"
 				End If
 				Return String.Empty
 			Catch ex As Exception
@@ -462,7 +480,7 @@ Namespace SQLEngine.DATEV
 		Function CashBoxMonthData(ByVal FirstDate As Date) As String
 			Dim U As String
 			Try
-				If CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
+				If CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL OrElse CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
 					' A keyauto of 1 or -1 gives no tax key. Otherwise income uses dtkh and every
 					' other entry dtks.
 					U = "case when abs(keyauto)=1 then null else case when Einnahme>0 then dtkh else dtks end end as U"
