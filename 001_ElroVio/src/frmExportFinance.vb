@@ -3,10 +3,11 @@ Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
 ''' Finance data export for the accountant: collects the bookings of a period (invoices and
-''' cancellations split by VAT rate, optionally discounts, deductions and write-offs) with the
-''' queries of SQLEngine.DATEV, assigns the revenue accounts of
-''' CFG.Globale.FinanceDataExportSettings.ProceedAccountList and writes a DATEV booking batch
-''' (EXTF, CSV). The settings are edited in dlgDatevCFG.
+''' cancellations split by VAT rate, or under cash-basis reporting the payments received; partial
+''' payments, dunning fees, optionally discounts, deductions and write-offs; outgoing payments and
+''' the cash book) with the queries of SQLEngine.DATEV, assigns the revenue accounts of
+''' CFG.Globale.FinanceDataExportSettings.ProceedAccountList and writes DATEV booking batches
+''' (EXTF, CSV) and the debitors and creditors not yet exported. The settings are edited in dlgDatevCFG.
 ''' </summary>
 Public Class frmExportFinance
 
@@ -39,6 +40,7 @@ Public Class frmExportFinance
             .Add("Buchungstext", GetType(String))
             .Add("MwSt", GetType(Double))
             .Add("Vorgang", GetType(Integer))
+            .Add("BU", GetType(String))
         End With
         Return t
     End Function
@@ -67,7 +69,7 @@ Public Class frmExportFinance
         Return cd.DataSet1.Tables(Name)
     End Function
 
-    Private Sub addBuchung(ByVal Umsatz As Double, ByVal SH As String, ByVal Konto As String, ByVal Gegenkonto As String, ByVal Beleg As String, ByVal Datum As Object, ByVal Text As String, ByVal MwSt As Double, ByVal Vorgang As Integer)
+    Private Sub addBuchung(ByVal Umsatz As Double, ByVal SH As String, ByVal Konto As String, ByVal Gegenkonto As String, ByVal Beleg As String, ByVal Datum As Object, ByVal Text As String, ByVal MwSt As Double, ByVal Vorgang As Integer, Optional ByVal BU As Object = Nothing)
         If Math.Round(Umsatz, 2) = 0 Then Exit Sub
         Dim r As DataRow = Buchungen.NewRow
         ' DATEV erwartet positive Beträge; das Vorzeichen steckt im Soll/Haben-Kennzeichen
@@ -84,8 +86,17 @@ Public Class frmExportFinance
         r("Buchungstext") = Strings.Left(Text, 60)
         r("MwSt") = MwSt
         r("Vorgang") = Vorgang
+        If Not IsNothing(BU) AndAlso Not IsDBNull(BU) Then r("BU") = BU.ToString
         Buchungen.Rows.Add(r)
     End Sub
+
+    ''' <summary>Debitor of a query row; with a fixed number every customer books on DatevFixedFakturaAccount.</summary>
+    Private Function Debitor(ByVal r As DataRow) As String
+        With CFG.Globale.FinanceDataExportSettings
+            If .DebitorNumberType = sdsConfiguration.ParameterFinanceDataExport.TypeFinancePersonAccount.FixedNumber Then Return .DatevFixedFakturaAccount.ToString
+        End With
+        Return r("Debitor").ToString
+    End Function
 
     Private Sub loadBuchungen()
         Dim von As Date = CDate(dtVon.Value).Date
@@ -96,11 +107,19 @@ Public Class frmExportFinance
         End If
         Cursor.Current = Cursors.WaitCursor
         Buchungen = newBuchungsTable()
-        Dim accounts As DataTable = CFG.Globale.FinanceDataExportSettings.ProceedAccountList
+        Dim st As sdsConfiguration.ParameterFinanceDataExport = CFG.Globale.FinanceDataExportSettings
+        Dim accounts As DataTable = st.ProceedAccountList
+        Dim zr As String = SQLEngine.SQLDate.Zeitraum("OPZE.Datum", von, bis, False)
 
-        'Ausgangsrechnungen und Stornos, je MwSt-Satz
-        Dim tR As DataTable = loadQuery("R", SQLEngine.DATEV.DatevStrings.Rechnungen(SQLEngine.SQLDate.Zeitraum("Datum", von, bis, False)))
-        If Not IsNothing(tR) Then
+        'Ausgangsrechnungen und Stornos, je MwSt-Satz (bei Ist-Versteuerung statt dessen die Zahlungseingänge)
+        Dim qR As New List(Of String())
+        If Not st.UseCashBasisReporting Then
+            qR.Add(New String() {"R", SQLEngine.DATEV.DatevStrings.Rechnungen(SQLEngine.SQLDate.Zeitraum("Datum", von, bis, False)), "S"})
+            qR.Add(New String() {"Stornos", SQLEngine.DATEV.DatevStrings.Stornos(SQLEngine.SQLDate.Zeitraum("RStorno.Datum", von, bis, False)), "H"})
+        End If
+        For Each q As String() In qR
+            Dim tR As DataTable = loadQuery(q(0), q(1))
+            If IsNothing(tR) Then Continue For
             For Each r As DataRow In tR.Rows
                 Dim fid As Long = CLng(r("FID"))
                 Dim keyB As Integer = CInt(r("keyB"))
@@ -108,16 +127,34 @@ Public Class frmExportFinance
                 For Each s As DataRow In sums.Rows
                     Dim mw As Double = modFaktura.toDouble(s("MWSt"))
                     Dim brutto As Double = modFaktura.toDouble(s("Brutto"))
-                    ' Rechnung: Debitor an Erlös (Soll); Storno kehrt die Buchung um
-                    Dim sh As String = If(keyB = 0, "S", "H")
-                    addBuchung(brutto, sh, r("Debitor").ToString, ErloesKonto(accounts, keyB, mw), fid.ToString, r("Datum"), r("Kunde").ToString, mw, keyB)
+                    ' Rechnung: Debitor an Erlös (Soll); das Storno kehrt die Buchung zu seinem Datum um (Haben)
+                    addBuchung(brutto, q(2), Debitor(r), ErloesKonto(accounts, keyB, mw), fid.ToString, r("Datum"), r("Kunde").ToString, mw, keyB)
                 Next
             Next
+        Next
+
+        'Zahlungseingänge: bei Ist-Versteuerung als Erlös, sonst Abschlagszahlungen (Soll) und die mit der
+        'Schlussrechnung verrechneten vorausgegangenen Abschlagszahlungen (Haben); Mahnkosten immer
+        Dim qZE As New List(Of String())
+        If st.UseCashBasisReporting Then
+            qZE.Add(New String() {"Zahlungseingang", SQLEngine.DATEV.DatevStrings.ZahlungseingangLieferungLeistung(zr), "S"})
+        Else
+            qZE.Add(New String() {"Abschlagszahlung", SQLEngine.DATEV.DatevStrings.AbschlagsZahlungen(zr), "S"})
+            qZE.Add(New String() {"Abschlagszahlung", SQLEngine.DATEV.DatevStrings.VorausgegangeneAbschlagsZahlungen(SQLEngine.SQLDate.Zeitraum("R.Datum", von, bis, False), bis), "H"})
         End If
+        qZE.Add(New String() {"Mahnkosten", SQLEngine.DATEV.DatevStrings.Mahnkosten(zr), "S"})
+        For Each q As String() In qZE
+            Dim t As DataTable = loadQuery(q(0), q(1))
+            If IsNothing(t) Then Continue For
+            For Each r As DataRow In t.Rows
+                Dim keyB As Integer = CInt(r("keyB"))
+                Dim mw As Double = modFaktura.toDouble(r("MwSt"))
+                addBuchung(modFaktura.toDouble(r("Brutto")), q(2), Debitor(r), ErloesKonto(accounts, keyB, mw), r("RNR").ToString, r("Datum"), q(0) & " " & r("Kunde").ToString, mw, keyB)
+            Next
+        Next
 
         'Zahlungsvorgänge mit Erlösschmälerung
         If checkPayments.Checked Then
-            Dim zr As String = SQLEngine.SQLDate.Zeitraum("OPZE.Datum", von, bis, False)
             For Each q As String() In New String()() {
                     New String() {"Skonti", SQLEngine.DATEV.DatevStrings.Skonti(zr)},
                     New String() {"Ausbuchungen", SQLEngine.DATEV.DatevStrings.Ausbuchungen(zr)},
@@ -131,10 +168,41 @@ Public Class frmExportFinance
                     If t.Columns.Contains("SK") AndAlso Not r.IsNull("SK") Then gk = r("SK").ToString
                     If gk = "" Then gk = ErloesKonto(accounts, keyB, mw)
                     ' Erlösschmälerung an Debitor (Haben beim Debitor)
-                    addBuchung(modFaktura.toDouble(r("Brutto")), "H", r("Debitor").ToString, gk, r("RNR").ToString, r("Datum"), q(0) & " " & r("Kunde").ToString, mw, keyB)
+                    addBuchung(modFaktura.toDouble(r("Brutto")), "H", Debitor(r), gk, r("RNR").ToString, r("Datum"), q(0) & " " & r("Kunde").ToString, mw, keyB, If(t.Columns.Contains("U"), r("U"), Nothing))
                 Next
             Next
         End If
+
+        'Zahlungsausgänge: Sachkonto der Zahlung an Kreditor; Vorgang 11 für den Stapel der Eingangsrechnungen
+        Dim tZA As DataTable = loadQuery("Zahlungsausgang", SQLEngine.DATEV.DatevStrings.ZahlungsAusgang(von, bis))
+        If Not IsNothing(tZA) Then
+            For Each r As DataRow In tZA.Rows
+                Dim mw As Double = modFaktura.toDouble(r("MSATZ"))
+                Dim bu As Object = modFaktura.scalarParam(SQLEngine.DATEV.DatevStrings.ZahlungsAusgangU(r("SK").ToString, mw))
+                ' Das Vorzeichen steckt im Soll/Haben-Kennzeichen der Abfrage
+                addBuchung(Math.Abs(modFaktura.toDouble(r("Brutto"))), r("SH").ToString, r("Kreditor").ToString, r("SK").ToString, r("RNR").ToString, r("BDatum"), r("Lieferant").ToString, mw, 11, bu)
+            Next
+        End If
+        Dim tZAi As DataTable = loadQuery("ZahlungsausgangInvalid", SQLEngine.DATEV.DatevStrings.ZahlungsAusgangInvalid(von, bis))
+        If Not IsNothing(tZAi) AndAlso tZAi.Rows.Count > 0 Then
+            Dim l As New List(Of String)
+            For Each r As DataRow In tZAi.Rows
+                l.Add(Format(r("BDatum"), "dd.MM.yyyy") & "  " & r("Lieferant").ToString & "  " & Format(modFaktura.toDouble(r("Brutto")), "n"))
+            Next
+            Stg.sdsMessage("Diese Zahlungsausgänge ohne Betrag, Nettobetrag oder Sachkonto werden nicht exportiert:" & vbCrLf & String.Join(vbCrLf, l.ToArray), MsgBoxStyle.Exclamation, Me.Text)
+        End If
+
+        'Kassenbuch, je Monat des Zeitraums, auf dem Kassenkonto
+        Dim monat As New Date(von.Year, von.Month, 1)
+        Do While monat <= bis
+            Dim tK As DataTable = loadQuery("Kasse", SQLEngine.DATEV.DatevStrings.CashBoxMonthData(monat))
+            If Not IsNothing(tK) Then
+                For Each r As DataRow In tK.Rows
+                    addBuchung(modFaktura.toDouble(r("Einnahme")) - modFaktura.toDouble(r("Ausgabe")), "S", st.DatevCashboxAccount, r("GegenKto").ToString, r("Beleg").ToString, r("Datum"), r("Buchungstext").ToString, modFaktura.toDouble(r("UST")), 3, r("U"))
+                Next
+            End If
+            monat = monat.AddMonths(1)
+        Loop
 
         UltraGrid1.DataSource = Buchungen
         showSumme()
@@ -158,36 +226,52 @@ Public Class frmExportFinance
     End Function
 
     ''' <summary>
-    ''' Writes the bookings as DATEV booking batch (EXTF format 700, category 21) in ANSI.
+    ''' Writes the bookings as DATEV booking batch (EXTF format 700, category 21) in ANSI; the outgoing
+    ''' payments (Vorgang 11) go to a batch of their own captioned DatevHeaderCaptionIN next to it, the
+    ''' debitors and creditors not yet exported to a master data file (category 16).
     ''' </summary>
     Private Sub writeDatev(ByVal FileName As String)
         Dim st As sdsConfiguration.ParameterFinanceDataExport = CFG.Globale.FinanceDataExportSettings
+        writeStapel(FileName, st.DatevHeaderCaption, Buchungen.Select("Vorgang<>11"))
+        Dim za As DataRow() = Buchungen.Select("Vorgang=11")
+        If za.Length > 0 Then writeStapel(nebenDatei(FileName, st.DatevHeaderCaptionIN), st.DatevHeaderCaptionIN, za)
+        writePersonen(nebenDatei(FileName, "Debitoren_Kreditoren"))
+    End Sub
+
+    Private Function nebenDatei(ByVal FileName As String, ByVal Zusatz As String) As String
+        Return System.IO.Path.Combine(System.IO.Path.GetDirectoryName(FileName), System.IO.Path.GetFileNameWithoutExtension(FileName) & "_" & Zusatz & ".csv")
+    End Function
+
+    Private Function Kopfzeile(ByVal Kategorie As String, ByVal Name As String, ByVal Version As String, ByVal Caption As String) As String
+        Dim st As sdsConfiguration.ParameterFinanceDataExport = CFG.Globale.FinanceDataExportSettings
         Dim von As Date = CDate(dtVon.Value).Date
         Dim bis As Date = CDate(dtBis.Value).Date
-        Dim de As Globalization.CultureInfo = Globalization.CultureInfo.GetCultureInfo("de-DE")
-        Dim sb As New System.Text.StringBuilder
-
-        'Kopfzeile
         Dim head As New List(Of String)
-        head.Add(csv("EXTF")) : head.Add("700") : head.Add("21") : head.Add(csv("Buchungsstapel")) : head.Add("12")
+        head.Add(csv("EXTF")) : head.Add("700") : head.Add(Kategorie) : head.Add(csv(Name)) : head.Add(Version)
         head.Add(Now.ToString("yyyyMMddHHmmssfff")) : head.Add("") : head.Add(csv(Stg.ProgrammName)) : head.Add(csv(""))
         head.Add(csv("")) : head.Add(st.DatevBeraterNummer) : head.Add(st.DatevMandantenNummer)
         head.Add(New Date(von.Year, 1, 1).ToString("yyyyMMdd")) : head.Add(st.DatevSachkontenLänge.ToString)
-        head.Add(von.ToString("yyyyMMdd")) : head.Add(bis.ToString("yyyyMMdd")) : head.Add(csv(st.DatevHeaderCaption))
+        head.Add(von.ToString("yyyyMMdd")) : head.Add(bis.ToString("yyyyMMdd")) : head.Add(csv(Caption))
         head.Add(csv("")) : head.Add("1") : head.Add("0") : head.Add("0") : head.Add(csv("EUR"))
-        sb.AppendLine(String.Join(";", head.ToArray))
+        Return String.Join(";", head.ToArray)
+    End Function
+
+    Private Sub writeStapel(ByVal FileName As String, ByVal Caption As String, ByVal Rows As DataRow())
+        Dim de As Globalization.CultureInfo = Globalization.CultureInfo.GetCultureInfo("de-DE")
+        Dim sb As New System.Text.StringBuilder
+        sb.AppendLine(Kopfzeile("21", "Buchungsstapel", "12", Caption))
 
         'Spaltenköpfe
         sb.AppendLine("Umsatz (ohne Soll/Haben-Kz);Soll/Haben-Kennzeichen;WKZ Umsatz;Kurs;Basis-Umsatz;WKZ Basis-Umsatz;Konto;Gegenkonto (ohne BU-Schlüssel);BU-Schlüssel;Belegdatum;Belegfeld 1;Belegfeld 2;Skonto;Buchungstext")
 
-        For Each r As DataRow In Buchungen.Rows
+        For Each r As DataRow In Rows
             Dim f As New List(Of String)
             f.Add(CDbl(r("Umsatz")).ToString("0.00", de))
             f.Add(csv(r("SH").ToString))
             f.Add(csv("EUR")) : f.Add("") : f.Add("") : f.Add(csv(""))
             f.Add(r("Konto").ToString)
             f.Add(r("Gegenkonto").ToString)
-            f.Add(csv(""))
+            f.Add(csv(r("BU").ToString))
             If r.IsNull("Belegdatum") Then f.Add("") Else f.Add(CDate(r("Belegdatum")).ToString("ddMM"))
             f.Add(csv(r("Belegfeld1").ToString))
             f.Add(csv(""))
@@ -197,6 +281,51 @@ Public Class frmExportFinance
         Next
 
         System.IO.File.WriteAllText(FileName, sb.ToString, System.Text.Encoding.GetEncoding(1252))
+    End Sub
+
+    ''' <summary>
+    ''' Writes the debitors (DATEV numbering) and creditors (DATEV numbering from the contacts, or the
+    ''' numbers typed in the payments) as DATEV master data and marks the debitors and contact
+    ''' creditors as exported, so the next export lists only new ones.
+    ''' </summary>
+    Private Sub writePersonen(ByVal FileName As String)
+        Dim st As sdsConfiguration.ParameterFinanceDataExport = CFG.Globale.FinanceDataExportSettings
+        Dim q As New List(Of String())
+        If st.DebitorNumberType = sdsConfiguration.ParameterFinanceDataExport.TypeFinancePersonAccount.DATEV Then
+            q.Add(New String() {"Debitoren", SQLEngine.DATEV.DatevStrings.DebitorList(False), "Deb", SQLEngine.DATEV.DatevStrings.DebitorSetExportFlag(False)})
+        End If
+        If CFG.Globale.CreditorUseContactList AndAlso st.CreditorNumberType = sdsConfiguration.ParameterFinanceDataExport.TypeFinancePersonAccount.DATEV Then
+            q.Add(New String() {"Kreditoren", SQLEngine.DATEV.DatevStrings.CreditorListContacts(False), "Kred", SQLEngine.DATEV.DatevStrings.CreditorSetExportFlagContacts(False)})
+        ElseIf st.CreditorNumberType = sdsConfiguration.ParameterFinanceDataExport.TypeFinancePersonAccount.UserInput Then
+            q.Add(New String() {"Kreditoren", SQLEngine.DATEV.DatevStrings.CreditorListPaymentBooking, "Kred", ""})
+        End If
+        Dim sb As New System.Text.StringBuilder
+        Dim n As Integer = 0
+        For Each l As String() In q
+            Dim t As DataTable = loadQuery(l(0), l(1))
+            If IsNothing(t) Then Continue For
+            For Each r As DataRow In t.Rows
+                If r.IsNull(l(2)) OrElse r(l(2)).ToString = "" Then Continue For
+                ' Konto; Name (Unternehmen); Name (natürliche Person); Vorname; Adressatentyp (1 natürliche Person, 2 Unternehmen); Straße; Ort
+                Dim f As New List(Of String)
+                f.Add(r(l(2)).ToString)
+                If t.Columns.Contains("Lieferant") Then
+                    f.Add(csv(r("Lieferant").ToString)) : f.Add(csv("")) : f.Add(csv("")) : f.Add("2") : f.Add(csv("")) : f.Add(csv(""))
+                Else
+                    Dim firma As Boolean = modFaktura.toDouble(r("KzFirma")) <> 0
+                    f.Add(csv(If(firma, r("Firma").ToString, ""))) : f.Add(csv(If(firma, "", r("Nachname").ToString))) : f.Add(csv(If(firma, "", r("Vorname").ToString)))
+                    f.Add(If(firma, "2", "1")) : f.Add(csv(r("Strasse").ToString)) : f.Add(csv(r("Ort").ToString))
+                End If
+                sb.AppendLine(String.Join(";", f.ToArray))
+                n += 1
+            Next
+        Next
+        If n = 0 Then Exit Sub
+        System.IO.File.WriteAllText(FileName, Kopfzeile("16", "Debitoren/Kreditoren", "5", "") & vbCrLf &
+            "Konto;Name (Adressatentyp Unternehmen);Name (Adressatentyp natürl. Person);Vorname (Adressatentyp natürl. Person);Adressatentyp;Straße;Ort" & vbCrLf & sb.ToString, System.Text.Encoding.GetEncoding(1252))
+        For Each l As String() In q
+            If l(3) <> "" Then modFaktura.executeParam(l(3))
+        Next
     End Sub
 
 #End Region

@@ -295,36 +295,170 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>J71: the finance export loads the bookings of a period (invoice, cancellation, Skonto) and writes the DATEV file.</summary>
-    <Fact>
-    Public Sub FinanceExportLoadsBookings()
+    ''' <summary>
+    ''' Makes through the program, for a new customer, what the finance export books: an invoice (FIDs(0), 119.00) with
+    ''' a dunning fee of 5.00 paid on it (dlgZVOP, type 3), an invoice of three days ago (FIDs(1), 238.00) cancelled today
+    ''' (list key Storno), a progressive partial invoice (FIDs(2)) with a partial payment of 300.00 (dlgZVOP), and an
+    ''' outgoing payment of 119.00 today for supplier invoice ER-(debitor) of two days ago (dlgZV on account 4930, creditor 70001)
+    ''' and a cash book expense of 11.90 today on account 4930 (Kasse).
+    ''' </summary>
+    Private Shared Function MakeBookings(ByVal klid As Integer) As Long()
+        Dim gridR = Member(Stg.frmL, "SdsInvoiceGridR")
+        Dim r1 = DocumentTests.SavedDocument("SdsInvoiceGridR", klid, 100).BelegID
+        Dim r2 = DocumentTests.SavedDocument("SdsInvoiceGridR", klid, 200).BelegID
+        Query("update R set Datum=@p0 where FID=@p1", Today.AddDays(-3), r2)
+        ClickTool(gridR, "addARF1")
+        Dim ar = Application.OpenForms.OfType(Of FChild).Last()
+        ar.setKunde(New clsAdress(klid, -1), True)
+        ClickTool(ar, "Speichern")
+        DocumentTests.AddArticle(ar, "Abschlag 1", 500)
+        ClickTool(ar, "Speichern")
+        Dim r3 = ar.BelegID
+        For Each f In Application.OpenForms.OfType(Of FChild).ToList
+            f.Close()
+        Next
+        Stg.frmL.InvoiceDataRefresh(clsFakturaBaseData.TableFakturaModul.R)
+        Pump()
+        DocumentTests.SelectRow("SdsInvoiceGridR", r2)
+        DocumentTests.AnswerOK(1)
+        ClickTool(gridR, "Storno")
+        For Each p In {New Object() {r3, 4, 300.0}, New Object() {r1, 3, 5.0}}
+            DocumentTests.SelectRow("SdsInvoiceGridR", CLng(p(0)))
+            Dim tm = WhenShown(Of dlgZVOP)(Sub(d)
+                                               CType(Member(d, "TZID"), Object).Value = p(1)
+                                               CType(Member(d, "ZE"), Object).Value = p(2)
+                                               CType(Member(d, "cmdZE"), Object).PerformClick()
+                                               Pump(200)
+                                               CType(Member(d, "cmdExit"), Object).PerformClick()
+                                           End Sub)
+            ClickTool(gridR, "ZE")
+            tm.Stop()
+        Next
+        Dim zv = OpenFromRibbon(Of ZV)("ZV")
+        Dim tools As UltraToolbarsManager = CType(Member(zv, "UltraToolbarsManager1"), UltraToolbarsManager)
+        tools.Ribbon.SelectedTab = tools.Ribbon.Tabs("Zahlungsausgang")
+        Pump()
+        Dim tz = WhenShown(Of dlgZV)(Sub(d)
+                                         CType(Member(d, "Datum"), Object).Value = Today
+                                         CType(Member(d, "RDatum"), Object).Value = Today.AddDays(-2)
+                                         CType(Member(d, "RNummer"), Object).Value = "ER-" & (klid + 10000)
+                                         CType(Member(d, "Betrag"), Object).Value = 119.0
+                                         CType(Member(d, "MWST"), Object).Value = 19.0
+                                         CType(Member(d, "Lieferant"), Object).Text = "Glashütte " & klid
+                                         CType(Member(d, "LFNR"), Object).Value = 70001
+                                         CType(Member(d, "SK"), Object).Value = "4930"
+                                         CType(Member(d, "cmdOK"), Object).PerformClick()
+                                     End Sub)
+        ClickTool(zv, "ZA")
+        tz.Stop()
+        Dim kasse = OpenFromRibbon(Of Kasse)("Kasse")
+        CType(Member(kasse, "Datum"), Object).Value = Today
+        CType(Member(kasse, "Ausgabe"), Object).Value = 11.9
+        CType(Member(kasse, "SK"), Object).Value = 10
+        CType(Member(kasse, "Buchungstext"), Object).Text = "Porto " & klid
+        CType(Member(kasse, "cmdAdd"), Object).PerformClick()
+        Pump()
+        For Each m In Stg.modForms.ToList()
+            m.Close()
+        Next
+        Stg.modForms.Clear()
+        Return New Long() {r1, r2, r3}
+    End Function
+
+    ''' <summary>Runs the finance export (cmdFiskal, frmExportFinance) over the last five days and returns the booking
+    ''' lines (first 11 fields) of the batch, of the batch of the outgoing payments, and the lines of the debitor/creditor file.</summary>
+    Private Shared Function ExportFinance() As List(Of String)()
+        CallMethod(Stg.frmL, "cmdFiskal_Click", Nothing, EventArgs.Empty)
+        Pump(200)
+        Dim f = Application.OpenForms.OfType(Of frmExportFinance).Single
+        CType(Member(f, "dtVon"), Object).Value = Today.AddDays(-5)
+        CType(Member(f, "dtBis"), Object).Value = Today.AddDays(1)
+        CType(Member(f, "cmdLoad"), Object).PerformClick()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "lists-datev.csv")
+        For Each x In IO.Directory.GetFiles(IO.Path.GetTempPath(), "lists-datev*.csv")
+            IO.File.Delete(x)
+        Next
+        CallMethod(f, "writeDatev", file)
+        CloseAll(Of frmExportFinance)()
+        Dim read = Function(x As String) If(IO.File.Exists(x), IO.File.ReadAllLines(x, Text.Encoding.GetEncoding(1252)).ToList, New List(Of String))
+        Dim batch = Function(x As String) read(x).Skip(2).Select(Function(l) String.Join(";", l.Split(";"c).Take(11))).ToList
+        Dim other = IO.Path.ChangeExtension(file, Nothing) & "_"
+        Return {read(file).Take(1).ToList, batch(file), batch(other & CFG.Globale.FinanceDataExportSettings.DatevHeaderCaptionIN & ".csv"), read(other & "Debitoren_Kreditoren.csv")}
+    End Function
+
+    ''' <summary>A booking as the DATEV file shows it: amount, S/H, account, counter account, tax key, date (ddMM) and voucher.</summary>
+    Private Shared Function Booking(ByVal amount As String, ByVal sh As String, ByVal konto As Object, ByVal gegenkonto As String, ByVal bu As String, ByVal datum As Date, ByVal beleg As Object) As String
+        Return amount & ";""" & sh & """;""EUR"";;;"""";" & konto.ToString & ";" & gegenkonto & ";""" & bu & """;" & datum.ToString("ddMM") & ";""" & beleg.ToString & """"
+    End Function
+
+    ''' <summary>Makes the bookings (MakeBookings) for a new customer and hands their FIDs and the customer's debitor
+    ''' (KLID + 10000) to the check; no message but the cancellation's question may show.</summary>
+    Private Shared Sub WithBookings(ByVal kunde As String, ByVal check As Action(Of Long(), Integer))
+        Dim klid = DocumentTests.NewCustomer(kunde)
         RunUI(Sub()
-                  SeedInvoices()
+                  DocumentTests.GermanCulture()
                   StartBehindLicence()
                   ClearMessages()
                   Try
-                      CallMethod(Stg.frmL, "cmdFiskal_Click", Nothing, EventArgs.Empty)
-                      Pump(200)
-                      Dim f = Application.OpenForms.OfType(Of frmExportFinance).FirstOrDefault
-                      Assert.NotNull(f)
-                      CType(Member(f, "dtVon"), Object).Value = Today.AddDays(-1)
-                      CType(Member(f, "dtBis"), Object).Value = Today.AddDays(1)
-                      CType(Member(f, "checkPayments"), Object).Checked = True
-                      CType(Member(f, "cmdLoad"), Object).PerformClick()
-                      Assert.Empty(Messages)
-                      Dim b As DataTable = CType(Member(f, "Buchungen"), DataTable)
-                      Assert.Equal(3, b.Select("Belegfeld1 in ('" & SeedOpen & "', '" & SeedStorno & "')").Length)
-                      Assert.Equal(1, b.Select("Belegfeld1='" & SeedOpen & "' and SH='S' and Umsatz=119").Length)
-                      Assert.Equal(1, b.Select("Belegfeld1='" & SeedOpen & "' and SH='H' and Umsatz=2").Length)
-                      Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "lists-datev.csv")
-                      CallMethod(f, "writeDatev", file)
-                      Assert.StartsWith("""EXTF"";700;21", IO.File.ReadAllLines(file, Text.Encoding.GetEncoding(1252))(0))
+                      check(MakeBookings(klid), klid + 10000)
+                      Assert.Empty(Messages.Where(Function(m) Not m.Contains("stornieren?")))
                   Finally
                       CloseAll(Of frmExportFinance)()
                       EndProgram()
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 18 / J71: the finance export books, each with its sign, account and date, the invoices, the cancellation
+    ''' (reversed on its own date), the partial payment (received down payments 3272), the dunning fee (7100) and, in the
+    ''' batch of incoming invoices, the outgoing payment on its invoice date; the debitor is listed once, and not again.</summary>
+    <Fact>
+    Public Sub FinanceExportBooksEveryKind()
+        WithBookings("Glaserei Datev", Sub(fid, deb)
+                                           Dim files = ExportFinance()
+                                           Assert.StartsWith("""EXTF"";700;21", files(0)(0))
+                                           Assert.Equal({Booking("119,00", "S", deb, "4400", "", Today, fid(0)),
+                                                         Booking("238,00", "S", deb, "4400", "", Today.AddDays(-3), fid(1)),
+                                                         Booking("238,00", "H", deb, "4400", "", Today, fid(1)),
+                                                         Booking("300,00", "S", deb, "3272", "", Today, fid(2)),
+                                                         Booking("5,00", "S", deb, "7100", "", Today, fid(0))}, files(1).Where(Function(l) l.Contains(";" & deb & ";")))
+                                           Assert.Equal({Booking("119,00", "H", 70001, "4930", "9", Today.AddDays(-2), "ER-" & deb)}, files(2).Where(Function(l) l.EndsWith("""ER-" & deb & """")))
+                                           Assert.Equal({Booking("11,90", "H", 1000, "4930", "0", Today, Query("select max(Beleg) from Kasse").Rows(0)(0))}, files(1).Where(Function(l) l.Contains(";1000;")))
+                                           Assert.Single(files(3).Where(Function(l) l.StartsWith(deb & ";""Glaserei Datev""")))
+                                           Assert.DoesNotContain(ExportFinance()(3), Function(l) l.StartsWith(deb & ";"))
+                                       End Sub)
+    End Sub
+
+    ''' <summary>Issue 18 / J71: with cash-basis reporting ticked in the DATEV settings, the export books the payments
+    ''' received as revenue on their date instead of the invoices and the cancellation, and the outgoing payment on its
+    ''' payment date.</summary>
+    <Fact>
+    Public Sub FinanceExportCashBasis()
+        WithBookings("Glaserei Ist", Sub(fid, deb)
+                                         CallMethod(Stg.frmL, "cmdFiskal_Click", Nothing, EventArgs.Empty)
+                                         Pump(200)
+                                         Dim tm = WhenShown(Of dlgDatevCFG)(Sub(d)
+                                                                                CType(Member(d, "txBerater"), Object).Text = "1234"
+                                                                                CType(Member(d, "txMandant"), Object).Text = "56789"
+                                                                                CType(Member(d, "checkCashBasis"), Object).Checked = True
+                                                                                CType(Member(d, "cmdOK"), Object).PerformClick()
+                                                                            End Sub)
+                                         CType(Member(Application.OpenForms.OfType(Of frmExportFinance).Single, "cmdSettings"), Object).PerformClick()
+                                         tm.Stop()
+                                         CloseAll(Of frmExportFinance)()
+                                         Try
+                                             Dim files = ExportFinance()
+                                             Assert.Equal({Booking("300,00", "S", deb, "4400", "", Today, fid(2)),
+                                                           Booking("5,00", "S", deb, "7100", "", Today, fid(0))}, files(1).Where(Function(l) l.Contains(";" & deb & ";")))
+                                             Assert.Equal({Booking("119,00", "H", 70001, "4930", "9", Today, "ER-" & deb)}, files(2).Where(Function(l) l.EndsWith("""ER-" & deb & """")))
+                                         Finally
+                                             Dim st = CFG.Globale.FinanceDataExportSettings
+                                             st.UseCashBasisReporting = False
+                                             st.Save()
+                                         End Try
+                                     End Sub)
+    End Sub
+
     ''' <summary>J71 (dlgDatevCFG): the DATEV settings entered in the export's settings dialog are stored.</summary>
     <Fact>
     Public Sub DatevSettingsStored()
