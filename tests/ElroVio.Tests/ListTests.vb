@@ -298,7 +298,7 @@ Public Class ListTests
     ''' <summary>
     ''' Makes through the program, for a new customer, what the finance export books: an invoice (FIDs(0), 119.00) with
     ''' a dunning fee of 5.00 paid on it (dlgZVOP, type 3), an invoice of three days ago (FIDs(1), 238.00) cancelled today
-    ''' (list key Storno), a progressive partial invoice (FIDs(2)) with a partial payment of 300.00 (dlgZVOP), and an
+    ''' (list key Storno), a progressive partial invoice (FIDs(2)) with a partial payment of 300.00 and 6.00 Skonto (dlgZVOP), and an
     ''' outgoing payment of 119.00 today for supplier invoice ER-(debitor) of two days ago (dlgZV on account 4930, creditor 70001)
     ''' and a cash book expense of 11.90 today on account 4930 (Kasse).
     ''' </summary>
@@ -322,11 +322,12 @@ Public Class ListTests
         DocumentTests.SelectRow("SdsInvoiceGridR", r2)
         DocumentTests.AnswerOK(1)
         ClickTool(gridR, "Storno")
-        For Each p In {New Object() {r3, 4, 300.0}, New Object() {r1, 3, 5.0}}
+        For Each p In {New Object() {r3, 4, 300.0, 6.0}, New Object() {r1, 3, 5.0, 0.0}}
             DocumentTests.SelectRow("SdsInvoiceGridR", CLng(p(0)))
             Dim tm = WhenShown(Of dlgZVOP)(Sub(d)
                                                CType(Member(d, "TZID"), Object).Value = p(1)
                                                CType(Member(d, "ZE"), Object).Value = p(2)
+                                               CType(Member(d, "Skonto"), Object).Value = p(3)
                                                CType(Member(d, "cmdZE"), Object).PerformClick()
                                                Pump(200)
                                                CType(Member(d, "cmdExit"), Object).PerformClick()
@@ -373,6 +374,7 @@ Public Class ListTests
         Dim f = Application.OpenForms.OfType(Of frmExportFinance).Single
         CType(Member(f, "dtVon"), Object).Value = Today.AddDays(-5)
         CType(Member(f, "dtBis"), Object).Value = Today.AddDays(1)
+        CType(Member(f, "checkPayments"), Object).Checked = True
         CType(Member(f, "cmdLoad"), Object).PerformClick()
         Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "lists-datev.csv")
         For Each x In IO.Directory.GetFiles(IO.Path.GetTempPath(), "lists-datev*.csv")
@@ -410,7 +412,7 @@ Public Class ListTests
     End Sub
 
     ''' <summary>Issue 18 / J71: the finance export books, each with its sign, account and date, the invoices, the cancellation
-    ''' (reversed on its own date), the partial payment (received down payments 3272), the dunning fee (7100) and, in the
+    ''' (reversed on its own date), the partial payment (received down payments 3272) with its Skonto (4736), the dunning fee (7100), the cash book and, in the
     ''' batch of incoming invoices, the outgoing payment on its invoice date; the debitor is listed once, and not again.</summary>
     <Fact>
     Public Sub FinanceExportBooksEveryKind()
@@ -420,8 +422,9 @@ Public Class ListTests
                                            Assert.Equal({Booking("119,00", "S", deb, "4400", "", Today, fid(0)),
                                                          Booking("238,00", "S", deb, "4400", "", Today.AddDays(-3), fid(1)),
                                                          Booking("238,00", "H", deb, "4400", "", Today, fid(1)),
-                                                         Booking("300,00", "S", deb, "3272", "", Today, fid(2)),
-                                                         Booking("5,00", "S", deb, "7100", "", Today, fid(0))}, files(1).Where(Function(l) l.Contains(";" & deb & ";")))
+                                                         Booking("306,00", "S", deb, "3272", "", Today, fid(2)),
+                                                         Booking("5,00", "S", deb, "7100", "", Today, fid(0)),
+                                                         Booking("6,00", "H", deb, "4736", "", Today, fid(2))}, files(1).Where(Function(l) l.Contains(";" & deb & ";")))
                                            Assert.Equal({Booking("119,00", "H", 70001, "4930", "9", Today.AddDays(-2), "ER-" & deb)}, files(2).Where(Function(l) l.EndsWith("""ER-" & deb & """")))
                                            Assert.Equal({Booking("11,90", "H", 1000, "4930", "0", Today, Query("select max(Beleg) from Kasse").Rows(0)(0))}, files(1).Where(Function(l) l.Contains(";1000;")))
                                            Assert.Single(files(3).Where(Function(l) l.StartsWith(deb & ";""Glaserei Datev""")))
@@ -448,8 +451,9 @@ Public Class ListTests
                                          CloseAll(Of frmExportFinance)()
                                          Try
                                              Dim files = ExportFinance()
-                                             Assert.Equal({Booking("300,00", "S", deb, "4400", "", Today, fid(2)),
-                                                           Booking("5,00", "S", deb, "7100", "", Today, fid(0))}, files(1).Where(Function(l) l.Contains(";" & deb & ";")))
+                                             Assert.Equal({Booking("306,00", "S", deb, "4400", "", Today, fid(2)),
+                                                           Booking("5,00", "S", deb, "7100", "", Today, fid(0)),
+                                                           Booking("6,00", "H", deb, "4736", "", Today, fid(2))}, files(1).Where(Function(l) l.Contains(";" & deb & ";")))
                                              Assert.Equal({Booking("119,00", "H", 70001, "4930", "9", Today, "ER-" & deb)}, files(2).Where(Function(l) l.EndsWith("""ER-" & deb & """")))
                                          Finally
                                              Dim st = CFG.Globale.FinanceDataExportSettings
