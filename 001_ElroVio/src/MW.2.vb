@@ -124,6 +124,10 @@ Partial Public Class MW
                         frmMahnung.lblMahnung.Text = "Mahnung vom " & .ActiveRow.Cells("Datum").Value & " für Rechnung Nr. " & .ActiveRow.Cells("FID").Value
                         frmMahnung.ShowDialog(Me)
                         If frmMahnung.DialogResult = Windows.Forms.DialogResult.OK Then
+                            ' The notice prints the totals MGeb, MZins and OP: they take the change of fee and interest.
+                            .ActiveRow.Cells("OP").Value += frmMahnung.Geb.Value - .ActiveRow.Cells("Geb").Value + frmMahnung.Zins.Value - .ActiveRow.Cells("Zins").Value
+                            .ActiveRow.Cells("MGeb").Value += frmMahnung.Geb.Value - .ActiveRow.Cells("Geb").Value
+                            .ActiveRow.Cells("MZins").Value += frmMahnung.Zins.Value - .ActiveRow.Cells("Zins").Value
                             .ActiveRow.Cells("Zins").Value = frmMahnung.Zins.Value
                             ' An empty note is stored as null, not as an empty string.
                             If frmMahnung.Anmerkung.Text = "" Then

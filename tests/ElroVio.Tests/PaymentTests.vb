@@ -446,7 +446,7 @@ Public Class PaymentTests
     End Sub
 
     ''' <summary>J66: a dunning notice in the MW history is previewed with the default dunning template (cmdPreview),
-    ''' edited (cmdEdit, dlgWizzard fees) and deleted (cmdDelete, question answered OK).</summary>
+    ''' edited (cmdEdit, dlgWizzard fees and interest; the notice then shows them) and deleted (cmdDelete, question answered OK).</summary>
     <Fact>
     Public Sub DunningNoticePreviewedEditedDeleted()
         Clean()
@@ -480,6 +480,7 @@ Public Class PaymentTests
                       ' Edit
                       driver = Drive(Of dlgWizzard)(Sub(d)
                                                         Ctl(d, "Geb").Value = 5.0
+                                                        Ctl(d, "Zins").Value = 2.5
                                                         Ctl(d, "UltraButton2").PerformClick()
                                                     End Sub)
                       Ctl(f, "cmdEdit").PerformClick()
@@ -487,6 +488,12 @@ Public Class PaymentTests
                       Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgWizzard"))
                       Assert.Empty(Unexpected)
                       Assert.Equal(5.0, CDbl(Query("SELECT Geb FROM OPMahn WHERE FID=@p0", fid).Rows(0)(0)))
+                      ' the edited notice shows its fee and interest (7,50) and the open amount with them
+                      Ctl(f, "cmdPreview").PerformClick()
+                      Pump()
+                      txt = Application.OpenForms.OfType(Of Druck)().Last().TextControl1.Text
+                      Assert.Contains(Format(7.5, "n"), txt)
+                      Assert.Contains(Format(245.5, "##,##0.00"), txt)
                       ' Delete
                       SyncLock Answers
                           Answers.Enqueue(DialogResult.OK)
