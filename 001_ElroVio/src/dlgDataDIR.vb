@@ -66,9 +66,12 @@ Public Class dlgDataDIR
             My.Settings.ClientDataDirectory = dir.FullName
             My.Settings.Save()
             If doChange Then
+                ' The running settings are written before they are copied, and then read from the new folder.
+                CFG.Client.speichern()
                 CopyApplicationDataFile("CFG7.xml")
                 CopyApplicationDataFile(DefaultDatabaseName)
                 CopyApplicationDataFolder("GemeinsameDaten\")
+                CFG.Client = New CFG.clsClientConfiguration(dir.FullName)
             End If
             ' Setting DialogResult closes the modal dialog and reports OK to the caller.
             Me.DialogResult = Windows.Forms.DialogResult.OK

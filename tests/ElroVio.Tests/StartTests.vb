@@ -252,4 +252,30 @@ Public Class StartTests
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
+
+    ''' <summary>J02: the data folder is changed (cfgAppDataDIR, dlgDataDIR: a new folder, OK); at exit the settings (CFG7.xml) are written there.</summary>
+    <Fact>
+    Public Sub ChangedDataFolderKeepsTheSettings()
+        ' the program's My.Settings (ClientDataDirectory), which dlgDataDIR saves; the test restores it
+        Dim settings = DirectCast(GetType(Stg).Assembly.GetType("ElroVio.My.MySettings").GetProperty("Default", Flags).GetValue(Nothing, Nothing), System.Configuration.ApplicationSettingsBase)
+        Dim before = settings("ClientDataDirectory")
+        Dim dir = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "elrovio-test-data2-" & DbName)).FullName
+        File.Delete(Path.Combine(dir, CFG.clsClientConfiguration.FileNameCFG))
+        Try
+            InProgram(Sub()
+                          WhenShown(Of dlgDataDIR)(Sub(d)
+                                                       DirectCast(Member(d, "SDSDataPath"), Control).Text = dir
+                                                       Click(d, "cmdOK")
+                                                   End Sub)
+                          Click(Stg.frmL, "cfgAppDataDIR")
+                          Answered()
+                          ClickTool("Beenden")
+                          Assert.Empty(Messages)
+                      End Sub)
+            Assert.True(File.Exists(Path.Combine(dir, CFG.clsClientConfiguration.FileNameCFG)), "settings written in the new data folder")
+        Finally
+            settings("ClientDataDirectory") = before
+            settings.Save()
+        End Try
+    End Sub
 End Class
