@@ -244,6 +244,7 @@ Partial Public Class frmStamm
             ' The import tool is shown only for accounts when the option set is False, i.e. for
             ' the account view filtered on Vorgang.
             UltraToolbarsManager1.Tools("import").SharedProps.Visible = typ = typStamm.Sachkonten And UltraOptionSK.Value = False
+            UltraToolbarsManager1.Tools("export").SharedProps.Visible = typ = typStamm.Sachkonten
             UltraToolbarsManager1.Tools("menSymbole").SharedProps.Visible = typ = typStamm.ContactStatus
             PanelDefaultCostCenter.Visible = typ = typStamm.CostCenter
 

@@ -87,7 +87,7 @@ Public Class DialogTests
                   End Sub)
     End Sub
 
-    ''' <summary>J11: frmStamm (Sachkonten, FListe's stmSK) exports the ledger accounts to a .sk.dat file; after an account
+    ''' <summary>J11: frmStamm (Sachkonten, FListe's stmSK) exports the ledger accounts (its shown "Exportieren") to a .sk.dat file; after an account
     ''' is lost, its import (Sonstige Konten, dlgImportData: file, OK) adds it again to StmKasseSK and the list shows it.</summary>
     <Fact>
     Public Sub LedgerAccountsAreExportedAndImportedAgain()
@@ -97,7 +97,9 @@ Public Class DialogTests
         InProgram(Sub()
                       OnDialog(Of frmStamm)(Sub(s)
                                                 TextTests.OnFileDialog(file)
-                                                DocumentTests.ClickTool(s, "export")
+                                                ' the toolbar's "Exportieren" as the user sees and clicks it
+                                                DocumentTests.FindControls(Of ToolStrip)(s).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)).Single(Function(i) i.Text = "Exportieren" AndAlso i.Available).PerformClick()
+                                                Pump(100)
                                                 s.Close()
                                             End Sub)
                       CType(M(Stg.frmL, "stmSK"), Infragistics.Win.Misc.UltraButton).PerformClick()
