@@ -809,6 +809,18 @@ Partial Public Class frmArtikel
         End If
     End Sub
 
+    ''' <summary>Preis-Staffel: die Staffelpreise (ArtikelVKS) des aktiven Artikels im Staffelpreis-Editor</summary>
+    Private Sub cmdStaffel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdStaffel.Click
+        Try
+            If rwArtikel Is Nothing Then Exit Sub
+            Dim dlg As New dlgArtikelVKS
+            dlg.SdsArtikelVKS1.loadPricingData(ArtikelData, Bezeichnung.Text, CLng(rwArtikel("AID")), CDbl(MWST.Value), CType(getEditValue(optKeyS), clsDataPreislisten.typStaffelPreis))
+            dlg.ShowDialog(Me)
+        Catch ex As Exception
+            Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Preis-Staffel")
+        End Try
+    End Sub
+
     Private Sub clsPreis_PriceDataChanged() Handles clsNetto.PriceDataChanged, clsBrutto.PriceDataChanged
         setVKProz()
     End Sub

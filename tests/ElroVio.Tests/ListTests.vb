@@ -405,4 +405,35 @@ Public Class ListTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J57: "Preis-Staffel" (cmdStaffel) of an article priced by tiers opens the tier editor (dlgArtikelVKS) with the article's tiers.</summary>
+    <Fact>
+    Public Sub PriceTiersOfArticleShown()
+        Query("delete from ArtikelVKS")
+        Query("delete from Artikel")
+        Query("insert into Artikel (WgpID, ProID, Bezeichnung, MWST, VK, keyP, `keyS`, gelistet) values (1, 0, 'Float 4 mm', 19, 20, '0', 0, 1), (1, 0, 'Float 8 mm', 19, 40, '2', 1, 1)")
+        Dim aid = CInt(Query("select max(AID) from Artikel").Rows(0)(0))
+        Query("insert into ArtikelVKS (AID, B, H, K, PG, Preis) values (@p0, 0, 0, 10, 0, 35)", aid)
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFromRibbon(Of mdiArtikel)("Artikel").MdiChildren.OfType(Of frmArtikel).First
+                      GridOf(f, "GridArtikel").Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells("Bezeichnung").Value.ToString = "Float 8 mm").Activate()
+                      Pump(100)
+                      Dim shown As String = Nothing
+                      Dim tm = WhenShown(Of dlgArtikelVKS)(Sub(d)
+                                                                Dim g = GridOf(Member(d, "SdsArtikelVKS1"), "UltraGridVKS")
+                                                                shown = String.Join(";", g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) r.Cells("K").Value & "=" & r.Cells("Preis").Value))
+                                                            End Sub)
+                      CType(Member(f, "cmdStaffel"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      tm.Stop()
+                      Assert.Empty(Messages)
+                      Assert.Equal("10=35", shown)
+                  Finally
+                      CloseAll(Of mdiArtikel)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
