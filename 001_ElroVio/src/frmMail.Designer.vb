@@ -30,6 +30,7 @@ Partial Class frmMail
         Me.cmdAttach = New Infragistics.Win.Misc.UltraButton
         Me.cmdAdressBook = New Infragistics.Win.Misc.UltraButton
         Me.cmdClose = New Infragistics.Win.Misc.UltraButton
+        Me.comboVorlage = New Infragistics.Win.UltraWinGrid.UltraCombo
         Me.PanelHead = New System.Windows.Forms.Panel
         Me.lblKonto = New Infragistics.Win.Misc.UltraLabel
         Me.comboKonto = New Infragistics.Win.UltraWinGrid.UltraCombo
@@ -49,6 +50,7 @@ Partial Class frmMail
         Me.PanelCommands.SuspendLayout()
         Me.PanelHead.SuspendLayout()
         CType(Me.comboKonto, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.comboVorlage, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.txNewAdress, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.optNewAdressCC, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.Betreff, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -63,6 +65,7 @@ Partial Class frmMail
         'PanelCommands
         '
         Me.PanelCommands.Controls.Add(Me.cmdClose)
+        Me.PanelCommands.Controls.Add(Me.comboVorlage)
         Me.PanelCommands.Controls.Add(Me.cmdAdressBook)
         Me.PanelCommands.Controls.Add(Me.cmdAttach)
         Me.PanelCommands.Controls.Add(Me.cmdSave)
@@ -123,6 +126,14 @@ Partial Class frmMail
         Me.cmdClose.TabIndex = 4
         Me.cmdClose.Text = "Schliessen"
         Me.cmdClose.UseOsThemes = Infragistics.Win.DefaultableBoolean.[False]
+        '
+        'comboVorlage
+        '
+        Me.comboVorlage.Dock = System.Windows.Forms.DockStyle.Right
+        Me.comboVorlage.Name = "comboVorlage"
+        Me.comboVorlage.NullText = "Textvorlage ..."
+        Me.comboVorlage.Size = New System.Drawing.Size(180, 30)
+        Me.comboVorlage.TabIndex = 5
         '
         'PanelHead
         '
@@ -285,6 +296,7 @@ Partial Class frmMail
         Me.PanelCommands.ResumeLayout(False)
         Me.PanelHead.ResumeLayout(False)
         CType(Me.comboKonto, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.comboVorlage, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txNewAdress, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.optNewAdressCC, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Betreff, System.ComponentModel.ISupportInitialize).EndInit()
@@ -299,6 +311,7 @@ Partial Class frmMail
     Friend WithEvents cmdAttach As Infragistics.Win.Misc.UltraButton
     Friend WithEvents cmdAdressBook As Infragistics.Win.Misc.UltraButton
     Friend WithEvents cmdClose As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents comboVorlage As Infragistics.Win.UltraWinGrid.UltraCombo
     Friend WithEvents PanelHead As System.Windows.Forms.Panel
     Friend WithEvents lblKonto As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents comboKonto As Infragistics.Win.UltraWinGrid.UltraCombo

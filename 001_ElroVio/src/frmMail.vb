@@ -38,7 +38,9 @@ Public Class frmMail
         Try
             MailID = ID
             loadKonten()
-            If ID > 0 Then loadMail(ID)
+            loadVorlagen()
+            ' A new mail starts with the default text of the templates.
+            If ID > 0 Then loadMail(ID) Else Body.Text = Stg.MailTransfer.MailDataLists.getDefaultMailTtext()
             setCaption()
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "E-Mail")
@@ -187,6 +189,15 @@ Public Class frmMail
         ' Ohne Vorgabe das Standard-Konto für den Versand
         Dim defID As Long = Stg.MailTransfer.MailDataLists.DefaultMailOutKontoID
         If defID > 0 Then comboKonto.Value = defID
+    End Sub
+
+    ''' <summary>The mail text templates (dlgEMailVorlagen) to choose from.</summary>
+    Private Sub loadVorlagen()
+        With comboVorlage
+            .DataSource = Stg.MailTransfer.MailDataLists.stmViewMailTextListe(True)
+            .ValueMember = "id"
+            .DisplayMember = "SVal"
+        End With
     End Sub
 
     Private Sub loadMail(ByVal ID As Long)
@@ -469,6 +480,16 @@ Public Class frmMail
             End If
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "E-Mail")
+        End Try
+    End Sub
+
+    ''' <summary>A chosen text template is inserted into the text at the cursor.</summary>
+    Private Sub comboVorlage_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles comboVorlage.ValueChanged
+        Try
+            If isLoading OrElse Not IsNumeric(comboVorlage.Value) Then Exit Sub
+            Body.SelectedText = Stg.MailTransfer.MailDataLists.getStmMailTtext(CLng(comboVorlage.Value))
+        Catch ex As Exception
+            Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Textvorlage")
         End Try
     End Sub
 
