@@ -129,11 +129,13 @@ Partial Class frmMail
         '
         'comboVorlage
         '
+        Me.comboVorlage.DisplayMember = "SVal"
         Me.comboVorlage.Dock = System.Windows.Forms.DockStyle.Right
         Me.comboVorlage.Name = "comboVorlage"
         Me.comboVorlage.NullText = "Textvorlage ..."
         Me.comboVorlage.Size = New System.Drawing.Size(180, 30)
         Me.comboVorlage.TabIndex = 5
+        Me.comboVorlage.ValueMember = "id"
         '
         'PanelHead
         '

@@ -38,8 +38,8 @@ Public Class frmMail
         Try
             MailID = ID
             loadKonten()
-            loadVorlagen()
-            ' A new mail starts with the default text of the templates.
+            ' The mail text templates (dlgEMailVorlagen) to choose from; a new mail starts with their default text.
+            comboVorlage.DataSource = Stg.MailTransfer.MailDataLists.stmViewMailTextListe(True)
             If ID > 0 Then loadMail(ID) Else Body.Text = Stg.MailTransfer.MailDataLists.getDefaultMailTtext()
             setCaption()
         Catch ex As Exception
@@ -189,15 +189,6 @@ Public Class frmMail
         ' Ohne Vorgabe das Standard-Konto für den Versand
         Dim defID As Long = Stg.MailTransfer.MailDataLists.DefaultMailOutKontoID
         If defID > 0 Then comboKonto.Value = defID
-    End Sub
-
-    ''' <summary>The mail text templates (dlgEMailVorlagen) to choose from.</summary>
-    Private Sub loadVorlagen()
-        With comboVorlage
-            .DataSource = Stg.MailTransfer.MailDataLists.stmViewMailTextListe(True)
-            .ValueMember = "id"
-            .DisplayMember = "SVal"
-        End With
     End Sub
 
     Private Sub loadMail(ByVal ID As Long)
