@@ -66,7 +66,8 @@ Public Class dlgDataDIR
             My.Settings.ClientDataDirectory = dir.FullName
             My.Settings.Save()
             If doChange Then
-                ' The running settings are written before they are copied, and then read from the new folder.
+                ' The running settings (with the user's) are written before they are copied, and then read from the new folder.
+                CFG.User.SaveToExit()
                 CFG.Client.speichern()
                 CopyApplicationDataFile("CFG7.xml")
                 CopyApplicationDataFile(DefaultDatabaseName)
