@@ -38,7 +38,9 @@ Public Class frmMail
         Try
             MailID = ID
             loadKonten()
-            If ID > 0 Then loadMail(ID)
+            ' The mail text templates (dlgEMailVorlagen) to choose from; a new mail starts with their default text.
+            comboVorlage.DataSource = Stg.MailTransfer.MailDataLists.stmViewMailTextListe(True)
+            If ID > 0 Then loadMail(ID) Else Body.Text = Stg.MailTransfer.MailDataLists.getDefaultMailTtext()
             setCaption()
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "E-Mail")
@@ -469,6 +471,16 @@ Public Class frmMail
             End If
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "E-Mail")
+        End Try
+    End Sub
+
+    ''' <summary>A chosen text template is inserted into the text at the cursor.</summary>
+    Private Sub comboVorlage_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles comboVorlage.ValueChanged
+        Try
+            If isLoading OrElse Not IsNumeric(comboVorlage.Value) Then Exit Sub
+            Body.SelectedText = Stg.MailTransfer.MailDataLists.getStmMailTtext(CLng(comboVorlage.Value))
+        Catch ex As Exception
+            Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Textvorlage")
         End Try
     End Sub
 
