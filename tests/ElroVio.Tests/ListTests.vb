@@ -405,4 +405,31 @@ Public Class ListTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J46/J69/J70/issue 19: a list printed from frmStatistik (invoice register, key print) carries the list's title and period.</summary>
+    <Fact>
+    Public Sub PrintedListCarriesTitleAndPeriod()
+        RunUI(Sub()
+                  SeedInvoices()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFromRibbon(Of frmStatistik)("RAB")
+                      Dim titel = CType(Member(f, "LabelHead"), Control).Text
+                      Dim zeitraum = CType(Member(Member(f, "SdsDateRangeEditor1"), "DateRangeCaption"), Control).Text
+                      Assert.NotEqual("", titel)
+                      Assert.NotEqual("", zeitraum)
+                      ClickTool(f, "print")
+                      Pump()
+                      Assert.Empty(Messages)
+                      Dim T = PrintTests.OpenDruck().Last.TextControl1
+                      Assert.StartsWith(titel & vbLf & zeitraum & vbLf & "Liste vom ", T.Text.Replace(vbCr, ""))
+                      Assert.Contains(SeedOpen.ToString, T.Text)
+                  Finally
+                      CloseAll(Of Druck)()
+                      CloseAll(Of frmStatistik)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class

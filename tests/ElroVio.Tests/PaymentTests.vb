@@ -595,4 +595,74 @@ Public Class PaymentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J67/issue 19: the cash journal (Kasse key Journal) lists the month's entries in the template's table 99, with period and totals.</summary>
+    <Fact>
+    Public Sub CashJournalPrinted()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of Kasse)("Kasse")
+                      Ctl(f, "Datum").Value = Today
+                      Ctl(f, "Einnahme").Value = 119.0
+                      Ctl(f, "Buchungstext").Text = "Barverkauf"
+                      Ctl(f, "cmdAdd").PerformClick()
+                      Ctl(f, "Datum").Value = Today
+                      Ctl(f, "Ausgabe").Value = 12.5
+                      Ctl(f, "Buchungstext").Text = "Porto"
+                      Ctl(f, "cmdAdd").PerformClick()
+                      Pump()
+                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "Journal")
+                      Pump()
+                      Assert.Empty(Messages)
+                      Dim T = PrintTests.OpenDruck().Last.TextControl1
+                      Dim tbl = T.Tables.GetItem(99)
+                      Assert.Equal(4, tbl.Rows.Count)
+                      Assert.Equal("Barverkauf", tbl.Cells.GetItem(2, 6).Text)
+                      Assert.Equal("Porto", tbl.Cells.GetItem(3, 6).Text)
+                      Assert.Equal(Format(119.0, "N"), tbl.Cells.GetItem(4, 3).Text)
+                      Assert.Equal(Format(12.5, "N"), tbl.Cells.GetItem(4, 4).Text)
+                      Assert.Equal(Format(Today, "MMMM yyyy"), TxT.PlatzhalterRead(T, "Zeitraum"))
+                      Assert.Contains("Saldo: " & Format(106.5, "#,##0.00"), T.Text)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J61/issue 19: a payment on an invoice printed from the payments module (ZV key druckB) fills the shipped payment receipt.</summary>
+    <Fact>
+    Public Sub PaymentReceiptPrinted()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  Dim fid = DueInvoice(119.0)
+                  Query("INSERT INTO OPZE (TZID, FID, Betrag, Skonto, Datum, MWST, Vermerk) VALUES (4, @p0, 119, 0, @p1, 19, 'Überweisung')", fid, Today)
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of ZV)("ZV")
+                      Dim g = Ctl(f, "UltraGrid1")
+                      Assert.Equal(1, CInt(g.Rows.Count))
+                      g.ActiveRow = g.Rows(0)
+                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "druckB")
+                      Pump()
+                      Assert.Empty(Unexpected)
+                      Dim T = PrintTests.OpenDruck().Last.TextControl1
+                      Assert.Equal("Zahlungseingang", TxT.PlatzhalterRead(T, "Zahlungsart"))
+                      Assert.Contains("Glas Müller", TxT.PlatzhalterRead(T, "Anschrift"))
+                      Assert.Contains(Format(119.0, "#,##0.00"), TxT.PlatzhalterRead(T, "Betrag"))
+                      Assert.Equal("Überweisung", TxT.PlatzhalterRead(T, "Vermerk"))
+                      Assert.Equal(Format(19.0, "N") & " %", TxT.PlatzhalterRead(T, "MWSTS"))
+                      Assert.Contains("Rechnung Nr. " & TxT.PlatzhalterRead(T, "RNR") & " vom " & CStr(Today.AddDays(-44)), T.Text)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class

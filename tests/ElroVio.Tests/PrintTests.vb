@@ -273,4 +273,95 @@ Public Class PrintTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J47/issue 19: a cheque and a bank transfer from the main ribbon (key dlgLetterTXT, selector cheque / trans)
+    ''' open their shipped template (Zahlungsträger) with the sv* fields filled from the dialog.</summary>
+    <Fact>
+    Public Sub ChequeAndBankTransferFilledFromTheirTemplates()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      OnDialog(Of dlgLetter)(Sub(d)
+                                                 CType(CType(Member(d, "UltraToolbarsManager1"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).Tools("cheque"), Infragistics.Win.UltraWinToolbars.StateButtonTool).Checked = True
+                                                 ActivateById(Member(Member(d, "SdsTextTemplateSelector1"), "UltraGrid1"), 16)
+                                                 CType(Member(d, "txAddress"), Control).Text = "Glaserei Nord"
+                                                 CType(Member(d, "UltraNumericCheque"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = 1234.5
+                                                 CType(Member(d, "txBetreffCheque"), Control).Text = "Rechnung 4711"
+                                                 CType(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                             End Sub)
+                      DocumentTests.ClickTool(Stg.frmL, "dlgLetterTXT")
+                      Pump()
+                      Dim T = OpenDruck().Last.TextControl1
+                      Assert.Equal(Format(1234.5, "##,##0.00"), TxT.PlatzhalterRead(T, "svamount"))
+                      Assert.Equal("Glaserei Nord", TxT.PlatzhalterRead(T, "svrecepient"))
+                      Assert.Equal("Rechnung 4711", TxT.PlatzhalterRead(T, "svuse"))
+                      Assert.NotEqual("", TxT.PlatzhalterRead(T, "svamounttext"))
+                      Assert.NotEqual("svamounttext", TxT.PlatzhalterRead(T, "svamounttext"))
+
+                      OnDialog(Of dlgLetter)(Sub(d)
+                                                 CType(CType(Member(d, "UltraToolbarsManager1"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).Tools("trans"), Infragistics.Win.UltraWinToolbars.StateButtonTool).Checked = True
+                                                 ActivateById(Member(Member(d, "SdsTextTemplateSelector1"), "UltraGrid1"), 17)
+                                                 CType(Member(d, "UltraNumericTrans"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = 99.9
+                                                 CType(Member(d, "Use1"), Control).Text = "Kunden-Nr. 19001"
+                                                 CType(Member(d, "Use2"), Control).Text = "Rechnung 4712"
+                                                 CType(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                             End Sub)
+                      DocumentTests.ClickTool(Stg.frmL, "dlgLetterTXT")
+                      Pump()
+                      T = OpenDruck().Last.TextControl1
+                      Assert.Equal(Format(99.9, "##,##0.00"), TxT.PlatzhalterRead(T, "svamount"))
+                      Assert.Equal("Kunden-Nr. 19001", TxT.PlatzhalterRead(T, "svuse"))
+                      Assert.Equal("Rechnung 4712", TxT.PlatzhalterRead(T, "svuse2"))
+                      Assert.DoesNotContain("svuse", T.Text)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' J35/J56/issue 19: an invoice printed from its list with the copies popup (2 copies, original first) reaches the printer
+    ''' as an original and a copy carrying the copy caption of the print settings ("Kopie") in the template's isCopy field.
+    ''' </summary>
+    <Fact>
+    Public Sub CopyPrintedWithTheCopyMark()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim kunde = "Druckmarke " & (DateTime.Now.Ticks Mod 100000000).ToString
+                      Dim fid = NewDocument("R", kunde)
+                      Dim grid = Member(Stg.frmL, "SdsInvoiceGridR")
+                      ActivateRow(grid, fid)
+                      Dim since = DateTime.Now.AddSeconds(-2)
+                      Dim copies = Member(grid, "SdsPrintCopiesDialog1")
+                      CType(Member(copies, "UltraNumericEditor1"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = 2
+                      CType(Member(copies, "UltraCheckEditor1"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
+                      CType(Member(copies, "UltraButton1"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      Pump()
+                      Assert.Empty(Messages)
+                      ' The printer (CUPS PDF) writes each job to ~/PDF; other print jobs may land there at the same time.
+                      Dim pages As New List(Of String)
+                      Dim until = DateTime.Now.AddSeconds(60)
+                      While pages.Count < 2 AndAlso DateTime.Now < until
+                          Pump(500)
+                          pages.Clear()
+                          For Each f In New DirectoryInfo(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")).GetFiles("*.pdf")
+                              If f.LastWriteTime < since Then Continue For
+                              Dim p As New Diagnostics.Process With {.StartInfo = New Diagnostics.ProcessStartInfo("pdftotext", """" & f.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}}
+                              p.Start()
+                              Dim txt = p.StandardOutput.ReadToEnd
+                              p.WaitForExit()
+                              If txt.Contains(kunde) Then pages.Add(txt)
+                          Next
+                      End While
+                      Assert.Equal(2, pages.Count)
+                      Assert.Equal(1, pages.Where(Function(x) x.Contains("Kopie")).Count)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
