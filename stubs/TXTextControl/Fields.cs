@@ -32,10 +32,12 @@ namespace TXTextControl
             set
             {
                 if (Doc == null) { PendingText = value ?? ""; return; }
-                int n;
+                int n, ss = Doc.Box.SelectionStart, sl = Doc.Box.SelectionLength, end = End0;
                 Doc.NoChanged++;   // text set from code raises no TextControl.Changed
                 try { n = Doc.Replace(Start0, Len, value ?? "", this); }
                 finally { Doc.NoChanged--; }
+                if (ss >= end) ss += n - Len;   // and leaves the caret where it was
+                Doc.Suppress++; Doc.Box.Select(ss, sl); Doc.Suppress--;
                 Len = n;
                 PendingText = value ?? "";
             }

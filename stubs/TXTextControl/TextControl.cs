@@ -351,9 +351,12 @@ namespace TXTextControl
         protected override void OnTextChanged(EventArgs e)
         {
             base.OnTextChanged(e);
+            if (Doc.Suppress > 0) { Doc.ChangedPending = true; return; }   // raised once the model follows (TxDocument.EndEdit)
             var h = Changed;
-            if (h != null && Doc.NoChanged == 0) h(this, e);
+            if (h != null) h(this, e);
         }
+
+        internal void RaiseChanged() { var h = Changed; if (h != null) h(this, EventArgs.Empty); }
 
         protected override void OnSelectionChanged(EventArgs e)
         {

@@ -29,6 +29,7 @@ namespace TXTextControl
         internal readonly SectionFormat Format = new SectionFormat();
         internal int Suppress;
         internal int NoChanged;
+        internal bool ChangedPending;
         internal int LastLen;
         internal int NextFieldId = 1;
 
@@ -99,6 +100,7 @@ namespace TXTextControl
             int inserted = Length - (total - len);
             Shift(start0, len, inserted, self);
             LastLen = Length;
+            EndEdit();
             return inserted;
         }
 
@@ -125,6 +127,7 @@ namespace TXTextControl
             int inserted = Length - (total - len);
             Shift(start0, len, inserted, null);
             LastLen = Length;
+            EndEdit();
             return inserted;
         }
 
@@ -217,6 +220,7 @@ namespace TXTextControl
             }
             finally { Suppress--; }
             ResetModel();
+            EndEdit();
         }
 
         internal void SetRtf(string rtf)
@@ -232,6 +236,7 @@ namespace TXTextControl
             }
             finally { Suppress--; }
             ResetModel();
+            EndEdit();
         }
 
         /// <summary>Removes trailing line breaks that an RTF round trip added beyond the saved length.</summary>
@@ -252,6 +257,16 @@ namespace TXTextControl
             }
             finally { Suppress--; }
             LastLen = Length;
+            EndEdit();
+        }
+
+        /// <summary>Raises TextControl.Changed for an edit made under Suppress once anchors follow the text again; text set
+        /// from code into a field (NoChanged) raises none.</summary>
+        internal void EndEdit()
+        {
+            if (Suppress > 0 || !ChangedPending) return;
+            ChangedPending = false;
+            if (Owner != null && NoChanged == 0) Owner.RaiseChanged();
         }
 
         internal TextField FieldAt(int pos0)

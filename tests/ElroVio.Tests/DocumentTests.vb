@@ -558,4 +558,41 @@ Public Class DocumentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Selects the document window's preview tab (Vorschau, key D), as a click on it does; returns the preview.</summary>
+    Friend Shared Function ShowPreview(ByVal f As FChild) As TXTextControl.TextControl
+        Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(f, "UltraTabControl1")
+        tabs.SelectedTab = tabs.Tabs("D")
+        Pump(100)
+        Return Member(f, "TextControl1")
+    End Function
+
+    ''' <summary>J29, J31/issue 14.1: the preview tab of a new invoice shows its printout, and so does the preview of
+    ''' the invoice opened again from the list (key Edit); the program lives on.</summary>
+    <Fact>
+    Public Sub NewAndOpenedInvoiceShowTheirPreview()
+        Dim klid = NewCustomer("Glaserei Vorschau")
+        RunUI(Sub()
+                  GermanCulture()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim saved = SavedDocument("SdsInvoiceGridR", klid, 80)
+                      Dim T = ShowPreview(saved)
+                      Assert.Contains("Position 1", T.Text)
+                      Assert.True(T.Text.IndexOf("Position 1") < T.Text.IndexOf("Zahlungsziel"), "positions above the payment terms")
+                      Dim fid = saved.BelegID
+                      saved.Close()
+                      Pump(200)
+                      SelectRow("SdsInvoiceGridR", fid)
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridR"), "Edit")
+                      Dim f = Application.OpenForms.OfType(Of FChild).Last()
+                      Assert.Equal(fid, f.BelegID)
+                      Assert.Contains("Position 1", ShowPreview(f).Text)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class

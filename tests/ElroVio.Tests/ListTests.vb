@@ -405,4 +405,24 @@ Public Class ListTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J34/issue 14.1: the price info's preview tab (Vorschau) shows the calculated position.</summary>
+    <Fact>
+    Public Sub PriceInfoShowsItsPreview()
+        RunUI(Sub()
+                  DocumentTests.GermanCulture()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      ClickTool(Stg.frmL, "PI")
+                      Dim f = Application.OpenForms.OfType(Of FChild).Last
+                      DocumentTests.AddArticle(f, "Floatglas 4 mm", 100)
+                      Assert.Contains("Floatglas 4 mm", DocumentTests.ShowPreview(f).Text)
+                      Assert.Empty(DocumentTests.UnexpectedMessages())
+                  Finally
+                      CloseAll(Of FChild)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
