@@ -189,7 +189,7 @@ namespace TXTextControl
 
         public bool IsCommonValueSelected(ParagraphFormat.Attribute attribute)
         {
-            return Common(i => Box.SelectionAlignment);
+            return Common(i => Doc.AlignmentOf(i, 0));
         }
 
         public bool IsCommonValueSelected(ListFormat.Attribute attribute)
@@ -239,7 +239,7 @@ namespace TXTextControl
             {
                 var cell = CellAt(_sel.Start);
                 if (cell != null) return cell.Fmt.TextAlignment;
-                switch (_sel.Doc.Box.SelectionAlignment)
+                switch (_sel.Doc.AlignmentOf(_sel.Start, _sel.Length))
                 {
                     case System.Windows.Forms.HorizontalAlignment.Right: return HorizontalAlignment.Right;
                     case System.Windows.Forms.HorizontalAlignment.Center: return HorizontalAlignment.Center;

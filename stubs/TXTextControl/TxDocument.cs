@@ -308,6 +308,16 @@ namespace TXTextControl
             Fields.Sort((a, b) => a.Start0.CompareTo(b.Start0));
         }
 
+        /// <summary>The alignment of the paragraphs of [start0, start0+len), read from the first one's start: Mono's RichTextBox
+        /// fails to read it with the selection on a wrapped line of the document's first paragraph.</summary>
+        internal System.Windows.Forms.HorizontalAlignment AlignmentOf(int start0, int len)
+        {
+            int ss = Box.SelectionStart, sl = Box.SelectionLength, ps = ParagraphStart(start0);
+            Suppress++;
+            try { Box.Select(ps, start0 + len - ps); return Box.SelectionAlignment; }
+            finally { Box.Select(ss, sl); Suppress--; }
+        }
+
         /// <summary>The start of the paragraph that holds pos0.</summary>
         internal int ParagraphStart(int pos0)
         {

@@ -330,4 +330,29 @@ Public Class TextTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J51/issue 14.3: a paragraph typed key by key into a new text document wraps without a message.</summary>
+    <Fact>
+    Public Sub TypedParagraphWraps()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      DocumentTests.ClickTool(Stg.frmL, "TXT")
+                      Pump()
+                      Dim T = TextWindows().Last.TextControl1
+                      T.Focus()
+                      Dim wndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                      For Each c In "Wir bieten Ihnen die Verglasung des Wintergartens mit Isolierglas 4/16/4 und Sonnenschutz einschliesslich Montage an."
+                          wndProc.Invoke(T, New Object() {Message.Create(T.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+                      Next
+                      Pump()
+                      Assert.EndsWith("einschliesslich Montage an.", T.Text)
+                      Assert.True(T.GetLineFromCharIndex(T.TextLength) > 0, "wrapped")
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
