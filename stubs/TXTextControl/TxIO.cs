@@ -231,8 +231,38 @@ namespace TXTextControl
             finally { doc.Suppress--; }
             if (string.IsNullOrEmpty(rtf)) rtf = "{\\rtf1\\ansi }";
             rtf = FixMonoUnicode(rtf, sel ? doc.Sub(s, l) : doc.Text);
+            rtf = WriteAlignment(doc, rtf, s, l);
             XElement model = BuildModel(doc, s, l);
             return EmbedModel(rtf, model);
+        }
+
+        static readonly Regex ParRx = new Regex(@"(?<!\\)\\par(?![a-z])", RegexOptions.Compiled);
+
+        /// <summary>Mono writes no paragraph alignment: each paragraph of [s, s+l) that changes it gets its \ql, \qc or \qr
+        /// behind the \pard or \par that opens it.</summary>
+        static string WriteAlignment(TxDocument doc, string rtf, int s, int l)
+        {
+            int i = rtf.IndexOf("\\pard", StringComparison.Ordinal);
+            if (i < 0) return rtf;
+            var opens = new List<int> { i + 5 };
+            foreach (Match m in ParRx.Matches(rtf, i + 5)) opens.Add(m.Index + m.Length);
+            string text = doc.Sub(s, l);
+            var sb = new StringBuilder(rtf);
+            var last = System.Windows.Forms.HorizontalAlignment.Left;
+            for (int k = 0, p = 0, shift = 0; k < opens.Count && p >= 0; k++)
+            {
+                var a = doc.AlignmentOf(s + p, 0);
+                if (a != last)
+                {
+                    string w = a == System.Windows.Forms.HorizontalAlignment.Center ? "\\qc" : a == System.Windows.Forms.HorizontalAlignment.Right ? "\\qr" : "\\ql";
+                    sb.Insert(opens[k] + shift, w);
+                    shift += w.Length;
+                    last = a;
+                }
+                int n = text.IndexOf('\n', p);
+                p = n < 0 ? -1 : n + 1;
+            }
+            return sb.ToString();
         }
 
         /// <summary>Mono writes characters above 255 as \'XXXX; RTF wants \uN?.</summary>

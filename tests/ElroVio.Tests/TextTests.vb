@@ -29,6 +29,21 @@ Public Class TextTests
         Return m.MdiChildren.OfType(Of Druck)().ToList()
     End Function
 
+    ''' <summary>Saves the text window to this file (key SaveTo) and opens the file again (key Open); returns the new window.</summary>
+    Friend Shared Function SavedAndOpenedAgain(ByVal d As Druck, ByVal file As String) As Druck
+        IO.File.Delete(file)
+        OnFileDialog(file)
+        DocumentTests.ClickTool(d, "SaveTo")
+        Pump()
+        Assert.True(IO.File.Exists(file), "saved")
+        Dim n = TextWindows().Count
+        OnFileDialog(file)
+        DocumentTests.ClickTool(d, "Open")
+        Pump()
+        Assert.Equal(n + 1, TextWindows().Count)
+        Return TextWindows().Last(Function(w) w IsNot d)
+    End Function
+
     ''' <summary>J51: a new document from the ribbon (key TXT) is typed, saved to a file (Speichern unter) and opened again (Öffnen).</summary>
     <Fact>
     Public Sub NewDocumentTypedSavedAndOpenedAgain()
@@ -43,18 +58,8 @@ Public Class TextTests
                       Dim T = d.TextControl1
                       T.Selection.Text = "Angebot Glasdach Nordseite" & vbLf & "Mit freundlichen Grüßen"
                       Dim file = Path.Combine(Path.GetTempPath, "wp-doc.rtf")
-                      IO.File.Delete(file)
-                      OnFileDialog(file)
-                      DocumentTests.ClickTool(d, "SaveTo")
-                      Pump()
-                      Assert.True(IO.File.Exists(file), "saved")
+                      Dim opened = SavedAndOpenedAgain(d, file)
                       Assert.StartsWith("{\rtf", IO.File.ReadAllText(file))
-                      Dim n = TextWindows().Count
-                      OnFileDialog(file)
-                      DocumentTests.ClickTool(d, "Open")
-                      Pump()
-                      Assert.Equal(n + 1, TextWindows().Count)
-                      Dim opened = TextWindows().Last(Function(w) w IsNot d)
                       Assert.Contains("Angebot Glasdach Nordseite", opened.TextControl1.Text)
                       Assert.Equal(file, opened.DocProperties.DocumentFileName)
                       Assert.Empty(Messages)
@@ -349,6 +354,31 @@ Public Class TextTests
                       Pump()
                       Assert.EndsWith("einschliesslich Montage an.", T.Text)
                       Assert.True(T.GetLineFromCharIndex(T.TextLength) > 0, "wrapped")
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J51/issue 14.4: a title centred with the ribbon tool (alignC) comes back centred from the saved file.</summary>
+    <Fact>
+    Public Sub CentredTitleSavedAndOpenedAgain()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      DocumentTests.ClickTool(Stg.frmL, "TXT")
+                      Pump()
+                      Dim d = TextWindows().Last
+                      d.TextControl1.Selection.Text = "Angebot Glasdach" & vbLf & "Sehr geehrte Damen und Herren,"
+                      d.TextControl1.Selection.Start = 0
+                      CType(CType(Member(d, "UltraToolbarsManager1"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).Tools("alignC"), Infragistics.Win.UltraWinToolbars.StateButtonTool).Checked = True
+                      Dim T = SavedAndOpenedAgain(d, Path.Combine(Path.GetTempPath, "wp-centred.rtf")).TextControl1
+                      T.Selection.Start = 0
+                      Assert.Equal(TXTextControl.HorizontalAlignment.Center, T.Selection.ParagraphFormat.Alignment)
+                      T.Selection.Start = T.Text.IndexOf("Sehr")
+                      Assert.Equal(TXTextControl.HorizontalAlignment.Left, T.Selection.ParagraphFormat.Alignment)
                       Assert.Empty(Messages)
                   Finally
                       EndProgram()
