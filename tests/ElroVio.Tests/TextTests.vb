@@ -29,6 +29,13 @@ Public Class TextTests
         Return m.MdiChildren.OfType(Of Druck)().ToList()
     End Function
 
+    ''' <summary>Opens a new text document from the ribbon (key TXT); returns its window.</summary>
+    Friend Shared Function NewTextWindow() As Druck
+        DocumentTests.ClickTool(Stg.frmL, "TXT")
+        Pump()
+        Return TextWindows().Last
+    End Function
+
     ''' <summary>Saves the text window to this file (key SaveTo) and opens the file again (key Open); returns the new window.</summary>
     Friend Shared Function SavedAndOpenedAgain(ByVal d As Druck, ByVal file As String) As Druck
         IO.File.Delete(file)
@@ -51,9 +58,7 @@ Public Class TextTests
                   StartBehindLicence()
                   ClearMessages()
                   Try
-                      DocumentTests.ClickTool(Stg.frmL, "TXT")
-                      Pump()
-                      Dim d = TextWindows().Last
+                      Dim d = NewTextWindow()
                       Assert.IsType(Of mdiTextDocument)(d.MdiParent)
                       Dim T = d.TextControl1
                       T.Selection.Text = "Angebot Glasdach Nordseite" & vbLf & "Mit freundlichen Grüßen"
@@ -141,9 +146,7 @@ Public Class TextTests
                   ClearMessages()
                   Try
                       Dim name = "Lieferzeit " & Now.Ticks.ToString
-                      DocumentTests.ClickTool(Stg.frmL, "TXT")
-                      Pump()
-                      Dim d = TextWindows().Last
+                      Dim d = NewTextWindow()
                       Dim T = d.TextControl1
                       T.Selection.Text = "Vorab: Die Lieferzeit betraegt drei Wochen ab Aufmass. Danke."
                       T.Selection.Start = T.Text.IndexOf("Die Lieferzeit")
@@ -343,9 +346,7 @@ Public Class TextTests
                   StartBehindLicence()
                   ClearMessages()
                   Try
-                      DocumentTests.ClickTool(Stg.frmL, "TXT")
-                      Pump()
-                      Dim T = TextWindows().Last.TextControl1
+                      Dim T = NewTextWindow().TextControl1
                       T.Focus()
                       Dim wndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
                       For Each c In "Wir bieten Ihnen die Verglasung des Wintergartens mit Isolierglas 4/16/4 und Sonnenschutz einschliesslich Montage an."
@@ -368,9 +369,7 @@ Public Class TextTests
                   StartBehindLicence()
                   ClearMessages()
                   Try
-                      DocumentTests.ClickTool(Stg.frmL, "TXT")
-                      Pump()
-                      Dim d = TextWindows().Last
+                      Dim d = NewTextWindow()
                       d.TextControl1.Selection.Text = "Angebot Glasdach" & vbLf & "Sehr geehrte Damen und Herren,"
                       d.TextControl1.Selection.Start = 0
                       CType(CType(Member(d, "UltraToolbarsManager1"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).Tools("alignC"), Infragistics.Win.UltraWinToolbars.StateButtonTool).Checked = True
