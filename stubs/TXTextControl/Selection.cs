@@ -52,8 +52,14 @@ namespace TXTextControl
             }
             set
             {
-                int s = Box.SelectionStart;
-                int n = Doc.Replace(s, Box.SelectionLength, value ?? "");
+                int s = Box.SelectionStart, l = Box.SelectionLength;
+                var t = Doc.TableAt(s);
+                var cell = t == null ? null : t.CellAt(s);
+                string v = cell == null ? "" : cell.Value ?? "";
+                int o = cell == null ? 0 : s - t.CellStart0(cell);
+                int n = Doc.Replace(s, l, value ?? "");
+                // text put into a cell stays the cell's, line breaks too (the table's text no longer has its shape then)
+                if (cell != null && o + l <= v.Length) cell.Value = v.Substring(0, o) + Doc.Sub(s, n) + v.Substring(o + l);
                 Box.Select(s + n, 0);
             }
         }
@@ -274,15 +280,7 @@ namespace TXTextControl
         TableCell CellAt(int pos0)
         {
             var t = _sel.Doc.TableAt(pos0);
-            if (t == null) return null;
-            t.SyncFromText();
-            foreach (var row in t.RowList)
-                foreach (var c in row.CellList)
-                {
-                    int cs = t.CellStart0(c);
-                    if (pos0 >= cs && pos0 <= cs + (c.Value ?? "").Length) return c;
-                }
-            return null;
+            return t == null ? null : t.CellAt(pos0);
         }
 
         /// <summary>Indents in twips.</summary>

@@ -234,6 +234,19 @@ namespace TXTextControl
             return p;
         }
 
+        /// <summary>The cell that holds the document position pos0 (its end included), or null.</summary>
+        internal TableCell CellAt(int pos0)
+        {
+            SyncFromText();
+            foreach (var row in RowList)
+                foreach (var c in row.CellList)
+                {
+                    int cs = CellStart0(c);
+                    if (pos0 >= cs && pos0 <= cs + (c.Value ?? "").Length) return c;
+                }
+            return null;
+        }
+
         /// <summary>Takes over what was typed into the table when the text still has the table's shape.</summary>
         internal void SyncFromText()
         {

@@ -147,7 +147,7 @@ namespace TXTextControl
                 if (a == self) continue;
                 if (removed == 0)
                 {
-                    if (a.Start0 >= pos) a.Start0 += delta;
+                    if (a.Start0 > pos || (a.Start0 == pos && !(a is Table))) a.Start0 += delta;   // text at a table's start goes into its first cell
                     else if (a.End0 > pos) a.Len += delta;
                     continue;
                 }

@@ -307,27 +307,37 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Opens the address list, makes the favourite list of this name (addFavGroup, dlgInput), adds these contacts to it
+    ''' by a double click with FavEnabled and prints it (cmdFavPrint); returns the window with the phone list.
+    ''' </summary>
+    Private Shared Function PrintedFavourites(ByVal list As String, ParamArray klids() As Long) As Druck
+        Dim frm = OpenAddressList()
+        WhenShown(Of dlgInput)(Sub(d)
+                                   DirectCast(Member(d, "Bezeichnung"), Control).Text = list
+                                   DirectCast(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                               End Sub)
+        ClickTool(frm, "addFavGroup")
+        Pump()
+        Dim gid = CLng(Query("SELECT ID FROM StmEinstellungen WHERE K=12 AND Bezeichnung=@p0", list).Rows(0)(0))
+        DirectCast(Member(frm, "FavEnabled"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
+        For Each klid In klids
+            DoubleClickRow(Grid(frm), RowOf(frm, klid))
+            Pump()
+            Assert.Equal(1, CInt(Query("SELECT COUNT(*) FROM libphonefavs WHERE gid=@p0 AND cid=@p1", gid, klid).Rows(0)(0)))
+        Next
+        DirectCast(Member(frm, "cmdFavPrint"), Infragistics.Win.Misc.UltraButton).PerformClick()
+        Pump()
+        Return Application.OpenForms.OfType(Of Druck)().Last
+    End Function
+
     ''' <summary>J21: addFavGroup makes a favourite list (dlgInput); with FavEnabled a double click adds the contact; cmdFavPrint shows the phone list with it.</summary>
     <Fact>
     Public Sub PhoneFavouriteListAddContactAndPrint()
         Dim klid = NewCompany("Favorit Glas KG")
         Query("INSERT INTO Verbindungen (KID, Typ, Nummer) VALUES (@p0, 0, '0221 998877')", klid)
         InProgram(Sub()
-                      Dim frm = OpenAddressList()
-                      WhenShown(Of dlgInput)(Sub(d)
-                                                 DirectCast(Member(d, "Bezeichnung"), Control).Text = "Glaser Köln"
-                                                 DirectCast(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
-                                             End Sub)
-                      ClickTool(frm, "addFavGroup")
-                      Pump()
-                      Dim gid = CLng(Query("SELECT ID FROM StmEinstellungen WHERE K=12 AND Bezeichnung='Glaser Köln'").Rows(0)(0))
-                      DirectCast(Member(frm, "FavEnabled"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
-                      DoubleClickRow(Grid(frm), RowOf(frm, klid))
-                      Pump()
-                      Assert.Equal(1, CInt(Query("SELECT COUNT(*) FROM libphonefavs WHERE gid=@p0 AND cid=@p1", gid, klid).Rows(0)(0)))
-                      DirectCast(Member(frm, "cmdFavPrint"), Infragistics.Win.Misc.UltraButton).PerformClick()
-                      Pump()
-                      Dim d2 = Application.OpenForms.OfType(Of Druck)().Last
+                      Dim d2 = PrintedFavourites("Glaser Köln", klid)
                       Assert.Contains("Favorit Glas KG", d2.TextControl1.Text)
                       Assert.Contains("998877", d2.TextControl1.Text)
                       Assert.Empty(Messages)
@@ -457,6 +467,21 @@ Public Class AddressTests
                       Pump()
                       Assert.Equal("Aktiver Kunde|Gesperrt|Interessent|Status zurücksetzen", captions)
                       Assert.Equal(2, CInt(Query("SELECT kStatus FROM KL WHERE KLID=@p0", klid).Rows(0)(0)))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J21/issue 14.5: in the phone list of two favourites each row holds its contact's name over its place.</summary>
+    <Fact>
+    Public Sub PhoneListShowsEveryFavouriteInItsRow()
+        Dim first = NewCompany("Erste Glas KG")
+        Dim second = NewCompany("Zweite Glas GmbH")
+        Query("UPDATE KL SET Strasse='Domplatz 3', PLZ='50667', Ort='Köln' WHERE KLID=@p0", second)
+        InProgram(Sub()
+                      Dim tb = PrintedFavourites("Glaser Bonn", first, second).TextControl1.Tables.GetItem(199)
+                      Assert.Equal(2, tb.Rows.Count)
+                      Assert.Equal("Erste Glas KG (Glasstadt)" & vbCrLf & "Hauptstr. 1, 12345 Glasstadt", tb.Cells.GetItem(1, 1).Text)
+                      Assert.Equal("Zweite Glas GmbH (Köln)" & vbCrLf & "Domplatz 3, 50667 Köln", tb.Cells.GetItem(2, 1).Text)
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
