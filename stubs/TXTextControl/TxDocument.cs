@@ -28,6 +28,8 @@ namespace TXTextControl
         internal readonly List<PageNumberField> PageNumberList = new List<PageNumberField>();
         internal readonly SectionFormat Format = new SectionFormat();
         internal int Suppress;
+        internal int NoChanged;
+        internal bool ChangedPending;
         internal int LastLen;
         internal int NextFieldId = 1;
 
@@ -100,6 +102,7 @@ namespace TXTextControl
             int inserted = Length - (total - len);
             Shift(start0, len, inserted, self);
             LastLen = Length;
+            EndEdit();
             return inserted;
         }
 
@@ -126,6 +129,7 @@ namespace TXTextControl
             int inserted = Length - (total - len);
             Shift(start0, len, inserted, null);
             LastLen = Length;
+            EndEdit();
             return inserted;
         }
 
@@ -145,7 +149,7 @@ namespace TXTextControl
                 if (a == self) continue;
                 if (removed == 0)
                 {
-                    if (a.Start0 >= pos) a.Start0 += delta;
+                    if (a.Start0 > pos || (a.Start0 == pos && !(a is Table))) a.Start0 += delta;   // text at a table's start goes into its first cell
                     else if (a.End0 > pos) a.Len += delta;
                     continue;
                 }
@@ -218,6 +222,7 @@ namespace TXTextControl
             }
             finally { Suppress--; }
             ResetModel();
+            EndEdit();
         }
 
         internal void SetRtf(string rtf)
@@ -233,6 +238,7 @@ namespace TXTextControl
             }
             finally { Suppress--; }
             ResetModel();
+            EndEdit();
         }
 
         /// <summary>Removes trailing line breaks that an RTF round trip added beyond the saved length.</summary>
@@ -253,6 +259,16 @@ namespace TXTextControl
             }
             finally { Suppress--; }
             LastLen = Length;
+            EndEdit();
+        }
+
+        /// <summary>Raises TextControl.Changed for an edit made under Suppress once anchors follow the text again; text set
+        /// from code into a field (NoChanged) raises none.</summary>
+        internal void EndEdit()
+        {
+            if (Suppress > 0 || !ChangedPending) return;
+            ChangedPending = false;
+            if (Owner != null && NoChanged == 0) Owner.RaiseChanged();
         }
 
         internal TextField FieldAt(int pos0)
@@ -292,6 +308,16 @@ namespace TXTextControl
             else if (f.ID >= NextFieldId) NextFieldId = f.ID + 1;
             Fields.Add(f);
             Fields.Sort((a, b) => a.Start0.CompareTo(b.Start0));
+        }
+
+        /// <summary>The alignment of the paragraphs of [start0, start0+len), read from the first one's start: Mono's RichTextBox
+        /// fails to read it with the selection on a wrapped line of the document's first paragraph.</summary>
+        internal System.Windows.Forms.HorizontalAlignment AlignmentOf(int start0, int len)
+        {
+            int ss = Box.SelectionStart, sl = Box.SelectionLength, ps = ParagraphStart(start0);
+            Suppress++;
+            try { Box.Select(ps, start0 + len - ps); return Box.SelectionAlignment; }
+            finally { Box.Select(ss, sl); Suppress--; }
         }
 
         /// <summary>The start of the paragraph that holds pos0.</summary>

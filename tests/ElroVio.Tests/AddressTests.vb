@@ -317,22 +317,32 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Opens the address list, makes the favourite list of this name (addFavGroup, dlgInput), adds these contacts to it
+    ''' by a double click with FavEnabled and prints it (cmdFavPrint); returns the window with the phone list.
+    ''' </summary>
+    Private Shared Function PrintedFavourites(ByVal list As String, ParamArray klids() As Long) As Druck
+        Dim frm = OpenAddressList()
+        NewFavouriteList(frm, list)
+        Dim gid = CLng(Query("SELECT ID FROM StmEinstellungen WHERE K=12 AND Bezeichnung=@p0", list).Rows(0)(0))
+        DirectCast(Member(frm, "FavEnabled"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
+        For Each klid In klids
+            DoubleClickRow(Grid(frm), RowOf(frm, klid))
+            Pump()
+            Assert.Equal(1, CInt(Query("SELECT COUNT(*) FROM libphonefavs WHERE gid=@p0 AND cid=@p1", gid, klid).Rows(0)(0)))
+        Next
+        DirectCast(Member(frm, "cmdFavPrint"), Infragistics.Win.Misc.UltraButton).PerformClick()
+        Pump()
+        Return Application.OpenForms.OfType(Of Druck)().Last
+    End Function
+
     ''' <summary>J21: addFavGroup makes a favourite list (dlgInput); with FavEnabled a double click adds the contact; cmdFavPrint shows the phone list with it.</summary>
     <Fact>
     Public Sub PhoneFavouriteListAddContactAndPrint()
         Dim klid = NewCompany("Favorit Glas KG")
         Query("INSERT INTO Verbindungen (KID, Typ, Nummer) VALUES (@p0, 0, '0221 998877')", klid)
         InProgram(Sub()
-                      Dim frm = OpenAddressList()
-                      NewFavouriteList(frm, "Glaser Köln")
-                      Dim gid = CLng(Query("SELECT ID FROM StmEinstellungen WHERE K=12 AND Bezeichnung='Glaser Köln'").Rows(0)(0))
-                      DirectCast(Member(frm, "FavEnabled"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
-                      DoubleClickRow(Grid(frm), RowOf(frm, klid))
-                      Pump()
-                      Assert.Equal(1, CInt(Query("SELECT COUNT(*) FROM libphonefavs WHERE gid=@p0 AND cid=@p1", gid, klid).Rows(0)(0)))
-                      DirectCast(Member(frm, "cmdFavPrint"), Infragistics.Win.Misc.UltraButton).PerformClick()
-                      Pump()
-                      Dim d2 = Application.OpenForms.OfType(Of Druck)().Last
+                      Dim d2 = PrintedFavourites("Glaser Köln", klid)
                       Assert.Contains("Favorit Glas KG", d2.TextControl1.Text)
                       Assert.Contains("998877", d2.TextControl1.Text)
                       Assert.Empty(Messages)
@@ -477,6 +487,21 @@ Public Class AddressTests
                       Assert.Empty(Messages)
                       Assert.Equal(0, DirectCast(Member(frm, "UltraTabControl1"), Infragistics.Win.UltraWinTabControl.UltraTabControl).SelectedTab.Index)
                       Assert.Equal(1, CInt(DirectCast(Member(frm, "optAktive"), Infragistics.Win.UltraWinEditors.UltraOptionSet).Value))
+                  End Sub)
+    End Sub
+
+    ''' <summary>J21/issue 14.5: in the phone list of two favourites each row holds its contact's name over its place.</summary>
+    <Fact>
+    Public Sub PhoneListShowsEveryFavouriteInItsRow()
+        Dim first = NewCompany("Erste Glas KG")
+        Dim second = NewCompany("Zweite Glas GmbH")
+        Query("UPDATE KL SET Strasse='Domplatz 3', PLZ='50667', Ort='Köln' WHERE KLID=@p0", second)
+        InProgram(Sub()
+                      Dim tb = PrintedFavourites("Glaser Bonn", first, second).TextControl1.Tables.GetItem(199)
+                      Assert.Equal(2, tb.Rows.Count)
+                      Assert.Equal("Erste Glas KG (Glasstadt)" & vbCrLf & "Hauptstr. 1, 12345 Glasstadt", tb.Cells.GetItem(1, 1).Text)
+                      Assert.Equal("Zweite Glas GmbH (Köln)" & vbCrLf & "Domplatz 3, 50667 Köln", tb.Cells.GetItem(2, 1).Text)
+                      Assert.Empty(Messages)
                   End Sub)
     End Sub
 End Class
