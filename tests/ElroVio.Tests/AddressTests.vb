@@ -481,7 +481,7 @@ Public Class AddressTests
     Public Sub AddContactsToFavouriteListShowsTheContacts()
         InProgram(Sub()
                       Dim frm = OpenAddressList()
-                      NewFavouriteList(frm, "Glaser Bonn")
+                      NewFavouriteList(frm, "Glaser Aachen")
                       ClickTool(frm, "addFavContact")
                       Pump()
                       Assert.Empty(Messages)
