@@ -31,7 +31,7 @@ namespace Infragistics.Win.UltraWinGrid
             catch (Exception ex) { result = new UltraCalcErrorValue(ex.Message); }
             if (column.FormulaValueConverter is IFormulaValueConverter conv)
             {
-                try { return conv.ConvertFromUltraCalcValue(new UltraCalcValue(result is UltraCalcErrorValue ? (object)new Exception(result.ToString()) : result), row); }
+                try { return conv.ConvertFromUltraCalcValue(new UltraCalcValue(result is UltraCalcErrorValue ? (object)new Exception(result.ToString()) : result), row.Cells[column]); }
                 catch { return DBNull.Value; }
             }
             if (result is UltraCalcErrorValue) return "#Fehler";

@@ -460,4 +460,23 @@ Public Class AddressTests
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
+
+    ''' <summary>J19: a company's linked contact person shows in GridAP's AP column with its note (GridConverterAP), not "-Fehler-".</summary>
+    <Fact>
+    Public Sub ContactPersonShowsItsNote()
+        Dim klid = NewCompany("Anzeige Glas AG")
+        Dim kid = NewPerson("Hans", "Zeiger")
+        Query("INSERT INTO vzkontakt (KID, RID, TypR, Anmerkung) VALUES (@p0, @p1, 1, 'Verkauf')", kid, klid)
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Pump()
+                      Dim ap As UltraGrid = Member(frm, "GridAP")
+                      Assert.Equal(1, ap.Rows.Count)
+                      Dim shown = ap.Rows(0).Cells("AP").Text
+                      Assert.DoesNotContain("-Fehler-", shown)
+                      Assert.Contains("(Verkauf)", shown)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
 End Class
