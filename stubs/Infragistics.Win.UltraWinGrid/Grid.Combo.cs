@@ -491,6 +491,7 @@ namespace Infragistics.Win.UltraWinGrid
                     Visible = oldVisible;
                     oldParent?.Controls.Add(this);
                     _dialog = null;
+                    Row = null;
                 }
             }
         }

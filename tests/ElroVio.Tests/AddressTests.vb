@@ -479,4 +479,32 @@ Public Class AddressTests
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
+
+    ''' <summary>J19: newAP creates a contact person in the edit template; cmdEditAP on the same row opens it again with its name.</summary>
+    <Fact>
+    Public Sub EditContactPersonAfterCreating()
+        Dim klid = NewCompany("Vorlage Glas GmbH")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Pump()
+                      WhenShown(Of Form)(fits:=Function(f) Descendants(f).OfType(Of sdsProxyAnsprechpartner).Any, answer:=Sub(f)
+                                             Dim proxy = Descendants(f).OfType(Of sdsProxyAnsprechpartner).First
+                                             DirectCast(Member(proxy, "Nachname"), Control).Text = "Neumann"
+                                             DirectCast(Member(proxy, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                         End Sub)
+                      ClickTool(frm, "newAP")
+                      Pump()
+                      Dim shownName As String = Nothing
+                      WhenShown(Of Form)(fits:=Function(f) Descendants(f).OfType(Of sdsProxyAnsprechpartner).Any, answer:=Sub(f)
+                                             Dim proxy = Descendants(f).OfType(Of sdsProxyAnsprechpartner).First
+                                             shownName = DirectCast(Member(proxy, "Nachname"), Control).Text
+                                             DirectCast(Member(proxy, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                         End Sub)
+                      DirectCast(Member(frm, "cmdEditAP"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      Pump()
+                      Assert.Equal("Neumann", shownName)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
 End Class
