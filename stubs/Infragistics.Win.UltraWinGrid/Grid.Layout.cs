@@ -93,7 +93,8 @@ namespace Infragistics.Win.UltraWinGrid
             sb.Append("A\t").Append((int)_autoFit).Append('\n');
             foreach (UltraGridBand b in _bands)
             {
-                sb.Append("B\t").Append(Esc(b.Key)).Append('\t').Append(b.Hidden ? 1 : 0).Append('\n');
+                sb.Append("B\t").Append(Esc(b.Key)).Append('\t').Append(b.Hidden ? 1 : 0).Append('\t')
+                  .Append((int)b.Override.AllowRowFiltering).Append('\t').Append((int)b.Override.FilterUIType).Append('\n');
                 foreach (UltraGridColumn c in b.Columns)
                     sb.Append("C\t").Append(Esc(c.Key)).Append('\t').Append(Esc(c.Header.Caption)).Append('\t')
                       .Append(c.Hidden ? 1 : 0).Append('\t').Append(c.Width).Append('\t')
@@ -132,6 +133,7 @@ namespace Infragistics.Win.UltraWinGrid
                         band = _bands.Exists(Unesc(p[1])) ? _bands[Unesc(p[1])] : null;
                         sortCleared = false;
                         if (band != null) band.Hidden = p[2] == "1";
+                        if (band != null && p.Length > 4) { band.Override.AllowRowFiltering = (DefaultableBoolean)int.Parse(p[3]); band.Override.FilterUIType = (FilterUIType)int.Parse(p[4]); }
                         break;
                     case "C":
                         if (band == null || !band.Columns.Exists(Unesc(p[1]))) break;

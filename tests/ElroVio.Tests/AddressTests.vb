@@ -507,4 +507,19 @@ Public Class AddressTests
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
+
+    ''' <summary>J15: the address list keeps its filter row when it is closed and opened again (its layout is saved on closing and loaded on opening).</summary>
+    <Fact>
+    Public Sub FilterRowAfterReopen()
+        InProgram(Sub()
+                      Dim filterBoxes = Function(f As Adressen) Descendants(Grid(f)).OfType(Of TextBox).Count(Function(t) t.Visible AndAlso t.BackColor = Drawing.SystemColors.Info)
+                      Dim frm = OpenAddressList()
+                      Assert.NotEqual(0, filterBoxes(frm))
+                      frm.Close()
+                      Pump()
+                      frm = OpenAddressList()
+                      Assert.NotEqual(0, filterBoxes(frm))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
 End Class
