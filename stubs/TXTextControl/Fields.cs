@@ -32,7 +32,10 @@ namespace TXTextControl
             set
             {
                 if (Doc == null) { PendingText = value ?? ""; return; }
-                int n = Doc.Replace(Start0, Len, value ?? "", this);
+                int n;
+                Doc.NoChanged++;   // text set from code raises no TextControl.Changed
+                try { n = Doc.Replace(Start0, Len, value ?? "", this); }
+                finally { Doc.NoChanged--; }
                 Len = n;
                 PendingText = value ?? "";
             }

@@ -352,7 +352,7 @@ namespace TXTextControl
         {
             base.OnTextChanged(e);
             var h = Changed;
-            if (h != null) h(this, e);
+            if (h != null && Doc.NoChanged == 0) h(this, e);
         }
 
         protected override void OnSelectionChanged(EventArgs e)

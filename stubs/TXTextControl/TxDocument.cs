@@ -28,6 +28,7 @@ namespace TXTextControl
         internal readonly List<PageNumberField> PageNumberList = new List<PageNumberField>();
         internal readonly SectionFormat Format = new SectionFormat();
         internal int Suppress;
+        internal int NoChanged;
         internal int LastLen;
         internal int NextFieldId = 1;
 

@@ -227,6 +227,17 @@ Public Class PrintTests
         Assert.Equal(id, CLng(g.ActiveRow.Cells("ID").Value))
     End Sub
 
+    ''' <summary>Opens the template management (key Druckvorlagen) on this category with the template of this ID active.</summary>
+    Private Shared Function OpenTemplate(ByVal category As String, ByVal id As Long) As frmDruckvorlagen
+        DocumentTests.ClickTool(Stg.frmL, "Druckvorlagen")
+        Dim f = Application.OpenForms.OfType(Of frmDruckvorlagen)().Last
+        Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = Member(f, "UltraExplorerBar1")
+        bar.Groups(0).Items(category).Checked = True
+        Pump()
+        ActivateById(Member(f, "UltraGrid1"), id)
+        Return f
+    End Function
+
     ''' <summary>
     ''' J55/issue 9: in the template management (frmDruckvorlagen, key Druckvorlagen) the sample letter is
     ''' copied, the copy edited and saved; a new letter then uses the saved template.
@@ -237,14 +248,9 @@ Public Class PrintTests
                   StartBehindLicence()
                   ClearMessages()
                   Try
-                      DocumentTests.ClickTool(Stg.frmL, "Druckvorlagen")
-                      Dim f = Application.OpenForms.OfType(Of frmDruckvorlagen)().Last
-                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = Member(f, "UltraExplorerBar1")
-                      bar.Groups(0).Items("Brief").Checked = True
-                      Pump()
+                      Dim f = OpenTemplate("Brief", 1)
                       Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(f, "UltraGrid1")
                       Dim T As TXTextControl.TextControl = Member(f, "TextControl1")
-                      ActivateById(g, 1)
                       Assert.Contains("Mit freundlichen Grüßen", T.Text)
                       DocumentTests.ClickTool(f, "VSaveTo")
                       Dim copy = Query("select ID, Typ from StmVorlagen where Bezeichnung='Kopie von Brief'")
@@ -267,6 +273,31 @@ Public Class PrintTests
                       Dim L = OpenDruck().Last.TextControl1
                       Assert.Contains("Wir danken Ihnen fuer Ihr Vertrauen.", L.Text)
                       Assert.Equal("Ihre Anfrage Wintergarten", TxT.PlatzhalterRead(L, "Betreff"))
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' J55/issue 14.2: a copy of the invoice template (it holds the page field "Seite") opens in the
+    ''' template management: filling the page field on Changed raises no further Changed.
+    ''' </summary>
+    <Fact>
+    Public Sub InvoiceTemplateCopyOpens()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenTemplate("Faktura", 2)
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(f, "UltraGrid1")
+                      Dim T As TXTextControl.TextControl = Member(f, "TextControl1")
+                      DocumentTests.ClickTool(f, "VSaveTo")
+                      Dim copy = Query("select ID from StmVorlagen where Bezeichnung='Kopie von Rechnung'")
+                      Assert.Equal(1, copy.Rows.Count)
+                      ActivateById(g, CLng(copy.Rows(0)("ID")))
+                      Assert.Contains("Zahlungsziel: Zahlungsziel", T.Text)
                       Assert.Empty(Messages)
                   Finally
                       EndProgram()
