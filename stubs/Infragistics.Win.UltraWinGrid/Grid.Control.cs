@@ -338,7 +338,7 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 int pos = 0;
                 try { pos = Math.Max(0, _cm.Position); } catch { }
-                _activeRow = _rows.Rows.FirstOrDefault(r => r.listIndex == pos && !r.HiddenResolved) ?? _rows.Rows.FirstOrDefault(r => !r.HiddenResolved);
+                SetActiveRow(_rows.Rows.FirstOrDefault(r => r.listIndex == pos && !r.HiddenResolved) ?? _rows.Rows.FirstOrDefault(r => !r.HiddenResolved), true);
             }
             OnRowsBound();
             RequestViewRefresh();

@@ -340,7 +340,7 @@ Public Class AddressTests
         Dim keep = NewCompany("Doppel Glas GmbH")
         Dim dup = NewCompany("Doppel Glas GmbH alt")
         Dim kid = NewPerson("Max", "Doppel")
-        Query("INSERT INTO R (KLID, Kunde, Datum) VALUES (@p0, 'Doppel Glas GmbH alt', NOW())", dup)
+        Query("INSERT INTO R (KLID, Kunde, Anschrift, ANR, ABNR, Datum) VALUES (@p0, 'Doppel Glas GmbH alt', 'Doppel Glas GmbH alt', 0, 0, NOW())", dup)
         Query("INSERT INTO vzkontakt (KID, RID, TypR) VALUES (@p0, @p1, 1)", kid, dup)
         Query("INSERT INTO Verbindungen (KID, Typ, Nummer) VALUES (@p0, 0, '0800 111')", dup)
         InProgram(Sub()

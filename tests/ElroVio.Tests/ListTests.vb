@@ -405,4 +405,28 @@ Public Class ListTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J57: choosing a product group in the own article list shows the group's first article in the article fields.</summary>
+    <Fact>
+    Public Sub ProductGroupShowsItsFirstArticle()
+        Query("insert into Produkt (Produkt, `keyS`) values ('Isolierglas', 0)")
+        Query("insert into Produkt (Produkt, `keyS`) values ('Spiegel', 0)")
+        Query("insert into Artikel (WgpID, ProID, Bezeichnung, VK) values (1, @p0, 'Spiegel 6 mm', 40)", Query("select max(ProID) from Produkt").Rows(0)(0))
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim m = OpenFromRibbon(Of mdiArtikel)("Artikel")
+                      Dim f = m.MdiChildren.OfType(Of frmArtikel).First
+                      Dim gPG As Infragistics.Win.UltraWinGrid.UltraGrid = CType(Member(f, "GridPGP"), Infragistics.Win.UltraWinGrid.UltraGrid)
+                      gPG.ActiveRow = gPG.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells("Produkt").Value.ToString = "Spiegel")
+                      Pump(100)
+                      Assert.Equal("Spiegel 6 mm", CType(Member(f, "Bezeichnung"), Control).Text)
+                      Assert.Empty(Messages)
+                  Finally
+                      CloseAll(Of mdiArtikel)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class

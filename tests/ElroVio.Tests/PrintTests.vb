@@ -304,4 +304,26 @@ Public Class PrintTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J55: choosing a category in the template management shows its first template in the editor without a click.</summary>
+    <Fact>
+    Public Sub TemplateCategoryShowsItsFirstTemplate()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      DocumentTests.ClickTool(Stg.frmL, "Druckvorlagen")
+                      Dim f = Application.OpenForms.OfType(Of frmDruckvorlagen)().Last
+                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = Member(f, "UltraExplorerBar1")
+                      bar.Groups(0).Items("Brief").Checked = True
+                      Pump()
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(f, "UltraGrid1")
+                      Assert.Equal(1L, CLng(g.ActiveRow.Cells("ID").Value))
+                      Assert.Contains("Mit freundlichen Grüßen", CType(Member(f, "TextControl1"), TXTextControl.TextControl).Text)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class

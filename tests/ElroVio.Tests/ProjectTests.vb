@@ -52,7 +52,7 @@ Public Class ProjectTests
 
     ''' <summary>An invoice of the project; returns its FID.</summary>
     Private Shared Function ProjectInvoice(ByVal klid As Integer, ByVal prid As Integer) As Integer
-        Query("INSERT INTO R (RNR, YNR, KLID, Kunde, Datum, GesamtPreis, MWSTBetrag, Status, storniert, keyB, PRID) VALUES (900, 900, @p0, 'Bau AG', @p1, 119, 19, 1, 0, 0, @p2)", klid, Today, prid)
+        Query("INSERT INTO R (ANR, ABNR, RNR, YNR, KLID, Kunde, Anschrift, Datum, GesamtPreis, MWSTBetrag, Status, storniert, keyB, PRID) VALUES (0, 0, 900, 900, @p0, 'Bau AG', 'Bau AG', @p1, 119, 19, 1, 0, 0, @p2)", klid, Today, prid)
         Return CInt(Query("SELECT MAX(FID) FROM R").Rows(0)(0))
     End Function
 
@@ -226,6 +226,29 @@ Public Class ProjectTests
                       ClickTool(Stg.frmL, "UltraToolbarsManager2", "InfoPhone")
                       Assert.Equal(1, rows)
                       Assert.Equal(klid, shown)
+                      Assert.Empty(Messages)
+                  Finally
+                      Finish()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J49: project mode makes the newest project active and the invoice list shows its documents without a click.</summary>
+    <Fact>
+    Public Sub ProjectModeShowsFirstProjectsDocuments()
+        Dim klid = Customer(7, "Bau AG")
+        ProjectInvoice(klid, Project("Halle 5", klid))
+        Dim prid = Project("Halle 6", klid)
+        Dim fid = ProjectInvoice(klid, prid)
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      ProjectMode()
+                      Assert.Equal(CLng(prid), Stg.frmL.activeProjectID)
+                      Dim g As UltraGrid = Member(Member(Stg.frmL, "SdsInvoiceGridR"), "UltraGrid1")
+                      Assert.Equal(1, g.Rows.Count)
+                      Assert.Equal(fid, CInt(g.Rows(0).Cells("FID").Value))
                       Assert.Empty(Messages)
                   Finally
                       Finish()

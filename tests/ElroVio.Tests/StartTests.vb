@@ -85,7 +85,7 @@ Public Class StartTests
     <Fact>
     Public Sub StartLoadsTheDocumentLists()
         For Each t In {"R", "A", "AB"}
-            Query("insert into " & t & " (Kunde, Objekt, Datum) values (@p0, 'Start', now())", "Start " & t)
+            Query("insert into " & t & " (Kunde, Anschrift, ANR, ABNR, RNR, Objekt, Datum) values (@p0, @p0, 0, 0, 0, 'Start', now())", "Start " & t)
         Next
         RunUI(Sub()
                   ClearMessages()
@@ -215,7 +215,7 @@ Public Class StartTests
     <Fact>
     Public Sub RefreshShowsNewInvoices()
         InProgram(Sub()
-                      Query("insert into R (Kunde, Datum) values ('Neu nach Start', now())")
+                      Query("insert into R (Kunde, Anschrift, ANR, ABNR, Datum) values ('Neu nach Start', 'Neu nach Start', 0, 0, now())")
                       Assert.False(ListShows("R", "Neu nach Start"))
                       ClickTool("Aktualisieren")
                       Assert.True(ListShows("R", "Neu nach Start"))
