@@ -355,7 +355,7 @@ Public Class AddressTests
         Dim keep = NewCompany("Doppel Glas GmbH")
         Dim dup = NewCompany("Doppel Glas GmbH alt")
         Dim kid = NewPerson("Max", "Doppel")
-        Query("INSERT INTO R (KLID, Kunde, Datum) VALUES (@p0, 'Doppel Glas GmbH alt', NOW())", dup)
+        Query("INSERT INTO R (KLID, Kunde, Anschrift, ANR, ABNR, Datum) VALUES (@p0, 'Doppel Glas GmbH alt', 'Doppel Glas GmbH alt', 0, 0, NOW())", dup)
         Query("INSERT INTO vzkontakt (KID, RID, TypR) VALUES (@p0, @p1, 1)", kid, dup)
         Query("INSERT INTO Verbindungen (KID, Typ, Nummer) VALUES (@p0, 0, '0800 111')", dup)
         InProgram(Sub()
@@ -501,6 +501,68 @@ Public Class AddressTests
                       Assert.Equal(2, tb.Rows.Count)
                       Assert.Equal("Erste Glas KG (Glasstadt)" & vbCrLf & "Hauptstr. 1, 12345 Glasstadt", tb.Cells.GetItem(1, 1).Text)
                       Assert.Equal("Zweite Glas GmbH (Köln)" & vbCrLf & "Domplatz 3, 50667 Köln", tb.Cells.GetItem(2, 1).Text)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J19: a company's linked contact person shows in GridAP's AP column with its note (GridConverterAP), not "-Fehler-".</summary>
+    <Fact>
+    Public Sub ContactPersonShowsItsNote()
+        Dim klid = NewCompany("Anzeige Glas AG")
+        Dim kid = NewPerson("Hans", "Zeiger")
+        Query("INSERT INTO vzkontakt (KID, RID, TypR, Anmerkung) VALUES (@p0, @p1, 1, 'Verkauf')", kid, klid)
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Pump()
+                      Dim ap As UltraGrid = Member(frm, "GridAP")
+                      Assert.Equal(1, ap.Rows.Count)
+                      Dim shown = ap.Rows(0).Cells("AP").Text
+                      Assert.DoesNotContain("-Fehler-", shown)
+                      Assert.Contains("(Verkauf)", shown)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J19: newAP creates a contact person in the edit template; cmdEditAP on the same row opens it again with its name.</summary>
+    <Fact>
+    Public Sub EditContactPersonAfterCreating()
+        Dim klid = NewCompany("Vorlage Glas GmbH")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Pump()
+                      WhenShown(Of Form)(fits:=Function(f) Descendants(f).OfType(Of sdsProxyAnsprechpartner).Any, answer:=Sub(f)
+                                             Dim proxy = Descendants(f).OfType(Of sdsProxyAnsprechpartner).First
+                                             DirectCast(Member(proxy, "Nachname"), Control).Text = "Neumann"
+                                             DirectCast(Member(proxy, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                         End Sub)
+                      ClickTool(frm, "newAP")
+                      Pump()
+                      Dim shownName As String = Nothing
+                      WhenShown(Of Form)(fits:=Function(f) Descendants(f).OfType(Of sdsProxyAnsprechpartner).Any, answer:=Sub(f)
+                                             Dim proxy = Descendants(f).OfType(Of sdsProxyAnsprechpartner).First
+                                             shownName = DirectCast(Member(proxy, "Nachname"), Control).Text
+                                             DirectCast(Member(proxy, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                         End Sub)
+                      DirectCast(Member(frm, "cmdEditAP"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      Pump()
+                      Assert.Equal("Neumann", shownName)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J15: the address list keeps its filter row when it is closed and opened again (its layout is saved on closing and loaded on opening).</summary>
+    <Fact>
+    Public Sub FilterRowAfterReopen()
+        InProgram(Sub()
+                      Dim filterBoxes = Function(f As Adressen) Descendants(Grid(f)).OfType(Of TextBox).Count(Function(t) t.Visible AndAlso t.BackColor = Drawing.SystemColors.Info)
+                      Dim frm = OpenAddressList()
+                      Assert.NotEqual(0, filterBoxes(frm))
+                      frm.Close()
+                      Pump()
+                      frm = OpenAddressList()
+                      Assert.NotEqual(0, filterBoxes(frm))
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
