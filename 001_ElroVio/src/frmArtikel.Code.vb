@@ -83,6 +83,7 @@ Partial Public Class frmArtikel
             isLoading = False
             If GridArtikel.Rows.Count > 0 Then
                 GridArtikel.ActiveRow = GridArtikel.Rows(0)
+                GridArtikel_AfterRowActivate(GridArtikel, EventArgs.Empty) ' die erste Zeile ist schon beim Binden aktiv geworden
             Else
                 newArtikel()
             End If

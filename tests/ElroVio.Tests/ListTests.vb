@@ -634,6 +634,7 @@ Public Class ListTests
                   Try
                       Dim m = OpenFromRibbon(Of mdiArtikel)("Artikel")
                       Dim f = m.MdiChildren.OfType(Of frmArtikel).First
+                      Assert.Equal(GridOf(f, "GridArtikel").Rows(0).Cells("Bezeichnung").Value.ToString, CType(Member(f, "Bezeichnung"), Control).Text)
                       Dim gPG As Infragistics.Win.UltraWinGrid.UltraGrid = CType(Member(f, "GridPGP"), Infragistics.Win.UltraWinGrid.UltraGrid)
                       gPG.ActiveRow = gPG.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells("Produkt").Value.ToString = "Spiegel")
                       Pump(100)
