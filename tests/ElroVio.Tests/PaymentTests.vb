@@ -142,7 +142,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J64: a dunning run from the MW ribbon writes a dunning notice for the due invoice.</summary>
+    ''' <summary>J64/J66: a dunning run from the MW ribbon writes a dunning notice for the due invoice and prints it (dlgMahnlauf OK).</summary>
     <Fact>
     Public Sub DunningRunMade()
         Clean()
@@ -151,7 +151,9 @@ Public Class PaymentTests
                   StartBehindLicence()
                   ClearMessages()
                   Dim fid = DueInvoice(595.0)
-                  Dim answerer = Answer({"Mahnlauf jetzt starten"}, GetType(dlgMahnlauf))
+                  Dim answerer = Answer({"Mahnlauf jetzt starten"})
+                  Dim printer = Drive(Of dlgMahnlauf)(Sub(d) Ctl(d, "cmdOK").PerformClick())
+                  Dim since = Date.Now
                   Try
                       Dim f = OpenForm(Of MW)("MW")
                       Assert.Empty(Unexpected)
@@ -169,7 +171,12 @@ Public Class PaymentTests
                       Assert.Equal(1, CInt(m.Rows(0)("Stufe")))
                       Assert.Equal(595.0, CDbl(m.Rows(0)("OP")))
                       Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgMahnlauf") AndAlso x.Contains(" - 1 Mahnungen"))
+                      Dim page = PrintedPdf(since, Format(595.0, "##,##0.00"))
+                      Assert.Contains("Glas Müller", page)
+                      Assert.Contains("Hauptstr. 1", page)
+                      Assert.Contains("Zahlungserinnerung zu Rechnung", page)
                   Finally
+                      printer.Dispose()
                       answerer.Dispose()
                       CloseModules()
                       EndProgram()

@@ -119,6 +119,14 @@ Public Class PrintTests
                       Dim back As New TXTextControl.TextControl
                       back.Load(rtf, TXTextControl.StreamType.RichTextFormat)
                       Assert.Contains("Isolierglas 4/16/4", back.Text)
+                      Dim since = Date.Now
+                      DocumentTests.ClickTool(OpenDruck().Last, "Drucken")
+                      Dim page = PrintedPdf(since, "Glaserei Test GmbH")
+                      Assert.Contains("Glasweg 7", page)
+                      Assert.Contains(titel, page)
+                      Assert.Contains("Isolierglas", page)
+                      Assert.Contains("Montage", page)
+                      Assert.Contains(Format(261.8, "#,##0.00"), page)
                       Assert.Empty(Messages)
                   Finally
                       EndProgram()
@@ -153,6 +161,13 @@ Public Class PrintTests
                       File.Delete(pdf)
                       Assert.True(TxT.saveFileT(T, pdf, 7, False).LoadSaveResult)
                       Assert.True(New FileInfo(pdf).Length > 0)
+                      Dim since = Date.Now
+                      DocumentTests.ClickTool(OpenDruck().Last, "Drucken")
+                      Dim page = PrintedPdf(since, "Bau Lieferkunde KG")
+                      Assert.Contains("Lieferschein zu", page)
+                      Assert.Contains("Isolierglas", page)
+                      Assert.Contains("3 Std", page)
+                      Assert.DoesNotContain(Format(261.8, "#,##0.00"), page)
                       Assert.Empty(Messages)
                   Finally
                       EndProgram()

@@ -176,6 +176,29 @@ Public Module TestEnv
         GetType(Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).GetMethod("RaiseToolClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(m, New Object() {tool})
     End Sub
 
+    ''' <summary>
+    ''' The text (pdftotext) of the page(s) a print job since `since` put out on the default printer, the CUPS
+    ''' PDF printer (.ci/run; cups-pdf writes each job into ~/PDF). Other jobs land there too: the newest file
+    ''' whose text holds `mark` is taken. Waits up to a minute; "" when none came.
+    ''' </summary>
+    Public Function PrintedPdf(ByVal since As Date, ByVal mark As String) As String
+        Dim dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim until = Date.Now.AddMinutes(1)
+        While Date.Now < until
+            If Directory.Exists(dir) Then
+                For Each f In New DirectoryInfo(dir).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= since.AddSeconds(-1)).OrderByDescending(Function(x) x.LastWriteTime)
+                    Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", """" & f.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+                        Dim txt = p.StandardOutput.ReadToEnd()
+                        p.WaitForExit()
+                        If txt.Contains(mark) Then Return txt
+                    End Using
+                Next
+            End If
+            Thread.Sleep(500)
+        End While
+        Return ""
+    End Function
+
     ''' <summary>Runs a query on the test database (for checks and set-up only).</summary>
     Public Function Query(ByVal sql As String, ParamArray args() As Object) As DataTable
         Using con As New MySql.Data.MySqlClient.MySqlConnection(String.Format("Server=127.0.0.1;Port={0};Database={1};Uid=root;Pwd=;", DbPort, DbName))

@@ -176,7 +176,7 @@ Public Class TextTests
     ''' <summary>
     ''' J72: in the mail merge (key MailMerge) a letter is written with the address and salutation fields
     ''' (tools address, recepient), two addresses are taken from the contact selection (ContactSingle, OK),
-    ''' the action saved to a file (SaveAs) and opened again in a new merge window (ProjectOpen).
+    ''' the action saved to a file (SaveAs) and opened again in a new merge window (ProjectOpen), and printed (PrintMM).
     ''' </summary>
     <Fact>
     Public Sub MailMergeLetterWithAddressesSavedAndOpenedAgain()
@@ -227,6 +227,14 @@ Public Class TextTests
                       Dim T2 As TXTextControl.TextControl = Member(f2, "TextControl1")
                       Assert.Contains("zum 1. Mai aendern sich unsere Glaspreise.", T2.Text)
                       Assert.Equal(2, T2.TextFields.Count)
+                      Dim since = Date.Now
+                      PrintTests.OnDialog(Of dlgMailMerge)(Sub(d) CType(Member(d, "cmdPrint"), Infragistics.Win.Misc.UltraButton).PerformClick())
+                      DocumentTests.ClickTool(f2, "PrintMM")
+                      Pump()
+                      Dim page = PrintedPdf(since, "Serienglas Nord GmbH")
+                      Assert.Contains("Serienfenster Sued KG", page)
+                      Assert.Contains("Sehr geehrte Damen und Herren,", page)
+                      Assert.Contains("zum 1. Mai aendern sich unsere Glaspreise.", page)
                       Assert.Empty(Messages)
                   Finally
                       EndProgram()
@@ -251,7 +259,7 @@ Public Class TextTests
     ''' <summary>
     ''' J73: labels for the merge's addresses (PrintLabels, frmLabelPrint): a new label format (add, dlgLabel)
     ''' is stored as a label template and laid out as frames; the addresses fill the sheet and the test print
-    ''' shows the frames' borders.
+    ''' shows the frames' borders; all labels are printed (Alles drucken).
     ''' </summary>
     <Fact>
     Public Sub LabelFormatAddedAndFilledWithMergeAddresses()
@@ -298,6 +306,11 @@ Public Class TextTests
                       DocumentTests.ClickTool(f, "printTest")
                       Assert.Equal(8, T.TextFrames.Count)
                       Assert.All(T.TextFrames.Cast(Of TXTextControl.TextFrame), Sub(x) Assert.Equal(1, x.BorderWidth))
+                      Dim since = Date.Now
+                      CType(Member(f, "cmdPrintAll"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      Dim page = PrintedPdf(since, "Etikettenglas West OHG")
+                      Assert.Contains("Etikettenrahmen Ost AG", page)
+                      Assert.Contains("Glasstadt", page)
                       Assert.Empty(Messages)
                   Finally
                       EndProgram()
