@@ -81,7 +81,7 @@ Public Class PrintTests
 
     ''' <summary>
     ''' J35/J37: an invoice, offer or order printed from its list (preview key DruckenV) is filled from its
-    ''' default template, placeholders and positions table, and saves as PDF and RTF.
+    ''' default template, placeholders and positions table, saves as PDF and RTF and prints from the preview (Drucken).
     ''' </summary>
     <Theory>
     <InlineData("R", "Rechnung")>
@@ -134,7 +134,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>J36: a delivery note printed from the invoice list (key DruckenLS) with the template set in the settings.</summary>
+    ''' <summary>J36: a delivery note printed from the invoice list (key DruckenLS) with the template set in the settings, then from its preview (Drucken).</summary>
     <Fact>
     Public Sub DeliveryNotePrintedFromItsTemplate()
         RunUI(Sub()
