@@ -81,7 +81,7 @@ Public Class PrintTests
 
     ''' <summary>
     ''' J35/J37: an invoice, offer or order printed from its list (preview key DruckenV) is filled from its
-    ''' default template, placeholders and positions table, and saves as PDF and RTF.
+    ''' default template, placeholders and positions table, saves as PDF and RTF and prints from the preview (Drucken).
     ''' </summary>
     <Theory>
     <InlineData("R", "Rechnung")>
@@ -119,6 +119,14 @@ Public Class PrintTests
                       Dim back As New TXTextControl.TextControl
                       back.Load(rtf, TXTextControl.StreamType.RichTextFormat)
                       Assert.Contains("Isolierglas 4/16/4", back.Text)
+                      Dim since = Date.Now
+                      DocumentTests.ClickTool(OpenDruck().Last, "Drucken")
+                      Dim page = PrintedPdf(since, "Glaserei Test GmbH")
+                      Assert.Contains("Glasweg 7", page)
+                      Assert.Contains(titel, page)
+                      Assert.Contains("Isolierglas", page)
+                      Assert.Contains("Montage", page)
+                      Assert.Contains(Format(261.8, "#,##0.00"), page)
                       Assert.Empty(Messages)
                   Finally
                       EndProgram()
@@ -126,7 +134,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>J36: a delivery note printed from the invoice list (key DruckenLS) with the template set in the settings.</summary>
+    ''' <summary>J36: a delivery note printed from the invoice list (key DruckenLS) with the template set in the settings, then from its preview (Drucken).</summary>
     <Fact>
     Public Sub DeliveryNotePrintedFromItsTemplate()
         RunUI(Sub()
@@ -153,6 +161,13 @@ Public Class PrintTests
                       File.Delete(pdf)
                       Assert.True(TxT.saveFileT(T, pdf, 7, False).LoadSaveResult)
                       Assert.True(New FileInfo(pdf).Length > 0)
+                      Dim since = Date.Now
+                      DocumentTests.ClickTool(OpenDruck().Last, "Drucken")
+                      Dim page = PrintedPdf(since, "Bau Lieferkunde KG")
+                      Assert.Contains("Lieferschein zu", page)
+                      Assert.Contains("Isolierglas", page)
+                      Assert.Contains("3 Std", page)
+                      Assert.DoesNotContain(Format(261.8, "#,##0.00"), page)
                       Assert.Empty(Messages)
                   Finally
                       EndProgram()
