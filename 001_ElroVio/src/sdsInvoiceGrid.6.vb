@@ -153,7 +153,7 @@ Partial Public Class sdsInvoiceGrid
                 If Not IsNothing(UltraGrid1.ActiveRow) Then
                     With UltraGrid1.ActiveRow
                         If .IsDataRow Then
-                            PreviewKunde.Text = CStr(.Cells("Anschrift").Value)
+                            PreviewKunde.Text = .Cells("Anschrift").Text
                             If Not IsDBNull(.Cells("PRID").Value) Then
                                 ' A project number is shown only when above 0. Setting the text
                                 ' fires numProjekt_TextChanged, which toggles the project labels.

@@ -85,7 +85,7 @@ Public Class StartTests
     <Fact>
     Public Sub StartLoadsTheDocumentLists()
         For Each t In {"R", "A", "AB"}
-            Query("insert into " & t & " (Kunde, Anschrift, ANR, ABNR, RNR, Objekt, Datum) values (@p0, @p0, 0, 0, 0, 'Start', now())", "Start " & t)
+            Query("insert into " & t & " (Kunde, ANR, ABNR, RNR, Objekt, Datum) values (@p0, 0, 0, 0, 'Start', now())", "Start " & t) ' ohne Anschrift, wie FChild sie bei leerem Feld speichert
         Next
         RunUI(Sub()
                   ClearMessages()
