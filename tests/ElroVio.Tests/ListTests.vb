@@ -41,7 +41,7 @@ Public Class ListTests
     Private Shared SeedKLID, SeedOpen, SeedStorno As Integer
 
     Private Shared Function NewInvoice(ByVal klid As Integer, ByVal kunde As String, ByVal brutto As Double, ByVal mwst As Double, ByVal status As Integer, ByVal storniert As Integer, Optional ByVal workflow As Integer = 0) As Integer
-        Query("insert into R (KLID, Kunde, Datum, ZZ, GesamtPreis, MWSTBetrag, Status, storniert, keyB, KzGlp) values (@p0, @p1, @p2, @p2, @p3, @p4, @p5, @p6, 0, 0)", klid, kunde, Today, brutto, mwst, status, storniert)
+        Query("insert into R (ANR, ABNR, KLID, Kunde, Datum, ZZ, GesamtPreis, MWSTBetrag, Status, storniert, keyB, KzGlp) values (0, 0, @p0, @p1, @p2, @p2, @p3, @p4, @p5, @p6, 0, 0)", klid, kunde, Today, brutto, mwst, status, storniert)
         Dim fid = CInt(Query("select max(FID) from R").Rows(0)(0))
         Query("update R set RNR=@p0, YNR=@p0, WorkflowID=@p1 where FID=@p0", fid, If(workflow = 0, fid, workflow))
         Return fid

@@ -173,7 +173,7 @@ Public Class StartTests
                       Assert.Equal(1, Messages.Count)
                       Assert.Contains("Die Änderung war erfolgreich.", Messages(0))
                   End Sub)
-        Query("insert into R (Kunde) values ('Startwert')")
+        Query("insert into R (Kunde, ANR, ABNR) values ('Startwert', 0, 0)")
         Assert.Equal(startValue, CLng(Query("select FID from R where Kunde='Startwert'").Rows(0)(0)))
     End Sub
 
