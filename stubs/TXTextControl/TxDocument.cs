@@ -84,8 +84,6 @@ namespace TXTextControl
             if (start0 > total) start0 = total;
             if (len < 0) len = 0;
             if (start0 + len > total) len = total - start0;
-            // The same text again changes nothing (and raises no Changed).
-            if (Sub(start0, len) == text) return len;
             bool ro = Box.ReadOnly;
             Suppress++;
             try
