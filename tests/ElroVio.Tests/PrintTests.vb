@@ -242,14 +242,14 @@ Public Class PrintTests
         Assert.Equal(id, CLng(g.ActiveRow.Cells("ID").Value))
     End Sub
 
-    ''' <summary>Opens the template management (key Druckvorlagen) on this category with the template of this ID active.</summary>
-    Private Shared Function OpenTemplate(ByVal category As String, ByVal id As Long) As frmDruckvorlagen
+    ''' <summary>Opens the template management (key Druckvorlagen) on this category, with the template of this ID made active if one is given.</summary>
+    Private Shared Function OpenTemplate(ByVal category As String, Optional ByVal id As Long = 0) As frmDruckvorlagen
         DocumentTests.ClickTool(Stg.frmL, "Druckvorlagen")
         Dim f = Application.OpenForms.OfType(Of frmDruckvorlagen)().Last
         Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = Member(f, "UltraExplorerBar1")
         bar.Groups(0).Items(category).Checked = True
         Pump()
-        ActivateById(Member(f, "UltraGrid1"), id)
+        If id > 0 Then ActivateById(Member(f, "UltraGrid1"), id)
         Return f
     End Function
 
@@ -356,28 +356,14 @@ Public Class PrintTests
                       Dim fid = NewDocument("R", kunde)
                       Dim grid = Member(Stg.frmL, "SdsInvoiceGridR")
                       ActivateRow(grid, fid)
-                      Dim since = DateTime.Now.AddSeconds(-2)
+                      Dim since = DateTime.Now.AddSeconds(-1)
                       Dim copies = Member(grid, "SdsPrintCopiesDialog1")
                       CType(Member(copies, "UltraNumericEditor1"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = 2
                       CType(Member(copies, "UltraCheckEditor1"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
                       CType(Member(copies, "UltraButton1"), Infragistics.Win.Misc.UltraButton).PerformClick()
                       Pump()
                       Assert.Empty(Messages)
-                      ' The printer (CUPS PDF) writes each job to ~/PDF; other print jobs may land there at the same time.
-                      Dim pages As New List(Of String)
-                      Dim until = DateTime.Now.AddSeconds(60)
-                      While pages.Count < 2 AndAlso DateTime.Now < until
-                          Pump(500)
-                          pages.Clear()
-                          For Each f In New DirectoryInfo(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")).GetFiles("*.pdf")
-                              If f.LastWriteTime < since Then Continue For
-                              Dim p As New Diagnostics.Process With {.StartInfo = New Diagnostics.ProcessStartInfo("pdftotext", """" & f.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}}
-                              p.Start()
-                              Dim txt = p.StandardOutput.ReadToEnd
-                              p.WaitForExit()
-                              If txt.Contains(kunde) Then pages.Add(txt)
-                          Next
-                      End While
+                      Dim pages = PrintedPdfs(since, kunde, 2)
                       Assert.Equal(2, pages.Count)
                       Assert.Equal(1, pages.Where(Function(x) x.Contains("Kopie")).Count)
                   Finally
@@ -418,11 +404,7 @@ Public Class PrintTests
                   StartBehindLicence()
                   ClearMessages()
                   Try
-                      DocumentTests.ClickTool(Stg.frmL, "Druckvorlagen")
-                      Dim f = Application.OpenForms.OfType(Of frmDruckvorlagen)().Last
-                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = Member(f, "UltraExplorerBar1")
-                      bar.Groups(0).Items("Brief").Checked = True
-                      Pump()
+                      Dim f = OpenTemplate("Brief")
                       Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(f, "UltraGrid1")
                       Assert.Equal(1L, CLng(g.ActiveRow.Cells("ID").Value))
                       Assert.Contains("Mit freundlichen Grüßen", CType(Member(f, "TextControl1"), TXTextControl.TextControl).Text)

@@ -182,21 +182,30 @@ Public Module TestEnv
     ''' whose text holds `mark` is taken. Waits up to a minute; "" when none came.
     ''' </summary>
     Public Function PrintedPdf(ByVal since As Date, ByVal mark As String) As String
+        Return If(PrintedPdfs(since, mark, 1).FirstOrDefault, "")
+    End Function
+
+    ''' <summary>The texts of the print jobs since `since` whose text holds `mark`, newest first, once `count` of them came
+    ''' (or after a minute, as many as came).</summary>
+    Public Function PrintedPdfs(ByVal since As Date, ByVal mark As String, ByVal count As Integer) As List(Of String)
         Dim dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim until = Date.Now.AddMinutes(1)
+        Dim pages As New List(Of String)
         While Date.Now < until
+            pages.Clear()
             If Directory.Exists(dir) Then
                 For Each f In New DirectoryInfo(dir).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= since.AddSeconds(-1)).OrderByDescending(Function(x) x.LastWriteTime)
                     Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", """" & f.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
                         Dim txt = p.StandardOutput.ReadToEnd()
                         p.WaitForExit()
-                        If txt.Contains(mark) Then Return txt
+                        If txt.Contains(mark) Then pages.Add(txt)
                     End Using
+                    If pages.Count >= count Then Return pages
                 Next
             End If
             Thread.Sleep(500)
         End While
-        Return ""
+        Return pages
     End Function
 
     ''' <summary>Runs a query on the test database (for checks and set-up only).</summary>
