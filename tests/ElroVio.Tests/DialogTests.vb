@@ -128,7 +128,7 @@ Public Class DialogTests
                                             End Sub)
                       CType(M(Stg.frmL, "stmSK"), Infragistics.Win.Misc.UltraButton).PerformClick()
                       Assert.Equal("Glasbruch", CStr(Query("SELECT Bezeichnung FROM StmKasseSK WHERE Konto='4711'").Rows(0)(0)))
-                      Assert.Equal(1L, CLng(Query("SELECT COUNT(*) FROM StmKasseSK WHERE Konto='8400'").Rows(0)(0)))
+                      Assert.Equal(1L, CLng(Query("SELECT COUNT(*) FROM StmKasseSK WHERE Konto='4400'").Rows(0)(0)))
                       Assert.NotNull(shown)
                       Assert.Contains("1 Konten hinzugefügt", Messages.Single())
                   End Sub)

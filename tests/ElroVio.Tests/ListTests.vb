@@ -299,8 +299,8 @@ Public Class ListTests
     ''' Makes through the program, for a new customer, what the finance export books: an invoice (FIDs(0), 119.00) with
     ''' a dunning fee of 5.00 paid on it (dlgZVOP, type 3), an invoice of three days ago (FIDs(1), 238.00) cancelled today
     ''' (list key Storno), a progressive partial invoice (FIDs(2)) with a partial payment of 300.00 and 6.00 Skonto (dlgZVOP), and an
-    ''' outgoing payment of 119.00 today for supplier invoice ER-(debitor) of two days ago (dlgZV on account 4930, creditor 70001)
-    ''' and a cash book expense of 11.90 today on account 4930 (Kasse).
+    ''' outgoing payment of 119.00 today for supplier invoice ER-(debitor) of two days ago (dlgZV on account 6815, creditor 70001)
+    ''' and a cash book expense of 11.90 today on account 6815 (Kasse).
     ''' </summary>
     Private Shared Function MakeBookings(ByVal klid As Integer) As Long()
         Dim gridR = Member(Stg.frmL, "SdsInvoiceGridR")
@@ -347,7 +347,7 @@ Public Class ListTests
                                          CType(Member(d, "MWST"), Object).Value = 19.0
                                          CType(Member(d, "Lieferant"), Object).Text = "Glashütte " & klid
                                          CType(Member(d, "LFNR"), Object).Value = 70001
-                                         CType(Member(d, "SK"), Object).Value = "4930"
+                                         CType(Member(d, "SK"), Object).Value = "6815"
                                          CType(Member(d, "cmdOK"), Object).PerformClick()
                                      End Sub)
         ClickTool(zv, "ZA")
@@ -425,8 +425,8 @@ Public Class ListTests
                                                          Booking("306,00", "S", deb, "3272", "", Today, fid(2)),
                                                          Booking("5,00", "S", deb, "7100", "", Today, fid(0)),
                                                          Booking("6,00", "H", deb, "4736", "", Today, fid(2))}, files(1).Where(Function(l) l.Contains(";" & deb & ";")))
-                                           Assert.Equal({Booking("119,00", "H", 70001, "4930", "9", Today.AddDays(-2), "ER-" & deb)}, files(2).Where(Function(l) l.EndsWith("""ER-" & deb & """")))
-                                           Assert.Equal({Booking("11,90", "H", 1000, "4930", "0", Today, Query("select max(Beleg) from Kasse").Rows(0)(0))}, files(1).Where(Function(l) l.Contains(";1000;")))
+                                           Assert.Equal({Booking("119,00", "H", 70001, "6815", "9", Today.AddDays(-2), "ER-" & deb)}, files(2).Where(Function(l) l.EndsWith("""ER-" & deb & """")))
+                                           Assert.Equal({Booking("11,90", "H", 1000, "6815", "0", Today, Query("select max(Beleg) from Kasse").Rows(0)(0))}, files(1).Where(Function(l) l.Contains(";1000;")))
                                            Assert.Single(files(3).Where(Function(l) l.StartsWith(deb & ";""Glaserei Datev""")))
                                            Assert.DoesNotContain(ExportFinance()(3), Function(l) l.StartsWith(deb & ";"))
                                        End Sub)
@@ -454,7 +454,7 @@ Public Class ListTests
                                              Assert.Equal({Booking("306,00", "S", deb, "4400", "", Today, fid(2)),
                                                            Booking("5,00", "S", deb, "7100", "", Today, fid(0)),
                                                            Booking("6,00", "H", deb, "4736", "", Today, fid(2))}, files(1).Where(Function(l) l.Contains(";" & deb & ";")))
-                                             Assert.Equal({Booking("119,00", "H", 70001, "4930", "9", Today, "ER-" & deb)}, files(2).Where(Function(l) l.EndsWith("""ER-" & deb & """")))
+                                             Assert.Equal({Booking("119,00", "H", 70001, "6815", "9", Today, "ER-" & deb)}, files(2).Where(Function(l) l.EndsWith("""ER-" & deb & """")))
                                          Finally
                                              Dim st = CFG.Globale.FinanceDataExportSettings
                                              st.UseCashBasisReporting = False
@@ -642,6 +642,45 @@ Public Class ListTests
                       Assert.Empty(Messages)
                   Finally
                       CloseAll(Of mdiArtikel)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J61/J71/issue 26: an outgoing payment (ZV tab Zahlungsausgang, ZA) booked on a shipped expense account picked from
+    ''' dlgZV's account list (Bürobedarf) is exported with that account in the batch of incoming invoices.</summary>
+    <Fact>
+    Public Sub OutgoingPaymentOnShippedExpenseAccountExported()
+        RunUI(Sub()
+                  DocumentTests.GermanCulture()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim zv = OpenFromRibbon(Of ZV)("ZV")
+                      Dim tools As UltraToolbarsManager = CType(Member(zv, "UltraToolbarsManager1"), UltraToolbarsManager)
+                      tools.Ribbon.SelectedTab = tools.Ribbon.Tabs("Zahlungsausgang")
+                      Pump()
+                      Dim tz = WhenShown(Of dlgZV)(Sub(d)
+                                                       Dim sk = CType(Member(d, "SK"), Infragistics.Win.UltraWinGrid.UltraCombo)
+                                                       sk.SelectedRow = sk.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) CStr(r.Cells("Bezeichnung").Value) = "Bürobedarf")
+                                                       CType(Member(d, "Datum"), Object).Value = Today
+                                                       CType(Member(d, "RDatum"), Object).Value = Today.AddDays(-1)
+                                                       CType(Member(d, "RNummer"), Object).Value = "ER-2626"
+                                                       CType(Member(d, "Betrag"), Object).Value = 59.5
+                                                       CType(Member(d, "MWST"), Object).Value = 9.5
+                                                       CType(Member(d, "Lieferant"), Object).Text = "Papier Nord"
+                                                       CType(Member(d, "LFNR"), Object).Value = 70026
+                                                       CType(Member(d, "cmdOK"), Object).PerformClick()
+                                                   End Sub)
+                      ClickTool(zv, "ZA")
+                      tz.Stop()
+                      CloseAll(Of ZV)()
+                      Stg.modForms.Clear()
+                      Dim files = ExportFinance()
+                      Assert.Equal({Booking("59,50", "H", 70026, "6815", "9", Today.AddDays(-1), "ER-2626")}, files(2).Where(Function(l) l.EndsWith("""ER-2626""")))
+                      Assert.DoesNotContain(Messages, Function(m) m.Contains("Papier Nord"))
+                  Finally
+                      CloseAll(Of frmExportFinance)()
                       EndProgram()
                   End Try
               End Sub)

@@ -81,7 +81,7 @@ Public Class PaymentTests
         For Each t In {"Kasse", "KasseVorlagen", "KasseUser", "OPMahn", "OPZE", "RArtikel", "R", "KL"}
             Query("DELETE FROM " & t)
         Next
-        Query("DELETE FROM StmKasseSK WHERE Konto='4400'")
+        Query("DELETE FROM StmKasseSK WHERE Konto='4401'")
     End Sub
 
     ''' <summary>An open invoice of a customer with the standard dunning procedure, due 30 days ago.</summary>
@@ -115,9 +115,9 @@ Public Class PaymentTests
                   Try
                       Dim f = OpenForm(Of Kasse)("Kasse")
                       Assert.Empty(Messages)
-                      Query("INSERT INTO StmKasseSK (Konto, Bezeichnung, MWST, aktiv) VALUES ('4400', 'Erlöse', 19, -1)")
+                      Query("INSERT INTO StmKasseSK (Konto, Bezeichnung, MWST, aktiv) VALUES ('4401', 'Erlöse', 19, -1)")
                       ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "Sachkonten")
-                      Dim sk = Query("SELECT ID FROM StmKasseSK WHERE Konto='4400'").Rows(0)(0)
+                      Dim sk = Query("SELECT ID FROM StmKasseSK WHERE Konto='4401'").Rows(0)(0)
                       Ctl(f, "Datum").Value = Today
                       Ctl(f, "Einnahme").Value = 119.0
                       Ctl(f, "SK").Value = sk
@@ -731,6 +731,54 @@ Public Class PaymentTests
                       Assert.Equal("Überweisung", TxT.PlatzhalterRead(T, "Vermerk"))
                       Assert.Equal(Format(19.0, "N") & " %", TxT.PlatzhalterRead(T, "MWSTS"))
                       Assert.Contains("Rechnung Nr. " & TxT.PlatzhalterRead(T, "RNR") & " vom " & CStr(Today.AddDays(-44)), T.Text)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J61/issue 26: the receipts of an incoming and an outgoing payment not on an invoice (ZV, druckB) fill the shipped
+    ''' template for other payments with their own values and show no field names.</summary>
+    <Fact>
+    Public Sub OtherPaymentReceiptsPrinted()
+        Clean()
+        Query("DELETE FROM Zahlungen")
+        Query("INSERT INTO OPZE (TZID, FID, Skonto, ErstDat, Betrag, Konto, Datum, Vermerk, MWST) VALUES (0, 0, 0, @p0, 250, 2, @p0, 'Zinsgutschrift', 0)", Today)
+        Query("INSERT INTO Zahlungen (ErstDat, Betrag, Konto, SK, Kontobezeichnung, Datum, Vermerk, MWST, RNR, RDatum, Lieferant, LFNR) VALUES (@p0, 119, 2, '5400', 'Wareneingang 19 % Vorsteuer', @p0, 'Floatglas', 19, 'ER-4711', @p1, 'Glashütte Nord', '70001')", Today, Today.AddDays(-2))
+        Dim names = "Zahlungsart|Belegdatum|KLID|RNR|RDatum|Anschrift|Brutto|Objekt|Skonto|MWSTS"
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of ZV)("ZV")
+                      Dim tools = Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1")
+                      Dim g = Ctl(f, "UltraGrid1")
+                      g.ActiveRow = g.Rows(0)
+                      ClickTool(tools, "druckB")
+                      Pump()
+                      Dim T = PrintTests.OpenDruck().Single.TextControl1
+                      Assert.Equal("Zahlungseingang", TxT.PlatzhalterRead(T, "Zahlungsart"))
+                      Assert.Contains(Format(250.0, "#,##0.00"), TxT.PlatzhalterRead(T, "Betrag"))
+                      Assert.Equal("Zinsgutschrift", TxT.PlatzhalterRead(T, "Vermerk"))
+                      Assert.DoesNotMatch(names, T.Text)
+                      PrintTests.OpenDruck().Single.Close()
+                      ' The outgoing tab's payment, printed as druckB prints the active row of that tab's grid (UltraGrid2).
+                      tools.Ribbon.SelectedTab = tools.Ribbon.Tabs("Zahlungsausgang")
+                      Pump()
+                      g = Ctl(f, "UltraGrid2")
+                      g.ActiveRow = g.Rows(0)
+                      GetType(Stg).Assembly.GetType("ElroVio.modDruck").GetMethod("druckZahlungsBeleg").Invoke(Nothing, {g.ActiveRow, sdsDeclarations.typDruckBeleg.Zahlungsverkehr_andere})
+                      Pump()
+                      T = PrintTests.OpenDruck().Single.TextControl1
+                      Assert.Equal("Zahlungsausgang", TxT.PlatzhalterRead(T, "Zahlungsart"))
+                      Assert.Equal("ER-4711", TxT.PlatzhalterRead(T, "RNR"))
+                      Assert.Equal("Glashütte Nord", TxT.PlatzhalterRead(T, "Anschrift"))
+                      Assert.Equal("70001", TxT.PlatzhalterRead(T, "KLID"))
+                      Assert.Contains(Format(119.0, "#,##0.00"), TxT.PlatzhalterRead(T, "Betrag"))
+                      Assert.DoesNotMatch(names, T.Text)
+                      Assert.Empty(Unexpected)
                   Finally
                       CloseModules()
                       EndProgram()
