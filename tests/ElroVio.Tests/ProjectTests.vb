@@ -263,4 +263,52 @@ Public Class ProjectTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J44/issue 24.1: a second part invoice of a progressive chain (ChangeToTRK, cloneTRK) is saved with the
+    ''' first one deducted (Brutto), its preview deducts it, the list shows its totals and doZEARF runs.</summary>
+    <Fact>
+    Public Sub SecondProgressivePartInvoiceIsSaved()
+        Dim klid = Customer(7, "Bau AG")
+        Dim prid = Project("Halle 7", klid)
+        RunUI(Sub()
+                  StartInProject(prid)
+                  Try
+                      ClickTool(Stg.frmL, "UltraToolbarsManager1", "projectR")
+                      Dim f13 = Application.OpenForms.OfType(Of FChild).Single()
+                      DocumentTests.ClickTool(f13, "Speichern")
+                      DocumentTests.AddArticle(f13, "Teil 1", 1300)
+                      DocumentTests.ClickTool(f13, "Speichern")
+                      Dim fid13 = f13.BelegID
+                      f13.Close()
+                      Pump(200)
+                      Dim gr = Member(Stg.frmL, "SdsInvoiceGridR")
+                      Dim g As UltraGrid = Member(gr, "UltraGrid1")
+                      g.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("FID").Value) = fid13).Activate()
+                      Answers.Enqueue(DialogResult.OK)
+                      ClickTool(gr, "UltraToolbarsManager1", "ChangeToTRK")
+                      ClearMessages()
+                      ClickTool(gr, "UltraToolbarsManager1", "cloneTRK")
+                      Dim f14 = Application.OpenForms.OfType(Of FChild).Single()
+                      DocumentTests.AddArticle(f14, "Teil 2", 800)
+                      DocumentTests.ClickTool(f14, "Speichern")
+                      Dim r14 = Query("SELECT FID, GesamtPreis FROM R WHERE WorkflowID=@p0 AND FID<>@p0", fid13).Rows(0)
+                      Dim gross13 = CDbl(Query("SELECT GesamtPreis FROM R WHERE FID=@p0", fid13).Rows(0)(0))
+                      Assert.Equal(2499.0, CDbl(r14("GesamtPreis")), 2)
+                      Assert.Empty(Messages)
+                      ' the preview reads the chain (previous invoice, payments) without errors
+                      Assert.Contains("2.499,00", DocumentTests.ShowPreview(f14).Text)
+                      Assert.Empty(Messages)
+                      Dim row14 = g.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("FID").Value) = CLng(r14("FID")))
+                      Assert.Equal(2499.0 - gross13, CDbl(row14.Cells("Brutto").Value), 2)
+                      f14.Close()
+                      Pump(200)
+                      row14.Activate()
+                      Answers.Enqueue(DialogResult.OK)
+                      ClickTool(gr, "UltraToolbarsManager1", "doZEARF")
+                      Assert.Empty(Messages.Where(Function(m) Not (m.Contains("keyS, count(AID)") OrElse m.Contains("Produktgruppen") OrElse m.Contains("Key not found: AP") OrElse m.Contains("Zahlungseingangsliste"))))
+                  Finally
+                      Finish()
+                  End Try
+              End Sub)
+    End Sub
 End Class

@@ -527,16 +527,16 @@ Namespace SQLEngine
 
         Public Function InvoiceLastARF(ByVal WorkflowID As Long) As String
             ' Funktionsbeschreibung: InvoiceLastARF
-            Return "select TOP 1 R.* from R where WorkflowID=" & WorkflowID & " order by FID desc"
+            Return getLimitOfRows("R.* from R where WorkflowID=" & WorkflowID & " order by FID desc", 1)
         End Function
 
         Public Function InvoicePreviousARF(ByVal FID As Long, ByVal WorkflowID As Long) As String
             ' Funktionsbeschreibung: InvoicePreviousARF
-            Return "select TOP 1 R.* from R where WorkflowID=" & WorkflowID & " and FID<" & FID & " order by FID desc"
+            Return getLimitOfRows("R.* from R where WorkflowID=" & WorkflowID & " and FID<" & FID & " order by FID desc", 1)
         End Function
         Public Function InvoicePreviousARF(ByVal FID As Long, ByVal WorkflowID As Long, ByVal Cols As String) As String
             ' Funktionsbeschreibung: InvoicePreviousARF
-            Return "select TOP 1 " & Cols & " from R where WorkflowID=" & WorkflowID & " and FID<" & FID & " order by FID desc"
+            Return getLimitOfRows(Cols & " from R where WorkflowID=" & WorkflowID & " and FID<" & FID & " order by FID desc", 1)
         End Function
 #End Region
 

@@ -1,8 +1,8 @@
 Namespace SQLEngine.IARF
 ''' <summary>
 ''' Each function only builds SQL text. The Access branch uses iif(x is null,0,x) and bracketed
-''' joins, which Access needs when joining more than two sources. The MSSQL branch uses isnull, so
-''' both branches must be changed together.
+''' joins, which Access needs when joining more than two sources. The MSSQL branch uses isnull and
+''' MySQL ifnull (and ISO dates), so all branches must be changed together.
 ''' </summary>
 Module DataIARF
 
@@ -16,6 +16,8 @@ Module DataIARF
         ' Betrag 100. A null Skonto counts as 0.
         If CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
             Return "select ZID, TZID, R.FID, " & LastRNR & " as RNR, OPZE.Datum, R.Datum as RDatum, Betrag as ZE, Betrag + iif(Skonto is null,0,Skonto) as Betrag, OPZE.MWST, Skonto from OPZE inner join R on OPZE.ARFID=R.FID where OPZE.FID=" & LastFID & " and OPZE.Datum<" & SQLDate.AccessConvertDateTimeSQL(DateINV) & " order by OPZE.Datum, OPZE.MWST"
+        ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+            Return "select ZID, TZID, R.FID, " & LastRNR & " as RNR, OPZE.Datum, R.Datum as RDatum, Betrag as ZE, Betrag + ifnull(Skonto,0) as Betrag, OPZE.MWST, Skonto from OPZE inner join R on OPZE.ARFID=R.FID where OPZE.FID=" & LastFID & " and OPZE.Datum<'" & Format(DateINV, "yyyy-MM-dd HH:mm:ss") & "' order by OPZE.Datum, OPZE.MWST"
         Else 'MSSQL
             Return "select ZID, TZID, R.FID,  " & LastRNR & " as RNR, OPZE.Datum, R.Datum as RDatum, Betrag as ZE, Betrag + isnull(Skonto ,0) as Betrag, OPZE.MWST, Skonto from OPZE inner join R on OPZE.ARFID=R.FID where OPZE.FID=" & LastFID & " and OPZE.Datum<'" & DateINV & "' order by OPZE.Datum, OPZE.MWST"
         End If
@@ -28,6 +30,8 @@ Module DataIARF
                               ByVal DateINV As Date) As String
         If CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
             Return "select sum(Betrag + iif(Skonto is null,0,Skonto)) as Betrag, OPZE.MWST from OPZE inner join R on OPZE.ARFID=R.FID where OPZE.FID=" & LastFID & " and OPZE.Datum<" & SQLDate.AccessConvertDateTimeSQL(DateINV) & " group by OPZE.MWST"
+        ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+            Return "select sum(Betrag + ifnull(Skonto,0)) as Betrag, OPZE.MWST from OPZE inner join R on OPZE.ARFID=R.FID where OPZE.FID=" & LastFID & " and OPZE.Datum<'" & Format(DateINV, "yyyy-MM-dd HH:mm:ss") & "' group by OPZE.MWST"
         Else 'MSSQL
             Return "select sum(Betrag + isnull(Skonto ,0)) as Betrag, OPZE.MWST from OPZE inner join R on OPZE.ARFID=R.FID where OPZE.FID=" & LastFID & " and OPZE.Datum<'" & DateINV & "' group by OPZE.MWST"
         End If
@@ -50,6 +54,8 @@ Module DataIARF
         If CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
             Return "select sum(Betrag + iif(Skonto is null,0,Skonto)) as Betrag, OPZE.MWST from OPZE inner join R on OPZE.ARFID=R.FID where R.WorkflowID=" & WorkflowID & " and OPZE.TZID" & ExcludeSKZ & " group by OPZE.MWST"
 
+        ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+            Return "select sum(Betrag + ifnull(Skonto,0)) as Betrag, OPZE.MWST from OPZE inner join R on OPZE.ARFID=R.FID where R.WorkflowID=" & WorkflowID & " and OPZE.TZID" & ExcludeSKZ & " group by OPZE.MWST"
         Else 'MSSQL
             Return "select sum(Betrag + isnull(Skonto ,0)) as Betrag, OPZE.MWST from OPZE inner join R on OPZE.ARFID=R.FID where R.WorkflowID=" & WorkflowID & " and OPZE.TZID" & ExcludeSKZ & " group by OPZE.MWST"
         End If
@@ -71,6 +77,8 @@ Module DataIARF
         If CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
             Return "select sum(Betrag + iif(Skonto is null,0,Skonto)) as Betrag from OPZE inner join R on OPZE.ARFID=R.FID where R.WorkflowID=" & WorkflowID & " and OPZE.TZID" & ExcludeSKZ
 
+        ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+            Return "select sum(Betrag + ifnull(Skonto,0)) as Betrag from OPZE inner join R on OPZE.ARFID=R.FID where R.WorkflowID=" & WorkflowID & " and OPZE.TZID" & ExcludeSKZ
         Else 'MSSQL
             Return "select sum(Betrag + isnull(Skonto ,0)) as Betrag from OPZE inner join R on OPZE.ARFID=R.FID where R.WorkflowID=" & WorkflowID & " and OPZE.TZID" & ExcludeSKZ
         End If
@@ -89,6 +97,7 @@ Module DataIARF
             Else 'MSSQL
                 ExcludeSKZ = " ISNULL(Geb,0) + ISNULL(Zins,0) as MK"
             End If
+            If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then ExcludeSKZ = ExcludeSKZ.Replace("ISNULL(", "IFNULL(")
 
             Return "select sum(" & ExcludeSKZ & ") as SMK from " & _
                    "OPMahn inner join R on OPMahn.FID=R.FID where WorkflowID=" & WorkflowID
@@ -108,6 +117,7 @@ Module DataIARF
             Else 'MSSQL
                 ExcludeSKZ = " ISNULL(Geb,0)"
             End If
+            If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then ExcludeSKZ = ExcludeSKZ.Replace("ISNULL(", "IFNULL(")
 
             Return "select sum(" & ExcludeSKZ & ") as MK from " & _
                    "OPMahn inner join R on OPMahn.FID=R.FID where WorkflowID=" & WorkflowID
@@ -127,6 +137,7 @@ Module DataIARF
             Else 'MSSQL
                 ExcludeSKZ = " ISNULL(Zins,0)"
             End If
+            If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then ExcludeSKZ = ExcludeSKZ.Replace("ISNULL(", "IFNULL(")
 
             Return "select sum(" & ExcludeSKZ & ") as MK from " & _
                    "OPMahn inner join R on OPMahn.FID=R.FID where WorkflowID=" & WorkflowID
@@ -151,6 +162,7 @@ Module DataIARF
             Else 'MSSQL
                 ExcludeSKZ = " R.GesamtPreis - ISNULL(PGP,0) as Brutto"
             End If
+            If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then ExcludeSKZ = ExcludeSKZ.Replace("ISNULL(", "IFNULL(")
             ' kPreview marks the row kind: 1 here, 2 in DetailListZE, 3 in DetailListDUN.
             Return "select R.FID, 1 as kPreview, R.Datum, R.GesamtPreis, " & ExcludeSKZ & " from " & _
                    "((R left join (select FID as RRFID, max(ID) as PVID from R " & _
@@ -171,6 +183,9 @@ Module DataIARF
         If CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
             Return "select ZID, 2 as kPreview, TZID, OPZE.Datum, Betrag as ZE, Betrag + iif(Skonto is null,0,Skonto) as Betrag, OPZE.MWST, Skonto from OPZE inner join " & _
                    "(select max(FID) as ID from R where WorkflowID=" & WorkflowID & ") as RARF on OPZE.FID=RARF.ID order by OPZE.Datum desc, OPZE.MWST"
+        ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
+            Return "select ZID, 2 as kPreview, TZID, OPZE.Datum, Betrag as ZE, Betrag + ifnull(Skonto,0) as Betrag, OPZE.MWST, Skonto from OPZE inner join " & _
+                   "(select max(FID) as ID from R where WorkflowID=" & WorkflowID & ") as RARF on OPZE.FID=RARF.ID order by OPZE.Datum desc, OPZE.MWST"
         Else 'MSSQL
             Return "select ZID, 2 as kPreview, TZID, OPZE.Datum, Betrag as ZE, Betrag + isnull(Skonto ,0) as Betrag, OPZE.MWST, Skonto from OPZE inner join " & _
                   "(select max(FID) as ID from R where WorkflowID=" & WorkflowID & ") as RARF on OPZE.FID=RARF.ID order by OPZE.Datum desc, OPZE.MWST"
@@ -187,6 +202,7 @@ Module DataIARF
             Else 'MSSQL
                 ExcludeSKZ = " ISNULL(Geb,0) + ISNULL(Zins,0) as MK"
             End If
+            If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then ExcludeSKZ = ExcludeSKZ.Replace("ISNULL(", "IFNULL(")
 
             Return "select MID, 3 as kPreview, OPMahn.ARFID, OPMahn.FID , OPMahn.Datum, " & ExcludeSKZ & ", Stufe from " & _
                    "OPMahn inner join R on OPMahn.FID=R.FID where WorkflowID=" & WorkflowID & " order by OPMahn.Datum desc"
