@@ -196,7 +196,7 @@ Partial Public Class ZV
                                 druckZahlungsBeleg(UltraGrid1.ActiveRow, Global.ElroVio.sdsDeclarations.typDruckBeleg.Zahlungsverkehr)
                             End If
                         Else
-                            druckZahlungsBeleg(UltraGrid1.ActiveRow, sdsDeclarations.typDruckBeleg.Zahlungsverkehr_andere)
+                            druckZahlungsBeleg(activeG.ActiveRow, sdsDeclarations.typDruckBeleg.Zahlungsverkehr_andere)
                         End If
                     ElseIf e.Tool.Key = "druckBL" Then
                     End If

@@ -737,4 +737,50 @@ Public Class PaymentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J61/issue 24.2: on the outgoing tab druckB prints the receipt of the supplier payment chosen there, not the
+    ''' incoming tab's active payment.</summary>
+    <Fact>
+    Public Sub OutgoingPaymentReceiptPrinted()
+        Clean()
+        Query("DELETE FROM Zahlungen")
+        RunUI(Sub()
+                  ClearMessages()
+                  Dim fid = DueInvoice(119.0)
+                  Query("INSERT INTO OPZE (TZID, FID, Betrag, Skonto, Datum, MWST, Vermerk) VALUES (4, @p0, 119, 0, @p1, 19, 'Überweisung')", fid, Today)
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim driver = Drive(Of dlgZV)(Sub(d)
+                                                   Ctl(d, "Datum").Value = Today
+                                                   Ctl(d, "Betrag").Value = 595.0
+                                                   Ctl(d, "MWST").Value = 19.0
+                                                   Ctl(d, "Lieferant").Text = "Glashütte Nord"
+                                                   Ctl(d, "Vermerk").Value = "Floatglas"
+                                                   Ctl(d, "cmdOK").PerformClick()
+                                               End Sub)
+                  Try
+                      Dim f = OpenForm(Of ZV)("ZV")
+                      Ctl(f, "UltraGrid1").ActiveRow = Ctl(f, "UltraGrid1").Rows(0)
+                      Dim tools = Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1")
+                      tools.Ribbon.SelectedTab = tools.Ribbon.Tabs("Zahlungsausgang")
+                      Pump()
+                      ClickTool(tools, "ZA")
+                      Pump()
+                      Dim g = Ctl(f, "UltraGrid2")
+                      g.ActiveRow = g.Rows(0)
+                      ClickTool(tools, "druckB")
+                      Pump()
+                      Assert.Empty(Unexpected)
+                      Dim T = PrintTests.OpenDruck().Last.TextControl1
+                      Assert.Equal("Zahlungsausgang", TxT.PlatzhalterRead(T, "Zahlungsart"))
+                      Assert.Contains(Format(595.0, "#,##0.00"), TxT.PlatzhalterRead(T, "Betrag"))
+                      Assert.Equal("Floatglas", TxT.PlatzhalterRead(T, "Vermerk"))
+                      Assert.Contains("Glashütte Nord", TxT.PlatzhalterRead(T, "Anschrift"))
+                  Finally
+                      driver.Stop()
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
