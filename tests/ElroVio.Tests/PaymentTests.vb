@@ -738,8 +738,8 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J61/issue 26: the receipts of an incoming and an outgoing payment not on an invoice (ZV, druckB) fill the shipped
-    ''' template for other payments with their own values and show no field names.</summary>
+    ''' <summary>J61/issues 24.2, 26: the receipts of an incoming and an outgoing payment not on an invoice (ZV, druckB, each on its
+    ''' own tab) fill the shipped template for other payments with their own values and show no field names.</summary>
     <Fact>
     Public Sub OtherPaymentReceiptsPrinted()
         Clean()
@@ -764,12 +764,12 @@ Public Class PaymentTests
                       Assert.Equal("Zinsgutschrift", TxT.PlatzhalterRead(T, "Vermerk"))
                       Assert.DoesNotMatch(names, T.Text)
                       PrintTests.OpenDruck().Single.Close()
-                      ' The outgoing tab's payment, printed as druckB prints the active row of that tab's grid (UltraGrid2).
+                      ' The outgoing tab's payment, while the incoming tab's payment stays active in UltraGrid1 (issue 24.2).
                       tools.Ribbon.SelectedTab = tools.Ribbon.Tabs("Zahlungsausgang")
                       Pump()
                       g = Ctl(f, "UltraGrid2")
                       g.ActiveRow = g.Rows(0)
-                      GetType(Stg).Assembly.GetType("ElroVio.modDruck").GetMethod("druckZahlungsBeleg").Invoke(Nothing, {g.ActiveRow, sdsDeclarations.typDruckBeleg.Zahlungsverkehr_andere})
+                      ClickTool(tools, "druckB")
                       Pump()
                       T = PrintTests.OpenDruck().Single.TextControl1
                       Assert.Equal("Zahlungsausgang", TxT.PlatzhalterRead(T, "Zahlungsart"))
