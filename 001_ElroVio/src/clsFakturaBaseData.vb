@@ -181,8 +181,8 @@ Public Class clsFakturaBaseData
         Return speichern("vzkontakt")
     End Function
 
-    ''' <summary>Löscht die Zuordnungen (Ansprechpartner) eines Kontakts; optional auch in der Datenbank</summary>
-    Public Sub removeVzKontaktFromKLID(ByVal KLID As Long, ByVal inDatabase As Boolean)
+    ''' <summary>Löscht die Zuordnungen (Ansprechpartner) eines Kontakts, auch in der Datenbank; closeCon schließt danach die Verbindung</summary>
+    Public Sub removeVzKontaktFromKLID(ByVal KLID As Long, ByVal closeCon As Boolean)
         Try
             If DataSet1.Tables.Contains("vzkontakt") Then
                 With DataSet1.Tables("vzkontakt")
@@ -192,9 +192,9 @@ Public Class clsFakturaBaseData
                     .AcceptChanges()
                 End With
             End If
-            If inDatabase Then
-                modFaktura.executeParam("delete from vzkontakt where KID=@p0 or RID=@p1", KLID, KLID)
-            End If
+            Stg.openConn()
+            modFaktura.createCommand("delete from vzkontakt where KID=@p0 or RID=@p1", New Object() {KLID, KLID}).ExecuteNonQuery()
+            If closeCon Then Stg.closeConn()
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Zuordnungen entfernen")
         End Try

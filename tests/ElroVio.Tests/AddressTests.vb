@@ -566,4 +566,23 @@ Public Class AddressTests
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
+    ''' <summary>J18/issue 25.1: deactivating a company chosen in the list (selected row) removes its contact-person links from vzkontakt.</summary>
+    <Fact>
+    Public Sub DeactivateSelectedContactRemovesContactPersons()
+        Dim klid = NewCompany("Ruhe Partner Glas KG")
+        Dim kid = NewPerson("Rita", "Ruhig")
+        Query("INSERT INTO vzkontakt (KID, RID, TypR, Anmerkung) VALUES (@p0, @p1, 1, 'Verkauf')", kid, klid)
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      RowOf(frm, klid).Selected = True
+                      Answers.Enqueue(DialogResult.OK)
+                      ClickTool(frm, "deaktivKontakt")
+                      Pump()
+                      Assert.Equal(0, CInt(Query("SELECT KzAktiv FROM KL WHERE KLID=@p0", klid).Rows(0)(0)))
+                      Assert.Equal(0, CInt(Query("SELECT COUNT(*) FROM vzkontakt WHERE RID=@p0", klid).Rows(0)(0)))
+                      Assert.Single(Messages)
+                      Assert.Contains("Ansprechpartner-Zuordnungen", Messages(0))
+                  End Sub)
+    End Sub
 End Class
