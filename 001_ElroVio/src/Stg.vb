@@ -51,9 +51,9 @@ Public Module Stg
 
 #Region "Programmstart"
     ''' <summary>
-    ''' The data folder the program started with (source of the copy helpers after a change).
+    ''' The data folder the program runs with (source of the copy helpers after a change; dlgDataDIR moves it along).
     ''' </summary>
-    Private ActiveDataDirectory As String = ""
+    Friend ActiveDataDirectory As String = ""
     Private WaitForMainForm As Boolean = False
     Private isEnding As Boolean = False
 
@@ -283,7 +283,7 @@ Public Module Stg
     End Function
 
     ''' <summary>
-    ''' Copies a file from the data folder the program started with into the (changed) data folder.
+    ''' Copies a file from the data folder the program runs with into the (changed) data folder.
     ''' </summary>
     Public Function CopyApplicationDataFile(ByVal FileName As String) As Boolean
         Try
@@ -301,7 +301,7 @@ Public Module Stg
     End Function
 
     ''' <summary>
-    ''' Copies a folder (with its subfolders) from the data folder the program started with into
+    ''' Copies a folder (with its subfolders) from the data folder the program runs with into
     ''' the (changed) data folder.
     ''' </summary>
     Public Function CopyApplicationDataFolder(ByVal FolderName As String) As Boolean

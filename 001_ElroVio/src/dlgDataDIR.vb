@@ -73,6 +73,7 @@ Public Class dlgDataDIR
                 CopyApplicationDataFile(DefaultDatabaseName)
                 CopyApplicationDataFolder("GemeinsameDaten\")
                 CFG.Client = New CFG.clsClientConfiguration(dir.FullName)
+                ActiveDataDirectory = DirectoryApplicationData()
             End If
             ' Setting DialogResult closes the modal dialog and reports OK to the caller.
             Me.DialogResult = Windows.Forms.DialogResult.OK

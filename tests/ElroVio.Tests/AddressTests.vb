@@ -566,6 +566,7 @@ Public Class AddressTests
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
+
     ''' <summary>J18/issue 25.1: deactivating a company chosen in the list (selected row) removes its contact-person links from vzkontakt.</summary>
     <Fact>
     Public Sub DeactivateSelectedContactRemovesContactPersons()

@@ -278,4 +278,48 @@ Public Class StartTests
             settings.Save()
         End Try
     End Sub
+
+    ''' <summary>J02/issue 25.2: the data folder is changed twice; a setting changed in between (the cash book's Enter key, Kasse, Einstellungen, dlgConfKasse) is carried into the second new folder.</summary>
+    <Fact>
+    Public Sub SecondDataFolderChangeKeepsTheChangedSetting()
+        Dim settings = DirectCast(GetType(Stg).Assembly.GetType("ElroVio.My.MySettings").GetProperty("Default", Flags).GetValue(Nothing, Nothing), System.Configuration.ApplicationSettingsBase)
+        Dim before = settings("ClientDataDirectory")
+        Dim dirs = {"3", "4"}.Select(Function(n) Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "elrovio-test-data" & n & "-" & DbName)).FullName).ToArray
+        For Each d In dirs
+            File.Delete(Path.Combine(d, CFG.clsClientConfiguration.FileNameCFG))
+        Next
+        Dim active = GetType(Stg).GetField("ActiveDataDirectory", Flags)
+        Try
+            InProgram(Sub()
+                          active.SetValue(Nothing, Path.GetDirectoryName(CFG.Client.FileName)) ' the start folder, as Stg.Main keeps it
+                          Dim changeTo = Sub(d As String)
+                                             WhenShown(Of dlgDataDIR)(Sub(dlg)
+                                                                          DirectCast(Member(dlg, "SDSDataPath"), Control).Text = d
+                                                                          Click(dlg, "cmdOK")
+                                                                      End Sub)
+                                             Click(Stg.frmL, "cfgAppDataDIR")
+                                             Answered()
+                                         End Sub
+                          changeTo(dirs(0))
+                          Dim enterKey = Not CFG.User.KasseSaveByEnterKey
+                          ClickTool("Kasse")
+                          Dim kasse = Application.OpenForms.OfType(Of Kasse).Single
+                          WhenShown(Of dlgConfKasse)(Sub(d)
+                                                         DirectCast(Member(d, "CheckMultiLine"), Object).Checked = enterKey
+                                                         Click(d, "cmdOK")
+                                                     End Sub)
+                          Dim tm = DirectCast(Member(kasse, "UltraToolbarsManager1"), UltraToolbarsManager)
+                          RaiseToolClick(tm, tm.Tools("Einstellungen"))
+                          Answered()
+                          kasse.Close()
+                          changeTo(dirs(1))
+                          Assert.Equal(enterKey, CFG.User.KasseSaveByEnterKey)
+                          Assert.Empty(Messages)
+                      End Sub)
+        Finally
+            active.SetValue(Nothing, "")
+            settings("ClientDataDirectory") = before
+            settings.Save()
+        End Try
+    End Sub
 End Class
