@@ -153,12 +153,14 @@ Public Class frmExportFinance
             Next
         Next
 
-        'Zahlungsvorgänge mit Erlösschmälerung
+        'Zahlungsvorgänge mit Erlösschmälerung (bei Ist-Versteuerung nur die Skonti, die der Zahlungseingang als Erlös enthält;
+        'Ausbuchungen und Abzüge mindern dort keinen gebuchten Erlös)
         If checkPayments.Checked Then
             For Each q As String() In New String()() {
                     New String() {"Skonti", SQLEngine.DATEV.DatevStrings.Skonti(zr)},
                     New String() {"Ausbuchungen", SQLEngine.DATEV.DatevStrings.Ausbuchungen(zr)},
                     New String() {"Abzuege", SQLEngine.DATEV.DatevStrings.Abzüge(zr)}}
+                If st.UseCashBasisReporting AndAlso q(0) <> "Skonti" Then Continue For
                 Dim t As DataTable = loadQuery(q(0), q(1))
                 If IsNothing(t) Then Continue For
                 For Each r As DataRow In t.Rows

@@ -646,4 +646,47 @@ Public Class ListTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J71/issue 25.3: with cash-basis reporting an invoice paid with 585,00 and 10,00 written off (dlgZVOP, types 4 and 7)
+    ''' books 585,00 revenue on the customer's debitor: the write-off reduces no revenue, as none was booked for the invoice.</summary>
+    <Fact>
+    Public Sub FinanceExportCashBasisBooksWhatWasReceived()
+        Dim klid = DocumentTests.NewCustomer("Glaserei Ausbuchung")
+        RunUI(Sub()
+                  DocumentTests.GermanCulture()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim st = CFG.Globale.FinanceDataExportSettings
+                  Try
+                      Dim r = DocumentTests.SavedDocument("SdsInvoiceGridR", klid, 500).BelegID
+                      For Each f In Application.OpenForms.OfType(Of FChild).ToList
+                          f.Close()
+                      Next
+                      Stg.frmL.InvoiceDataRefresh(clsFakturaBaseData.TableFakturaModul.R)
+                      Pump()
+                      For Each p In {New Object() {4, 585.0}, New Object() {7, 10.0}}
+                          DocumentTests.SelectRow("SdsInvoiceGridR", r)
+                          Dim tm = WhenShown(Of dlgZVOP)(Sub(d)
+                                                             CType(Member(d, "TZID"), Object).Value = p(0)
+                                                             CType(Member(d, "ZE"), Object).Value = p(1)
+                                                             CType(Member(d, "cmdZE"), Object).PerformClick()
+                                                             Pump(200)
+                                                             CType(Member(d, "cmdExit"), Object).PerformClick()
+                                                         End Sub)
+                          ClickTool(Member(Stg.frmL, "SdsInvoiceGridR"), "ZE")
+                          tm.Stop()
+                      Next
+                      st.UseCashBasisReporting = True
+                      st.Save()
+                      Dim lines = ExportFinance()(1).Where(Function(l) l.Contains(";" & (klid + 10000) & ";") AndAlso l.EndsWith("""" & r & """")).ToList
+                      Assert.Equal(585.0, lines.Sum(Function(l) CDbl(l.Split(";"c)(0)) * If(l.Contains(";""S"";"), 1, -1)), 2)
+                      Assert.Empty(Messages)
+                  Finally
+                      st.UseCashBasisReporting = False
+                      st.Save()
+                      CloseAll(Of frmExportFinance)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
