@@ -385,7 +385,7 @@ Public Module modFaktura
 
         Public ReadOnly Property ContainsData() As Boolean
             Get
-                Return _ze.Rows.Count > 0
+                Return _index > 0 OrElse _ze.Rows.Count > 0
             End Get
         End Property
 

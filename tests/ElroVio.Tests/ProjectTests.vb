@@ -295,8 +295,13 @@ Public Class ProjectTests
                       Dim gross13 = CDbl(Query("SELECT GesamtPreis FROM R WHERE FID=@p0", fid13).Rows(0)(0))
                       Assert.Equal(2499.0, CDbl(r14("GesamtPreis")), 2)
                       Assert.Empty(Messages)
-                      ' the preview reads the chain (previous invoice, payments) without errors
-                      Assert.Contains("2.499,00", DocumentTests.ShowPreview(f14).Text)
+                      ' the preview reads the chain (previous invoice, payments) without errors and deducts R13 in the
+                      ' payments table (104), leaving the rest of R14 to pay
+                      Dim preview = DocumentTests.ShowPreview(f14).Text
+                      Assert.Contains("2.499,00", preview)
+                      Assert.Contains("abzüglich bereits abgerechnet mit Rechnung Nr. " & fid13 & " vom", preview)
+                      Assert.Contains("1.300,00" & vbTab & "19 %" & vbTab & "247,00" & vbTab & "1.547,00", preview)
+                      Assert.Contains("800,00" & vbTab & "19 %" & vbTab & "152,00" & vbTab & "952,00", preview)
                       Assert.Empty(Messages)
                       Dim row14 = g.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("FID").Value) = CLng(r14("FID")))
                       Assert.Equal(2499.0 - gross13, CDbl(row14.Cells("Brutto").Value), 2)
