@@ -695,7 +695,9 @@ namespace Infragistics.Win.UltraWinGrid
                 {
                     var fit = _owner.DisplayLayout.AutoFitStyle;
                     int avail = ClientSize.Width - (RowHeadersVisible ? RowHeadersWidth : 0) - 2;
-                    if (VerticalScrollBar.Visible) avail -= VerticalScrollBar.Width;
+                    // room for the vertical bar is kept even while it is hidden: columns that fill the width it
+                    // would take make Mono show and hide both bars in turn, each repaint inside OnPaint (a hang)
+                    avail -= VerticalScrollBar.Width;
                     if (fit == AutoFitStyle.ResizeAllColumns && avail > 20)
                     {
                         double total = _cols.Sum(c => (double)Math.Max(5, c.Width));

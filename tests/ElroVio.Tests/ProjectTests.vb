@@ -263,4 +263,41 @@ Public Class ProjectTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J49: showProjects off after choosing a project leaves project mode and the three lists show all documents
+    ''' again (in a window 1200 px wide, three offers were just too many for the offer list without its scroll bars: a hang).</summary>
+    <Fact>
+    Public Sub LeaveProjectModeShowsAllDocuments()
+        Dim klid = Customer(7, "Bau AG")
+        Dim prid = Project("Halle 7", klid)
+        Dim prid2 = Project("Halle 8", klid)
+        Dim fids As New Dictionary(Of String, List(Of Integer))
+        For Each tbl In {"R", "A", "AB"}
+            fids(tbl) = New List(Of Integer) From {ProjectInvoice(klid, prid, tbl), ProjectInvoice(klid, prid2, tbl)}
+        Next
+        fids("A").Add(ProjectInvoice(klid, prid2, "A"))
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Stg.frmL.Width = 1200
+                      ProjectMode()
+                      Dim ug As UltraGrid = Member(Stg.frmL, "UGridProjekte")
+                      ug.Rows.Single(Function(r) r.Cells("ID").Value = prid).Activate()
+                      Pump(200)
+                      Assert.Equal(CLng(prid), Stg.frmL.activeProjectID)
+                      CType(Member(Stg.frmL, "UltraToolbarsManager1").Tools("showProjects"), StateButtonTool).Checked = False
+                      Pump(200)
+                      Assert.Equal(0L, Stg.frmL.activeProjectID)
+                      For Each tbl In {"R", "A", "AB"}
+                          Dim g As UltraGrid = Member(Member(Stg.frmL, "SdsInvoiceGrid" & tbl), "UltraGrid1")
+                          Dim shown = g.Rows.Cast(Of UltraGridRow).Select(Function(r) CInt(r.Cells("FID").Value)).ToList()
+                          Assert.True(fids(tbl).All(Function(f) shown.Contains(f)))
+                      Next
+                      Assert.Empty(Messages)
+                  Finally
+                      Finish()
+                  End Try
+              End Sub)
+    End Sub
 End Class
