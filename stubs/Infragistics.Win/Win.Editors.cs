@@ -529,6 +529,7 @@ namespace Infragistics.Win.UltraWinEditors
             value = DateTime.Today;
             ShowValue();
         }
+        public override bool Nullable { get; set; } = true;
         public string MaskInput { get; set; }
         public string FormatString { get; set; }
         public char PromptChar { get; set; } = '_';

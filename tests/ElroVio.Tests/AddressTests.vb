@@ -566,4 +566,36 @@ Public Class AddressTests
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
+
+    ''' <summary>J16/J19: a new person (dlgKontakt's person tab, newAP's contact person) without a birthday keeps Geburtstag empty (NULL), not today.</summary>
+    <Fact>
+    Public Sub NewPersonsHaveNoBirthday()
+        Dim klid = NewCompany("Geburt Glas GmbH")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(d, "UltraTabControl2")
+                                                   tabs.SelectedTab = tabs.Tabs(1)
+                                                   DirectCast(Member(d, "Nachname"), Control).Text = "Ohnetag"
+                                                   DirectCast(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      ClickTool(frm, "newKontakt")
+                      Pump()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Pump()
+                      WhenShown(Of Form)(fits:=Function(f) Descendants(f).OfType(Of sdsProxyAnsprechpartner).Any, answer:=Sub(f)
+                                             Dim proxy = Descendants(f).OfType(Of sdsProxyAnsprechpartner).First
+                                             DirectCast(Member(proxy, "Nachname"), Control).Text = "Ohnedatum"
+                                             DirectCast(Member(proxy, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                         End Sub)
+                      ClickTool(frm, "newAP")
+                      Pump()
+                      For Each name In {"Ohnetag", "Ohnedatum"}
+                          Dim t = Query("SELECT Geburtstag FROM KL WHERE Nachname=@p0", name)
+                          Assert.Equal(1, t.Rows.Count)
+                          Assert.True(IsDBNull(t.Rows(0)(0)), name & ": " & t.Rows(0)(0).ToString)
+                      Next
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
 End Class
