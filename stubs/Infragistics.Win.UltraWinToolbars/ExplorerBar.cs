@@ -269,7 +269,8 @@ namespace Infragistics.Win.UltraWinExplorerBar
                         {
                             ActiveItem = item;
                             ItemClick?.Invoke(this, new ItemEventArgs(item));
-                            item.Checked = !item.Checked;
+                            foreach (var g in Groups) foreach (var o in g.Items) if (o != item) o.Checked = false;
+                            item.Checked = true;
                         };
                         generated.Add(b);
                         Controls.Add(b);

@@ -82,6 +82,7 @@ namespace Infragistics.Win.UltraWinToolbars
             if (!(item is ToolStripControlHost)) item.Text = text;
             item.Enabled = enabled;
             item.Available = visible && (info == null || info.Tool == null || info.Tool.InstanceProps.Visible);
+            item.Owner?.PerformLayout();
             if (!string.IsNullOrEmpty(toolTipText)) item.ToolTipText = toolTipText;
             var img = SmallImage;
             if (img != null && !(item is ToolStripControlHost))

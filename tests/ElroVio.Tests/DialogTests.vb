@@ -285,4 +285,43 @@ Public Class DialogTests
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
+
+    ''' <summary>Issue 23/J11: tools that frmStamm (ribbon Stammdaten) shows while open take their place on the toolbar at once:
+    ''' "Exportieren" on the Sachkonten tab (a click there exports), "Daten importieren" on "Sonstige Konten" (a click opens the import).</summary>
+    <Fact>
+    Public Sub ToolsShownInOpenWindowAreOnTheToolbar()
+        Dim file = Path.Combine(Path.GetTempPath, "shown-konten.sk.dat")
+        IO.File.Delete(file)
+        Dim imported = False
+        InProgram(Sub()
+                      OnDialog(Of frmStamm)(Sub(s)
+                                                ' the item a mouse click at the tool's place on the shown toolbar hits
+                                                Dim at = Function(text As String) As ToolStripItem
+                                                             Dim t = DocumentTests.FindControls(Of ToolStrip)(s).Single(Function(x) x.Items.Cast(Of ToolStripItem).Any(Function(i) i.Text = text))
+                                                             Dim it = t.Items.Cast(Of ToolStripItem).Single(Function(i) i.Text = text)
+                                                             Assert.True(it.Visible AndAlso t.ClientRectangle.Contains(it.Bounds), text & " on the toolbar")
+                                                             Return t.GetItemAt(it.Bounds.X + it.Bounds.Width \ 2, it.Bounds.Y + it.Bounds.Height \ 2)
+                                                         End Function
+                                                Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = M(s, "UltraTabControl1")
+                                                tabs.SelectedTab = tabs.Tabs(CInt(typStamm.Sachkonten))
+                                                Pump(100)
+                                                TextTests.OnFileDialog(file)
+                                                at("Exportieren").PerformClick()
+                                                Pump(100)
+                                                OnDialog(Of dlgImportData)(Sub(d)
+                                                                               imported = True
+                                                                               d.Close()
+                                                                           End Sub)
+                                                M(s, "UltraOptionSK").CheckedIndex = 1
+                                                Pump(100)
+                                                at("Daten importieren").PerformClick()
+                                                Pump()
+                                                s.Close()
+                                            End Sub)
+                      DocumentTests.ClickTool(Stg.frmL, "Stammdaten")
+                      Assert.Empty(Messages)
+                      Assert.True(IO.File.Exists(file), "exported")
+                      Assert.True(imported, "import opened")
+                  End Sub)
+    End Sub
 End Class

@@ -414,4 +414,33 @@ Public Class PrintTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 23/J55: one click on a category in the template management shows its templates, also on a category visited before.</summary>
+    <Fact>
+    Public Sub TemplateCategoryVisitedBeforeShowsOnOneClick()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      DocumentTests.ClickTool(Stg.frmL, "Druckvorlagen")
+                      Dim f = Application.OpenForms.OfType(Of frmDruckvorlagen)().Last
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(f, "UltraGrid1")
+                      ' the template types (TypCopy) the list shows after a mouse click on the category in the explorer bar
+                      Dim shows = Function(key As String) As Integer()
+                                      Dim item = DocumentTests.FindControls(Of CheckBox)(Member(f, "UltraExplorerBar1")).Single(Function(c) c.Name = "item_" & key)
+                                      GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(item, New Object() {EventArgs.Empty})
+                                      Pump(100)
+                                      Return g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CInt(r.Cells("TypCopy").Value)).Distinct().ToArray()
+                                  End Function
+                      Assert.Equal({1}, shows("Brief"))
+                      Assert.Equal({2}, shows("Faktura"))
+                      Assert.Equal({1}, shows("Brief"))
+                      Assert.Empty(shows("TXBformatiert"))
+                      Assert.Equal({1}, shows("Brief"))
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
