@@ -71,11 +71,11 @@ Public Class clsDataZA
         End Get
     End Property
 
-    ''' <summary>Die bisher verwendeten Lieferanten (Spalte L) für die Auswahl</summary>
+    ''' <summary>Die bisher verwendeten Lieferanten (Spalte L) mit ihrer Nummer (LFNR, die dlgZV übernimmt) für die Auswahl</summary>
     Public ReadOnly Property viewLieferanten() As DataView
         Get
             Dim op As New clsDataOperator
-            op.loadDaten("L", "select distinct Lieferant as L from Zahlungen where Lieferant is not null order by Lieferant")
+            op.loadDaten("L", "select distinct Lieferant as L, LFNR from Zahlungen where Lieferant is not null order by Lieferant")
             Return New DataView(op.DataSet1.Tables("L"))
         End Get
     End Property

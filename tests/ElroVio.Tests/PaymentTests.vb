@@ -785,4 +785,39 @@ Public Class PaymentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J61/issue 27: picking a supplier of an earlier outgoing payment in dlgZV (history list of the combo Lieferant)
+    ''' fills LFNR with that supplier's number and shows no message.</summary>
+    <Fact>
+    Public Sub OutgoingPaymentSupplierFromHistoryFillsNumber()
+        Clean()
+        Query("DELETE FROM Zahlungen")
+        Query("INSERT INTO Zahlungen (ErstDat, Betrag, Konto, SK, Kontobezeichnung, Datum, Vermerk, MWST, RNR, RDatum, Lieferant, LFNR) VALUES (@p0, 119, 2, '5400', 'Wareneingang 19 % Vorsteuer', @p0, 'Floatglas', 19, 'ER-4711', @p1, 'Glashütte Nord', '70001')", Today, Today.AddDays(-2))
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim nr As Object = Nothing
+                  Dim driver = Drive(Of dlgZV)(Sub(d)
+                                                   Dim c = Ctl(d, "Lieferant")
+                                                   c.SelectedRow = c.Rows(0)
+                                                   nr = Ctl(d, "LFNR").Value
+                                                   Ctl(d, "cmdClose").PerformClick()
+                                               End Sub)
+                  Try
+                      Dim f = OpenForm(Of ZV)("ZV")
+                      Dim tools = Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1")
+                      tools.Ribbon.SelectedTab = tools.Ribbon.Tabs("Zahlungsausgang")
+                      Pump()
+                      ClickTool(tools, "ZA")
+                      Pump()
+                      Assert.Empty(Unexpected)
+                      Assert.Equal(70001, CInt(nr))
+                  Finally
+                      driver.Stop()
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
