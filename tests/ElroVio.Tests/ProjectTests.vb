@@ -321,6 +321,7 @@ Public Class ProjectTests
     ''' again (in a window 1200 px wide, three offers were just too many for the offer list without its scroll bars: a hang).</summary>
     <Fact>
     Public Sub LeaveProjectModeShowsAllDocuments()
+        Query("DELETE FROM A") ' the three offers below are all the list holds, whatever earlier test classes left
         Dim klid = Customer(7, "Bau AG")
         Dim prid = Project("Halle 7", klid)
         Dim prid2 = Project("Halle 8", klid)
