@@ -84,6 +84,12 @@ Public Class PaymentTests
         Query("DELETE FROM StmKasseSK WHERE Konto='4401'")
     End Sub
 
+    ''' <summary>The only outgoing payment: 119,00 to the supplier Glashütte Nord (70001) for invoice ER-4711, not on an invoice of ours.</summary>
+    Private Shared Sub SupplierPayment()
+        Query("DELETE FROM Zahlungen")
+        Query("INSERT INTO Zahlungen (ErstDat, Betrag, Konto, SK, Kontobezeichnung, Datum, Vermerk, MWST, RNR, RDatum, Lieferant, LFNR) VALUES (@p0, 119, 2, '5400', 'Wareneingang 19 % Vorsteuer', @p0, 'Floatglas', 19, 'ER-4711', @p1, 'Glashütte Nord', '70001')", Today, Today.AddDays(-2))
+    End Sub
+
     ''' <summary>An open invoice of a customer with the standard dunning procedure, due 30 days ago.</summary>
     Private Shared Function DueInvoice(ByVal Betrag As Double) As Integer
         Query("INSERT INTO KL (KNR, KzFirma, Firma, Strasse, PLZ, Ort, MS) VALUES (1, -1, 'Glas Müller', 'Hauptstr. 1', '12345', 'Musterstadt', 2)")
@@ -743,9 +749,8 @@ Public Class PaymentTests
     <Fact>
     Public Sub OtherPaymentReceiptsPrinted()
         Clean()
-        Query("DELETE FROM Zahlungen")
+        SupplierPayment()
         Query("INSERT INTO OPZE (TZID, FID, Skonto, ErstDat, Betrag, Konto, Datum, Vermerk, MWST) VALUES (0, 0, 0, @p0, 250, 2, @p0, 'Zinsgutschrift', 0)", Today)
-        Query("INSERT INTO Zahlungen (ErstDat, Betrag, Konto, SK, Kontobezeichnung, Datum, Vermerk, MWST, RNR, RDatum, Lieferant, LFNR) VALUES (@p0, 119, 2, '5400', 'Wareneingang 19 % Vorsteuer', @p0, 'Floatglas', 19, 'ER-4711', @p1, 'Glashütte Nord', '70001')", Today, Today.AddDays(-2))
         Dim names = "Zahlungsart|Belegdatum|KLID|RNR|RDatum|Anschrift|Brutto|Objekt|Skonto|MWSTS"
         RunUI(Sub()
                   ClearMessages()
@@ -786,13 +791,12 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J61/issue 27: picking a supplier of an earlier outgoing payment in dlgZV (history list of the combo Lieferant)
+    ''' <summary>J61: picking a supplier of an earlier outgoing payment in dlgZV (history list of the combo Lieferant)
     ''' fills LFNR with that supplier's number and shows no message.</summary>
     <Fact>
     Public Sub OutgoingPaymentSupplierFromHistoryFillsNumber()
         Clean()
-        Query("DELETE FROM Zahlungen")
-        Query("INSERT INTO Zahlungen (ErstDat, Betrag, Konto, SK, Kontobezeichnung, Datum, Vermerk, MWST, RNR, RDatum, Lieferant, LFNR) VALUES (@p0, 119, 2, '5400', 'Wareneingang 19 % Vorsteuer', @p0, 'Floatglas', 19, 'ER-4711', @p1, 'Glashütte Nord', '70001')", Today, Today.AddDays(-2))
+        SupplierPayment()
         RunUI(Sub()
                   ClearMessages()
                   StartBehindLicence()
