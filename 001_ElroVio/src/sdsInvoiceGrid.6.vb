@@ -510,13 +510,16 @@ Partial Public Class sdsInvoiceGrid
 
     ''' <summary>
     ''' Die Verweise einer Fortschreibung: nur die aktuelle Rechnung (CurrentID) kann fortgeschrieben
-    ''' werden, die vorigen Rechnungen des Workflows sind gesperrt.
+    ''' werden, die vorigen Rechnungen des Workflows sind gesperrt, und ihre Zahlungen (OPZE) stehen bei ihr.
     ''' </summary>
     Private Sub RefreshReferencesARF(ByVal CurrentID As Long, ByVal WorkflowID As Long)
         Try
             If CurrentID <= 0 Or WorkflowID <= 0 Then Exit Sub
             Dim vorige As DataTable = modFaktura.tableParam("R", "select FID from R where WorkflowID=@p0 and FID<@p1 and mType=@p2", WorkflowID, CurrentID, CInt(typeInvoiceMetaData.ProjektFortschreibung))
             modFaktura.executeParam("update R set mType=@p0 where WorkflowID=@p1 and FID<@p2 and mType=@p3", CInt(typeInvoiceMetaData.ProjektFortschreibungLocked), WorkflowID, CurrentID, CInt(typeInvoiceMetaData.ProjektFortschreibung))
+            ' The chain's payments move to the current invoice, as dlgZVOP books them; ARFID keeps the invoice paid.
+            modFaktura.executeParam("update OPZE set ARFID=FID where ARFID is null and FID in (select FID from R where WorkflowID=@p0 and FID<@p1)", WorkflowID, CurrentID)
+            modFaktura.executeParam("update OPZE set FID=@p0 where FID in (select FID from R where WorkflowID=@p1 and FID<@p2)", CurrentID, WorkflowID, CurrentID)
             For Each r As DataRow In vorige.Rows
                 refreshInvoiceRowARF(CLng(r("FID")))
             Next

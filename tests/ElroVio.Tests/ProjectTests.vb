@@ -317,6 +317,63 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
+    ''' <summary>J44/issue 31.4: a payment on a part invoice (dlgZVOP, before the next part invoice exists) is deducted by
+    ''' the next part invoice after cloneTRK and doZEARF: its preview lists it for the paid invoice and its open amount counts it.</summary>
+    <Fact>
+    Public Sub PaymentOnPartInvoiceIsDeductedByTheNext()
+        Dim klid = Customer(7, "Bau AG")
+        Dim prid = Project("Halle 9", klid)
+        RunUI(Sub()
+                  StartInProject(prid)
+                  Try
+                      ClickTool(Stg.frmL, "UltraToolbarsManager1", "projectR")
+                      Dim f12 = Application.OpenForms.OfType(Of FChild).Single()
+                      DocumentTests.ClickTool(f12, "Speichern")
+                      DocumentTests.AddArticle(f12, "Teil 1", 1000)
+                      Member(f12, "Datum").Value = Today.AddDays(-10)
+                      DocumentTests.ClickTool(f12, "Speichern")
+                      Dim fid12 = f12.BelegID
+                      f12.Close()
+                      Pump(200)
+                      Dim gr = Member(Stg.frmL, "SdsInvoiceGridR")
+                      Dim g As UltraGrid = Member(gr, "UltraGrid1")
+                      g.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("FID").Value) = fid12).Activate()
+                      Answers.Enqueue(DialogResult.OK)
+                      ClickTool(gr, "UltraToolbarsManager1", "ChangeToTRK")
+                      ' 500 paid on the part invoice the day before, while it is the chain's last invoice
+                      OnDialog(Of dlgZVOP)(Sub(d)
+                                               Member(d, "Datum").Value = Today.AddDays(-1)
+                                               Member(d, "ZE").Value = 500.0
+                                               Member(d, "cmdZE").PerformClick()
+                                               Pump(200)
+                                               Member(d, "cmdExit").PerformClick()
+                                           End Sub)
+                      ClickTool(gr, "UltraToolbarsManager1", "ZE")
+                      Assert.Equal(CLng(fid12), CLng(Query("SELECT FID FROM OPZE WHERE ARFID=@p0", fid12).Rows(0)(0)))
+                      ClickTool(gr, "UltraToolbarsManager1", "cloneTRK")
+                      Dim f13 = Application.OpenForms.OfType(Of FChild).Single()
+                      DocumentTests.AddArticle(f13, "Teil 2", 500)
+                      DocumentTests.ClickTool(f13, "Speichern")
+                      Dim fid13 = f13.BelegID
+                      f13.Close()
+                      Pump(200)
+                      ClearMessages()
+                      g.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("FID").Value) = fid13).Activate()
+                      Answers.Enqueue(DialogResult.OK)
+                      ClickTool(gr, "UltraToolbarsManager1", "doZEARF")
+                      ClickTool(gr, "UltraToolbarsManager1", "Edit")
+                      Dim preview = DocumentTests.ShowPreview(Application.OpenForms.OfType(Of FChild).Single()).Text
+                      Assert.Contains("abzüglich Zahlung am " & Today.AddDays(-1).ToString("dd.MM.yyyy") & " für Rechnung Nr. " & fid12 & " vom", preview)
+                      Assert.Contains("Gesamtforderung" & vbTab & vbTab & vbTab & vbTab & "1.285,00", preview)
+                      ' the payment now belongs to the chain's last invoice and still names the invoice paid
+                      Assert.Equal(CLng(fid13), CLng(Query("SELECT FID FROM OPZE WHERE ARFID=@p0", fid12).Rows(0)(0)))
+                      Assert.Empty(Messages.Where(Function(m) Not m.Contains("Zahlungseingangsliste")))
+                  Finally
+                      Finish()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J49: showProjects off after choosing a project leaves project mode and the three lists show all documents
     ''' again (in a window 1200 px wide, three offers were just too many for the offer list without its scroll bars: a hang).</summary>
     <Fact>
