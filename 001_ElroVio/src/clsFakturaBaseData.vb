@@ -363,7 +363,8 @@ Public Class clsFakturaBaseData
             Dim prev As Object = modFaktura.scalarParam("select max(FID) from R where WorkflowID=@p0 and FID<@p1 and storniert=0", CLng(wf), lFID)
             If IsNumeric(prev) Then
                 ARFID = CLng(prev)
-                modFaktura.executeParam("update OPZE set ARFID=FID, FID=@p0 where FID=@p1", CLng(prev), lFID)
+                modFaktura.executeParam("update OPZE set ARFID=FID where ARFID is null and FID=@p0", lFID)
+                modFaktura.executeParam("update OPZE set FID=@p0 where FID=@p1", CLng(prev), lFID)
             Else
                 ARFID = Nothing
             End If

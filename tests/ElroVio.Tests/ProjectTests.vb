@@ -368,6 +368,10 @@ Public Class ProjectTests
                       ' the payment now belongs to the chain's last invoice and still names the invoice paid
                       Assert.Equal(CLng(fid13), CLng(Query("SELECT FID FROM OPZE WHERE ARFID=@p0", fid12).Rows(0)(0)))
                       Assert.Empty(Messages.Where(Function(m) Not m.Contains("Zahlungseingangsliste")))
+                      ' cancelling the last part invoice gives the payment back to the previous one, still for the invoice paid
+                      Answers.Enqueue(DialogResult.OK)
+                      ClickTool(gr, "UltraToolbarsManager1", "Storno")
+                      Assert.Equal(CLng(fid12), CLng(Query("SELECT FID FROM OPZE WHERE ARFID=@p0", fid12).Rows(0)(0)))
                   Finally
                       Finish()
                   End Try
