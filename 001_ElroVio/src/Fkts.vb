@@ -1969,7 +1969,7 @@ l0:
         ElseIf typ = typStammDaten.Sachkonto Then
             ' Sachkonto
             dv = New DataView(Stg.cdFaktura.DataSet1.Tables("StmKasseSK"))
-            dv.RowFilter = "ID=" & ID.ToString
+            dv.RowFilter = "Konto='" & ID.ToString & "'"
             If dv.Count > 0 Then
                 RT = (get_DataRow_Text(dv.Item(0).Row, "Konto") & Space(1) & _
                                  get_DataRow_Text(dv.Item(0).Row, "Bezeichnung"))

@@ -727,4 +727,50 @@ Public Class ListTests
                   End Try
               End Sub)
     End Sub
+    ''' <summary>J61/J71, issue 31.1: a deduction of 5,00 at 19 % on an invoice (dlgZVOP, type 21) on the shipped deduction account
+    ''' 4700 keeps its tax key in the finance export, and the payments window (ZV) names its account on the tab Ausbuchungen.</summary>
+    <Fact>
+    Public Sub DeductionKeepsTaxKeyAndAccountName()
+        Dim klid = DocumentTests.NewCustomer("Glaserei Abzug")
+        RunUI(Sub()
+                  DocumentTests.GermanCulture()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim r = DocumentTests.SavedDocument("SdsInvoiceGridR", klid, 100).BelegID
+                      For Each f In Application.OpenForms.OfType(Of FChild).ToList
+                          f.Close()
+                      Next
+                      Stg.frmL.InvoiceDataRefresh(clsFakturaBaseData.TableFakturaModul.R)
+                      Pump()
+                      DocumentTests.SelectRow("SdsInvoiceGridR", r)
+                      Dim tm = WhenShown(Of dlgZVOP)(Sub(d)
+                                                         CType(Member(d, "TZID"), Object).Value = 21
+                                                         CType(Member(d, "ZE"), Object).Value = 5.0
+                                                         CType(Member(d, "MWST"), Object).Value = 19.0
+                                                         CType(Member(d, "SK"), Object).Value = "4700"
+                                                         CType(Member(d, "cmdZE"), Object).PerformClick()
+                                                         Pump(200)
+                                                         CType(Member(d, "cmdExit"), Object).PerformClick()
+                                                     End Sub)
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridR"), "ZE")
+                      tm.Stop()
+                      Assert.Equal({Booking("5,00", "H", klid + 10000, "4700", "9", Today, r)}, ExportFinance()(1).Where(Function(l) l.Contains(";" & (klid + 10000) & ";4700;")))
+                      Dim zv = OpenFromRibbon(Of ZV)("ZV")
+                      Dim tools As UltraToolbarsManager = CType(Member(zv, "UltraToolbarsManager1"), UltraToolbarsManager)
+                      tools.Ribbon.SelectedTab = tools.Ribbon.Tabs("Ausbuchungen")
+                      Pump()
+                      Dim g = CType(Member(zv, "UltraGrid3"), Infragistics.Win.UltraWinGrid.UltraGrid)
+                      Assert.Equal({"Erlösschmälerungen"}, g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Where(Function(x) CLng(x.Cells("FID").Value) = r).Select(Function(x) x.Cells("Kontobezeichnung").Value.ToString))
+                      Assert.Empty(Messages)
+                  Finally
+                      For Each m In Stg.modForms.ToList()
+                          m.Close()
+                      Next
+                      Stg.modForms.Clear()
+                      CloseAll(Of frmExportFinance)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class

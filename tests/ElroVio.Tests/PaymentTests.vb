@@ -744,8 +744,9 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J61/issues 24.2, 26: the receipts of an incoming and an outgoing payment not on an invoice (ZV, druckB, each on its
-    ''' own tab) fill the shipped template for other payments with their own values and show no field names.</summary>
+    ''' <summary>J61/issues 24.2, 26, 31.2-3: the receipts of an incoming and an outgoing payment not on an invoice (ZV, druckB, each on its
+    ''' own tab) fill the shipped template for other payments with their own values and show no field names; the outgoing one
+    ''' prints its VAT rate of the net amount and its ledger account with number and name.</summary>
     <Fact>
     Public Sub OtherPaymentReceiptsPrinted()
         Clean()
@@ -782,6 +783,8 @@ Public Class PaymentTests
                       Assert.Equal("Glashütte Nord", TxT.PlatzhalterRead(T, "Anschrift"))
                       Assert.Equal("70001", TxT.PlatzhalterRead(T, "KLID"))
                       Assert.Contains(Format(119.0, "#,##0.00"), TxT.PlatzhalterRead(T, "Betrag"))
+                      Assert.Contains("MWST " & Format(19.0, "n") & " %:", T.Text)
+                      Assert.Contains("Sachkonto: 5400 Wareneingang 19 % Vorsteuer", T.Text)
                       Assert.DoesNotMatch(names, T.Text)
                       Assert.Empty(Unexpected)
                   Finally

@@ -885,7 +885,7 @@ CREATE TABLE IF NOT EXISTS `StmKasseSK` (
   `Bezeichnung`   VARCHAR(255) NULL,
   `MWST`          DOUBLE NULL,
   `aktiv`         SMALLINT NULL,
-  `Vorgang`       INT NULL,  -- NULL/-1 = misc; else invoice kind
+  `Vorgang`       INT NULL,  -- -1 = expense, NULL = revenue deduction; else invoice kind
   `keyauto`       INT NULL,
   PRIMARY KEY (`ID`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
@@ -1006,7 +1006,9 @@ INSERT INTO `StmBank` (`BID`, `Bank`, `Konto`, `BLZ`, `aktiv`) VALUES
 
 -- Ledger accounts (SachKonten) of SKR04, the chart the finance export's default accounts
 -- (ParameterFinanceDataExport.GetProceedAccountListSKR04) belong to: Vorgang set = revenue accounts for invoices
--- (by VAT), -1 = other accounts (the value frmStamm gives a new one; dlgZV lists these for outgoing payments)
+-- (by VAT), -1 = expense and other accounts (the value frmStamm gives a new one; dlgZV lists these for outgoing
+-- payments), NULL = revenue deductions (frmStamm: Erlösschmälerung - Abzug; dlgZVOP offers both kinds for a
+-- deduction, but only on these the finance export gives it its tax key and the payments list names its account)
 INSERT INTO `StmKasseSK` (`ID`, `Konto`, `Bezeichnung`, `MWST`, `aktiv`, `Vorgang`, `keyauto`) VALUES
   (1, '4400', 'Erlöse 19 % USt', 19, -1, 0, 0),
   (2, '4300', 'Erlöse 7 % USt', 7, -1, 0, 0),
@@ -1019,7 +1021,8 @@ INSERT INTO `StmKasseSK` (`ID`, `Konto`, `Bezeichnung`, `MWST`, `aktiv`, `Vorgan
   (9, '6800', 'Porto', 0, -1, -1, 0),
   (10, '6815', 'Bürobedarf', 19, -1, -1, 0),
   (11, '6530', 'Kfz-Betriebskosten', 19, -1, -1, 0),
-  (12, '6300', 'Sonstige betriebliche Aufwendungen', 19, -1, -1, 0);
+  (12, '6300', 'Sonstige betriebliche Aufwendungen', 19, -1, -1, 0),
+  (13, '4700', 'Erlösschmälerungen', 19, -1, NULL, 0);
 
 -- Settings (StmEinstellungen, column K = CFG.clsConfiguration.typConfiguration):
 -- K=10 contact states (ID = KL.kStatus, Wert = caption), K=11 cost centres (IVal=-1 = default);
