@@ -237,7 +237,7 @@ Partial Public Class FChild
             End If
             Dim clsAKT As AdressCombination = CustomerID
             TemplateCustomer.initialSettings(clsAKT.ID, CFG.User.FakturaEditParamater.ExpressCustomerActivated)
-            TemplateContactPerson.initialSettings(clsAKT.AnsprechpartnerID, clsAKT.ID)
+            TemplateContactPerson.initialSettings(clsAKT.AnsprechpartnerID, clsAKT.ID, False)
             Dim pntFKT As New Point(Anschrift.Location)
             pntFKT.Offset(-10, -5)
             ' The point is converted through UltraGroupBox6, so Anschrift.Location is read as a
@@ -283,7 +283,7 @@ Partial Public Class FChild
 
                                 ' Starts an empty contact person tied to the customer ID just
                                 ' saved.
-                                TemplateContactPerson.initialSettings(0, .ContactID) 'neue leere Kontakt anlegen und Anzeigen
+                                TemplateContactPerson.initialSettings(0, .ContactID, False) 'neue leere Kontakt anlegen und Anzeigen
                             Else 'bei nicht erforderlichem Kontaktpersonen Datensatz OK Drücken
                                 Exit Sub
                             End If

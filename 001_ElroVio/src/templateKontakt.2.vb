@@ -367,10 +367,10 @@ Partial Public Class templateKontakt
                 End If
             End With
 
-            ' Loads through readDataAP, then stores the parent. A non-zero ParentID sends every
-            ' later save to storeDataAP.
-            readDataAP(ID)
+            ' Stores the parent first: readDataAP reads the link note by ParentID. A non-zero
+            ' ParentID sends every later save to storeDataAP.
             parentContactID = ParentContact
+            readDataAP(ID)
         Catch ex As Exception
             Stg.sdsMessage(ex.Message)
         End Try

@@ -599,4 +599,51 @@ Public Class DocumentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 30 / J16, J19: in a new offer's express customer the company "Glasbau Weber GmbH", then
+    ''' "> Ansprechpartner", Herr "Weber, Jan" (Funktion Einkauf), OK: he is stored as the company's contact person
+    ''' (vzkontakt row, no customer number, his salutation), the saved offer names both, and the express customer of
+    ''' the offer opened again reads him as the company's contact person.</summary>
+    <Fact>
+    Public Sub ExpressCustomerStoresItsContactPerson()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = NewDocument("SdsInvoiceGridA")
+                      CType(Member(f, "cmdExpressCustomer"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      Dim tc = Member(f, "TemplateCustomer")
+                      Member(tc, "Firma").Text = "Glasbau Weber GmbH"
+                      CType(Member(f, "cmdCustomerExpressGo"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      Pump(100)
+                      Dim tp = Member(f, "TemplateContactPerson")
+                      Member(tp, "AnrID").Value = 2
+                      Member(tp, "Nachname").Text = "Weber"
+                      Member(tp, "Vorname").Text = "Jan"
+                      Member(tp, "Strasse").Text = "Einkauf"
+                      CType(Member(f, "cmdCustomerExpressOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      ClickTool(f, "Speichern")
+                      Dim firm = CLng(tc.ContactID), person = CLng(tp.ContactID)
+                      Dim kl = Query("SELECT KNR, AnrID, KzFirma FROM KL WHERE KLID=@p0", person).Rows(0)
+                      Assert.Equal({0L, 2L, 0L}, {CLng(kl(0)), CLng(kl(1)), CLng(kl(2))})
+                      Assert.Equal("Einkauf", CStr(Query("SELECT Anmerkung FROM vzkontakt WHERE KID=@p0 AND RID=@p1 AND TypR=1", person, firm).Rows(0)(0)))
+                      Dim a = Query("SELECT KLID, KLPID, Anschrift FROM A WHERE FID=@p0", f.BelegID).Rows(0)
+                      Assert.Equal({firm, person}, {CLng(a(0)), CLng(a(1))})
+                      Assert.Contains("Herr Jan Weber", CStr(a(2)))
+                      Dim fid = f.BelegID
+                      f.Close()
+                      Pump(200)
+                      SelectRow("SdsInvoiceGridA", fid)
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridA"), "Edit")
+                      f = Application.OpenForms.OfType(Of FChild).Last()
+                      CType(Member(f, "cmdExpressCustomer"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      tp = Member(f, "TemplateContactPerson")
+                      Assert.Equal({person, firm}, {CLng(tp.ContactID), CLng(Member(tp, "ParentID"))})
+                      Assert.Equal({"Weber", "Einkauf"}, {CStr(Member(tp, "Nachname").Text), CStr(Member(tp, "Strasse").Text)})
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
