@@ -332,7 +332,7 @@ Partial Public Class dlgKontakt
             End If
 
             If e.Tool.Key = "addAP" Then
-                Dim dlgSG As New dlgSelectionGrid(dlgSelectionGrid.typSelectionGrid.Allgemein, "")
+                Dim dlgSG As New dlgSelectionGrid(dlgSelectionGrid.typSelectionGrid.Ansprechpartner)
                 dlgSG.ParentKLID = Me.KLID.ValueLong
                 dlgSG.ShowDialog(Me)
                 Exit Sub
@@ -369,6 +369,47 @@ Partial Public Class dlgKontakt
                 Exit Sub
             End If
 
+        Catch ex As Exception
+            sdsMessage(ex.Message)
+        End Try
+    End Sub
+
+#End Region
+#Region "GridPhone, GridAP"
+
+    ''' <summary>
+    ''' The edit templates that the phone, mail and contact-person tools show, as Adressen sets them
+    ''' for its own grids; the phone grid shows type and number only.
+    ''' </summary>
+    Private Sub GridPhone_InitializeLayout(ByVal sender As Object, ByVal e As InitializeLayoutEventArgs) Handles GridPhone.InitializeLayout
+        Try
+            Dim T As New templateGridRowPhones
+            T.setDesign()
+            e.Layout.Bands(0).RowEditTemplate = T
+            SGrid.setLayoutPhonesFormatted(e.Layout.Bands(0), Infragistics.Win.ValueListDisplayStyle.DisplayTextAndPicture)
+        Catch ex As Exception
+            sdsMessage(ex.Message)
+        End Try
+    End Sub
+
+    Private Sub GridAP_InitializeLayout(ByVal sender As Object, ByVal e As InitializeLayoutEventArgs) Handles GridAP.InitializeLayout
+        Try
+            Dim TCP As New templateGridRowCP
+            TCP.InitilaizeTemplate(False, True)
+            e.Layout.Bands(0).RowEditTemplate = TCP
+        Catch ex As Exception
+            sdsMessage(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>A row saved in an edit template is written at once: a link to vzkontakt, a phone to Verbindungen.</summary>
+    Private Sub Grid_AfterRowUpdate(ByVal sender As Object, ByVal e As RowEventArgs) Handles GridAP.AfterRowUpdate, GridPhone.AfterRowUpdate
+        Try
+            If e.Row.Band.Key = "vzkontakt" Then
+                Stg.cdFaktura.speichernKontaktZuordnungen()
+            Else
+                Stg.cdFaktura.speichernVerbindungen()
+            End If
         Catch ex As Exception
             sdsMessage(ex.Message)
         End Try

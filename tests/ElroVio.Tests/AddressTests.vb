@@ -618,4 +618,86 @@ Public Class AddressTests
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
+
+    ''' <summary>Answers the next row edit template that holds the editor T (sdsProxyAnsprechpartner, sdsProxyPhones).</summary>
+    Private Shared Sub WhenEditor(Of T As Control)(ByVal answer As Action(Of T))
+        WhenShown(Of Form)(fits:=Function(f) Descendants(f).OfType(Of T).Any, answer:=Sub(f) answer(Descendants(f).OfType(Of T).First))
+    End Sub
+
+    ''' <summary>J19/issue 30.2: in dlgKontakt (editKontakt on a company) addAP lists the persons and links the chosen one; newAP stores a new person linked to the company (a cancelled newAP leaves nothing) and editVzK shows it again; no link without a person is stored.</summary>
+    <Fact>
+    Public Sub ContactDialogContactPersonTools()
+        Dim klid = NewCompany("Dialog Partner Glas KG")
+        Dim kid = NewPerson("Udo", "Auswahl")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Dim shownName As String = Nothing
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   WhenShown(Of dlgSelectionGrid)(Sub(s)
+                                                                                      Dim g As UltraGrid = Member(s, "UltraGrid1")
+                                                                                      g.ActiveRow = g.Rows.FirstOrDefault(Function(r) CLng(r.Cells("KLID").Value) = kid)
+                                                                                      If g.ActiveRow Is Nothing Then s.Close() Else DirectCast(Member(s, "cmdAP"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                                                  End Sub)
+                                                   ClickTool(d, "addAP")
+                                                   Pump()
+                                                   WhenEditor(Of sdsProxyAnsprechpartner)(Sub(p) DirectCast(Member(p, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick())
+                                                   ClickTool(d, "newAP")
+                                                   Pump()
+                                                   WhenEditor(Of sdsProxyAnsprechpartner)(Sub(p)
+                                                                                              DirectCast(Member(p, "Nachname"), Control).Text = "Dialogneu"
+                                                                                              DirectCast(Member(p, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                                                          End Sub)
+                                                   ClickTool(d, "newAP")
+                                                   Pump()
+                                                   Dim ap As UltraGrid = Member(d, "GridAP")
+                                                   ap.ActiveRow = ap.Rows.LastOrDefault
+                                                   WhenEditor(Of sdsProxyAnsprechpartner)(Sub(p)
+                                                                                              shownName = DirectCast(Member(p, "Nachname"), Control).Text
+                                                                                              DirectCast(Member(p, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                                                          End Sub)
+                                                   ClickTool(d, "editVzK")
+                                                   Pump()
+                                                   DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      ClickTool(frm, "editKontakt")
+                      Pump()
+                      Assert.Equal("Dialogneu", shownName)
+                      Dim t = Query("SELECT k.Nachname FROM vzkontakt v LEFT JOIN KL k ON k.KLID=v.KID WHERE v.RID=@p0 ORDER BY v.ID", klid)
+                      Assert.Equal({"Auswahl", "Dialogneu"}, t.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J20/issue 30.2: dlgKontakt's phone and mail tools open the phone editor and store the entry in Verbindungen; its phone grid hides the raw ID and KID columns.</summary>
+    <Fact>
+    Public Sub ContactDialogPhoneAndMailTools()
+        Dim klid = NewCompany("Dialog Telefon Glas GmbH")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Dim phones As UltraGrid = Nothing
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   phones = Member(d, "GridPhone")
+                                                   For Each tool In {"Phone", "Mail"}
+                                                       WhenEditor(Of sdsProxyPhones)(Sub(p)
+                                                                                         For Each box In {"Nummer", "NummerMask", "Internet"}
+                                                                                             Dim c As Control = Member(p, box)
+                                                                                             If c.Visible Then c.Text = If(box = "Internet", "info@dialog-glas.de", "0221 987654")
+                                                                                         Next
+                                                                                         DirectCast(Member(p, "cmdOK"), Control).GetType.GetMethod("PerformClick").Invoke(Member(p, "cmdOK"), Nothing)
+                                                                                     End Sub)
+                                                       ClickTool(d, tool)
+                                                       Pump()
+                                                   Next
+                                                   DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      ClickTool(frm, "editKontakt")
+                      Pump()
+                      Dim t = Query("SELECT Typ, CONCAT(IFNULL(Nummer,''), IFNULL(Internet,'')) FROM Verbindungen WHERE KID=@p0 ORDER BY Typ", klid)
+                      Assert.Equal({"0:0221 987654", "3:info@dialog-glas.de"}, t.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString & ":" & r(1).ToString))
+                      Assert.True(phones.DisplayLayout.Bands(0).Columns("ID").Hidden AndAlso phones.DisplayLayout.Bands(0).Columns("KID").Hidden)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
 End Class
