@@ -658,11 +658,11 @@ namespace Infragistics.Win.UltraWinGrid
                         c.SortIndicator == SortIndicator.Descending ? SortOrder.Descending : SortOrder.None;
                     if (gc.AutoSizeMode != DataGridViewAutoSizeColumnMode.None) gc.AutoSizeMode = DataGridViewAutoSizeColumnMode.None;
                 }
-                FitColumns();
                 ColumnHeadersVisible = Band == null || Band.ColHeadersVisible;
                 var rso = _owner.DisplayLayout.Override.RowSelectors;
                 if (Band != null && Band.Override.RowSelectors != DefaultableBoolean.Default) rso = Band.Override.RowSelectors;
                 RowHeadersVisible = rso != DefaultableBoolean.False;
+                FitColumns();
                 var cca = Band != null && Band.Override.CellClickAction != CellClickAction.Default ? Band.Override.CellClickAction : _owner.DisplayLayout.Override.CellClickAction;
                 EditMode = cca == CellClickAction.RowSelect || cca == CellClickAction.CellSelect ? DataGridViewEditMode.EditProgrammatically : DataGridViewEditMode.EditOnKeystrokeOrF2;
                 MultiSelect = Band == null || _owner.RowSelectType(Band) == SelectType.Extended || _owner.RowSelectType(Band) == SelectType.ExtendedAutoDrag;
@@ -695,9 +695,9 @@ namespace Infragistics.Win.UltraWinGrid
                 {
                     var fit = _owner.DisplayLayout.AutoFitStyle;
                     int avail = ClientSize.Width - (RowHeadersVisible ? RowHeadersWidth : 0) - 2;
-                    // room for the vertical bar is kept even while it is hidden: columns that fill the width it
-                    // would take make Mono show and hide both bars in turn, each repaint inside OnPaint (a hang)
+                    // room for the vertical bar is kept even while it is hidden (see the end)
                     avail -= VerticalScrollBar.Width;
+                    var last = Columns.Cast<DataGridViewColumn>().OrderBy(c => c.DisplayIndex).LastOrDefault();
                     if (fit == AutoFitStyle.ResizeAllColumns && avail > 20)
                     {
                         double total = _cols.Sum(c => (double)Math.Max(5, c.Width));
@@ -725,11 +725,16 @@ namespace Infragistics.Win.UltraWinGrid
                         {
                             int others = 0;
                             for (int i = 0; i < _cols.Count - 1; i++) others += Columns[i].Width;
-                            var last = Columns.Cast<DataGridViewColumn>().OrderBy(c => c.DisplayIndex).Last();
                             others = Columns.Cast<DataGridViewColumn>().Where(c => c != last).Sum(c => c.Width);
                             if (avail - others > last.Width) last.Width = avail - others;
                         }
                     }
+                    // columns that fit only while the vertical bar is hidden (with rows that fit only while the horizontal
+                    // one is) make Mono show and hide the bars in turn, each repaint inside OnPaint (a hang): the last
+                    // column gives up that overlap or, too narrow for it, takes the bar's width so the horizontal bar stays
+                    int over = Columns.Cast<DataGridViewColumn>().Sum(c => c.Width) - avail;
+                    if (last != null && over > 0 && over <= VerticalScrollBar.Width + 2)
+                        last.Width += last.Width - over >= Math.Max(20, _cols[last.Index].MinWidth) ? -over : VerticalScrollBar.Width + 3 - over;
                 }
                 catch { }
                 finally { _fitting = false; }

@@ -354,4 +354,38 @@ Public Class ProjectTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J49: project mode on and off in a large window (1300x850). The project's four offers fit the offer list's
+    ''' height only without its horizontal bar and its columns the width only without the vertical bar: the old grid
+    ''' stand-in then showed and hid both bars in turn inside OnPaint and the switch never returned.</summary>
+    <Fact>
+    Public Sub ProjectModeInLargeWindow()
+        Dim klid = Customer(7, "Bau AG")
+        Dim prid0 = Project("Halle 8", klid)
+        Dim fids = {ProjectInvoice(klid, prid0, "A"), ProjectInvoice(klid, prid0, "A")}.ToList()
+        Dim prid = Project("Halle 9", klid)
+        For i = 1 To 4
+            fids.Add(ProjectInvoice(klid, prid, "A"))
+        Next
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Stg.frmL.Size = New Drawing.Size(1300, 850)
+                      ' the offer list's own columns, not a layout that earlier runs stored
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridA"), "UltraToolbarsManager1", "resetLayout")
+                      Dim g As UltraGrid = Member(Member(Stg.frmL, "SdsInvoiceGridA"), "UltraGrid1")
+                      For Each onoff In {True, False, True, False}
+                          CType(Member(Stg.frmL, "UltraToolbarsManager1").Tools("showProjects"), StateButtonTool).Checked = onoff
+                          Pump(200)
+                          Dim shown = g.Rows.Cast(Of UltraGridRow).Select(Function(r) CInt(r.Cells("FID").Value)).ToList()
+                          If onoff Then Assert.Equal(fids.Skip(2), shown.OrderBy(Function(f) f)) Else Assert.True(fids.All(Function(f) shown.Contains(f)))
+                      Next
+                      Assert.Equal(0L, Stg.frmL.activeProjectID)
+                      Assert.Empty(Messages)
+                  Finally
+                      Finish()
+                  End Try
+              End Sub)
+    End Sub
 End Class
