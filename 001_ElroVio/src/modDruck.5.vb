@@ -278,7 +278,8 @@ Partial Module modDruck
                             TxT.PlatzhalterFill(.T, "KLID", SGrid.get_Cell_Text(rw, "LFNR", MaskMode.IncludeBoth), False, False)
                             ' In this band MWST is printed as a euro amount, so the percentage
                             ' shown is derived as MWST of the net amount (Betrag - MWST).
-                            TxT.PlatzhalterFill(.T, "MWSTS", Format(Prozent.proz_Satz(CDbl(SGrid.get_Cell_Double(rw, "MWST", MaskMode.IncludeBoth, "", True)), CDbl(SGrid.get_Cell_Double(rw, "Betrag", MaskMode.IncludeBoth, "", True)) - CDbl(SGrid.get_Cell_Double(rw, "MWST", MaskMode.IncludeBoth, "", True)), 2), "n") & " %", False, False)
+                            Dim mwst As Double = CDbl(SGrid.get_Cell_Double(rw, "MWST", MaskMode.IncludeBoth, "", True))
+                            TxT.PlatzhalterFill(.T, "MWSTS", Format(Prozent.proz_Satz(mwst, CDbl(SGrid.get_Cell_Double(rw, "Betrag", MaskMode.IncludeBoth, "", True)) - mwst, 2), "n") & " %", False, False)
                             TxT.PlatzhalterFill(.T, "MWST", SGrid.get_Cell_EURO(rw, "MWST", MaskMode.IncludeBoth, formatEURO.EUR), False, False)
                         End If
                     End If

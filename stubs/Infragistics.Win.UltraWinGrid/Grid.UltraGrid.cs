@@ -723,9 +723,7 @@ namespace Infragistics.Win.UltraWinGrid
                         }
                         if (fit == AutoFitStyle.ExtendLastColumn && _cols.Count > 0)
                         {
-                            int others = 0;
-                            for (int i = 0; i < _cols.Count - 1; i++) others += Columns[i].Width;
-                            others = Columns.Cast<DataGridViewColumn>().Where(c => c != last).Sum(c => c.Width);
+                            int others = Columns.Cast<DataGridViewColumn>().Where(c => c != last).Sum(c => c.Width);
                             if (avail - others > last.Width) last.Width = avail - others;
                         }
                     }
