@@ -33,6 +33,11 @@ Public Class AddressTests
         w.Add()
     End Sub
 
+    ''' <summary>Answers the next row edit template that holds the editor T (sdsProxyAnsprechpartner, sdsProxyPhones).</summary>
+    Private Shared Sub WhenEditor(Of T As Control)(ByVal answer As Action(Of T))
+        WhenShown(Of Form)(fits:=Function(f) Descendants(f).OfType(Of T).Any, answer:=Sub(f) answer(Descendants(f).OfType(Of T).First))
+    End Sub
+
     ''' <summary>Looks for the dialog when the loop turns idle and on a fast timer.</summary>
     Private Class Watch
         Public Check As Func(Of Boolean)
@@ -224,8 +229,7 @@ Public Class AddressTests
                       Dim frm = OpenAddressList()
                       Grid(frm).ActiveRow = RowOf(frm, klid)
                       Pump()
-                      WhenShown(Of Form)(fits:=Function(f) Descendants(f).OfType(Of sdsProxyPhones).Any, answer:=Sub(f)
-                                             Dim proxy = Descendants(f).OfType(Of sdsProxyPhones).First
+                      WhenEditor(Of sdsProxyPhones)(Sub(proxy)
                                              Dim nr As Control = Member(proxy, "Nummer")
                                              Dim mask As Control = Member(proxy, "NummerMask")
                                              If nr.Visible Then nr.Text = "0221 123456" Else mask.Text = "0221 123456"
@@ -532,16 +536,14 @@ Public Class AddressTests
                       Dim frm = OpenAddressList()
                       Grid(frm).ActiveRow = RowOf(frm, klid)
                       Pump()
-                      WhenShown(Of Form)(fits:=Function(f) Descendants(f).OfType(Of sdsProxyAnsprechpartner).Any, answer:=Sub(f)
-                                             Dim proxy = Descendants(f).OfType(Of sdsProxyAnsprechpartner).First
+                      WhenEditor(Of sdsProxyAnsprechpartner)(Sub(proxy)
                                              DirectCast(Member(proxy, "Nachname"), Control).Text = "Neumann"
                                              DirectCast(Member(proxy, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                          End Sub)
                       ClickTool(frm, "newAP")
                       Pump()
                       Dim shownName As String = Nothing
-                      WhenShown(Of Form)(fits:=Function(f) Descendants(f).OfType(Of sdsProxyAnsprechpartner).Any, answer:=Sub(f)
-                                             Dim proxy = Descendants(f).OfType(Of sdsProxyAnsprechpartner).First
+                      WhenEditor(Of sdsProxyAnsprechpartner)(Sub(proxy)
                                              shownName = DirectCast(Member(proxy, "Nachname"), Control).Text
                                              DirectCast(Member(proxy, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                          End Sub)
@@ -603,8 +605,7 @@ Public Class AddressTests
                       Pump()
                       Grid(frm).ActiveRow = RowOf(frm, klid)
                       Pump()
-                      WhenShown(Of Form)(fits:=Function(f) Descendants(f).OfType(Of sdsProxyAnsprechpartner).Any, answer:=Sub(f)
-                                             Dim proxy = Descendants(f).OfType(Of sdsProxyAnsprechpartner).First
+                      WhenEditor(Of sdsProxyAnsprechpartner)(Sub(proxy)
                                              DirectCast(Member(proxy, "Nachname"), Control).Text = "Ohnedatum"
                                              DirectCast(Member(proxy, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                          End Sub)
@@ -617,11 +618,6 @@ Public Class AddressTests
                       Next
                       Assert.Empty(Messages)
                   End Sub)
-    End Sub
-
-    ''' <summary>Answers the next row edit template that holds the editor T (sdsProxyAnsprechpartner, sdsProxyPhones).</summary>
-    Private Shared Sub WhenEditor(Of T As Control)(ByVal answer As Action(Of T))
-        WhenShown(Of Form)(fits:=Function(f) Descendants(f).OfType(Of T).Any, answer:=Sub(f) answer(Descendants(f).OfType(Of T).First))
     End Sub
 
     ''' <summary>J19/issue 30.2: in dlgKontakt (editKontakt on a company) addAP lists the persons and links the chosen one; newAP stores a new person linked to the company (a cancelled newAP leaves nothing) and editVzK shows it again; no link without a person is stored.</summary>

@@ -295,6 +295,28 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>Closes the open documents and reloads the invoice list.</summary>
+    Private Shared Sub CloseDocuments()
+        For Each f In Application.OpenForms.OfType(Of FChild).ToList
+            f.Close()
+        Next
+        Stg.frmL.InvoiceDataRefresh(clsFakturaBaseData.TableFakturaModul.R)
+        Pump()
+    End Sub
+
+    ''' <summary>Books on the invoice FID through the list key ZE (dlgZVOP): fill sets the booking's fields, then cmdZE and cmdExit.</summary>
+    Private Shared Sub BookOnInvoice(ByVal fid As Long, ByVal fill As Action(Of dlgZVOP))
+        DocumentTests.SelectRow("SdsInvoiceGridR", fid)
+        Dim tm = WhenShown(Of dlgZVOP)(Sub(d)
+                                           fill(d)
+                                           CType(Member(d, "cmdZE"), Object).PerformClick()
+                                           Pump(200)
+                                           CType(Member(d, "cmdExit"), Object).PerformClick()
+                                       End Sub)
+        ClickTool(Member(Stg.frmL, "SdsInvoiceGridR"), "ZE")
+        tm.Stop()
+    End Sub
+
     ''' <summary>
     ''' Makes through the program, for a new customer, what the finance export books: an invoice (FIDs(0), 119.00) with
     ''' a dunning fee of 5.00 paid on it (dlgZVOP, type 3), an invoice of three days ago (FIDs(1), 238.00) cancelled today
@@ -314,26 +336,16 @@ Public Class ListTests
         DocumentTests.AddArticle(ar, "Abschlag 1", 500)
         ClickTool(ar, "Speichern")
         Dim r3 = ar.BelegID
-        For Each f In Application.OpenForms.OfType(Of FChild).ToList
-            f.Close()
-        Next
-        Stg.frmL.InvoiceDataRefresh(clsFakturaBaseData.TableFakturaModul.R)
-        Pump()
+        CloseDocuments()
         DocumentTests.SelectRow("SdsInvoiceGridR", r2)
         DocumentTests.AnswerOK(1)
         ClickTool(gridR, "Storno")
         For Each p In {New Object() {r3, 4, 300.0, 6.0}, New Object() {r1, 3, 5.0, 0.0}}
-            DocumentTests.SelectRow("SdsInvoiceGridR", CLng(p(0)))
-            Dim tm = WhenShown(Of dlgZVOP)(Sub(d)
-                                               CType(Member(d, "TZID"), Object).Value = p(1)
-                                               CType(Member(d, "ZE"), Object).Value = p(2)
-                                               CType(Member(d, "Skonto"), Object).Value = p(3)
-                                               CType(Member(d, "cmdZE"), Object).PerformClick()
-                                               Pump(200)
-                                               CType(Member(d, "cmdExit"), Object).PerformClick()
-                                           End Sub)
-            ClickTool(gridR, "ZE")
-            tm.Stop()
+            BookOnInvoice(CLng(p(0)), Sub(d)
+                                          CType(Member(d, "TZID"), Object).Value = p(1)
+                                          CType(Member(d, "ZE"), Object).Value = p(2)
+                                          CType(Member(d, "Skonto"), Object).Value = p(3)
+                                      End Sub)
         Next
         Dim zv = OpenFromRibbon(Of ZV)("ZV")
         Dim tools As UltraToolbarsManager = CType(Member(zv, "UltraToolbarsManager1"), UltraToolbarsManager)
@@ -697,22 +709,12 @@ Public Class ListTests
                   Dim st = CFG.Globale.FinanceDataExportSettings
                   Try
                       Dim r = DocumentTests.SavedDocument("SdsInvoiceGridR", klid, 500).BelegID
-                      For Each f In Application.OpenForms.OfType(Of FChild).ToList
-                          f.Close()
-                      Next
-                      Stg.frmL.InvoiceDataRefresh(clsFakturaBaseData.TableFakturaModul.R)
-                      Pump()
+                      CloseDocuments()
                       For Each p In {New Object() {4, 585.0}, New Object() {7, 10.0}}
-                          DocumentTests.SelectRow("SdsInvoiceGridR", r)
-                          Dim tm = WhenShown(Of dlgZVOP)(Sub(d)
-                                                             CType(Member(d, "TZID"), Object).Value = p(0)
-                                                             CType(Member(d, "ZE"), Object).Value = p(1)
-                                                             CType(Member(d, "cmdZE"), Object).PerformClick()
-                                                             Pump(200)
-                                                             CType(Member(d, "cmdExit"), Object).PerformClick()
-                                                         End Sub)
-                          ClickTool(Member(Stg.frmL, "SdsInvoiceGridR"), "ZE")
-                          tm.Stop()
+                          BookOnInvoice(r, Sub(d)
+                                               CType(Member(d, "TZID"), Object).Value = p(0)
+                                               CType(Member(d, "ZE"), Object).Value = p(1)
+                                           End Sub)
                       Next
                       st.UseCashBasisReporting = True
                       st.Save()
@@ -738,23 +740,13 @@ Public Class ListTests
                   ClearMessages()
                   Try
                       Dim r = DocumentTests.SavedDocument("SdsInvoiceGridR", klid, 100).BelegID
-                      For Each f In Application.OpenForms.OfType(Of FChild).ToList
-                          f.Close()
-                      Next
-                      Stg.frmL.InvoiceDataRefresh(clsFakturaBaseData.TableFakturaModul.R)
-                      Pump()
-                      DocumentTests.SelectRow("SdsInvoiceGridR", r)
-                      Dim tm = WhenShown(Of dlgZVOP)(Sub(d)
-                                                         CType(Member(d, "TZID"), Object).Value = 21
-                                                         CType(Member(d, "ZE"), Object).Value = 5.0
-                                                         CType(Member(d, "MWST"), Object).Value = 19.0
-                                                         CType(Member(d, "SK"), Object).Value = "4700"
-                                                         CType(Member(d, "cmdZE"), Object).PerformClick()
-                                                         Pump(200)
-                                                         CType(Member(d, "cmdExit"), Object).PerformClick()
-                                                     End Sub)
-                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridR"), "ZE")
-                      tm.Stop()
+                      CloseDocuments()
+                      BookOnInvoice(r, Sub(d)
+                                           CType(Member(d, "TZID"), Object).Value = 21
+                                           CType(Member(d, "ZE"), Object).Value = 5.0
+                                           CType(Member(d, "MWST"), Object).Value = 19.0
+                                           CType(Member(d, "SK"), Object).Value = "4700"
+                                       End Sub)
                       Assert.Equal({Booking("5,00", "H", klid + 10000, "4700", "9", Today, r)}, ExportFinance()(1).Where(Function(l) l.Contains(";" & (klid + 10000) & ";4700;")))
                       Dim zv = OpenFromRibbon(Of ZV)("ZV")
                       Dim tools As UltraToolbarsManager = CType(Member(zv, "UltraToolbarsManager1"), UltraToolbarsManager)

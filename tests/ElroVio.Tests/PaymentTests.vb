@@ -90,6 +90,17 @@ Public Class PaymentTests
         Query("INSERT INTO Zahlungen (ErstDat, Betrag, Konto, SK, Kontobezeichnung, Datum, Vermerk, MWST, RNR, RDatum, Lieferant, LFNR) VALUES (@p0, 119, 2, '5400', 'Wareneingang 19 % Vorsteuer', @p0, 'Floatglas', 19, 'ER-4711', @p1, 'Glashütte Nord', '70001')", Today, Today.AddDays(-2))
     End Sub
 
+    ''' <summary>Opens the payments module on its outgoing tab (ribbon tab Zahlungsausgang) and clicks ZA (dlgZV).</summary>
+    Private Shared Function NewOutgoingPayment() As ZV
+        Dim f = OpenForm(Of ZV)("ZV")
+        Dim tools = Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1")
+        tools.Ribbon.SelectedTab = tools.Ribbon.Tabs("Zahlungsausgang")
+        Pump()
+        ClickTool(tools, "ZA")
+        Pump()
+        Return f
+    End Function
+
     ''' <summary>An open invoice of a customer with the standard dunning procedure, due 30 days ago.</summary>
     Private Shared Function DueInvoice(ByVal Betrag As Double) As Integer
         Query("INSERT INTO KL (KNR, KzFirma, Firma, Strasse, PLZ, Ort, MS) VALUES (1, -1, 'Glas Müller', 'Hauptstr. 1', '12345', 'Musterstadt', 2)")
@@ -592,12 +603,7 @@ Public Class PaymentTests
                                                    Ctl(d, "cmdOK").PerformClick()
                                                End Sub)
                   Try
-                      Dim f = OpenForm(Of ZV)("ZV")
-                      Dim tools = Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1")
-                      tools.Ribbon.SelectedTab = tools.Ribbon.Tabs("Zahlungsausgang")
-                      Pump()
-                      ClickTool(tools, "ZA")
-                      Pump()
+                      Dim f = NewOutgoingPayment()
                       Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgZV"))
                       Assert.Empty(Unexpected)
                       Dim z = Query("SELECT Betrag, MWST, Lieferant, Vermerk FROM Zahlungen")
@@ -812,12 +818,7 @@ Public Class PaymentTests
                                                    Ctl(d, "cmdClose").PerformClick()
                                                End Sub)
                   Try
-                      Dim f = OpenForm(Of ZV)("ZV")
-                      Dim tools = Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1")
-                      tools.Ribbon.SelectedTab = tools.Ribbon.Tabs("Zahlungsausgang")
-                      Pump()
-                      ClickTool(tools, "ZA")
-                      Pump()
+                      NewOutgoingPayment()
                       Assert.Empty(Unexpected)
                       Assert.Equal(70001, CInt(nr))
                   Finally

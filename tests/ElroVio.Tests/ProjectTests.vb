@@ -77,6 +77,26 @@ Public Class ProjectTests
         Return ug
     End Function
 
+    ''' <summary>The project's part invoice with the article "Teil 1" (projectR, dated as asked), made the first of a progressive
+    ''' chain (ChangeToTRK) and active in the invoice list; returns its FID.</summary>
+    Private Shared Function FirstPartInvoice(ByVal netto As Double, Optional ByVal datum As Date? = Nothing) As Long
+        ClickTool(Stg.frmL, "UltraToolbarsManager1", "projectR")
+        Dim f = Application.OpenForms.OfType(Of FChild).Single()
+        DocumentTests.ClickTool(f, "Speichern")
+        DocumentTests.AddArticle(f, "Teil 1", netto)
+        If datum.HasValue Then Member(f, "Datum").Value = datum.Value
+        DocumentTests.ClickTool(f, "Speichern")
+        Dim fid = CLng(f.BelegID)
+        f.Close()
+        Pump(200)
+        Dim gr = Member(Stg.frmL, "SdsInvoiceGridR")
+        Dim g As UltraGrid = Member(gr, "UltraGrid1")
+        g.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("FID").Value) = fid).Activate()
+        Answers.Enqueue(DialogResult.OK)
+        ClickTool(gr, "UltraToolbarsManager1", "ChangeToTRK")
+        Return fid
+    End Function
+
     Private Shared Sub Finish()
         For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) TypeOf x Is FMDI).ToList()
             f.Close()
@@ -273,19 +293,9 @@ Public Class ProjectTests
         RunUI(Sub()
                   StartInProject(prid)
                   Try
-                      ClickTool(Stg.frmL, "UltraToolbarsManager1", "projectR")
-                      Dim f13 = Application.OpenForms.OfType(Of FChild).Single()
-                      DocumentTests.ClickTool(f13, "Speichern")
-                      DocumentTests.AddArticle(f13, "Teil 1", 1300)
-                      DocumentTests.ClickTool(f13, "Speichern")
-                      Dim fid13 = f13.BelegID
-                      f13.Close()
-                      Pump(200)
+                      Dim fid13 = FirstPartInvoice(1300)
                       Dim gr = Member(Stg.frmL, "SdsInvoiceGridR")
                       Dim g As UltraGrid = Member(gr, "UltraGrid1")
-                      g.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("FID").Value) = fid13).Activate()
-                      Answers.Enqueue(DialogResult.OK)
-                      ClickTool(gr, "UltraToolbarsManager1", "ChangeToTRK")
                       ClearMessages()
                       ClickTool(gr, "UltraToolbarsManager1", "cloneTRK")
                       Dim f14 = Application.OpenForms.OfType(Of FChild).Single()
@@ -326,20 +336,9 @@ Public Class ProjectTests
         RunUI(Sub()
                   StartInProject(prid)
                   Try
-                      ClickTool(Stg.frmL, "UltraToolbarsManager1", "projectR")
-                      Dim f12 = Application.OpenForms.OfType(Of FChild).Single()
-                      DocumentTests.ClickTool(f12, "Speichern")
-                      DocumentTests.AddArticle(f12, "Teil 1", 1000)
-                      Member(f12, "Datum").Value = Today.AddDays(-10)
-                      DocumentTests.ClickTool(f12, "Speichern")
-                      Dim fid12 = f12.BelegID
-                      f12.Close()
-                      Pump(200)
+                      Dim fid12 = FirstPartInvoice(1000, Today.AddDays(-10))
                       Dim gr = Member(Stg.frmL, "SdsInvoiceGridR")
                       Dim g As UltraGrid = Member(gr, "UltraGrid1")
-                      g.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("FID").Value) = fid12).Activate()
-                      Answers.Enqueue(DialogResult.OK)
-                      ClickTool(gr, "UltraToolbarsManager1", "ChangeToTRK")
                       ' 500 paid on the part invoice the day before, while it is the chain's last invoice
                       OnDialog(Of dlgZVOP)(Sub(d)
                                                Member(d, "Datum").Value = Today.AddDays(-1)
