@@ -277,9 +277,12 @@ namespace Infragistics.Win.UltraWinDock
         public UltraDockManager Owner { get; set; }
     }
 
+    /// <summary>The fly-out area of unpinned panes: the library shows it only while such a pane is flown out, which
+    /// this stand-in never does, so it stays hidden and covers nothing.</summary>
     [ToolboxItem(false)]
     public class AutoHideControl : Control
     {
+        public AutoHideControl() { Visible = false; }
         public UltraDockManager Owner { get; set; }
     }
 }
