@@ -20,7 +20,8 @@ Partial Public Class FListe
 #Region "Projekt-Grid"
     ''' <summary>
     ''' Runs one project-list command by key: "addProject" needs no selection, while "projectR",
-    ''' "projectA" and "projectAB" open an invoice, offer or order for the selected project.
+    ''' "projectA" and "projectAB" open an invoice, offer or order for the selected project; "cloneTRK" is the
+    ''' invoice list's own cloneTRK for its marked invoice (the next part invoice of its chain).
     ''' </summary>
     Private Sub ProjectDoOperation(ByVal key As String)
         Try
@@ -33,6 +34,8 @@ Partial Public Class FListe
                     SGrid.suchRow(UGridProjekte, "ID", dlg.ProjectID.ToString, False, True)
                 End If
 
+            ElseIf key = "cloneTRK" Then
+                If SdsInvoiceGridR.activeFID > 0 Then SdsInvoiceGridR.cloneToTRK()
             ElseIf Not IsNothing(UGridProjekte.ActiveRow) Then
                 If UGridProjekte.ActiveRow.IsDataRow Then
                     Dim myProjectRow As UltraGridRow = Nothing

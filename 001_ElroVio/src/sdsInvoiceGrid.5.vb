@@ -332,7 +332,7 @@ Partial Public Class sdsInvoiceGrid
     ''' Clones the active document for progressive billing. The editor opens only when the call
     ''' returns an FID greater than zero.
     ''' </summary>
-    Private Sub cloneToTRK()
+    Friend Sub cloneToTRK()
         Try
             Dim TRKFID As Long = Stg.cdFaktura.cloneProjektfortschreibung(Me.activeFID)
             If TRKFID > 0 Then

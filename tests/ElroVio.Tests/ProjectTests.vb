@@ -377,6 +377,29 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
+    ''' <summary>J44/issue 35.2: the main ribbon's Rechnung → "Teilrechnung mit Fortschreibung" (cloneTRK) makes the next
+    ''' part invoice of the project's marked progressive invoice, as the invoice list's cloneTRK does.</summary>
+    <Fact>
+    Public Sub RibbonCloneTRKMakesTheNextPartInvoice()
+        Dim klid = Customer(7, "Bau AG")
+        Dim prid = Project("Halle 10", klid)
+        RunUI(Sub()
+                  StartInProject(prid)
+                  Try
+                      Dim fid = FirstPartInvoice(1000)
+                      ClearMessages()
+                      ClickMenuTool(Stg.frmL, "UltraToolbarsManager1", "projectPopRechnung", "cloneTRK")
+                      Dim r = Query("SELECT FID, keyB FROM R WHERE WorkflowID=@p0 AND FID<>@p0", fid).Rows.Cast(Of DataRow).Single()
+                      Assert.Equal(CInt(typeInvoice.AbschlagsrechnungProgressiv), CInt(r("keyB")))
+                      Assert.Equal("Teil 1", CStr(Query("SELECT Bezeichnung FROM RArtikel WHERE FNr=@p0", r("FID")).Rows.Cast(Of DataRow).Single()(0)))
+                      Assert.Equal("R" & r("FID").ToString, Application.OpenForms.OfType(Of FChild).Single().strBeleg)
+                      Assert.Empty(Messages)
+                  Finally
+                      Finish()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J49: showProjects off after choosing a project leaves project mode and the three lists show all documents
     ''' again (in a window 1200 px wide, three offers were just too many for the offer list without its scroll bars: a hang).</summary>
     <Fact>
