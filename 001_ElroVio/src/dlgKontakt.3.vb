@@ -41,6 +41,12 @@ Partial Public Class dlgKontakt
             SGrid.loadDataCombo(AnrID, "StmAnrede", 1, "AnrID")
             SGrid.loadDataCombo(Titel, "StmTitel", 2, "ID")
             SGrid.loadDataCombo(ZZID, "StmZahlungsziel", 2, "ZZID", True)
+            ' The contact persons' names in GridAP (its KID column), as Adressen fills its comboAP.
+            With comboAP
+                .DataSource = Stg.cdFaktura.DataSet1.Tables("KL")
+                .DisplayMember = "Bezeichnung"
+                .ValueMember = "KLID"
+            End With
             readData()
         Catch ex As Exception
             sdsMessage(ex.Message, , "Kontaktdaten einlesen")
@@ -397,6 +403,32 @@ Partial Public Class dlgKontakt
             Dim TCP As New templateGridRowCP
             TCP.InitilaizeTemplate(False, True)
             e.Layout.Bands(0).RowEditTemplate = TCP
+            ' Laid out as Adressen's GridAP: IDs hidden, the person's name and note in the AP column.
+            SGrid.StandardGridLayout(e.Layout, AutoFitStyle.ResizeAllColumns, False)
+            With e.Layout.Bands(0)
+                .ColHeadersVisible = False
+                .Override.RowSizing = RowSizing.AutoFixed
+                If Not .Columns.Exists("AP") Then .Columns.Add("AP")
+                For Each col As UltraGridColumn In .Columns
+                    If col.Key = "AP" Then
+                        col.Formula = "[Anmerkung]"
+                        col.FormulaValueConverter = New priveVio.sdsAdressen.GridConverterAP
+                    Else
+                        col.Hidden = True
+                    End If
+                Next
+                .Columns("KID").EditorComponent = comboAP
+            End With
+            SGrid.setLayoutPhonesFormatted(e.Layout.Bands("VerbindungAP"), Infragistics.Win.ValueListDisplayStyle.DisplayTextAndPicture)
+        Catch ex As Exception
+            sdsMessage(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>A phone entry deleted by the del tool is written at once, as Adressen's phone grid does.</summary>
+    Private Sub GridPhone_AfterRowsDeleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridPhone.AfterRowsDeleted
+        Try
+            Stg.cdFaktura.speichernVerbindungen()
         Catch ex As Exception
             sdsMessage(ex.Message)
         End Try
@@ -516,9 +548,9 @@ Partial Public Class dlgKontakt
             GridPhone.Visible = Not isNew
             GridBank.Visible = Not isNew
             GridAP.Visible = Not isNew
-            GroupToolsPhone.Enabled = Not isNew
+            GroupToolsPhone.Visible = Not isNew
             GroupToolsBank.Enabled = Not isNew
-            GroupToolsAP.Enabled = Not isNew
+            GroupToolsAP.Visible = Not isNew
         Catch ex As Exception
             sdsMessage(ex.Message)
         End Try

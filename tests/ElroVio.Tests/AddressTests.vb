@@ -67,6 +67,23 @@ Public Class AddressTests
 
     Private Shared ReadOnly Pending As New List(Of Watch)
 
+    ''' <summary>
+    ''' Clicks a drop-down button of a form as a user can, only while it shows (else False), and in the menu
+    ''' it opens the item of this tool key.
+    ''' </summary>
+    Private Shared Function ClickMenuItem(ByVal frm As Form, ByVal button As String, ByVal key As String) As Boolean
+        Dim b As Infragistics.Win.Misc.UltraDropDownButton = Member(frm, button)
+        If Not b.Visible Then Return False
+        b.PerformClick()
+        Pump()
+        Dim tm As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager = Member(frm, "UltraToolbarsManager1")
+        Dim menu = DirectCast(Member(tm.Tools(CStr(b.PopupItemKey)), "OpenDropDowns"), List(Of ToolStripDropDown)).Single
+        Dim item = menu.Items.Find(key, True).Single
+        menu.Close()
+        item.PerformClick()
+        Return True
+    End Function
+
     ''' <summary>A double click on a row of the grid, as the grid's view gets it from the mouse.</summary>
     Private Shared Sub DoubleClickRow(ByVal grid As UltraGrid, ByVal row As UltraGridRow)
         For Each v In Descendants(grid).OfType(Of DataGridView)()
@@ -694,6 +711,98 @@ Public Class AddressTests
                       Assert.Equal({"0:0221 987654", "3:info@dialog-glas.de"}, t.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString & ":" & r(1).ToString))
                       Assert.True(phones.DisplayLayout.Bands(0).Columns("ID").Hidden AndAlso phones.DisplayLayout.Bands(0).Columns("KID").Hidden)
                       Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J19/J20/issue 34.1: for a saved company dlgKontakt shows its phone and contact-person buttons (ddPhone, cmdAddAP); their menus' tools Fax and newAP store a fax number and a new contact person.</summary>
+    <Fact>
+    Public Sub ContactDialogToolButtonsShow()
+        Dim klid = NewCompany("Knopf Glas GmbH")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Dim clicked As New List(Of Boolean)
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   WhenEditor(Of sdsProxyPhones)(Sub(p)
+                                                                                     For Each box In {"Nummer", "NummerMask"}
+                                                                                         Dim c As Control = Member(p, box)
+                                                                                         If c.Visible Then c.Text = "0221 555666"
+                                                                                     Next
+                                                                                     DirectCast(Member(p, "cmdOK"), Control).GetType.GetMethod("PerformClick").Invoke(Member(p, "cmdOK"), Nothing)
+                                                                                 End Sub)
+                                                   clicked.Add(ClickMenuItem(d, "ddPhone", "Fax"))
+                                                   Pump()
+                                                   WhenEditor(Of sdsProxyAnsprechpartner)(Sub(p)
+                                                                                              DirectCast(Member(p, "Nachname"), Control).Text = "Knopfneu"
+                                                                                              DirectCast(Member(p, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                                                          End Sub)
+                                                   clicked.Add(ClickMenuItem(d, "cmdAddAP", "newAP"))
+                                                   Pump()
+                                                   DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      ClickTool(frm, "editKontakt")
+                      Pump()
+                      Assert.Equal({True, True}, clicked)
+                      Assert.Equal("2:0221 555666", String.Join(";", Query("SELECT Typ, Nummer FROM Verbindungen WHERE KID=@p0", klid).Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString & ":" & r(1).ToString)))
+                      Assert.Equal("Knopfneu", Query("SELECT k.Nachname FROM vzkontakt v JOIN KL k ON k.KLID=v.KID WHERE v.RID=@p0", klid).Rows(0)(0))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J19/issue 34.2: dlgKontakt's GridAP shows a contact person as Adressen's list does: the name with the note, no raw IDs.</summary>
+    <Fact>
+    Public Sub ContactDialogListsContactPersonNames()
+        Dim klid = NewCompany("Namen Glas KG")
+        Dim kid = NewPerson("Nina", "Namhaft")
+        Query("INSERT INTO vzkontakt (KID, RID, TypR, Anmerkung) VALUES (@p0, @p1, 1, 'Technik')", kid, klid)
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Dim shown As String = Nothing
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   Dim ap As UltraGrid = Member(d, "GridAP")
+                                                   shown = String.Join("|", ap.DisplayLayout.Bands(0).Columns.Cast(Of UltraGridColumn).Where(Function(c) Not c.Hidden).Select(Function(c) ap.Rows(0).Cells(c.Key).Text))
+                                                   DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      ClickTool(frm, "editKontakt")
+                      Pump()
+                      Assert.Equal("Namhaft, Nina" & vbNewLine & "(Technik)", shown)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J20/issue 34.3: a phone entry deleted in dlgKontakt (ddPhone's del, Yes) is gone from Verbindungen at once.</summary>
+    <Fact>
+    Public Sub ContactDialogDeletesPhoneAtOnce()
+        Dim klid = NewCompany("Weg Telefon Glas OHG")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Dim stored As Integer = -1
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   WhenEditor(Of sdsProxyPhones)(Sub(p)
+                                                                                     For Each box In {"Nummer", "NummerMask"}
+                                                                                         Dim c As Control = Member(p, box)
+                                                                                         If c.Visible Then c.Text = "0221 111222"
+                                                                                     Next
+                                                                                     DirectCast(Member(p, "cmdOK"), Control).GetType.GetMethod("PerformClick").Invoke(Member(p, "cmdOK"), Nothing)
+                                                                                 End Sub)
+                                                   ClickMenuItem(d, "ddPhone", "Phone")
+                                                   Pump()
+                                                   Dim phones As UltraGrid = Member(d, "GridPhone")
+                                                   phones.ActiveRow = phones.Rows(0)
+                                                   phones.ActiveRow.Selected = True
+                                                   Answers.Enqueue(DialogResult.Yes)
+                                                   ClickMenuItem(d, "ddPhone", "del")
+                                                   Pump()
+                                                   stored = CInt(Query("SELECT COUNT(*) FROM Verbindungen WHERE KID=@p0", klid).Rows(0)(0))
+                                                   DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      ClickTool(frm, "editKontakt")
+                      Pump()
+                      Assert.Equal(0, stored)
+                      Assert.Equal(0, CInt(Query("SELECT COUNT(*) FROM Verbindungen WHERE KID=@p0", klid).Rows(0)(0)))
+                      Assert.Single(Messages)
                   End Sub)
     End Sub
 End Class
