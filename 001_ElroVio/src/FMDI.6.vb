@@ -104,7 +104,7 @@ Partial Public Class FMDI
 #End Region
 
 #Region "Textbausteine und Druckvorlagen"
-    Private Sub GridTXB_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles GridTXB.InitializeLayout, GridVorlagen.InitializeLayout
+    Private Sub GridTXB_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles GridTXB.InitializeLayout, GridVorlagen.InitializeLayout, GridArtikel.InitializeLayout
         Try
             e.Layout.AutoFitStyle = AutoFitStyle.ResizeAllColumns
             With e.Layout.Bands(0)

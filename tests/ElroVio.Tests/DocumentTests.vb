@@ -646,4 +646,35 @@ Public Class DocumentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 36: in the document frame's pane Preislisten the article list (FMDI.GridArtikel) shows the chosen
+    ''' product's articles by their name, the ID columns hidden.</summary>
+    <Fact>
+    Public Sub PriceListPaneShowsArticlesByName()
+        Query("INSERT INTO Produkt (Produkt, `keyS`) VALUES ('Preisliste Bereich', 0)")
+        Dim proid = CInt(Query("SELECT MAX(ProID) FROM Produkt").Rows(0)(0))
+        Query("INSERT INTO Artikel (WgpID, ProID, Bezeichnung, ME, EK, VK, MWST, gelistet, keyZ, keyA, `keyS`, keyP, Datum) VALUES (1, @p0, 'Floatglas 4 mm klar', 'm²', 10, 20, 19, 1, 0, 0, 0, '0', CURDATE())", proid)
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      NewDocument("SdsInvoiceGridR")
+                      Dim m = Application.OpenForms.OfType(Of FMDI).Last()
+                      Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(m, "UltraTabControl1")
+                      tabs.SelectedTab = tabs.Tabs("Artikel")
+                      CType(Member(m, "ComboProdukt"), UltraCombo).Value = proid
+                      Pump(200)
+                      Dim g As UltraGrid = Member(m, "GridArtikel")
+                      Dim shown = g.DisplayLayout.Bands(0).Columns.Cast(Of UltraGridColumn).Where(Function(c) Not c.Hidden).Select(Function(c) c.Key).ToList()
+                      Assert.Equal("Bezeichnung", shown.First())
+                      Assert.DoesNotContain("AID", shown)
+                      Assert.DoesNotContain("WgpID", shown)
+                      Assert.DoesNotContain("ProID", shown)
+                      Assert.Equal("Floatglas 4 mm klar", g.Rows(0).Cells("Bezeichnung").Text)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
