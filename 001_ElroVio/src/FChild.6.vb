@@ -157,6 +157,7 @@ Partial Public Class FChild
       If newBeleg Then
         If RechnungsArt = typeInvoice.AbschlagsrechnungProgressiv Then
           rwBeleg("WorkflowID") = rwBeleg("FID")
+          TypeMetaData = typeInvoiceMetaData.ProjektFortschreibung
           Stg.cdFaktura.speichern(rwBeleg.Table.TableName.ToString)
         End If
         loadArtikelPositionen()

@@ -78,9 +78,10 @@ Public Class ProjectTests
     End Function
 
     ''' <summary>The project's part invoice with the article "Teil 1" (projectR, dated as asked), made the first of a progressive
-    ''' chain (ChangeToTRK) and active in the invoice list; returns its FID.</summary>
-    Private Shared Function FirstPartInvoice(ByVal netto As Double, Optional ByVal datum As Date? = Nothing) As Long
-        ClickTool(Stg.frmL, "UltraToolbarsManager1", "projectR")
+    ''' chain (ChangeToTRK) and active in the invoice list; returns its FID. With addARF1 it is a new progressive invoice from
+    ''' the start (the invoice list's addARF1).</summary>
+    Private Shared Function FirstPartInvoice(ByVal netto As Double, Optional ByVal datum As Date? = Nothing, Optional ByVal addARF1 As Boolean = False) As Long
+        If addARF1 Then ClickTool(Member(Stg.frmL, "SdsInvoiceGridR"), "UltraToolbarsManager1", "addARF1") Else ClickTool(Stg.frmL, "UltraToolbarsManager1", "projectR")
         Dim f = Application.OpenForms.OfType(Of FChild).Single()
         DocumentTests.ClickTool(f, "Speichern")
         DocumentTests.AddArticle(f, "Teil 1", netto)
@@ -92,8 +93,40 @@ Public Class ProjectTests
         Dim gr = Member(Stg.frmL, "SdsInvoiceGridR")
         Dim g As UltraGrid = Member(gr, "UltraGrid1")
         g.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("FID").Value) = fid).Activate()
+        If addARF1 Then Return fid
         Answers.Enqueue(DialogResult.OK)
         ClickTool(gr, "UltraToolbarsManager1", "ChangeToTRK")
+        Return fid
+    End Function
+
+    ''' <summary>500 paid the day before on the invoice active in the invoice list gr (ZE, dlgZVOP).</summary>
+    Private Shared Sub PayOnActiveInvoice(ByVal gr As Object)
+        OnDialog(Of dlgZVOP)(Sub(d)
+                                 Member(d, "Datum").Value = Today.AddDays(-1)
+                                 Member(d, "ZE").Value = 500.0
+                                 Member(d, "cmdZE").PerformClick()
+                                 Pump(200)
+                                 Member(d, "cmdExit").PerformClick()
+                             End Sub)
+        ClickTool(gr, "UltraToolbarsManager1", "ZE")
+    End Sub
+
+    ''' <summary>The chain's next part invoice (cloneTRK) with the article "Teil 2" (500), saved, refreshed by doZEARF (the
+    ''' messages cleared before) and opened again (Edit); returns its FID.</summary>
+    Private Shared Function NextPartInvoiceRefreshed(ByVal gr As Object) As Long
+        ClickTool(gr, "UltraToolbarsManager1", "cloneTRK")
+        Dim f = Application.OpenForms.OfType(Of FChild).Single()
+        DocumentTests.AddArticle(f, "Teil 2", 500)
+        DocumentTests.ClickTool(f, "Speichern")
+        Dim fid = CLng(f.BelegID)
+        f.Close()
+        Pump(200)
+        ClearMessages()
+        Dim g As UltraGrid = Member(gr, "UltraGrid1")
+        g.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("FID").Value) = fid).Activate()
+        Answers.Enqueue(DialogResult.OK)
+        ClickTool(gr, "UltraToolbarsManager1", "doZEARF")
+        ClickTool(gr, "UltraToolbarsManager1", "Edit")
         Return fid
     End Function
 
@@ -338,29 +371,10 @@ Public Class ProjectTests
                   Try
                       Dim fid12 = FirstPartInvoice(1000, Today.AddDays(-10))
                       Dim gr = Member(Stg.frmL, "SdsInvoiceGridR")
-                      Dim g As UltraGrid = Member(gr, "UltraGrid1")
                       ' 500 paid on the part invoice the day before, while it is the chain's last invoice
-                      OnDialog(Of dlgZVOP)(Sub(d)
-                                               Member(d, "Datum").Value = Today.AddDays(-1)
-                                               Member(d, "ZE").Value = 500.0
-                                               Member(d, "cmdZE").PerformClick()
-                                               Pump(200)
-                                               Member(d, "cmdExit").PerformClick()
-                                           End Sub)
-                      ClickTool(gr, "UltraToolbarsManager1", "ZE")
+                      PayOnActiveInvoice(gr)
                       Assert.Equal(CLng(fid12), CLng(Query("SELECT FID FROM OPZE WHERE ARFID=@p0", fid12).Rows(0)(0)))
-                      ClickTool(gr, "UltraToolbarsManager1", "cloneTRK")
-                      Dim f13 = Application.OpenForms.OfType(Of FChild).Single()
-                      DocumentTests.AddArticle(f13, "Teil 2", 500)
-                      DocumentTests.ClickTool(f13, "Speichern")
-                      Dim fid13 = f13.BelegID
-                      f13.Close()
-                      Pump(200)
-                      ClearMessages()
-                      g.Rows.Cast(Of UltraGridRow).Single(Function(r) CLng(r.Cells("FID").Value) = fid13).Activate()
-                      Answers.Enqueue(DialogResult.OK)
-                      ClickTool(gr, "UltraToolbarsManager1", "doZEARF")
-                      ClickTool(gr, "UltraToolbarsManager1", "Edit")
+                      Dim fid13 = NextPartInvoiceRefreshed(gr)
                       Dim preview = DocumentTests.ShowPreview(Application.OpenForms.OfType(Of FChild).Single()).Text
                       Assert.Contains("abzüglich Zahlung am " & Today.AddDays(-1).ToString("dd.MM.yyyy") & " für Rechnung Nr. " & fid12 & " vom", preview)
                       Assert.Contains("Gesamtforderung" & vbTab & vbTab & vbTab & vbTab & "1.285,00", preview)
@@ -371,6 +385,30 @@ Public Class ProjectTests
                       Answers.Enqueue(DialogResult.OK)
                       ClickTool(gr, "UltraToolbarsManager1", "Storno")
                       Assert.Equal(CLng(fid12), CLng(Query("SELECT FID FROM OPZE WHERE ARFID=@p0", fid12).Rows(0)(0)))
+                  Finally
+                      Finish()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J44/issue 35.1: a chain begun with the invoice list's addARF1 (a new progressive invoice) is refreshed by doZEARF
+    ''' as one begun with ChangeToTRK: the payment on its first part is deducted by the next part, the first part is locked.</summary>
+    <Fact>
+    Public Sub ChainBegunWithAddARF1DeductsPayment()
+        Dim klid = Customer(7, "Bau AG")
+        Dim prid = Project("Halle 11", klid)
+        RunUI(Sub()
+                  StartInProject(prid)
+                  Try
+                      Dim fid11 = FirstPartInvoice(1000, Today.AddDays(-10), True)
+                      Dim gr = Member(Stg.frmL, "SdsInvoiceGridR")
+                      PayOnActiveInvoice(gr)
+                      NextPartInvoiceRefreshed(gr)
+                      Dim preview = DocumentTests.ShowPreview(Application.OpenForms.OfType(Of FChild).Single()).Text
+                      Assert.Contains("abzüglich Zahlung am " & Today.AddDays(-1).ToString("dd.MM.yyyy") & " für Rechnung Nr. " & fid11 & " vom", preview)
+                      Assert.Contains("Gesamtforderung" & vbTab & vbTab & vbTab & vbTab & "1.285,00", preview)
+                      Assert.Equal(CInt(typeInvoiceMetaData.ProjektFortschreibungLocked), CInt(Query("SELECT mType FROM R WHERE FID=@p0", fid11).Rows(0)(0)))
+                      Assert.Empty(Messages.Where(Function(m) Not m.Contains("Zahlungseingangsliste")))
                   Finally
                       Finish()
                   End Try
