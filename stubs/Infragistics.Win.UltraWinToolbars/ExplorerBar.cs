@@ -1,6 +1,6 @@
 // Stands in for Infragistics WinForms 11.1 (Infragistics.Win.UltraWinExplorerBar). A WinForms control that stacks
-// its groups (a header button each, then the group's container control or its items as link buttons) and raises
-// ItemClick and ItemCheckStateChanged. Written from the callers in ElroVio.
+// its groups (a header button each, then the group's container control or its items as link buttons), scrolls them
+// vertically when they don't fit, and raises ItemClick and ItemCheckStateChanged. Written from the callers in ElroVio.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -169,7 +169,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
     {
     }
 
-    public class UltraExplorerBar : Control, ISupportInitialize
+    public class UltraExplorerBar : ScrollableControl, ISupportInitialize
     {
         private bool initializing;
         private UltraExplorerBarItem activeItem;
@@ -178,6 +178,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
         public UltraExplorerBar()
         {
             Groups = new GroupsCollection(this);
+            AutoScroll = true;
         }
 
         public GroupsCollection Groups { get; private set; }
@@ -281,11 +282,18 @@ namespace Infragistics.Win.UltraWinExplorerBar
             PerformLayout();
         }
 
+        // Groups that don't fit scroll vertically: the stack is placed at the scroll offset before the base layout takes the
+        // scroll range from it, narrowed by the bar when it is taller than the client area (Mono keeps the bar inside
+        // ClientSize). The width follows from the heights alone, so the layout settles at once.
         protected override void OnLayout(LayoutEventArgs levent)
         {
+            if (Place(ClientSize.Width) > ClientSize.Height) Place(ClientSize.Width - SystemInformation.VerticalScrollBarWidth);
             base.OnLayout(levent);
-            int y = 0;
-            int w = ClientSize.Width;
+        }
+
+        private int Place(int w)
+        {
+            int y = AutoScrollPosition.Y;
             foreach (var g in Groups)
             {
                 if (!g.Visible) continue;
@@ -312,6 +320,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
                         }
                 }
             }
+            return y - AutoScrollPosition.Y;
         }
 
         protected override void OnResize(EventArgs e) { base.OnResize(e); PerformLayout(); }
