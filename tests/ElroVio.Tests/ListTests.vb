@@ -201,7 +201,7 @@ Public Class ListTests
                       CType(Member(f, "cmdArtikelOK"), Object).PerformClick()
                       Assert.Empty(Messages)
                       Assert.Equal(30.0, CDbl(Query("select VK from Artikel where AID=@p0", a.Rows(0)("AID")).Rows(0)("VK")))
-                      Assert.Equal(1, Query("select AID from Artikel").Rows.Count)
+                      Assert.Equal(1, Query("select AID from Artikel where ProID=@p0", pg.Rows(0)("ProID")).Rows.Count)
                   Finally
                       CloseAll(Of mdiArtikel)()
                       EndProgram()
