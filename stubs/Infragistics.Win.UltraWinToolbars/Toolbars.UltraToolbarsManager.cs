@@ -29,6 +29,7 @@ namespace Infragistics.Win.UltraWinToolbars
         private readonly Dictionary<Control, ContextMenuStrip> contextMenus = new Dictionary<Control, ContextMenuStrip>();
         private readonly Dictionary<Control, string> contextMenuKeys = new Dictionary<Control, string>();
         private readonly Dictionary<ToolBase, ToolStripControlHost> hosts = new Dictionary<ToolBase, ToolStripControlHost>();
+        private readonly Dictionary<ToolBase, ToolStripDropDown> popups = new Dictionary<ToolBase, ToolStripDropDown>();
 
         public UltraToolbarsManager()
         {
@@ -168,14 +169,26 @@ namespace Infragistics.Win.UltraWinToolbars
             else if (tool is PopupControlContainerTool pc)
             {
                 if (!RaiseBeforeToolDropdown(pc)) return;
-                var dd = new ToolStripDropDown();
                 var host = GetHost(pc, pc.Control);
                 if (host == null) return;
-                dd.Items.Add(host);
+                if (!popups.TryGetValue(pc, out var dd) || dd.IsDisposed)
+                {
+                    // One drop-down per tool. Open, it holds the focus; the focus moving to a control outside it
+                    // closes it, as the library's popups do; closed otherwise, it hands the focus back.
+                    var d = dd = popups[pc] = new ToolStripDropDown();
+                    Control back = null;
+                    d.Opened += (s, e) => { pc.OpenDropDowns.Add(d); back = FocusedControl(dockWithinContainer?.FindForm()); d.Focus(); };
+                    d.LostFocus += (s, e) => d.BeginInvoke((MethodInvoker)(() => { if (d.Visible && !d.ContainsFocus) d.Close(); }));
+                    d.Closed += (s, e) =>
+                    {
+                        pc.OpenDropDowns.Remove(d);
+                        if (back != null && !back.IsDisposed && back.FindForm()?.ContainsFocus == false) back.Focus();
+                        AfterToolCloseup?.Invoke(this, new ToolDropdownEventArgs(pc));
+                    };
+                }
+                if (host.Owner != dd) dd.Items.Add(host);
                 host.Control.Visible = true;
-                dd.Opened += (s, e) => pc.OpenDropDowns.Add(dd);
-                dd.Closed += (s, e) => { pc.OpenDropDowns.Remove(dd); AfterToolCloseup?.Invoke(this, new ToolDropdownEventArgs(pc)); };
-                dd.Show(screenLocation);
+                if (dd.Visible) dd.Location = screenLocation; else dd.Show(screenLocation);
             }
         }
 
@@ -632,6 +645,13 @@ namespace Infragistics.Win.UltraWinToolbars
             GC.SuppressFinalize(h); // Mono's finalizer disposes the hosted control off the UI thread (NullReference in XplatUIX11)
             hosts[root] = h;
             return h;
+        }
+
+        private static Control FocusedControl(Control c)
+        {
+            if (c == null || c.Focused) return c;
+            foreach (Control ch in c.Controls) if (ch.ContainsFocus) return FocusedControl(ch);
+            return null;
         }
 
         private ContextMenuStrip CreateContextMenu(PopupMenuTool pm)
