@@ -513,7 +513,7 @@ namespace Infragistics.Win.UltraWinToolbars
         protected override void OnLayout(LayoutEventArgs levent)
         {
             base.OnLayout(levent);
-            LayoutStrips();
+            Relayout();
         }
 
         /// <summary>An area without shown strips takes no room (the designer gives it a few pixels).</summary>
