@@ -38,6 +38,19 @@ Public Class AddressTests
         WhenShown(Of Form)(fits:=Function(f) Descendants(f).OfType(Of T).Any, answer:=Sub(f) answer(Descendants(f).OfType(Of T).First))
     End Sub
 
+    ''' <summary>Answers the next phone editor (sdsProxyPhones): the number in the number box it shows, the address in
+    ''' Internet where given and shown, then OK.</summary>
+    Private Shared Sub WhenPhoneEditor(ByVal number As String, Optional ByVal internet As String = Nothing)
+        WhenEditor(Of sdsProxyPhones)(Sub(p)
+                                          For Each box In {"Nummer", "NummerMask", "Internet"}
+                                              If box = "Internet" AndAlso internet Is Nothing Then Continue For
+                                              Dim c As Control = Member(p, box)
+                                              If c.Visible Then c.Text = If(box = "Internet", internet, number)
+                                          Next
+                                          DirectCast(Member(p, "cmdOK"), Control).GetType.GetMethod("PerformClick").Invoke(Member(p, "cmdOK"), Nothing)
+                                      End Sub)
+    End Sub
+
     ''' <summary>Looks for the dialog when the loop turns idle and on a fast timer.</summary>
     Private Class Watch
         Public Check As Func(Of Boolean)
@@ -246,12 +259,7 @@ Public Class AddressTests
                       Dim frm = OpenAddressList()
                       Grid(frm).ActiveRow = RowOf(frm, klid)
                       Pump()
-                      WhenEditor(Of sdsProxyPhones)(Sub(proxy)
-                                             Dim nr As Control = Member(proxy, "Nummer")
-                                             Dim mask As Control = Member(proxy, "NummerMask")
-                                             If nr.Visible Then nr.Text = "0221 123456" Else mask.Text = "0221 123456"
-                                             DirectCast(Member(proxy, "cmdOK"), Control).GetType.GetMethod("PerformClick").Invoke(Member(proxy, "cmdOK"), Nothing)
-                                         End Sub)
+                      WhenPhoneEditor("0221 123456")
                       ClickTool(frm, "newPhone")
                       Pump()
                       Dim t = Query("SELECT Typ, Nummer FROM Verbindungen WHERE KID=@p0", klid)
@@ -693,13 +701,7 @@ Public Class AddressTests
                       WhenShown(Of dlgKontakt)(Sub(d)
                                                    phones = Member(d, "GridPhone")
                                                    For Each tool In {"Phone", "Mail"}
-                                                       WhenEditor(Of sdsProxyPhones)(Sub(p)
-                                                                                         For Each box In {"Nummer", "NummerMask", "Internet"}
-                                                                                             Dim c As Control = Member(p, box)
-                                                                                             If c.Visible Then c.Text = If(box = "Internet", "info@dialog-glas.de", "0221 987654")
-                                                                                         Next
-                                                                                         DirectCast(Member(p, "cmdOK"), Control).GetType.GetMethod("PerformClick").Invoke(Member(p, "cmdOK"), Nothing)
-                                                                                     End Sub)
+                                                       WhenPhoneEditor("0221 987654", "info@dialog-glas.de")
                                                        ClickTool(d, tool)
                                                        Pump()
                                                    Next
@@ -723,13 +725,7 @@ Public Class AddressTests
                       Grid(frm).ActiveRow = RowOf(frm, klid)
                       Dim clicked As New List(Of Boolean)
                       WhenShown(Of dlgKontakt)(Sub(d)
-                                                   WhenEditor(Of sdsProxyPhones)(Sub(p)
-                                                                                     For Each box In {"Nummer", "NummerMask"}
-                                                                                         Dim c As Control = Member(p, box)
-                                                                                         If c.Visible Then c.Text = "0221 555666"
-                                                                                     Next
-                                                                                     DirectCast(Member(p, "cmdOK"), Control).GetType.GetMethod("PerformClick").Invoke(Member(p, "cmdOK"), Nothing)
-                                                                                 End Sub)
+                                                   WhenPhoneEditor("0221 555666")
                                                    clicked.Add(ClickMenuItem(d, "ddPhone", "Fax"))
                                                    Pump()
                                                    WhenEditor(Of sdsProxyAnsprechpartner)(Sub(p)
@@ -780,13 +776,7 @@ Public Class AddressTests
                       Grid(frm).ActiveRow = RowOf(frm, klid)
                       Dim stored As Integer = -1
                       WhenShown(Of dlgKontakt)(Sub(d)
-                                                   WhenEditor(Of sdsProxyPhones)(Sub(p)
-                                                                                     For Each box In {"Nummer", "NummerMask"}
-                                                                                         Dim c As Control = Member(p, box)
-                                                                                         If c.Visible Then c.Text = "0221 111222"
-                                                                                     Next
-                                                                                     DirectCast(Member(p, "cmdOK"), Control).GetType.GetMethod("PerformClick").Invoke(Member(p, "cmdOK"), Nothing)
-                                                                                 End Sub)
+                                                   WhenPhoneEditor("0221 111222")
                                                    ClickMenuItem(d, "ddPhone", "Phone")
                                                    Pump()
                                                    Dim phones As UltraGrid = Member(d, "GridPhone")
