@@ -425,20 +425,56 @@ Partial Public Class dlgKontakt
         End Try
     End Sub
 
-    ''' <summary>A phone entry deleted by the del tool is written at once, as Adressen's phone grid does.</summary>
-    Private Sub GridPhone_AfterRowsDeleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridPhone.AfterRowsDeleted
+    ''' <summary>The bank accounts by their Bezeichnung (the IDs and raw columns hidden); rows are edited in templateGridRowBank.</summary>
+    Private Sub GridBank_InitializeLayout(ByVal sender As Object, ByVal e As InitializeLayoutEventArgs) Handles GridBank.InitializeLayout
         Try
-            Stg.cdFaktura.speichernVerbindungen()
+            Dim T As New templateGridRowBank
+            T.setDesign()
+            e.Layout.Bands(0).RowEditTemplate = T
+            SGrid.StandardGridLayout(e.Layout, AutoFitStyle.ResizeAllColumns, False)
+            e.Layout.Bands(0).ColHeadersVisible = False
+            For Each col As UltraGridColumn In e.Layout.Bands(0).Columns
+                col.Hidden = col.Key <> "Bezeichnung"
+            Next
         Catch ex As Exception
             sdsMessage(ex.Message)
         End Try
     End Sub
 
-    ''' <summary>A row saved in an edit template is written at once: a link to vzkontakt, a phone to Verbindungen.</summary>
-    Private Sub Grid_AfterRowUpdate(ByVal sender As Object, ByVal e As RowEventArgs) Handles GridAP.AfterRowUpdate, GridPhone.AfterRowUpdate
+    ''' <summary>Neu adds a bank account of this contact and Bearbeiten edits the active one, as the phone tools do; Löschen deletes the selected ones with the grid's prompt.</summary>
+    Private Sub cmdBank_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdBankNeu.Click, cmdBankEdit.Click, cmdBankDel.Click
+        Try
+            If sender Is cmdBankNeu Then
+                With GridBank.DisplayLayout.Bands(0).AddNew
+                    .Cells("KID").Value = Me.KLID.ValueLong
+                    .ShowEditTemplate()
+                End With
+            ElseIf sender Is cmdBankEdit Then
+                If Not IsNothing(GridBank.ActiveRow) Then GridBank.ActiveRow.ShowEditTemplate()
+            Else
+                GridBank.PerformAction(UltraGridAction.DeleteRows)
+            End If
+        Catch ex As Exception
+            sdsMessage(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>A phone entry deleted by the del tool is written at once, as Adressen's phone grid does; a bank account through speichernBank.</summary>
+    Private Sub GridPhone_AfterRowsDeleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridPhone.AfterRowsDeleted, GridBank.AfterRowsDeleted
+        Try
+            If sender Is GridBank Then cK.speichernBank() Else Stg.cdFaktura.speichernVerbindungen()
+        Catch ex As Exception
+            sdsMessage(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>A row saved in an edit template is written at once: a link to vzkontakt, a bank account to vzbank, a phone to Verbindungen.</summary>
+    Private Sub Grid_AfterRowUpdate(ByVal sender As Object, ByVal e As RowEventArgs) Handles GridAP.AfterRowUpdate, GridPhone.AfterRowUpdate, GridBank.AfterRowUpdate
         Try
             If e.Row.Band.Key = "vzkontakt" Then
                 Stg.cdFaktura.speichernKontaktZuordnungen()
+            ElseIf sender Is GridBank Then
+                cK.speichernBank()
             Else
                 Stg.cdFaktura.speichernVerbindungen()
             End If
@@ -477,6 +513,15 @@ Partial Public Class dlgKontakt
                     AnrID.Focus()
                 End If
             End If
+        Catch ex As Exception
+            sdsMessage(ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>A "save first" label stores a new contact as OK does, without closing; storeData then shows the tools.</summary>
+    Private Sub LabelSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LabelSavePhone.Click, LabelSaveAP.Click, LabelSaveBank.Click
+        Try
+            storeData()
         Catch ex As Exception
             sdsMessage(ex.Message)
         End Try
@@ -549,7 +594,7 @@ Partial Public Class dlgKontakt
             GridBank.Visible = Not isNew
             GridAP.Visible = Not isNew
             GroupToolsPhone.Visible = Not isNew
-            GroupToolsBank.Enabled = Not isNew
+            GroupToolsBank.Visible = Not isNew
             GroupToolsAP.Visible = Not isNew
         Catch ex As Exception
             sdsMessage(ex.Message)

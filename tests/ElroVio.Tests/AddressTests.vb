@@ -795,4 +795,82 @@ Public Class AddressTests
                       Assert.Single(Messages)
                   End Sub)
     End Sub
+
+    ''' <summary>issue 39: in dlgKontakt (editKontakt on a company) GroupToolsBank's Neu opens templateGridRowBank (BLZ empty: it stays open, nothing stored), Bearbeiten edits the active account, Löschen deletes the selected one (Yes); each step is in vzbank at once, and the dialog opened again lists the account by its Bezeichnung.</summary>
+    <Fact>
+    Public Sub ContactDialogBankAccounts()
+        Dim klid = NewCompany("Konto Glas GmbH")
+        Dim inBank = Function() String.Join(";", Query("SELECT Bank, BLZ, Konto FROM vzbank WHERE KID=@p0 ORDER BY ID", klid).Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString & "/" & r(1).ToString & "/" & r(2).ToString))
+        Dim enter = Sub(p As sdsProxyBank, boxes As String)
+                        For Each kv In boxes.Split("|"c)
+                            DirectCast(Member(p, kv.Split("="c)(0)), Control).Text = kv.Split("="c)(1)
+                        Next
+                        DirectCast(Member(p, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                    End Sub
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Dim seen As New List(Of String)
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   Dim bank As UltraGrid = Member(d, "GridBank")
+                                                   Dim click = Sub(name As String)
+                                                                   Dim b As Infragistics.Win.Misc.UltraButton = Member(d, name)
+                                                                   If b.Visible Then b.PerformClick()
+                                                                   Pump()
+                                                                   seen.Add(inBank())
+                                                               End Sub
+                                                   WhenEditor(Of sdsProxyBank)(Sub(p)
+                                                                                   enter(p, "Bank=Glasbank|Konto=4711")
+                                                                                   seen.Add(p.FindForm.Visible & ":" & inBank())
+                                                                                   enter(p, "BLZ=37050198")
+                                                                               End Sub)
+                                                   click("cmdBankNeu")
+                                                   WhenEditor(Of sdsProxyBank)(Sub(p) enter(p, "Bemerkungen=Privat|Bank=Sparkasse|BLZ=37050299|Konto=999"))
+                                                   click("cmdBankNeu")
+                                                   bank.ActiveRow = bank.Rows.FirstOrDefault
+                                                   WhenEditor(Of sdsProxyBank)(Sub(p) enter(p, "Konto=4712"))
+                                                   click("cmdBankEdit")
+                                                   bank.ActiveRow = bank.Rows.LastOrDefault
+                                                   If bank.ActiveRow IsNot Nothing Then bank.ActiveRow.Selected = True
+                                                   Answers.Enqueue(DialogResult.Yes)
+                                                   click("cmdBankDel")
+                                                   DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      ClickTool(frm, "editKontakt")
+                      Pump()
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   Dim bank As UltraGrid = Member(d, "GridBank")
+                                                   seen.Add(String.Join("|", bank.Rows.SelectMany(Function(r) bank.DisplayLayout.Bands(0).Columns.Cast(Of UltraGridColumn).Where(Function(c) Not c.Hidden).Select(Function(c) r.Cells(c.Key).Text))))
+                                                   DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      ClickTool(frm, "editKontakt")
+                      Pump()
+                      Assert.Equal({"True:", "Glasbank/37050198/4711", "Glasbank/37050198/4711;Sparkasse/37050299/999", "Glasbank/37050198/4712;Sparkasse/37050299/999", "Glasbank/37050198/4712", "Glasbank"}, seen)
+                      Assert.Single(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>issue 39: for a new contact (newKontakt) a click on each "save first" label stores the contact without closing dlgKontakt and shows the phone, contact-person and bank tools in place of the labels (cmdNext then starts the next new contact).</summary>
+    <Fact>
+    Public Sub ContactDialogSaveLabelStoresNewContact()
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Dim seen As New List(Of String)
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   For Each label In {"LabelSavePhone", "LabelSaveAP", "LabelSaveBank"}
+                                                       DirectCast(Member(d, "Firma"), Control).Text = "Etikett " & label
+                                                       Dim l As Control = Member(d, label)
+                                                       If l.Visible Then GetType(Control).GetMethod("OnClick", Flags).Invoke(l, New Object() {EventArgs.Empty})
+                                                       Pump()
+                                                       seen.Add(d.Visible & ":" & Query("SELECT COUNT(*) FROM KL WHERE Firma=@p0", "Etikett " & label).Rows(0)(0).ToString & ":" & String.Join(",", {label, "GroupToolsPhone", "GroupToolsAP", "GroupToolsBank"}.Select(Function(c) DirectCast(Member(d, c), Control).Visible)))
+                                                       DirectCast(Member(d, "cmdNext"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                   Next
+                                                   DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      ClickTool(frm, "newKontakt")
+                      Pump()
+                      Assert.Equal(Enumerable.Repeat("True:1:False,True,True,True", 3), seen)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
 End Class
