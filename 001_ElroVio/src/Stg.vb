@@ -231,6 +231,8 @@ Public Module Stg
             If IsNothing(MailTransfer) Then MailTransfer = New priveVio.drabetroMail.drabetroMailSender
 
             frmL.InvoiceDataInitialize(P, lblP)
+            ' FListe_Load fitted the lists' columns to their tiles (initialTemplate, checkSizingMode) before they were bound.
+            frmL.RefreshFakturaVisibleColumns()
             frmL.load_TableSettings(P, lblP)
             Return True
         Catch ex As Exception

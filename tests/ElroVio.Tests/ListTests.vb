@@ -765,4 +765,31 @@ Public Class ListTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 40.5: the main window's offer list (a small tile) shows its column headers and row selectors from the start,
+    ''' and the same columns at the start as after project mode is switched on and off again.</summary>
+    <Fact>
+    Public Sub OfferListColumnsSameAtStartAndAfterProjectMode()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim band = GridOf(Member(Stg.frmL, "SdsInvoiceGridA")).DisplayLayout.Bands(0)
+                      Dim shown = Function() String.Join(",", band.Columns.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridColumn).Where(Function(c) Not c.Hidden).Select(Function(c) c.Key))
+                      Dim atStart = shown()
+                      Assert.True(band.ColHeadersVisible)
+                      Assert.Equal(Infragistics.Win.DefaultableBoolean.True, band.Override.RowSelectors)
+                      Dim projects = CType(CType(Member(Stg.frmL, "UltraToolbarsManager1"), UltraToolbarsManager).Tools("showProjects"), StateButtonTool)
+                      projects.Checked = True
+                      Pump(200)
+                      projects.Checked = False
+                      Pump(200)
+                      Assert.Equal(atStart, shown())
+                      Assert.True(band.ColHeadersVisible)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
