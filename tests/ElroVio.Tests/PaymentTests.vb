@@ -261,6 +261,41 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 40: dlgZVOP's head amounts (MinimumSize 100 wide) lie whole inside the head, each as wide as its text needs.</summary>
+    <Fact>
+    Public Sub PaymentDialogHeadAmountsShownWhole()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim fid = DueInvoice(238.0)
+                  Dim cut As New List(Of String)
+                  Dim driver = Drive(Of dlgZVOP)(Sub(d)
+                                                     Pump()
+                                                     For Each n In {"labelRBrutto", "labelROP"}
+                                                         Dim l As Control = Ctl(d, n)
+                                                         If l.Right > l.Parent.ClientSize.Width OrElse l.Width < TextRenderer.MeasureText(l.Text, l.Font).Width Then cut.Add(n & " '" & l.Text & "' " & l.Bounds.ToString & " in " & l.Parent.ClientSize.ToString)
+                                                     Next
+                                                     Ctl(d, "cmdExit").PerformClick()
+                                                 End Sub)
+                  Try
+                      Stg.frmL.InvoiceDataRefresh(clsFakturaBaseData.TableFakturaModul.R)
+                      Pump()
+                      Dim grid = Member(Of sdsInvoiceGrid)(Stg.frmL, "SdsInvoiceGridR")
+                      grid.activeFID = fid
+                      ClickTool(Member(Of UltraToolbarsManager)(grid, "UltraToolbarsManager1"), "ZE")
+                      Pump()
+                      Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgZVOP"))
+                      Assert.Empty(cut)
+                  Finally
+                      driver.Stop()
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J63: dunning is suspended for the invoice active in the proposal list (MW key noM) and resumed (okM) from the suspended list (MLA).</summary>
     <Fact>
     Public Sub DunningSuspendedAndResumed()
