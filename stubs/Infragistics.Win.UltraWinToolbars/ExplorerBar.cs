@@ -11,7 +11,7 @@ using System.Windows.Forms;
 namespace Infragistics.Win.UltraWinExplorerBar
 {
     public enum GroupStyle { Default = 0, LargeImages = 1, SmallImages = 2, LargeImagesWithText = 3, SmallImagesWithText = 4, ListView = 5, ControlContainer = 6 }
-    public enum UltraExplorerBarStyle { ExplorerBar = 0, Toolbox = 1, Listbar = 2, OutlookNavigationPane = 3, VisualStudio2005Toolbox = 4 }
+    public enum UltraExplorerBarStyle { ExplorerBar = 0, Listbar = 1, Toolbox = 2, OutlookNavigationPane = 3, VisualStudio2005Toolbox = 4 }
     public enum UltraExplorerBarViewStyle { Default = 0, Standard = 1, XP = 2, Office2003 = 3, VisualStudio2005 = 4, Office2007 = 5, XPExplorerBar = 6 }
 
     public class ItemEventArgs : EventArgs
@@ -141,6 +141,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
             {
                 selected = value;
                 if (value && bar != null) { foreach (var g in bar.Groups) if (g != this) g.selected = false; bar.RaiseGroupSelected(this); }
+                bar?.RebuildLater();
             }
         }
     }
@@ -167,6 +168,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
     [ToolboxItem(false)]
     public class UltraExplorerBarContainerControl : Panel
     {
+        internal int designedHeight;
     }
 
     public class UltraExplorerBar : ScrollableControl, ISupportInitialize
@@ -217,6 +219,10 @@ namespace Infragistics.Win.UltraWinExplorerBar
             RebuildLater();
         }
 
+        // Listbar, Toolbox and OutlookNavigationPane show one group expanded, the selected one; the other styles each expanded group.
+        private bool OneGroup { get { return Style == UltraExplorerBarStyle.Listbar || Style == UltraExplorerBarStyle.Toolbox || Style == UltraExplorerBarStyle.OutlookNavigationPane; } }
+        private bool Shows(UltraExplorerBarGroup g) { return OneGroup ? g == SelectedGroup : g.Expanded; }
+
         internal void RaiseGroupSelected(UltraExplorerBarGroup g) { SelectedGroupChanged?.Invoke(this, new GroupEventArgs(g)); }
 
         public void BeginInit() { initializing = true; }
@@ -238,14 +244,14 @@ namespace Infragistics.Win.UltraWinExplorerBar
                 var grp = g;
                 var header = new Button
                 {
-                    Text = (g.Expanded ? "▾ " : "▸ ") + g.Text,
+                    Text = (Shows(g) ? "▾ " : "▸ ") + g.Text,
                     TextAlign = ContentAlignment.MiddleLeft,
                     FlatStyle = FlatStyle.Flat,
                     Height = 24,
                     Tag = g,
                     Name = "group_" + g.Key,
                 };
-                header.Click += (s, e) => { grp.Selected = true; grp.Expanded = !grp.Expanded; };
+                header.Click += (s, e) => { grp.Selected = true; if (!OneGroup) grp.Expanded = !grp.Expanded; };
                 generated.Add(header);
                 Controls.Add(header);
                 if (g.Container == null)
@@ -284,7 +290,8 @@ namespace Infragistics.Win.UltraWinExplorerBar
 
         // Groups that don't fit scroll vertically: the stack is placed at the scroll offset before the base layout takes the
         // scroll range from it, narrowed by the bar when it is taller than the client area (Mono keeps the bar inside
-        // ClientSize). The width follows from the heights alone, so the layout settles at once.
+        // ClientSize). The width follows from the heights alone, so the layout settles at once. With one group expanded it
+        // takes the height the other headers leave (at least its designed height), so the later headers sit at the foot.
         protected override void OnLayout(LayoutEventArgs levent)
         {
             if (Place(ClientSize.Width) > ClientSize.Height) Place(ClientSize.Width - SystemInformation.VerticalScrollBarWidth);
@@ -293,19 +300,23 @@ namespace Infragistics.Win.UltraWinExplorerBar
 
         private int Place(int w)
         {
-            int y = AutoScrollPosition.Y;
+            int y = AutoScrollPosition.Y, rest = ClientSize.Height;
+            foreach (var c in generated) if (c is Button && OneGroup && ((UltraExplorerBarGroup)c.Tag).Visible) rest -= c.Height;
             foreach (var g in Groups)
             {
                 if (!g.Visible) continue;
+                bool shown = Shows(g);
                 Control header = null;
                 foreach (var c in generated) if (c is Button && c.Tag == g) header = c;
                 if (header != null) { header.SetBounds(0, y, w, header.Height); y += header.Height; }
+                int top = y;
                 if (g.Container != null)
                 {
-                    g.Container.Visible = g.Expanded;
-                    if (g.Expanded)
+                    g.Container.Visible = shown;
+                    if (shown)
                     {
-                        int h = g.Settings.ContainerHeight > 0 ? g.Settings.ContainerHeight : g.Container.Height;
+                        if (g.Container.designedHeight == 0) g.Container.designedHeight = g.Settings.ContainerHeight > 0 ? g.Settings.ContainerHeight : g.Container.Height;
+                        int h = OneGroup ? Math.Max(rest, g.Container.designedHeight) : g.Container.designedHeight;
                         g.Container.SetBounds(0, y, w, h);
                         y += h;
                     }
@@ -315,10 +326,11 @@ namespace Infragistics.Win.UltraWinExplorerBar
                     foreach (var c in generated)
                         if (c is CheckBox cb && cb.Tag is UltraExplorerBarItem it && it.group == g)
                         {
-                            cb.Visible = g.Expanded && it.Visible;
+                            cb.Visible = shown && it.Visible;
                             if (cb.Visible) { cb.SetBounds(8, y, Math.Max(0, w - 8), cb.Height); y += cb.Height; }
                         }
                 }
+                if (shown && OneGroup) y = Math.Max(y, top + rest);
             }
             return y - AutoScrollPosition.Y;
         }

@@ -732,6 +732,8 @@ Public Class AddressTests
                                                                                               DirectCast(Member(p, "Nachname"), Control).Text = "Knopfneu"
                                                                                               DirectCast(Member(p, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                                                                           End Sub)
+                                                   ' the details bar (Listbar) shows one group: a click on its Ansprechpartner header opens it
+                                                   DocumentTests.FindControls(Of Button)(Member(d, "UltraExplorerBarDetails")).Single(Function(c) c.Name = "group_AP").PerformClick()
                                                    clicked.Add(ClickMenuItem(d, "cmdAddAP", "newAP"))
                                                    Pump()
                                                    DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()

@@ -79,6 +79,43 @@ Public Class PrintTests
         Return Application.OpenForms.OfType(Of Druck)().ToList()
     End Function
 
+    ''' <summary>Issue 40.4: the document window's side pane (a Listbar) shows the group its tool selects: Textbausteine
+    ''' (key TXB) with the text module list, and after a click on the Vorlagen header the template list instead.</summary>
+    <Fact>
+    Public Sub DocumentSidePaneShowsTheSelectedGroup()
+        Dim name = "Seite " & Now.Ticks.ToString
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim grid = Member(Stg.frmL, "SdsInvoiceGridR")
+                      ActivateRow(grid, NewDocument("R", "Glaserei Seite GmbH"))
+                      DocumentTests.ClickTool(grid, "DruckenV")
+                      Pump()
+                      Dim d = OpenDruck().Last
+                      Dim modules As Control = Member(d, "UltraGridTXB"), templates As Control = Member(d, "SdsTextTemplateSelector1")
+                      ' a text module to list (the list fails when there is none), removed again at the end: the first word saved as one
+                      d.TextControl1.Selection.Start = 0 : d.TextControl1.Selection.Length = 8
+                      OnDialog(Of dlgInput)(Sub(i)
+                                                CType(Member(i, "Bezeichnung2"), Control).Text = name
+                                                CType(Member(i, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                            End Sub)
+                      DocumentTests.ClickTool(d, "saveTXB")
+                      DocumentTests.ClickTool(d, "TXB")
+                      Assert.True(modules.Visible)
+                      Assert.False(templates.Visible)
+                      DocumentTests.FindControls(Of Button)(Member(d, "UltraExplorerBar1")).Single(Function(c) c.Name = "group_TMPL").PerformClick()
+                      Pump(100)
+                      Assert.False(modules.Visible)
+                      Assert.True(templates.Visible)
+                      Assert.Empty(Messages)
+                  Finally
+                      Query("DELETE FROM StmVorlagen WHERE Bezeichnung=@p0", name)
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>
     ''' J35/J37: an invoice, offer or order printed from its list (preview key DruckenV) is filled from its
     ''' default template, placeholders and positions table, saves as PDF and RTF and prints from the preview (Drucken).
