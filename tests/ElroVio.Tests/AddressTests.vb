@@ -732,8 +732,7 @@ Public Class AddressTests
                                                                                               DirectCast(Member(p, "Nachname"), Control).Text = "Knopfneu"
                                                                                               DirectCast(Member(p, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                                                                           End Sub)
-                                                   ' the details bar (Listbar) shows one group: a click on its Ansprechpartner header opens it
-                                                   DocumentTests.FindControls(Of Button)(Member(d, "UltraExplorerBarDetails")).Single(Function(c) c.Name = "group_AP").PerformClick()
+                                                   OpenDetailsGroup(d, "AP")
                                                    clicked.Add(ClickMenuItem(d, "cmdAddAP", "newAP"))
                                                    Pump()
                                                    DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
@@ -798,6 +797,12 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
+    ''' <summary>A click on the header of a group of dlgKontakt's details bar (a Listbar: it shows the selected group).</summary>
+    Private Shared Sub OpenDetailsGroup(ByVal d As dlgKontakt, ByVal key As String)
+        DocumentTests.FindControls(Of Button)(Member(d, "UltraExplorerBarDetails")).Single(Function(c) c.Name = "group_" & key).PerformClick()
+        Pump()
+    End Sub
+
     ''' <summary>issue 39: in dlgKontakt (editKontakt on a company) GroupToolsBank's Neu opens templateGridRowBank (BLZ empty: it stays open, nothing stored), Bearbeiten edits the active account, Löschen deletes the selected one (Yes); each step is in vzbank at once, and the dialog opened again lists the account by its Bezeichnung.</summary>
     <Fact>
     Public Sub ContactDialogBankAccounts()
@@ -826,6 +831,7 @@ Public Class AddressTests
                                                                                    seen.Add(p.FindForm.Visible & ":" & inBank())
                                                                                    enter(p, "BLZ=37050198")
                                                                                End Sub)
+                                                   OpenDetailsGroup(d, "Bank")
                                                    click("cmdBankNeu")
                                                    WhenEditor(Of sdsProxyBank)(Sub(p) enter(p, "Bemerkungen=Privat|Bank=Sparkasse|BLZ=37050299|Konto=999"))
                                                    click("cmdBankNeu")
@@ -860,18 +866,19 @@ Public Class AddressTests
                       Dim seen As New List(Of String)
                       WhenShown(Of dlgKontakt)(Sub(d)
                                                    For Each label In {"LabelSavePhone", "LabelSaveAP", "LabelSaveBank"}
+                                                       OpenDetailsGroup(d, label.Substring(9))
                                                        DirectCast(Member(d, "Firma"), Control).Text = "Etikett " & label
                                                        Dim l As Control = Member(d, label)
                                                        If l.Visible Then GetType(Control).GetMethod("OnClick", Flags).Invoke(l, New Object() {EventArgs.Empty})
                                                        Pump()
-                                                       seen.Add(d.Visible & ":" & Query("SELECT COUNT(*) FROM KL WHERE Firma=@p0", "Etikett " & label).Rows(0)(0).ToString & ":" & String.Join(",", {label, "GroupToolsPhone", "GroupToolsAP", "GroupToolsBank"}.Select(Function(c) DirectCast(Member(d, c), Control).Visible)))
+                                                       seen.Add(d.Visible & ":" & Query("SELECT COUNT(*) FROM KL WHERE Firma=@p0", "Etikett " & label).Rows(0)(0).ToString & ":" & String.Join(",", {label, "GroupTools" & label.Substring(9)}.Select(Function(c) DirectCast(Member(d, c), Control).Visible)))
                                                        DirectCast(Member(d, "cmdNext"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                                    Next
                                                    DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                                End Sub)
                       ClickTool(frm, "newKontakt")
                       Pump()
-                      Assert.Equal(Enumerable.Repeat("True:1:False,True,True,True", 3), seen)
+                      Assert.Equal(Enumerable.Repeat("True:1:False,True", 3), seen)
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
