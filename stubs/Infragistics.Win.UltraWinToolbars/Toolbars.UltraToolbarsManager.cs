@@ -168,28 +168,39 @@ namespace Infragistics.Win.UltraWinToolbars
             }
             else if (tool is PopupControlContainerTool pc)
             {
-                if (!RaiseBeforeToolDropdown(pc)) return;
-                var host = GetHost(pc, pc.Control);
-                if (host == null) return;
-                if (!popups.TryGetValue(pc, out var dd) || dd.IsDisposed)
-                {
-                    // One drop-down per tool. Open, it holds the focus; the focus moving to a control outside it
-                    // closes it, as the library's popups do; closed otherwise, it hands the focus back.
-                    var d = dd = popups[pc] = new ToolStripDropDown();
-                    Control back = null;
-                    d.Opened += (s, e) => { pc.OpenDropDowns.Add(d); back = FocusedControl(dockWithinContainer?.FindForm()); d.Focus(); };
-                    d.LostFocus += (s, e) => d.BeginInvoke((MethodInvoker)(() => { if (d.Visible && !d.ContainsFocus) d.Close(); }));
-                    d.Closed += (s, e) =>
-                    {
-                        pc.OpenDropDowns.Remove(d);
-                        if (back != null && !back.IsDisposed && back.FindForm()?.ContainsFocus == false) back.Focus();
-                        AfterToolCloseup?.Invoke(this, new ToolDropdownEventArgs(pc));
-                    };
-                }
-                if (host.Owner != dd) dd.Items.Add(host);
-                host.Control.Visible = true;
+                var dd = PopupOf(pc);
+                if (dd == null) return;
                 if (dd.Visible) dd.Location = screenLocation; else dd.Show(screenLocation);
             }
+        }
+
+        /// <summary>
+        /// The one drop-down of a popup container tool, its toolbar buttons' and ShowPopup's alike. It takes the tool's
+        /// control when the tool first has it (from then on the control is seen only in it). Open, it holds the focus;
+        /// the focus moving to a control outside it closes it, as the library's popups do; closed otherwise, it hands
+        /// the focus back.
+        /// </summary>
+        private ToolStripDropDown PopupOf(PopupControlContainerTool pc)
+        {
+            var host = GetHost(pc, pc.Control);
+            if (host == null) return null;
+            if (!popups.TryGetValue(pc, out var d) || d.IsDisposed)
+            {
+                d = popups[pc] = new ToolStripDropDown();
+                Control back = null;
+                d.Opening += (s, e) => { if (!RaiseBeforeToolDropdown(pc)) e.Cancel = true; else pc.Control.Visible = true; };
+                d.Opened += (s, e) => { pc.OpenDropDowns.Add(d); back = FocusedControl(dockWithinContainer?.FindForm()); d.Focus(); };
+                d.LostFocus += (s, e) => d.BeginInvoke((MethodInvoker)(() => { if (d.Visible && !d.ContainsFocus) d.Close(); }));
+                d.Closed += (s, e) =>
+                {
+                    pc.OpenDropDowns.Remove(d);
+                    (d.OwnerItem?.GetCurrentParent() as ToolStripDropDown)?.Close(); // the menu or overflow it was opened from
+                    if (back != null && !back.IsDisposed && back.FindForm()?.ContainsFocus == false) back.Focus();
+                    AfterToolCloseup?.Invoke(this, new ToolDropdownEventArgs(pc));
+                };
+            }
+            if (host.Owner != d) d.Items.Add(host);
+            return d;
         }
 
         /// <summary>Gives a control the popup menu with this key as its context menu.</summary>
@@ -342,6 +353,7 @@ namespace Infragistics.Win.UltraWinToolbars
         {
             built = true;
             if (dockWithinContainer == null || dockWithinContainer.IsDisposed) return;
+            foreach (ToolBase t in Tools) if (t is PopupControlContainerTool pc) PopupOf(pc);
             var area = FindHostArea();
             if (area == null)
             {
@@ -544,20 +556,8 @@ namespace Infragistics.Win.UltraWinToolbars
             else if (root is PopupControlContainerTool pc)
             {
                 ToolStripDropDownItem dd = barButton ? (ToolStripDropDownItem)new ToolStripDropDownButton() : new ToolStripMenuItem();
-                var drop = new ToolStripDropDown();
-                drop.Items.Add(new ToolStripLabel(" "));
-                dd.DropDown = drop;
-                drop.Opening += (s, e) =>
-                {
-                    if (!RaiseBeforeToolDropdown(inst)) { e.Cancel = true; return; }
-                    var host = GetHost(pc, pc.Control);
-                    if (host == null) { e.Cancel = true; return; }
-                    drop.Items.Clear();
-                    drop.Items.Add(host);
-                    host.Control.Visible = true;
-                };
-                drop.Opened += (s, e) => pc.OpenDropDowns.Add(drop);
-                drop.Closed += (s, e) => { pc.OpenDropDowns.Remove(drop); AfterToolCloseup?.Invoke(this, new ToolDropdownEventArgs(inst)); };
+                var drop = PopupOf(pc);
+                if (drop != null) dd.DropDown = drop;
                 item = dd;
             }
             else if (root is PopupGalleryTool pg)
@@ -640,11 +640,22 @@ namespace Infragistics.Win.UltraWinToolbars
         {
             if (control == null) return null;
             if (hosts.TryGetValue(root, out var h) && !h.IsDisposed && h.Control == control) return h;
+            var font = control.Font;
             if (control.Parent != null) control.Parent.Controls.Remove(control);
-            h = new ToolStripControlHost(control) { AutoSize = true };
+            h = root is PopupControlContainerTool ? new PopupHost(control, font) : new ToolStripControlHost(control) { AutoSize = true };
             GC.SuppressFinalize(h); // Mono's finalizer disposes the hosted control off the UI thread (NullReference in XplatUIX11)
             hosts[root] = h;
             return h;
+        }
+
+        /// <summary>A popup shows its control at the control's own size (Mono's host takes the size of the control's
+        /// layout: 56x0 for dlgFChildRates' help container, whose AutoScroll panel then threw in ScrollableControl.Recalculate)
+        /// and in the font it had on its form (the drop-down's menu font scaled the invoice list's AutoScaleMode.Font copies
+        /// dialog 1.5x, its Drucken button out of the popup).</summary>
+        private class PopupHost : ToolStripControlHost
+        {
+            public PopupHost(Control c, Font font) : base(c) { c.Font = font; }
+            public override Size GetPreferredSize(Size constrainingSize) { return Control.Size; }
         }
 
         private static Control FocusedControl(Control c)

@@ -765,4 +765,47 @@ Public Class ListTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 40.1: the invoice list's "Exemplare" popup (popPrintCopies), opened from its toolbar button, shows the
+    ''' copies box each time and closes when the focus leaves it (a click into the list's grid).</summary>
+    <Fact>
+    Public Sub PrintCopiesPopupClosesWhenGridIsClicked()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim list = Member(Stg.frmL, "SdsInvoiceGridR")
+                      Dim button = DocumentTests.FindControls(Of ToolStrip)(list).SelectMany(Function(t) t.Items.OfType(Of ToolStripDropDownItem)).First(Function(i) i.Name = "popPrintCopies")
+                      Dim box As Control = Member(list, "GroupBoxPrintCopies")
+                      Dim shown As New List(Of Boolean)
+                      For i = 1 To 2
+                          button.ShowDropDown()
+                          Pump()
+                          shown.Add(box.Visible)
+                          GridOf(list).Focus()
+                          Pump()
+                          shown.Add(box.Visible)
+                      Next
+                      Assert.Equal({True, False, True, False}, shown)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 40.2: a popup container tool's control is seen only in its popup: the copies box (GroupBoxPrintCopies) of
+    ''' the offer, order and invoice lists is not shown in the main window before its popup has opened.</summary>
+    <Fact>
+    Public Sub PrintCopiesBoxesAreNotShownInTheMainWindow()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  Try
+                      Dim boxes = {"SdsInvoiceGridA", "SdsInvoiceGridAB", "SdsInvoiceGridR"}.Select(Function(n) CType(Member(Member(Stg.frmL, n), "GroupBoxPrintCopies"), Control))
+                      Assert.DoesNotContain(boxes, Function(b) b.Visible AndAlso Stg.frmL.Contains(b))
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
