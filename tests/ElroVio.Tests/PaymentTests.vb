@@ -101,6 +101,15 @@ Public Class PaymentTests
         Return f
     End Function
 
+    ''' <summary>The main window's invoice list, refreshed, with the invoice active (its FID set as a click on its row sets it).</summary>
+    Private Shared Function InvoiceListAt(ByVal fid As Integer) As sdsInvoiceGrid
+        Stg.frmL.InvoiceDataRefresh(clsFakturaBaseData.TableFakturaModul.R)
+        Pump()
+        Dim grid = Member(Of sdsInvoiceGrid)(Stg.frmL, "SdsInvoiceGridR")
+        grid.activeFID = fid
+        Return grid
+    End Function
+
     ''' <summary>An open invoice of a customer with the standard dunning procedure, due 30 days ago.</summary>
     Private Shared Function DueInvoice(ByVal Betrag As Double) As Integer
         Query("INSERT INTO KL (KNR, KzFirma, Firma, Strasse, PLZ, Ort, MS) VALUES (1, -1, 'Glas Müller', 'Hauptstr. 1', '12345', 'Musterstadt', 2)")
@@ -239,10 +248,7 @@ Public Class PaymentTests
                                                      Ctl(d, "cmdExit").PerformClick()
                                                  End Sub)
                   Try
-                      Stg.frmL.InvoiceDataRefresh(clsFakturaBaseData.TableFakturaModul.R)
-                      Pump()
-                      Dim grid = Member(Of sdsInvoiceGrid)(Stg.frmL, "SdsInvoiceGridR")
-                      grid.activeFID = fid
+                      Dim grid = InvoiceListAt(fid)
                       Assert.Equal(CLng(fid), grid.activeFID)
                       ClickTool(Member(Of UltraToolbarsManager)(grid, "UltraToolbarsManager1"), "ZE")
                       Pump()
@@ -280,10 +286,7 @@ Public Class PaymentTests
                                                      Ctl(d, "cmdExit").PerformClick()
                                                  End Sub)
                   Try
-                      Stg.frmL.InvoiceDataRefresh(clsFakturaBaseData.TableFakturaModul.R)
-                      Pump()
-                      Dim grid = Member(Of sdsInvoiceGrid)(Stg.frmL, "SdsInvoiceGridR")
-                      grid.activeFID = fid
+                      Dim grid = InvoiceListAt(fid)
                       ClickTool(Member(Of UltraToolbarsManager)(grid, "UltraToolbarsManager1"), "ZE")
                       Pump()
                       Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgZVOP"))
@@ -375,10 +378,7 @@ Public Class PaymentTests
                                                              Ctl(Ctl(d, "SdsButtonBarZahlung"), "cmdOK").PerformClick()
                                                          End Sub)
                   Try
-                      Stg.frmL.InvoiceDataRefresh(clsFakturaBaseData.TableFakturaModul.R)
-                      Pump()
-                      Dim grid = Member(Of sdsInvoiceGrid)(Stg.frmL, "SdsInvoiceGridR")
-                      grid.activeFID = fid1
+                      Dim grid = InvoiceListAt(fid1)
                       Dim ug = Ctl(grid, "UltraGrid1")
                       For Each r In ug.Rows
                           r.Selected = True
