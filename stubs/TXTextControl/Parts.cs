@@ -357,6 +357,7 @@ namespace TXTextControl
             if (position is Point) frame.Location = (Point)position;
             else { try { frame.TextPosition = Convert.ToInt32(position); } catch { } }
             _doc.FrameList.Add(frame);
+            _doc.FramesChanged();
             return true;
         }
 
@@ -368,12 +369,54 @@ namespace TXTextControl
             frame.Location = location;
             frame.InsertionMode = insertionMode;
             _doc.FrameList.Add(frame);
+            _doc.FramesChanged();
             return true;
         }
 
-        public bool Remove(TextFrame frame) { return _doc.FrameList.Remove(frame); }
-        public void Clear() { _doc.FrameList.Clear(); }
+        public bool Remove(TextFrame frame) { bool r = _doc.FrameList.Remove(frame); _doc.FramesChanged(); return r; }
+        public void Clear() { _doc.FrameList.Clear(); _doc.FramesChanged(); }
         public IEnumerator GetEnumerator() { return new List<TextFrame>(_doc.FrameList).GetEnumerator(); }
+    }
+
+    /// <summary>A text frame on screen: a plain bordered box with the frame's text; a double-click in it raises TextFrameDoubleClicked.</summary>
+    internal sealed class TxFrameView : Control
+    {
+        internal readonly TextFrame Frame;
+        private readonly TextControl _tx;
+
+        internal TxFrameView(TextControl tx, TextFrame frame)
+        {
+            _tx = tx;
+            Frame = frame;
+            SetStyle(ControlStyles.ResizeRedraw | ControlStyles.OptimizedDoubleBuffer | ControlStyles.AllPaintingInWmPaint, true);
+            BackColor = frame.BackColor.IsEmpty ? Color.White : frame.BackColor;
+            frame.Doc.Box.TextChanged += FrameTextChanged;
+        }
+
+        private void FrameTextChanged(object sender, EventArgs e) { if (!IsDisposed) Invalidate(); }
+
+        protected override void Dispose(bool disposing)
+        {
+            Frame.Doc.Box.TextChanged -= FrameTextChanged;
+            base.Dispose(disposing);
+        }
+
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            base.OnPaint(e);
+            float px = _tx.ZoomFactor / 1500f;   // twips to pixels (96 dpi) at the zoom
+            var r = new RectangleF(Frame.Margin(0) * px, Frame.Margin(1) * px, Width - (Frame.Margin(0) + Frame.Margin(2)) * px, Height - (Frame.Margin(1) + Frame.Margin(3)) * px);
+            using (var font = new Font(Frame.Doc.Box.Font.FontFamily, Frame.Doc.Box.Font.Size * _tx.ZoomFactor / 100f))
+                e.Graphics.DrawString(Frame.Text, font, Brushes.Black, r);
+            e.Graphics.DrawRectangle(SystemPens.ControlDark, 0, 0, Width - 1, Height - 1);
+        }
+
+        protected override void OnMouseDoubleClick(MouseEventArgs e)
+        {
+            base.OnMouseDoubleClick(e);
+            _tx.RaiseTextFrameDoubleClicked(Frame);
+            Invalidate();
+        }
     }
 
     /// <summary>The horizontal or vertical ruler shown beside a TextControl (drawn in cm).</summary>

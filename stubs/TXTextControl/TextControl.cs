@@ -97,6 +97,7 @@ namespace TXTextControl
         private int _zoom = 100;
         private EditMode _editMode = EditMode.Edit;
         private TextField _lastField;
+        private readonly System.Collections.Generic.List<TxFrameView> _frameViews = new System.Collections.Generic.List<TxFrameView>();
 
         public TextControl()
         {
@@ -167,6 +168,7 @@ namespace TXTextControl
                 if (value > 400) value = 400;
                 _zoom = value;
                 try { base.ZoomFactor = value / 100f; } catch { }
+                ShowFrames();
                 OnZoomed(EventArgs.Empty);
             }
         }
@@ -307,6 +309,31 @@ namespace TXTextControl
         {
             TxPrint.Preview(this, printDocument);
         }
+
+        // ---- text frames on screen ----------------------------------------------------
+        /// <summary>Shows each text frame of the document at its place on the page (twips at the zoom), moved with the scrolling.</summary>
+        internal void ShowFrames()
+        {
+            if (_frameViews.Count == 0 && Doc.FrameList.Count == 0) return;
+            foreach (var v in _frameViews.ToArray())
+                if (!Doc.FrameList.Contains(v.Frame)) { _frameViews.Remove(v); Controls.Remove(v); v.Dispose(); }
+            foreach (var f in Doc.FrameList)
+                if (!_frameViews.Exists(v => v.Frame == f)) { var v = new TxFrameView(this, f); _frameViews.Add(v); Controls.Add(v); v.SendToBack(); }
+            Point o = GetPositionFromCharIndex(0);   // the page's top left, where the text starts
+            float px = _zoom / 1500f;                  // twips to pixels (96 dpi) at the zoom
+            foreach (var v in _frameViews)
+            {
+                var f = v.Frame;
+                // a frame without a place stands at the page margins, as printed (TxLayout); margins and page size in 1/100 inch
+                Point at = f.Location.IsEmpty ? new Point((int)(PageMargins.Left * 14.4f), (int)(PageMargins.Top * 14.4f)) : f.Location;
+                at.Y += (int)((f.Page - 1) * PageSize.Height * 14.4f);
+                v.Bounds = new Rectangle(o.X + (int)(at.X * px), o.Y + (int)(at.Y * px), (int)(f.Size.Width * px), (int)(f.Size.Height * px));
+                v.Invalidate();
+            }
+        }
+
+        protected override void OnVScroll(EventArgs e) { base.OnVScroll(e); ShowFrames(); }
+        protected override void OnHScroll(EventArgs e) { base.OnHScroll(e); ShowFrames(); }
 
         // ---- events --------------------------------------------------------------------
         public event EventHandler Changed;

@@ -206,7 +206,11 @@ namespace TXTextControl
             FrameList.Clear();
             PageNumberList.Clear();
             LastLen = Length;
+            FramesChanged();
         }
+
+        /// <summary>The control shows the frames as they now are.</summary>
+        internal void FramesChanged() { if (Owner != null) Owner.ShowFrames(); }
 
         internal void SetPlainText(string text)
         {

@@ -540,6 +540,7 @@ namespace TXTextControl
                     if (r != null) LoadRtf(fr.Doc, r.Value, null, false);
                     doc.FrameList.Add(fr);
                 }
+                doc.FramesChanged();
             }
         }
     }

@@ -480,4 +480,95 @@ Public Class PrintTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 45: the label window (frmLabelPrint) of the invoice list's label tool (printLabel) for an invoice to a new
+    ''' contact, showing a label format added there (dlgLabel, name `format`): margins 5/6 mm, 2 x 5 labels of 100 x 57 mm.</summary>
+    Private Shared Function LabelSheet(ByVal firma As String, ByVal format As String) As frmLabelPrint
+        Dim fid = NewDocument("R", firma)
+        Dim rw = Stg.cdFaktura.DataSet1.Tables("R").Select("FID=" & fid)(0)
+        rw("KLID") = DocumentTests.NewCustomer(firma)
+        Stg.cdFaktura.speichern("R")
+        Dim grid = Member(Stg.frmL, "SdsInvoiceGridR")
+        ActivateRow(grid, fid)
+        DocumentTests.ClickTool(grid, "printLabel")
+        Dim lp = Application.OpenForms.OfType(Of frmLabelPrint)().Last
+        OnDialog(Of dlgLabel)(Sub(d)
+                                  CType(Member(d, "EtikettName"), Control).Text = format
+                                  For Each kv In {"PaperMarginL=5", "PaperMarginT=6", "Spalten=2", "Zeilen=5", "EtikettB=100", "EtikettH=57", "RTop=3", "RLeft=3", "RRight=3", "RBottom=3"}
+                                      Member(d, kv.Split("="c)(0)).Value = CInt(kv.Split("="c)(1))
+                                  Next
+                                  CType(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                              End Sub)
+        DocumentTests.ClickTool(lp, "add")
+        Pump()
+        Return lp
+    End Function
+
+    ''' <summary>A double-click at this place of the sheet (mm from the page's top left, at the window's zoom) as the mouse gives
+    ''' it: to the control shown there, which it returns.</summary>
+    Private Shared Function DoubleClickOnSheet(ByVal lp As frmLabelPrint, ByVal xmm As Double, ByVal ymm As Double) As Control
+        Dim T As TXTextControl.TextControl = Member(lp, "TextControl1")
+        Dim p As New Drawing.Point(CInt(xmm / 25.4 * 96 * T.ZoomFactor / 100), CInt(ymm / 25.4 * 96 * T.ZoomFactor / 100))
+        Assert.True(T.ClientRectangle.Contains(p), "place in view")
+        Dim c = T.GetChildAtPoint(p)
+        Assert.NotNull(c)
+        c.GetType.GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, New Object() {New MouseEventArgs(MouseButtons.Left, 2, p.X - c.Left, p.Y - c.Top, 0)})
+        Pump(100)
+        Return c
+    End Function
+
+    ''' <summary>Issue 45/J25: one contact's address double-clicked into the third label of the sheet shown (2nd row, 1st column) and
+    ''' printed (print) stands in the third label's place on the page; the other labels are empty.</summary>
+    <Fact>
+    Public Sub AddressDoubleClickedIntoThirdLabelAndPrinted()
+        Dim firma = "Etikett Drei " & (DateTime.Now.Ticks Mod 100000000).ToString
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim lp = LabelSheet(firma, firma)
+                      DoubleClickOnSheet(lp, 5 + 1 + 20, 6 + 1 + 57 + 20)
+                      Dim since = DateTime.Now.AddSeconds(-1)
+                      DocumentTests.ClickTool(lp, "print")
+                      Dim page = PrintedPdf(since, firma)
+                      Dim pdf = New DirectoryInfo(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")).GetFiles("*.pdf").OrderByDescending(Function(x) x.LastWriteTime).First
+                      ' the third label in points (72 dpi): 6 mm from the left, 64 mm from the top, 99 x 56 mm
+                      Dim crop = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", "-r 72 -x 17 -y 181 -W 281 -H 159 """ & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                      Dim third = crop.StandardOutput.ReadToEnd()
+                      Assert.Contains(firma, third)
+                      Assert.Contains("12345 Glasstadt", third)
+                      Assert.Equal(String.Join(" ", page.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries)), String.Join(" ", third.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries)))
+                      Assert.Empty(Messages)
+                  Finally
+                      Query("DELETE FROM StmVorlagen WHERE Bezeichnung=@p0", firma)
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 45: on a new sheet, zoomed out to 50 % (track bar), an address double-clicked into the sixth label (3rd row,
+    ''' 2nd column) lands in that label and is seen there at once; the other labels stay empty.</summary>
+    <Fact>
+    Public Sub AddressDoubleClickedIntoSixthLabelOfANewSheet()
+        Dim firma = "Etikett Sechs " & (DateTime.Now.Ticks Mod 100000000).ToString
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim lp = LabelSheet(firma, firma)
+                      CType(Member(lp, "UltraTrackBar1"), Infragistics.Win.UltraWinEditors.UltraTrackBar).Value = 50
+                      Dim shown = DoubleClickOnSheet(lp, 5 + 1 + 100 + 20, 6 + 1 + 114 + 20)
+                      Dim texts = CType(Member(lp, "TextControl1"), TXTextControl.TextControl).TextFrames.Cast(Of TXTextControl.TextFrame).Select(Function(f) f.Text).ToList
+                      Assert.Contains(firma, texts(5))
+                      Assert.Equal(9, texts.Where(Function(x) x = "").Count)
+                      Dim seen As New Drawing.Bitmap(shown.Width, shown.Height)
+                      shown.DrawToBitmap(seen, New Drawing.Rectangle(0, 0, shown.Width, shown.Height))
+                      Assert.True(Enumerable.Range(0, shown.Width * shown.Height).Any(Function(i) seen.GetPixel(i Mod shown.Width, i \ shown.Width).R < 100), "address seen")
+                      Assert.Empty(Messages)
+                  Finally
+                      Query("DELETE FROM StmVorlagen WHERE Bezeichnung=@p0", firma)
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
