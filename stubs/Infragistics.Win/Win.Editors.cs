@@ -925,12 +925,13 @@ namespace Infragistics.Win.UltraWinEditors
         }
         private void LayoutItems()
         {
-            int x = ItemOrigin.X + 2, y = ItemOrigin.Y + 2, colW = 0;
+            int x = ItemOrigin.X, y = ItemOrigin.Y, colW = 0;
             foreach (var r in radios)
             {
                 var sz = r.GetPreferredSize(Size.Empty);
-                if (y + sz.Height > ClientSize.Height && y > ItemOrigin.Y + 2) { x += colW + 8 + ItemSpacingHorizontal; y = ItemOrigin.Y + 2; colW = 0; }
-                r.Location = new Point(x, y);
+                sz.Height -= 2; // Mono pads a radio's text more than the library pads an item's
+                if (y + sz.Height > ClientSize.Height && y > ItemOrigin.Y) { x += colW + Math.Max(8, ItemSpacingHorizontal); y = ItemOrigin.Y; colW = 0; }
+                r.Bounds = new Rectangle(new Point(x, y), sz); // Mono leaves an AutoSize radio at its (scaled) default size
                 y += sz.Height + ItemSpacingVertical;
                 colW = Math.Max(colW, sz.Width);
             }

@@ -835,4 +835,28 @@ Public Class ListTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 44.2: the copies dialog's printer choice in the invoice list's "Exemplare" popup lays "Standard" and
+    ''' "Auswählen" out one beside the other within the option set: each item whole in it, and a click at its caption's start
+    ''' lands on that item.</summary>
+    <Fact>
+    Public Sub PrintCopiesPrinterChoiceItemsSideBySide()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  Try
+                      Dim list = Member(Stg.frmL, "SdsInvoiceGridR")
+                      DocumentTests.FindControls(Of ToolStrip)(list).SelectMany(Function(t) t.Items.OfType(Of ToolStripDropDownItem)).First(Function(i) i.Name = "popPrintCopies").ShowDropDown()
+                      Pump()
+                      Dim opt As Control = Member(Member(list, "SdsPrintCopiesDialog1"), "UltraOptionSet1")
+                      Dim items = opt.Controls.Cast(Of Control).ToList
+                      Assert.Equal({"Standard", "Auswählen"}, items.Select(Function(c) c.Text))
+                      For Each c In items
+                          Assert.True(opt.ClientRectangle.Contains(c.Bounds), c.Text & " " & c.Bounds.ToString & " not within " & opt.ClientSize.ToString)
+                          Assert.Same(c, opt.GetChildAtPoint(New Drawing.Point(c.Left + 20, c.Top + c.Height \ 2)))
+                      Next
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
