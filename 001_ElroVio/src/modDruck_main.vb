@@ -638,6 +638,7 @@ Partial Module modDruck
                     End If
 
                 Next
+                TxT.PlatzhalterFillRespectEmpty(T, "isCopy", "", False, True)
 
             End If
 

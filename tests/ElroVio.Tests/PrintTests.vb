@@ -409,6 +409,37 @@ Public Class PrintTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 43.2: after the document window's copies print (2 copies, original first) the document is unmarked
+    ''' again: the window's own Drucken then prints it without the copy caption, so one of the three prints carries "Kopie".</summary>
+    <Fact>
+    Public Sub DocumentUnmarkedAfterCopiesPrint()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim kunde = "Ohnemarke " & (DateTime.Now.Ticks Mod 100000000).ToString
+                      Dim grid = Member(Stg.frmL, "SdsInvoiceGridR")
+                      ActivateRow(grid, NewDocument("R", kunde))
+                      DocumentTests.ClickTool(grid, "DruckenV")
+                      Pump()
+                      Dim d = OpenDruck().Last
+                      Dim since = DateTime.Now.AddSeconds(-1)
+                      Dim copies = Member(d, "SdsPrintCopiesDialog1")
+                      CType(Member(copies, "UltraNumericEditor1"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value = 2
+                      CType(Member(copies, "UltraCheckEditor1"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
+                      CType(Member(copies, "UltraButton1"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      Pump()
+                      DocumentTests.ClickTool(d, "Drucken")
+                      Dim pages = PrintedPdfs(since, kunde, 3)
+                      Assert.Equal(3, pages.Count)
+                      Assert.Equal(1, pages.Where(Function(x) x.Contains("Kopie")).Count)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>
     ''' J55/issue 14.2: a copy of the invoice template (it holds the page field "Seite") opens in the
     ''' template management: filling the page field on Changed raises no further Changed.
