@@ -177,8 +177,8 @@ namespace Infragistics.Win.UltraWinToolbars
         /// <summary>
         /// The one drop-down of a popup container tool, its toolbar buttons' and ShowPopup's alike. It takes the tool's
         /// control when the tool first has it (from then on the control is seen only in it). Open, it holds the focus;
-        /// the focus moving to a control outside it closes it, as the library's popups do; closed otherwise, it hands
-        /// the focus back.
+        /// the focus moving to a control outside it, a mouse press outside it and Escape close it, as the library's popups do;
+        /// closed otherwise, it hands the focus back. It opens within the screen.
         /// </summary>
         private ToolStripDropDown PopupOf(PopupControlContainerTool pc)
         {
@@ -188,11 +188,20 @@ namespace Infragistics.Win.UltraWinToolbars
             {
                 d = popups[pc] = new ToolStripDropDown();
                 Control back = null;
+                var closer = new PopupCloser(d);
                 d.Opening += (s, e) => { if (!RaiseBeforeToolDropdown(pc)) e.Cancel = true; else pc.Control.Visible = true; };
-                d.Opened += (s, e) => { pc.OpenDropDowns.Add(d); back = FocusedControl(dockWithinContainer?.FindForm()); d.Focus(); };
+                d.Opened += (s, e) =>
+                {
+                    pc.OpenDropDowns.Add(d); back = FocusedControl(dockWithinContainer?.FindForm()); d.Focus();
+                    var a = Screen.FromControl(d).WorkingArea; // Mono placed it by its size before this layout (20 px past the right edge at first)
+                    d.Location = new Point(Math.Max(a.Left, Math.Min(d.Left, a.Right - d.Width)), Math.Max(a.Top, Math.Min(d.Top, a.Bottom - d.Height)));
+                    Application.AddMessageFilter(closer);
+                };
                 d.LostFocus += (s, e) => d.BeginInvoke((MethodInvoker)(() => { if (d.Visible && !d.ContainsFocus) d.Close(); }));
                 d.Closed += (s, e) =>
                 {
+                    Application.RemoveMessageFilter(closer);
+                    keyboardActive?.SetValue(d, false); // Mono's Close kept it as the keyboard capture: Application.Run then dropped keys for other controls
                     pc.OpenDropDowns.Remove(d);
                     (d.OwnerItem?.GetCurrentParent() as ToolStripDropDown)?.Close(); // the menu or overflow it was opened from
                     if (back != null && !back.IsDisposed && back.FindForm()?.ContainsFocus == false) back.Focus();
@@ -557,7 +566,7 @@ namespace Infragistics.Win.UltraWinToolbars
             {
                 ToolStripDropDownItem dd = barButton ? (ToolStripDropDownItem)new ToolStripDropDownButton() : new ToolStripMenuItem();
                 var drop = PopupOf(pc);
-                if (drop != null) dd.DropDown = drop;
+                if (drop != null) { dd.DropDown = drop; dd.DropDownOpening += (s, e) => drop.OwnerItem = dd; } // the item it opens from (shared by the tool's items)
                 item = dd;
             }
             else if (root is PopupGalleryTool pg)
@@ -592,6 +601,7 @@ namespace Infragistics.Win.UltraWinToolbars
                 cb.SelectedIndexChanged += (s, e) => fl.SetTextFromUser(cb.Text, inst);
                 cb.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter) fl.SetTextFromUser(cb.Text, inst); };
                 cb.Leave += (s, e) => fl.SetTextFromUser(cb.Text, inst);
+                GC.SuppressFinalize(cb); // as GetHost's hosts: a ribbon tab change leaves it undisposed, and Mono's finalizer disposed its combo at exit (GDI+ InvalidParameter)
                 item = cb;
             }
             else if (root is ControlContainerTool cct)
@@ -657,6 +667,26 @@ namespace Infragistics.Win.UltraWinToolbars
             public PopupHost(Control c, Font font) : base(c) { c.Font = font; }
             public override Size GetPreferredSize(Size constrainingSize) { return Control.Size; }
         }
+
+        /// <summary>Closes an open popup on a mouse press outside it and on Escape pressed in it, under any message loop (Mono's
+        /// drop-down sees presses only in Application.Run's loop, not under Application.DoEvents, and its Escape handed the
+        /// keyboard to the overflow or menu it came from). A press in a window of no form (the popup, a combo's list) leaves it open.</summary>
+        private class PopupCloser : IMessageFilter
+        {
+            private readonly ToolStripDropDown d;
+            public PopupCloser(ToolStripDropDown d) { this.d = d; }
+            public bool PreFilterMessage(ref Message m)
+            {
+                bool esc = m.Msg == 0x100 && (Keys)(int)m.WParam == Keys.Escape; // WM_KEYDOWN
+                if (!esc && m.Msg != 0x201 && m.Msg != 0x204 && m.Msg != 0x207) return false; // WM_L/R/MBUTTONDOWN
+                var c = Control.FromChildHandle(m.HWnd);
+                if (esc ? c == null || (c != d && !d.Contains(c)) : c != null && c.FindForm() == null) return false;
+                d.Close(esc ? ToolStripDropDownCloseReason.Keyboard : ToolStripDropDownCloseReason.AppClicked);
+                return esc;
+            }
+        }
+
+        private static readonly PropertyInfo keyboardActive = typeof(ToolStrip).GetProperty("KeyboardActive", BindingFlags.Instance | BindingFlags.NonPublic);
 
         private static Control FocusedControl(Control c)
         {

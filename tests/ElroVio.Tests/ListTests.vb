@@ -821,6 +821,55 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>A real mouse click or key (xdotool, on the test's X display) and the program's events after it.</summary>
+    Private Shared Sub XDo(ByVal args As String)
+        Using x = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", args) With {.UseShellExecute = False})
+            x.WaitForExit()
+        End Using
+        Pump()
+    End Sub
+
+    Private Shared Sub XClick(ByVal c As Control, ByVal r As Drawing.Rectangle)
+        Dim p = c.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+        XDo(String.Format("mousemove {0} {1} click 1", p.X, p.Y))
+    End Sub
+
+    ''' <summary>Issue 44.1: the invoice list's "Exemplare" popup, opened by clicks in the main window spread over the screen, lies
+    ''' within the screen; a mouse press on the grid closes it while its copies box holds the focus, together with the overflow
+    ''' list it was opened from; Escape closes it.</summary>
+    <Fact>
+    Public Sub PrintCopiesPopupClosesOnClickOutsideAndOnEscape()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Stg.frmL.Bounds = Screen.PrimaryScreen.WorkingArea
+                      Pump()
+                      Dim list = Member(Stg.frmL, "SdsInvoiceGridR")
+                      Dim button = DocumentTests.FindControls(Of ToolStrip)(list).SelectMany(Function(t) t.Items.OfType(Of ToolStripDropDownItem)).First(Function(i) i.Name = "popPrintCopies")
+                      Dim overflow = button.Owner.OverflowButton
+                      Dim open = Sub()
+                                     If button.IsOnOverflow Then XClick(overflow.GetCurrentParent, overflow.Bounds)
+                                     XClick(button.GetCurrentParent, button.Bounds)
+                                 End Sub
+                      open()
+                      Assert.True(button.DropDown.Visible)
+                      Assert.True(Screen.PrimaryScreen.WorkingArea.Contains(button.DropDown.Bounds), button.DropDown.Bounds.ToString)
+                      Dim box As Control = Member(Member(list, "SdsPrintCopiesDialog1"), "UltraNumericEditor1")
+                      XClick(box, box.ClientRectangle)
+                      XClick(GridOf(list), GridOf(list).ClientRectangle)
+                      Assert.False(button.DropDown.Visible)
+                      Assert.False(overflow.DropDown.Visible)
+                      open()
+                      XDo("key Escape")
+                      Assert.False(button.DropDown.Visible)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 40.2: a popup container tool's control is seen only in its popup: the copies box (GroupBoxPrintCopies) of
     ''' the offer, order and invoice lists is not shown in the main window before its popup has opened.</summary>
     <Fact>
