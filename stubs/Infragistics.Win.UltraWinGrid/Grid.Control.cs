@@ -299,11 +299,13 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 try
                 {
-                    var bc = _ownContext;
+                    // like the library, a grid shares the currency manager of its form's BindingContext (a drop down keeps its own)
+                    var bc = (this is UltraDropDownBase ? null : BindingContext) ?? _ownContext;
                     var member = _dataMember;
                     if (string.IsNullOrEmpty(member) && _dataSource is DataSet set && set.Tables.Count > 0) member = set.Tables[0].TableName;
                     var bm = bc[_dataSource, member] as CurrencyManager;
                     _cm = bm;
+                    if (_cm != null && !(this is UltraDropDownBase)) _cm.PositionChanged += OnCmPositionChanged;
                     list = bm?.List;
                     props = bm?.GetItemProperties();
                 }
@@ -346,7 +348,22 @@ namespace Infragistics.Win.UltraWinGrid
 
         protected virtual void OnRowsBound() { }
 
-        private void OnCmPositionChanged(object sender, EventArgs e) { }
+        // like the library, the grid follows its currency manager: a position moved from outside (the form's
+        // BindingContext(DataSource).Position = i) activates that item's row. A list change moves the position with
+        // the items (the active row's item is then no longer where the rows have it): the rows follow it themselves
+        private bool _cmAddingNew; // the grid's own AddNew moves the position to the new item: AddNewRow activates it
+
+        private void OnCmPositionChanged(object sender, EventArgs e)
+        {
+            var a = _activeRow;
+            var list = _cm?.List;
+            if (_cmAddingNew || a == null || a.removed || a.band.ParentBand != null || list == null || !SyncWithCurrencyManager) return;
+            int pos = _cm.Position;
+            if (pos < 0 || pos >= list.Count || a.listIndex < 0 || a.listIndex >= list.Count) return;
+            if (!Equals(RowsCollection.KeyOf(list[a.listIndex], a.listIndex), RowsCollection.KeyOf(a.listObject, a.listIndex))) return;
+            var row = _rows.Rows.FirstOrDefault(r => r.listIndex == pos && Equals(RowsCollection.KeyOf(r.listObject, pos), RowsCollection.KeyOf(list[pos], pos)));
+            if (row != null && row != a) SetActiveRow(row, true);
+        }
 
         private void BuildBands(IList list, PropertyDescriptorCollection props)
         {
@@ -675,7 +692,7 @@ namespace Infragistics.Win.UltraWinGrid
             if (!RaiseBeforeRowInsert(band)) return null;
             if (ActiveRow != null && ActiveRow.DataChanged) CommitRow(ActiveRow);
             object item;
-            if (band.ParentBand == null && _cm != null) { _cm.AddNew(); item = _cm.Current; }
+            if (band.ParentBand == null && _cm != null) { _cmAddingNew = true; try { _cm.AddNew(); } finally { _cmAddingNew = false; } item = _cm.Current; }
             else item = bl.AddNew();
             target.dirty = true;
             var row = target.Rows.FirstOrDefault(r => ReferenceEquals(r.listObject, item) ||

@@ -612,6 +612,16 @@ namespace Infragistics.Win.UltraWinGrid
                 base.OnPaint(e);
             }
 
+            // Mono's DataGridView rebinds on a new BindingContext (a form makes its own the first time a control asks
+            // for it) and moves its current cell to the first row: no user's activation, and the rows it would map
+            // to may still be those of the grid's previous binding (the view's refresh after a rebind is pending)
+            protected override void OnBindingContextChanged(EventArgs e)
+            {
+                _owner.suppressViewEvents++;
+                try { base.OnBindingContextChanged(e); }
+                finally { _owner.suppressViewEvents--; }
+            }
+
             public UltraGridBand Band { get; private set; }
             public UltraGridRow RowAt(int i) => i >= 0 && i < _rows.Count ? _rows[i] : null;
             public UltraGridColumn ColumnAt(int i) => i >= 0 && i < _cols.Count ? _cols[i] : null;

@@ -76,6 +76,14 @@ Public Class StartTests
               End Sub)
     End Sub
 
+    ''' <summary>An invoice row with the numbers, status, flags, kind and totals that FChild's save writes for a new one.</summary>
+    Private Shared Function NewInvoice(ByVal kunde As String) As Integer
+        Query("insert into R (ANR, ABNR, KLID, Kunde, Anschrift, Datum, Erstelldatum, ZZ, GesamtPreis, MWSTBetrag, Status, storniert, gebucht, M, ZAunsichtbar, KzGlp, keyB) values (0, 0, 0, @p0, @p0, @p1, now(), @p1, 119, 19, 1, 0, 0, -1, 0, 0, 0)", kunde, Today)
+        Dim fid = CInt(Query("select max(FID) from R").Rows(0)(0))
+        Query("update R set RNR=@p0, YNR=@p0 where FID=@p0", fid)
+        Return fid
+    End Function
+
     Private Shared Function ErrorsIn(ByVal msgs As IEnumerable(Of String)) As String
         Return String.Join(" || ", msgs)
     End Function
@@ -215,10 +223,24 @@ Public Class StartTests
     <Fact>
     Public Sub RefreshShowsNewInvoices()
         InProgram(Sub()
-                      Query("insert into R (Kunde, Anschrift, ANR, ABNR, Datum) values ('Neu nach Start', 'Neu nach Start', 0, 0, now())")
+                      NewInvoice("Neu nach Start")
                       Assert.False(ListShows("R", "Neu nach Start"))
                       ClickTool("Aktualisieren")
                       Assert.True(ListShows("R", "Neu nach Start"))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>Issue 43.1: after Aktualisieren the invoice the user had picked (not the list's first) is the active row again, no message.</summary>
+    <Fact>
+    Public Sub RefreshKeepsThePickedInvoiceActive()
+        Dim picked = NewInvoice("Gewählt vor Aktualisieren")
+        NewInvoice("Neuer als die gewählte")
+        InProgram(Sub()
+                      ListGrid("R").ActiveRow = ListGrid("R").Rows.Cast(Of UltraGridRow).First(Function(r) r.Cells("FID").Value.ToString = picked.ToString)
+                      Pump()
+                      ClickTool("Aktualisieren")
+                      Assert.Equal(picked.ToString, ListGrid("R").ActiveRow.Cells("FID").Value.ToString)
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
