@@ -793,6 +793,11 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>The toolbar button of a list's "Exemplare" popup (popPrintCopies).</summary>
+    Private Shared Function PrintCopiesButton(ByVal list As Control) As ToolStripDropDownItem
+        Return DocumentTests.FindControls(Of ToolStrip)(list).SelectMany(Function(t) t.Items.OfType(Of ToolStripDropDownItem)).First(Function(i) i.Name = "popPrintCopies")
+    End Function
+
     ''' <summary>Issue 40.1: the invoice list's "Exemplare" popup (popPrintCopies), opened from its toolbar button, shows the
     ''' copies box each time and closes when the focus leaves it (a click into the list's grid).</summary>
     <Fact>
@@ -802,7 +807,7 @@ Public Class ListTests
                   ClearMessages()
                   Try
                       Dim list = Member(Stg.frmL, "SdsInvoiceGridR")
-                      Dim button = DocumentTests.FindControls(Of ToolStrip)(list).SelectMany(Function(t) t.Items.OfType(Of ToolStripDropDownItem)).First(Function(i) i.Name = "popPrintCopies")
+                      Dim button = PrintCopiesButton(list)
                       Dim box As Control = Member(list, "GroupBoxPrintCopies")
                       Dim shown As New List(Of Boolean)
                       For i = 1 To 2
@@ -846,7 +851,7 @@ Public Class ListTests
                       Stg.frmL.Bounds = Screen.PrimaryScreen.WorkingArea
                       Pump()
                       Dim list = Member(Stg.frmL, "SdsInvoiceGridR")
-                      Dim button = DocumentTests.FindControls(Of ToolStrip)(list).SelectMany(Function(t) t.Items.OfType(Of ToolStripDropDownItem)).First(Function(i) i.Name = "popPrintCopies")
+                      Dim button = PrintCopiesButton(list)
                       Dim overflow = button.Owner.OverflowButton
                       Dim open = Sub()
                                      If button.IsOnOverflow Then XClick(overflow.GetCurrentParent, overflow.Bounds)
@@ -894,7 +899,7 @@ Public Class ListTests
                   StartBehindLicence()
                   Try
                       Dim list = Member(Stg.frmL, "SdsInvoiceGridR")
-                      DocumentTests.FindControls(Of ToolStrip)(list).SelectMany(Function(t) t.Items.OfType(Of ToolStripDropDownItem)).First(Function(i) i.Name = "popPrintCopies").ShowDropDown()
+                      PrintCopiesButton(list).ShowDropDown()
                       Pump()
                       Dim opt As Control = Member(Member(list, "SdsPrintCopiesDialog1"), "UltraOptionSet1")
                       Dim items = opt.Controls.Cast(Of Control).ToList

@@ -513,8 +513,8 @@ Public Class PrintTests
     End Sub
 
     ''' <summary>Issue 45: the label window (frmLabelPrint) of the invoice list's label tool (printLabel) for an invoice to a new
-    ''' contact, showing a label format added there (dlgLabel, name `format`): margins 5/6 mm, 2 x 5 labels of 100 x 57 mm.</summary>
-    Private Shared Function LabelSheet(ByVal firma As String, ByVal format As String) As frmLabelPrint
+    ''' contact `firma`, showing a label format added there (dlgLabel, named as the contact): margins 5/6 mm, 2 x 5 labels of 100 x 57 mm.</summary>
+    Private Shared Function LabelSheet(ByVal firma As String) As frmLabelPrint
         Dim fid = NewDocument("R", firma)
         Dim rw = Stg.cdFaktura.DataSet1.Tables("R").Select("FID=" & fid)(0)
         rw("KLID") = DocumentTests.NewCustomer(firma)
@@ -524,7 +524,7 @@ Public Class PrintTests
         DocumentTests.ClickTool(grid, "printLabel")
         Dim lp = Application.OpenForms.OfType(Of frmLabelPrint)().Last
         OnDialog(Of dlgLabel)(Sub(d)
-                                  CType(Member(d, "EtikettName"), Control).Text = format
+                                  CType(Member(d, "EtikettName"), Control).Text = firma
                                   For Each kv In {"PaperMarginL=5", "PaperMarginT=6", "Spalten=2", "Zeilen=5", "EtikettB=100", "EtikettH=57", "RTop=3", "RLeft=3", "RRight=3", "RBottom=3"}
                                       Member(d, kv.Split("="c)(0)).Value = CInt(kv.Split("="c)(1))
                                   Next
@@ -557,15 +557,13 @@ Public Class PrintTests
                   StartBehindLicence()
                   ClearMessages()
                   Try
-                      Dim lp = LabelSheet(firma, firma)
+                      Dim lp = LabelSheet(firma)
                       DoubleClickOnSheet(lp, 5 + 1 + 20, 6 + 1 + 57 + 20)
                       Dim since = DateTime.Now.AddSeconds(-1)
                       DocumentTests.ClickTool(lp, "print")
                       Dim page = PrintedPdf(since, firma)
-                      Dim pdf = New DirectoryInfo(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")).GetFiles("*.pdf").OrderByDescending(Function(x) x.LastWriteTime).First
                       ' the third label in points (72 dpi): 6 mm from the left, 64 mm from the top, 99 x 56 mm
-                      Dim crop = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", "-r 72 -x 17 -y 181 -W 281 -H 159 """ & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                      Dim third = crop.StandardOutput.ReadToEnd()
+                      Dim third = PrintedPdf(since, firma, "-r 72 -x 17 -y 181 -W 281 -H 159")
                       Assert.Contains(firma, third)
                       Assert.Contains("12345 Glasstadt", third)
                       Assert.Equal(String.Join(" ", page.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries)), String.Join(" ", third.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries)))
@@ -586,7 +584,7 @@ Public Class PrintTests
                   StartBehindLicence()
                   ClearMessages()
                   Try
-                      Dim lp = LabelSheet(firma, firma)
+                      Dim lp = LabelSheet(firma)
                       CType(Member(lp, "UltraTrackBar1"), Infragistics.Win.UltraWinEditors.UltraTrackBar).Value = 50
                       Dim shown = DoubleClickOnSheet(lp, 5 + 1 + 100 + 20, 6 + 1 + 114 + 20)
                       Dim texts = CType(Member(lp, "TextControl1"), TXTextControl.TextControl).TextFrames.Cast(Of TXTextControl.TextFrame).Select(Function(f) f.Text).ToList

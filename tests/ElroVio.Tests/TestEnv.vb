@@ -179,15 +179,16 @@ Public Module TestEnv
     ''' <summary>
     ''' The text (pdftotext) of the page(s) a print job since `since` put out on the default printer, the CUPS
     ''' PDF printer (.ci/run; cups-pdf writes each job into ~/PDF). Other jobs land there too: the newest file
-    ''' whose text holds `mark` is taken. Waits up to a minute; "" when none came.
+    ''' whose text holds `mark` is taken. Waits up to a minute; "" when none came. `area`: pdftotext's options for a part
+    ''' of the page (-x -y -W -H), whose text alone is then read.
     ''' </summary>
-    Public Function PrintedPdf(ByVal since As Date, ByVal mark As String) As String
-        Return If(PrintedPdfs(since, mark, 1).FirstOrDefault, "")
+    Public Function PrintedPdf(ByVal since As Date, ByVal mark As String, Optional ByVal area As String = "") As String
+        Return If(PrintedPdfs(since, mark, 1, area).FirstOrDefault, "")
     End Function
 
     ''' <summary>The texts of the print jobs since `since` whose text holds `mark`, newest first, once `count` of them came
     ''' (or after a minute, as many as came).</summary>
-    Public Function PrintedPdfs(ByVal since As Date, ByVal mark As String, ByVal count As Integer) As List(Of String)
+    Public Function PrintedPdfs(ByVal since As Date, ByVal mark As String, ByVal count As Integer, Optional ByVal area As String = "") As List(Of String)
         Dim dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim until = Date.Now.AddMinutes(1)
         Dim pages As New List(Of String)
@@ -195,7 +196,7 @@ Public Module TestEnv
             pages.Clear()
             If Directory.Exists(dir) Then
                 For Each f In New DirectoryInfo(dir).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= since.AddSeconds(-1)).OrderByDescending(Function(x) x.LastWriteTime)
-                    Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", """" & f.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+                    Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", area & " """ & f.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
                         Dim txt = p.StandardOutput.ReadToEnd()
                         p.WaitForExit()
                         If txt.Contains(mark) Then pages.Add(txt)
