@@ -187,7 +187,7 @@ Partial Class Kasse
 
     Private Sub InfoRows()
         Try
-            UltraStatusBar1.Text = countGridFilteredRows(UltraGrid1, UltraGrid1.Rows.FilteredInRowCount, "Buchungen: ") & "   " & clsK.activeDateRangeCaption
+            UltraStatusBar1.Text = countGridFilteredRows(UltraGrid1, UltraGrid1.Rows.Count, "Buchungen: ") & "   " & clsK.activeDateRangeCaption
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
         End Try

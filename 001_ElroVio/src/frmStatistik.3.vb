@@ -136,7 +136,7 @@ Partial Public Class frmStatistik
     End Sub
 
     Private Sub countListe()
-        LabelAnzahl.Text = countGridFilteredRows(UltraGrid1, UltraGrid1.Rows.FilteredInRowCount, "Anzahl: ")
+        LabelAnzahl.Text = countGridFilteredRows(UltraGrid1, UltraGrid1.Rows.Count, "Anzahl: ")
     End Sub
 
     Private Sub UltraGrid1_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles UltraGrid1.InitializeLayout
@@ -247,17 +247,14 @@ Partial Public Class frmStatistik
                     UltraGrid1.PerformAction(UltraGridAction.FirstRowInBand)
                 Case "last"
                     UltraGrid1.PerformAction(UltraGridAction.LastRowInBand)
-                Case "colAnschrift", "colDebitor", "colFällig", "colKNR", "colkeyB"
-                    Dim col As String = e.Tool.Key.Substring(3)
+                Case "colAnschrift", "colDebitor", "colFällig", "colKNR", "colkeyB", "Netto"
+                    Dim col As String = If(e.Tool.Key = "Netto", e.Tool.Key, e.Tool.Key.Substring(3))
                     With UltraGrid1.DisplayLayout.Bands(0)
                         If .Columns.Exists(col) Then .Columns(col).Hidden = Not .Columns(col).Hidden
                     End With
                 Case "resetLayoutListen"
                     UltraGrid1.ResetDisplayLayout()
                     If activeStatistik >= 0 Then showStatistik(activeStatistik) Else showListe(activeListe)
-                Case "Netto"
-                    OptionStatistikNetto.Value = Not CBool(OptionStatistikNetto.Value)
-                    If activeStatistik >= 0 Then showStatistik(activeStatistik)
                 Case "Beenden"
                     Me.Close()
             End Select

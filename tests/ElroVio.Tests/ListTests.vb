@@ -138,6 +138,10 @@ Public Class ListTests
                       Dim customer = Function() GridOf(f).Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells("ID").Value.ToString = SeedKLID.ToString)
                       Assert.Equal("Glas Meier", customer().Cells("Kunde").Value.ToString)
                       Assert.Equal(100.0, CDbl(customer().Cells("Gesamt").Value))
+                      ' issue 48: the column tool "Netto" (Ansicht, Optionale Spalten) leaves the statistics net
+                      Dim m = CType(Member(f, "UltraToolbarsManager1"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
+                      RaiseToolClick(m, m.Tools("Netto"))
+                      Assert.Equal(100.0, CDbl(customer().Cells("Gesamt").Value))
                       clickStat(frmStatistik.typStatistik.KundenStorno)
                       Assert.Empty(Messages)
                       Assert.Equal(200.0, CDbl(customer().Cells("Gesamt").Value))

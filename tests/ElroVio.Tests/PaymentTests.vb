@@ -161,6 +161,14 @@ Public Class PaymentTests
                       Assert.Equal(Format(119.0, "N"), Ctl(f, "MEnd").Text)
                       Assert.Equal(Format(119.0, "N"), Ctl(f, "KEnd").Text)
                       Assert.Equal(1, Ctl(f, "UltraGrid1").Rows.Count)
+                      ' issue 48: a filter that leaves one of two bookings reads "1 von 2" in the status bar
+                      Ctl(f, "Einnahme").Value = 10.0
+                      Ctl(f, "Buchungstext").Text = "Porto"
+                      Ctl(f, "cmdAdd").PerformClick()
+                      Pump()
+                      Ctl(f, "UltraGrid1").DisplayLayout.Bands(0).ColumnFilters("Buchungstext").FilterConditions.Add(Infragistics.Win.UltraWinGrid.FilterComparisionOperator.Equals, "Porto")
+                      GetType(Kasse).GetMethod("UltraGrid1_AfterRowFilterChanged", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f, New Object() {Nothing, Nothing})
+                      Assert.StartsWith("Buchungen: 1 von 2", CStr(Ctl(f, "UltraStatusBar1").Text))
                   Finally
                       CloseModules()
                       EndProgram()
