@@ -863,4 +863,61 @@ Public Class PaymentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>A real mouse click (xdotool, on the test's X display) in the middle of the rectangle of the control, and the program's events after it.</summary>
+    Private Shared Sub XClick(ByVal c As Control, ByVal r As Drawing.Rectangle)
+        Dim p = c.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+        Using x = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", String.Format("mousemove {0} {1} click 1", p.X, p.Y)) With {.UseShellExecute = False})
+            x.WaitForExit()
+        End Using
+        Pump()
+    End Sub
+
+    ''' <summary>Issue 49.3: dlgZVOP's drop-down "Rechnung Nr.:" shows its three number kinds in its popup, each from its start and in the dialog's font; a real click on
+    ''' "Jahreskennziffer" there picks it: the dialog shows the year number (YNR) and names it on the button, the popup closes.</summary>
+    <Fact>
+    Public Sub PaymentDialogNumberKindPickedInPopup()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim fid = DueInvoice(238.0)
+                  Dim cut As New List(Of String)
+                  Dim value As Object = Nothing, text As String = Nothing, ynr As Boolean, shown As Boolean = True
+                  Dim driver = Drive(Of dlgZVOP)(Sub(d)
+                                                     Pump()
+                                                     Dim button As Control = Ctl(d, "UltraDropDownNR")
+                                                     XClick(button, New Drawing.Rectangle(button.Width - 10, 0, 10, button.Height))
+                                                     Dim options As Control = Ctl(d, "UltraOptionRNR")
+                                                     Dim area = options.Parent.RectangleToScreen(options.Parent.ClientRectangle)
+                                                     For Each r As Control In options.Controls
+                                                         Dim at = r.RectangleToScreen(r.ClientRectangle)
+                                                         If Not area.Contains(at.Location) OrElse at.Bottom > area.Bottom OrElse Not r.Font.Equals(d.Font) Then cut.Add(r.Text & " " & at.ToString & " " & r.Font.SizeInPoints & " pt not in " & area.ToString)
+                                                     Next
+                                                     XClick(options.Controls(2), options.Controls(2).ClientRectangle)
+                                                     value = Ctl(d, "UltraOptionRNR").Value
+                                                     text = button.Text
+                                                     ynr = Ctl(d, "YNR").Visible
+                                                     shown = Ctl(d, "UltraPopupControlContainerRNR").IsDisplayed
+                                                     Ctl(d, "cmdExit").PerformClick()
+                                                 End Sub)
+                  Try
+                      Dim grid = InvoiceListAt(fid)
+                      ClickTool(Member(Of UltraToolbarsManager)(grid, "UltraToolbarsManager1"), "ZE")
+                      Pump()
+                      Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgZVOP"))
+                      Assert.Empty(cut)
+                      Assert.Equal(2, CInt(value))
+                      Assert.Equal("Jahreskennziffer", text)
+                      Assert.True(ynr)
+                      Assert.False(shown)
+                      Assert.Empty(Unexpected)
+                  Finally
+                      driver.Stop()
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
