@@ -673,8 +673,7 @@ namespace Infragistics.Win.UltraWinGrid
                 if (Band != null && Band.Override.RowSelectors != DefaultableBoolean.Default) rso = Band.Override.RowSelectors;
                 RowHeadersVisible = rso != DefaultableBoolean.False;
                 FitColumns();
-                var cca = Band != null && Band.Override.CellClickAction != CellClickAction.Default ? Band.Override.CellClickAction : _owner.DisplayLayout.Override.CellClickAction;
-                EditMode = cca == CellClickAction.RowSelect || cca == CellClickAction.CellSelect ? DataGridViewEditMode.EditProgrammatically : DataGridViewEditMode.EditOnKeystrokeOrF2;
+                EditMode = SelectOnly(null) ? DataGridViewEditMode.EditProgrammatically : DataGridViewEditMode.EditOnKeystrokeOrF2;
                 MultiSelect = Band == null || _owner.RowSelectType(Band) == SelectType.Extended || _owner.RowSelectType(Band) == SelectType.ExtendedAutoDrag;
                 var rows = rc != null ? rc.Rows.Where(r => !r.HiddenResolved).ToList() : new List<UltraGridRow>();
                 bool same = rows.Count == _rows.Count && rows.SequenceEqual(_rows);
@@ -953,11 +952,18 @@ namespace Infragistics.Win.UltraWinGrid
                 _owner.UserHeaderClick(this, e.ColumnIndex, (ModifierKeys & Keys.Control) != 0);
             }
 
+            // RowSelect or CellSelect (the column's, else its band's override, else the layout's): no click starts an edit
+            private bool SelectOnly(UltraGridColumn c)
+            {
+                var cca = c != null && c.CellClickAction != CellClickAction.Default ? c.CellClickAction
+                    : Band != null && Band.Override.CellClickAction != CellClickAction.Default ? Band.Override.CellClickAction : _owner.DisplayLayout.Override.CellClickAction;
+                return cca == CellClickAction.RowSelect || cca == CellClickAction.CellSelect;
+            }
+
             protected override void OnCellBeginEdit(DataGridViewCellCancelEventArgs e)
             {
                 base.OnCellBeginEdit(e);
-                var ccol = ColumnAt(e.ColumnIndex);
-                if (ccol != null && (ccol.CellClickAction == CellClickAction.RowSelect || ccol.CellClickAction == CellClickAction.CellSelect) && !_owner.programmaticEdit)
+                if (SelectOnly(ColumnAt(e.ColumnIndex)) && !_owner.programmaticEdit)
                 {
                     e.Cancel = true;
                     return;

@@ -211,6 +211,28 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
+    ''' <summary>Issue 48.1: a real double-click (xdotool) on the active contact of the list (RowSelect) opens it in dlgKontakt
+    ''' and starts no cell edit.</summary>
+    <Fact>
+    Public Sub DoubleClickOnActiveRowOpensContact()
+        Dim klid = NewCompany("Glas Aktiv OHG")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Pump()
+                      Dim v = Descendants(Grid(frm)).OfType(Of DataGridView).First
+                      Dim shownFirma As String = Nothing
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   shownFirma = DirectCast(Member(d, "Firma"), Control).Text
+                                                   DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      XClick(v, v.GetCellDisplayRectangle(v.CurrentCell.ColumnIndex, v.CurrentCell.RowIndex, False), 2)
+                      Assert.Equal("Glas Aktiv OHG", shownFirma)
+                      Assert.False(v.IsCurrentCellInEditMode)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
     ''' <summary>J16: newKontakt opens dlgKontakt; its OK saves a company with a customer flag into KL and the list shows it.</summary>
     <Fact>
     Public Sub CreateCompanyThroughTheDialog()

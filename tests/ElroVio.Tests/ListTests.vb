@@ -826,19 +826,6 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>A real mouse click or key (xdotool, on the test's X display) and the program's events after it.</summary>
-    Private Shared Sub XDo(ByVal args As String)
-        Using x = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", args) With {.UseShellExecute = False})
-            x.WaitForExit()
-        End Using
-        Pump()
-    End Sub
-
-    Private Shared Sub XClick(ByVal c As Control, ByVal r As Drawing.Rectangle)
-        Dim p = c.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
-        XDo(String.Format("mousemove {0} {1} click 1", p.X, p.Y))
-    End Sub
-
     ''' <summary>Issue 44.1: the invoice list's "Exemplare" popup, opened by clicks in the main window spread over the screen, lies
     ''' within the screen; a mouse press on the grid closes it while its copies box holds the focus, together with the overflow
     ''' list it was opened from; Escape closes it.</summary>

@@ -176,6 +176,20 @@ Public Module TestEnv
         GetType(Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).GetMethod("RaiseToolClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(m, New Object() {tool})
     End Sub
 
+    ''' <summary>A real mouse click or key (xdotool, on the test's X display) and the program's events after it.</summary>
+    Public Sub XDo(ByVal args As String)
+        Using x = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", args) With {.UseShellExecute = False})
+            x.WaitForExit()
+        End Using
+        Pump()
+    End Sub
+
+    ''' <summary>Real clicks (two: a double-click) in the middle of the area r of the control c.</summary>
+    Public Sub XClick(ByVal c As Control, ByVal r As Drawing.Rectangle, Optional ByVal clicks As Integer = 1)
+        Dim p = c.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+        XDo(String.Format("mousemove {0} {1} click --repeat {2} 1", p.X, p.Y, clicks))
+    End Sub
+
     ''' <summary>
     ''' The text (pdftotext) of the page(s) a print job since `since` put out on the default printer, the CUPS
     ''' PDF printer (.ci/run; cups-pdf writes each job into ~/PDF). Other jobs land there too: the newest file
