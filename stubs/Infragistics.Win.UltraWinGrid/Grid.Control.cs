@@ -290,6 +290,8 @@ namespace Infragistics.Win.UltraWinGrid
 
         internal void Bind()
         {
+            // an open cell edit belongs to the old rows: end it while the columns still read them
+            EndViewEdit();
             if (_rows != null) { _rows.Unhook(); }
             if (_cm != null) { try { _cm.PositionChanged -= OnCmPositionChanged; } catch { } }
             _cm = null;

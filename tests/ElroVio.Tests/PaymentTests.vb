@@ -299,6 +299,34 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 48.2: an open cell edit in MW's open-items list (OPL; opened by EnterEditMode, as no click opens one in this
+    ''' RowSelect list) is ended before Kundenstatus (kStatus) binds the list anew: no "Data Error" message.</summary>
+    <Fact>
+    Public Sub OpenCellEditEndedWhenOpenItemsListIsRebound()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  DueInvoice(119.0)
+                  Try
+                      Dim f = OpenForm(Of MW)("MW")
+                      Dim tools = Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1")
+                      CType(tools.Tools("OPL"), StateButtonTool).Checked = True
+                      Pump()
+                      Dim grid As Infragistics.Win.UltraWinGrid.UltraGrid = Ctl(f, "UltraGrid1")
+                      grid.ActiveCell = grid.Rows(0).Cells("FID")
+                      Assert.True(grid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.EnterEditMode))
+                      ClickTool(tools, "kStatus")
+                      Pump()
+                      Assert.Empty(Unexpected)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J63: dunning is suspended for the invoice active in the proposal list (MW key noM) and resumed (okM) from the suspended list (MLA).</summary>
     <Fact>
     Public Sub DunningSuspendedAndResumed()
