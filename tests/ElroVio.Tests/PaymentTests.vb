@@ -900,15 +900,6 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>A real mouse click (xdotool, on the test's X display) in the middle of the rectangle of the control, and the program's events after it.</summary>
-    Private Shared Sub XClick(ByVal c As Control, ByVal r As Drawing.Rectangle)
-        Dim p = c.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
-        Using x = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", String.Format("mousemove {0} {1} click 1", p.X, p.Y)) With {.UseShellExecute = False})
-            x.WaitForExit()
-        End Using
-        Pump()
-    End Sub
-
     ''' <summary>Issue 49.3: dlgZVOP's drop-down "Rechnung Nr.:" shows its three number kinds in its popup, each from its start and in the dialog's font; a real click on
     ''' "Jahreskennziffer" there picks it: the dialog shows the year number (YNR) and names it on the button, the popup closes.</summary>
     <Fact>
