@@ -258,6 +258,7 @@ namespace Infragistics.Win.UltraWinGrid
         private AllowAddNew _allowAddNew;
         private DefaultableBoolean _allowDelete, _allowUpdate, _allowRowFiltering;
         private FilterUIType _filterUIType;
+        private SummaryDisplayAreas _summaryDisplayArea;
 
         internal UltraGridOverride(UltraGridLayout layout)
         {
@@ -288,7 +289,7 @@ namespace Infragistics.Win.UltraWinGrid
         public DefaultableBoolean AllowRowFiltering { get => _allowRowFiltering; set { _allowRowFiltering = value; _layout?.Changed(); } }
         public FilterUIType FilterUIType { get => _filterUIType; set { _filterUIType = value; _layout?.Changed(); } }
         public RowSizing RowSizing { get; set; }
-        public SummaryDisplayAreas SummaryDisplayArea { get; set; }
+        public SummaryDisplayAreas SummaryDisplayArea { get => _summaryDisplayArea; set { _summaryDisplayArea = value; _layout?.Changed(); } }
         public CellClickAction CellClickAction { get; set; }
         public HeaderClickAction HeaderClickAction { get; set; }
         public RowEditTemplateUIType RowEditTemplateUIType { get; set; }
@@ -978,13 +979,14 @@ namespace Infragistics.Win.UltraWinGrid
         {
             var s = new SummarySettings(key, type, source, position) { SummaryPositionColumn = source };
             _items.Add(s);
+            _band.layout.Changed();
             return s;
         }
         public SummarySettings Add(SummaryType type, UltraGridColumn source) { return Add(null, type, source, SummaryPosition.UseSummaryPositionColumn); }
         public SummarySettings Add(SummaryType type, UltraGridColumn source, SummaryPosition position) { return Add(null, type, source, position); }
         public bool Exists(string key) => _items.Any(s => string.Equals(s.Key, key, StringComparison.OrdinalIgnoreCase));
-        public void Remove(SummarySettings s) { _items.Remove(s); }
-        public void Clear() { _items.Clear(); }
+        public void Remove(SummarySettings s) { _items.Remove(s); _band.layout.Changed(); }
+        public void Clear() { _items.Clear(); _band.layout.Changed(); }
         public IEnumerator<SummarySettings> GetEnumerator() => _items.ToList().GetEnumerator();
         IEnumerator IEnumerable.GetEnumerator() => GetEnumerator();
     }

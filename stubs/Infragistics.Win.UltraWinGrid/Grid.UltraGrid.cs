@@ -23,7 +23,9 @@ namespace Infragistics.Win.UltraWinGrid
         protected override void OnTextChanged(EventArgs e) { base.OnTextChanged(e); RequestViewRefresh(); }
         private readonly Label _summaryFooter = new Label { Dock = DockStyle.Bottom, Height = 20, Visible = false, AutoEllipsis = true, TextAlign = ContentAlignment.MiddleRight, BorderStyle = BorderStyle.FixedSingle, Padding = new Padding(4, 0, 4, 0) };
 
-        // the summaries of band 0 (SummarySettings) over its filtered-in rows, in one footer line
+        // the summaries of band 0 (SummarySettings) over its filtered-in rows, in one footer line; a summary whose
+        // display area (its own, else the band's or the layout's override) is None is not shown. There are no
+        // group-by rows here: any other area shows the line
         private void RefreshSummaries()
         {
             var band = DisplayLayout.Bands.Count > 0 ? DisplayLayout.Bands[0] : null;
@@ -33,7 +35,8 @@ namespace Infragistics.Win.UltraWinGrid
             foreach (var sm in band.Summaries)
             {
                 var col = sm.SourceColumn;
-                if (col == null) continue;
+                var area = sm.SummaryDisplayArea != SummaryDisplayAreas.Default ? sm.SummaryDisplayArea : band.Override.SummaryDisplayArea != SummaryDisplayAreas.Default ? band.Override.SummaryDisplayArea : DisplayLayout.Override.SummaryDisplayArea;
+                if (col == null || area == SummaryDisplayAreas.None) continue;
                 var vals = rows.Select(r => r.GetCellValue(col)).Where(v => v != null && !(v is DBNull)).ToList();
                 double Num(object o) { try { return Convert.ToDouble(o); } catch { return 0; } }
                 object result;

@@ -753,6 +753,41 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 48.3: the cash book's "Summen" (showSum) shows the sum line at once, follows a booking and goes when clicked again.</summary>
+    <Fact>
+    Public Sub CashBookSumsShown()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of Kasse)("Kasse")
+                      Dim grid As Control = Ctl(f, "UltraGrid1")
+                      Dim sumLine = Function() String.Join(" ", grid.Controls.OfType(Of Label).Where(Function(l) l.Visible AndAlso l.Text.Contains("Einnahme")).Select(Function(l) l.Text))
+                      Ctl(f, "Einnahme").Value = 704.0
+                      Ctl(f, "Buchungstext").Text = "Barverkauf"
+                      Ctl(f, "cmdAdd").PerformClick()
+                      Pump()
+                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "showSum")
+                      Pump()
+                      Assert.Matches("Einnahme: 704,00 +Ausgabe: 0,00", sumLine())
+                      Ctl(f, "Ausgabe").Value = 12.5
+                      Ctl(f, "Buchungstext").Text = "Porto"
+                      Ctl(f, "cmdAdd").PerformClick()
+                      Pump()
+                      Assert.Matches("Einnahme: 704,00 +Ausgabe: 12,50", sumLine())
+                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "showSum")
+                      Pump()
+                      Assert.Equal("", sumLine())
+                      Assert.Empty(Messages)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J61/issue 19: a payment on an invoice printed from the payments module (ZV key druckB) fills the shipped payment receipt.</summary>
     <Fact>
     Public Sub PaymentReceiptPrinted()
