@@ -180,6 +180,8 @@ Partial Class Kasse
         Me.UltraPanel2.SuspendLayout()
         Me.WindowDockingArea1.SuspendLayout()
         Me.DockableWindow1.SuspendLayout()
+        CType(Me.UltraToolbarsManager1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.UltraToolbarsManager2, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'UltraToolbarsManager1
@@ -749,6 +751,8 @@ Partial Class Kasse
         Me.UltraPanel2.ResumeLayout(False)
         Me.WindowDockingArea1.ResumeLayout(False)
         Me.DockableWindow1.ResumeLayout(False)
+        CType(Me.UltraToolbarsManager1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.UltraToolbarsManager2, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
     End Sub
 

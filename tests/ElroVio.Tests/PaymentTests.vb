@@ -801,20 +801,24 @@ Public Class PaymentTests
                       Dim f = OpenForm(Of Kasse)("Kasse")
                       Dim grid As Control = Ctl(f, "UltraGrid1")
                       Dim sumLine = Function() String.Join(" ", grid.Controls.OfType(Of Label).Where(Function(l) l.Visible AndAlso l.Text.Contains("Einnahme")).Select(Function(l) l.Text))
+                      ' "Summen" on the cash book's ribbon, clicked as a user does
+                      Dim summen = DocumentTests.FindControls(Of ToolStrip)(f).SelectMany(Function(t) t.Items.OfType(Of ToolStripItem)).First(Function(i) i.Name = "showSum")
+                      Dim clickSummen = Sub()
+                                            If summen.IsOnOverflow Then XClick(summen.Owner.OverflowButton.GetCurrentParent, summen.Owner.OverflowButton.Bounds)
+                                            XClick(summen.GetCurrentParent, summen.Bounds)
+                                        End Sub
                       Ctl(f, "Einnahme").Value = 704.0
                       Ctl(f, "Buchungstext").Text = "Barverkauf"
                       Ctl(f, "cmdAdd").PerformClick()
                       Pump()
-                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "showSum")
-                      Pump()
+                      clickSummen()
                       Assert.Matches("Einnahme: 704,00 +Ausgabe: 0,00", sumLine())
                       Ctl(f, "Ausgabe").Value = 12.5
                       Ctl(f, "Buchungstext").Text = "Porto"
                       Ctl(f, "cmdAdd").PerformClick()
                       Pump()
                       Assert.Matches("Einnahme: 704,00 +Ausgabe: 12,50", sumLine())
-                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "showSum")
-                      Pump()
+                      clickSummen()
                       Assert.Equal("", sumLine())
                       Assert.Empty(Messages)
                   Finally
