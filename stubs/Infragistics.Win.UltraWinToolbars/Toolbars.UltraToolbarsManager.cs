@@ -236,6 +236,7 @@ namespace Infragistics.Win.UltraWinToolbars
             };
             cms.Opened += (s, e) => { var pm = Tools.Find(key) as PopupToolBase; pm?.OpenDropDowns.Add(cms); };
             cms.Closed += (s, e) => { var pm = Tools.Find(key) as PopupToolBase; pm?.OpenDropDowns.Remove(cms); };
+            ClosesAsPopups(cms);
             contextMenus[control] = cms;
             control.ContextMenuStrip = cms;
         }
@@ -560,6 +561,7 @@ namespace Infragistics.Win.UltraWinToolbars
                 dd.DropDown.Opening += (s, e) => { if (!RaiseBeforeToolDropdown(inst)) e.Cancel = true; };
                 dd.DropDown.Opened += (s, e) => pm.OpenDropDowns.Add(dd.DropDown);
                 dd.DropDown.Closed += (s, e) => { pm.OpenDropDowns.Remove(dd.DropDown); AfterToolCloseup?.Invoke(this, new ToolDropdownEventArgs(inst)); };
+                if (onBar) ClosesAsPopups(dd.DropDown); // its submenus close with it
                 item = dd;
             }
             else if (root is PopupControlContainerTool pc)
@@ -668,9 +670,10 @@ namespace Infragistics.Win.UltraWinToolbars
             public override Size GetPreferredSize(Size constrainingSize) { return Control.Size; }
         }
 
-        /// <summary>Closes an open popup on a mouse press outside it and on Escape pressed in it, under any message loop (Mono's
-        /// drop-down sees presses only in Application.Run's loop, not under Application.DoEvents, and its Escape handed the
-        /// keyboard to the overflow or menu it came from). A press in a window of no form (the popup, a combo's list) leaves it open.</summary>
+        /// <summary>Closes an open popup on a mouse press outside it and on Escape pressed in it (in a menu, which holds the keyboard
+        /// while open: anywhere), under any message loop (Mono's drop-down sees presses only in Application.Run's loop, not under
+        /// Application.DoEvents, and its Escape handed the keyboard to the overflow or menu it came from). A press in a window of
+        /// no form (the popup, a submenu, a combo's list) leaves it open.</summary>
         private class PopupCloser : IMessageFilter
         {
             private readonly ToolStripDropDown d;
@@ -680,10 +683,19 @@ namespace Infragistics.Win.UltraWinToolbars
                 bool esc = m.Msg == 0x100 && (Keys)(int)m.WParam == Keys.Escape; // WM_KEYDOWN
                 if (!esc && m.Msg != 0x201 && m.Msg != 0x204 && m.Msg != 0x207) return false; // WM_L/R/MBUTTONDOWN
                 var c = Control.FromChildHandle(m.HWnd);
-                if (esc ? c == null || (c != d && !d.Contains(c)) : c != null && c.FindForm() == null) return false;
+                if (!d.Visible || (esc ? !(d is ToolStripDropDownMenu) && (c == null || (c != d && !d.Contains(c))) : c != null && c.FindForm() == null)) return false;
                 d.Close(esc ? ToolStripDropDownCloseReason.Keyboard : ToolStripDropDownCloseReason.AppClicked);
                 return esc;
             }
+        }
+
+        /// <summary>A popup menu closes as a popup container does (PopupOf): by PopupCloser while open, letting go of Mono's
+        /// keyboard capture when closed.</summary>
+        private static void ClosesAsPopups(ToolStripDropDown d)
+        {
+            var closer = new PopupCloser(d);
+            d.Opened += (s, e) => Application.AddMessageFilter(closer);
+            d.Closed += (s, e) => { Application.RemoveMessageFilter(closer); keyboardActive?.SetValue(d, false); };
         }
 
         private static readonly PropertyInfo keyboardActive = typeof(ToolStrip).GetProperty("KeyboardActive", BindingFlags.Instance | BindingFlags.NonPublic);
@@ -707,6 +719,7 @@ namespace Infragistics.Win.UltraWinToolbars
             };
             cms.Opened += (s, e) => pm.OpenDropDowns.Add(cms);
             cms.Closed += (s, e) => { pm.OpenDropDowns.Remove(cms); AfterToolCloseup?.Invoke(this, new ToolDropdownEventArgs(pm)); };
+            ClosesAsPopups(cms);
             return cms;
         }
 

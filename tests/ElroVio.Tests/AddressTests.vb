@@ -882,4 +882,46 @@ Public Class AddressTests
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
+
+    ''' <summary>Issue 49.1: dlgKontakt's Status menu (from its toolbar button StatusIMG) closes by Escape, by a press in the Firma box
+    ''' and by picking Interessent, each by real clicks and keys, and each time the next click on its button opens it again.</summary>
+    <Fact>
+    Public Sub ContactDialogStatusMenuOpensAgainAfterClosing()
+        Dim klid = NewCompany("Status Glas GmbH")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Dim seen As New List(Of Boolean)
+                      Dim status As Object = Nothing
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   Dim tm As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager = Member(d, "UltraToolbarsManager1")
+                                                   Dim menu As Infragistics.Win.UltraWinToolbars.PopupMenuTool = tm.Tools("menStatus")
+                                                   Dim firma As Control = Member(d, "Firma")
+                                                   Dim open = Sub()
+                                                                  Dim button = DocumentTests.FindControls(Of ToolStrip)(d).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)).First(Function(i) i.Name = "StatusIMG") ' the menu's tools, bound on opening, rebuild the toolbars
+                                                                  ListTests.XClick(button.GetCurrentParent, button.Bounds)
+                                                                  seen.Add(menu.IsOpen)
+                                                              End Sub
+                                                   open()
+                                                   ListTests.XDo("key Escape")
+                                                   seen.Add(menu.IsOpen)
+                                                   open()
+                                                   ListTests.XClick(firma, firma.ClientRectangle)
+                                                   seen.Add(menu.IsOpen)
+                                                   open()
+                                                   Dim item = DirectCast(Member(menu, "OpenDropDowns"), List(Of ToolStripDropDown)).Last.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = "Interessent")
+                                                   ListTests.XClick(item.GetCurrentParent, item.Bounds)
+                                                   seen.Add(menu.IsOpen)
+                                                   status = DirectCast(Member(d, "kStatus"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value
+                                                   open()
+                                                   ListTests.XDo("key Escape")
+                                                   DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      ClickTool(frm, "editKontakt")
+                      Pump()
+                      Assert.Equal({True, False, True, False, True, False, True}, seen)
+                      Assert.Equal(CInt(Query("SELECT ID FROM StmEinstellungen WHERE K=10 AND Wert='Interessent'").Rows(0)(0)), CInt(status))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
 End Class

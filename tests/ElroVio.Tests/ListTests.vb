@@ -827,14 +827,14 @@ Public Class ListTests
     End Sub
 
     ''' <summary>A real mouse click or key (xdotool, on the test's X display) and the program's events after it.</summary>
-    Private Shared Sub XDo(ByVal args As String)
+    Friend Shared Sub XDo(ByVal args As String)
         Using x = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", args) With {.UseShellExecute = False})
             x.WaitForExit()
         End Using
         Pump()
     End Sub
 
-    Private Shared Sub XClick(ByVal c As Control, ByVal r As Drawing.Rectangle)
+    Friend Shared Sub XClick(ByVal c As Control, ByVal r As Drawing.Rectangle)
         Dim p = c.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
         XDo(String.Format("mousemove {0} {1} click 1", p.X, p.Y))
     End Sub
