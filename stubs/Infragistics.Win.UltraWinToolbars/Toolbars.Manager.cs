@@ -528,5 +528,14 @@ namespace Infragistics.Win.UltraWinToolbars
         }
 
         protected override void OnResize(EventArgs e) { base.OnResize(e); PerformLayout(); }
+
+        /// <summary>A strip places its items once more after each layout: Mono's layout left an item back from the overflow where
+        /// the overflow had put it (frmMailMerge's Suchen at x = 1, over Öffnen) and placed right-aligned items by their widths
+        /// before (FChild's Druckmanager 16 px over Kopiendruck).</summary>
+        protected override void OnControlAdded(ControlEventArgs e)
+        {
+            base.OnControlAdded(e);
+            if (e.Control is ToolStrip ts) ts.LayoutCompleted += (s, a) => ts.LayoutEngine.Layout(ts, new LayoutEventArgs(ts, null));
+        }
     }
 }

@@ -453,4 +453,36 @@ Public Class TextTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 49.2: the items of every toolbar lie side by side, none over another, in the mail merge (frmMailMerge) once
+    ''' laid out and after its size changes, and in the document editor (FChild).</summary>
+    <Fact>
+    Public Sub ToolbarItemsLieSideBySide()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim overlaps As New List(Of String)
+                      Dim check = Sub(f As Form)
+                                      Pump()
+                                      For Each t In DocumentTests.FindControls(Of ToolStrip)(f).Where(Function(x) x.Visible)
+                                          Dim shown = t.Items.Cast(Of ToolStripItem).Where(Function(i) i.Visible).ToList
+                                          overlaps.AddRange(From a In shown From b In shown Where shown.IndexOf(a) < shown.IndexOf(b) AndAlso a.Bounds.IntersectsWith(b.Bounds) Select f.Name & ": " & a.Text & " " & a.Bounds.ToString & " / " & b.Text & " " & b.Bounds.ToString)
+                                      Next
+                                  End Sub
+                      DocumentTests.ClickTool(Stg.frmL, "MailMerge")
+                      Dim mm = Application.OpenForms.OfType(Of frmMailMerge)().Last
+                      check(mm)
+                      mm.Width -= 100
+                      check(mm)
+                      mm.Width += 300
+                      check(mm)
+                      check(DocumentTests.NewDocument("SdsInvoiceGridR"))
+                      Assert.Empty(overlaps)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
