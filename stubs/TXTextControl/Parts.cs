@@ -346,8 +346,8 @@ namespace TXTextControl
         private readonly TxDocument _doc;
         internal TextFrameCollection(TxDocument doc) { _doc = doc; }
         public int Count { get { return _doc.FrameList.Count; } }
-        /// <summary>The selected frame: the RichTextBox selects none.</summary>
-        public TextFrame GetItem() { return null; }
+        /// <summary>The selected frame: the one clicked last on screen, until the input goes back to the text.</summary>
+        public TextFrame GetItem() { var f = _doc.Owner != null ? _doc.Owner.SelectedFrame : null; return _doc.FrameList.Contains(f) ? f : null; }
         public TextFrame GetItem(int id) { foreach (var f in _doc.FrameList) if (f.ID == id) return f; return null; }
 
         /// <summary>Adds the frame at a text position (or a location given as Point, twips).</summary>
@@ -378,7 +378,8 @@ namespace TXTextControl
         public IEnumerator GetEnumerator() { return new List<TextFrame>(_doc.FrameList).GetEnumerator(); }
     }
 
-    /// <summary>A text frame on screen: a plain bordered box with the frame's text; a double-click in it raises TextFrameDoubleClicked.</summary>
+    /// <summary>A text frame on screen: a plain bordered box with the frame's text; a click selects it (highlighted border), a
+    /// double-click in it raises TextFrameDoubleClicked.</summary>
     internal sealed class TxFrameView : Control
     {
         internal readonly TextFrame Frame;
@@ -408,7 +409,13 @@ namespace TXTextControl
             var r = new RectangleF(Frame.Margin(0) * px, Frame.Margin(1) * px, Width - (Frame.Margin(0) + Frame.Margin(2)) * px, Height - (Frame.Margin(1) + Frame.Margin(3)) * px);
             using (var font = new Font(Frame.Doc.Box.Font.FontFamily, Frame.Doc.Box.Font.Size * _tx.ZoomFactor / 100f))
                 e.Graphics.DrawString(Frame.Text, font, Brushes.Black, r);
-            e.Graphics.DrawRectangle(SystemPens.ControlDark, 0, 0, Width - 1, Height - 1);
+            e.Graphics.DrawRectangle(_tx.SelectedFrame == Frame ? SystemPens.Highlight : SystemPens.ControlDark, 0, 0, Width - 1, Height - 1);
+        }
+
+        protected override void OnMouseDown(MouseEventArgs e)
+        {
+            _tx.SelectFrame(Frame);
+            base.OnMouseDown(e);
         }
 
         protected override void OnMouseDoubleClick(MouseEventArgs e)

@@ -256,7 +256,7 @@ namespace TXTextControl
         public DialogResult TabDialog() { return DialogResult.Cancel; }
         public DialogResult TableFormatDialog() { return DialogResult.Cancel; }
         public DialogResult ImageAttributesDialog() { return DialogResult.Cancel; }
-        public DialogResult TextFrameAttributesDialog() { return DialogResult.Cancel; }
+        public DialogResult TextFrameAttributesDialog() { return TxDialogs.TextFrame(this); }
         public DialogResult SectionFormatDialog() { return TxDialogs.PageSetup(this); }
         public DialogResult SectionFormatDialog(int page) { return TxDialogs.PageSetup(this); }
         public DialogResult PageSetupDialog() { return TxDialogs.PageSetup(this); }
@@ -331,6 +331,12 @@ namespace TXTextControl
                 v.Invalidate();
             }
         }
+
+        /// <summary>The frame clicked last (TextFrames.GetItem), until the input goes back to the text.</summary>
+        internal TextFrame SelectedFrame { get; private set; }
+        internal void SelectFrame(TextFrame f) { SelectedFrame = f; foreach (var v in _frameViews) v.Invalidate(); }
+        protected override void OnMouseDown(MouseEventArgs e) { SelectFrame(null); base.OnMouseDown(e); }
+        protected override void OnKeyDown(KeyEventArgs e) { SelectFrame(null); base.OnKeyDown(e); }
 
         protected override void OnVScroll(EventArgs e) { base.OnVScroll(e); ShowFrames(); }
         protected override void OnHScroll(EventArgs e) { base.OnHScroll(e); ShowFrames(); }

@@ -1,5 +1,5 @@
 // Stands in for TX Text Control (TXTextControl): the built-in dialogs the program opens (find/replace, font, list,
-// page setup), made of standard Windows Forms dialogs.
+// page setup, text frame), made of standard Windows Forms dialogs.
 using System;
 using System.Drawing;
 using System.Drawing.Printing;
@@ -98,6 +98,44 @@ namespace TXTextControl
         {
             tx.Selection.ListFormat.Type = tx.Selection.ListFormat.Type == ListType.None ? ListType.Bulleted : ListType.None;
             return DialogResult.OK;
+        }
+
+        /// <summary>Width and height (cm) and border width (pt) of the selected text frame, applied on OK.</summary>
+        internal static DialogResult TextFrame(TextControl tx)
+        {
+            var fr = tx.TextFrames.GetItem();
+            if (fr == null) return DialogResult.Cancel;
+            using (var f = new Form())
+            {
+                f.Text = "Textrahmen";
+                f.FormBorderStyle = FormBorderStyle.FixedDialog;
+                f.MinimizeBox = false; f.MaximizeBox = false; f.ShowInTaskbar = false;
+                f.StartPosition = FormStartPosition.CenterParent;
+                f.ClientSize = new Size(250, 130);
+                // twips: 567 a cm, 20 a point; three decimals keep an unchanged size exact
+                Func<string, int, decimal, int, NumericUpDown> field = (text, y, value, decimals) =>
+                {
+                    f.Controls.Add(new Label { Text = text, Location = new Point(8, y + 4), AutoSize = true });
+                    var n = new NumericUpDown { Location = new Point(130, y), Width = 110, DecimalPlaces = decimals, Maximum = 100, Value = Math.Min(100, value) };
+                    f.Controls.Add(n);
+                    return n;
+                };
+                var w = field("Breite (cm):", 8, Math.Round(fr.Size.Width / 567m, 3), 3);
+                var h = field("Höhe (cm):", 36, Math.Round(fr.Size.Height / 567m, 3), 3);
+                var b = field("Rahmenlinie (pt):", 64, fr.BorderWidth / 20m, 2);
+                var ok = new System.Windows.Forms.Button { Text = "OK", Location = new Point(84, 98), Width = 75, DialogResult = DialogResult.OK };
+                var cancel = new System.Windows.Forms.Button { Text = "Abbrechen", Location = new Point(165, 98), Width = 75, DialogResult = DialogResult.Cancel };
+                f.Controls.AddRange(new Control[] { ok, cancel });
+                f.AcceptButton = ok; f.CancelButton = cancel;
+                var r = f.ShowDialog(tx.FindForm());
+                if (r == DialogResult.OK)
+                {
+                    fr.Size = new Size((int)Math.Round(w.Value * 567), (int)Math.Round(h.Value * 567));
+                    fr.BorderWidth = (int)Math.Round(b.Value * 20);
+                    tx.ShowFrames();
+                }
+                return r;
+            }
         }
 
         /// <summary>Page size and margins (both in 1/100 inch, like PageSetupDialog).</summary>

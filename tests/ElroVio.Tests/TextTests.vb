@@ -453,4 +453,54 @@ Public Class TextTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 50: a text frame inserted into a new document (TXF) and clicked is formatted (formatTXF) in the frame dialog:
+    ''' Cancel leaves it as it was, OK makes it 3 x 2 cm with a 1 pt border, shown so and printed (Drucken) so: its words wrap
+    ''' within the 3 cm from the page's left margin.</summary>
+    <Fact>
+    Public Sub TextFrameClickedFormattedAndPrinted()
+        Dim mark = "Rahmen" & (DateTime.Now.Ticks Mod 100000).ToString
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = NewTextWindow()
+                      Dim T = d.TextControl1
+                      DocumentTests.ClickTool(d, "TXF")
+                      Dim frame = T.TextFrames.Cast(Of TXTextControl.TextFrame).Single
+                      frame.Selection.Text = mark & " Glas Dach Nord Sued"
+                      Dim shown = T.Controls.Cast(Of Control).Single(Function(c) c.GetType.Name = "TxFrameView")
+                      shown.GetType.GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(shown, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                      Dim answer = Sub(button As String)
+                                       Dim tm As New Windows.Forms.Timer With {.Interval = 100}
+                                       AddHandler tm.Tick, Sub()
+                                                               Dim dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso f.Text = "Textrahmen")
+                                                               If dlg Is Nothing Then Exit Sub
+                                                               tm.Stop()
+                                                               Dim boxes = DocumentTests.FindControls(Of NumericUpDown)(dlg)
+                                                               boxes(0).Value = 3 : boxes(1).Value = 2 : boxes(2).Value = 1
+                                                               DocumentTests.FindControls(Of Button)(dlg).First(Function(b) b.Text = button).PerformClick()
+                                                           End Sub
+                                       tm.Start()
+                                   End Sub
+                      answer("Abbrechen")
+                      DocumentTests.ClickTool(d, "formatTXF")
+                      Assert.Equal(New Drawing.Size(2500, 2500), frame.Size)
+                      answer("OK")
+                      DocumentTests.ClickTool(d, "formatTXF")
+                      Assert.Equal(New Drawing.Size(1701, 1134), frame.Size)
+                      Assert.Equal(20, frame.BorderWidth)
+                      Assert.Equal(CInt(1701 * T.ZoomFactor / 1500), shown.Width)
+                      Dim since = DateTime.Now.AddSeconds(-1)
+                      DocumentTests.ClickTool(d, "Drucken")
+                      Dim page = PrintedPdf(since, mark)
+                      Dim inFrame = PrintedPdf(since, mark, String.Format("-r 72 -x {0} -y {1} -W 86 -H 58", CInt(T.PageMargins.Left * 0.72), CInt(T.PageMargins.Top * 0.72)))
+                      Assert.Equal(String.Join(" ", page.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries)), String.Join(" ", inFrame.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries)))
+                      Assert.Contains("Sued", inFrame)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
