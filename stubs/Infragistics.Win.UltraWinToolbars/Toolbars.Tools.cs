@@ -514,7 +514,12 @@ namespace Infragistics.Win.UltraWinToolbars
             list.Add(tool);
         }
 
-        internal void Changed() { Owner?.Manager?.StructureChanged(); }
+        /// <summary>A menu's tools change that menu only; a root tool is shown only through its instances.</summary>
+        internal void Changed()
+        {
+            if (Owner is PopupMenuTool pm) pm.Manager?.MenuToolsChanged(pm);
+            else if (!(this is RootToolsCollection)) Owner?.Manager?.StructureChanged();
+        }
 
         public IEnumerator<ToolBase> GetEnumerator() { return list.ToList().GetEnumerator(); }
         IEnumerator IEnumerable.GetEnumerator() { return GetEnumerator(); }

@@ -556,7 +556,7 @@ namespace Infragistics.Win.UltraWinToolbars
             else if (root is PopupMenuTool pm)
             {
                 ToolStripDropDownItem dd = barButton ? (ToolStripDropDownItem)new ToolStripDropDownButton() : new ToolStripMenuItem();
-                if (depth < 8) AddToolItems(dd.DropDownItems, pm.EffectiveTools, false, false, scope, depth + 1);
+                if (depth < 8) AddToolItems(dd.DropDownItems, (inst as PopupMenuTool ?? pm).EffectiveTools, false, false, scope, depth + 1);
                 if (dd.DropDownItems.Count == 0) dd.DropDownItems.Add(new ToolStripMenuItem(" ") { Enabled = false });
                 dd.DropDown.Opening += (s, e) => { if (!RaiseBeforeToolDropdown(inst)) e.Cancel = true; };
                 dd.DropDown.Opened += (s, e) => pm.OpenDropDowns.Add(dd.DropDown);
@@ -723,15 +723,30 @@ namespace Infragistics.Win.UltraWinToolbars
             return cms;
         }
 
-        private readonly Dictionary<ContextMenuStrip, BindScope> contextScopes = new Dictionary<ContextMenuStrip, BindScope>();
+        private readonly Dictionary<ToolStripDropDown, BindScope> contextScopes = new Dictionary<ToolStripDropDown, BindScope>();
 
-        private void FillContextMenu(ContextMenuStrip cms, PopupMenuTool pm)
+        private void FillContextMenu(ToolStripDropDown cms, PopupMenuTool pm)
         {
             if (contextScopes.TryGetValue(cms, out var scope)) scope.Unbind();
             else { scope = new BindScope(); contextScopes[cms] = scope; }
             foreach (var h in hosts.Values) if (h.Owner == cms) cms.Items.Remove(h);
             cms.Items.Clear();
             AddToolItems(cms.Items, pm.EffectiveTools, false, false, scope, 0);
+        }
+
+        /// <summary>A popup menu's tools changed (dlgKontakt's Status menu takes its tools as it opens): its menus, shown or open, take
+        /// them, as the library's do, and nothing else is rebuilt (a rebuild of the toolbars disposed the open menu's button, and Mono
+        /// threw painting the menu).</summary>
+        internal void MenuToolsChanged(PopupMenuTool pm)
+        {
+            foreach (var item in pm.SharedProps.Items.ToArray())
+                if (item is ToolStripDropDownItem dd && !dd.IsDisposed && (dd.Tag as ToolItemInfo)?.Tool is PopupMenuTool inst)
+                {
+                    FillContextMenu(dd.DropDown, inst);
+                    if (dd.DropDownItems.Count == 0) dd.DropDownItems.Add(new ToolStripMenuItem(" ") { Enabled = false });
+                }
+            var r = pm.Root as PopupMenuTool ?? pm;
+            foreach (var d in r.OpenDropDowns.ToArray()) if (d is ContextMenuStrip) FillContextMenu(d, r);
         }
 
         /// <summary>Items bound to shared properties by one build, so a rebuild can let go of them.</summary>

@@ -906,7 +906,8 @@ Public Class AddressTests
     End Sub
 
     ''' <summary>Issue 49.1: dlgKontakt's Status menu (from its toolbar button StatusIMG) closes by Escape, by a press in the Firma box
-    ''' and by picking Interessent, each by real clicks and keys, and each time the next click on its button opens it again.</summary>
+    ''' and by picking Interessent, each by real clicks and keys, and each time the next click on its button opens it again. Its other
+    ''' button, the drop-down menStatus, opens it as well, filled on opening, without a rebuild of the toolbars (which crashed the program).</summary>
     <Fact>
     Public Sub ContactDialogStatusMenuOpensAgainAfterClosing()
         Dim klid = NewCompany("Status Glas GmbH")
@@ -919,29 +920,33 @@ Public Class AddressTests
                                                    Dim tm As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager = Member(d, "UltraToolbarsManager1")
                                                    Dim menu As Infragistics.Win.UltraWinToolbars.PopupMenuTool = tm.Tools("menStatus")
                                                    Dim firma As Control = Member(d, "Firma")
-                                                   Dim open = Sub()
-                                                                  Dim button = DocumentTests.FindControls(Of ToolStrip)(d).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)).First(Function(i) i.Name = "StatusIMG") ' the menu's tools, bound on opening, rebuild the toolbars
+                                                   Dim items = DocumentTests.FindControls(Of ToolStrip)(d).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)).ToList
+                                                   Dim img = items.First(Function(i) i.Name = "StatusIMG"), men = items.First(Function(i) i.Name = "menStatus")
+                                                   Dim open = Sub(button As ToolStripItem)
                                                                   XClick(button.GetCurrentParent, button.Bounds)
                                                                   seen.Add(menu.IsOpen)
                                                               End Sub
-                                                   open()
+                                                   open(img)
                                                    XDo("key Escape")
                                                    seen.Add(menu.IsOpen)
-                                                   open()
+                                                   open(img)
                                                    XClick(firma, firma.ClientRectangle)
                                                    seen.Add(menu.IsOpen)
-                                                   open()
+                                                   open(men)
                                                    Dim item = DirectCast(Member(menu, "OpenDropDowns"), List(Of ToolStripDropDown)).Last.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = "Interessent")
                                                    XClick(item.GetCurrentParent, item.Bounds)
                                                    seen.Add(menu.IsOpen)
                                                    status = DirectCast(Member(d, "kStatus"), Infragistics.Win.UltraWinEditors.UltraNumericEditor).Value
-                                                   open()
+                                                   open(men)
+                                                   XDo("key Escape")
+                                                   seen.Add(menu.IsOpen)
+                                                   open(img)
                                                    XDo("key Escape")
                                                    DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                                End Sub)
                       ClickTool(frm, "editKontakt")
                       Pump()
-                      Assert.Equal({True, False, True, False, True, False, True}, seen)
+                      Assert.Equal({True, False, True, False, True, False, True, False, True}, seen)
                       Assert.Equal(CInt(Query("SELECT ID FROM StmEinstellungen WHERE K=10 AND Wert='Interessent'").Rows(0)(0)), CInt(status))
                       Assert.Empty(Messages)
                   End Sub)
