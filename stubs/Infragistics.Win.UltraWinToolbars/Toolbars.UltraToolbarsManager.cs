@@ -188,20 +188,17 @@ namespace Infragistics.Win.UltraWinToolbars
             {
                 d = popups[pc] = new ToolStripDropDown();
                 Control back = null;
-                var closer = new PopupCloser(d);
+                ClosesAsPopups(d);
                 d.Opening += (s, e) => { if (!RaiseBeforeToolDropdown(pc)) e.Cancel = true; else pc.Control.Visible = true; };
                 d.Opened += (s, e) =>
                 {
                     pc.OpenDropDowns.Add(d); back = FocusedControl(dockWithinContainer?.FindForm()); d.Focus();
                     var a = Screen.FromControl(d).WorkingArea; // Mono placed it by its size before this layout (20 px past the right edge at first)
                     d.Location = new Point(Math.Max(a.Left, Math.Min(d.Left, a.Right - d.Width)), Math.Max(a.Top, Math.Min(d.Top, a.Bottom - d.Height)));
-                    Application.AddMessageFilter(closer);
                 };
                 d.LostFocus += (s, e) => d.BeginInvoke((MethodInvoker)(() => { if (d.Visible && !d.ContainsFocus) d.Close(); }));
                 d.Closed += (s, e) =>
                 {
-                    Application.RemoveMessageFilter(closer);
-                    keyboardActive?.SetValue(d, false); // Mono's Close kept it as the keyboard capture: Application.Run then dropped keys for other controls
                     pc.OpenDropDowns.Remove(d);
                     (d.OwnerItem?.GetCurrentParent() as ToolStripDropDown)?.Close(); // the menu or overflow it was opened from
                     if (back != null && !back.IsDisposed && back.FindForm()?.ContainsFocus == false) back.Focus();
@@ -689,8 +686,8 @@ namespace Infragistics.Win.UltraWinToolbars
             }
         }
 
-        /// <summary>A popup menu closes as a popup container does (PopupOf): by PopupCloser while open, letting go of Mono's
-        /// keyboard capture when closed.</summary>
+        /// <summary>A popup (a container's, PopupOf, or a menu) closes by PopupCloser while open and lets go of Mono's keyboard capture
+        /// when closed (Mono's Close kept it as the keyboard capture: Application.Run then dropped keys for other controls).</summary>
         private static void ClosesAsPopups(ToolStripDropDown d)
         {
             var closer = new PopupCloser(d);

@@ -52,11 +52,11 @@ Public Class PrintTests
         Pump(100)
     End Sub
 
-    ''' <summary>Runs act on the dialog of type F as soon as the program shows it (modal dialogs block the caller).</summary>
-    Friend Shared Sub OnDialog(Of F As Form)(ByVal act As Action(Of F))
+    ''' <summary>Runs act on the dialog of type F (that fits, where given) as soon as the program shows it (modal dialogs block the caller).</summary>
+    Friend Shared Sub OnDialog(Of F As Form)(ByVal act As Action(Of F), Optional ByVal fits As Func(Of F, Boolean) = Nothing)
         Dim tm As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler tm.Tick, Sub()
-                                Dim dlg = Application.OpenForms.OfType(Of F)().FirstOrDefault(Function(x) x.Visible AndAlso x.IsHandleCreated)
+                                Dim dlg = Application.OpenForms.OfType(Of F)().FirstOrDefault(Function(x) x.Visible AndAlso x.IsHandleCreated AndAlso (fits Is Nothing OrElse fits(x)))
                                 If dlg Is Nothing OrElse Application.OpenForms.OfType(Of dlgMessage)().Any Then Exit Sub
                                 tm.Stop()
                                 act(dlg)
@@ -566,7 +566,7 @@ Public Class PrintTests
                       Dim third = PrintedPdf(since, firma, "-r 72 -x 17 -y 181 -W 281 -H 159")
                       Assert.Contains(firma, third)
                       Assert.Contains("12345 Glasstadt", third)
-                      Assert.Equal(String.Join(" ", page.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries)), String.Join(" ", third.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries)))
+                      Assert.Equal(Words(page), Words(third))
                       Assert.Empty(Messages)
                   Finally
                       Query("DELETE FROM StmVorlagen WHERE Bezeichnung=@p0", firma)

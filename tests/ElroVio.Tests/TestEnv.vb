@@ -190,6 +190,11 @@ Public Module TestEnv
         XDo(String.Format("mousemove {0} {1} click --repeat {2} 1", p.X, p.Y, clicks))
     End Sub
 
+    ''' <summary>The words of a text with one space between them (pdftotext's line breaks and columns aside).</summary>
+    Public Function Words(ByVal text As String) As String
+        Return String.Join(" ", text.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries))
+    End Function
+
     ''' <summary>
     ''' The text (pdftotext) of the page(s) a print job since `since` put out on the default printer, the CUPS
     ''' PDF printer (.ci/run; cups-pdf writes each job into ~/PDF). Other jobs land there too: the newest file

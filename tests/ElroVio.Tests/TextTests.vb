@@ -504,16 +504,11 @@ Public Class TextTests
                       Dim shown = T.Controls.Cast(Of Control).Single(Function(c) c.GetType.Name = "TxFrameView")
                       shown.GetType.GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(shown, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
                       Dim answer = Sub(button As String)
-                                       Dim tm As New Windows.Forms.Timer With {.Interval = 100}
-                                       AddHandler tm.Tick, Sub()
-                                                               Dim dlg = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso f.Text = "Textrahmen")
-                                                               If dlg Is Nothing Then Exit Sub
-                                                               tm.Stop()
-                                                               Dim boxes = DocumentTests.FindControls(Of NumericUpDown)(dlg)
-                                                               boxes(0).Value = 3 : boxes(1).Value = 2 : boxes(2).Value = 1
-                                                               DocumentTests.FindControls(Of Button)(dlg).First(Function(b) b.Text = button).PerformClick()
-                                                           End Sub
-                                       tm.Start()
+                                       PrintTests.OnDialog(Of Form)(Sub(dlg)
+                                                                        Dim boxes = DocumentTests.FindControls(Of NumericUpDown)(dlg)
+                                                                        boxes(0).Value = 3 : boxes(1).Value = 2 : boxes(2).Value = 1
+                                                                        DocumentTests.FindControls(Of Button)(dlg).First(Function(b) b.Text = button).PerformClick()
+                                                                    End Sub, Function(f) f.Modal AndAlso f.Text = "Textrahmen")
                                    End Sub
                       answer("Abbrechen")
                       DocumentTests.ClickTool(d, "formatTXF")
@@ -527,7 +522,7 @@ Public Class TextTests
                       DocumentTests.ClickTool(d, "Drucken")
                       Dim page = PrintedPdf(since, mark)
                       Dim inFrame = PrintedPdf(since, mark, String.Format("-r 72 -x {0} -y {1} -W 86 -H 58", CInt(T.PageMargins.Left * 0.72), CInt(T.PageMargins.Top * 0.72)))
-                      Assert.Equal(String.Join(" ", page.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries)), String.Join(" ", inFrame.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries)))
+                      Assert.Equal(Words(page), Words(inFrame))
                       Assert.Contains("Sued", inFrame)
                       Assert.Empty(Messages)
                   Finally
