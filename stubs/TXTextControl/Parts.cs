@@ -378,12 +378,14 @@ namespace TXTextControl
         public IEnumerator GetEnumerator() { return new List<TextFrame>(_doc.FrameList).GetEnumerator(); }
     }
 
-    /// <summary>A text frame on screen: a plain bordered box with the frame's text; a click selects it (highlighted border), a
-    /// double-click in it raises TextFrameDoubleClicked.</summary>
+    /// <summary>A text frame on screen, drawn as printed (TxLayout.PlaceFrame) with a thin line where it has no border; a click
+    /// selects it (highlighted line) and puts the input into it: the frame's own text box then stands over its inner area until
+    /// the input goes elsewhere. A double-click in it raises TextFrameDoubleClicked.</summary>
     internal sealed class TxFrameView : Control
     {
         internal readonly TextFrame Frame;
         private readonly TextControl _tx;
+        private DateTime _down;
 
         internal TxFrameView(TextControl tx, TextFrame frame)
         {
@@ -394,28 +396,42 @@ namespace TXTextControl
             frame.Doc.Box.TextChanged += FrameTextChanged;
         }
 
-        private void FrameTextChanged(object sender, EventArgs e) { if (!IsDisposed) Invalidate(); }
+        private bool Editing { get { return Frame.Doc.Box.Parent == this && Frame.Doc.Box.Visible; } }
+
+        private void FrameTextChanged(object sender, EventArgs e)
+        {
+            if (IsDisposed) return;
+            Invalidate();
+            if (Editing) _tx.RaiseChanged();
+        }
 
         protected override void Dispose(bool disposing)
         {
             Frame.Doc.Box.TextChanged -= FrameTextChanged;
+            Controls.Remove(Frame.Doc.Box);
             base.Dispose(disposing);
         }
 
         protected override void OnPaint(PaintEventArgs e)
         {
             base.OnPaint(e);
-            float px = _tx.ZoomFactor / 1500f;   // twips to pixels (96 dpi) at the zoom
-            var r = new RectangleF(Frame.Margin(0) * px, Frame.Margin(1) * px, Width - (Frame.Margin(0) + Frame.Margin(2)) * px, Height - (Frame.Margin(1) + Frame.Margin(3)) * px);
-            using (var font = new Font(Frame.Doc.Box.Font.FontFamily, Frame.Doc.Box.Font.Size * _tx.ZoomFactor / 100f))
-                e.Graphics.DrawString(Frame.Text, font, Brushes.Black, r);
-            e.Graphics.DrawRectangle(_tx.SelectedFrame == Frame ? SystemPens.Highlight : SystemPens.ControlDark, 0, 0, Width - 1, Height - 1);
+            var page = new TxPage();
+            using (var m = new GdiMeasure()) TxLayout.PlaceFrame(page, Frame, 0, 0, m, !Editing);   // the text box shows the text it edits
+            var state = e.Graphics.Save();
+            float z = _tx.ZoomFactor / 75f;   // the layout's points in pixels (96 dpi) at the zoom, as the frame's place and size (ShowFrames)
+            e.Graphics.ScaleTransform(z, z);
+            TxPrint.DrawItems(e.Graphics, page);
+            e.Graphics.Restore(state);
+            int b = (int)(Frame.BorderWidth * _tx.ZoomFactor / 1500f);   // within the border
+            if (Frame.BorderWidth == 0 || _tx.SelectedFrame == Frame)
+                e.Graphics.DrawRectangle(_tx.SelectedFrame == Frame ? SystemPens.Highlight : SystemPens.ControlDark, b, b, Width - 1 - 2 * b, Height - 1 - 2 * b);
         }
 
         protected override void OnMouseDown(MouseEventArgs e)
         {
             _tx.SelectFrame(Frame);
             base.OnMouseDown(e);
+            Edit(e.Location);
         }
 
         protected override void OnMouseDoubleClick(MouseEventArgs e)
@@ -423,6 +439,28 @@ namespace TXTextControl
             base.OnMouseDoubleClick(e);
             _tx.RaiseTextFrameDoubleClicked(Frame);
             Invalidate();
+        }
+
+        /// <summary>Shows the frame's text box over its inner area (within border and internal margins) with the caret at p.</summary>
+        private void Edit(Point p)
+        {
+            var box = Frame.Doc.Box;
+            if (box.Parent != this)
+            {
+                box.BorderStyle = System.Windows.Forms.BorderStyle.None;
+                box.ScrollBars = RichTextBoxScrollBars.None;
+                box.LostFocus += (s, a) => { box.Hide(); Invalidate(); };
+                // the second press of a double-click lands in the box that the first one showed
+                box.MouseDown += (s, a) => { if ((DateTime.Now - _down).TotalMilliseconds < SystemInformation.DoubleClickTime) OnMouseDoubleClick(a); };
+                Controls.Add(box);
+            }
+            _down = DateTime.Now;
+            float px = _tx.ZoomFactor / 1500f;   // at least a pixel in: the frame's line stays seen
+            Func<int, int> inset = i => Math.Max(1, (int)((Frame.BorderWidth + Frame.Margin(i)) * px));
+            box.Bounds = Rectangle.FromLTRB(inset(0), inset(1), Width - inset(2), Height - inset(3));
+            box.Show();
+            box.Focus();
+            box.Select(box.GetCharIndexFromPosition(new Point(p.X - box.Left, p.Y - box.Top)), 0);
         }
     }
 

@@ -324,10 +324,10 @@ namespace TXTextControl
             foreach (var v in _frameViews)
             {
                 var f = v.Frame;
-                // a frame without a place stands at the page margins, as printed (TxLayout); margins and page size in 1/100 inch
-                Point at = f.Location.IsEmpty ? new Point((int)(PageMargins.Left * 14.4f), (int)(PageMargins.Top * 14.4f)) : f.Location;
-                at.Y += (int)((f.Page - 1) * PageSize.Height * 14.4f);
-                v.Bounds = new Rectangle(o.X + (int)(at.X * px), o.Y + (int)(at.Y * px), (int)(f.Size.Width * px), (int)(f.Size.Height * px));
+                // a frame without a place stands where the character at its text position stands, as printed (TxLayout); page size in 1/100 inch
+                Point at = f.Location.IsEmpty ? GetPositionFromCharIndex(Math.Min(f.TextPosition, TextLength))
+                    : new Point(o.X + (int)(f.Location.X * px), o.Y + (int)((f.Location.Y + (f.Page - 1) * PageSize.Height * 14.4f) * px));
+                v.Bounds = new Rectangle(at.X, at.Y, (int)(f.Size.Width * px), (int)(f.Size.Height * px));
                 v.Invalidate();
             }
         }

@@ -112,7 +112,7 @@ namespace TXTextControl
                 f.MinimizeBox = false; f.MaximizeBox = false; f.ShowInTaskbar = false;
                 f.StartPosition = FormStartPosition.CenterParent;
                 f.ClientSize = new Size(250, 130);
-                // twips: 567 a cm, 20 a point; three decimals keep an unchanged size exact
+                // twips: 567 a cm, 20 a point; sizes with two decimals, as entered
                 Func<string, int, decimal, int, NumericUpDown> field = (text, y, value, decimals) =>
                 {
                     f.Controls.Add(new Label { Text = text, Location = new Point(8, y + 4), AutoSize = true });
@@ -120,8 +120,8 @@ namespace TXTextControl
                     f.Controls.Add(n);
                     return n;
                 };
-                var w = field("Breite (cm):", 8, Math.Round(fr.Size.Width / 567m, 3), 3);
-                var h = field("Höhe (cm):", 36, Math.Round(fr.Size.Height / 567m, 3), 3);
+                var w = field("Breite (cm):", 8, Math.Round(fr.Size.Width / 567m, 2), 2);
+                var h = field("Höhe (cm):", 36, Math.Round(fr.Size.Height / 567m, 2), 2);
                 var b = field("Rahmenlinie (pt):", 64, fr.BorderWidth / 20m, 2);
                 var ok = new System.Windows.Forms.Button { Text = "OK", Location = new Point(84, 98), Width = 75, DialogResult = DialogResult.OK };
                 var cancel = new System.Windows.Forms.Button { Text = "Abbrechen", Location = new Point(165, 98), Width = 75, DialogResult = DialogResult.Cancel };
@@ -130,7 +130,8 @@ namespace TXTextControl
                 var r = f.ShowDialog(tx.FindForm());
                 if (r == DialogResult.OK)
                 {
-                    fr.Size = new Size((int)Math.Round(w.Value * 567), (int)Math.Round(h.Value * 567));
+                    Func<NumericUpDown, int, int> twips = (n, old) => n.Value == Math.Round(old / 567m, 2) ? old : (int)Math.Round(n.Value * 567);   // an unchanged size stays exact
+                    fr.Size = new Size(twips(w, fr.Size.Width), twips(h, fr.Size.Height));
                     fr.BorderWidth = (int)Math.Round(b.Value * 20);
                     tx.ShowFrames();
                 }

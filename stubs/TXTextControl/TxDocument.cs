@@ -179,6 +179,9 @@ namespace TXTextControl
                 else if (a is Table) { TableList.Remove((Table)a); if (Owner != null) Owner.RaiseTableDeleted((Table)a); }
                 a.Doc = null;
             }
+            // a frame added at a text position keeps to its character
+            foreach (var fr in FrameList) if (fr.TextPosition > pos) fr.TextPosition = Math.Max(pos, fr.TextPosition + delta);
+            if (FrameList.Count > 0) FramesChanged();
         }
 
         void OnBoxTextChanged(object sender, EventArgs e)

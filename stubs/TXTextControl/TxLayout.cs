@@ -212,11 +212,13 @@ namespace TXTextControl
                 float y = top;
                 int charPos = 0;
                 page.FirstChar = 0;
+                var at = new Dictionary<TextFrame, Tuple<int, float, float>>();   // a frame added at a text position: page, x, y of its character
                 foreach (var b in blocks)
                 {
                     var para = b as TxPara;
                     if (para != null)
                     {
+                        int lc = charPos;
                         foreach (var line in BreakLines(para, right - left - para.Indent, measure))
                         {
                             if (y + line.Height > bottom && y > top)
@@ -226,6 +228,12 @@ namespace TXTextControl
                                 y = top;
                             }
                             PlaceLine(page, line, left + para.Indent, right, y, para.Align, measure, 0, 0);
+                            int n = 0;
+                            foreach (var pc in line.Pieces) n += pc.Text.Length;
+                            foreach (var fr in doc.FrameList)
+                                if (fr.Location.IsEmpty && !at.ContainsKey(fr) && fr.TextPosition <= lc + n)
+                                    at[fr] = Tuple.Create(res.Pages.Count, XAt(line, left + para.Indent, right, para.Align, fr.TextPosition - lc, measure), y);
+                            lc += n;
                             y += line.Height;
                         }
                         charPos += para.PlainText.Length + 1;
@@ -296,30 +304,12 @@ namespace TXTextControl
                 }
                 foreach (var fr in doc.FrameList)
                 {
+                    Tuple<int, float, float> a;
                     int pg = Math.Max(1, Math.Min(fr.Page, res.Pages.Count));
                     float fx = fr.Location.X / 20f, fy = fr.Location.Y / 20f;
-                    if (fx == 0 && fy == 0) { fx = left; fy = top; }
-                    float fw = fr.Size.Width / 20f;
-                    float yy = fy + fr.Margin(1) / 20f;
-                    foreach (var b in Extract(fr.Doc))
-                    {
-                        var para = b as TxPara;
-                        if (para == null) continue;
-                        foreach (var line in BreakLines(para, Math.Max(10, fw - (fr.Margin(0) + fr.Margin(2)) / 20f), measure))
-                        {
-                            PlaceLine(res.Pages[pg - 1], line, fx + fr.Margin(0) / 20f, fx + fw - fr.Margin(2) / 20f, yy, para.Align, measure, 0, 0);
-                            yy += line.Height;
-                        }
-                    }
-                    if (fr.BorderWidth > 0)
-                    {
-                        float bw = fr.BorderWidth / 20f, fh = fr.Size.Height / 20f;
-                        var items = res.Pages[pg - 1].Items;
-                        items.Add(new TxLineItem { X1 = fx, Y1 = fy, X2 = fx + fw, Y2 = fy, Width = bw });
-                        items.Add(new TxLineItem { X1 = fx, Y1 = fy + fh, X2 = fx + fw, Y2 = fy + fh, Width = bw });
-                        items.Add(new TxLineItem { X1 = fx, Y1 = fy, X2 = fx, Y2 = fy + fh, Width = bw });
-                        items.Add(new TxLineItem { X1 = fx + fw, Y1 = fy, X2 = fx + fw, Y2 = fy + fh, Width = bw });
-                    }
+                    if (at.TryGetValue(fr, out a)) { pg = a.Item1; fx = a.Item2; fy = a.Item3; }
+                    else if (fx == 0 && fy == 0) { fx = left; fy = top; }
+                    PlaceFrame(res.Pages[pg - 1], fr, fx, fy, measure);
                 }
 
                 // headers and footers
@@ -362,6 +352,48 @@ namespace TXTextControl
             {
                 if (own) ((IDisposable)measure).Dispose();
             }
+        }
+
+        /// <summary>A text frame with its top left at (fx, fy), in points: its border within the frame, and within the border and
+        /// the internal margins the lines of its text that fit in the frame's height (also shown so on screen, TxFrameView).</summary>
+        internal static void PlaceFrame(TxPage page, TextFrame fr, float fx, float fy, ITxMeasure measure, bool text = true)
+        {
+            float fw = fr.Size.Width / 20f, fh = fr.Size.Height / 20f, bw = fr.BorderWidth / 20f, h = bw / 2;
+            if (bw > 0)
+            {
+                page.Items.Add(new TxLineItem { X1 = fx, Y1 = fy + h, X2 = fx + fw, Y2 = fy + h, Width = bw });
+                page.Items.Add(new TxLineItem { X1 = fx, Y1 = fy + fh - h, X2 = fx + fw, Y2 = fy + fh - h, Width = bw });
+                page.Items.Add(new TxLineItem { X1 = fx + h, Y1 = fy, X2 = fx + h, Y2 = fy + fh, Width = bw });
+                page.Items.Add(new TxLineItem { X1 = fx + fw - h, Y1 = fy, X2 = fx + fw - h, Y2 = fy + fh, Width = bw });
+            }
+            if (!text) return;
+            float l = fx + bw + fr.Margin(0) / 20f, r = fx + fw - bw - fr.Margin(2) / 20f;
+            float yy = fy + bw + fr.Margin(1) / 20f, bottom = fy + fh - bw - fr.Margin(3) / 20f;
+            foreach (var b in Extract(fr.Doc))
+            {
+                var para = b as TxPara;
+                if (para == null) continue;
+                foreach (var line in BreakLines(para, Math.Max(10, r - l), measure))
+                {
+                    if (yy + line.Height > bottom) return;
+                    PlaceLine(page, line, l, r, yy, para.Align, measure, 0, 0);
+                    yy += line.Height;
+                }
+            }
+        }
+
+        /// <summary>Where the k-th character of a line placed as PlaceLine places it starts.</summary>
+        static float XAt(TxLine line, float left, float right, HorizontalAlignment align, int k, ITxMeasure m)
+        {
+            float x = align == HorizontalAlignment.Right ? right - line.Width : align == HorizontalAlignment.Center ? left + (right - left - line.Width) / 2 : left;
+            foreach (var p in line.Pieces)
+            {
+                if (k <= 0) break;
+                if (k < p.Text.Length) return x + m.Width(p.Text.Substring(0, k), p.Run.Font);
+                x += p.Width;
+                k -= p.Text.Length;
+            }
+            return x;
         }
 
         static HorizontalAlignment cellAlign(TxTableBlock tb, int r, int c)

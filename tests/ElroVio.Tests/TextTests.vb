@@ -530,4 +530,85 @@ Public Class TextTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 55.1: in the mail merge a text frame added (addTxFrame) on the line below the address field stands on screen
+    ''' where the input was; its border set to 3 pt in the frame dialog (double-click) is as wide on screen; in the merge print
+    ''' (PrintMM) it stands below the filled address, not over it.</summary>
+    <Fact>
+    Public Sub TextFrameStandsAtInputPositionOnScreenAndInMergePrint()
+        Dim firma = "Rahmenglas " & (DateTime.Now.Ticks Mod 100000).ToString
+        Dim k1 = DocumentTests.NewCustomer(firma)
+        Dim mark = "Fr" & (DateTime.Now.Ticks Mod 1000).ToString
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      DocumentTests.ClickTool(Stg.frmL, "MailMerge")
+                      Pump()
+                      Dim f = Application.OpenForms.OfType(Of frmMailMerge)().Last
+                      Dim T As TXTextControl.TextControl = Member(f, "TextControl1")
+                      DocumentTests.ClickTool(f, "address")
+                      T.Selection.Start = T.Text.Length
+                      T.Selection.Text = vbLf & vbLf
+                      Dim at = T.InputPosition.TextPosition
+                      DocumentTests.ClickTool(f, "addTxFrame")
+                      Dim frame = T.TextFrames.Cast(Of TXTextControl.TextFrame).Single
+                      frame.Selection.Text = mark
+                      Dim shown = T.Controls.Cast(Of Control).Single(Function(c) c.GetType.Name = "TxFrameView")
+                      Assert.Equal(T.GetPositionFromCharIndex(at), shown.Location)
+                      PrintTests.OnDialog(Of Form)(Sub(dlg)
+                                                       DocumentTests.FindControls(Of NumericUpDown)(dlg)(2).Value = 3
+                                                       DocumentTests.FindControls(Of Button)(dlg).First(Function(b) b.Text = "OK").PerformClick()
+                                                   End Sub, Function(x) x.Modal AndAlso x.Text = "Textrahmen")
+                      XClick(shown, New Drawing.Rectangle(20, 20, 2, 2), 2)
+                      Assert.Equal(60, frame.BorderWidth)
+                      Dim seen As New Drawing.Bitmap(shown.Width, shown.Height)
+                      shown.DrawToBitmap(seen, New Drawing.Rectangle(0, 0, shown.Width, shown.Height))
+                      Assert.True(Enumerable.Range(0, 4).All(Function(x) seen.GetPixel(x, shown.Height \ 2).GetBrightness < 0.3), "border 4 px (3 pt) wide")
+
+                      AddMergeAddresses(f, k1)
+                      Dim since = Date.Now
+                      PrintTests.OnDialog(Of dlgMailMerge)(Sub(d) CType(Member(d, "cmdPrint"), Infragistics.Win.Misc.UltraButton).PerformClick())
+                      DocumentTests.ClickTool(f, "PrintMM")
+                      Pump()
+                      Assert.Contains(mark, PrintedPdf(since, firma))
+                      Dim address = PrintedPdf(since, firma, String.Format("-r 72 -x 0 -y 0 -W 595 -H {0}", CInt(T.PageMargins.Top * 0.72) + 36))
+                      Assert.DoesNotContain(mark, address)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 55.2: a click into a text frame of a new document (TXF) puts the input there: the keys typed go into the frame,
+    ''' not into the document's text; the frame's text is printed (Drucken) and saved and opened again with the document.</summary>
+    <Fact>
+    Public Sub TextTypedIntoClickedFrameIsPrintedAndSaved()
+        Dim mark = "Eingabe" & (DateTime.Now.Ticks Mod 100000).ToString
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = NewTextWindow()
+                      Dim T = d.TextControl1
+                      T.Selection.Text = "Angebot Glasdach" & vbLf
+                      DocumentTests.ClickTool(d, "TXF")
+                      Dim shown = T.Controls.Cast(Of Control).Single(Function(c) c.GetType.Name = "TxFrameView")
+                      XClick(shown, New Drawing.Rectangle(10, 10, 2, 2))
+                      XDo("type --delay 20 " & mark)
+                      Dim frame = T.TextFrames.Cast(Of TXTextControl.TextFrame).Single
+                      Assert.Equal(mark, frame.Text)
+                      Assert.DoesNotContain(mark, T.Text)
+                      Dim since = DateTime.Now.AddSeconds(-1)
+                      DocumentTests.ClickTool(d, "Drucken")
+                      Assert.Contains("Angebot Glasdach", PrintedPdf(since, mark))
+                      Dim opened = SavedAndOpenedAgain(d, Path.Combine(Path.GetTempPath, "wp-frame.rtf")).TextControl1
+                      Assert.Equal(mark, opened.TextFrames.Cast(Of TXTextControl.TextFrame).Single.Text)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
