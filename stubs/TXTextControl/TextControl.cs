@@ -340,6 +340,7 @@ namespace TXTextControl
 
         protected override void OnVScroll(EventArgs e) { base.OnVScroll(e); ShowFrames(); }
         protected override void OnHScroll(EventArgs e) { base.OnHScroll(e); ShowFrames(); }
+        protected override void OnSizeChanged(EventArgs e) { base.OnSizeChanged(e); if (Doc != null) ShowFrames(); }   // the text wraps anew
 
         // ---- events --------------------------------------------------------------------
         public event EventHandler Changed;
