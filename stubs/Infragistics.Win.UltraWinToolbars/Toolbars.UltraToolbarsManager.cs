@@ -543,7 +543,7 @@ namespace Infragistics.Win.UltraWinToolbars
 
             if (root is StateButtonTool sbt)
             {
-                item = barButton ? (ToolStripItem)new ToolStripButton() : new ToolStripMenuItem();
+                item = onBar ? (ToolStripItem)new ToolStripButton() : new ToolStripMenuItem(); // a button on a main menu bar too: Mono draws no check on a top-level menu item
                 item.Click += (s, e) =>
                 {
                     sbt.SetChecked(!sbt.Checked, inst, false);

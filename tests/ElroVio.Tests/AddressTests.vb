@@ -951,4 +951,43 @@ Public Class AddressTests
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
+
+    ''' <summary>Issue 54.1: of dlgKontakt's contact types Firma and Person on its main menu bar the checked one is drawn framed (pressed):
+    ''' Firma for a company, Person after a real click on Person.</summary>
+    <Fact>
+    Public Sub ContactDialogShowsCheckedContactType()
+        Dim klid = NewCompany("Rahmen Glas GmbH")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Dim seen As New List(Of String)
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   Dim items = DocumentTests.FindControls(Of ToolStrip)(d).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)).ToList
+                                                   Dim firma = items.First(Function(i) i.Name = "STBF"), person = items.First(Function(i) i.Name = "STBP")
+                                                   Dim look = Sub()
+                                                                  XDo("mousemove 0 0")
+                                                                  seen.Add(Framed(firma) & ":" & Framed(person))
+                                                              End Sub
+                                                   look()
+                                                   XClick(person.GetCurrentParent, person.Bounds)
+                                                   look()
+                                                   DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      ClickTool(frm, "editKontakt")
+                      Pump()
+                      Assert.Equal({"True:False", "False:True"}, seen)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>Whether a toolbar item is drawn framed on the screen: the pixel at its left edge, halfway down, differs from the one 2 px inside.</summary>
+    Private Shared Function Framed(ByVal i As ToolStripItem) As Boolean
+        Dim r = i.GetCurrentParent.RectangleToScreen(i.Bounds)
+        Using bmp As New Drawing.Bitmap(3, 1)
+            Using g = Drawing.Graphics.FromImage(bmp)
+                g.CopyFromScreen(r.Left, r.Top + r.Height \ 2, 0, 0, bmp.Size)
+            End Using
+            Return bmp.GetPixel(0, 0) <> bmp.GetPixel(2, 0)
+        End Using
+    End Function
 End Class
