@@ -6,6 +6,7 @@ using System.Collections.Generic;
 using System.ComponentModel;
 using System.Drawing;
 using System.Linq;
+using System.Reflection;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinToolbars
@@ -535,7 +536,31 @@ namespace Infragistics.Win.UltraWinToolbars
         protected override void OnControlAdded(ControlEventArgs e)
         {
             base.OnControlAdded(e);
-            if (e.Control is ToolStrip ts) ts.LayoutCompleted += (s, a) => ts.LayoutEngine.Layout(ts, new LayoutEventArgs(ts, null));
+            if (e.Control is ToolStrip ts) ts.LayoutCompleted += (s, a) => { ts.LayoutEngine.Layout(ts, new LayoutEventArgs(ts, null)); PlaceItems(ts); };
+        }
+
+        private static readonly MethodInfo setBounds = typeof(ToolStripItem).GetMethod("SetBounds", BindingFlags.Instance | BindingFlags.NonPublic, null, new[] { typeof(Rectangle) }, null);
+
+        /// <summary>Right-aligned items end at the shown overflow button (Mono's layout ended them at the strip's edge, under the
+        /// button); a Spring tool takes the free width, the tools after it at its right.</summary>
+        private static void PlaceItems(ToolStrip ts)
+        {
+            var shown = ts.Items.Cast<ToolStripItem>().Where(i => i.Placement == ToolStripItemPlacement.Main && i.Available).ToList();
+            int ovf = ts.OverflowButton.Available ? ts.OverflowButton.Width : 0;
+            foreach (var i in shown) if (i.Alignment == ToolStripItemAlignment.Right) Move(i, -ovf, 0);
+            var left = shown.Where(i => i.Alignment == ToolStripItemAlignment.Left).ToList();
+            int k = left.FindIndex(i => (i.Tag as ToolItemInfo)?.Tool?.SharedProps.Spring == true);
+            if (k < 0) return;
+            int end = shown.Where(i => i.Alignment == ToolStripItemAlignment.Right).Select(i => i.Bounds.Left - i.Margin.Left).DefaultIfEmpty(ts.DisplayRectangle.Right - ovf).Min();
+            int free = end - left[left.Count - 1].Bounds.Right - left[left.Count - 1].Margin.Right;
+            if (free <= 0) return;
+            Move(left[k], 0, free);
+            for (int j = k + 1; j < left.Count; j++) Move(left[j], free, 0);
+        }
+
+        private static void Move(ToolStripItem i, int dx, int dw)
+        {
+            if (dx != 0 || dw != 0) setBounds.Invoke(i, new object[] { new Rectangle(i.Bounds.X + dx, i.Bounds.Y, i.Bounds.Width + dw, i.Bounds.Height) });
         }
     }
 }

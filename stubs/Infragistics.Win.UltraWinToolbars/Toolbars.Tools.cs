@@ -78,7 +78,6 @@ namespace Infragistics.Win.UltraWinToolbars
             var info = item.Tag as ToolItemInfo;
             string text = caption;
             if (info != null && info.Tool != null && !string.IsNullOrEmpty(info.Tool.InstanceProps.Caption)) text = info.Tool.InstanceProps.Caption;
-            if (string.IsNullOrEmpty(text) && info != null && info.Tool != null && SmallImage == null) text = info.Tool.Key;
             if (!(item is ToolStripControlHost)) item.Text = text;
             item.Enabled = enabled;
             item.Available = visible && (info == null || info.Tool == null || info.Tool.InstanceProps.Visible);

@@ -530,4 +530,32 @@ Public Class TextTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 54.3: in the document editor (FChild) made narrower step by step no toolbar item lies under a shown overflow
+    ''' button (at 405 px the ribbon row's Speichern lay under it).</summary>
+    <Fact>
+    Public Sub ToolbarItemsLeaveTheOverflowButtonFree()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = DocumentTests.NewDocument("SdsInvoiceGridR")
+                      f.WindowState = FormWindowState.Normal
+                      Dim overflows = 0, under As New List(Of String)
+                      For Each w In {800, 600, 500, 405, 380, 340, 300}
+                          f.Width = w
+                          Pump(100)
+                          For Each t In DocumentTests.FindControls(Of ToolStrip)(f).Where(Function(x) x.Visible AndAlso x.OverflowButton.Visible)
+                              overflows += 1
+                              under.AddRange(From i In t.Items.Cast(Of ToolStripItem) Where i.Visible AndAlso i.Bounds.IntersectsWith(t.OverflowButton.Bounds) Select w & ": " & i.Text & " " & i.Bounds.ToString)
+                          Next
+                      Next
+                      Assert.NotEqual(0, overflows)
+                      Assert.Empty(under)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
