@@ -317,10 +317,13 @@ namespace Infragistics.Win.UltraWinSchedule
                 if (syncing) return;
                 calendarInfo?.ActivateDay(e.Start);
             };
-            cal.DoubleClick += (s, e) => OnDoubleClick(e);
+            cal.MouseDown += (s, e) => { if (e.Clicks == 2) OnDoubleClick(e); }; // Mono's MonthCalendar raises no DoubleClick
             cal.KeyDown += (s, e) => OnKeyDown(e);
             Controls.Add(cal);
+            OnFontChanged(EventArgs.Empty);
         }
+
+        protected override void OnFontChanged(EventArgs e) { base.OnFontChanged(e); cal.Font = Infragistics.Win.UltraWinEditors.CalendarFont.Fitting(Font); }
 
         internal DateTime FirstVisibleDate
         {
@@ -390,7 +393,10 @@ namespace Infragistics.Win.UltraWinSchedule
             };
             Controls.Add(dtp);
             Height = dtp.PreferredHeight;
+            OnFontChanged(EventArgs.Empty);
         }
+
+        protected override void OnFontChanged(EventArgs e) { base.OnFontChanged(e); dtp.CalendarFont = Infragistics.Win.UltraWinEditors.CalendarFont.Fitting(Font); }
 
         public bool AllowNull { get; set; } = true;
         public UltraCalendarInfo CalendarInfo { get; set; }

@@ -511,6 +511,22 @@ namespace Infragistics.Win.UltraWinEditors
 
     // ---------------- UltraDateTimeEditor ----------------
 
+    /// <summary>Mono's MonthCalendar leaves out each day, weekday and week number whose text line is taller than its cell
+    /// (Font.Height), as DejaVu Sans is at most sizes: the month shows no days. The nearest size up whose line fits.</summary>
+    internal static class CalendarFont
+    {
+        internal static Font Fitting(Font f)
+        {
+            for (float s = f.Size; s < f.Size + 4; s += 0.25f)
+            {
+                var t = new Font(f.FontFamily, s, f.Style, f.Unit);
+                if (TextRenderer.MeasureText("0", t).Height <= t.Height) return t;
+                t.Dispose();
+            }
+            return f;
+        }
+    }
+
     public class UltraDateTimeEditor : EditorButtonControlBase
     {
         private readonly TextBox box = new TextBox { BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle };
@@ -600,7 +616,7 @@ namespace Infragistics.Win.UltraWinEditors
             var be = new BeforeEditorButtonDropDownEventArgs(null, null);
             RaiseBeforeEditorButtonDropDown(be);
             if (be.Cancel) return;
-            var cal = new MonthCalendar { MaxSelectionCount = 1 };
+            var cal = new MonthCalendar { MaxSelectionCount = 1, Font = CalendarFont.Fitting(Font) };
             if (value is DateTime d) cal.SetDate(d);
             cal.DateSelected += (s, e) => { Value = UsesTime && value is DateTime old ? e.Start.Date + old.TimeOfDay : e.Start; popup.Close(); };
             popup = new ToolStripDropDown { Padding = Padding.Empty };

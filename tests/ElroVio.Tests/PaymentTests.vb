@@ -176,6 +176,51 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>What the screen shows of the control.</summary>
+    Private Shared Function Seen(ByVal c As Control) As Drawing.Bitmap
+        Pump()
+        Dim b As New Drawing.Bitmap(c.ClientSize.Width, c.ClientSize.Height)
+        Using g = Drawing.Graphics.FromImage(b)
+            g.CopyFromScreen(c.PointToScreen(Drawing.Point.Empty), Drawing.Point.Empty, c.ClientSize)
+        End Using
+        Return b
+    End Function
+
+    ''' <summary>How many pixels of the picture within r are dark (text).</summary>
+    Private Shared Function Ink(ByVal b As Drawing.Bitmap, ByVal r As Drawing.Rectangle) As Integer
+        Return (From x In Enumerable.Range(r.X, r.Width) From y In Enumerable.Range(r.Y, r.Height) Let p = b.GetPixel(x, y) Where CInt(p.R) + p.G + p.B < 384).Count
+    End Function
+
+    ''' <summary>Issue 53.2: the cash book's Kalender pane shows the month's days and weekday names; a real click on a day
+    ''' makes it the active day.</summary>
+    <Fact>
+    Public Sub CashBookCalendarShowsItsDays()
+        Clean()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of Kasse)("Kasse")
+                      Dim cal = CType(Ctl(f, "UltraMonthViewMulti1"), Control).Controls.OfType(Of MonthCalendar).Single
+                      Dim day = New Date(Today.Year, Today.Month, If(Today.Day = 10, 20, 10))
+                      Dim cells = (From x In Enumerable.Range(0, cal.Width) From y In Enumerable.Range(0, cal.Height) Select x, y, h = cal.HitTest(x, y)).ToList
+                      Dim dayCell = cells.Where(Function(c) c.h.HitArea = MonthCalendar.HitArea.Date AndAlso c.h.Time.Date = day).ToList
+                      Dim r = Drawing.Rectangle.FromLTRB(dayCell.Min(Function(c) c.x), dayCell.Min(Function(c) c.y), dayCell.Max(Function(c) c.x) + 1, dayCell.Max(Function(c) c.y) + 1)
+                      Dim names = cells.Where(Function(c) c.h.HitArea = MonthCalendar.HitArea.DayOfWeek).ToList
+                      Dim header = Drawing.Rectangle.FromLTRB(names.Min(Function(c) c.x), names.Min(Function(c) c.y) + 2, names.Max(Function(c) c.x) + 1, names.Max(Function(c) c.y) - 2)
+                      Dim shown = Seen(cal)
+                      Assert.True(Ink(shown, r) > 0, "day " & day.Day & " shown")
+                      Assert.True(Ink(shown, header) > 0, "weekday names shown")
+                      XClick(cal, r)
+                      Assert.Equal(day, CType(Ctl(f, "UltraCalendarInfo1"), Infragistics.Win.UltraWinSchedule.UltraCalendarInfo).ActiveDay.Date)
+                      Assert.Empty(Messages)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J64/J66: a dunning run from the MW ribbon writes a dunning notice for the due invoice and prints it (dlgMahnlauf OK).</summary>
     <Fact>
     Public Sub DunningRunMade()
