@@ -221,6 +221,33 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 53.3: the cash book's status bar (no panels) shows its text and follows it: a booking puts
+    ''' "Buchungen: 1" before the month.</summary>
+    <Fact>
+    Public Sub CashBookStatusBarShowsItsText()
+        Clean()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of Kasse)("Kasse")
+                      Dim bar = CType(Ctl(f, "UltraStatusBar1"), Control)
+                      Dim month = Ink(Seen(bar), bar.ClientRectangle)
+                      Assert.True(month > 0, "month shown")
+                      Ctl(f, "Einnahme").Value = 10.0
+                      Ctl(f, "SK").Value = Query("SELECT ID FROM StmKasseSK WHERE Konto='4400'").Rows(0)(0)
+                      Ctl(f, "Buchungstext").Text = "Porto"
+                      Ctl(f, "cmdAdd").PerformClick()
+                      Assert.StartsWith("Buchungen: 1 ", bar.Text)
+                      Assert.True(Ink(Seen(bar), bar.ClientRectangle) > month, "count shown")
+                      Assert.Empty(Messages)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J64/J66: a dunning run from the MW ribbon writes a dunning notice for the due invoice and prints it (dlgMahnlauf OK).</summary>
     <Fact>
     Public Sub DunningRunMade()
