@@ -644,6 +644,7 @@ namespace Infragistics.Win.UltraWinGrid
                     _signature = sig;
                     if (IsCurrentCellInEditMode) CancelEdit();
                     RowCount = 0;
+                    _rows = new List<UltraGridRow>();
                     Columns.Clear();
                     _cols = cols;
                     foreach (var c in cols) Columns.Add(MakeColumn(c));

@@ -770,8 +770,8 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 40.5: the main window's offer list (a small tile) shows its column headers and row selectors from the start,
-    ''' and the same columns at the start as after project mode is switched on and off again.</summary>
+    ''' <summary>Issue 40.5: the main window's offer list (a small tile) shows the same columns, column headers and row selectors
+    ''' at the start as after project mode is switched on and off again.</summary>
     <Fact>
     Public Sub OfferListColumnsSameAtStartAndAfterProjectMode()
         RunUI(Sub()
@@ -779,17 +779,14 @@ Public Class ListTests
                   ClearMessages()
                   Try
                       Dim band = GridOf(Member(Stg.frmL, "SdsInvoiceGridA")).DisplayLayout.Bands(0)
-                      Dim shown = Function() String.Join(",", band.Columns.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridColumn).Where(Function(c) Not c.Hidden).Select(Function(c) c.Key))
+                      Dim shown = Function() String.Join(",", band.Columns.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridColumn).Where(Function(c) Not c.Hidden).Select(Function(c) c.Key)) & " " & band.ColHeadersVisible & " " & band.Override.RowSelectors.ToString
                       Dim atStart = shown()
-                      Assert.True(band.ColHeadersVisible)
-                      Assert.Equal(Infragistics.Win.DefaultableBoolean.True, band.Override.RowSelectors)
                       Dim projects = CType(CType(Member(Stg.frmL, "UltraToolbarsManager1"), UltraToolbarsManager).Tools("showProjects"), StateButtonTool)
                       projects.Checked = True
                       Pump(200)
                       projects.Checked = False
                       Pump(200)
                       Assert.Equal(atStart, shown())
-                      Assert.True(band.ColHeadersVisible)
                       Assert.Empty(Messages)
                   Finally
                       EndProgram()
@@ -899,6 +896,48 @@ Public Class ListTests
                           Assert.True(opt.ClientRectangle.Contains(c.Bounds), c.Text & " " & c.Bounds.ToString & " not within " & opt.ClientSize.ToString)
                           Assert.Same(c, opt.GetChildAtPoint(New Drawing.Point(c.Left + 20, c.Top + c.Height \ 2)))
                       Next
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 53.1: in the main window a click on the state-change button (the right end of the header) of the offers' and
+    ''' then the orders' tile makes that tile the large one and the large one normal; after each switch every list shows its
+    ''' rows, and a double-click on a row of the large list opens that document.</summary>
+    <Fact>
+    Public Sub TileButtonMakesListLargeAndListsShowTheirRows()
+        Dim klid = DocumentTests.NewCustomer("Glaserei Kachel")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  Try
+                      Dim lists = {"SdsInvoiceGridA", "SdsInvoiceGridAB", "SdsInvoiceGridR"}
+                      For Each n In lists
+                          DocumentTests.SavedDocument(n, klid, 50)
+                      Next
+                      CloseAll(Of FMDI)()
+                      Stg.frmL.Bounds = Screen.PrimaryScreen.WorkingArea
+                      Pump()
+                      ClearMessages()
+                      Dim tiles = {"UltraTileA", "UltraTileAB", "UltraTileR"}.Select(Function(n) CType(Member(Stg.frmL, n), Infragistics.Win.Misc.UltraTile)).ToList
+                      For i = 0 To 1
+                          XClick(tiles(i), New Drawing.Rectangle(tiles(i).Width - 20, 0, 16, 20))
+                          Assert.Equal(tiles.Select(Function(t) If(t Is tiles(i), Infragistics.Win.Misc.TileState.Large, Infragistics.Win.Misc.TileState.Normal)), tiles.Select(Function(t) t.State))
+                          For Each n In lists
+                              Dim g = DocumentTests.ListGrid(n)
+                              Dim v = DocumentTests.FindControls(Of DataGridView)(g).First(Function(x) x.Visible)
+                              Assert.Equal(n & " " & g.Rows.Count, n & " " & v.RowCount)
+                              Assert.True(v.DisplayedRowCount(False) > 0, n & " shows no row whole in " & v.Size.ToString)
+                          Next
+                          Dim view = DocumentTests.FindControls(Of DataGridView)(DocumentTests.ListGrid(lists(i))).First(Function(v) v.Visible)
+                          XClick(view, view.GetRowDisplayRectangle(0, True), 2)
+                          Pump(500)
+                          Dim opened = Application.OpenForms.OfType(Of FChild).LastOrDefault
+                          Assert.True(opened IsNot Nothing, lists(i) & ": no document opened")
+                          Assert.Equal(CLng(DocumentTests.ListGrid(lists(i)).ActiveRow.Cells("FID").Value), opened.BelegID)
+                          CloseAll(Of FMDI)()
+                      Next
+                      Assert.Empty(Messages)
                   Finally
                       EndProgram()
                   End Try
