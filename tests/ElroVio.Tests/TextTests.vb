@@ -531,6 +531,34 @@ Public Class TextTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 54.3: in the document editor (FChild) made narrower step by step no toolbar item lies under a shown overflow
+    ''' button (at 405 px the ribbon row's Speichern lay under it).</summary>
+    <Fact>
+    Public Sub ToolbarItemsLeaveTheOverflowButtonFree()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = DocumentTests.NewDocument("SdsInvoiceGridR")
+                      f.WindowState = FormWindowState.Normal
+                      Dim overflows = 0, under As New List(Of String)
+                      For Each w In {800, 600, 500, 405, 380, 340, 300}
+                          f.Width = w
+                          Pump(100)
+                          For Each t In DocumentTests.FindControls(Of ToolStrip)(f).Where(Function(x) x.Visible AndAlso x.OverflowButton.Visible)
+                              overflows += 1
+                              under.AddRange(From i In t.Items.Cast(Of ToolStripItem) Where i.Visible AndAlso i.Bounds.IntersectsWith(t.OverflowButton.Bounds) Select w & ": " & i.Text & " " & i.Bounds.ToString)
+                          Next
+                      Next
+                      Assert.NotEqual(0, overflows)
+                      Assert.Empty(under)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 55.1: in the mail merge a text frame added (addTxFrame) on the line below the address field stands on screen
     ''' where the input was; its border set to 3 pt in the frame dialog (double-click) is as wide on screen; in the merge print
     ''' (PrintMM) it stands below the filled address, not over it.</summary>
