@@ -78,9 +78,18 @@ namespace TXTextControl
         public float Width(string text, Font font)
         {
             if (string.IsNullOrEmpty(text)) return 0;
-            return _g.MeasureString(text, font, 100000, _fmt).Width;
+            return _g.MeasureString(text, World(font), 100000, _fmt).Width;
         }
         public void Dispose() { _g.Dispose(); _bmp.Dispose(); }
+
+        static readonly Dictionary<Font, Font> Twins = new Dictionary<Font, Font>();
+        /// <summary>The font sized in world units (points under PageUnit Point): Mono draws a point-sized font there 96/72 too large.</summary>
+        internal static Font World(Font f)
+        {
+            Font w;
+            if (!Twins.TryGetValue(f, out w)) Twins[f] = w = new Font(f.FontFamily, f.SizeInPoints, f.Style, GraphicsUnit.World);
+            return w;
+        }
     }
 
     internal static class TxLayout

@@ -90,7 +90,7 @@ namespace TXTextControl
             foreach (var it in page.Items)
             {
                 var t = it as TxTextItem;
-                if (t != null) { using (var b = new SolidBrush(t.Color)) g.DrawString(t.Text, t.Font, b, t.X, t.Y, fmt); continue; }
+                if (t != null) { using (var b = new SolidBrush(t.Color)) g.DrawString(t.Text, GdiMeasure.World(t.Font), b, t.X, t.Y, fmt); continue; }
                 var l = it as TxLineItem;
                 if (l != null) { using (var p = new Pen(l.Color, Math.Max(0.25f, l.Width))) g.DrawLine(p, l.X1, l.Y1, l.X2, l.Y2); continue; }
                 var f = it as TxFillItem;

@@ -639,4 +639,35 @@ Public Class TextTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>A text typed into a new document is printed (Drucken) in its own font size, not a third larger.</summary>
+    <Fact>
+    Public Sub TypedTextPrintedInItsFontSize()
+        Dim mark = "Schrift" & (DateTime.Now.Ticks Mod 100000).ToString
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = NewTextWindow()
+                      Dim T = d.TextControl1
+                      T.Selection.Text = mark & " Isolierglas 4/16/4"
+                      T.Selection.Start = 0
+                      Dim size = T.Selection.FontSize \ 20
+                      Dim since = DateTime.Now.AddSeconds(-1)
+                      DocumentTests.ClickTool(d, "Drucken")
+                      Assert.Contains(mark, PrintedPdf(since, mark))
+                      Dim xml = New DirectoryInfo(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= since).Select(
+                          Function(x)
+                              Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftohtml", "-xml -stdout -i -zoom 1 """ & x.FullName & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                                  Return p.StandardOutput.ReadToEnd()
+                              End Using
+                          End Function).First(Function(x) x.Contains(mark))
+                      Dim sizes = Text.RegularExpressions.Regex.Matches(xml, "fontspec id=""\d+"" size=""(\d+)""").Cast(Of Text.RegularExpressions.Match).Select(Function(m) CInt(m.Groups(1).Value)).Distinct
+                      Assert.Equal({size}, sizes)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
