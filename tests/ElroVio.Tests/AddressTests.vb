@@ -982,12 +982,9 @@ Public Class AddressTests
 
     ''' <summary>Whether a toolbar item is drawn framed on the screen: the pixel at its left edge, halfway down, differs from the one 2 px inside.</summary>
     Private Shared Function Framed(ByVal i As ToolStripItem) As Boolean
-        Dim r = i.GetCurrentParent.RectangleToScreen(i.Bounds)
-        Using bmp As New Drawing.Bitmap(3, 1)
-            Using g = Drawing.Graphics.FromImage(bmp)
-                g.CopyFromScreen(r.Left, r.Top + r.Height \ 2, 0, 0, bmp.Size)
-            End Using
-            Return bmp.GetPixel(0, 0) <> bmp.GetPixel(2, 0)
+        Dim y = i.Bounds.Top + i.Bounds.Height \ 2
+        Using bmp = Seen(i.GetCurrentParent)
+            Return bmp.GetPixel(i.Bounds.Left, y) <> bmp.GetPixel(i.Bounds.Left + 2, y)
         End Using
     End Function
 End Class

@@ -176,16 +176,6 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>What the screen shows of the control.</summary>
-    Private Shared Function Seen(ByVal c As Control) As Drawing.Bitmap
-        Pump()
-        Dim b As New Drawing.Bitmap(c.ClientSize.Width, c.ClientSize.Height)
-        Using g = Drawing.Graphics.FromImage(b)
-            g.CopyFromScreen(c.PointToScreen(Drawing.Point.Empty), Drawing.Point.Empty, c.ClientSize)
-        End Using
-        Return b
-    End Function
-
     ''' <summary>How many pixels of the picture within r are dark (text).</summary>
     Private Shared Function Ink(ByVal b As Drawing.Bitmap, ByVal r As Drawing.Rectangle) As Integer
         Return (From x In Enumerable.Range(r.X, r.Width) From y In Enumerable.Range(r.Y, r.Height) Let p = b.GetPixel(x, y) Where CInt(p.R) + p.G + p.B < 384).Count

@@ -190,6 +190,16 @@ Public Module TestEnv
         XDo(String.Format("mousemove {0} {1} click --repeat {2} 1", p.X, p.Y, clicks))
     End Sub
 
+    ''' <summary>What the screen shows of the control.</summary>
+    Public Function Seen(ByVal c As Control) As Drawing.Bitmap
+        Pump()
+        Dim b As New Drawing.Bitmap(c.ClientSize.Width, c.ClientSize.Height)
+        Using g = Drawing.Graphics.FromImage(b)
+            g.CopyFromScreen(c.PointToScreen(Drawing.Point.Empty), Drawing.Point.Empty, c.ClientSize)
+        End Using
+        Return b
+    End Function
+
     ''' <summary>The words of a text with one space between them (pdftotext's line breaks and columns aside).</summary>
     Public Function Words(ByVal text As String) As String
         Return String.Join(" ", text.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries))

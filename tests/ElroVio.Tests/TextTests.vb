@@ -36,6 +36,19 @@ Public Class TextTests
         Return TextWindows().Last
     End Function
 
+    ''' <summary>The text control's one text frame as shown on screen (the stand-in's TxFrameView).</summary>
+    Private Shared Function ShownFrame(ByVal T As TXTextControl.TextControl) As Control
+        Return T.Controls.Cast(Of Control).Single(Function(c) c.GetType.Name = "TxFrameView")
+    End Function
+
+    ''' <summary>Answers the next frame dialog ("Textrahmen"): fills its boxes (width, height, border) and clicks the button.</summary>
+    Private Shared Sub OnFrameDialog(ByVal fill As Action(Of List(Of NumericUpDown)), ByVal button As String)
+        PrintTests.OnDialog(Of Form)(Sub(dlg)
+                                         fill(DocumentTests.FindControls(Of NumericUpDown)(dlg))
+                                         DocumentTests.FindControls(Of Button)(dlg).First(Function(b) b.Text = button).PerformClick()
+                                     End Sub, Function(f) f.Modal AndAlso f.Text = "Textrahmen")
+    End Sub
+
     ''' <summary>Saves the text window to this file (key SaveTo) and opens the file again (key Open); returns the new window.</summary>
     Friend Shared Function SavedAndOpenedAgain(ByVal d As Druck, ByVal file As String) As Druck
         IO.File.Delete(file)
@@ -501,15 +514,11 @@ Public Class TextTests
                       DocumentTests.ClickTool(d, "TXF")
                       Dim frame = T.TextFrames.Cast(Of TXTextControl.TextFrame).Single
                       frame.Selection.Text = mark & " Glas Dach Nord Sued"
-                      Dim shown = T.Controls.Cast(Of Control).Single(Function(c) c.GetType.Name = "TxFrameView")
+                      Dim shown = ShownFrame(T)
                       shown.GetType.GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(shown, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
-                      Dim answer = Sub(button As String)
-                                       PrintTests.OnDialog(Of Form)(Sub(dlg)
-                                                                        Dim boxes = DocumentTests.FindControls(Of NumericUpDown)(dlg)
-                                                                        boxes(0).Value = 3 : boxes(1).Value = 2 : boxes(2).Value = 1
-                                                                        DocumentTests.FindControls(Of Button)(dlg).First(Function(b) b.Text = button).PerformClick()
-                                                                    End Sub, Function(f) f.Modal AndAlso f.Text = "Textrahmen")
-                                   End Sub
+                      Dim answer = Sub(button As String) OnFrameDialog(Sub(boxes)
+                                                                           boxes(0).Value = 3 : boxes(1).Value = 2 : boxes(2).Value = 1
+                                                                       End Sub, button)
                       answer("Abbrechen")
                       DocumentTests.ClickTool(d, "formatTXF")
                       Assert.Equal(New Drawing.Size(2500, 2500), frame.Size)
@@ -582,12 +591,9 @@ Public Class TextTests
                       DocumentTests.ClickTool(f, "addTxFrame")
                       Dim frame = T.TextFrames.Cast(Of TXTextControl.TextFrame).Single
                       frame.Selection.Text = mark
-                      Dim shown = T.Controls.Cast(Of Control).Single(Function(c) c.GetType.Name = "TxFrameView")
+                      Dim shown = ShownFrame(T)
                       Assert.Equal(T.GetPositionFromCharIndex(at), shown.Location)
-                      PrintTests.OnDialog(Of Form)(Sub(dlg)
-                                                       DocumentTests.FindControls(Of NumericUpDown)(dlg)(2).Value = 3
-                                                       DocumentTests.FindControls(Of Button)(dlg).First(Function(b) b.Text = "OK").PerformClick()
-                                                   End Sub, Function(x) x.Modal AndAlso x.Text = "Textrahmen")
+                      OnFrameDialog(Sub(boxes) boxes(2).Value = 3, "OK")
                       XClick(shown, New Drawing.Rectangle(20, 20, 2, 2), 2)
                       Assert.Equal(60, frame.BorderWidth)
                       Dim seen As New Drawing.Bitmap(shown.Width, shown.Height)
@@ -622,7 +628,7 @@ Public Class TextTests
                       Dim T = d.TextControl1
                       T.Selection.Text = "Angebot Glasdach" & vbLf
                       DocumentTests.ClickTool(d, "TXF")
-                      Dim shown = T.Controls.Cast(Of Control).Single(Function(c) c.GetType.Name = "TxFrameView")
+                      Dim shown = ShownFrame(T)
                       XClick(shown, New Drawing.Rectangle(10, 10, 2, 2))
                       XDo("type --delay 20 " & mark)
                       Dim frame = T.TextFrames.Cast(Of TXTextControl.TextFrame).Single
