@@ -538,7 +538,8 @@ Partial Public Class dlgKontakt
 #Region "Kontaktart, Details und Ansprechpartner"
 
     ''' <summary>
-    ''' Tab index 0 is the company tab (as storeData reads it), so True means company.
+    ''' Tab index 0 is the company tab (as storeData reads it), so True means company. Setting it
+    ''' also checks the matching state button (STBF or STBP); its ToolClick comes back here once.
     ''' </summary>
     Private Property IsCompany() As Boolean
         Get
@@ -558,6 +559,7 @@ Partial Public Class dlgKontakt
                         .Tabs(1).Selected = True
                     End If
                 End With
+                Fkts.GetStateButtonTool(UltraToolbarsManager1, If(value, "STBF", "STBP")).Checked = True
             Catch ex As Exception
                 sdsMessage(ex.Message)
             End Try

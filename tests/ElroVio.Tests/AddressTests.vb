@@ -980,6 +980,68 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
+    ''' <summary>A real click on the item of this tool key on a form's toolbars (not in a menu); then the pointer moves off,
+    ''' so the item's tooltip covers no next click.</summary>
+    Private Shared Sub XClickTool(ByVal frm As Form, ByVal key As String)
+        Dim item = DocumentTests.FindControls(Of ToolStrip)(frm).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)).First(Function(i) i.Name = key AndAlso i.Visible)
+        XClick(item.GetCurrentParent, item.Bounds)
+        XDo("mousemove 0 0")
+        Pump()
+    End Sub
+
+    ''' <summary>How dlgKontakt shows its contact type: Firma and Person drawn framed, the selected tab (0 company, 1 person).</summary>
+    Private Shared Function ContactType(ByVal d As dlgKontakt) As String
+        Dim items = DocumentTests.FindControls(Of ToolStrip)(d).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)).ToList
+        XDo("mousemove 0 0")
+        Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(d, "UltraTabControl2")
+        Return Framed(items.First(Function(i) i.Name = "STBF")) & ":" & Framed(items.First(Function(i) i.Name = "STBP")) & ":" & tabs.ActiveTab.Index
+    End Function
+
+    ''' <summary>Issue 60: a person (Herr) opened by a real double-click in Adressen's Personen list shows Person checked, not Firma,
+    ''' on its person tab; a real click on Firma still switches to the company tab; the salutation stays.</summary>
+    <Fact>
+    Public Sub ContactDialogShowsPersonChecked()
+        Dim kid = NewPerson("Paula", "Personal")
+        Query("UPDATE KL SET AnrID=2 WHERE KLID=@p0", kid)
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      XClickTool(frm, "Personen")
+                      Grid(frm).ActiveRow = RowOf(frm, kid)
+                      Pump()
+                      Dim v = Descendants(Grid(frm)).OfType(Of DataGridView).First
+                      Dim seen As New List(Of String)
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   Dim salutation As Control = Member(d, "AnrID")
+                                                   seen.Add(ContactType(d) & ":" & salutation.Text)
+                                                   XClickTool(d, "STBF")
+                                                   seen.Add(ContactType(d) & ":" & salutation.Text)
+                                                   DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      XClick(v, v.GetCellDisplayRectangle(v.CurrentCell.ColumnIndex, v.CurrentCell.RowIndex, False), 2)
+                      Pump()
+                      Assert.Equal({"False:True:1:Herr", "True:False:0:Herr"}, seen)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>Issue 60: "Neuer Kontakt" (a real click) while Adressen shows its Personen list opens a new contact with Person
+    ''' checked, not Firma, on the person tab.</summary>
+    <Fact>
+    Public Sub NewContactFromPersonListShowsPersonChecked()
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      XClickTool(frm, "Personen")
+                      Dim seen As String = Nothing
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   seen = ContactType(d)
+                                                   DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      XClickTool(frm, "newKontakt")
+                      Assert.Equal("False:True:1", seen)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
     ''' <summary>Whether a toolbar item is drawn framed on the screen: the pixel at its left edge, halfway down, differs from the one 2 px inside.</summary>
     Private Shared Function Framed(ByVal i As ToolStripItem) As Boolean
         Dim y = i.Bounds.Top + i.Bounds.Height \ 2
