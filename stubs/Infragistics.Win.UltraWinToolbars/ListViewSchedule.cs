@@ -323,7 +323,10 @@ namespace Infragistics.Win.UltraWinSchedule
             OnFontChanged(EventArgs.Empty);
         }
 
-        protected override void OnFontChanged(EventArgs e) { base.OnFontChanged(e); cal.Font = Infragistics.Win.UltraWinEditors.CalendarFont.Fitting(Font); }
+        protected override void OnFontChanged(EventArgs e) { base.OnFontChanged(e); FitMonth(); }
+        protected override void OnClientSizeChanged(EventArgs e) { base.OnClientSizeChanged(e); FitMonth(); }
+        // The month stands whole within the control (Mono's MonthCalendar cuts what it can't hold).
+        private void FitMonth() { if (cal != null) cal.Font = Infragistics.Win.UltraWinEditors.CalendarFont.Fitting(Font, ClientSize, cal.ShowWeekNumbers); }
 
         internal DateTime FirstVisibleDate
         {
@@ -356,7 +359,7 @@ namespace Infragistics.Win.UltraWinSchedule
         public object MonthPadding { get; set; }
         public object UseOsThemes { get; set; }
         public bool UseAppStyling { get; set; } = true;
-        public bool WeekNumbersVisible { get { return cal.ShowWeekNumbers; } set { cal.ShowWeekNumbers = value; } }
+        public bool WeekNumbersVisible { get { return cal.ShowWeekNumbers; } set { cal.ShowWeekNumbers = value; FitMonth(); } }
         public object AllowMonthPopup { get; set; }
         public Infragistics.Win.Appearance Appearance { get; set; }
         public DayDisplayStyle DayDisplayStyle { get; set; }

@@ -520,17 +520,43 @@ namespace Infragistics.Win.UltraWinEditors
             for (float s = f.Size; s < f.Size + 4; s += 0.25f)
             {
                 var t = new Font(f.FontFamily, s, f.Style, f.Unit);
-                if (TextRenderer.MeasureText("0", t).Height <= t.Height) return t;
+                if (LineFits(t)) return t;
                 t.Dispose();
             }
             return f;
+        }
+        /// <summary>The nearest size down whose line fits and whose month (all weekdays, both arrows) fits room; else Fitting(f).</summary>
+        internal static Font Fitting(Font f, Size room, bool weekNumbers)
+        {
+            using (var probe = new MonthCalendar { ShowWeekNumbers = weekNumbers })
+                for (float s = f.Size; s >= 6; s -= 0.25f)
+                {
+                    var t = new Font(f.FontFamily, s, f.Style, f.Unit);
+                    probe.Font = t;
+                    var m = probe.SingleMonthSize;
+                    if (LineFits(t) && m.Width <= room.Width && m.Height <= room.Height) return t;
+                }
+            return Fitting(f);
+        }
+        private static bool LineFits(Font t) => TextRenderer.MeasureText("0", t).Height <= t.Height;
+    }
+
+    /// <summary>A drop-down button that draws its arrow: Mono leaves out a "▼" text taller than the button's text area.</summary>
+    internal class DropArrowButton : Button
+    {
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            base.OnPaint(e);
+            int x = ClientSize.Width / 2, y = ClientSize.Height / 2;
+            using (var b = new SolidBrush(Enabled ? ForeColor : SystemColors.GrayText))
+                e.Graphics.FillPolygon(b, new[] { new Point(x - 4, y - 2), new Point(x + 5, y - 2), new Point(x, y + 3) });
         }
     }
 
     public class UltraDateTimeEditor : EditorButtonControlBase
     {
         private readonly TextBox box = new TextBox { BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle };
-        private readonly Button dropButton = new Button { Text = "▼", Dock = DockStyle.Right, Width = 20, TabStop = false, FlatStyle = FlatStyle.System };
+        private readonly Button dropButton = new DropArrowButton { Dock = DockStyle.Right, Width = 20, TabStop = false, FlatStyle = FlatStyle.System };
         private object value;
         private bool updating;
         private ToolStripDropDown popup;

@@ -677,4 +677,38 @@ Public Class DocumentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 59.1: the document editor's delivery-date popup (Lieferung) shows its whole month within the month view:
+    ''' a real double-click on a Sunday inserts it, a click on the next-month arrow shows the next month.</summary>
+    <Fact>
+    Public Sub DeliveryCalendarShowsWholeMonth()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = NewDocument("SdsInvoiceGridR")
+                      Dim lief As Control = Member(f, "Lieferung")
+                      XClick(lief, New Drawing.Rectangle(lief.Width - 10, 0, 10, lief.Height))
+                      Pump()
+                      Dim cal = CType(Member(f, "UltraMonthViewMulti1"), Control).Controls.OfType(Of MonthCalendar).Single
+                      Dim first = cal.GetDisplayRange(True).Start
+                      Dim sunday = first.AddDays(7 + (7 - CInt(first.DayOfWeek)) Mod 7)
+                      Dim cells = (From x In Enumerable.Range(0, cal.Width) From y In Enumerable.Range(0, cal.Height) Select x, y, h = cal.HitTest(x, y)).ToList
+                      Dim at = Function(area As MonthCalendar.HitArea, d As Date)
+                                   Dim c = cells.Where(Function(p) p.h.HitArea = area AndAlso (area <> MonthCalendar.HitArea.Date OrElse p.h.Time.Date = d)).ToList
+                                   Return Drawing.Rectangle.FromLTRB(c.Min(Function(p) p.x), c.Min(Function(p) p.y), c.Max(Function(p) p.x) + 1, c.Max(Function(p) p.y) + 1)
+                               End Function
+                      XClick(cal, at(MonthCalendar.HitArea.Date, sunday), 2)
+                      Pump()
+                      Assert.Equal(Of Date?)(sunday, CType(Member(f, "UltraCalendarInfo1"), Infragistics.Win.UltraWinSchedule.UltraCalendarInfo).ActiveDay?.Date)
+                      Assert.Equal(CType(Member(f, "LabelFormatLieferung"), Control).Text, lief.Text)
+                      XClick(cal, at(MonthCalendar.HitArea.NextMonthButton, Nothing))
+                      Pump()
+                      Assert.Equal(first.AddMonths(1), cal.GetDisplayRange(True).Start)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class

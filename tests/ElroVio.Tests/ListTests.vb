@@ -618,6 +618,37 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 59.3: the statistics window's period popup shows its content whole: its OK button stands within the popup
+    ''' and the screen, and a real click on it takes the year and closes the popup.</summary>
+    <Fact>
+    Public Sub PeriodPopupShowsItsOkButtonWhole()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFromRibbon(Of frmStatistik)("RAB")
+                      Dim editor = Member(f, "SdsDateRangeEditor1")
+                      Dim drop As Control = Member(editor, "dropDownSelector")
+                      XClick(drop, drop.ClientRectangle)
+                      Pump()
+                      Dim ok As Control = Member(editor, "cmdYearOK")
+                      Dim shown = Drawing.Rectangle.Intersect(ok.RectangleToScreen(ok.ClientRectangle), Screen.PrimaryScreen.Bounds)
+                      Dim p = ok.Parent
+                      While p IsNot Nothing
+                          shown.Intersect(p.RectangleToScreen(p.ClientRectangle))
+                          p = p.Parent
+                      End While
+                      Assert.Equal(ok.RectangleToScreen(ok.ClientRectangle), shown)
+                      XClick(ok, ok.ClientRectangle)
+                      Assert.False(Member(editor, "UltraPopupControlSelector").IsDisplayed)
+                      Assert.Empty(Messages)
+                  Finally
+                      CloseAll(Of frmStatistik)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J34/issue 14.1: the price info's preview tab (Vorschau) shows the calculated position.</summary>
     <Fact>
     Public Sub PriceInfoShowsItsPreview()

@@ -1001,7 +1001,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 49.3: dlgZVOP's drop-down "Rechnung Nr.:" shows its three number kinds in its popup, each from its start and in the dialog's font; a real click on
+    ''' <summary>Issue 49.3/59.3: dlgZVOP's drop-down "Rechnung Nr.:" shows its three number kinds in its popup, each whole and in the dialog's font; a real click on
     ''' "Jahreskennziffer" there picks it: the dialog shows the year number (YNR) and names it on the button, the popup closes.</summary>
     <Fact>
     Public Sub PaymentDialogNumberKindPickedInPopup()
@@ -1021,7 +1021,7 @@ Public Class PaymentTests
                                                      Dim area = options.Parent.RectangleToScreen(options.Parent.ClientRectangle)
                                                      For Each r As Control In options.Controls
                                                          Dim at = r.RectangleToScreen(r.ClientRectangle)
-                                                         If Not area.Contains(at.Location) OrElse at.Bottom > area.Bottom OrElse Not r.Font.Equals(d.Font) Then cut.Add(r.Text & " " & at.ToString & " " & r.Font.SizeInPoints & " pt not in " & area.ToString)
+                                                         If Not area.Contains(at) OrElse Not r.Font.Equals(d.Font) Then cut.Add(r.Text & " " & at.ToString & " " & r.Font.SizeInPoints & " pt not in " & area.ToString)
                                                      Next
                                                      XClick(options.Controls(2), options.Controls(2).ClientRectangle)
                                                      value = Ctl(d, "UltraOptionRNR").Value
