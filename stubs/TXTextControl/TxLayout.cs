@@ -221,14 +221,17 @@ namespace TXTextControl
                 float y = top;
                 int charPos = 0;
                 page.FirstChar = 0;
-                var at = new Dictionary<TextFrame, Tuple<int, float, float>>();   // a frame added at a text position: page, x, y of its character
+                var inline = new HashSet<TextFrame>();   // frames added at a text position: placed in their line like one large character
                 foreach (var b in blocks)
                 {
                     var para = b as TxPara;
                     if (para != null)
                     {
-                        int lc = charPos;
-                        foreach (var line in BreakLines(para, right - left - para.Indent, measure))
+                        var frames = new List<KeyValuePair<int, TextFrame>>();
+                        foreach (var fr in doc.FrameList)
+                            if (fr.Location.IsEmpty && fr.TextPosition >= charPos && fr.TextPosition <= charPos + para.PlainText.Length && inline.Add(fr))
+                                frames.Add(new KeyValuePair<int, TextFrame>(fr.TextPosition - charPos, fr));
+                        foreach (var line in BreakLines(para, right - left - para.Indent, measure, frames))
                         {
                             if (y + line.Height > bottom && y > top)
                             {
@@ -237,12 +240,6 @@ namespace TXTextControl
                                 y = top;
                             }
                             PlaceLine(page, line, left + para.Indent, right, y, para.Align, measure, 0, 0);
-                            int n = 0;
-                            foreach (var pc in line.Pieces) n += pc.Text.Length;
-                            foreach (var fr in doc.FrameList)
-                                if (fr.Location.IsEmpty && !at.ContainsKey(fr) && fr.TextPosition <= lc + n)
-                                    at[fr] = Tuple.Create(res.Pages.Count, XAt(line, left + para.Indent, right, para.Align, fr.TextPosition - lc, measure), y);
-                            lc += n;
                             y += line.Height;
                         }
                         charPos += para.PlainText.Length + 1;
@@ -313,11 +310,10 @@ namespace TXTextControl
                 }
                 foreach (var fr in doc.FrameList)
                 {
-                    Tuple<int, float, float> a;
+                    if (inline.Contains(fr)) continue;
                     int pg = Math.Max(1, Math.Min(fr.Page, res.Pages.Count));
                     float fx = fr.Location.X / 20f, fy = fr.Location.Y / 20f;
-                    if (at.TryGetValue(fr, out a)) { pg = a.Item1; fx = a.Item2; fy = a.Item3; }
-                    else if (fx == 0 && fy == 0) { fx = left; fy = top; }
+                    if (fx == 0 && fy == 0) { fx = left; fy = top; }
                     PlaceFrame(res.Pages[pg - 1], fr, fx, fy, measure);
                 }
 
@@ -391,20 +387,6 @@ namespace TXTextControl
             }
         }
 
-        /// <summary>Where the k-th character of a line placed as PlaceLine places it starts.</summary>
-        static float XAt(TxLine line, float left, float right, HorizontalAlignment align, int k, ITxMeasure m)
-        {
-            float x = align == HorizontalAlignment.Right ? right - line.Width : align == HorizontalAlignment.Center ? left + (right - left - line.Width) / 2 : left;
-            foreach (var p in line.Pieces)
-            {
-                if (k <= 0) break;
-                if (k < p.Text.Length) return x + m.Width(p.Text.Substring(0, k), p.Run.Font);
-                x += p.Width;
-                k -= p.Text.Length;
-            }
-            return x;
-        }
-
         static HorizontalAlignment cellAlign(TxTableBlock tb, int r, int c)
         {
             var ps = tb.Rows[r][c];
@@ -429,34 +411,40 @@ namespace TXTextControl
         }
 
         // ------------------------------------------------------------------ lines
-        internal sealed class TxPiece { internal string Text; internal TxRun Run; internal float Width; internal bool IsTab; internal bool IsSpace; }
+        internal sealed class TxPiece { internal string Text; internal TxRun Run; internal float Width; internal bool IsTab; internal bool IsSpace; internal TextFrame Frame; }
         internal sealed class TxLine { internal readonly List<TxPiece> Pieces = new List<TxPiece>(); internal float Height; internal float Ascent; internal float Width; }
 
         static float LineHeight(Font f) { return f.SizeInPoints * 1.2f; }
 
-        internal static List<TxLine> BreakLines(TxPara para, float width, ITxMeasure m)
+        /// <summary>The lines of a paragraph; frames (at their offset in it) stand in the text like one large character.</summary>
+        internal static List<TxLine> BreakLines(TxPara para, float width, ITxMeasure m, List<KeyValuePair<int, TextFrame>> frames = null)
         {
             var lines = new List<TxLine>();
             // split runs into words, spaces and tabs
             var pieces = new List<TxPiece>();
             if (para.Bullet) pieces.Add(new TxPiece { Text = "\u2022 ", Run = new TxRun { Text = "\u2022 ", Font = para.EmptyFont, Color = Color.Black } });
+            int at = 0;   // offset of the run in the paragraph
+            Action<int> framesAt = k => { if (frames != null) foreach (var f in frames) if (f.Key == k) pieces.Add(new TxPiece { Text = "", Frame = f.Value, Width = f.Value.Size.Width / 20f }); };
             foreach (var r in para.Runs)
             {
                 int i = 0;
                 string t = r.Text;
                 while (i < t.Length)
                 {
+                    framesAt(at + i);
                     char c = t[i];
                     if (c == '\t') { pieces.Add(new TxPiece { Text = "\t", Run = r, IsTab = true }); i++; continue; }
                     if (c == '\v') { pieces.Add(new TxPiece { Text = "\v", Run = r }); i++; continue; }
                     int j = i;
                     bool space = c == ' ';
-                    while (j < t.Length && t[j] != '\t' && t[j] != '\v' && (t[j] == ' ') == space) j++;
+                    while (j < t.Length && t[j] != '\t' && t[j] != '\v' && (t[j] == ' ') == space && (j == i || !FrameAt(frames, at + j))) j++;
                     pieces.Add(new TxPiece { Text = t.Substring(i, j - i), Run = r, IsSpace = space });
                     i = j;
                 }
+                at += t.Length;
             }
-            foreach (var p in pieces) if (!p.IsTab && p.Text != "\v") p.Width = m.Width(p.Text, p.Run.Font);
+            framesAt(at);
+            foreach (var p in pieces) if (!p.IsTab && p.Text != "\v" && p.Frame == null) p.Width = m.Width(p.Text, p.Run.Font);
 
             var line = new TxLine();
             float x = 0;
@@ -474,7 +462,7 @@ namespace TXTextControl
                     if (p.IsTab) w = TabWidth;
                 }
                 if (p.IsSpace && line.Pieces.Count == 0 && lines.Count > 0) continue;
-                var placed = new TxPiece { Text = p.Text, Run = p.Run, Width = w, IsTab = p.IsTab, IsSpace = p.IsSpace };
+                var placed = new TxPiece { Text = p.Text, Run = p.Run, Width = w, IsTab = p.IsTab, IsSpace = p.IsSpace, Frame = p.Frame };
                 // a single word wider than the line is cut by characters
                 if (!p.IsSpace && !p.IsTab && w > width && p.Text.Length > 1)
                 {
@@ -499,10 +487,16 @@ namespace TXTextControl
             return lines;
         }
 
+        static bool FrameAt(List<KeyValuePair<int, TextFrame>> frames, int k)
+        {
+            if (frames != null) foreach (var f in frames) if (f.Key == k) return true;
+            return false;
+        }
+
         static void Finish(TxLine line, TxPara para)
         {
             float h = 0, w = 0;
-            foreach (var p in line.Pieces) { h = Math.Max(h, LineHeight(p.Run.Font)); }
+            foreach (var p in line.Pieces) { h = Math.Max(h, p.Frame != null ? p.Frame.Size.Height / 20f : LineHeight(p.Run.Font)); }
             if (h == 0) h = LineHeight(para.EmptyFont ?? new Font("Arial", 10f));
             // width without trailing spaces
             int last = line.Pieces.Count - 1;
@@ -520,6 +514,8 @@ namespace TXTextControl
             else if (align == HorizontalAlignment.Center) x = left + (right - left - line.Width) / 2;
             foreach (var p in line.Pieces)
             {
+                // a frame stands on the line's foot like a character
+                if (p.Frame != null) PlaceFrame(page, p.Frame, x + dx, y + line.Height - p.Frame.Size.Height / 20f + dy, m);
                 if (!p.IsTab && !p.IsSpace && p.Text.Length > 0)
                 {
                     // bottom-align runs of different sizes on the line

@@ -646,6 +646,43 @@ Public Class TextTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 58.1: a text frame added (TXF) before a word of a typed line is printed (Drucken) in that line like one large
+    ''' character: no word of the text lies in the frame's square, the word after it follows it on the line's foot, the line's
+    ''' last word wraps below the frame.</summary>
+    <Fact>
+    Public Sub TextFrameTakesItsPlaceInThePrintedLine()
+        Dim mark = "Rahmen" & (DateTime.Now.Ticks Mod 100000).ToString
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = NewTextWindow()
+                      Dim T = d.TextControl1
+                      XClick(T, New Drawing.Rectangle(50, 20, 2, 2))
+                      XDo("type --delay 10 'Angebot Glasdach ab dem 1. Maerz fuer Spiegelhaus Berta Glasbau Nord mit freundlichen Gruessen'")
+                      T.Selection.Start = T.Text.IndexOf("Spiegelhaus")
+                      DocumentTests.ClickTool(d, "TXF")
+                      XClick(ShownFrame(T), New Drawing.Rectangle(10, 10, 2, 2))
+                      XDo("type --delay 20 " & mark)
+                      Dim since = DateTime.Now.AddSeconds(-1)
+                      DocumentTests.ClickTool(d, "Drucken")
+                      ' the printed words with their boxes in points (pdftotext -bbox)
+                      Dim words = Text.RegularExpressions.Regex.Matches(PrintedPdf(since, mark, "-bbox"), "xMin=""([\d.]+)"" yMin=""([\d.]+)"" xMax=""([\d.]+)"" yMax=""([\d.]+)"">([^<]*)<").Cast(Of Text.RegularExpressions.Match) _
+                          .Select(Function(m) New With {.Box = Drawing.RectangleF.FromLTRB(CSng(Val(m.Groups(1).Value)), CSng(Val(m.Groups(2).Value)), CSng(Val(m.Groups(3).Value)), CSng(Val(m.Groups(4).Value))), .Text = m.Groups(5).Value}).ToList()
+                      Dim inFrame = words.Single(Function(w) w.Text = mark).Box
+                      Dim frame As New Drawing.RectangleF(inFrame.X, inFrame.Y, 125, 125)   ' 2500 twips, its text at its top left
+                      Assert.Empty(From w In words Where w.Text <> mark AndAlso w.Box.IntersectsWith(Drawing.RectangleF.Inflate(frame, -1, -1)) Select w.Text)
+                      Dim after = words.Single(Function(w) w.Text = "Spiegelhaus").Box
+                      Assert.InRange(after.X, frame.Right, frame.Right + 5)
+                      Assert.InRange(after.Bottom, frame.Bottom - 5, frame.Bottom + 2)
+                      Assert.True(words.Single(Function(w) w.Text = "Gruessen").Box.Top > frame.Bottom - 3, "wrapped below the frame")
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>A text typed into a new document is printed (Drucken) in its own font size, not a third larger.</summary>
     <Fact>
     Public Sub TypedTextPrintedInItsFontSize()
