@@ -405,6 +405,14 @@ namespace TXTextControl
             if (Editing) _tx.RaiseChanged();
         }
 
+        /// <summary>Mono makes no child's handle under a control whose handle was made anew (a window given its MdiParent after
+        /// Show, as TextDocumentOpen does): the frame then is neither seen nor clicked.</summary>
+        protected override void OnParentChanged(EventArgs e)
+        {
+            base.OnParentChanged(e);
+            if (Parent != null && Parent.IsHandleCreated && !IsHandleCreated) CreateHandle();
+        }
+
         protected override void Dispose(bool disposing)
         {
             Frame.Doc.Box.TextChanged -= FrameTextChanged;
@@ -450,10 +458,15 @@ namespace TXTextControl
                 box.BorderStyle = System.Windows.Forms.BorderStyle.None;
                 box.ScrollBars = RichTextBoxScrollBars.None;
                 box.LostFocus += (s, a) => { box.Hide(); Invalidate(); };
-                // the second press of a double-click lands in the box that the first one showed
-                box.MouseDown += (s, a) => { if ((DateTime.Now - _down).TotalMilliseconds < SystemInformation.DoubleClickTime) OnMouseDoubleClick(a); };
+                // the second press of a double-click lands in the box: the one that the first press showed, or the one being edited
+                box.MouseDown += (s, a) =>
+                {
+                    if ((DateTime.Now - _down).TotalMilliseconds < SystemInformation.DoubleClickTime) { _down = DateTime.MinValue; OnMouseDoubleClick(a); }
+                    else _down = DateTime.Now;
+                };
                 Controls.Add(box);
             }
+            if (!box.IsHandleCreated) { IntPtr h = box.Handle; }   // as the frame's own (OnParentChanged)
             _down = DateTime.Now;
             float px = _tx.ZoomFactor / 1500f;   // at least a pixel in: the frame's line stays seen
             Func<int, int> inset = i => Math.Max(1, (int)((Frame.BorderWidth + Frame.Margin(i)) * px));

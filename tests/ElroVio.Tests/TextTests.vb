@@ -646,6 +646,70 @@ Public Class TextTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 58.2: in a document opened with Öffnen (its window gets its MDI parent after it is shown) the saved frame
+    ''' is seen with its text and takes a click and the keys typed; so does a frame added there (TXF).</summary>
+    <Fact>
+    Public Sub FramesOfOpenedDocumentSeenAndTypedInto()
+        Dim mark = "Offen" & (DateTime.Now.Ticks Mod 100000).ToString
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = NewTextWindow()
+                      d.TextControl1.Selection.Text = "Angebot Glasdach" & vbLf
+                      DocumentTests.ClickTool(d, "TXF")
+                      d.TextControl1.TextFrames.Cast(Of TXTextControl.TextFrame).Single.Selection.Text = "Rahmen"
+                      Dim o = SavedAndOpenedAgain(d, Path.Combine(Path.GetTempPath, "wp-open-frame.rtf"))
+                      Dim T = o.TextControl1
+                      Dim shown = ShownFrame(T)
+                      Dim r = shown.Bounds   ' the screen is read through the text control: the frame's own handle stays as the program left it
+                      Dim seen = TestEnv.Seen(T)
+                      Assert.True(Enumerable.Range(r.Left + 2, 40).Any(Function(x) Enumerable.Range(r.Top + 2, 20).Any(Function(y) seen.GetPixel(x, y).GetBrightness < 0.3)), "frame text seen")
+                      XClick(T, New Drawing.Rectangle(r.Left + 60, r.Top + 10, 2, 2))
+                      XDo("type --delay 20 " & mark)
+                      Assert.Equal("Rahmen" & mark, T.TextFrames.Cast(Of TXTextControl.TextFrame).Single.Text)
+                      T.Selection.Start = T.TextLength
+                      T.Selection.Text = New String(CChar(vbLf), 12)
+                      DocumentTests.ClickTool(o, "TXF")
+                      Dim added = T.TextFrames.Cast(Of TXTextControl.TextFrame).Last
+                      r = T.Controls.Cast(Of Control).Single(Function(c) c.GetType.Name = "TxFrameView" AndAlso Member(c, "Frame") Is added).Bounds
+                      XClick(T, New Drawing.Rectangle(r.Left + 10, r.Top + 10, 2, 2))
+                      XDo("type --delay 20 Neu" & mark)
+                      Assert.Equal("Neu" & mark, added.Text)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 58.3: a double-click in a text frame whose text is being edited opens the frame dialog (Textrahmen).</summary>
+    <Fact>
+    Public Sub DoubleClickInEditedFrameOpensFrameDialog()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = NewTextWindow()
+                      Dim T = d.TextControl1
+                      DocumentTests.ClickTool(d, "TXF")
+                      Dim shown = ShownFrame(T)
+                      XClick(shown, New Drawing.Rectangle(10, 10, 2, 2))
+                      XDo("type --delay 20 Glasdach")
+                      Pump(SystemInformation.DoubleClickTime + 200)
+                      Dim opened = False
+                      OnFrameDialog(Sub(boxes) opened = True, "Abbrechen")
+                      XClick(shown, New Drawing.Rectangle(20, 10, 2, 2), 2)
+                      Pump()
+                      Assert.True(opened, "Textrahmen opened")
+                      Assert.Equal("Glasdach", T.TextFrames.Cast(Of TXTextControl.TextFrame).Single.Text)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>A text typed into a new document is printed (Drucken) in its own font size, not a third larger.</summary>
     <Fact>
     Public Sub TypedTextPrintedInItsFontSize()
