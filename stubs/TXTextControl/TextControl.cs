@@ -209,7 +209,25 @@ namespace TXTextControl
         {
             get
             {
-                try { return TxLayout.Build(this).Pages.Count; } catch { return 1; }
+                try { return PageLayout.Pages.Count; } catch { return 1; }
+            }
+        }
+
+        private TxLayoutResult _layout;
+        private string _layoutKey;
+        /// <summary>The pages as laid out for printing, made anew only when the text, its format, the page format, a frame or a table
+        /// changed since the last read (a layout of a few pages takes most of a second).</summary>
+        internal TxLayoutResult PageLayout
+        {
+            get
+            {
+                var f = Doc.Format;
+                var key = new System.Text.StringBuilder(Rtf).Append('|').Append(f.PageSize).Append(' ').Append(f.PageMargins.Left).Append(' ')
+                    .Append(f.PageMargins.Top).Append(' ').Append(f.PageMargins.Right).Append(' ').Append(f.PageMargins.Bottom);
+                foreach (var fr in Doc.FrameList) key.Append('|').Append(fr.TextPosition).Append(fr.Location).Append(fr.Page).Append(fr.Size);
+                foreach (var t in Doc.TableList) { key.Append('|').Append(t.Start0).Append(' ').Append(t.Len); foreach (var c in t.ColumnList) key.Append(' ').Append(c.W); }
+                if (_layout == null || key.ToString() != _layoutKey) { _layout = TxLayout.Build(this); _layoutKey = key.ToString(); }
+                return _layout;
             }
         }
 
@@ -450,7 +468,7 @@ namespace TXTextControl
         {
             get
             {
-                try { return TxLayout.Build(_tx).PageOf(_tx.SelectionStart); } catch { return 1; }
+                try { return _tx.PageLayout.PageOf(_tx.SelectionStart); } catch { return 1; }
             }
         }
         public int Line { get { return _tx.GetLineFromCharIndex(_tx.SelectionStart) + 1; } }

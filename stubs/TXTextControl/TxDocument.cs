@@ -32,6 +32,7 @@ namespace TXTextControl
         internal bool ChangedPending;
         internal int LastLen;
         internal int NextFieldId = 1;
+        internal RichTextBox ReadCopy;                // while laid out (TxLayout.Extract): the copy that the formats are read from
 
         internal TxDocument(RichTextBox box, TextControl owner)
         {

@@ -107,6 +107,7 @@ namespace TXTextControl
             try
             {
                 string text = doc.Text;
+                doc.ReadCopy = CopyToRead(box, text);
                 var tables = new List<Table>(doc.TableList);
                 tables.Sort((a, b) => a.Start0.CompareTo(b.Start0));
                 foreach (var t in tables) t.SyncFromText();
@@ -147,10 +148,28 @@ namespace TXTextControl
             }
             finally
             {
+                if (doc.ReadCopy != null) { doc.ReadCopy.Dispose(); doc.ReadCopy = null; }
                 box.Select(ss, sl);
                 doc.Suppress--;
             }
             return blocks;
+        }
+
+        /// <summary>A copy without a window of a box that has one, to read the characters' formats from: Mono redraws a box with
+        /// a window on every selection (a few pages then took most of a second). Null where the copy's text differs.</summary>
+        static System.Windows.Forms.RichTextBox CopyToRead(System.Windows.Forms.RichTextBox box, string text)
+        {
+            if (!box.IsHandleCreated) return null;
+            var copy = TxDocument.NewHiddenBox();
+            try
+            {
+                copy.Font = box.Font;
+                copy.Rtf = box.Rtf;
+                if (copy.Text.Replace("\r\n", "\n").Replace('\r', '\n').StartsWith(text, StringComparison.Ordinal)) return copy;
+            }
+            catch { }
+            copy.Dispose();
+            return null;
         }
 
         /// <summary>Paragraphs of the range [start, end) (split at line breaks).</summary>
@@ -178,9 +197,10 @@ namespace TXTextControl
                 foreach (var f in doc.Fields) if (f is PageNumberField) { fieldEnds.Add(f.Start0); fieldEnds.Add(f.End0); }
                 for (int i = p; i < e; i++)
                 {
-                    box.Select(i, 1);
-                    Font f = box.SelectionFont ?? box.Font;
-                    Color c = box.SelectionColor;
+                    var chars = doc.ReadCopy ?? box;
+                    chars.Select(i, 1);
+                    Font f = chars.SelectionFont ?? box.Font;
+                    Color c = chars.SelectionColor;
                     PageNumberField pnf = null;
                     foreach (var fl in doc.Fields) { var pf = fl as PageNumberField; if (pf != null && i >= pf.Start0 && i < pf.End0) { pnf = pf; break; } }
                     if (run == null || !run.Font.Equals(f) || run.Color != c || run.PageNumber != pnf)
