@@ -920,7 +920,7 @@ Public Class AddressTests
                                                    Dim tm As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager = Member(d, "UltraToolbarsManager1")
                                                    Dim menu As Infragistics.Win.UltraWinToolbars.PopupMenuTool = tm.Tools("menStatus")
                                                    Dim firma As Control = Member(d, "Firma")
-                                                   Dim items = DocumentTests.FindControls(Of ToolStrip)(d).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)).ToList
+                                                   Dim items = DocumentTests.ToolItems(d)
                                                    Dim img = items.First(Function(i) i.Name = "StatusIMG"), men = items.First(Function(i) i.Name = "menStatus")
                                                    Dim open = Sub(button As ToolStripItem)
                                                                   XClick(button.GetCurrentParent, button.Bounds)
@@ -962,7 +962,7 @@ Public Class AddressTests
                       Grid(frm).ActiveRow = RowOf(frm, klid)
                       Dim seen As New List(Of String)
                       WhenShown(Of dlgKontakt)(Sub(d)
-                                                   Dim items = DocumentTests.FindControls(Of ToolStrip)(d).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)).ToList
+                                                   Dim items = DocumentTests.ToolItems(d)
                                                    Dim firma = items.First(Function(i) i.Name = "STBF"), person = items.First(Function(i) i.Name = "STBP")
                                                    Dim look = Sub()
                                                                   XDo("mousemove 0 0")
@@ -983,7 +983,7 @@ Public Class AddressTests
     ''' <summary>A real click on the item of this tool key on a form's toolbars (not in a menu); then the pointer moves off,
     ''' so the item's tooltip covers no next click.</summary>
     Private Shared Sub XClickTool(ByVal frm As Form, ByVal key As String)
-        Dim item = DocumentTests.FindControls(Of ToolStrip)(frm).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)).First(Function(i) i.Name = key AndAlso i.Visible)
+        Dim item = DocumentTests.ToolItems(frm).First(Function(i) i.Name = key AndAlso i.Visible)
         XClick(item.GetCurrentParent, item.Bounds)
         XDo("mousemove 0 0")
         Pump()
@@ -991,7 +991,7 @@ Public Class AddressTests
 
     ''' <summary>How dlgKontakt shows its contact type: Firma and Person drawn framed, the selected tab (0 company, 1 person).</summary>
     Private Shared Function ContactType(ByVal d As dlgKontakt) As String
-        Dim items = DocumentTests.FindControls(Of ToolStrip)(d).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)).ToList
+        Dim items = DocumentTests.ToolItems(d)
         XDo("mousemove 0 0")
         Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(d, "UltraTabControl2")
         Return Framed(items.First(Function(i) i.Name = "STBF")) & ":" & Framed(items.First(Function(i) i.Name = "STBP")) & ":" & tabs.ActiveTab.Index

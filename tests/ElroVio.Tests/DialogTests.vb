@@ -98,7 +98,7 @@ Public Class DialogTests
                       OnDialog(Of frmStamm)(Sub(s)
                                                 TextTests.OnFileDialog(file)
                                                 ' the toolbar's "Exportieren" as the user sees and clicks it
-                                                DocumentTests.FindControls(Of ToolStrip)(s).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)).Single(Function(i) i.Text = "Exportieren" AndAlso i.Available).PerformClick()
+                                                DocumentTests.ToolItems(s).Single(Function(i) i.Text = "Exportieren" AndAlso i.Available).PerformClick()
                                                 Pump(100)
                                                 s.Close()
                                             End Sub)

@@ -31,6 +31,11 @@ Public Class DocumentTests
         Return l
     End Function
 
+    ''' <summary>The items of every tool strip on the control (the toolbars stand-in's bars and menus).</summary>
+    Friend Shared Function ToolItems(ByVal parent As Control) As List(Of ToolStripItem)
+        Return FindControls(Of ToolStrip)(parent).SelectMany(Function(t) t.Items.Cast(Of ToolStripItem)).ToList
+    End Function
+
     Friend Shared Function NewCustomer(ByVal name As String) As Integer
         Query("INSERT INTO KL (KNR, KzFirma, Firma, Nachname, Strasse, PLZ, Ort, KzAktiv, ErstDat) VALUES (-1, -1, @p0, @p0, 'Hauptstr. 1', '12345', 'Glasstadt', -1, NOW())", name)
         Return CInt(Query("SELECT MAX(KLID) FROM KL").Rows(0)(0))

@@ -827,7 +827,7 @@ Public Class ListTests
 
     ''' <summary>The toolbar button of a list's "Exemplare" popup (popPrintCopies).</summary>
     Private Shared Function PrintCopiesButton(ByVal list As Control) As ToolStripDropDownItem
-        Return DocumentTests.FindControls(Of ToolStrip)(list).SelectMany(Function(t) t.Items.OfType(Of ToolStripDropDownItem)).First(Function(i) i.Name = "popPrintCopies")
+        Return DocumentTests.ToolItems(list).OfType(Of ToolStripDropDownItem).First(Function(i) i.Name = "popPrintCopies")
     End Function
 
     ''' <summary>Issue 40.1: the invoice list's "Exemplare" popup (popPrintCopies), opened from its toolbar button, shows the

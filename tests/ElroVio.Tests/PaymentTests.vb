@@ -864,7 +864,7 @@ Public Class PaymentTests
                       Dim grid As Control = Ctl(f, "UltraGrid1")
                       Dim sumLine = Function() String.Join(" ", grid.Controls.OfType(Of Label).Where(Function(l) l.Visible AndAlso l.Text.Contains("Einnahme")).Select(Function(l) l.Text))
                       ' "Summen" on the cash book's ribbon, clicked as a user does
-                      Dim summen = DocumentTests.FindControls(Of ToolStrip)(f).SelectMany(Function(t) t.Items.OfType(Of ToolStripItem)).First(Function(i) i.Name = "showSum")
+                      Dim summen = DocumentTests.ToolItems(f).First(Function(i) i.Name = "showSum")
                       Dim clickSummen = Sub()
                                             If summen.IsOnOverflow Then XClick(summen.Owner.OverflowButton.GetCurrentParent, summen.Owner.OverflowButton.Bounds)
                                             XClick(summen.GetCurrentParent, summen.Bounds)
