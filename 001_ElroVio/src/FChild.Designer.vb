@@ -524,7 +524,7 @@ Partial Class FChild
         Me.UltraOptionFormatLieferung.ItemAppearance = Appearance154
         ValueListItem4.DataValue = "dd.MM.yyyy"
         ValueListItem4.DisplayText = "Datum kurz"
-        ValueListItem8.DataValue = "ddd.MM.yyyy"
+        ValueListItem8.DataValue = "ddd, dd.MM.yyyy"
         ValueListItem8.DisplayText = "Datum mittel"
         ValueListItem1.DataValue = "dddd, dd.MM.yyyy"
         ValueListItem1.DisplayText = "Datum lang"

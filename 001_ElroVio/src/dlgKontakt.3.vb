@@ -12,13 +12,16 @@ Partial Public Class dlgKontakt
     ''' <summary>
     ''' Opens the contact with the given KLID; 0 opens a new contact, a company when IstFirma is set.
     ''' The third argument (False at every caller) is accepted; the form reads nothing from it.
+    ''' The type is set in Load, once AnrID is filled, so a new person gets the salutation of a click on Person.
     ''' </summary>
     Public Sub New(Optional ByVal ID As Long = 0, Optional ByVal IstFirma As Boolean = True, Optional ByVal Option3 As Boolean = False)
         InitializeComponent()
         KLID = New clsNumeric
         KLID.ValueLong = ID
-        If ID = 0 Then IsCompany = IstFirma
+        NewIsCompany = IstFirma
     End Sub
+
+    Private NewIsCompany As Boolean
 
     ''' <summary>
     ''' The dialog's contact (KLID) as the AdressCombination its callers take; no contact person.
@@ -39,6 +42,7 @@ Partial Public Class dlgKontakt
             SGrid.loadDataCombo(KatA, "StmKatA", 1, "ID")
             SGrid.loadDataCombo(Land, "StmLKZ", 1, "ID")
             SGrid.loadDataCombo(AnrID, "StmAnrede", 1, "AnrID")
+            If KLID.ValueLong = 0 Then IsCompany = NewIsCompany
             SGrid.loadDataCombo(Titel, "StmTitel", 2, "ID")
             SGrid.loadDataCombo(ZZID, "StmZahlungsziel", 2, "ZZID", True)
             ' The contact persons' names in GridAP (its KID column), as Adressen fills its comboAP.

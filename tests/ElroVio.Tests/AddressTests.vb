@@ -1042,6 +1042,30 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
+    ''' <summary>Issue 65: "Neuer Kontakt" (real clicks) offers the salutation that a click on Person gives a new contact
+    ''' (Familie) from the Personen list, and OK stores it with the person; from the Firmen list it offers Firma.</summary>
+    <Fact>
+    Public Sub NewContactOffersSalutationOfItsList()
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Dim seen As New List(Of String)
+                      For Each list In {"Personen", "Firmen"}
+                          XClickTool(frm, list)
+                          WhenShown(Of dlgKontakt)(Sub(d)
+                                                       seen.Add(DirectCast(Member(d, "AnrID"), Control).Text)
+                                                       DirectCast(Member(d, If(list = "Firmen", "Firma", "Nachname")), Control).Text = "Anredeprobe " & list
+                                                       DirectCast(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                   End Sub)
+                          XClickTool(frm, "newKontakt")
+                          Pump()
+                      Next
+                      Assert.Equal({"Familie", "Firma"}, seen)
+                      Dim t = Query("SELECT KzFirma, AnrID FROM KL WHERE Nachname='Anredeprobe Personen'")
+                      Assert.Equal("0:4", t.Rows.Cast(Of DataRow).Single()(0) & ":" & t.Rows(0)(1))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
     ''' <summary>Whether a toolbar item is drawn framed on the screen: the pixel at its left edge, halfway down, differs from the one 2 px inside.</summary>
     Private Shared Function Framed(ByVal i As ToolStripItem) As Boolean
         Dim y = i.Bounds.Top + i.Bounds.Height \ 2
