@@ -128,11 +128,14 @@ namespace Infragistics.Win.UltraWinEditors
                 popup.Closed += (s, e) => Owner?.RaiseAfterEditorButtonCloseUp(this);
             }
             popup.Items.Clear();
-            var host = new ToolStripControlHost(Control) { AutoSize = false, Size = Control.Size, Margin = Padding.Empty, Padding = Padding.Empty };
+            var host = new ToolStripControlHost(Control) { AutoSize = false, Size = Control.Size, Margin = Padding.Empty, Padding = Padding.Empty, ControlAlign = ContentAlignment.TopLeft };
             GC.SuppressFinalize(host); // Mono's finalizer would dispose the hosted control off the UI thread
+            Control.Font = Control.Font; // its form's font, not the popup's (Mono's menu font, 11 pt)
             Control.Visible = true;
             popup.Items.Add(host);
             popup.Show(Owner, new Point(0, Owner.Height));
+            var need = Infragistics.Win.Misc.UltraPopupControlContainer.Fit(Control);
+            if (need != host.Size) { Control.Size = need; host.Size = need; }
         }
         public void CloseUp() { if (popup != null && popup.Visible) popup.Close(); }
         internal override void OnUIClick()

@@ -695,14 +695,10 @@ Public Class DocumentTests
                       Dim lief As Control = Member(f, "Lieferung")
                       XClick(lief, New Drawing.Rectangle(lief.Width - 10, 0, 10, lief.Height))
                       Pump()
-                      Dim cal = CType(Member(f, "UltraMonthViewMulti1"), Control).Controls.OfType(Of MonthCalendar).Single
+                      Dim cal = DeliveryCalendar(f)
                       Dim first = cal.GetDisplayRange(True).Start
                       Dim sunday = first.AddDays(7 + (7 - CInt(first.DayOfWeek)) Mod 7)
-                      Dim cells = (From x In Enumerable.Range(0, cal.Width) From y In Enumerable.Range(0, cal.Height) Select x, y, h = cal.HitTest(x, y)).ToList
-                      Dim at = Function(area As MonthCalendar.HitArea, d As Date)
-                                   Dim c = cells.Where(Function(p) p.h.HitArea = area AndAlso (area <> MonthCalendar.HitArea.Date OrElse p.h.Time.Date = d)).ToList
-                                   Return Drawing.Rectangle.FromLTRB(c.Min(Function(p) p.x), c.Min(Function(p) p.y), c.Max(Function(p) p.x) + 1, c.Max(Function(p) p.y) + 1)
-                               End Function
+                      Dim at = Function(area As MonthCalendar.HitArea, d As Date) CalendarArea(cal, area, d)
                       XClick(cal, at(MonthCalendar.HitArea.Date, sunday), 2)
                       Pump()
                       Assert.Equal(Of Date?)(sunday, CType(Member(f, "UltraCalendarInfo1"), Infragistics.Win.UltraWinSchedule.UltraCalendarInfo).ActiveDay?.Date)
@@ -710,6 +706,55 @@ Public Class DocumentTests
                       XClick(cal, at(MonthCalendar.HitArea.NextMonthButton, Nothing))
                       Pump()
                       Assert.Equal(first.AddMonths(1), cal.GetDisplayRange(True).Start)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>The month calendar within the delivery-date popup (UltraMonthViewMulti1).</summary>
+    Private Shared Function DeliveryCalendar(ByVal f As FChild) As MonthCalendar
+        Return CType(Member(f, "UltraMonthViewMulti1"), Control).Controls.OfType(Of MonthCalendar).Single
+    End Function
+
+    ''' <summary>Where the calendar shows this area (for a date area: the day d), by its own hit test.</summary>
+    Private Shared Function CalendarArea(ByVal cal As MonthCalendar, ByVal area As MonthCalendar.HitArea, ByVal d As Date) As Drawing.Rectangle
+        Dim c = (From x In Enumerable.Range(0, cal.Width) From y In Enumerable.Range(0, cal.Height) Let h = cal.HitTest(x, y)
+                 Where h.HitArea = area AndAlso (area <> MonthCalendar.HitArea.Date OrElse h.Time.Date = d) Select x, y).ToList
+        Return Drawing.Rectangle.FromLTRB(c.Min(Function(p) p.x), c.Min(Function(p) p.y), c.Max(Function(p) p.x) + 1, c.Max(Function(p) p.y) + 1)
+    End Function
+
+    ''' <summary>Issue 63.1: the delivery-date popup shows its group (UGroupLieferung) whole: each shown control within its container,
+    ''' the OK row and all six format options; real clicks on "KW", on a day and on OK put "KW &lt;week&gt; &lt;year&gt;" into Lieferung,
+    ''' and Speichern stores it.</summary>
+    <Fact>
+    Public Sub DeliveryPopupTakesCalendarWeek()
+        Dim klid = NewCustomer("Glaserei Lieferwoche")
+        RunUI(Sub()
+                  GermanCulture()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = NewDocument("SdsInvoiceGridR")
+                      f.setKunde(New clsAdress(klid, -1), True)
+                      Dim lief As Control = Member(f, "Lieferung")
+                      XClick(lief, New Drawing.Rectangle(lief.Width - 10, 0, 10, lief.Height))
+                      Dim group As Control = Member(f, "UGroupLieferung")
+                      Dim cut = (From c In FindControls(Of Control)(group.Parent) Where c.Visible AndAlso
+                                 Not c.Parent.RectangleToScreen(c.Parent.ClientRectangle).Contains(c.RectangleToScreen(c.ClientRectangle)) Select c.Name & " " & c.Text).ToList
+                      Assert.Empty(cut)
+                      Dim kw = CType(Member(f, "UltraOptionFormatLieferung"), Control).Controls.Cast(Of Control).Single(Function(c) c.Text = "KW")
+                      XClick(kw, kw.ClientRectangle)
+                      Dim cal = DeliveryCalendar(f)
+                      Dim day = cal.GetDisplayRange(True).Start.AddDays(10)
+                      XClick(cal, CalendarArea(cal, MonthCalendar.HitArea.Date, day))
+                      Dim ok As Control = Member(f, "cmdLieferungOK")
+                      XClick(ok, ok.ClientRectangle)
+                      Dim week = "KW " & New Globalization.CultureInfo("de-DE").Calendar.GetWeekOfYear(day, Globalization.CalendarWeekRule.FirstFourDayWeek, DayOfWeek.Monday) & " " & day.Year
+                      Assert.Equal(week, lief.Text)
+                      ClickTool(f, "Speichern")
+                      Assert.Equal(week, CStr(Query("SELECT Lieferung FROM R WHERE FID=@p0", f.BelegID).Rows(0)(0)))
                       Assert.Empty(UnexpectedMessages())
                   Finally
                       EndProgram()

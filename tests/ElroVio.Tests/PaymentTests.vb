@@ -1016,14 +1016,16 @@ Public Class PaymentTests
                   Dim driver = Drive(Of dlgZVOP)(Sub(d)
                                                      Pump()
                                                      Dim button As Control = Ctl(d, "UltraDropDownNR")
-                                                     XClick(button, New Drawing.Rectangle(button.Width - 10, 0, 10, button.Height))
                                                      Dim options As Control = Ctl(d, "UltraOptionRNR")
-                                                     Dim area = options.Parent.RectangleToScreen(options.Parent.ClientRectangle)
-                                                     For Each r As Control In options.Controls
-                                                         Dim at = r.RectangleToScreen(r.ClientRectangle)
-                                                         If Not area.Contains(at) OrElse Not r.Font.Equals(d.Font) Then cut.Add(r.Text & " " & at.ToString & " " & r.Font.SizeInPoints & " pt not in " & area.ToString)
+                                                     For Each pick In {1, 0, 2}
+                                                         XClick(button, New Drawing.Rectangle(button.Width - 10, 0, 10, button.Height))
+                                                         Dim area = options.Parent.RectangleToScreen(options.Parent.ClientRectangle)
+                                                         For Each r As Control In options.Controls
+                                                             Dim at = r.RectangleToScreen(r.ClientRectangle)
+                                                             If Not area.Contains(at) OrElse Not r.Font.Equals(d.Font) Then cut.Add(pick & ": " & r.Text & " " & at.ToString & " " & r.Font.SizeInPoints & " pt not in " & area.ToString)
+                                                         Next
+                                                         XClick(options.Controls(pick), options.Controls(pick).ClientRectangle)
                                                      Next
-                                                     XClick(options.Controls(2), options.Controls(2).ClientRectangle)
                                                      value = Ctl(d, "UltraOptionRNR").Value
                                                      text = button.Text
                                                      ynr = Ctl(d, "YNR").Visible
