@@ -211,7 +211,7 @@ namespace Infragistics.Win.UltraWinEditors
             c.KeyPress += (s, e) => OnKeyPress(e);
             c.MouseDown += (s, e) => OnMouseDown(e);
             c.MouseUp += (s, e) => OnMouseUp(e);
-            c.MouseWheel += (s, e) => OnMouseWheel(e);
+            // no MouseWheel here: Mono passes the inner box's wheel on to this editor itself (one notch, one event)
             c.MouseEnter += (s, e) => OnMouseEnter(e);
             c.MouseLeave += (s, e) => OnMouseLeave(e);
             c.Click += (s, e) => OnClick(e);
@@ -380,7 +380,7 @@ namespace Infragistics.Win.UltraWinEditors
         {
             SetInner(box);
             box.TextChanged += (s, e) => { OnTextChanged(e); if (!updating) TakeText(false); };
-            box.Leave += (s, e) => ShowValue();
+            box.Leave += (s, e) => TakeText(true);
             box.KeyDown += (s, e) =>
             {
                 if (SpinButtonDisplayStyle == SpinButtonDisplayStyle.None || ReadOnly) return;
@@ -484,7 +484,7 @@ namespace Infragistics.Win.UltraWinEditors
         {
             var s = box.Text;
             object v;
-            if (s.Trim().Length == 0 || s == NullText) v = Nullable ? null : (box.Focused ? value : Coerce(0));
+            if (s.Trim().Length == 0 || s == NullText) v = Nullable ? null : (box.Focused && !show ? value : Coerce(0));
             else if (TryParse(s, out decimal d)) v = Coerce(d);
             else return;
             bool changed = !ValueListItem.ValuesEqual(v, value);

@@ -1048,4 +1048,44 @@ Public Class PaymentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 63.3: in dlgZVOP the amount (ZE, 11,90) emptied with real keys (Ctrl+A, BackSpace) and left by a click into "Vermerk" takes
+    ''' 0 (ZE is not Nullable): a click on the booking button says that no amount was given and books nothing.</summary>
+    <Fact>
+    Public Sub EmptiedPaymentAmountNotBooked()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim fid = DueInvoice(11.9)
+                  Dim shown As String = Nothing, value As Object = Nothing
+                  Dim driver = Drive(Of dlgZVOP)(Sub(d)
+                                                     Pump()
+                                                     Dim ze As Control = Ctl(d, "ZE"), vermerk As Control = Ctl(d, "Vermerk"), book As Control = Ctl(d, "cmdZE")
+                                                     XClick(ze, ze.ClientRectangle)
+                                                     XDo("key ctrl+a BackSpace")
+                                                     XClick(vermerk, vermerk.ClientRectangle)
+                                                     shown = ze.Text
+                                                     value = Ctl(d, "ZE").Value
+                                                     XClick(book, book.ClientRectangle)
+                                                     Ctl(d, "cmdExit").PerformClick()
+                                                 End Sub)
+                  Try
+                      Dim grid = InvoiceListAt(fid)
+                      ClickTool(Member(Of UltraToolbarsManager)(grid, "UltraToolbarsManager1"), "ZE")
+                      Pump()
+                      Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgZVOP"))
+                      Assert.Equal(0.0, CDbl(value))
+                      Assert.Equal("0,00", shown)
+                      Assert.Contains(Messages, Function(x) x.Contains("Sie haben keinen Betrag für den Zahlungsvorgang angegeben."))
+                      Assert.Equal(0, Query("SELECT FID FROM OPZE WHERE FID=@p0", fid).Rows.Count)
+                      Assert.Empty(Unexpected("Sie haben keinen Betrag"))
+                  Finally
+                      driver.Stop()
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
