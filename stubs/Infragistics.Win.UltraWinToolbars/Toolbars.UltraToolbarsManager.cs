@@ -332,6 +332,7 @@ namespace Infragistics.Win.UltraWinToolbars
             if (built && ribbonGroupStrip != null && !ribbonGroupStrip.IsDisposed)
             {
                 FillRibbonGroups();
+                ribbonGroupStrip.PerformLayout(); // Mono lays out an added item only in a Created strip: a form shown before it got its MDI parent keeps Created false
                 UpdateRibbonTabButtons();
                 RelayoutHost();
             }

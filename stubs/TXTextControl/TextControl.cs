@@ -97,6 +97,7 @@ namespace TXTextControl
         private int _zoom = 100;
         private EditMode _editMode = EditMode.Edit;
         private TextField _lastField;
+        private int _lastPage = 1;
         private readonly System.Collections.Generic.List<TxFrameView> _frameViews = new System.Collections.Generic.List<TxFrameView>();
 
         public TextControl()
@@ -416,6 +417,8 @@ namespace TXTextControl
             if (Doc.Suppress > 0) return;
             var ip = InputPositionChanged;
             if (ip != null) ip(this, e);
+            var pc = PageChanged;
+            if (pc != null && InputPosition.Page != _lastPage) { _lastPage = InputPosition.Page; pc(this, e); }   // the caret went to another page
             var f = Doc.FieldAt(SelectionStart);
             if (f != _lastField)
             {

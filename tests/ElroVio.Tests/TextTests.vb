@@ -777,4 +777,63 @@ Public Class TextTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 64.1: in a document opened with Öffnen (its window gets its MDI parent after it is shown) a click on each ribbon tab
+    ''' shows that tab's tools side by side; Fett (Bold) makes the marked word bold and Textframe erstellen (TXF) adds a frame.</summary>
+    <Fact>
+    Public Sub OpenedDocumentRibbonTabsShowTheirTools()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = NewTextWindow()
+                      d.TextControl1.Selection.Text = "Glasdach Nordseite"
+                      Dim o = SavedAndOpenedAgain(d, Path.Combine(Path.GetTempPath, "wp-open-ribbon.rtf"))
+                      o.MdiParent.Width = 1200   ' Fett off the overflow (Xvfb has no window manager to maximize it)
+                      Dim T = o.TextControl1
+                      Dim strips = DocumentTests.FindControls(Of ToolStrip)(o)
+                      Dim tabs = strips.Single(Function(s) s.Name = "ribbonTabs"), groups = strips.Single(Function(s) s.Name = "ribbonGroups")
+                      Dim click = Sub(strip As ToolStrip, key As String) XClick(strip, strip.Items(key).Bounds)
+                      For Each tabKey In {"Objekte", "Seite", "Datei", "Bearbeiten"}
+                          click(tabs, "ribbonTab_" & tabKey)
+                          Dim shown = groups.Items.Cast(Of ToolStripItem).Where(Function(i) i.Placement = ToolStripItemPlacement.Main AndAlso i.Available).ToList
+                          Assert.True(shown.Count > 1 AndAlso shown.Zip(shown.Skip(1), Function(a, b) a.Bounds.Right <= b.Bounds.Left).All(Function(x) x), tabKey & " tools side by side")
+                      Next
+                      T.Focus()
+                      XDo("key ctrl+Home ctrl+shift+Right")
+                      click(groups, "Bold")
+                      Assert.True(T.Selection.Bold, "Fett")
+                      click(tabs, "ribbonTab_Objekte")
+                      click(groups, "TXF")
+                      Assert.Equal(1, T.TextFrames.Count)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 64.2: in a two-page document the status bar shows the page of the caret as the keys move it (PageChanged).</summary>
+    <Fact>
+    Public Sub StatusBarPageFollowsTheCaret()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = NewTextWindow()
+                      Dim T = d.TextControl1
+                      T.Selection.Text = "Angebot" & New String(CChar(vbLf), 80) & "Ende"
+                      Dim page = DirectCast(Member(d, "UltraStatusBar1"), Infragistics.Win.UltraWinStatusBar.UltraStatusBar).Panels("Page")
+                      Assert.Equal("Seite 2/2", page.Text)
+                      T.Focus()
+                      XDo("key ctrl+Home")
+                      Assert.Equal("Seite 1/2", page.Text)
+                      XDo("key ctrl+End")
+                      Assert.Equal("Seite 2/2", page.Text)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
