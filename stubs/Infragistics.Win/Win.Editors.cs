@@ -489,7 +489,7 @@ namespace Infragistics.Win.UltraWinEditors
             object v;
             if (s.Trim().Length == 0 || s == NullText) v = Nullable ? null : (box.Focused && !show ? value : Coerce(0));
             else if (TryParse(s, out decimal d)) v = Coerce(d);
-            else return;
+            else { if (show) ShowValue(); return; } // text that is no number: leaving shows the value again
             bool changed = !ValueListItem.ValuesEqual(v, value);
             value = v;
             if (show) ShowValue();
