@@ -265,7 +265,9 @@ Partial Public Class Druck
     ''' </summary>
     Private Sub Druck_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Try
-            If Not IsNothing(MdiParent) Then
+            ' Not while the container closes: Mono raises its children's FormClosed with UserClosing, and a child detached
+            ' then made Mono end the program.
+            If Not IsNothing(MdiParent) And Not closingWithContainer Then
                 If mdiText.MdiChildren.Length = 1 Then
                     Me.MdiParent = Nothing
                     mdiText.Close()
@@ -277,8 +279,11 @@ Partial Public Class Druck
         End Try
     End Sub
 
+    Private closingWithContainer As Boolean
+
     Private Sub Druck_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
+            closingWithContainer = (e.CloseReason = CloseReason.MdiFormClosing)
             ' Asks only when there are changes and the document holds text. Yes saves, and a
             ' failed save keeps the window open. Cancel keeps it open. No closes without saving.
             If Me.blChange And Not Me.TextControl1.Text = "" Then

@@ -391,6 +391,13 @@ namespace Infragistics.Win.UltraWinToolbars
             if (cr == null || cr.NonInheritedRibbonTabs.Count == 0) return null;
             return new RibbonTabCollection(this, NonInheritedRibbonTabs.Concat(cr.NonInheritedRibbonTabs));
         }
+        /// <summary>The ribbon of the manager docked within this form, or null.</summary>
+        internal static Ribbon Of(Control form)
+        {
+            if (form == null) return null;
+            lock (all) foreach (var w in all) { var r = w.Target as Ribbon; if (r != null && r.manager != null && r.manager.DockWithinContainer == form) return r; }
+            return null;
+        }
         public ApplicationMenu ApplicationMenu { get; private set; }
         public ApplicationMenu2010 ApplicationMenu2010 { get; private set; }
         public QuickAccessToolbar QuickAccessToolbar { get; private set; }

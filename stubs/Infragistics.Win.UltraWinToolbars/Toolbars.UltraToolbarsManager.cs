@@ -446,6 +446,25 @@ namespace Infragistics.Win.UltraWinToolbars
                     AddToolItems(appMenuItem.DropDownItems, tc, false, false, mainScope, 0);
                 }
                 tabStrip.Items.Add(appMenuItem);
+                // MDI merging: an MDI child's application menu also holds its parent ribbon's application menu tools (its window list)
+                var menu = appMenuItem;
+                var merged = new List<ToolStripItem>();
+                var mergeScope = new BindScope();
+                menu.DropDownOpening += (s, e) =>
+                {
+                    foreach (var i in merged) { menu.DropDownItems.Remove(i); i.Dispose(); }
+                    merged.Clear();
+                    mergeScope.Unbind();
+                    var parent = Ribbon.Of(dockWithinContainer?.FindForm()?.MdiParent);
+                    if (parent == null || !MdiMergeable || !parent.manager.MdiMergeable) return;
+                    var coll = new ToolStrip().Items;
+                    parent.manager.AddToolItems(coll, parent.ApplicationMenu.ToolAreaLeft.NonInheritedTools, false, false, mergeScope, 0);
+                    parent.manager.AddToolItems(coll, parent.ApplicationMenu.ToolAreaRight.NonInheritedTools, false, false, mergeScope, 0);
+                    if (coll.Count == 0) return;
+                    merged.Add(new ToolStripSeparator());
+                    foreach (ToolStripItem i in coll) merged.Add(i);
+                    foreach (var i in merged) menu.DropDownItems.Add(i);
+                };
             }
             foreach (var tab in Ribbon.NonInheritedRibbonTabs)
             {

@@ -836,4 +836,34 @@ Public Class TextTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Two documents in the text window: the document's "Datei" menu also holds the text window's list "Dokumente:"
+    ''' (its ribbon merged into the child's), and a click on the other document brings it to the front; closing the text window
+    ''' then closes both documents and leaves the program running.</summary>
+    <Fact>
+    Public Sub DocumentPickedFromFileMenuAndTextWindowClosed()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  Try
+                      Dim first = NewTextWindow()
+                      Dim second = NewTextWindow()
+                      Dim m = second.MdiParent
+                      Assert.Same(second, m.ActiveMdiChild)
+                      Dim menu = DocumentTests.ToolItems(second).OfType(Of ToolStripDropDownButton).Single(Function(i) i.Name = "ribbonApplicationMenu")
+                      XClick(menu.Owner, menu.Bounds)
+                      Dim list = menu.DropDownItems.OfType(Of ToolStripMenuItem).Single(Function(i) i.Text = "Dokumente:")
+                      XClick(menu.DropDown, list.Bounds)
+                      Dim entry = list.DropDownItems.OfType(Of ToolStripMenuItem).Single(Function(i) i.Text = first.Text)
+                      XClick(list.DropDown, entry.Bounds)
+                      Pump()
+                      Assert.Same(first, m.ActiveMdiChild)
+                      m.Close()
+                      Pump()
+                      Assert.True(m.IsDisposed AndAlso first.IsDisposed AndAlso second.IsDisposed, "text window closed")
+                      Assert.False(Stg.frmL.IsDisposed, "main window still open")
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
