@@ -136,6 +136,15 @@ namespace Infragistics.Win.UltraWinEditors
             popup.Show(Owner, new Point(0, Owner.Height));
             var need = Infragistics.Win.Misc.UltraPopupControlContainer.Fit(Control);
             if (need != host.Size) { Control.Size = need; host.Size = need; }
+            PlaceOnScreen(popup, Owner);
+        }
+        /// <summary>Lays a shown drop-down on its box's screen as Windows does: under the box, above it where there is no room
+        /// below, moved left or up where it would still reach past the screen's edge (Mono only moves it up, over its box).</summary>
+        internal static void PlaceOnScreen(ToolStripDropDown popup, Control box)
+        {
+            var area = Screen.FromControl(box).WorkingArea; var r = box.RectangleToScreen(new Rectangle(Point.Empty, box.Size)); var s = popup.Size;
+            int y = r.Bottom + s.Height > area.Bottom && r.Top - s.Height >= area.Top ? r.Top - s.Height : r.Bottom;
+            popup.Location = new Point(Math.Max(area.Left, Math.Min(r.Left, area.Right - s.Width)), Math.Max(area.Top, Math.Min(y, area.Bottom - s.Height)));
         }
         public void CloseUp() { if (popup != null && popup.Visible) popup.Close(); }
         internal override void OnUIClick()
@@ -412,8 +421,9 @@ namespace Infragistics.Win.UltraWinEditors
 
         public override object Value
         {
-            // a Nullable editor without a value gives DBNull, as the library does (callers test IsDBNull)
-            get => value ?? (Nullable ? (object)DBNull.Value : null);
+            // a Nullable editor without a value gives DBNull, as the library does (callers test IsDBNull); a box emptied while
+            // focused keeps its value until it is left (no ValueChanged mid-typing), but is read as its empty-box value (Enter books it)
+            get => box.Focused && !Nullable && (box.Text.Trim().Length == 0 || box.Text == NullText) ? Coerce(0) : value ?? (Nullable ? (object)DBNull.Value : null);
             set
             {
                 var v = Coerce(value);
@@ -654,6 +664,7 @@ namespace Infragistics.Win.UltraWinEditors
             popup.Items.Add(calHost);
             popup.Closed += (s, e) => RaiseAfterEditorButtonCloseUp(null);
             popup.Show(this, new Point(0, Height));
+            DropDownEditorButton.PlaceOnScreen(popup, this);
         }
     }
 

@@ -761,4 +761,28 @@ Public Class DocumentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 66.1: with no room below its box (the program's window moved down until Lieferung ends 60 px above the
+    ''' screen's foot), the delivery-date popup opens above the box, whole on the screen, as Windows drop-downs do.</summary>
+    <Fact>
+    Public Sub DeliveryPopupOpensAboveWithoutRoomBelow()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = NewDocument("SdsInvoiceGridR")
+                      Dim lief As Control = Member(f, "Lieferung")
+                      Dim scr = Screen.FromControl(lief).Bounds
+                      f.MdiParent.Top += scr.Bottom - 60 - lief.RectangleToScreen(lief.ClientRectangle).Bottom
+                      Pump()
+                      XClick(lief, New Drawing.Rectangle(lief.Width - 10, 0, 10, lief.Height))
+                      Dim box = lief.RectangleToScreen(lief.ClientRectangle), popup = CType(Member(f, "UGroupLieferung"), Control).Parent.Bounds
+                      Assert.True(scr.Contains(popup), popup.ToString)
+                      Assert.Equal(box.Top, popup.Bottom)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class

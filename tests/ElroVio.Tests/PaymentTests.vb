@@ -1052,7 +1052,8 @@ Public Class PaymentTests
     End Sub
 
     ''' <summary>Issue 63.3: in dlgZVOP the amount (ZE, 11,90) emptied with real keys (Ctrl+A, BackSpace) and left by a click into "Vermerk" takes
-    ''' 0 (ZE is not Nullable): a click on the booking button says that no amount was given and books nothing.</summary>
+    ''' 0 (ZE is not Nullable): a click on the booking button says that no amount was given and books nothing. Issue 66.2: so does
+    ''' Enter in the box, typed 5 and emptied again while it keeps the focus.</summary>
     <Fact>
     Public Sub EmptiedPaymentAmountNotBooked()
         Clean()
@@ -1071,6 +1072,9 @@ Public Class PaymentTests
                                                      shown = ze.Text
                                                      value = Ctl(d, "ZE").Value
                                                      XClick(book, book.ClientRectangle)
+                                                     XClick(ze, ze.ClientRectangle)
+                                                     XDo("key ctrl+a 5 ctrl+a BackSpace Return")
+                                                     Pump()
                                                      Ctl(d, "cmdExit").PerformClick()
                                                  End Sub)
                   Try
@@ -1080,7 +1084,7 @@ Public Class PaymentTests
                       Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgZVOP"))
                       Assert.Equal(0.0, CDbl(value))
                       Assert.Equal("0,00", shown)
-                      Assert.Contains(Messages, Function(x) x.Contains("Sie haben keinen Betrag für den Zahlungsvorgang angegeben."))
+                      Assert.Equal(2, Messages.Where(Function(x) x.Contains("Sie haben keinen Betrag für den Zahlungsvorgang angegeben.")).Count)
                       Assert.Equal(0, Query("SELECT FID FROM OPZE WHERE FID=@p0", fid).Rows.Count)
                       Assert.Empty(Unexpected("Sie haben keinen Betrag"))
                   Finally
