@@ -422,7 +422,7 @@ namespace Infragistics.Win.UltraWinEditors
         public override object Value
         {
             // a Nullable editor without a value gives DBNull, as the library does (callers test IsDBNull); a box emptied while
-            // focused keeps its value until it is left (no ValueChanged mid-typing), but is read as its empty-box value (Enter books it)
+            // focused keeps its value until it is left (no ValueChanged mid-typing), but reads as its empty-box value (dlgZVOP reads it on Enter)
             get => box.Focused && !Nullable && (box.Text.Trim().Length == 0 || box.Text == NullText) ? Coerce(0) : value ?? (Nullable ? (object)DBNull.Value : null);
             set
             {
