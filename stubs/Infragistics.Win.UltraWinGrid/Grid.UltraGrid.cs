@@ -65,9 +65,10 @@ namespace Infragistics.Win.UltraWinGrid
         public UltraGrid()
         {
             _main = new BandView(this, () => Rows) { Dock = DockStyle.Fill };
-            _filterPanel = new Panel { Dock = DockStyle.Top, Height = 22, Visible = false };
-            Controls.Add(_main);
+            // the filter row lies over the lower part of the main view's column header band (see BandView.FilterRowHeight)
+            _filterPanel = new Panel { Height = 22, Visible = false };
             Controls.Add(_filterPanel);
+            Controls.Add(_main);
             Controls.Add(_summaryFooter);
             Controls.Add(_caption);
             _main.ColumnWidthChanged += (s, e) => PlaceFilterBoxes();
@@ -92,6 +93,8 @@ namespace Infragistics.Win.UltraWinGrid
             var band = DisplayLayout.Bands.Count > 0 ? DisplayLayout.Bands[0] : null;
             bool want = band != null && FilterRowWanted(band);
             _filterPanel.Visible = want;
+            _main.FilterRowHeight = want ? _filterPanel.Height : 0;
+            _main.SetHeaders();
             if (!want) return;
             int n = _main.ColumnCount;
             _fillingFilters = true;
@@ -123,6 +126,7 @@ namespace Infragistics.Win.UltraWinGrid
         private void PlaceFilterBoxes()
         {
             if (!_filterPanel.Visible) return;
+            _filterPanel.SetBounds(_main.Left, _main.Top + _main.ColumnHeadersHeight - _filterPanel.Height, _main.ClientSize.Width - _main.ScrollBarWidth, _filterPanel.Height);
             for (int i = 0; i < _filterBoxes.Count && i < _main.ColumnCount; i++)
             {
                 var r = _main.GetColumnDisplayRectangle(i, false);
@@ -300,6 +304,7 @@ namespace Infragistics.Win.UltraWinGrid
                 // the later (deeper) list sits lowest: docked first
                 for (int i = 0; i < _details.Count; i++) { _splitters[i].SendToBack(); _details[i].SendToBack(); }
                 _main.BringToFront();
+                _filterPanel.BringToFront();
             }
             for (int i = 0; i < _details.Count; i++)
             {
@@ -672,7 +677,7 @@ namespace Infragistics.Win.UltraWinGrid
                         c.SortIndicator == SortIndicator.Descending ? SortOrder.Descending : SortOrder.None;
                     if (gc.AutoSizeMode != DataGridViewAutoSizeColumnMode.None) gc.AutoSizeMode = DataGridViewAutoSizeColumnMode.None;
                 }
-                ColumnHeadersVisible = Band == null || Band.ColHeadersVisible;
+                SetHeaders();
                 var rso = _owner.DisplayLayout.Override.RowSelectors;
                 if (Band != null && Band.Override.RowSelectors != DefaultableBoolean.Default) rso = Band.Override.RowSelectors;
                 RowHeadersVisible = rso != DefaultableBoolean.False;
@@ -694,6 +699,28 @@ namespace Infragistics.Win.UltraWinGrid
                     }
                 }
                 Invalidate();
+            }
+
+            // the band's filter row (FilterUIType.FilterRow) stands under its column headers, above the rows: the header band
+            // grows by its height, the headers paint above it (FilterRowHeaderCell) and the grid lays its filter boxes there
+            internal int FilterRowHeight;
+            // the vertical bar's room, kept free beside the filter row as beside the columns (FitColumns)
+            internal int ScrollBarWidth => VerticalScrollBar.Width;
+
+            internal void SetHeaders()
+            {
+                bool headers = Band == null || Band.ColHeadersVisible;
+                ColumnHeadersVisible = headers || FilterRowHeight > 0;
+                if (ColumnHeadersVisible) ColumnHeadersHeight = (headers ? 23 : 0) + FilterRowHeight;
+            }
+
+            private sealed class FilterRowHeaderCell : DataGridViewColumnHeaderCell
+            {
+                protected override void Paint(Graphics g, Rectangle clip, Rectangle bounds, int row, DataGridViewElementStates state, object value, object formatted, string error, DataGridViewCellStyle style, DataGridViewAdvancedBorderStyle border, DataGridViewPaintParts parts)
+                {
+                    bounds.Height -= ((BandView)DataGridView).FilterRowHeight;
+                    if (bounds.Height > 0) base.Paint(g, clip, bounds, row, state, value, formatted, error, style, border, parts);
+                }
             }
 
             private bool _fitting;
@@ -785,6 +812,7 @@ namespace Infragistics.Win.UltraWinGrid
                     default: gc = new DataGridViewTextBoxColumn(); break;
                 }
                 gc.Name = c.Key;
+                gc.HeaderCell = new FilterRowHeaderCell();
                 gc.DefaultCellStyle.NullValue = KindOf(c) == "image" ? null : gc.DefaultCellStyle.NullValue;
                 return gc;
             }

@@ -974,4 +974,33 @@ Public Class ListTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 66: the main window's invoice list shows its filter row under the column headers, above the rows: a real
+    ''' click in the Kunde column just above the first row lands in its filter cell, and the customer's name typed there leaves
+    ''' that customer's invoice alone in the list.</summary>
+    <Fact>
+    Public Sub FilterRowUnderHeadersFiltersTypedText()
+        Dim klid = NewKunde("Filterle Glas")
+        Dim fid = NewInvoice(klid, "Filterle Glas", 119, 19, 1, 0)
+        NewInvoice(NewKunde("Anders Glas"), "Anders Glas", 238, 38, 1, 0)
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Stg.frmL.Bounds = Screen.PrimaryScreen.WorkingArea
+                      Pump()
+                      Dim g = DocumentTests.ListGrid("SdsInvoiceGridR")
+                      Dim view = DocumentTests.FindControls(Of DataGridView)(g).First(Function(v) v.Visible)
+                      Dim column = view.GetColumnDisplayRectangle(view.Columns("Kunde").Index, False)
+                      XClick(view, New Drawing.Rectangle(column.X, view.GetRowDisplayRectangle(0, False).Top - 8, column.Width, 6))
+                      XDo("type Filterle")
+                      Pump()
+                      Assert.Equal({CLng(fid)}, g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Where(Function(r) Not r.HiddenResolved).Select(Function(r) CLng(r.Cells("FID").Value)))
+                      Assert.Equal(1, view.RowCount)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
