@@ -480,6 +480,7 @@ Partial Public Class frmArtikel
             rw("Bezeichnung") = src("Bezeichnung").ToString & " (Kopie)"
             ArtikelData.TableArtikel.Rows.Add(rw)
             If ArtikelData.speichernArtikel() Then
+                If activeProID() > 0 Then ArtikelData.refreshAnzahlPgpArtikel(activeProID)
                 showArtikelCount()
                 selectArtikelRow(rw)
                 readArtikel(rw)

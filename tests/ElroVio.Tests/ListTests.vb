@@ -669,6 +669,35 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>J57: an article copied with "Artikel kopieren" (real clicks) is counted in its product group's list at once.</summary>
+    <Fact>
+    Public Sub CopiedArticleCountedInItsGroup()
+        Query("insert into Produkt (Produkt, `keyS`) values ('Kopiergruppe', 0)")
+        Dim proid = Query("select max(ProID) from Produkt").Rows(0)(0)
+        Query("insert into Artikel (WgpID, ProID, Bezeichnung, VK, MWST, gelistet) values (1, @p0, 'Ornament 4 mm', 30, 19, 1)", proid)
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim m = OpenFromRibbon(Of mdiArtikel)("Artikel")
+                      Dim f = m.MdiChildren.OfType(Of frmArtikel).First
+                      Dim gPG = GridOf(f, "GridPGP")
+                      Dim row = gPG.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells("Produkt").Value.ToString = "Kopiergruppe")
+                      Dim v = DocumentTests.FindControls(Of DataGridView)(gPG).First(Function(x) x.Visible AndAlso x.Rows.Count > 0)
+                      XClick(v, v.GetRowDisplayRectangle(gPG.Rows.IndexOf(row), False))
+                      Assert.Equal("Ornament 4 mm", CType(Member(f, "Bezeichnung"), Control).Text)
+                      Dim item = DocumentTests.ToolItems(f).First(Function(i) i.Name = "copyArtikel" AndAlso i.Visible)
+                      XClick(item.GetCurrentParent, item.Bounds)
+                      Assert.Empty(Messages)
+                      Assert.Equal(2, Query("select AID from Artikel where ProID=@p0", proid).Rows.Count)
+                      Assert.Equal("2", row.Cells("countA").Text)
+                  Finally
+                      CloseAll(Of mdiArtikel)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J57: choosing a product group in the own article list shows the group's first article in the article fields.</summary>
     <Fact>
     Public Sub ProductGroupShowsItsFirstArticle()
