@@ -560,6 +560,7 @@ Partial Public Class frmArtikel
                     Exit Sub
                 End If
                 ArtikelData.deleteProduktGruppe(id, CLng(comboPG.Value))
+                ArtikelData.refreshAnzahlPgpArtikel(CLng(comboPG.Value))
             Else
                 If Stg.sdsMessage("Die Produktgruppe und ihre Artikel werden endgültig gelöscht. Fortfahren?", MsgBoxStyle.OkCancel, "Produktgruppe löschen") <> DialogResult.OK Then Exit Sub
                 ArtikelData.deleteProduktGruppe(id)

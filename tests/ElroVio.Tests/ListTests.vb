@@ -698,6 +698,37 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>J57: a product group deleted with its articles moved to another group ("Produktgruppe löschen", replace)
+    ''' leaves the other group counting the moved articles.</summary>
+    <Fact>
+    Public Sub DeletedGroupsArticlesCountedInTheirNewGroup()
+        Query("insert into Produkt (Produkt, `keyS`) values ('Altgruppe', 0), ('Zielgruppe', 0)")
+        Dim alt = Query("select ProID from Produkt where Produkt='Altgruppe'").Rows(0)(0)
+        Dim ziel = Query("select ProID from Produkt where Produkt='Zielgruppe'").Rows(0)(0)
+        Query("insert into Artikel (WgpID, ProID, Bezeichnung, VK, MWST, gelistet) values (1, @p0, 'Alt 4 mm', 30, 19, 1), (1, @p1, 'Ziel 4 mm', 30, 19, 1)", alt, ziel)
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFromRibbon(Of mdiArtikel)("Artikel").MdiChildren.OfType(Of frmArtikel).First
+                      Dim gPG = GridOf(f, "GridPGP")
+                      Dim rowOf = Function(name As String) gPG.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells("Produkt").Value.ToString = name)
+                      Dim v = DocumentTests.FindControls(Of DataGridView)(gPG).First(Function(x) x.Visible AndAlso x.Rows.Count > 0)
+                      XClick(v, v.GetRowDisplayRectangle(gPG.Rows.IndexOf(rowOf("Altgruppe")), False))
+                      ClickTool(f, "delPG")
+                      CType(Member(f, "comboPG"), Infragistics.Win.UltraWinGrid.UltraCombo).Value = ziel
+                      Dim cmd As Control = Member(f, "cmdDelPG")
+                      XClick(cmd, cmd.ClientRectangle)
+                      Assert.Empty(Messages)
+                      Assert.Equal(2, Query("select AID from Artikel where ProID=@p0", ziel).Rows.Count)
+                      Assert.Equal("2", rowOf("Zielgruppe").Cells("countA").Text)
+                  Finally
+                      CloseAll(Of mdiArtikel)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J57: choosing a product group in the own article list shows the group's first article in the article fields.</summary>
     <Fact>
     Public Sub ProductGroupShowsItsFirstArticle()
