@@ -480,6 +480,7 @@ Partial Public Class frmArtikel
             rw("Bezeichnung") = src("Bezeichnung").ToString & " (Kopie)"
             ArtikelData.TableArtikel.Rows.Add(rw)
             If ArtikelData.speichernArtikel() Then
+                If activeProID() > 0 Then ArtikelData.refreshAnzahlPgpArtikel(activeProID)
                 showArtikelCount()
                 selectArtikelRow(rw)
                 readArtikel(rw)
@@ -559,6 +560,7 @@ Partial Public Class frmArtikel
                     Exit Sub
                 End If
                 ArtikelData.deleteProduktGruppe(id, CLng(comboPG.Value))
+                ArtikelData.refreshAnzahlPgpArtikel(CLng(comboPG.Value))
             Else
                 If Stg.sdsMessage("Die Produktgruppe und ihre Artikel werden endgültig gelöscht. Fortfahren?", MsgBoxStyle.OkCancel, "Produktgruppe löschen") <> DialogResult.OK Then Exit Sub
                 ArtikelData.deleteProduktGruppe(id)
