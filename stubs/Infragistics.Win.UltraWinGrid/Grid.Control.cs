@@ -679,7 +679,7 @@ namespace Infragistics.Win.UltraWinGrid
             RowsLayoutChanged();
         }
 
-        internal UltraGridRow AddNewRow(UltraGridBand band)
+        internal UltraGridRow AddNewRow(UltraGridBand band, Action<UltraGridRow> fill = null)
         {
             RowsCollection target;
             if (band.ParentBand == null) target = Rows;
@@ -705,6 +705,7 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 try { SetCellValue(row.Cells[c], c.DefaultCellValue, false); } catch { }
             }
+            fill?.Invoke(row);
             SetActiveRow(row, true);
             RaiseAfterRowInsert(row);
             RowsLayoutChanged();

@@ -316,7 +316,7 @@ namespace Infragistics.Win.UltraWinGrid
 
         internal override void SyncViewCurrentCell()
         {
-            if (!IsHandleCreated) return;
+            if (!IsHandleCreated || _templateAdding > 0) return;
             suppressViewEvents++;
             try
             {
@@ -498,6 +498,7 @@ namespace Infragistics.Win.UltraWinGrid
         protected override void OnLeave(EventArgs e)
         {
             base.OnLeave(e);
+            if (_templateAdding > 0) return;
             if (UpdateMode == UpdateMode.OnRowChangeOrLostFocus || UpdateMode == UpdateMode.OnCellChangeOrLostFocus)
             {
                 EndViewEdit();
@@ -580,6 +581,21 @@ namespace Infragistics.Win.UltraWinGrid
             DeleteSelectedRows(true);
         }
 
+        // a value typed into a band's template add-row: the row is added to the band's list (BeforeRowInsert, the value,
+        // AfterRowInsert) as the active add-row; it is committed as the grid's UpdateMode says, on leaving the row or the grid
+        private int _templateAdding;
+
+        private void AddFromTemplate(UltraGridBand band, UltraGridColumn col, object value)
+        {
+            UltraGridRow row;
+            _templateAdding++;
+            try { row = AddNewRow(band, r => SetCellValue(r.Cells[col], value, true)); }
+            finally { _templateAdding--; }
+            if (row == null) return;
+            if (UpdateMode == UpdateMode.OnCellChange || UpdateMode == UpdateMode.OnCellChangeOrLostFocus ||
+                UpdateMode == UpdateMode.OnRowChangeOrLostFocus && !ContainsFocus) CommitRow(row);
+        }
+
         // ------------------------------------------------------------ the view of one band's rows
 
         internal sealed class BandView : DataGridView
@@ -633,7 +649,34 @@ namespace Infragistics.Win.UltraWinGrid
             public UltraGridBand Band { get; private set; }
             public UltraGridRow RowAt(int i) => i >= 0 && i < _rows.Count ? _rows[i] : null;
             public UltraGridColumn ColumnAt(int i) => i >= 0 && i < _cols.Count ? _cols[i] : null;
-            public int RowIndexOf(UltraGridRow r) => _rows.IndexOf(r);
+            public int RowIndexOf(UltraGridRow r) => r != null ? _rows.IndexOf(r) : -1;
+
+            // the band's template add-row (AllowAddNew TemplateOn…/FixedAddRowOn…, the band's override else the layout's, on a
+            // list that takes new items) is one more line (null in _rows) below or above the rows; a row added from it (IsAddRow)
+            // stands in its place until it is committed
+            private List<UltraGridRow> ViewRows(RowsCollection rc)
+            {
+                var rows = rc != null ? rc.Rows.Where(r => !r.HiddenResolved).ToList() : new List<UltraGridRow>();
+                var aan = Band != null && Band.Override.AllowAddNew != AllowAddNew.Default ? Band.Override.AllowAddNew : _owner.DisplayLayout.Override.AllowAddNew;
+                bool top = aan == AllowAddNew.TemplateOnTop || aan == AllowAddNew.TemplateOnTopWithTabRepeat || aan == AllowAddNew.FixedAddRowOnTop;
+                if (!top && aan != AllowAddNew.TemplateOnBottom && aan != AllowAddNew.FixedAddRowOnBottom) return rows;
+                if (!(rc?.List is IBindingList bl) || !bl.AllowNew) return rows;
+                var added = rows.Where(r => r.isAddRow).ToList();
+                rows.RemoveAll(r => r.isAddRow);
+                if (added.Count == 0) added.Add(null);
+                rows.InsertRange(top ? 0 : rows.Count, added);
+                return rows;
+            }
+
+            private bool IsTemplateLine(int i) => i >= 0 && i < _rows.Count && _rows[i] == null;
+
+            // RowSelect or CellSelect edit only from code; the template line takes keystrokes all the same (a user adds by typing)
+            private void SetEditMode()
+            {
+                if (IsCurrentCellInEditMode) return;
+                var mode = SelectOnly(null) && !(CurrentCell != null && IsTemplateLine(CurrentCell.RowIndex)) ? DataGridViewEditMode.EditProgrammatically : DataGridViewEditMode.EditOnKeystrokeOrF2;
+                if (EditMode != mode) EditMode = mode;
+            }
             public int ColumnIndexOf(UltraGridColumn c) => _cols.IndexOf(c);
             public int FirstVisibleColumnIndex() => _cols.Count > 0 ? Columns.Cast<DataGridViewColumn>().OrderBy(c => c.DisplayIndex).First().Index : -1;
 
@@ -682,9 +725,9 @@ namespace Infragistics.Win.UltraWinGrid
                 if (Band != null && Band.Override.RowSelectors != DefaultableBoolean.Default) rso = Band.Override.RowSelectors;
                 RowHeadersVisible = rso != DefaultableBoolean.False;
                 FitColumns();
-                EditMode = SelectOnly(null) ? DataGridViewEditMode.EditProgrammatically : DataGridViewEditMode.EditOnKeystrokeOrF2;
+                SetEditMode();
                 MultiSelect = Band == null || _owner.RowSelectType(Band) == SelectType.Extended || _owner.RowSelectType(Band) == SelectType.ExtendedAutoDrag;
-                var rows = rc != null ? rc.Rows.Where(r => !r.HiddenResolved).ToList() : new List<UltraGridRow>();
+                var rows = ViewRows(rc);
                 bool same = rows.Count == _rows.Count && rows.SequenceEqual(_rows);
                 // the rows change under an open editor: keep what the user typed (commit it to its row first)
                 if (!same && IsCurrentCellInEditMode) { try { EndEdit(); } catch { } }
@@ -859,8 +902,7 @@ namespace Infragistics.Win.UltraWinGrid
                 base.OnCellValuePushed(e);
                 var row = RowAt(e.RowIndex);
                 var col = ColumnAt(e.ColumnIndex);
-                if (row == null || col == null) return;
-                var cell = row.Cells[col];
+                if (row == null && !IsTemplateLine(e.RowIndex) || col == null) return;
                 object value = e.Value;
                 if ((KindOf(col) == "text" || KindOf(col) == "combo") && col.ValueListResolved != null && value is string s)
                 {
@@ -872,8 +914,16 @@ namespace Infragistics.Win.UltraWinGrid
                 {
                     try { value = Convert.ChangeType(bv ? 1 : 0, System.Nullable.GetUnderlyingType(col.DataType) ?? col.DataType); } catch { }
                 }
+                if (row == null)
+                {
+                    if (value == null || Equals(value, "")) return;
+                    _owner.AddFromTemplate(Band, col, value);
+                    var now = ViewRows(_source());
+                    if (now.Count == _rows.Count) _rows = now;
+                    return;
+                }
                 if (Equals(FormatCellText(col, row.GetCellValue(col)), value as string)) return;
-                _owner.SetCellValue(cell, value, true);
+                _owner.SetCellValue(row.Cells[col], value, true);
                 if (_owner.UpdateMode == UpdateMode.OnCellChange || _owner.UpdateMode == UpdateMode.OnCellChangeOrLostFocus) _owner.CommitRow(row);
             }
 
@@ -882,6 +932,12 @@ namespace Infragistics.Win.UltraWinGrid
                 base.OnCellFormatting(e);
                 var row = RowAt(e.RowIndex);
                 var col = ColumnAt(e.ColumnIndex);
+                if (row == null && IsTemplateLine(e.RowIndex))
+                {
+                    e.CellStyle.BackColor = SystemColors.Control;
+                    ApplyAppearance(e.CellStyle, _owner.DisplayLayout.Override.TemplateAddRowAppearance);
+                    ApplyAppearance(e.CellStyle, Band?.Override.TemplateAddRowAppearance);
+                }
                 if (row == null || col == null) return;
                 try
                 {
@@ -933,6 +989,7 @@ namespace Infragistics.Win.UltraWinGrid
             protected override void OnCurrentCellChanged(EventArgs e)
             {
                 base.OnCurrentCellChanged(e);
+                SetEditMode();
                 if (_owner.suppressViewEvents > 0 || CurrentCell == null) return;
                 _owner.UserActivate(this, CurrentCell.RowIndex, CurrentCell.ColumnIndex);
             }
@@ -995,7 +1052,7 @@ namespace Infragistics.Win.UltraWinGrid
             protected override void OnCellBeginEdit(DataGridViewCellCancelEventArgs e)
             {
                 base.OnCellBeginEdit(e);
-                if (SelectOnly(ColumnAt(e.ColumnIndex)) && !_owner.programmaticEdit)
+                if (SelectOnly(ColumnAt(e.ColumnIndex)) && !_owner.programmaticEdit && !IsTemplateLine(e.RowIndex))
                 {
                     e.Cancel = true;
                     return;

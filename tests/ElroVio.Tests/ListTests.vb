@@ -729,6 +729,38 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>J57: "Neue Produktgruppen anlegen" (the product groups' menu, real clicks) shows the add row at the bottom of
+    ''' the groups' list; a group typed into it (real keys) is stored when the user leaves the list and is listed.</summary>
+    <Fact>
+    Public Sub ProductGroupTypedIntoAddRowStored()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFromRibbon(Of mdiArtikel)("Artikel").MdiChildren.OfType(Of frmArtikel).First
+                      Dim gPG = GridOf(f, "GridPGP")
+                      Dim label As Control = Member(f, "UltraLabel1")
+                      XClick(label, label.ClientRectangle)
+                      Dim menu = DirectCast(Member(CType(Member(f, "UltraToolbarsManager1"), UltraToolbarsManager).Tools("popPG"), "OpenDropDowns"), List(Of ToolStripDropDown)).Last
+                      Dim item = menu.Items.Cast(Of ToolStripItem).First(Function(i) i.Name = "addPG")
+                      XClick(menu, item.Bounds)
+                      Dim v = DocumentTests.FindControls(Of DataGridView)(gPG).First(Function(x) x.Visible)
+                      Assert.Equal(gPG.Rows.Count + 1, v.RowCount)
+                      XClick(v, v.GetCellDisplayRectangle(v.Columns("Produkt").Index, v.RowCount - 1, False))
+                      XDo("type Verbundglas")
+                      XDo("key Return")
+                      Dim bez As Control = Member(f, "Bezeichnung")
+                      XClick(bez, bez.ClientRectangle)
+                      Assert.Empty(Messages)
+                      Assert.Equal(1, Query("select ProID from Produkt where Produkt='Verbundglas'").Rows.Count)
+                      Assert.Equal("0", gPG.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells("Produkt").Text = "Verbundglas").Cells("countA").Text)
+                  Finally
+                      CloseAll(Of mdiArtikel)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J57: choosing a product group in the own article list shows the group's first article in the article fields.</summary>
     <Fact>
     Public Sub ProductGroupShowsItsFirstArticle()
