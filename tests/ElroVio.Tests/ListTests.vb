@@ -746,6 +746,8 @@ Public Class ListTests
                       XClick(menu, item.Bounds)
                       Dim v = DocumentTests.FindControls(Of DataGridView)(gPG).First(Function(x) x.Visible)
                       Assert.Equal(gPG.Rows.Count + 1, v.RowCount)
+                      Dim bar = v.Controls.OfType(Of VScrollBar).First
+                      If bar.Visible Then XClick(bar, New Drawing.Rectangle(0, bar.Height - bar.Width, bar.Width, bar.Width), v.RowCount)
                       XClick(v, v.GetCellDisplayRectangle(v.Columns("Produkt").Index, v.RowCount - 1, False))
                       XDo("type Verbundglas")
                       XDo("key Return")
