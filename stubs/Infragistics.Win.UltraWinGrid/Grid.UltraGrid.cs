@@ -1037,6 +1037,33 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 base.OnEditingControlShowing(e);
                 if (e.Control is TextBoxBase tb) { tb.TextChanged -= EditorTextChanged; tb.TextChanged += EditorTextChanged; }
+                e.Control.MouseDown -= EditorMouseDown; e.Control.MouseDown += EditorMouseDown;
+                e.Control.KeyUp -= EditorKeyUp; e.Control.KeyUp += EditorKeyUp;
+            }
+
+            // a click on a cell opens its editor under the mouse: the second click of a double-click lands in the editor
+            // (not the view, which then sees no double-click), and is the row's double-click all the same
+            private DateTime _cellDownAt;
+            private Point _cellDownPos;
+
+            private void EditorMouseDown(object sender, MouseEventArgs e)
+            {
+                var p = ((Control)sender).PointToScreen(e.Location);
+                var box = new Rectangle(_cellDownPos, Size.Empty);
+                box.Inflate(SystemInformation.DoubleClickSize);
+                if (e.Button != MouseButtons.Left || CurrentCell == null || !box.Contains(p) ||
+                    (DateTime.Now - _cellDownAt).TotalMilliseconds > SystemInformation.DoubleClickTime) return;
+                _cellDownAt = DateTime.MinValue;
+                _owner.UserDoubleClick(this, CurrentCell.RowIndex, CurrentCell.ColumnIndex);
+            }
+
+            // F2 in the cell's editor leaves edit mode (the library's toggle) and its KeyUp reaches the grid
+            private void EditorKeyUp(object sender, KeyEventArgs e)
+            {
+                if (e.KeyCode != Keys.F2 || !IsCurrentCellInEditMode) return;
+                try { EndEdit(); } catch { }
+                Focus();
+                _owner.OnKeyUp(e);
             }
 
             private void EditorTextChanged(object sender, EventArgs e)
@@ -1123,7 +1150,12 @@ namespace Infragistics.Win.UltraWinGrid
             protected override void OnKeyUp(KeyEventArgs e) { _enterForwarded = false; _owner.OnKeyUp(e); if (!e.Handled) base.OnKeyUp(e); }
             protected override void OnKeyPress(KeyPressEventArgs e) { _owner.OnKeyPress(e); if (!e.Handled) base.OnKeyPress(e); }
             private MouseEventArgs Shift(MouseEventArgs e) => new MouseEventArgs(e.Button, e.Clicks, e.X + Left, e.Y + Top, e.Delta);
-            protected override void OnMouseDown(MouseEventArgs e) { base.OnMouseDown(e); _owner.OnMouseDown(Shift(e)); }
+            protected override void OnMouseDown(MouseEventArgs e)
+            {
+                if (e.Button == MouseButtons.Left && e.Clicks == 1) { _cellDownAt = DateTime.Now; _cellDownPos = PointToScreen(e.Location); }
+                base.OnMouseDown(e);
+                _owner.OnMouseDown(Shift(e));
+            }
             protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); _owner.OnMouseUp(Shift(e)); }
             protected override void OnMouseMove(MouseEventArgs e) { base.OnMouseMove(e); _owner.OnMouseMove(Shift(e)); }
             protected override void OnMouseClick(MouseEventArgs e) { base.OnMouseClick(e); _owner.OnMouseClick(Shift(e)); }

@@ -683,6 +683,83 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>A real double-click in the area r of the control c, the program's events running between its two clicks
+    ''' (as under the program's message loop; XClick's clicks both come in before the first is handled).</summary>
+    Private Shared Sub XDoubleClickLive(ByVal c As Control, ByVal r As Drawing.Rectangle)
+        Dim p = c.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+        XDo(String.Format("mousemove {0} {1}", p.X, p.Y))
+        Using x = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", "click --repeat 2 --delay 150 1") With {.UseShellExecute = False})
+            While Not x.HasExited
+                Application.DoEvents()
+                Threading.Thread.Sleep(5)
+            End While
+        End Using
+        Pump()
+    End Sub
+
+    ''' <summary>Issue 67.1: a user's double-click on an article in the pane Preislisten adds it as a position of the
+    ''' open document (FMDI.GridArtikel_DoubleClickRow), also when the first click has opened the cell's editor.</summary>
+    <Fact>
+    Public Sub DoubleClickOnPriceListArticleAddsPosition()
+        Query("INSERT INTO Produkt (Produkt, `keyS`) VALUES ('Doppelklick Bereich', 0)")
+        Dim proid = CInt(Query("SELECT MAX(ProID) FROM Produkt").Rows(0)(0))
+        Query("INSERT INTO Artikel (WgpID, ProID, Bezeichnung, ME, EK, VK, MWST, gelistet, keyZ, keyA, `keyS`, keyP, Datum) VALUES (1, @p0, 'Float 6 mm Doppelklick', 'm²', 10, 20, 19, 1, 0, 0, 0, '0', CURDATE())", proid)
+        Dim klid = NewCustomer("Glaserei Doppelklick")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = NewDocument("SdsInvoiceGridR")
+                      f.setKunde(New clsAdress(klid, -1), True)
+                      ClickTool(f, "Speichern")
+                      Dim ftabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(f, "UltraTabControl1")
+                      ftabs.SelectedTab = ftabs.Tabs(2)
+                      Dim m = Application.OpenForms.OfType(Of FMDI).Last()
+                      Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(m, "UltraTabControl1")
+                      tabs.SelectedTab = tabs.Tabs("Artikel")
+                      CType(Member(m, "ComboProdukt"), UltraCombo).Value = proid
+                      Pump(200)
+                      Dim g As UltraGrid = Member(m, "GridArtikel")
+                      XDoubleClickLive(g, g.Rows(0).Cells("Bezeichnung").GetUIElement().Rect)
+                      Dim pos As UltraGrid = Member(f, "UltraGrid1")
+                      Assert.Equal({"Float 6 mm Doppelklick"}, pos.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Bezeichnung").Value)).ToArray())
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 67.2: F2 typed in a position's cell while editing it ends the edit, keeping the text, and adds a new
+    ''' position (FChild.UltraGrid1_KeyUp), as F2 on a cell not in edit does.</summary>
+    <Fact>
+    Public Sub F2WhileTypingInPositionAddsRow()
+        Dim klid = NewCustomer("Glaserei F2")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = NewDocument("SdsInvoiceGridR")
+                      f.setKunde(New clsAdress(klid, -1), True)
+                      ClickTool(f, "Speichern")
+                      Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(f, "UltraTabControl1")
+                      tabs.SelectedTab = tabs.Tabs(2)
+                      Pump(50)
+                      ClickTool(f, "addRowA")
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      Dim typed = grid.Rows(0)
+                      XClick(grid, typed.Cells("Bezeichnung").GetUIElement().Rect)
+                      XDo("type --delay 30 Klarglas")
+                      XDo("key F2")
+                      Assert.Equal(2, grid.Rows.Count)
+                      Assert.Equal("Klarglas", CStr(typed.Cells("Bezeichnung").Value))
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 59.1: the document editor's delivery-date popup (Lieferung) shows its whole month within the month view:
     ''' a real double-click on a Sunday inserts it, a click on the next-month arrow shows the next month.</summary>
     <Fact>
