@@ -683,8 +683,8 @@ Public Class ListTests
                       Dim f = m.MdiChildren.OfType(Of frmArtikel).First
                       Dim gPG = GridOf(f, "GridPGP")
                       Dim row = gPG.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells("Produkt").Value.ToString = "Kopiergruppe")
-                      Dim v = DocumentTests.FindControls(Of DataGridView)(gPG).First(Function(x) x.Visible AndAlso x.Rows.Count > 0)
-                      XClick(v, v.GetRowDisplayRectangle(gPG.Rows.IndexOf(row), False))
+                      gPG.ActiveRow = row ' the list may hold more groups than it shows (CI's one database)
+                      Pump(100)
                       Assert.Equal("Ornament 4 mm", CType(Member(f, "Bezeichnung"), Control).Text)
                       Dim item = DocumentTests.ToolItems(f).First(Function(i) i.Name = "copyArtikel" AndAlso i.Visible)
                       XClick(item.GetCurrentParent, item.Bounds)
@@ -713,8 +713,8 @@ Public Class ListTests
                       Dim f = OpenFromRibbon(Of mdiArtikel)("Artikel").MdiChildren.OfType(Of frmArtikel).First
                       Dim gPG = GridOf(f, "GridPGP")
                       Dim rowOf = Function(name As String) gPG.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells("Produkt").Value.ToString = name)
-                      Dim v = DocumentTests.FindControls(Of DataGridView)(gPG).First(Function(x) x.Visible AndAlso x.Rows.Count > 0)
-                      XClick(v, v.GetRowDisplayRectangle(gPG.Rows.IndexOf(rowOf("Altgruppe")), False))
+                      gPG.ActiveRow = rowOf("Altgruppe")
+                      Pump(100)
                       ClickTool(f, "delPG")
                       CType(Member(f, "comboPG"), Infragistics.Win.UltraWinGrid.UltraCombo).Value = ziel
                       Dim cmd As Control = Member(f, "cmdDelPG")
