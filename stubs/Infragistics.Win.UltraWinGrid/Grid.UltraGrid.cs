@@ -1216,6 +1216,14 @@ namespace Infragistics.Win.UltraWinGrid
             protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); _owner.OnMouseUp(Shift(e)); }
             protected override void OnMouseMove(MouseEventArgs e) { base.OnMouseMove(e); _owner.OnMouseMove(Shift(e)); }
             protected override void OnMouseClick(MouseEventArgs e) { base.OnMouseClick(e); _owner.OnMouseClick(Shift(e)); }
+            // the wheel scrolls the rows, the system's lines a notch (Mono's DataGridView leaves it unhandled)
+            protected override void OnMouseWheel(MouseEventArgs e)
+            {
+                base.OnMouseWheel(e);
+                if (RowCount == 0 || FirstDisplayedScrollingRowIndex < 0) return;
+                int to = FirstDisplayedScrollingRowIndex - e.Delta / 120 * SystemInformation.MouseWheelScrollLines;
+                try { FirstDisplayedScrollingRowIndex = Math.Max(0, Math.Min(RowCount - 1, to)); } catch (InvalidOperationException) { }
+            }
             protected override void OnMouseDoubleClick(MouseEventArgs e) { base.OnMouseDoubleClick(e); _owner.OnMouseDoubleClick(Shift(e)); }
             protected override void OnClick(EventArgs e) { base.OnClick(e); _owner.OnClick(e); }
             protected override void OnDoubleClick(EventArgs e) { base.OnDoubleClick(e); _owner.OnDoubleClick(e); }

@@ -1097,4 +1097,26 @@ Public Class ListTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>A notch of the mouse wheel in a list scrolls its rows by the system's wheel lines (the article list).</summary>
+    <Fact>
+    Public Sub ListScrolledByMouseWheel()
+        For i = 1 To 30
+            Query("insert into Artikel (WgpID, ProID, Bezeichnung, VK, MWST, gelistet) values (1, 0, @p0, 30, 19, 1)", "Radglas " & i)
+        Next
+        RunUI(Sub()
+                  StartBehindLicence()
+                  Try
+                      Dim f = OpenFromRibbon(Of mdiArtikel)("Artikel").MdiChildren.OfType(Of frmArtikel).First
+                      Dim v = DocumentTests.FindControls(Of DataGridView)(GridOf(f, "GridArtikel")).First(Function(x) x.Visible AndAlso x.Rows.Count > 0)
+                      XClick(v, v.GetRowDisplayRectangle(0, False))
+                      XDo("click 5")
+                      Pump(200)
+                      Assert.Equal(SystemInformation.MouseWheelScrollLines, v.FirstDisplayedScrollingRowIndex)
+                  Finally
+                      CloseAll(Of mdiArtikel)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
