@@ -851,6 +851,36 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>J67: the cash book's turnover by account (UmsatzKonten) is written in the editor's standard font of 11 pt (setting 220 twips), not twenty times as large.</summary>
+    <Fact>
+    Public Sub CashTurnoverByAccountInStandardFont()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of Kasse)("Kasse")
+                      Ctl(f, "Datum").Value = Today
+                      Ctl(f, "Einnahme").Value = 119.0
+                      Ctl(f, "Buchungstext").Text = "Barverkauf"
+                      Ctl(f, "cmdAdd").PerformClick()
+                      Pump()
+                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "UmsatzKonten")
+                      Pump()
+                      Assert.Empty(Messages)
+                      Dim T = PrintTests.OpenDruck().Last.TextControl1
+                      T.Selection.Start = T.Text.IndexOf("Monatsumsätze")
+                      T.Selection.Length = 1
+                      Assert.Equal(220, T.Selection.FontSize)
+                      Assert.Contains(Format(119.0, "N"), T.Text)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 48.3: the cash book's "Summen" (showSum) shows the sum line at once, follows a booking and goes when clicked again.</summary>
     <Fact>
     Public Sub CashBookSumsShown()

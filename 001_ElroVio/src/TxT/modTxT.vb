@@ -671,12 +671,12 @@ Public Module TxT
                 fnt = CFG.Globale.DefaultFormattings.TextEditorFont
             Catch
             End Try
-            If fnt Is Nothing Then fnt = New Font("Arial", 10)
+            If fnt Is Nothing Then fnt = New Font("Arial", 200)
             Dim st As Integer = T.Selection.Start
             Dim ln As Integer = T.Selection.Length
             If ln = 0 Then T.SelectAll()
             T.Selection.FontName = fnt.Name
-            T.Selection.FontSize = CInt(fnt.SizeInPoints * 20)
+            T.Selection.FontSize = CInt(fnt.Size) ' die Einstellung hält die Größe in Twips (220 = 11 pt)
             T.Selection.Start = st
             T.Selection.Length = ln
         Catch ex As Exception
