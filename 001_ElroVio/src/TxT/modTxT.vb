@@ -676,7 +676,7 @@ Public Module TxT
             Dim ln As Integer = T.Selection.Length
             If ln = 0 Then T.SelectAll()
             T.Selection.FontName = fnt.Name
-            T.Selection.FontSize = CInt(fnt.Size) ' die Einstellung hält die Größe in Twips (220 = 11 pt)
+            T.Selection.FontSize = CInt(fnt.Size) ' the setting holds its size in twips (220 = 11 pt)
             T.Selection.Start = st
             T.Selection.Length = ln
         Catch ex As Exception
