@@ -75,13 +75,16 @@ namespace TXTextControl
             }
         }
 
+        // Mono formats the text, then may fail placing its caret (Document.AlignCaret; seen on a selected table row)
+        void SetFont(Font f) { try { Box.SelectionFont = f; } catch (NullReferenceException) { } }
+
         /// <summary>Applies a font change to each run of the selection (so sizes and names of runs survive).</summary>
         void ApplyFont(Func<Font, Font> change)
         {
             int s = Box.SelectionStart, l = Box.SelectionLength;
             if (l <= 1 || l > 4000)
             {
-                Box.SelectionFont = change(CurrentFont);
+                SetFont(change(CurrentFont));
                 return;
             }
             int runStart = s;
@@ -94,7 +97,7 @@ namespace TXTextControl
                 if (f == null || !f.Equals(runFont))
                 {
                     Box.Select(runStart, i - runStart);
-                    Box.SelectionFont = change(runFont);
+                    SetFont(change(runFont));
                     runStart = i;
                     runFont = f;
                 }

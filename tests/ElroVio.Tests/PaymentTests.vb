@@ -1124,4 +1124,34 @@ Public Class PaymentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>The cash book's "Umsätze nach Steuersätzen" (UmsatzMWST) builds its table with the sum rows in bold, with no
+    ''' message.</summary>
+    <Fact>
+    Public Sub CashTurnoverByTaxRateSumsInBold()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of Kasse)("Kasse")
+                      Ctl(f, "Datum").Value = Today
+                      Ctl(f, "Einnahme").Value = 119.0
+                      Ctl(f, "Buchungstext").Text = "Barverkauf"
+                      Ctl(f, "cmdAdd").PerformClick()
+                      Pump()
+                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "UmsatzMWST")
+                      Pump()
+                      Assert.Empty(Messages)
+                      Dim T = PrintTests.OpenDruck().Last.TextControl1
+                      Dim table = T.Tables.Cast(Of TXTextControl.Table).Last
+                      table.Rows.GetItem(1).Select()
+                      Assert.True(T.Selection.Bold)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
