@@ -886,15 +886,46 @@ namespace Infragistics.Win.UltraWinGrid
                         break;
                     case "combo":
                         {
-                            var text = FormatCellText(col, v);
+                            ValueListImage(col, v, out bool textToo);
+                            var text = textToo ? FormatCellText(col, v) : "";
                             if (Columns[e.ColumnIndex] is DataGridViewComboBoxColumn cbc && !cbc.Items.Contains(text)) cbc.Items.Add(text);
                             e.Value = text;
                         }
                         break;
                     default:
-                        e.Value = FormatCellText(col, v);
+                        ValueListImage(col, v, out bool shown);
+                        e.Value = shown ? FormatCellText(col, v) : "";
                         break;
                 }
+            }
+
+            // a value list that shows pictures (DisplayStyle Picture, DisplayTextAndPicture, DataValueAndPicture): the image of the
+            // item with the cell's value (none for an item without one); Picture shows no text (textToo false)
+            private static Image ValueListImage(UltraGridColumn col, object v, out bool textToo)
+            {
+                var ds = (col.ValueListResolved as ValueList)?.DisplayStyle;
+                textToo = ds != ValueListDisplayStyle.Picture;
+                if (ds != ValueListDisplayStyle.Picture && ds != ValueListDisplayStyle.DisplayTextAndPicture && ds != ValueListDisplayStyle.DataValueAndPicture) return null;
+                return ((ValueList)col.ValueListResolved).FindByDataValue(v)?.Appearance.GetImage(null);
+            }
+
+            // the cell paints as usual, its text moved right of the image (OnCellFormatting), then the image by the column's ImageHAlign
+            protected override void OnCellPainting(DataGridViewCellPaintingEventArgs e)
+            {
+                base.OnCellPainting(e);
+                var row = RowAt(e.RowIndex);
+                var col = ColumnAt(e.ColumnIndex);
+                Image img = null;
+                if (row == null || col == null || e.Handled || row.removed) return;
+                bool textToo = true;
+                try { img = ValueListImage(col, row.GetCellValue(col), out textToo); } catch { }
+                if (img == null) return;
+                e.Paint(e.ClipBounds, e.PaintParts);
+                var r = e.CellBounds;
+                var ha = col.CellAppearance.ImageHAlign;
+                int x = ha == HAlign.Center && !textToo ? r.X + (r.Width - img.Width) / 2 : ha == HAlign.Right ? r.Right - img.Width - 3 : r.X + 2;
+                e.Graphics.DrawImage(img, new Rectangle(x, r.Y + (r.Height - img.Height) / 2, img.Width, img.Height));
+                e.Handled = true;
             }
 
             protected override void OnCellValuePushed(DataGridViewCellValueEventArgs e)
@@ -946,6 +977,8 @@ namespace Infragistics.Win.UltraWinGrid
                     ApplyAppearance(e.CellStyle, col.CellAppearance);
                     ApplyAppearance(e.CellStyle, row.Appearance);
                     ApplyAppearance(e.CellStyle, a);
+                    var img = ValueListImage(col, row.GetCellValue(col), out bool textToo);
+                    if (img != null && textToo) e.CellStyle.Padding = col.CellAppearance.ImageHAlign == HAlign.Right ? new Padding(0, 0, img.Width + 4, 0) : new Padding(img.Width + 4, 0, 0, 0);
                     var tip = row.Cells[col].ToolTipText ?? row.ToolTipText;
                     if (!string.IsNullOrEmpty(tip)) Rows[e.RowIndex].Cells[e.ColumnIndex].ToolTipText = tip;
                 }
