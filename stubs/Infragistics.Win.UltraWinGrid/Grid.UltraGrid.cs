@@ -909,7 +909,8 @@ namespace Infragistics.Win.UltraWinGrid
                 return ((ValueList)col.ValueListResolved).FindByDataValue(v)?.Appearance.GetImage(null);
             }
 
-            // the cell paints as usual, its text moved right of the image (OnCellFormatting), then the image by the column's ImageHAlign
+            // the cell paints as usual, then the image by the column's ImageHAlign; a text beside it is painted anew past the image
+            // (Mono's cells leave CellStyle.Padding out), left of a combo's button
             protected override void OnCellPainting(DataGridViewCellPaintingEventArgs e)
             {
                 base.OnCellPainting(e);
@@ -923,7 +924,17 @@ namespace Infragistics.Win.UltraWinGrid
                 e.Paint(e.ClipBounds, e.PaintParts);
                 var r = e.CellBounds;
                 var ha = col.CellAppearance.ImageHAlign;
-                int x = ha == HAlign.Center && !textToo ? r.X + (r.Width - img.Width) / 2 : ha == HAlign.Right ? r.Right - img.Width - 3 : r.X + 2;
+                int btn = Columns[e.ColumnIndex] is DataGridViewComboBoxColumn ? 18 : 0;
+                int x = ha == HAlign.Center && !textToo ? r.X + (r.Width - img.Width) / 2 : ha == HAlign.Right ? r.Right - btn - img.Width - 3 : r.X + 2;
+                if (textToo)
+                {
+                    var t = new Rectangle(ha == HAlign.Right ? r.X + 1 : x + img.Width + 2, r.Y + 1, r.Width - btn - img.Width - 6, r.Height - 2);
+                    bool sel = (e.State & DataGridViewElementStates.Selected) != 0;
+                    using (var b = new SolidBrush(sel ? e.CellStyle.SelectionBackColor : e.CellStyle.BackColor)) e.Graphics.FillRectangle(b, r.X + 1, r.Y + 1, r.Width - btn - 3, r.Height - 3);
+                    var al = e.CellStyle.Alignment.ToString();
+                    var flags = TextFormatFlags.EndEllipsis | TextFormatFlags.VerticalCenter | TextFormatFlags.NoPrefix | (al.EndsWith("Right") ? TextFormatFlags.Right : al.EndsWith("Center") ? TextFormatFlags.HorizontalCenter : 0);
+                    TextRenderer.DrawText(e.Graphics, Convert.ToString(e.FormattedValue), e.CellStyle.Font, t, sel ? e.CellStyle.SelectionForeColor : e.CellStyle.ForeColor, flags);
+                }
                 e.Graphics.DrawImage(img, new Rectangle(x, r.Y + (r.Height - img.Height) / 2, img.Width, img.Height));
                 e.Handled = true;
             }
@@ -977,8 +988,6 @@ namespace Infragistics.Win.UltraWinGrid
                     ApplyAppearance(e.CellStyle, col.CellAppearance);
                     ApplyAppearance(e.CellStyle, row.Appearance);
                     ApplyAppearance(e.CellStyle, a);
-                    var img = ValueListImage(col, row.GetCellValue(col), out bool textToo);
-                    if (img != null && textToo) e.CellStyle.Padding = col.CellAppearance.ImageHAlign == HAlign.Right ? new Padding(0, 0, img.Width + 4, 0) : new Padding(img.Width + 4, 0, 0, 0);
                     var tip = row.Cells[col].ToolTipText ?? row.ToolTipText;
                     if (!string.IsNullOrEmpty(tip)) Rows[e.RowIndex].Cells[e.ColumnIndex].ToolTipText = tip;
                 }
