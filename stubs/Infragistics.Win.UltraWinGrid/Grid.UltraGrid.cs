@@ -886,57 +886,15 @@ namespace Infragistics.Win.UltraWinGrid
                         break;
                     case "combo":
                         {
-                            ValueListImage(col, v, out bool textToo);
-                            var text = textToo ? FormatCellText(col, v) : "";
+                            var text = FormatCellText(col, v);
                             if (Columns[e.ColumnIndex] is DataGridViewComboBoxColumn cbc && !cbc.Items.Contains(text)) cbc.Items.Add(text);
                             e.Value = text;
                         }
                         break;
                     default:
-                        ValueListImage(col, v, out bool shown);
-                        e.Value = shown ? FormatCellText(col, v) : "";
+                        e.Value = FormatCellText(col, v);
                         break;
                 }
-            }
-
-            // a value list that shows pictures (DisplayStyle Picture, DisplayTextAndPicture, DataValueAndPicture): the image of the
-            // item with the cell's value (none for an item without one); Picture shows no text (textToo false)
-            private static Image ValueListImage(UltraGridColumn col, object v, out bool textToo)
-            {
-                var ds = (col.ValueListResolved as ValueList)?.DisplayStyle;
-                textToo = ds != ValueListDisplayStyle.Picture;
-                if (ds != ValueListDisplayStyle.Picture && ds != ValueListDisplayStyle.DisplayTextAndPicture && ds != ValueListDisplayStyle.DataValueAndPicture) return null;
-                return ((ValueList)col.ValueListResolved).FindByDataValue(v)?.Appearance.GetImage(null);
-            }
-
-            // the cell paints as usual, then the image by the column's ImageHAlign; a text beside it is painted anew past the image
-            // (Mono's cells leave CellStyle.Padding out), left of a combo's button
-            protected override void OnCellPainting(DataGridViewCellPaintingEventArgs e)
-            {
-                base.OnCellPainting(e);
-                var row = RowAt(e.RowIndex);
-                var col = ColumnAt(e.ColumnIndex);
-                Image img = null;
-                if (row == null || col == null || e.Handled || row.removed) return;
-                bool textToo = true;
-                try { img = ValueListImage(col, row.GetCellValue(col), out textToo); } catch { }
-                if (img == null) return;
-                e.Paint(e.ClipBounds, e.PaintParts);
-                var r = e.CellBounds;
-                var ha = col.CellAppearance.ImageHAlign;
-                int btn = Columns[e.ColumnIndex] is DataGridViewComboBoxColumn ? 18 : 0;
-                int x = ha == HAlign.Center && !textToo ? r.X + (r.Width - img.Width) / 2 : ha == HAlign.Right ? r.Right - btn - img.Width - 3 : r.X + 2;
-                if (textToo)
-                {
-                    var t = new Rectangle(ha == HAlign.Right ? r.X + 1 : x + img.Width + 2, r.Y + 1, r.Width - btn - img.Width - 6, r.Height - 2);
-                    bool sel = (e.State & DataGridViewElementStates.Selected) != 0;
-                    using (var b = new SolidBrush(sel ? e.CellStyle.SelectionBackColor : e.CellStyle.BackColor)) e.Graphics.FillRectangle(b, r.X + 1, r.Y + 1, r.Width - btn - 3, r.Height - 3);
-                    var al = e.CellStyle.Alignment.ToString();
-                    var flags = TextFormatFlags.EndEllipsis | TextFormatFlags.VerticalCenter | TextFormatFlags.NoPrefix | (al.EndsWith("Right") ? TextFormatFlags.Right : al.EndsWith("Center") ? TextFormatFlags.HorizontalCenter : 0);
-                    TextRenderer.DrawText(e.Graphics, Convert.ToString(e.FormattedValue), e.CellStyle.Font, t, sel ? e.CellStyle.SelectionForeColor : e.CellStyle.ForeColor, flags);
-                }
-                e.Graphics.DrawImage(img, new Rectangle(x, r.Y + (r.Height - img.Height) / 2, img.Width, img.Height));
-                e.Handled = true;
             }
 
             protected override void OnCellValuePushed(DataGridViewCellValueEventArgs e)

@@ -509,37 +509,4 @@ Public Class ProjectTests
                   End Try
               End Sub)
     End Sub
-    ''' <summary>The project list's status column (value list "valP", DisplayStyle Picture) shows the image of a done project
-    ''' and nothing for an open one, no "1" or "0" (its art is a blank placeholder here: the test colours it in).</summary>
-    <Fact>
-    Public Sub ProjectStatusShownAsPicture()
-        Dim klid = Customer(7, "Bau AG")
-        Dim done = Project("Halle fertig", klid)
-        Query("UPDATE Projekte SET Status = 1 WHERE ID = @p0", done)
-        Dim open = Project("Halle offen", klid)
-        RunUI(Sub()
-                  Dim ug = StartInProject(done)
-                  Try
-                      Using g = Drawing.Graphics.FromImage(ug.DisplayLayout.ValueLists("valP").ValueListItems(1).Appearance.Image)
-                          g.Clear(Drawing.Color.Red)
-                      End Using
-                      For Each id In {done, open}
-                          Dim row = ug.Rows.Cast(Of UltraGridRow).Single(Function(r) CInt(r.Cells("ID").Value) = id)
-                          row.Activate()
-                          ug.Refresh()
-                          Dim rc = row.Cells("Status").GetUIElement().Rect
-                          Using b = Seen(ug)
-                              Dim bg = b.GetPixel(rc.X + 2, rc.Y + 2)
-                              Dim px = (From x In Enumerable.Range(rc.X + 2, rc.Width - 4) From y In Enumerable.Range(rc.Y + 2, rc.Height - 4) Select b.GetPixel(x, y)).ToList
-                              Dim red = px.Where(Function(p) p.R > 200 AndAlso p.G < 60 AndAlso p.B < 60).Count
-                              Assert.Equal(If(id = done, 16 * 16, 0), red)
-                              Assert.Equal(0, px.Where(Function(p) p <> bg).Count - red)
-                          End Using
-                      Next
-                  Finally
-                      Finish()
-                  End Try
-              End Sub)
-    End Sub
-
 End Class
