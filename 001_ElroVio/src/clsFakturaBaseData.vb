@@ -59,6 +59,8 @@ Public Class clsFakturaBaseData
                 If ok AndAlso Not .Relations.Contains("VerbindungAP") Then .Relations.Add("VerbindungAP", .Tables("vzkontakt").Columns("KID"), .Tables("Verbindungen").Columns("KID"), False)
                 ' Die Ansprechpartner einer Adresse (Band AP unter KL: dlgSelectContact, dlgSelectionGrid, FMDI, frmMailMerge)
                 If ok AndAlso Not .Relations.Contains("AP") Then .Relations.Add("AP", .Tables("KL").Columns("KLID"), .Tables("vzkontakt").Columns("RID"), False)
+                ' Die Mahnstufen eines Mahnverfahrens (frmStamm GridStamm, Band Mahnstufe)
+                If ok AndAlso Not .Relations.Contains("Mahnstufe") Then .Relations.Add("Mahnstufe", .Tables("StmMahnverfahren").Columns("MS"), .Tables("StmMahnStufen").Columns("MS"), False)
             End With
         Finally
             multiOperation = False

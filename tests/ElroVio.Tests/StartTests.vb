@@ -219,6 +219,24 @@ Public Class StartTests
         Assert.Equal(1, Query("select count(*) from StmAnrede where Anrede='Frau Prof.'").Rows(0)(0))
     End Sub
 
+    ''' <summary>J10: a click on the tab Mahnverfahren shows each procedure with its dunning levels under it, no message.</summary>
+    <Fact>
+    Public Sub DunningProcedureShowsItsLevels()
+        InProgram(Sub()
+                      Dim levels As String = Nothing
+                      WhenShown(Of frmStamm)(Sub(f)
+                                                 Dim header = DirectCast(Member(Member(f, "UltraTabControl1"), "Header"), ToolStrip)
+                                                 XClick(header, header.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = "Mahnverfahren").Bounds)
+                                                 Dim r = DirectCast(Member(f, "GridStamm"), UltraGrid).Rows.Cast(Of UltraGridRow).First(Function(x) x.Cells("Mahnverfahren").Text = "Standard-Mahnverfahren")
+                                                 levels = String.Join(",", r.ChildBands("Mahnstufe").Rows.Cast(Of UltraGridRow).Select(Function(x) x.Cells("Mahnstufe").Text))
+                                             End Sub)
+                      ClickTool("Stammdaten")
+                      Answered()
+                      Assert.Empty(Messages)
+                      Assert.Equal("Zahlungserinnerung,1. Mahnung,2. Mahnung,Letzte Mahnung", levels)
+                  End Sub)
+    End Sub
+
     ''' <summary>J12: refresh reloads the lists from the database (a new invoice appears).</summary>
     <Fact>
     Public Sub RefreshShowsNewInvoices()
