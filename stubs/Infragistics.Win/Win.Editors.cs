@@ -127,15 +127,7 @@ namespace Infragistics.Win.UltraWinEditors
                 popup = new ToolStripDropDown { AutoSize = true, Padding = Padding.Empty };
                 popup.Closed += (s, e) => Owner?.RaiseAfterEditorButtonCloseUp(this);
             }
-            popup.Items.Clear();
-            var host = new ToolStripControlHost(Control) { AutoSize = false, Size = Control.Size, Margin = Padding.Empty, Padding = Padding.Empty, ControlAlign = ContentAlignment.TopLeft };
-            GC.SuppressFinalize(host); // Mono's finalizer would dispose the hosted control off the UI thread
-            Control.Font = Control.Font; // its form's font, not the popup's (Mono's menu font, 11 pt)
-            Control.Visible = true;
-            popup.Items.Add(host);
-            popup.Show(Owner, new Point(0, Owner.Height));
-            var need = Infragistics.Win.Misc.UltraPopupControlContainer.Fit(Control);
-            if (need != host.Size) { Control.Size = need; host.Size = need; }
+            Infragistics.Win.Misc.UltraPopupControlContainer.ShowHosted(popup, Control, () => popup.Show(Owner, new Point(0, Owner.Height)));
             PlaceOnScreen(popup, Owner);
         }
         /// <summary>Lays a shown drop-down on its box's screen as Windows does: under the box, above it where there is no room
@@ -423,7 +415,7 @@ namespace Infragistics.Win.UltraWinEditors
         {
             // a Nullable editor without a value gives DBNull, as the library does (callers test IsDBNull); a box emptied while
             // focused keeps its value until it is left (no ValueChanged mid-typing), but reads as its empty-box value (dlgZVOP reads it on Enter)
-            get => box.Focused && !Nullable && (box.Text.Trim().Length == 0 || box.Text == NullText) ? Coerce(0) : value ?? (Nullable ? (object)DBNull.Value : null);
+            get => box.Focused && !Nullable && EmptyText ? Coerce(0) : value ?? (Nullable ? (object)DBNull.Value : null);
             set
             {
                 var v = Coerce(value);
@@ -493,12 +485,12 @@ namespace Infragistics.Win.UltraWinEditors
             updating = true;
             try { box.Text = Format(value); } finally { updating = false; }
         }
+        private bool EmptyText => box.Text.Trim().Length == 0 || box.Text == NullText;
         private void TakeText(bool show)
         {
-            var s = box.Text;
             object v;
-            if (s.Trim().Length == 0 || s == NullText) v = Nullable ? null : (box.Focused && !show ? value : Coerce(0));
-            else if (TryParse(s, out decimal d)) v = Coerce(d);
+            if (EmptyText) v = Nullable ? null : (box.Focused && !show ? value : Coerce(0));
+            else if (TryParse(box.Text, out decimal d)) v = Coerce(d);
             else { if (show) ShowValue(); return; } // text that is no number: leaving shows the value again
             bool changed = !ValueListItem.ValuesEqual(v, value);
             value = v;

@@ -418,7 +418,8 @@ namespace TXTextControl
             var ip = InputPositionChanged;
             if (ip != null) ip(this, e);
             var pc = PageChanged;
-            if (pc != null && InputPosition.Page != _lastPage) { _lastPage = InputPosition.Page; pc(this, e); }   // the caret went to another page
+            int page = pc != null ? InputPosition.Page : _lastPage;   // read once: the layout's key serialises the whole RTF
+            if (page != _lastPage) { _lastPage = page; pc(this, e); }   // the caret went to another page
             var f = Doc.FieldAt(SelectionStart);
             if (f != _lastField)
             {
