@@ -61,6 +61,8 @@ Public Class clsFakturaBaseData
                 If ok AndAlso Not .Relations.Contains("AP") Then .Relations.Add("AP", .Tables("KL").Columns("KLID"), .Tables("vzkontakt").Columns("RID"), False)
                 ' Die Mahnstufen eines Mahnverfahrens (frmStamm GridStamm, Band Mahnstufe)
                 If ok AndAlso Not .Relations.Contains("Mahnstufe") Then .Relations.Add("Mahnstufe", .Tables("StmMahnverfahren").Columns("MS"), .Tables("StmMahnStufen").Columns("MS"), False)
+                ' Firma (keyF) einer neuen Anrede ohne Haken ist 0 (keine Firmenanrede), nicht leer
+                If ok Then .Tables("StmAnrede").Columns("keyF").DefaultValue = 0
             End With
         Finally
             multiOperation = False

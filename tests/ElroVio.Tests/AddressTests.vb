@@ -1066,6 +1066,40 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
+    ''' <summary>Issue 68.3: a salutation added in frmStamm with Firma left unticked is stored with keyF 0 and
+    ''' dlgKontakt's new contact person (newAP) offers it.</summary>
+    <Fact>
+    Public Sub NewSalutationIsOfferedForContactPersons()
+        Dim klid = NewCompany("Anrede Partner Glas KG")
+        InProgram(Sub()
+                      WhenShown(Of frmStamm)(Sub(f)
+                                                 Dim r = DirectCast(Member(f, "GridStamm"), UltraGrid).DisplayLayout.Bands(0).AddNew()
+                                                 r.Cells("Anrede").Value = "Herr Professor"
+                                                 r.Update()
+                                                 f.Close()
+                                             End Sub)
+                      ClickTool(Stg.frmL, "Stammdaten")
+                      Pump()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Dim offered As New List(Of String)
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   WhenEditor(Of sdsProxyAnsprechpartner)(Sub(p)
+                                                                                              offered.AddRange(DirectCast(Member(p, "AnrID"), UltraCombo).Rows.Cast(Of UltraGridRow).Select(Function(r) r.Cells("Anrede").Text))
+                                                                                              DirectCast(Member(p, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                                                          End Sub)
+                                                   ClickTool(d, "newAP")
+                                                   Pump()
+                                                   DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      ClickTool(frm, "editKontakt")
+                      Pump()
+                      Assert.Equal("0", Query("SELECT keyF FROM StmAnrede WHERE Anrede='Herr Professor'").Rows(0)(0).ToString)
+                      Assert.Contains("Herr Professor", offered)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
     ''' <summary>Whether a toolbar item is drawn framed on the screen: the pixel at its left edge, halfway down, differs from the one 2 px inside.</summary>
     Private Shared Function Framed(ByVal i As ToolStripItem) As Boolean
         Dim y = i.Bounds.Top + i.Bounds.Height \ 2
