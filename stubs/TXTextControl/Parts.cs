@@ -358,6 +358,7 @@ namespace TXTextControl
             else { try { frame.TextPosition = Convert.ToInt32(position); } catch { } }
             _doc.FrameList.Add(frame);
             _doc.FramesChanged();
+            _doc.ChangedPending = true; _doc.EndEdit();   // a new frame raises TextControl.Changed as typed text does
             return true;
         }
 
@@ -370,6 +371,7 @@ namespace TXTextControl
             frame.InsertionMode = insertionMode;
             _doc.FrameList.Add(frame);
             _doc.FramesChanged();
+            _doc.ChangedPending = true; _doc.EndEdit();   // a new frame raises TextControl.Changed as typed text does
             return true;
         }
 

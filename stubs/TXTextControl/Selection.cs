@@ -82,9 +82,11 @@ namespace TXTextControl
         void ApplyFont(Func<Font, Font> change)
         {
             int s = Box.SelectionStart, l = Box.SelectionLength;
+            Doc.ChangedPending = true;   // a format change raises TextControl.Changed as typed text does (EndEdit)
             if (l <= 1 || l > 4000)
             {
                 SetFont(change(CurrentFont));
+                Doc.EndEdit();
                 return;
             }
             int runStart = s;
@@ -103,6 +105,7 @@ namespace TXTextControl
                 }
             }
             Box.Select(s, l);
+            Doc.EndEdit();
         }
 
         static Font WithStyle(Font f, FontStyle st, bool on)

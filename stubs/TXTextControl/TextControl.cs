@@ -97,7 +97,7 @@ namespace TXTextControl
         private int _zoom = 100;
         private EditMode _editMode = EditMode.Edit;
         private TextField _lastField;
-        private int _lastPage = 1;
+        internal int LastPage = 1;   // the caret's page as last read (InputPosition.Page): PageChanged when the caret leaves it
         private readonly System.Collections.Generic.List<TxFrameView> _frameViews = new System.Collections.Generic.List<TxFrameView>();
 
         public TextControl()
@@ -418,8 +418,8 @@ namespace TXTextControl
             var ip = InputPositionChanged;
             if (ip != null) ip(this, e);
             var pc = PageChanged;
-            int page = pc != null ? InputPosition.Page : _lastPage;   // read once: the layout's key serialises the whole RTF
-            if (page != _lastPage) { _lastPage = page; pc(this, e); }   // the caret went to another page
+            int last = LastPage, page = pc != null ? InputPosition.Page : last;   // read once: the layout's key serialises the whole RTF
+            if (page != last) pc(this, e);   // the caret went to another page
             var f = Doc.FieldAt(SelectionStart);
             if (f != _lastField)
             {
@@ -472,7 +472,7 @@ namespace TXTextControl
         {
             get
             {
-                try { return _tx.PageLayout.PageOf(_tx.SelectionStart); } catch { return 1; }
+                try { return _tx.LastPage = _tx.PageLayout.PageOf(_tx.SelectionStart); } catch { return 1; }
             }
         }
         public int Line { get { return _tx.GetLineFromCharIndex(_tx.SelectionStart) + 1; } }

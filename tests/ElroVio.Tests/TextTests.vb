@@ -837,6 +837,59 @@ Public Class TextTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 69.1: in a document opened with Öffnen, Fett on a marked word and Textframe erstellen (TXF) change it as typed
+    ''' text does: closing the window asks to save, and Yes saves the bold word and the frame into the file.</summary>
+    <Fact>
+    Public Sub BoldAndFrameOfOpenedDocumentAskedForAndSaved()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = NewTextWindow()
+                      d.TextControl1.Selection.Text = "Glasdach Nordseite"
+                      Dim file = Path.Combine(Path.GetTempPath, "wp-bold-frame.rtf")
+                      Dim o = SavedAndOpenedAgain(d, file)
+                      o.MdiParent.Width = 1200   ' Fett off the overflow
+                      Dim groups = DocumentTests.FindControls(Of ToolStrip)(o).Single(Function(s) s.Name = "ribbonGroups")
+                      o.TextControl1.Focus()
+                      XDo("key ctrl+Home ctrl+shift+Right")
+                      XClick(groups, groups.Items("Bold").Bounds)
+                      Assert.True(o.blChange, "Fett changed the document")
+                      o.blChange = False
+                      DocumentTests.ClickTool(o, "TXF")
+                      Answers.Enqueue(DialogResult.Yes)
+                      o.Close()
+                      Pump()
+                      Assert.Contains(Messages, Function(m) m.Contains("Änderungen"))
+                      Dim T As New TXTextControl.TextControl
+                      T.Load(file, TXTextControl.StreamType.RichTextFormat)
+                      T.Select(0, 8)
+                      Assert.True(T.Selection.Bold, "Glasdach bold")
+                      Assert.Equal(1, T.TextFrames.Count)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 69.3: a two-page document opened with Öffnen shows the caret's page in the status bar (Seite 1/2).</summary>
+    <Fact>
+    Public Sub OpenedDocumentStatusBarShowsTheCaretsPage()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = NewTextWindow()
+                      d.TextControl1.Selection.Text = "Angebot" & New String(CChar(vbLf), 80) & "Ende"
+                      Dim o = SavedAndOpenedAgain(d, Path.Combine(Path.GetTempPath, "wp-open-pages.rtf"))
+                      Assert.Equal("Seite 1/2", DirectCast(Member(o, "UltraStatusBar1"), Infragistics.Win.UltraWinStatusBar.UltraStatusBar).Panels("Page").Text)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Two documents in the text window: the document's "Datei" menu also holds the text window's list "Dokumente:"
     ''' (its ribbon merged into the child's), and a click on the other document brings it to the front; closing the text window
     ''' then closes both documents and leaves the program running.</summary>
