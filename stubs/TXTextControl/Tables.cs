@@ -106,13 +106,13 @@ namespace TXTextControl
             }
         }
 
-        /// <summary>Selects the whole row.</summary>
+        /// <summary>Selects the row's text (without its line end: Mono's RichTextBox loses the next selections' lengths after one).</summary>
         public void Select()
         {
             Owner.SyncFromText();
             if (Owner.Doc == null) return;
             int s = Owner.RowStart0(Row);
-            Owner.Doc.Box.Select(s, Owner.RowText(this).Length);
+            Owner.Doc.Box.Select(s, Owner.RowText(this).Length - 1);
         }
     }
 

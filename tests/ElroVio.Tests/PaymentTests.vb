@@ -1126,7 +1126,7 @@ Public Class PaymentTests
     End Sub
 
     ''' <summary>The cash book's "Umsätze nach Steuersätzen" (UmsatzMWST) builds its table with the sum rows in bold, with no
-    ''' message.</summary>
+    ''' message. Issue 69.2: exactly the rows the code selects are bold (headings, sums, balance), each wholly.</summary>
     <Fact>
     Public Sub CashTurnoverByTaxRateSumsInBold()
         Clean()
@@ -1140,14 +1140,24 @@ Public Class PaymentTests
                       Ctl(f, "Einnahme").Value = 119.0
                       Ctl(f, "Buchungstext").Text = "Barverkauf"
                       Ctl(f, "cmdAdd").PerformClick()
+                      Ctl(f, "Datum").Value = Today
+                      Ctl(f, "Ausgabe").Value = 12.5
+                      Ctl(f, "Buchungstext").Text = "Porto"
+                      Ctl(f, "cmdAdd").PerformClick()
                       Pump()
                       ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "UmsatzMWST")
                       Pump()
                       Assert.Empty(Messages)
                       Dim T = PrintTests.OpenDruck().Last.TextControl1
                       Dim table = T.Tables.Cast(Of TXTextControl.Table).Last
-                      table.Rows.GetItem(1).Select()
-                      Assert.True(T.Selection.Bold)
+                      Dim bold = Function(p As Integer)
+                                     T.Selection.Start = p : T.Selection.Length = 1
+                                     Return T.Selection.Bold
+                                 End Function
+                      ' per row, its first cell: B wholly bold, - plain, x partly bold, blank when empty
+                      Dim shown = String.Concat(From r In Enumerable.Range(1, table.Rows.Count) Let c = table.Cells.GetItem(r, 1) Let n = Enumerable.Range(c.Start - 1, c.Length).Count(bold)
+                                                Select If(c.Length = 0, " ", If(n = c.Length, "B", If(n = 0, "-", "x"))))
+                      Assert.Equal("B-B B-B BB", shown)
                   Finally
                       CloseModules()
                       EndProgram()
