@@ -657,7 +657,7 @@ namespace Infragistics.Win.UltraWinGrid
             private List<UltraGridRow> ViewRows(RowsCollection rc)
             {
                 var rows = rc != null ? rc.Rows.Where(r => !r.HiddenResolved).ToList() : new List<UltraGridRow>();
-                var aan = Band != null && Band.Override.AllowAddNew != AllowAddNew.Default ? Band.Override.AllowAddNew : _owner.DisplayLayout.Override.AllowAddNew;
+                var aan = AddNew;
                 bool top = aan == AllowAddNew.TemplateOnTop || aan == AllowAddNew.TemplateOnTopWithTabRepeat || aan == AllowAddNew.FixedAddRowOnTop;
                 if (!top && aan != AllowAddNew.TemplateOnBottom && aan != AllowAddNew.FixedAddRowOnBottom) return rows;
                 if (!(rc?.List is IBindingList bl) || !bl.AllowNew) return rows;
@@ -669,6 +669,18 @@ namespace Infragistics.Win.UltraWinGrid
             }
 
             private bool IsTemplateLine(int i) => i >= 0 && i < _rows.Count && _rows[i] == null;
+            private AllowAddNew AddNew => Band != null && Band.Override.AllowAddNew != AllowAddNew.Default ? Band.Override.AllowAddNew : _owner.DisplayLayout.Override.AllowAddNew;
+
+            // an empty add line shows its TemplateAddRowPrompt (the band's, else the layout's) in red
+            protected override void OnRowPostPaint(DataGridViewRowPostPaintEventArgs e)
+            {
+                base.OnRowPostPaint(e);
+                var prompt = Band != null && !string.IsNullOrEmpty(Band.Override.TemplateAddRowPrompt) ? Band.Override.TemplateAddRowPrompt : _owner.DisplayLayout.Override.TemplateAddRowPrompt;
+                if (!IsTemplateLine(e.RowIndex) || string.IsNullOrEmpty(prompt) || IsCurrentCellInEditMode && CurrentCell.RowIndex == e.RowIndex) return;
+                var r = e.RowBounds;
+                if (RowHeadersVisible) { r.X += RowHeadersWidth; r.Width -= RowHeadersWidth; }
+                TextRenderer.DrawText(e.Graphics, prompt, Font, r, Color.Red, TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
+            }
 
             // RowSelect or CellSelect edit only from code; the template line takes keystrokes all the same (a user adds by typing)
             private void SetEditMode()
@@ -1096,6 +1108,7 @@ namespace Infragistics.Win.UltraWinGrid
                 if (e.Control is TextBoxBase tb) { tb.TextChanged -= EditorTextChanged; tb.TextChanged += EditorTextChanged; }
                 e.Control.MouseDown -= EditorMouseDown; e.Control.MouseDown += EditorMouseDown;
                 e.Control.KeyUp -= EditorKeyUp; e.Control.KeyUp += EditorKeyUp;
+                e.Control.KeyDown -= EditorKeyDown; e.Control.KeyDown += EditorKeyDown;
             }
 
             // a click on a cell opens its editor under the mouse: the second click of a double-click lands in the editor
@@ -1121,6 +1134,30 @@ namespace Infragistics.Win.UltraWinGrid
                 try { EndEdit(); } catch { }
                 Focus();
                 _owner.OnKeyUp(e);
+            }
+
+            // Mono's cell editor keeps Tab and Enter (its KeyDown): the grid's line takes them
+            private void EditorKeyDown(object sender, KeyEventArgs e)
+            {
+                if (LineKey(e.KeyData)) e.Handled = e.SuppressKeyPress = true;
+            }
+
+            // in a line that takes edits Tab ends the cell's edit and goes to the line's next editable cell (from the add line's
+            // last cell, with TabRepeat, to a new add line); Enter in the add line ends the edit and adds the row (an empty add
+            // line adds nothing); the add line is then ready for the next row
+            private bool LineKey(Keys keyData)
+            {
+                if (CurrentCell == null || keyData != Keys.Tab && keyData != Keys.Enter) return false;
+                int ri = CurrentCell.RowIndex;
+                bool addLine = IsTemplateLine(ri) || RowAt(ri)?.isAddRow == true;
+                var next = Columns.Cast<DataGridViewColumn>().Where(c => c.Visible && !c.ReadOnly && c.DisplayIndex > CurrentCell.OwningColumn.DisplayIndex).OrderBy(c => c.DisplayIndex).FirstOrDefault();
+                if (keyData == Keys.Enter ? !addLine : SelectOnly(ColumnAt(CurrentCell.ColumnIndex)) && !addLine || next == null && !(addLine && AddNew == AllowAddNew.TemplateOnTopWithTabRepeat)) return false;
+                if (IsCurrentCellInEditMode) { if (!EndEdit()) return true; Focus(); }
+                if (keyData == Keys.Tab && next != null) { CurrentCell = Rows[ri].Cells[next.Index]; return true; }
+                var row = RowAt(ri);
+                if (row != null && row.isAddRow && !_owner.CommitRow(row)) return true;
+                BeginInvoke((MethodInvoker)(() => { int t = _rows.IndexOf(null); if (t >= 0 && ColumnCount > 0) CurrentCell = Rows[t].Cells[FirstVisibleColumnIndex()]; }));
+                return true;
             }
 
             private void EditorTextChanged(object sender, EventArgs e)
@@ -1195,6 +1232,7 @@ namespace Infragistics.Win.UltraWinGrid
                 else _owner.OnKeyDown(e);
                 _enterForwarded = false;
                 if (e.Handled) return;
+                if (LineKey(e.KeyData)) { e.Handled = true; return; }
                 if (e.KeyCode == Keys.Delete && !IsCurrentCellInEditMode)
                 {
                     _owner.UserDelete();

@@ -237,6 +237,28 @@ Public Class StartTests
                   End Sub)
     End Sub
 
+    ''' <summary>Issue 68.1: in frmStamm's add line Tab goes to the next cell and Enter stores the new salutation at once.</summary>
+    <Fact>
+    Public Sub MasterDataAddLineTakesTabAndEnter()
+        InProgram(Sub()
+                      Dim stored As DataTable = Nothing
+                      WhenShown(Of frmStamm)(Sub(f)
+                                                 Dim v = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView).First(Function(c) c.Visible)
+                                                 XClick(v, v.GetCellDisplayRectangle(v.Columns("Anrede").Index, v.RowCount - 1, False))
+                                                 XDo("type Professor")
+                                                 XDo("key Tab")
+                                                 XDo("key Tab")
+                                                 XDo("type --delay 20 ""Sehr geehrter Herr Professor""")
+                                                 XDo("key Return")
+                                                 stored = Query("select BriefAnrede from StmAnrede where Anrede='Professor'")
+                                             End Sub)
+                      ClickTool("Stammdaten")
+                      Answered()
+                      Assert.Empty(Messages)
+                      Assert.Equal("Sehr geehrter Herr Professor", stored.Rows(0)(0))
+                  End Sub)
+    End Sub
+
     ''' <summary>J12: refresh reloads the lists from the database (a new invoice appears).</summary>
     <Fact>
     Public Sub RefreshShowsNewInvoices()
