@@ -607,6 +607,7 @@ namespace Infragistics.Win.UltraWinGrid
                 if (!e.Cancel) MessageBox.Show(this, e.ErrorText ?? ex.Message, "Data Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
                 return;
             }
+            if (row.band.SortedColumns.Contains(col)) row.parentCollection.dirty = true; // its place by the new value (a new row's list tells no change)
             if (userEdit) RaiseAfterCellUpdate(cell);
             RowsLayoutChanged();
         }

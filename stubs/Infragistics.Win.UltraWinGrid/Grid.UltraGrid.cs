@@ -1216,13 +1216,16 @@ namespace Infragistics.Win.UltraWinGrid
             protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); _owner.OnMouseUp(Shift(e)); }
             protected override void OnMouseMove(MouseEventArgs e) { base.OnMouseMove(e); _owner.OnMouseMove(Shift(e)); }
             protected override void OnMouseClick(MouseEventArgs e) { base.OnMouseClick(e); _owner.OnMouseClick(Shift(e)); }
-            // the wheel scrolls the rows, the system's lines a notch (Mono's DataGridView leaves it unhandled)
+            // the wheel scrolls the rows, the system's lines a notch (Mono's DataGridView moves its bar; the first row shown is read back)
             protected override void OnMouseWheel(MouseEventArgs e)
             {
                 base.OnMouseWheel(e);
-                if (RowCount == 0 || FirstDisplayedScrollingRowIndex < 0) return;
-                int to = FirstDisplayedScrollingRowIndex - e.Delta / 120 * SystemInformation.MouseWheelScrollLines;
-                try { FirstDisplayedScrollingRowIndex = Math.Max(0, Math.Min(RowCount - 1, to)); } catch (InvalidOperationException) { }
+                int shown = HitTest(2, (ColumnHeadersVisible ? ColumnHeadersHeight : 0) + 2).RowIndex;
+                if (shown < 0) return;
+                // Mono runs the bar past its last page (Maximum - LargeChange + 1), where the notches back move no row: hold it in the row shown first
+                var bar = Controls.OfType<VScrollBar>().FirstOrDefault();
+                if (bar != null && bar.Value > bar.Maximum - bar.LargeChange + 1) bar.Value = Rows.Cast<DataGridViewRow>().Take(shown + 1).Where(r => r.Visible).Sum(r => r.Height) - 1;
+                try { FirstDisplayedScrollingRowIndex = shown; } catch (InvalidOperationException) { }
             }
             protected override void OnMouseDoubleClick(MouseEventArgs e) { base.OnMouseDoubleClick(e); _owner.OnMouseDoubleClick(Shift(e)); }
             protected override void OnClick(EventArgs e) { base.OnClick(e); _owner.OnClick(e); }

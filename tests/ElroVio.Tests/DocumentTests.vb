@@ -760,6 +760,33 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 68.5: a position added with F2 stands at once at its place by Nr, after the position typed in.</summary>
+    <Fact>
+    Public Sub PositionAddedWithF2StandsByNr()
+        Dim klid = NewCustomer("Glaserei F2 Nr")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = NewDocument("SdsInvoiceGridR")
+                      f.setKunde(New clsAdress(klid, -1), True)
+                      ClickTool(f, "Speichern")
+                      Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(f, "UltraTabControl1")
+                      tabs.SelectedTab = tabs.Tabs(2)
+                      Pump(50)
+                      ClickTool(f, "addRowA")
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      XClick(grid, grid.Rows(0).Cells("Bezeichnung").GetUIElement().Rect)
+                      XDo("type --delay 30 'Klarglas 4 mm'")
+                      XDo("key F2")
+                      Assert.Equal({"Klarglas 4 mm", "Neu"}, grid.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Bezeichnung").Value)).ToArray())
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 59.1: the document editor's delivery-date popup (Lieferung) shows its whole month within the month view:
     ''' a real double-click on a Sunday inserts it, a click on the next-month arrow shows the next month.</summary>
     <Fact>

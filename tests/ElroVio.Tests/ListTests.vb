@@ -1098,7 +1098,10 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>A notch of the mouse wheel in a list scrolls its rows by the system's wheel lines (the article list).</summary>
+    ''' <summary>
+    ''' A notch of the mouse wheel in a list scrolls its rows by the system's wheel lines (the article list); at the list's
+    ''' end the first row it reports is the one shown, and a notch back moves the rows at once.
+    ''' </summary>
     <Fact>
     Public Sub ListScrolledByMouseWheel()
         For i = 1 To 30
@@ -1113,6 +1116,11 @@ Public Class ListTests
                       XDo("click 5")
                       Pump(200)
                       Assert.Equal(SystemInformation.MouseWheelScrollLines, v.FirstDisplayedScrollingRowIndex)
+                      XDo("click --repeat 60 --delay 20 5")
+                      Assert.Equal(v.RowCount, v.FirstDisplayedScrollingRowIndex + v.DisplayedRowCount(False))
+                      Dim lastAtEnd = v.GetRowDisplayRectangle(v.RowCount - 1, False)
+                      XDo("click 4")
+                      Assert.NotEqual(lastAtEnd, v.GetRowDisplayRectangle(v.RowCount - 1, False))
                   Finally
                       CloseAll(Of mdiArtikel)()
                       EndProgram()
