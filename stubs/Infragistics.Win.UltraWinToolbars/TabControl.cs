@@ -480,10 +480,22 @@ namespace Infragistics.Win.UltraWinTabControl
                 var r = ClientRectangle;
                 if (Header != null && Header.Visible)
                 {
-                    int h = Header.PreferredSize.Height;
+                    int h = HeaderHeight;
                     r = new Rectangle(r.X, r.Y + h, r.Width, Math.Max(0, r.Height - h));
                 }
                 return r;
+            }
+        }
+
+        /// <summary>The strip's height: Mono's ToolStrip takes one line's, a caption of two lines (vbNewLine) needs its own.</summary>
+        private int HeaderHeight
+        {
+            get
+            {
+                int h = Header.PreferredSize.Height;
+                foreach (ToolStripItem i in Header.Items)
+                    if (i.Available) h = Math.Max(h, i.GetPreferredSize(Size.Empty).Height + i.Margin.Vertical + Header.Padding.Vertical);
+                return h;
             }
         }
 
@@ -491,7 +503,7 @@ namespace Infragistics.Win.UltraWinTabControl
         {
             base.OnLayout(levent);
             if (Header == null) return;
-            if (Header.Visible) Header.SetBounds(0, 0, ClientSize.Width, Header.PreferredSize.Height);
+            if (Header.Visible) Header.SetBounds(0, 0, ClientSize.Width, HeaderHeight);
             var area = PageArea;
             foreach (Control c in Controls)
             {

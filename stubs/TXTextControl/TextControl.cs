@@ -359,7 +359,16 @@ namespace TXTextControl
 
         protected override void OnVScroll(EventArgs e) { base.OnVScroll(e); ShowFrames(); }
         protected override void OnHScroll(EventArgs e) { base.OnHScroll(e); ShowFrames(); }
-        protected override void OnSizeChanged(EventArgs e) { base.OnSizeChanged(e); if (Doc != null) ShowFrames(); }   // the text wraps anew
+        protected override void OnSizeChanged(EventArgs e) { base.OnSizeChanged(e); if (Doc != null) { ShowFrames(); FitHeight(); } }   // the text wraps anew
+        protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); FitHeight(); }
+
+        /// <summary>AutoControlSize: with AutoExpand the control grows to the height of its text, with AutoShrink it shrinks to it.</summary>
+        private void FitHeight()
+        {
+            if (!AutoControlSize.AutoExpand && !AutoControlSize.AutoShrink || !IsHandleCreated) return;
+            int h = GetPositionFromCharIndex(TextLength).Y - GetPositionFromCharIndex(0).Y + Font.Height * 3 / 2 + Height - ClientSize.Height;
+            if (h > Height && AutoControlSize.AutoExpand || h < Height && AutoControlSize.AutoShrink) Height = h;
+        }
 
         // ---- events --------------------------------------------------------------------
         public event EventHandler Changed;
@@ -404,6 +413,7 @@ namespace TXTextControl
         protected override void OnTextChanged(EventArgs e)
         {
             base.OnTextChanged(e);
+            FitHeight();
             if (Doc.Suppress > 0) { Doc.ChangedPending = true; return; }   // raised once the model follows (TxDocument.EndEdit)
             var h = Changed;
             if (h != null) h(this, e);

@@ -201,6 +201,38 @@ Public Class StartTests
         Assert.Equal(days.ToString, Query("select Wert from StmEinstellungen where K=@p0", CInt(CFG.clsConfiguration.typConfiguration.MahnVorlaufTage)).Rows(0)(0).ToString)
     End Sub
 
+    ''' <summary>J09: the settings' info pane (txcInfo, AutoControlSize) grows to its text: the welcome text's first and last lines are in view together.</summary>
+    <Fact>
+    Public Sub SettingsInfoTextShownWhole()
+        InProgram(Sub()
+                      Dim t As TXTextControl.TextControl = Nothing
+                      Dim lastLine As Integer
+                      WhenShown(Of dlgEinstellungen)(Sub(d)
+                                                         t = Member(d, "txcInfo")
+                                                         lastLine = t.GetPositionFromCharIndex(t.TextLength - 1).Y - t.GetPositionFromCharIndex(0).Y + t.Font.Height
+                                                     End Sub)
+                      ClickTool("Einstellungen")
+                      Answered()
+                      Assert.True(t.TextLength > 100)
+                      Assert.InRange(lastLine, 0, t.ClientSize.Height)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J09: the settings' tab captions of two lines ("Angebot - Auftrag -", "Rechnung") stand whole in the tab strip.</summary>
+    <Fact>
+    Public Sub SettingsTabCaptionsOfTwoLinesShownWhole()
+        InProgram(Sub()
+                      Dim tab As ToolStripItem = Nothing
+                      WhenShown(Of dlgEinstellungen)(Sub(d)
+                                                         Dim header = DirectCast(Member(Member(d, "UltraTabControl1"), "Header"), ToolStrip)
+                                                         tab = header.Items.Cast(Of ToolStripItem).First(Function(i) i.Text.EndsWith("Rechnung"))
+                                                     End Sub)
+                      ClickTool("Einstellungen")
+                      Answered()
+                      Assert.InRange(tab.GetPreferredSize(Drawing.Size.Empty).Height, 30, tab.Height)
+                  End Sub)
+    End Sub
+
     ''' <summary>J10: master data: a salutation added in frmStamm's list is saved to StmAnrede.</summary>
     <Fact>
     Public Sub MasterDataRowIsSaved()
