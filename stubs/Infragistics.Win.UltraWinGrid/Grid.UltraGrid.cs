@@ -1127,12 +1127,11 @@ namespace Infragistics.Win.UltraWinGrid
                 _owner.UserDoubleClick(this, CurrentCell.RowIndex, CurrentCell.ColumnIndex);
             }
 
-            // F2 in the cell's editor leaves edit mode (the library's toggle) and its KeyUp reaches the grid
+            // a key's KeyUp in the cell's editor reaches the grid (F3 there opens the blank article); F2 first leaves edit
+            // mode (the library's toggle)
             private void EditorKeyUp(object sender, KeyEventArgs e)
             {
-                if (e.KeyCode != Keys.F2 || !IsCurrentCellInEditMode) return;
-                try { EndEdit(); } catch { }
-                Focus();
+                if (e.KeyCode == Keys.F2 && IsCurrentCellInEditMode) { try { EndEdit(); } catch { } Focus(); }
                 _owner.OnKeyUp(e);
             }
 

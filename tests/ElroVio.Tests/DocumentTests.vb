@@ -760,6 +760,40 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>J34: in the price info's positions grid F3 typed while the new position's Anzahl is edited (as F2 leaves it) opens the
+    ''' blank article (dlgEditA, FChild.UltraGrid1_KeyUp): the grid gets the key's KeyUp from the cell's editor.</summary>
+    <Fact>
+    Public Sub F3WhileTypingInPriceInfoOpensBlankArticle()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      ClickTool(Stg.frmL, "PI")
+                      Dim grid As UltraGrid = Member(Application.OpenForms.OfType(Of FChild).Last, "UltraGrid1")
+                      XClick(grid, New Drawing.Rectangle(200, 60, 10, 10))
+                      XDo("key F2")
+                      XDo("type 2")
+                      Dim shown = False
+                      Dim tm As New Windows.Forms.Timer With {.Interval = 150}
+                      AddHandler tm.Tick, Sub()
+                                              Dim d = Application.OpenForms.OfType(Of dlgEditA).FirstOrDefault
+                                              If d Is Nothing OrElse Not d.Visible Then Exit Sub
+                                              shown = True
+                                              d.Close()
+                                          End Sub
+                      tm.Start()
+                      XDo("key F3")
+                      Pump(500)
+                      tm.Stop()
+                      Assert.True(shown, "dlgEditA")
+                      Assert.Equal(2.0, CDbl(grid.Rows(0).Cells("Anzahl").Value), 2)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 68.5: a position added with F2 stands at once at its place by Nr, after the position typed in.</summary>
     <Fact>
     Public Sub PositionAddedWithF2StandsByNr()

@@ -233,6 +233,19 @@ Public Class StartTests
                   End Sub)
     End Sub
 
+    ''' <summary>J01: the start menu (ribbon tab Start, a real click) shows the activation label (AutoSize, docked at the top, WrapText) whole,
+    ''' its text wrapped in the label's width: 'Das Programm ist nicht aktiviert', not 'Das Programm ist nicht'.</summary>
+    <Fact>
+    Public Sub StartMenuActivationLabelShownWhole()
+        InProgram(Sub()
+                      Dim start = DocumentTests.ToolItems(Stg.frmL).First(Function(i) i.Name = "popMainMenu")
+                      XClick(start.Owner, start.Bounds)
+                      Dim l = DirectCast(Member(Stg.frmL, "LabelActivation"), Control)
+                      Assert.True(l.Visible)
+                      Assert.InRange(TextRenderer.MeasureText(l.Text, l.Font, New Drawing.Size(l.Width - 2, 0), TextFormatFlags.WordBreak).Height, 0, l.Height - 4)
+                  End Sub)
+    End Sub
+
     ''' <summary>J10: master data: a salutation added in frmStamm's list is saved to StmAnrede.</summary>
     <Fact>
     Public Sub MasterDataRowIsSaved()
