@@ -183,9 +183,9 @@ err_:
         Dim retvalue As Boolean
         Try
             retvalue = True
-            ' Starts in read-and-select mode. The tab and editor state below depends on whether
+            ' Starts in edit mode. The tab and editor state below depends on whether
             ' the active row is a protected sample template.
-            TextControl1.EditMode = EditMode.ReadAndSelect
+            TextControl1.EditMode = EditMode.Edit
             ' Category 5 never gets the button bar, whatever the row.
             If typV(0) = 5 Then
                 TextControl1.ButtonBar = Nothing

@@ -512,6 +512,52 @@ Public Class PrintTests
               End Sub)
     End Sub
 
+    ''' <summary>J55: a copy of the sample letter takes the text a user types into it (real click and keys) and keeps it when saved.</summary>
+    <Fact>
+    Public Sub TemplateCopyTakesTypedText()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim copy As Long = 0
+                  Try
+                      Dim f = OpenTemplate("Brief", 1)
+                      DocumentTests.ClickTool(f, "VSaveTo")
+                      copy = CLng(Query("select max(ID) from StmVorlagen where Bezeichnung='Kopie von Brief'").Rows(0)(0))
+                      ActivateById(Member(f, "UltraGrid1"), copy)
+                      Dim T As TXTextControl.TextControl = Member(f, "TextControl1")
+                      Dim p = T.GetPositionFromCharIndex(T.Text.IndexOf("Mit freundlichen"))
+                      XClick(T, New Drawing.Rectangle(p.X + 1, p.Y + 4, 0, 0))
+                      XDo("type --delay 30 Tippen")
+                      Assert.Contains("TippenMit freundlichen", T.Text)
+                      DocumentTests.ClickTool(f, "Save")
+                      Assert.Equal(1, Query("select ID from StmVorlagen where ID=@p0 and Vorlage like '%TippenMit freundlichen%'", copy).Rows.Count)
+                      Assert.Empty(Messages)
+                  Finally
+                      Query("DELETE FROM StmVorlagen WHERE ID=@p0", copy)
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J55: the mouse over a group of the placeholder list (Allgemein) in the template management shows no message.</summary>
+    <Fact>
+    Public Sub PlaceholderGroupHoveredWithoutMessage()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(OpenTemplate("Brief", 1), "UltraGrid2")
+                      Dim r = g.Rows(0).Cells("Bezeichnung").GetUIElement().Rect
+                      Dim p = g.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+                      XDo(String.Format("mousemove {0} {1}", p.X, p.Y))
+                      Pump(500)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 45: the label window (frmLabelPrint) of the invoice list's label tool (printLabel) for an invoice to a new
     ''' contact `firma`, showing a label format added there (dlgLabel, named as the contact): margins 5/6 mm, 2 x 5 labels of 100 x 57 mm.</summary>
     Private Shared Function LabelSheet(ByVal firma As String) As frmLabelPrint

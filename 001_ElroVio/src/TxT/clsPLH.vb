@@ -48,6 +48,7 @@ Public Class clsPlatzhalterKatalog
         Dim g As DataTable = ds.Tables.Add("Gruppen")
         g.Columns.Add("ID", GetType(Integer))
         g.Columns.Add("Bezeichnung", GetType(String))
+        g.Columns.Add("HT", GetType(String)) ' kein Hinweis: die Liste liest HT auch in der Gruppenzeile
         g.PrimaryKey = New DataColumn() {g.Columns("ID")}
 
         Dim p As DataTable = ds.Tables.Add("Platzhalter")
