@@ -501,7 +501,8 @@ namespace Infragistics.Win.UltraWinToolbars
                     ts.LayoutStyle = ToolStripLayoutStyle.HorizontalStackWithOverflow;
                 }
                 int h = c.GetPreferredSize(new Size(w, 0)).Height;
-                if (c is ToolStrip) h = Math.Min(Math.Max(h, 25), 40);
+                // a ribbon group holding a control (frmDruckvorlagen's page size and margins, three rows) is as tall as it
+                if (c is ToolStrip s) h = Math.Max(Math.Min(Math.Max(h, 25), 40), s.Items.OfType<ToolStripControlHost>().Where(i => i.Tag is ToolItemInfo t && t.Tool.Root is ControlContainerTool).Select(i => i.Control.Height + i.Margin.Vertical + s.Padding.Vertical).DefaultIfEmpty(0).Max());
                 c.SetBounds(0, y, w, h);
                 y += h;
             }

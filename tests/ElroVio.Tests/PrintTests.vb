@@ -558,6 +558,29 @@ Public Class PrintTests
               End Sub)
     End Sub
 
+    ''' <summary>J55: the Seite tab of the template management shows its page size and margin editors whole (their panels
+    ''' hold three rows; Breite and Links stand in the top one).</summary>
+    <Fact>
+    Public Sub PageSizeAndMarginEditorsShownWhole()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenTemplate("Brief", 1)
+                      Dim m As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager = Member(f, "UltraToolbarsManager1")
+                      m.Ribbon.SelectedTab = m.Ribbon.Tabs("Seite")
+                      Pump()
+                      For Each name In {"pageB", "pageH", "RL", "RU"}
+                          Dim c As Control = Member(f, name)
+                          Dim strip = c.Parent.Parent
+                          Assert.True(strip.ClientRectangle.Contains(strip.RectangleToClient(c.RectangleToScreen(c.ClientRectangle))), name)
+                      Next
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 45: the label window (frmLabelPrint) of the invoice list's label tool (printLabel) for an invoice to a new
     ''' contact `firma`, showing a label format added there (dlgLabel, named as the contact): margins 5/6 mm, 2 x 5 labels of 100 x 57 mm.</summary>
     Private Shared Function LabelSheet(ByVal firma As String) As frmLabelPrint
