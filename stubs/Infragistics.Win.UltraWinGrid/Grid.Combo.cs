@@ -387,6 +387,8 @@ namespace Infragistics.Win.UltraWinGrid
                 Box.TextUpdate += (s, e) => _owner.BoxTextChangedByUser();
                 Box.DropDown += (s, e) => { if (!_owner.BoxDropDown()) BeginInvoke((MethodInvoker)(() => Box.DroppedDown = false)); };
                 Box.DropDownClosed += (s, e) => _owner.BoxCloseUp();
+                // Tab on the open list closes it and goes on to the next control, as on Windows (Mono keeps the list open and the focus)
+                Box.KeyDown += (s, e) => { if (e.KeyCode == Keys.Tab && Box.DroppedDown) { Box.DroppedDown = false; bool fw = !e.Shift; BeginInvoke((MethodInvoker)(() => _owner.FindForm()?.SelectNextControl(fw ? (Control)Box : _owner, fw, true, true, true))); e.Handled = true; } };
             }
             protected override void OnKeyDown(KeyEventArgs e) { _owner.ForwardKeyDown(e); base.OnKeyDown(e); }
             protected override void OnKeyUp(KeyEventArgs e) { _owner.ForwardKeyUp(e); base.OnKeyUp(e); }

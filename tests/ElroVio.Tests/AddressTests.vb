@@ -1100,6 +1100,33 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
+    ''' <summary>dlgKontakt's category (KatA, a drop-down list): after a real click opens its list and Down picks an entry, Tab closes the
+    ''' list and goes on to Kategorie 2 (KatB), which then takes the typed text; the list stayed open and kept the keys.</summary>
+    <Fact>
+    Public Sub ContactDialogCategoryListClosesOnTab()
+        Dim klid = NewCompany("Kategorie Tab GmbH")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Dim dropped = True, katB = ""
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   OpenDetailsGroup(d, "Profil")
+                                                   Dim ka As Control = Member(d, "KatA")
+                                                   XClick(ka, New Drawing.Rectangle(0, 0, ka.Width - 25, ka.Height))
+                                                   XDo("key Down")
+                                                   XDo("key Tab")
+                                                   XDo("type Glaserei")
+                                                   dropped = DocumentTests.FindControls(Of ComboBox)(ka).Single.DroppedDown
+                                                   katB = DirectCast(Member(d, "KatB"), Control).Text
+                                                   DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      ClickTool(frm, "editKontakt")
+                      Pump()
+                      Assert.False(dropped)
+                      Assert.Equal("Glaserei", katB)
+                  End Sub)
+    End Sub
+
     ''' <summary>Whether a toolbar item is drawn framed on the screen: the pixel at its left edge, halfway down, differs from the one 2 px inside.</summary>
     Private Shared Function Framed(ByVal i As ToolStripItem) As Boolean
         Dim y = i.Bounds.Top + i.Bounds.Height \ 2
