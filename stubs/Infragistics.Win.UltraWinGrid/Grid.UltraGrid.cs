@@ -924,7 +924,7 @@ namespace Infragistics.Win.UltraWinGrid
                 if (KindOf(col) == "check" && value is CheckState cs) value = cs == CheckState.Indeterminate ? (object)DBNull.Value : cs == CheckState.Checked;
                 if (KindOf(col) == "check" && col.descriptor != null && col.DataType != typeof(bool) && value is bool bv)
                 {
-                    try { value = Convert.ChangeType(bv ? 1 : 0, System.Nullable.GetUnderlyingType(col.DataType) ?? col.DataType); } catch { }
+                    try { value = Convert.ChangeType(bv ? -1 : 0, System.Nullable.GetUnderlyingType(col.DataType) ?? col.DataType); } catch { }
                 }
                 if (row == null)
                 {

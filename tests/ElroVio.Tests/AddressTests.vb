@@ -1134,4 +1134,25 @@ Public Class AddressTests
             Return bmp.GetPixel(i.Bounds.Left, y) <> bmp.GetPixel(i.Bounds.Left + 2, y)
         End Using
     End Function
+
+    ''' <summary>J15: a tick in the list's Lieferant box (an editable check column on the numeric LFNr) stores -1, the value dlgKontakt
+    ''' and the rest of the program write for a ticked flag, not 1.</summary>
+    <Fact>
+    Public Sub TickSupplierInListStoresMinusOne()
+        Dim klid = NewCompany("Haken Lieferglas GmbH")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Dim col = Grid(frm).DisplayLayout.Bands(0).Columns("LFNr")
+                      col.Hidden = False
+                      col.CellClickAction = CellClickAction.Edit
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Pump()
+                      Dim v = Descendants(Grid(frm)).OfType(Of DataGridView).First
+                      XClick(v, v.GetCellDisplayRectangle(v.Columns("LFNr").Index, v.CurrentCell.RowIndex, False))
+                      Grid(frm).ActiveRow.Update()
+                      Pump()
+                      Assert.Equal(-1, CInt(Query("SELECT LFNr FROM KL WHERE KLID=@p0", klid).Rows(0)(0)))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
 End Class
