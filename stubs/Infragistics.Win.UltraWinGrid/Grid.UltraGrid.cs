@@ -1247,6 +1247,9 @@ namespace Infragistics.Win.UltraWinGrid
             protected override void OnMouseDown(MouseEventArgs e)
             {
                 if (e.Button == MouseButtons.Left && e.Clicks == 1) { _cellDownAt = DateTime.Now; _cellDownPos = PointToScreen(e.Location); }
+                // Mono's click selects the view but gives no focus while the form holds none (an editor that had it was closed
+                // by a rebind or another view's click): the view takes it, so the keys that follow reach it
+                if (!ContainsFocus) Focus();
                 base.OnMouseDown(e);
                 _owner.OnMouseDown(Shift(e));
             }

@@ -304,6 +304,33 @@ Public Class StartTests
                   End Sub)
     End Sub
 
+    ''' <summary>frmStamm: a value typed into one tab's add line (its editor still open) and a click on the next tab's add line: that line takes the keys and stores the new title.</summary>
+    <Fact>
+    Public Sub MasterDataAddLineOfNextTabTakesTheKeys()
+        InProgram(Sub()
+                      Dim stored As DataTable = Nothing
+                      WhenShown(Of frmStamm)(Sub(f)
+                                                 Dim header = DirectCast(Member(Member(f, "UltraTabControl1"), "Header"), ToolStrip)
+                                                 Dim g = DirectCast(Member(f, "GridStamm"), UltraGrid)
+                                                 For Each t In {"Kategorie", "Titel"}
+                                                     XClick(header, header.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = t).Bounds)
+                                                     Dim v = g.Controls.OfType(Of DataGridView).First(Function(c) c.Visible)
+                                                     If v.GetCellDisplayRectangle(0, v.RowCount - 1, False).IsEmpty Then v.FirstDisplayedScrollingRowIndex = v.RowCount - 1
+                                                     XClick(v, v.GetCellDisplayRectangle(0, v.RowCount - 1, False))
+                                                     XDo("type Fokus")
+                                                 Next
+                                                 XDo("key Tab")
+                                                 XDo("type Fokustitel")
+                                                 XDo("key Return")
+                                                 stored = Query("select Titel from StmTitel where Kurz='Fokus'")
+                                             End Sub)
+                      ClickTool("Stammdaten")
+                      Answered()
+                      Assert.Empty(Messages)
+                      Assert.Equal("Fokustitel", stored.Rows(0)(0))
+                  End Sub)
+    End Sub
+
     ''' <summary>J12: refresh reloads the lists from the database (a new invoice appears).</summary>
     <Fact>
     Public Sub RefreshShowsNewInvoices()
