@@ -346,6 +346,33 @@ Public Class StartTests
                   End Sub)
     End Sub
 
+    ''' <summary>J13: About's feature lines (AutoSize, MaximumSize width) wrap in that width and show whole: 'Angebot und Auftrag: … in' goes on with 'Aufträge oder Rechnungen'.</summary>
+    <Fact>
+    Public Sub AboutFeatureTextShownWhole()
+        InProgram(Sub()
+                      Dim l As Control = Nothing
+                      WhenShown(Of dlgAbout)(Sub(d) l = DirectCast(Member(d, "UltraLabel6"), Control))
+                      Click(Stg.frmL, "cmdInfo")
+                      Answered()
+                      Assert.InRange(TextRenderer.MeasureText(l.Text, l.Font, New Drawing.Size(l.Width - 4, 0), TextFormatFlags.WordBreak).Height, 20, l.Height)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J13: About's image label (AutoSize, no text) is as wide as its image and leaves the copyright beside it whole ('Zaldato', not 'aldato').</summary>
+    <Fact>
+    Public Sub AboutCopyrightNotCovered()
+        InProgram(Sub()
+                      Dim icon, text As Drawing.Rectangle
+                      WhenShown(Of dlgAbout)(Sub(d)
+                                                 icon = DirectCast(Member(d, "UltraLabel2"), Control).Bounds
+                                                 text = DirectCast(Member(d, "LabelCytarex"), Control).Bounds
+                                             End Sub)
+                      Click(Stg.frmL, "cmdInfo")
+                      Answered()
+                      Assert.False(icon.IntersectsWith(text), icon.ToString & " " & text.ToString)
+                  End Sub)
+    End Sub
+
     ''' <summary>J14: exit through the ribbon closes the main window and writes the workstation settings (CFG7.xml).</summary>
     <Fact>
     Public Sub ExitWritesTheSettings()
