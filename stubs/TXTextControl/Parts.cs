@@ -356,10 +356,7 @@ namespace TXTextControl
             if (frame == null) return false;
             if (position is Point) frame.Location = (Point)position;
             else { try { frame.TextPosition = Convert.ToInt32(position); } catch { } }
-            _doc.FrameList.Add(frame);
-            _doc.FramesChanged();
-            _doc.ChangedPending = true; _doc.EndEdit();   // a new frame raises TextControl.Changed as typed text does
-            return true;
+            return Added(frame);
         }
 
         /// <summary>Adds the frame on a page at a location in twips.</summary>
@@ -369,9 +366,15 @@ namespace TXTextControl
             frame.Page = page < 1 ? 1 : page;
             frame.Location = location;
             frame.InsertionMode = insertionMode;
+            return Added(frame);
+        }
+
+        // a new frame is shown and raises TextControl.Changed as typed text does
+        bool Added(TextFrame frame)
+        {
             _doc.FrameList.Add(frame);
             _doc.FramesChanged();
-            _doc.ChangedPending = true; _doc.EndEdit();   // a new frame raises TextControl.Changed as typed text does
+            _doc.ChangedPending = true; _doc.EndEdit();
             return true;
         }
 

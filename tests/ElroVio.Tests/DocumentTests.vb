@@ -731,7 +731,8 @@ Public Class DocumentTests
     End Sub
 
     ''' <summary>Issue 67.2: F2 typed in a position's cell while editing it ends the edit, keeping the text, and adds a new
-    ''' position (FChild.UltraGrid1_KeyUp), as F2 on a cell not in edit does.</summary>
+    ''' position (FChild.UltraGrid1_KeyUp), as F2 on a cell not in edit does. Issue 68.5: the new position stands at once at its
+    ''' place by Nr, after the position typed in.</summary>
     <Fact>
     Public Sub F2WhileTypingInPositionAddsRow()
         Dim klid = NewCustomer("Glaserei F2")
@@ -753,6 +754,7 @@ Public Class DocumentTests
                       XDo("key F2")
                       Assert.Equal(2, grid.Rows.Count)
                       Assert.Equal("Klarglas", CStr(typed.Cells("Bezeichnung").Value))
+                      Assert.Equal({"Klarglas", "Neu"}, grid.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Bezeichnung").Value)).ToArray())
                       Assert.Empty(UnexpectedMessages())
                   Finally
                       EndProgram()
@@ -787,33 +789,6 @@ Public Class DocumentTests
                       tm.Stop()
                       Assert.True(shown, "dlgEditA")
                       Assert.Equal(2.0, CDbl(grid.Rows(0).Cells("Anzahl").Value), 2)
-                      Assert.Empty(UnexpectedMessages())
-                  Finally
-                      EndProgram()
-                  End Try
-              End Sub)
-    End Sub
-
-    ''' <summary>Issue 68.5: a position added with F2 stands at once at its place by Nr, after the position typed in.</summary>
-    <Fact>
-    Public Sub PositionAddedWithF2StandsByNr()
-        Dim klid = NewCustomer("Glaserei F2 Nr")
-        RunUI(Sub()
-                  StartBehindLicence()
-                  ClearMessages()
-                  Try
-                      Dim f = NewDocument("SdsInvoiceGridR")
-                      f.setKunde(New clsAdress(klid, -1), True)
-                      ClickTool(f, "Speichern")
-                      Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(f, "UltraTabControl1")
-                      tabs.SelectedTab = tabs.Tabs(2)
-                      Pump(50)
-                      ClickTool(f, "addRowA")
-                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
-                      XClick(grid, grid.Rows(0).Cells("Bezeichnung").GetUIElement().Rect)
-                      XDo("type --delay 30 'Klarglas 4 mm'")
-                      XDo("key F2")
-                      Assert.Equal({"Klarglas 4 mm", "Neu"}, grid.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Bezeichnung").Value)).ToArray())
                       Assert.Empty(UnexpectedMessages())
                   Finally
                       EndProgram()

@@ -20,6 +20,23 @@ Public Class PaymentTests
         Return TestEnv.Member(f, name)
     End Function
 
+    ''' <summary>Books an amount today in the open cash book (Einnahme or Ausgabe) with its text, as the entry fields and cmdAdd do.</summary>
+    Private Shared Sub Book(ByVal f As Kasse, ByVal column As String, ByVal amount As Double, ByVal text As String)
+        Ctl(f, "Datum").Value = Today
+        Ctl(f, column).Value = amount
+        Ctl(f, "Buchungstext").Text = text
+        Ctl(f, "cmdAdd").PerformClick()
+    End Sub
+
+    ''' <summary>Clicks a report key of the cash book's ribbon; the editor of the text window it was written to, after no message.</summary>
+    Private Shared Function CashReport(ByVal f As Kasse, ByVal key As String) As TXTextControl.TextControl
+        Pump()
+        ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), key)
+        Pump()
+        Assert.Empty(Messages)
+        Return PrintTests.OpenDruck().Last.TextControl1
+    End Function
+
     ''' <summary>
     ''' Answers, on the current UI thread, each modal dlgMessage whose text holds one of the texts with OK
     ''' (before the watcher cancels it), and closes other modal dialogs of the given types.
@@ -823,19 +840,9 @@ Public Class PaymentTests
                   ClearMessages()
                   Try
                       Dim f = OpenForm(Of Kasse)("Kasse")
-                      Ctl(f, "Datum").Value = Today
-                      Ctl(f, "Einnahme").Value = 119.0
-                      Ctl(f, "Buchungstext").Text = "Barverkauf"
-                      Ctl(f, "cmdAdd").PerformClick()
-                      Ctl(f, "Datum").Value = Today
-                      Ctl(f, "Ausgabe").Value = 12.5
-                      Ctl(f, "Buchungstext").Text = "Porto"
-                      Ctl(f, "cmdAdd").PerformClick()
-                      Pump()
-                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "Journal")
-                      Pump()
-                      Assert.Empty(Messages)
-                      Dim T = PrintTests.OpenDruck().Last.TextControl1
+                      Book(f, "Einnahme", 119.0, "Barverkauf")
+                      Book(f, "Ausgabe", 12.5, "Porto")
+                      Dim T = CashReport(f, "Journal")
                       Dim tbl = T.Tables.GetItem(99)
                       Assert.Equal(4, tbl.Rows.Count)
                       Assert.Equal("Barverkauf", tbl.Cells.GetItem(2, 6).Text)
@@ -861,15 +868,8 @@ Public Class PaymentTests
                   ClearMessages()
                   Try
                       Dim f = OpenForm(Of Kasse)("Kasse")
-                      Ctl(f, "Datum").Value = Today
-                      Ctl(f, "Einnahme").Value = 119.0
-                      Ctl(f, "Buchungstext").Text = "Barverkauf"
-                      Ctl(f, "cmdAdd").PerformClick()
-                      Pump()
-                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "UmsatzKonten")
-                      Pump()
-                      Assert.Empty(Messages)
-                      Dim T = PrintTests.OpenDruck().Last.TextControl1
+                      Book(f, "Einnahme", 119.0, "Barverkauf")
+                      Dim T = CashReport(f, "UmsatzKonten")
                       T.Selection.Start = T.Text.IndexOf("Monatsumsätze")
                       T.Selection.Length = 1
                       Assert.Equal(220, T.Selection.FontSize)
@@ -1136,19 +1136,9 @@ Public Class PaymentTests
                   ClearMessages()
                   Try
                       Dim f = OpenForm(Of Kasse)("Kasse")
-                      Ctl(f, "Datum").Value = Today
-                      Ctl(f, "Einnahme").Value = 119.0
-                      Ctl(f, "Buchungstext").Text = "Barverkauf"
-                      Ctl(f, "cmdAdd").PerformClick()
-                      Ctl(f, "Datum").Value = Today
-                      Ctl(f, "Ausgabe").Value = 12.5
-                      Ctl(f, "Buchungstext").Text = "Porto"
-                      Ctl(f, "cmdAdd").PerformClick()
-                      Pump()
-                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "UmsatzMWST")
-                      Pump()
-                      Assert.Empty(Messages)
-                      Dim T = PrintTests.OpenDruck().Last.TextControl1
+                      Book(f, "Einnahme", 119.0, "Barverkauf")
+                      Book(f, "Ausgabe", 12.5, "Porto")
+                      Dim T = CashReport(f, "UmsatzMWST")
                       Dim table = T.Tables.Cast(Of TXTextControl.Table).Last
                       Dim bold = Function(p As Integer)
                                      T.Selection.Start = p : T.Selection.Length = 1
