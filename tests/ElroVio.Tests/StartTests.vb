@@ -246,6 +246,20 @@ Public Class StartTests
                   End Sub)
     End Sub
 
+    ''' <summary>J01: the start menu's tiles (image centred at the top) show the image above the caption and the caption on the tile's
+    ''' whole width: 'Textverarbeitung' in one line, not broken inside the word beside the image ('Textverarbeitu-ng').</summary>
+    <Fact>
+    Public Sub StartMenuTileCaptionNotBroken()
+        InProgram(Sub()
+                      Dim start = DocumentTests.ToolItems(Stg.frmL).First(Function(i) i.Name = "popMainMenu")
+                      XClick(start.Owner, start.Bounds)
+                      Dim b = DirectCast(Member(Stg.frmL, "cmdTextEditor"), Control)
+                      Dim shot = Seen(b)
+                      Dim textRows = Enumerable.Range(4, b.Height - 8).Where(Function(y) Enumerable.Range(4, b.Width - 8).Any(Function(x) shot.GetPixel(x, y).GetBrightness < 0.3)).ToList
+                      Assert.InRange(textRows.Last - textRows.First, 1, b.Font.Height)
+                  End Sub)
+    End Sub
+
     ''' <summary>J10: master data: a salutation added in frmStamm's list is saved to StmAnrede.</summary>
     <Fact>
     Public Sub MasterDataRowIsSaved()
