@@ -15,6 +15,8 @@ Partial Class Kasse
     Private Const TableTemplates As String = "KasseVorlagen"
     ''' <summary>Verhindert, dass die Eingabefelder beim Befüllen ihre ValueChanged-Logik auslösen.</summary>
     Private fillEdit As Boolean
+    ''' <summary>Die Sachkonten der Spalte Konto (Wert ID, Anzeige "Konto Bezeichnung") in Liste und Vorlagen.</summary>
+    Private comboKonto As UltraCombo
 
 #Region "Formular"
     Private Sub Kasse_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -455,16 +457,20 @@ Partial Class Kasse
     Private Sub UltraGrid1_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles UltraGrid1.InitializeLayout
         Try
             StandardGridLayout(e.Layout, AutoFitStyle.ExtendLastColumn, True)
-            ' Sachkonten als Werteliste, damit die Spalte Konto den Namen zeigt.
-            With e.Layout.ValueLists
-                If Not .Exists("Konto") Then
-                    .Add("Konto")
-                    Dim dvSK As DataView = clsK.viewSachkonten(False, False)
-                    For i As Integer = 0 To dvSK.Count - 1
-                        .Item("Konto").ValueListItems.Add(dvSK(i)("ID"), dvSK(i)("Konto").ToString & " " & dvSK(i)("Bezeichnung").ToString)
-                    Next
-                End If
-            End With
+            ' Sachkonten als Combo, damit die Spalte Konto den Namen zeigt und die Bildschirmliste ihn druckt.
+            If comboKonto Is Nothing Then
+                Dim dvSK As DataView = clsK.viewSachkonten(False, False)
+                Dim tSK As New DataTable
+                tSK.Columns.Add("ID", dvSK.Table.Columns("ID").DataType)
+                tSK.Columns.Add("Konto", GetType(String))
+                For i As Integer = 0 To dvSK.Count - 1
+                    tSK.Rows.Add(dvSK(i)("ID"), dvSK(i)("Konto").ToString & " " & dvSK(i)("Bezeichnung").ToString)
+                Next
+                comboKonto = New UltraCombo
+                comboKonto.DataSource = tSK
+                comboKonto.ValueMember = "ID"
+                comboKonto.DisplayMember = "Konto"
+            End If
             With e.Layout.Bands(0)
                 .Columns("Beleg").Header.Caption = "Beleg"
                 .Columns("Datum").Format = "d"
@@ -473,7 +479,7 @@ Partial Class Kasse
                 .Columns("Ausgabe").Format = "#,##0.00"
                 .Columns("Ausgabe").CellAppearance.TextHAlign = HAlign.Right
                 .Columns("Konto").Header.Caption = "Sachkonto"
-                .Columns("Konto").ValueList = e.Layout.ValueLists("Konto")
+                .Columns("Konto").EditorComponent = comboKonto
                 .Columns("MWST").Header.Caption = "MwSt %"
                 .Columns("MWST").Hidden = Not CFG.Globale.KasseUseTax
                 .Columns("UST").Format = "#,##0.00"
@@ -686,7 +692,7 @@ Partial Class Kasse
                         Case "Buchungstext", "Einnahme", "Ausgabe"
                         Case "Konto"
                             .Columns(i).Header.Caption = "Sachkonto"
-                            If UltraGrid1.DisplayLayout.ValueLists.Exists("Konto") Then .Columns(i).ValueList = UltraGrid1.DisplayLayout.ValueLists("Konto")
+                            If comboKonto IsNot Nothing Then .Columns(i).EditorComponent = comboKonto
                         Case "MWST"
                             .Columns(i).Header.Caption = "MwSt %"
                             .Columns(i).Hidden = Not CFG.Globale.KasseUseTax
@@ -843,7 +849,7 @@ Partial Class Kasse
                     clsK.refreshSachkonten()
                     SK.DataSource = clsK.viewSachkonten(False, True)
                     EditSK.DataSource = clsK.viewSachkonten(False, False)
-                    UltraGrid1.DisplayLayout.ValueLists.Clear()
+                    comboKonto = Nothing
                     UltraGrid1.DataSource = Nothing
                     loadGrid()
                 Case "Einstellungen"

@@ -858,6 +858,66 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 73.1: the cash book's "Kassenbeleg" (Beleg) of an income shows Einzahlung, its amount, Beleg and date, that
+    ''' of an expense Auszahlung and its amount, in the text window and on paper (Drucken).</summary>
+    <Fact>
+    Public Sub CashReceiptPrinted()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of Kasse)("Kasse")
+                      Book(f, "Einnahme", 238.0, "Barverkauf")
+                      Book(f, "Ausgabe", 35.7, "Bürobedarf")
+                      Dim g = Member(Of Infragistics.Win.UltraWinGrid.UltraGrid)(f, "UltraGrid1")
+                      For Each c In {New With {.Text = "Barverkauf", .Head = "Einzahlung", .Amount = 238.0}, New With {.Text = "Bürobedarf", .Head = "Auszahlung", .Amount = 35.7}}
+                          g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells("Buchungstext").Value = c.Text)
+                          Dim T = CashReport(f, "Beleg")
+                          Assert.Contains(c.Head, T.Text)
+                          Assert.Contains(Format(c.Amount, "n"), T.Text)
+                          Assert.Contains(CStr(g.ActiveRow.Cells("Beleg").Value), T.Text)
+                          Assert.Contains(Format(Today, "d"), T.Text)
+                          Dim since = Date.Now
+                          DocumentTests.ClickTool(PrintTests.OpenDruck().Last, "Drucken")
+                          Assert.Contains(Format(c.Amount, "n"), PrintedPdf(since, c.Head))
+                      Next
+                      Assert.Empty(Messages)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 73.2: the printed "Bildschirmliste" of the bookings (druckBL) shows each booking's Sachkonto as the grid
+    ''' shows it ("4400 Erlöse 19 % USt"), not its ID.</summary>
+    <Fact>
+    Public Sub CashListPrintsTheAccount()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of Kasse)("Kasse")
+                      Ctl(f, "SK").Value = Query("SELECT ID FROM StmKasseSK WHERE Konto='4400'").Rows(0)(0)
+                      Book(f, "Einnahme", 238.0, "Barverkauf")
+                      Dim g = Member(Of Infragistics.Win.UltraWinGrid.UltraGrid)(f, "UltraGrid1")
+                      Assert.Equal("4400 Erlöse 19 % USt", g.Rows(0).Cells("Konto").Text)
+                      Dim T = CashReport(f, "druckBL")
+                      Assert.Contains("4400 Erlöse 19 % USt", T.Text)
+                      Dim since = Date.Now
+                      DocumentTests.ClickTool(PrintTests.OpenDruck().Last, "Drucken")
+                      Assert.Contains("4400 Erlöse", PrintedPdf(since, "Barverkauf"))
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J67: the cash book's turnover by account (UmsatzKonten) is written in the editor's standard font of 11 pt (setting 220 twips), not twenty times as large.</summary>
     <Fact>
     Public Sub CashTurnoverByAccountInStandardFont()
