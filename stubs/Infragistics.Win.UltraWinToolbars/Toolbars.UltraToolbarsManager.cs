@@ -671,6 +671,10 @@ namespace Infragistics.Win.UltraWinToolbars
             if (hosts.TryGetValue(root, out var h) && !h.IsDisposed && h.Control == control) return h;
             var font = control.Font;
             if (control.Parent != null) control.Parent.Controls.Remove(control);
+            // a control container keeps the font and size it has on its form: Mono's strip gave it the strip's larger font and
+            // fitted it into the strip's height down to its designer MinimumSize, which Mono's AutoScale leaves unscaled
+            // (frmDruckvorlagen's page size panel: 66 of its 71 px, "(mm)" and Quer cut, "Breite" over its editor)
+            if (root is ControlContainerTool) { control.Font = font; control.MinimumSize = control.Size; }
             h = root is PopupControlContainerTool ? new PopupHost(control, font) : new ToolStripControlHost(control) { AutoSize = true };
             GC.SuppressFinalize(h); // Mono's finalizer disposes the hosted control off the UI thread (NullReference in XplatUIX11)
             hosts[root] = h;

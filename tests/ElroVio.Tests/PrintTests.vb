@@ -559,7 +559,8 @@ Public Class PrintTests
     End Sub
 
     ''' <summary>J55: the Seite tab of the template management shows its page size and margin editors whole (their panels
-    ''' hold three rows; Breite and Links stand in the top one).</summary>
+    ''' hold three rows; Breite and Links stand in the top one). Issue 74: every label and option of both panels is shown
+    ''' whole inside its panel (the "(mm)" row and Quer were cut) and its text fits its box ("Breite" ran into its editor).</summary>
     <Fact>
     Public Sub PageSizeAndMarginEditorsShownWhole()
         RunUI(Sub()
@@ -574,6 +575,14 @@ Public Class PrintTests
                           Dim c As Control = Member(f, name)
                           Dim strip = c.Parent.Parent
                           Assert.True(strip.ClientRectangle.Contains(strip.RectangleToClient(c.RectangleToScreen(c.ClientRectangle))), name)
+                      Next
+                      For Each name In {"Panel5", "Panel6"}
+                          Dim p As Control = Member(f, name)
+                          For Each c In p.Controls.OfType(Of Infragistics.Win.Misc.UltraLabel)()
+                              Assert.True(p.ClientRectangle.Contains(c.Bounds), c.Name & " " & c.Text)
+                              Dim img = CType(c.Appearance.Image, Drawing.Image)
+                              Assert.True(TextRenderer.MeasureText(c.Text, c.Font, Drawing.Size.Empty, TextFormatFlags.NoPadding).Width + If(img Is Nothing, 0, img.Width) <= c.Width, c.Name & " " & c.Text)
+                          Next
                       Next
                   Finally
                       EndProgram()
