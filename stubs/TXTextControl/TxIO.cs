@@ -151,10 +151,11 @@ namespace TXTextControl
             }
             else
             {
-                doc.SetRtf(rtf);
-                doc.TrimTo(savedLen);
+                doc.Suppress++;   // Mono's Rtf reports no text change: Changed is raised once the document is loaded (EndEdit below)
+                try { doc.SetRtf(rtf); doc.TrimTo(savedLen); } finally { doc.Suppress--; }
                 if (model != null) ApplyModel(doc, model, 0, true);
                 doc.Box.Select(0, 0);
+                doc.ChangedPending = true; doc.EndEdit();
                 if (doc.Owner != null) doc.Owner.OnPageFormatChanged(EventArgs.Empty);
             }
             if (ls != null)

@@ -890,6 +890,38 @@ Public Class TextTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 74.2: a two-page document made bold (Fett) after Öffnen, saved on closing (Ja) and opened again shows its
+    ''' page count in the status bar (Seite 1/2) as one saved without a format change does.</summary>
+    <Fact>
+    Public Sub BoldDocumentOpenedAgainShowsItsPages()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = NewTextWindow()
+                      d.TextControl1.Selection.Text = "Angebot" & New String(CChar(vbLf), 80) & "Ende"
+                      Dim file = Path.Combine(Path.GetTempPath, "wp-bold-pages.rtf")
+                      Dim o = SavedAndOpenedAgain(d, file)
+                      o.MdiParent.Width = 1200   ' Fett off the overflow
+                      Dim groups = DocumentTests.FindControls(Of ToolStrip)(o).Single(Function(s) s.Name = "ribbonGroups")
+                      o.TextControl1.Focus()
+                      XDo("key ctrl+Home ctrl+shift+Right")
+                      XClick(groups, groups.Items("Bold").Bounds)
+                      Answers.Enqueue(DialogResult.Yes)
+                      o.Close()
+                      Pump()
+                      OnFileDialog(file)
+                      DocumentTests.ClickTool(d, "Open")
+                      Pump()
+                      Dim again = TextWindows().Last(Function(w) w IsNot d)
+                      Assert.True(again.TextControl1.Selection.Bold, "Angebot bold")
+                      Assert.Equal("Seite 1/2", DirectCast(Member(again, "UltraStatusBar1"), Infragistics.Win.UltraWinStatusBar.UltraStatusBar).Panels("Page").Text)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Two documents in the text window: the document's "Datei" menu also holds the text window's list "Dokumente:"
     ''' (its ribbon merged into the child's), and a click on the other document brings it to the front; closing the text window
     ''' then closes both documents and leaves the program running.</summary>
