@@ -216,12 +216,22 @@ namespace TXTextControl
 
         private TxLayoutResult _layout;
         private string _layoutKey;
+        private int _keying;   // > 0 while a key of the user is handled
+        private Timer _pageTimer;
         /// <summary>The pages as laid out for printing, made anew only when the text, its format, the page format, a frame or a table
-        /// changed since the last read (a layout of a few pages takes most of a second).</summary>
+        /// changed since the last read (a layout of a few pages takes most of a second). While a key is handled the last layout is
+        /// read (a layout per key made the typing lag behind the keys) and laid out anew once the typing pauses (OnPageTimer).</summary>
         internal TxLayoutResult PageLayout
         {
             get
             {
+                if (_keying > 0 && _layout != null)
+                {
+                    if (_pageTimer == null) { _pageTimer = new Timer { Interval = 300 }; _pageTimer.Tick += OnPageTimer; }
+                    _pageTimer.Stop();
+                    _pageTimer.Start();
+                    return _layout;
+                }
                 var f = Doc.Format;
                 var key = new System.Text.StringBuilder(Rtf).Append('|').Append(f.PageSize).Append(' ').Append(f.PageMargins.Left).Append(' ')
                     .Append(f.PageMargins.Top).Append(' ').Append(f.PageMargins.Right).Append(' ').Append(f.PageMargins.Bottom);
@@ -230,6 +240,24 @@ namespace TXTextControl
                 if (_layout == null || key.ToString() != _layoutKey) { _layout = TxLayout.Build(this); _layoutKey = key.ToString(); }
                 return _layout;
             }
+        }
+
+        /// <summary>The typing paused: PageChanged when the caret's page or the page count read while typing are no longer so.</summary>
+        private void OnPageTimer(object sender, EventArgs e)
+        {
+            _pageTimer.Stop();
+            if (IsDisposed) return;
+            int page = LastPage, pages = _layout.Pages.Count;
+            var pc = PageChanged;
+            if (pc != null && (InputPosition.Page != page || Pages != pages)) pc(this, EventArgs.Empty);
+        }
+
+        protected override void WndProc(ref Message m)
+        {
+            bool key = m.Msg == 0x100 || m.Msg == 0x102;   // WM_KEYDOWN, WM_CHAR
+            if (key) _keying++;
+            try { base.WndProc(ref m); }
+            finally { if (key) _keying--; }
         }
 
         public override string Text
