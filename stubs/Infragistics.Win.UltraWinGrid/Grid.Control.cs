@@ -627,6 +627,11 @@ namespace Infragistics.Win.UltraWinGrid
         {
             if (row == null || row.removed) return false;
             if (!row.DataChanged) return true;
+            // a row typed into the add line with a Nullable.Disallow cell (a text or list editor) left empty is refused: the
+            // cell is made active, the row stays unstored
+            var empty = row.fromAddLine ? row.band.VisibleColumnsOrdered().FirstOrDefault(c => c.Nullable == Nullable.Disallow && !c.ReadOnly &&
+                UltraGrid.BandView.KindOf(c) != "check" && UltraGrid.BandView.KindOf(c) != "button" && (row.GetCellValue(c) is DBNull || Equals(row.GetCellValue(c), ""))) : null;
+            if (empty != null && RefusedEmpty(row.Cells[empty])) { ActiveCell = row.Cells[empty]; Focus(); return false; }
             if (!RaiseBeforeRowUpdate(row)) return false;
             try
             {
@@ -647,6 +652,15 @@ namespace Infragistics.Win.UltraWinGrid
             RaiseAfterRowUpdate(row);
             RowsLayoutChanged();
             return true;
+        }
+
+        // the library's refusal of an empty Nullable.Disallow cell: a data error (Error event), else its message
+        internal bool RefusedEmpty(UltraGridCell cell)
+        {
+            var e = new ErrorEventArgs(ErrorType.Data, "'" + cell.Column.Header.Caption + "' darf nicht leer sein.", new DataErrorInfo(cell, null));
+            OnError(e);
+            if (!e.Cancel) MessageBox.Show(this, e.ErrorText, "Data Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation);
+            return !e.Cancel;
         }
 
         internal void CancelRow(UltraGridRow row)
@@ -759,7 +773,7 @@ namespace Infragistics.Win.UltraWinGrid
             }
             var old = _activeRow;
             if (old != null && !old.removed && old.DataChanged && !old.isAddRow) CommitRow(old);
-            else if (old != null && old.isAddRow && !old.removed && old != row) CommitRow(old);
+            else if (old != null && old.isAddRow && !old.removed && old != row && !CommitRow(old) && old.fromAddLine) return;
             _activeRow = row;
             if (_activeCell != null && _activeCell.Row != row) _activeCell = null;
             if (row != null && row.band.ParentBand == null && _cm != null && SyncWithCurrencyManager)

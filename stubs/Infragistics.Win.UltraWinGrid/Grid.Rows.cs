@@ -217,6 +217,7 @@ namespace Infragistics.Win.UltraWinGrid
         internal int position = -1;
         internal bool removed;
         internal bool isAddRow;
+        internal bool fromAddLine; // added by the user's typing into the band's add line (not by code)
         internal Dictionary<UltraGridColumn, object> unbound;
         internal Dictionary<UltraGridColumn, object> original;
         private Dictionary<UltraGridBand, RowsCollection> _children;

@@ -589,7 +589,7 @@ namespace Infragistics.Win.UltraWinGrid
         {
             UltraGridRow row;
             _templateAdding++;
-            try { row = AddNewRow(band, r => SetCellValue(r.Cells[col], value, true)); }
+            try { row = AddNewRow(band, r => { r.fromAddLine = true; SetCellValue(r.Cells[col], value, true); }); }
             finally { _templateAdding--; }
             if (row == null) return;
             if (UpdateMode == UpdateMode.OnCellChange || UpdateMode == UpdateMode.OnCellChangeOrLostFocus ||
@@ -843,7 +843,7 @@ namespace Infragistics.Win.UltraWinGrid
                 if (c != null && _owner.DisplayLayout.AutoFitStyle == AutoFitStyle.None) c.WidthFromUser(e.Column.Width);
             }
 
-            private static string KindOf(UltraGridColumn c)
+            internal static string KindOf(UltraGridColumn c)
             {
                 if (c.Style == ColumnStyle.Button || c.Style == ColumnStyle.EditButton) return "button";
                 if (c.Style == ColumnStyle.CheckBox || c.Style == ColumnStyle.TriStateCheckBox) return "check";
@@ -934,7 +934,7 @@ namespace Infragistics.Win.UltraWinGrid
                     if (now.Count == _rows.Count) _rows = now;
                     return;
                 }
-                if (Equals(FormatCellText(col, row.GetCellValue(col)), value as string)) return;
+                if (Equals(FormatCellText(col, row.GetCellValue(col)), value as string) || col.Nullable == Nullable.Disallow && Equals(value, "")) return;
                 _owner.SetCellValue(row.Cells[col], value, true);
                 if (_owner.UpdateMode == UpdateMode.OnCellChange || _owner.UpdateMode == UpdateMode.OnCellChangeOrLostFocus) _owner.CommitRow(row);
             }
@@ -1087,7 +1087,19 @@ namespace Infragistics.Win.UltraWinGrid
                 if (!IsCurrentCellInEditMode) return;
                 var ce = new CancelEventArgs();
                 _owner.BeforeExitEditMode?.Invoke(_owner, ce);
-                if (ce.Cancel) e.Cancel = true;
+                if (ce.Cancel) { e.Cancel = true; return; }
+                // a Nullable.Disallow cell the user emptied is refused (its message shown): the edit stays open
+                var row = RowAt(e.RowIndex);
+                var col = ColumnAt(e.ColumnIndex);
+                if (row != null && col != null && col.Nullable == Nullable.Disallow && Equals(e.FormattedValue, "") && FormatCellText(col, row.GetCellValue(col)) != "" && _owner.RefusedEmpty(row.Cells[col])) e.Cancel = true;
+            }
+
+            // Esc outside a cell's edit in a row typed into the add line and not yet stored (refused): the row is dropped
+            protected override bool ProcessCmdKey(ref Message msg, Keys keyData)
+            {
+                var row = CurrentCell != null ? RowAt(CurrentCell.RowIndex) : null;
+                if (keyData == Keys.Escape && !IsCurrentCellInEditMode && row != null && row.isAddRow && row.fromAddLine) { _owner.CancelRow(row); return true; }
+                return base.ProcessCmdKey(ref msg, keyData);
             }
 
             protected override void OnCurrentCellDirtyStateChanged(EventArgs e)

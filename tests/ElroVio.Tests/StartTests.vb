@@ -304,6 +304,25 @@ Public Class StartTests
                   End Sub)
     End Sub
 
+    ''' <summary>Issue 72.3: frmStamm's add line with the Anrede left empty (Nullable.Disallow), Tab, Tab, a Brief-Anrede, Enter: the grid's data error message is shown and nothing is stored.</summary>
+    <Fact>
+    Public Sub MasterDataAddLineRefusesEmptySalutation()
+        InProgram(Sub()
+                      WhenShown(Of frmStamm)(Sub(f)
+                                                 Dim v = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView).First(Function(c) c.Visible)
+                                                 XClick(v, v.GetCellDisplayRectangle(v.Columns("Anrede").Index, v.RowCount - 1, False))
+                                                 XDo("key Tab")
+                                                 XDo("key Tab")
+                                                 XDo("type --delay 20 ""Sehr geehrte Damen und Herren""")
+                                                 XDo("key Return")
+                                             End Sub)
+                      ClickTool("Stammdaten")
+                      Answered()
+                      Assert.Contains(Messages, Function(m) m.Contains("Data Error"))
+                      Assert.Equal(0, Query("select AnrID from StmAnrede where BriefAnrede='Sehr geehrte Damen und Herren' or Anrede is null").Rows.Count)
+                  End Sub)
+    End Sub
+
     ''' <summary>frmStamm: a value typed into one tab's add line (its editor still open) and a click on the next tab's add line: that line takes the keys and stores the new title.</summary>
     <Fact>
     Public Sub MasterDataAddLineOfNextTabTakesTheKeys()
