@@ -928,7 +928,9 @@ namespace Infragistics.Win.UltraWinGrid
                 }
                 if (row == null)
                 {
-                    if (value == null || Equals(value, "")) return;
+                    // the add's events may move the focus away (frmArtikel's AfterRowActivate): the view's Leave ends the same
+                    // edit again and pushes the value once more, still into the template line; the row it adds is the one
+                    if (value == null || Equals(value, "") || _owner._templateAdding > 0) return;
                     _owner.AddFromTemplate(Band, col, value);
                     var now = ViewRows(_source());
                     if (now.Count == _rows.Count) _rows = now;
@@ -1220,6 +1222,8 @@ namespace Infragistics.Win.UltraWinGrid
                     _owner.OnKeyDown(ke);
                     if (ke.Handled) return true;
                 }
+                // a message loop offers Tab and Enter as dialog keys before the editor or the view sees them (DoEvents does not)
+                if (LineKey(keyData)) return true;
                 return base.ProcessDialogKey(keyData);
             }
 

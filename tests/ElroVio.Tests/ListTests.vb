@@ -729,8 +729,9 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>J57: "Neue Produktgruppen anlegen" (the product groups' menu, real clicks) shows the add row at the bottom of
-    ''' the groups' list; a group typed into it (real keys) is stored when the user leaves the list and is listed.</summary>
+    ''' <summary>J57/issue 72.2: "Neue Produktgruppen anlegen" (the product groups' menu, real clicks) shows the add row at the
+    ''' bottom of the groups' list; a group typed into it (real keys) and Enter is listed once, the add line is empty and takes
+    ''' the next group; each is stored once, also when the user leaves the list.</summary>
     <Fact>
     Public Sub ProductGroupTypedIntoAddRowStored()
         RunUI(Sub()
@@ -749,13 +750,21 @@ Public Class ListTests
                       Dim bar = v.Controls.OfType(Of VScrollBar).First
                       If bar.Visible Then XClick(bar, New Drawing.Rectangle(0, bar.Height - bar.Width, bar.Width, bar.Width), v.RowCount)
                       XClick(v, v.GetCellDisplayRectangle(v.Columns("Produkt").Index, v.RowCount - 1, False))
-                      XDo("type Verbundglas")
+                      Dim listed = Function(p As String) gPG.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Count(Function(r) r.Cells("Produkt").Text = p)
+                      XDo("type Ornamentglas")
+                      XDo("key Return")
+                      Assert.Equal(1, listed("Ornamentglas"))
+                      Assert.Equal("", v.Rows(v.RowCount - 1).Cells("Produkt").FormattedValue)
+                      XDo("type Drahtglas")
                       XDo("key Return")
                       Dim bez As Control = Member(f, "Bezeichnung")
                       XClick(bez, bez.ClientRectangle)
                       Assert.Empty(Messages)
-                      Assert.Equal(1, Query("select ProID from Produkt where Produkt='Verbundglas'").Rows.Count)
-                      Assert.Equal("0", gPG.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells("Produkt").Text = "Verbundglas").Cells("countA").Text)
+                      For Each g In {"Ornamentglas", "Drahtglas"}
+                          Assert.Equal(1, Query("select ProID from Produkt where Produkt=@p0", g).Rows.Count)
+                          Assert.Equal(1, listed(g))
+                      Next
+                      Assert.Equal("0", gPG.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells("Produkt").Text = "Ornamentglas").Cells("countA").Text)
                   Finally
                       CloseAll(Of mdiArtikel)()
                       EndProgram()

@@ -63,6 +63,44 @@ Public Class StartTests
         If answerError IsNot Nothing Then Throw New Exception("dialog answer failed: " & answerError.Message, answerError)
     End Sub
 
+    ''' <summary>
+    ''' Like WhenShown, with real keys (each one run of xdotool with these arguments, at a user's pace) that the dialog's own modal
+    ''' loop reads as it reads a user's (Pump's DoEvents hands a key to its control without the loop's dialog-key step): start runs
+    ''' first, then xdotool types while the loop runs, and answer runs from that loop once the keys are handled.
+    ''' </summary>
+    Private Shared Sub WhenShownTyped(Of T As Form)(ByVal start As Action(Of T), ByVal answer As Action(Of T), ParamArray keys() As String)
+        answerError = Nothing
+        Dim typing As Threading.Tasks.Task = Nothing
+        Dim typed = False
+        Dim timer As New Windows.Forms.Timer With {.Interval = 500}
+        AddHandler timer.Tick, Sub()
+                                   Dim f = TryCast(Application.OpenForms.Cast(Of Form).LastOrDefault(Function(w) w.Visible), T)
+                                   If f Is Nothing OrElse typing IsNot Nothing AndAlso Not typing.IsCompleted Then Exit Sub
+                                   timer.Stop()
+                                   Try
+                                       If Not typed Then
+                                           If typing Is Nothing Then
+                                               start(f)
+                                               typing = Threading.Tasks.Task.Run(Sub()
+                                                                                     For Each k In keys
+                                                                                         Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", k) With {.UseShellExecute = False}).WaitForExit()
+                                                                                         Threading.Thread.Sleep(200)
+                                                                                     Next
+                                                                                 End Sub)
+                                           End If
+                                           typed = typing.IsCompleted
+                                           timer.Start()
+                                           Exit Sub
+                                       End If
+                                       answer(f)
+                                   Catch ex As Exception
+                                       answerError = ex
+                                   End Try
+                                   If Not f.IsDisposed AndAlso f.Visible Then f.Close()
+                               End Sub
+        timer.Start()
+    End Sub
+
     ''' <summary>Starts the program behind the licence check, runs the job, ends the program.</summary>
     Private Shared Sub InProgram(ByVal job As Action)
         RunUI(Sub()
@@ -282,25 +320,24 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 68.1: in frmStamm's add line Tab goes to the next cell and Enter stores the new salutation at once.</summary>
+    ''' <summary>Issue 68.1/72.1: in frmStamm's add line (keys read by the dialog's modal loop) Tab goes to the next cell, Enter
+    ''' stores the new salutation at once and the add line takes the next one; Enter on the empty add line adds nothing.</summary>
     <Fact>
     Public Sub MasterDataAddLineTakesTabAndEnter()
         InProgram(Sub()
                       Dim stored As DataTable = Nothing
-                      WhenShown(Of frmStamm)(Sub(f)
-                                                 Dim v = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView).First(Function(c) c.Visible)
-                                                 XClick(v, v.GetCellDisplayRectangle(v.Columns("Anrede").Index, v.RowCount - 1, False))
-                                                 XDo("type Professor")
-                                                 XDo("key Tab")
-                                                 XDo("key Tab")
-                                                 XDo("type --delay 20 ""Sehr geehrter Herr Professor""")
-                                                 XDo("key Return")
-                                                 stored = Query("select BriefAnrede from StmAnrede where Anrede='Professor'")
-                                             End Sub)
+                      Dim last = Query("select max(AnrID) from StmAnrede").Rows(0)(0)
+                      WhenShownTyped(Of frmStamm)(Sub(f)
+                                                      Dim v = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView).First(Function(c) c.Visible)
+                                                      XClick(v, v.GetCellDisplayRectangle(v.Columns("Anrede").Index, v.RowCount - 1, False))
+                                                  End Sub,
+                                                  Sub(f) stored = Query("select Anrede, BriefAnrede from StmAnrede where AnrID > @p0 order by AnrID", last),
+                                                  "type ""Frau Dr.""", "key Tab", "key Tab", "type --delay 20 ""Sehr geehrte Frau Dr.""", "key Return",
+                                                  "type Eheleute", "key Tab", "key Tab", "type --delay 20 ""Sehr geehrte Eheleute""", "key Return", "key Return")
                       ClickTool("Stammdaten")
                       Answered()
                       Assert.Empty(Messages)
-                      Assert.Equal("Sehr geehrter Herr Professor", stored.Rows(0)(0))
+                      Assert.Equal("Frau Dr.: Sehr geehrte Frau Dr.|Eheleute: Sehr geehrte Eheleute", String.Join("|", stored.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString & ": " & r(1).ToString)))
                   End Sub)
     End Sub
 
