@@ -387,6 +387,8 @@ namespace Infragistics.Win.UltraWinGrid
                 Box.TextUpdate += (s, e) => _owner.BoxTextChangedByUser();
                 Box.DropDown += (s, e) => { if (!_owner.BoxDropDown()) BeginInvoke((MethodInvoker)(() => Box.DroppedDown = false)); };
                 Box.DropDownClosed += (s, e) => _owner.BoxCloseUp();
+                // A click on the box gives it the focus, as a click on a control does (Mono's opens the list without it when the form holds none)
+                Box.MouseDown += (s, e) => { if (!Box.Focused) Box.Focus(); };
                 // Tab on the open list closes it and goes on to the next control, as on Windows (Mono keeps the list open and the focus)
                 Box.KeyDown += (s, e) => { if (e.KeyCode == Keys.Tab && Box.DroppedDown) { Box.DroppedDown = false; bool fw = !e.Shift; BeginInvoke((MethodInvoker)(() => _owner.FindForm()?.SelectNextControl(fw ? (Control)Box : _owner, fw, true, true, true))); e.Handled = true; } };
             }

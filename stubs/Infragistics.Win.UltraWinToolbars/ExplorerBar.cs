@@ -237,6 +237,8 @@ namespace Infragistics.Win.UltraWinExplorerBar
         private void Rebuild()
         {
             SuspendLayout();
+            // The focus stays on the header or item that held it, then on its replacement (disposed, it left the form without focus)
+            var focused = generated.Find(c => c.Focused)?.Tag;
             foreach (var c in generated) { Controls.Remove(c); c.Dispose(); }
             generated.Clear();
             foreach (var g in Groups)
@@ -286,6 +288,7 @@ namespace Infragistics.Win.UltraWinExplorerBar
             }
             ResumeLayout(false);
             PerformLayout();
+            if (focused != null) generated.Find(c => c.Tag == focused)?.Focus();
         }
 
         // Groups that don't fit scroll vertically: the stack is placed at the scroll offset before the base layout takes the

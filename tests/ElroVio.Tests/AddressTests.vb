@@ -1127,6 +1127,37 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
+    ''' <summary>Issue 72.4: a new contact's Firma typed, then a real click on the "Details (Profil)" header and one on the
+    ''' category box (KatA): the opened list has the keys, Down picks the entry below Kunde (Lieferant, ID 2), Tab closes the list
+    ''' and goes on, and a click on OK stores the category (a dialog still open after it is closed, so that the test ends).</summary>
+    <Fact>
+    Public Sub NewContactCategoryAfterHeaderClick()
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Dim dropped = True
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   Dim firma As Control = Member(d, "Firma")
+                                                   XClick(firma, firma.ClientRectangle)
+                                                   XDo("type 'Kategorie Klick GmbH'")
+                                                   Dim header = DocumentTests.FindControls(Of Button)(Member(d, "UltraExplorerBarDetails")).Single(Function(c) c.Name = "group_Profil")
+                                                   XClick(header, header.ClientRectangle)
+                                                   Dim ka As UltraCombo = Member(d, "KatA")
+                                                   XClick(ka, New Drawing.Rectangle(0, 0, ka.Width - 25, ka.Height))
+                                                   XDo("key Down")
+                                                   XDo("key Tab")
+                                                   dropped = DocumentTests.FindControls(Of ComboBox)(ka).Single.DroppedDown
+                                                   Dim ok As Control = Member(d, "cmdOK")
+                                                   XClick(ok, ok.ClientRectangle)
+                                                   If d.Visible Then DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      XClickTool(frm, "newKontakt")
+                      Pump()
+                      Assert.False(dropped)
+                      Assert.Equal("2", String.Join(",", Query("SELECT KatA FROM KL WHERE Firma='Kategorie Klick GmbH'").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
     ''' <summary>Whether a toolbar item is drawn framed on the screen: the pixel at its left edge, halfway down, differs from the one 2 px inside.</summary>
     Private Shared Function Framed(ByVal i As ToolStripItem) As Boolean
         Dim y = i.Bounds.Top + i.Bounds.Height \ 2
