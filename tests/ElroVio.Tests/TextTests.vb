@@ -838,7 +838,8 @@ Public Class TextTests
     End Sub
 
     ''' <summary>Issue 69.1: in a document opened with Öffnen, Fett on a marked word and Textframe erstellen (TXF) change it as typed
-    ''' text does: closing the window asks to save, and Yes saves the bold word and the frame into the file.</summary>
+    ''' text does: closing the window asks to save, and Yes saves the bold word and the frame into the file. Issue 74.2: opened
+    ''' again, the two-page document shows its page count in the status bar (Seite 1/2) as one saved without a format change does.</summary>
     <Fact>
     Public Sub BoldAndFrameOfOpenedDocumentAskedForAndSaved()
         RunUI(Sub()
@@ -846,7 +847,7 @@ Public Class TextTests
                   ClearMessages()
                   Try
                       Dim d = NewTextWindow()
-                      d.TextControl1.Selection.Text = "Glasdach Nordseite"
+                      d.TextControl1.Selection.Text = "Glasdach Nordseite" & New String(CChar(vbLf), 80) & "Ende"
                       Dim file = Path.Combine(Path.GetTempPath, "wp-bold-frame.rtf")
                       Dim o = SavedAndOpenedAgain(d, file)
                       o.MdiParent.Width = 1200   ' Fett off the overflow
@@ -866,6 +867,11 @@ Public Class TextTests
                       T.Select(0, 8)
                       Assert.True(T.Selection.Bold, "Glasdach bold")
                       Assert.Equal(1, T.TextFrames.Count)
+                      OnFileDialog(file)
+                      DocumentTests.ClickTool(d, "Open")
+                      Pump()
+                      Dim again = TextWindows().Last(Function(w) w IsNot d)
+                      Assert.Equal("Seite 1/2", DirectCast(Member(again, "UltraStatusBar1"), Infragistics.Win.UltraWinStatusBar.UltraStatusBar).Panels("Page").Text)
                   Finally
                       EndProgram()
                   End Try
@@ -884,38 +890,6 @@ Public Class TextTests
                       Dim o = SavedAndOpenedAgain(d, Path.Combine(Path.GetTempPath, "wp-open-pages.rtf"))
                       Assert.Equal("Seite 1/2", DirectCast(Member(o, "UltraStatusBar1"), Infragistics.Win.UltraWinStatusBar.UltraStatusBar).Panels("Page").Text)
                       Assert.Empty(Messages)
-                  Finally
-                      EndProgram()
-                  End Try
-              End Sub)
-    End Sub
-
-    ''' <summary>Issue 74.2: a two-page document made bold (Fett) after Öffnen, saved on closing (Ja) and opened again shows its
-    ''' page count in the status bar (Seite 1/2) as one saved without a format change does.</summary>
-    <Fact>
-    Public Sub BoldDocumentOpenedAgainShowsItsPages()
-        RunUI(Sub()
-                  StartBehindLicence()
-                  ClearMessages()
-                  Try
-                      Dim d = NewTextWindow()
-                      d.TextControl1.Selection.Text = "Angebot" & New String(CChar(vbLf), 80) & "Ende"
-                      Dim file = Path.Combine(Path.GetTempPath, "wp-bold-pages.rtf")
-                      Dim o = SavedAndOpenedAgain(d, file)
-                      o.MdiParent.Width = 1200   ' Fett off the overflow
-                      Dim groups = DocumentTests.FindControls(Of ToolStrip)(o).Single(Function(s) s.Name = "ribbonGroups")
-                      o.TextControl1.Focus()
-                      XDo("key ctrl+Home ctrl+shift+Right")
-                      XClick(groups, groups.Items("Bold").Bounds)
-                      Answers.Enqueue(DialogResult.Yes)
-                      o.Close()
-                      Pump()
-                      OnFileDialog(file)
-                      DocumentTests.ClickTool(d, "Open")
-                      Pump()
-                      Dim again = TextWindows().Last(Function(w) w IsNot d)
-                      Assert.True(again.TextControl1.Selection.Bold, "Angebot bold")
-                      Assert.Equal("Seite 1/2", DirectCast(Member(again, "UltraStatusBar1"), Infragistics.Win.UltraWinStatusBar.UltraStatusBar).Panels("Page").Text)
                   Finally
                       EndProgram()
                   End Try
