@@ -142,9 +142,8 @@ Partial Public Class Adressen
                 DataOP.executeCommand("delete from vzbank where KID=" & KLID.ToString, True)
             End If
 
-            ' Verbindungen follows UltraCheckMergeBank too, so it always goes the same way as
-            ' vzbank.
-            If UltraCheckMergeBank.Checked Then
+            ' Verbindungen (phone, e-mail, Internet) follows its own box UltraCheckMergeFON.
+            If UltraCheckMergeFON.Checked Then
                 DataOP.executeCommand("update Verbindungen set KID=" & MergeKLID.ToString & " where KID=" & KLID.ToString, True)
             ElseIf UltraOptionMergeDelete.Value = True Then
                 DataOP.executeCommand("delete from Verbindungen where KID=" & KLID.ToString, True)

@@ -428,6 +428,32 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
+    ''' <summary>J22: with only "Bankverbindungen übertragen" cleared, the duplicate's phone still moves to the kept contact
+    ''' (its own box "Angaben zu Telefon ... übertragen" is ticked) and its bank account is deleted with it.</summary>
+    <Fact>
+    Public Sub MergeMovesPhonesByTheirOwnBox()
+        Dim keep = NewCompany("Telefon Glas GmbH")
+        Dim dup = NewCompany("Telefon Glas GmbH alt")
+        Query("INSERT INTO Verbindungen (KID, Typ, Nummer) VALUES (@p0, 0, '0800 222')", dup)
+        Query("INSERT INTO vzbank (KID, Bank) VALUES (@p0, 'Altbank')", dup)
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, keep)
+                      ClickTool(frm, "mergeDuplicate")
+                      Pump()
+                      DoubleClickRow(Grid(frm), RowOf(frm, dup))
+                      Pump()
+                      DirectCast(Member(frm, "cmdMergeNext"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      DirectCast(Member(frm, "UltraCheckMergeBank"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = False
+                      DirectCast(Member(frm, "cmdMerge"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      Pump()
+                      Assert.Equal(0, CInt(Query("SELECT COUNT(*) FROM KL WHERE KLID=@p0", dup).Rows(0)(0)))
+                      Assert.Equal(keep.ToString, String.Join(",", Query("SELECT KID FROM Verbindungen WHERE Nummer='0800 222'").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
+                      Assert.Equal(0, CInt(Query("SELECT COUNT(*) FROM vzbank WHERE Bank='Altbank'").Rows(0)(0)))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
     ''' <summary>J23: exportXLS writes the shown address list to the .xls file chosen in the save dialog; printList shows it as a printable list.</summary>
     <Fact>
     Public Sub ExportAndPrintAddressList()
