@@ -302,9 +302,9 @@ Partial Public Class Adressen
                     If sdsMessage("Es existieren noch keine Favoritenlisten. Möchten Sie jetzt eine Favoritenliste erstellen?", MsgBoxStyle.YesNoCancel) = Windows.Forms.DialogResult.Yes Then
                         Dim dlg As New dlgInput(dlgInput.typInput.Text, Nothing, "Neue Favoritenliste")
                         If dlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                            ' The new ID is returned but not assigned to UltraComboFAV.Value, so
-                            ' showPhoneFavs is not triggered from here.
+                            ' The new list is selected, so showPhoneFavs loads it as DataPhoneFAV.
                             GroupID = CFG.Globale.PhoneFavoriteListing.AddGroup(dlg.Bezeichnung.Text)
+                            UltraComboFAV.Value = GroupID
                             UltraComboFAV.PerformAction(UltraComboAction.CloseDropdown)
                         End If
                     End If

@@ -582,6 +582,31 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
+    ''' <summary>J21: with no favourite list yet, a double click with FavEnabled asks to make one; the list named in dlgInput
+    ''' is chosen and takes the contact, without an error (the contact went to no list: "Object reference not set").</summary>
+    <Fact>
+    Public Sub FirstFavouriteListMadeOnDoubleClickTakesTheContact()
+        Dim klid = NewCompany("Erstfavorit Glas KG")
+        Query("DELETE FROM libphonefavs")
+        Query("DELETE FROM StmEinstellungen WHERE K=12")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      DirectCast(Member(frm, "FavEnabled"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
+                      WhenShown(Of dlgInput)(Sub(d)
+                                                 DirectCast(Member(d, "Bezeichnung"), Control).Text = "Glaser Trier"
+                                                 DirectCast(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                             End Sub)
+                      Answers.Enqueue(DialogResult.Yes)
+                      DoubleClickRow(Grid(frm), RowOf(frm, klid))
+                      Pump()
+                      Dim gid = CLng(Query("SELECT ID FROM StmEinstellungen WHERE K=12 AND Bezeichnung='Glaser Trier'").Rows(0)(0))
+                      Assert.Equal(gid.ToString, String.Join(",", Query("SELECT gid FROM libphonefavs WHERE cid=@p0", klid).Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
+                      Assert.Equal(gid, CLng(DirectCast(Member(frm, "UltraComboFAV"), UltraCombo).Value))
+                      Assert.Single(Messages)
+                      Assert.Contains("keine Favoritenlisten", Messages(0))
+                  End Sub)
+    End Sub
+
     ''' <summary>J19: a company's linked contact person shows in GridAP's AP column with its note (GridConverterAP), not "-Fehler-".</summary>
     <Fact>
     Public Sub ContactPersonShowsItsNote()
