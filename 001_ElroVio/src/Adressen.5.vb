@@ -142,9 +142,8 @@ Partial Public Class Adressen
                 DataOP.executeCommand("delete from vzbank where KID=" & KLID.ToString, True)
             End If
 
-            ' Verbindungen follows UltraCheckMergeBank too, so it always goes the same way as
-            ' vzbank.
-            If UltraCheckMergeBank.Checked Then
+            ' Verbindungen (phone, e-mail, Internet) follows its own box UltraCheckMergeFON.
+            If UltraCheckMergeFON.Checked Then
                 DataOP.executeCommand("update Verbindungen set KID=" & MergeKLID.ToString & " where KID=" & KLID.ToString, True)
             ElseIf UltraOptionMergeDelete.Value = True Then
                 DataOP.executeCommand("delete from Verbindungen where KID=" & KLID.ToString, True)
@@ -303,9 +302,9 @@ Partial Public Class Adressen
                     If sdsMessage("Es existieren noch keine Favoritenlisten. Möchten Sie jetzt eine Favoritenliste erstellen?", MsgBoxStyle.YesNoCancel) = Windows.Forms.DialogResult.Yes Then
                         Dim dlg As New dlgInput(dlgInput.typInput.Text, Nothing, "Neue Favoritenliste")
                         If dlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                            ' The new ID is returned but not assigned to UltraComboFAV.Value, so
-                            ' showPhoneFavs is not triggered from here.
+                            ' The new list is selected, so showPhoneFavs loads it as DataPhoneFAV.
                             GroupID = CFG.Globale.PhoneFavoriteListing.AddGroup(dlg.Bezeichnung.Text)
+                            UltraComboFAV.Value = GroupID
                             UltraComboFAV.PerformAction(UltraComboAction.CloseDropdown)
                         End If
                     End If
