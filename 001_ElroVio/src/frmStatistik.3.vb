@@ -243,6 +243,14 @@ Partial Public Class frmStatistik
                 Case "printXLS"
                     Dim X As New InvoiceListExcelExporter
                     X.exportExcel(UltraGrid1, "Mappe1", True)
+                Case "intervallLY"
+                    SdsDateRangeEditor1.DateRangeType = sdsDateRangeEditor.TypeDateRange.Jahr
+                Case "intervallLQ"
+                    SdsDateRangeEditor1.DateRangeType = sdsDateRangeEditor.TypeDateRange.Quartal
+                Case "intervallLM"
+                    SdsDateRangeEditor1.DateRangeType = sdsDateRangeEditor.TypeDateRange.Monat
+                Case "intervallLR"
+                    SdsDateRangeEditor1.DateRangeType = sdsDateRangeEditor.TypeDateRange.byDatum
                 Case "first"
                     UltraGrid1.PerformAction(UltraGridAction.FirstRowInBand)
                 Case "last"

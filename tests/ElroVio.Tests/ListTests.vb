@@ -117,6 +117,31 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>J70: the lists' Zeitintervall menu (Monat) narrows the outgoing-payments list (shown for the year) to the month.</summary>
+    <Fact>
+    Public Sub ListPeriodChosenFromIntervalMenu()
+        RunUI(Sub()
+                  Query("insert into Zahlungen (ErstDat, Betrag, Konto, Datum, RNR, Lieferant) values (@p0, 119, 2, @p0, 'ER-NEU', 'Glashütte Nord'), (@p0, 238, 2, @p1, 'ER-ALT', 'Glashütte Nord')", Today, New Date(Today.Year, If(Today.Month = 1, 2, 1), 1))
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFromRibbon(Of frmStatistik)("RAB")
+                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = CType(Member(f, "UltraExplorerListen"), Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
+                      CallMethod(f, "UltraExplorerListen_ItemClick", bar, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(bar.Groups("list").Items("Zahlungsausgang")))
+                      Assert.Contains("ER-ALT", ColumnValues(GridOf(f), "RNR"))
+                      ClickTool(f, "intervallLM")
+                      Assert.Empty(Messages)
+                      Dim rnr = ColumnValues(GridOf(f), "RNR")
+                      Assert.Contains("ER-NEU", rnr)
+                      Assert.DoesNotContain("ER-ALT", rnr)
+                  Finally
+                      Query("delete from Zahlungen where RNR in ('ER-NEU', 'ER-ALT')")
+                      CloseAll(Of frmStatistik)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J68: the customer statistics (key Listen): invoice turnover and cancellations per customer, table and chart.</summary>
     <Fact>
     Public Sub CustomerStatisticShown()
