@@ -1266,7 +1266,9 @@ namespace Infragistics.Win.UltraWinGrid
                 // Mono's click selects the view but gives no focus while the form holds none (an editor that had it was closed
                 // by a rebind or another view's click): the view takes it, so the keys that follow reach it
                 if (!ContainsFocus) Focus();
-                base.OnMouseDown(e);
+                // the grid selects and activates with the left button only: a right click (for the context menu) leaves the
+                // selection, the active row and edit mode as they are (Mono's DataGridView selects and edits on it)
+                if (e.Button != MouseButtons.Right) base.OnMouseDown(e);
                 _owner.OnMouseDown(Shift(e));
             }
             protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); _owner.OnMouseUp(Shift(e)); }

@@ -516,6 +516,35 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>J59: a real right click on one of the selected invoices (for the context menu with Ausgleich) keeps both selected.</summary>
+    <Fact>
+    Public Sub SelectedInvoicesStaySelectedOnRightClick()
+        Clean()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim fid1 = DueInvoice(595.0)
+                  Dim fid2 = DueInvoice(119.0)
+                  Try
+                      Dim ug As Infragistics.Win.UltraWinGrid.UltraGrid = Ctl(InvoiceListAt(fid1), "UltraGrid1")
+                      For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In ug.Rows
+                          r.Selected = True
+                      Next
+                      Assert.Equal(2, ug.Selected.Rows.Count)
+                      Dim view = ug.Controls.OfType(Of DataGridView).Single
+                      Dim r0 = view.GetRowDisplayRectangle(0, True)
+                      Dim p = view.PointToScreen(New Drawing.Point(r0.X + r0.Width \ 2, r0.Y + r0.Height \ 2))
+                      XDo(String.Format("mousemove {0} {1} click 3", p.X, p.Y))
+                      XDo("key Escape")
+                      Assert.Equal(2, ug.Selected.Rows.Count)
+                      Assert.Empty(Messages)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J60: an invoice with the cash payment term is closed; dlgCash (OK) books its payment and marks it done.</summary>
     <Fact>
     Public Sub CashPaymentOnClosingInvoice()
