@@ -148,7 +148,7 @@ Partial Public Class FMDI
             If IsDBNull(e.Row.Cells("Vorlage").Value) Then Exit Sub
             Dim frmA As FChild = CType(Me.ActiveMdiChild, FChild)
             Dim T As TXTextControl.TextControl = frmA.Kopftext
-            If frmA.ActiveControl Is frmA.Fusstext Then T = frmA.Fusstext
+            If frmA.activeT Is frmA.Fusstext Then T = frmA.Fusstext
             TxT.loadSelection(T, CStr(e.Row.Cells("Vorlage").Value))
             T.Focus()
         Catch ex As Exception

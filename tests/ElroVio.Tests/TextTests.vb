@@ -194,6 +194,43 @@ Public Class TextTests
               End Sub)
     End Sub
 
+    ''' <summary>A document with a text module in its window's list (FMDI's GridTXB, the module's row active) and the document's
+    ''' tab (KT, FT) shown; call inside RunUI.</summary>
+    Private Shared Function DocumentWithTextModule(ByVal text As String, ByVal tabKey As String) As FChild
+        Dim name = "Baustein " & Now.Ticks.ToString
+        Query("INSERT INTO StmVorlagen (Bezeichnung, Typ, TypCopy, S, Beschreibung, Vorlage) VALUES (@p0, 4, 4, 0, '', @p1)", name, "{\rtf1\ansi\deff0{\fonttbl{\f0 Arial;}}\pard\f0\fs20 " & text & "\par}")
+        Dim klid = DocumentTests.NewCustomer("Glaserei Baustein")
+        StartBehindLicence()
+        ClearMessages()
+        Dim f = DocumentTests.SavedDocument("SdsInvoiceGridR", klid, 100)
+        Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(f, "UltraTabControl1")
+        tabs.SelectedTab = tabs.Tabs(tabKey)
+        Pump()
+        Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(f.MdiParent, "GridTXB")
+        g.ActiveRow = g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Bezeichnung").Value) = name)
+        Pump()
+        Return f
+    End Function
+
+    ''' <summary>J54: a text module double-clicked in the document window's list goes into the text area the user works in:
+    ''' with the Fußtext shown, into the Fußtext (not the Kopftext).</summary>
+    <Fact>
+    Public Sub TextModuleGoesIntoTheFootText()
+        RunUI(Sub()
+                  Try
+                      Dim f = DocumentWithTextModule("Zahlbar sofort ohne Abzug.", "FT")
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(f.MdiParent, "GridTXB")
+                      DoubleClickRow(g, g.ActiveRow)
+                      Pump()
+                      Assert.Contains("Zahlbar sofort ohne Abzug.", CType(Member(f, "Fusstext"), Control).Text)
+                      Assert.DoesNotContain("Zahlbar", CType(Member(f, "Kopftext"), Control).Text)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>
     ''' J72: in the mail merge (key MailMerge) a letter is written with the address and salutation fields
     ''' (tools address, recepient), two addresses are taken from the contact selection (ContactSingle, OK),
