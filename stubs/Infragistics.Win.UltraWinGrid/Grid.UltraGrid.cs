@@ -1126,7 +1126,8 @@ namespace Infragistics.Win.UltraWinGrid
             }
 
             // a click on a cell opens its editor under the mouse: the second click of a double-click lands in the editor
-            // (not the view, which then sees no double-click), and is the row's double-click all the same
+            // (not the view, which then sees no double-click), and is the row's double-click all the same; so is a
+            // double-click on an editor left open (its own second click)
             private DateTime _cellDownAt;
             private Point _cellDownPos;
 
@@ -1135,8 +1136,8 @@ namespace Infragistics.Win.UltraWinGrid
                 var p = ((Control)sender).PointToScreen(e.Location);
                 var box = new Rectangle(_cellDownPos, Size.Empty);
                 box.Inflate(SystemInformation.DoubleClickSize);
-                if (e.Button != MouseButtons.Left || CurrentCell == null || !box.Contains(p) ||
-                    (DateTime.Now - _cellDownAt).TotalMilliseconds > SystemInformation.DoubleClickTime) return;
+                if (e.Button != MouseButtons.Left || CurrentCell == null || e.Clicks < 2 && (!box.Contains(p) ||
+                    (DateTime.Now - _cellDownAt).TotalMilliseconds > SystemInformation.DoubleClickTime)) return;
                 _cellDownAt = DateTime.MinValue;
                 _owner.UserDoubleClick(this, CurrentCell.RowIndex, CurrentCell.ColumnIndex);
             }

@@ -231,6 +231,29 @@ Public Class TextTests
               End Sub)
     End Sub
 
+    ''' <summary>J54: a text module is inserted by each real double click on it in the document window's list, also by the
+    ''' second one, which lands on the cell editor the first left open.</summary>
+    <Fact>
+    Public Sub TextModuleIsInsertedByEachDoubleClick()
+        RunUI(Sub()
+                  Try
+                      Dim f = DocumentWithTextModule("Mit freundlichen Gruessen.", "KT")
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(f.MdiParent, "GridTXB")
+                      Dim v = DocumentTests.FindControls(Of DataGridView)(g).First(Function(x) x.CurrentRow IsNot Nothing)
+                      Dim cell = v.GetCellDisplayRectangle(v.CurrentCell.ColumnIndex, v.CurrentRow.Index, False)
+                      XClick(v, cell, 2)
+                      Pump(500)
+                      XClick(v, cell, 2)
+                      Pump(500)
+                      Dim T = CType(Member(f, "Kopftext"), Control).Text
+                      Assert.Equal(2, T.Split(New String() {"Mit freundlichen Gruessen."}, StringSplitOptions.None).Length - 1)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>
     ''' J72: in the mail merge (key MailMerge) a letter is written with the address and salutation fields
     ''' (tools address, recepient), two addresses are taken from the contact selection (ContactSingle, OK),
