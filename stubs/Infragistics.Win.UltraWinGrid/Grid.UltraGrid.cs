@@ -1024,6 +1024,21 @@ namespace Infragistics.Win.UltraWinGrid
                 _owner.ClickCell?.Invoke(_owner, new ClickCellEventArgs(row.Cells[col]));
             }
 
+            // a click on the drop-down button of an editable list cell opens its list also where a click only selects
+            // (RowSelect, CellSelect), as the library does
+            protected override void OnCellMouseClick(DataGridViewCellMouseEventArgs e)
+            {
+                base.OnCellMouseClick(e);
+                var col = ColumnAt(e.ColumnIndex);
+                if (e.Button != MouseButtons.Left || e.RowIndex < 0 || col == null || KindOf(col) != "combo" || !SelectOnly(col) ||
+                    IsCurrentCellInEditMode || e.X < GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, false).Width - SystemInformation.VerticalScrollBarWidth) return;
+                // the cell's text goes into the list before the editor opens (not while it is open: Mono's list sync fails)
+                var shown = this[e.ColumnIndex, e.RowIndex].Value;
+                _owner.programmaticEdit = true;
+                try { BeginEdit(false); } finally { _owner.programmaticEdit = false; }
+                BeginInvoke((MethodInvoker)(() => { if (EditingControl is ComboBox cb) cb.DroppedDown = true; }));
+            }
+
             protected override void OnCellContentClick(DataGridViewCellEventArgs e)
             {
                 base.OnCellContentClick(e);

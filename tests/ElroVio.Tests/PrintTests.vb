@@ -171,6 +171,46 @@ Public Class PrintTests
               End Sub)
     End Sub
 
+    ''' <summary>J56: in the settings' print page (cfgPrint) a real click on the drop-down button of a document type's template
+    ''' cell (GridPrintTemplates, clicks select rows there) opens the template list; the template picked is stored (OK) as
+    ''' that type's default.</summary>
+    <Fact>
+    Public Sub DefaultTemplateIsPickedFromTheList()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim opened As Boolean
+                      OnDialog(Of dlgEinstellungen)(Sub(d)
+                                                        Try
+                                                            Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(d, "GridPrintTemplates")
+                                                            Dim v = DocumentTests.FindControls(Of DataGridView)(g).First(Function(x) x.Columns.Contains("Vorlage"))
+                                                            Dim i = v.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("Ausdruck").FormattedValue) = "Rechnung").Index
+                                                            Dim cell = v.GetCellDisplayRectangle(v.Columns("Vorlage").Index, i, False)
+                                                            XClick(v, New Drawing.Rectangle(cell.Right - 9, cell.Y, 1, cell.Height))
+                                                            Pump()
+                                                            Dim cb = TryCast(v.EditingControl, ComboBox)
+                                                            opened = cb IsNot Nothing AndAlso cb.DroppedDown
+                                                            If cb IsNot Nothing Then cb.SelectedItem = "Angebot"
+                                                            Pump()
+                                                            CType(Member(d, "cmdOK"), Control).Focus()
+                                                            CType(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                        Finally
+                                                            If d.Visible Then d.Close()
+                                                        End Try
+                                                    End Sub)
+                      CType(Member(Stg.frmL, "cfgPrint"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      Pump()
+                      Assert.True(opened)
+                      Dim p = CFG.Globale.getDefaultPrintingTemplates()
+                      Dim angebot = CLng(Query("SELECT ID FROM StmVorlagen WHERE Bezeichnung='Angebot'").Rows(0)(0))
+                      Assert.Equal(angebot, CLng(p.Table.Select("id=" & CInt(sdsConfiguration.ParameterDruckVorlagen.TypDruckDokument.Rechnung))(0)("Vorlage")))
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J36: a delivery note printed from the invoice list (key DruckenLS) with the template set in the settings, then from its preview (Drucken).</summary>
     <Fact>
     Public Sub DeliveryNotePrintedFromItsTemplate()
