@@ -1024,6 +1024,21 @@ namespace Infragistics.Win.UltraWinGrid
                 _owner.ClickCell?.Invoke(_owner, new ClickCellEventArgs(row.Cells[col]));
             }
 
+            // a click on the drop-down button of an editable list cell opens its list also where a click only selects
+            // (RowSelect, CellSelect), as the library does
+            protected override void OnCellMouseClick(DataGridViewCellMouseEventArgs e)
+            {
+                base.OnCellMouseClick(e);
+                var col = ColumnAt(e.ColumnIndex);
+                if (e.Button != MouseButtons.Left || e.RowIndex < 0 || col == null || KindOf(col) != "combo" || !SelectOnly(col) ||
+                    IsCurrentCellInEditMode || e.X < GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, false).Width - SystemInformation.VerticalScrollBarWidth) return;
+                // the cell's text goes into the list before the editor opens (not while it is open: Mono's list sync fails)
+                var shown = this[e.ColumnIndex, e.RowIndex].Value;
+                _owner.programmaticEdit = true;
+                try { BeginEdit(false); } finally { _owner.programmaticEdit = false; }
+                BeginInvoke((MethodInvoker)(() => { if (EditingControl is ComboBox cb) cb.DroppedDown = true; }));
+            }
+
             protected override void OnCellContentClick(DataGridViewCellEventArgs e)
             {
                 base.OnCellContentClick(e);
@@ -1126,7 +1141,8 @@ namespace Infragistics.Win.UltraWinGrid
             }
 
             // a click on a cell opens its editor under the mouse: the second click of a double-click lands in the editor
-            // (not the view, which then sees no double-click), and is the row's double-click all the same
+            // (not the view, which then sees no double-click), and is the row's double-click all the same; so is a
+            // double-click on an editor left open (its own second click)
             private DateTime _cellDownAt;
             private Point _cellDownPos;
 
@@ -1135,8 +1151,8 @@ namespace Infragistics.Win.UltraWinGrid
                 var p = ((Control)sender).PointToScreen(e.Location);
                 var box = new Rectangle(_cellDownPos, Size.Empty);
                 box.Inflate(SystemInformation.DoubleClickSize);
-                if (e.Button != MouseButtons.Left || CurrentCell == null || !box.Contains(p) ||
-                    (DateTime.Now - _cellDownAt).TotalMilliseconds > SystemInformation.DoubleClickTime) return;
+                if (e.Button != MouseButtons.Left || CurrentCell == null || e.Clicks < 2 && (!box.Contains(p) ||
+                    (DateTime.Now - _cellDownAt).TotalMilliseconds > SystemInformation.DoubleClickTime)) return;
                 _cellDownAt = DateTime.MinValue;
                 _owner.UserDoubleClick(this, CurrentCell.RowIndex, CurrentCell.ColumnIndex);
             }
