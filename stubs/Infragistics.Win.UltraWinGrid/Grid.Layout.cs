@@ -83,14 +83,15 @@ namespace Infragistics.Win.UltraWinGrid
             }
         }
 
-        // The saved layout holds what the jobs read back: per band and column the caption, hidden state, width,
-        // position and format, and the sorted columns.
+        // The saved layout holds what the jobs read back: the layout's click action and row selection type, per band
+        // and column the caption, hidden state, width, position, format and activation, and the sorted columns.
         public void Save(Stream stream) { Save(stream, PropertyCategories.All); }
         public void Save(Stream stream, PropertyCategories categories)
         {
             var sb = new StringBuilder();
             sb.Append("IGLAYOUT1\n");
             sb.Append("A\t").Append((int)_autoFit).Append('\n');
+            sb.Append("O\t").Append((int)_override.CellClickAction).Append('\t').Append((int)_override.SelectTypeRow).Append('\n');
             foreach (UltraGridBand b in _bands)
             {
                 sb.Append("B\t").Append(Esc(b.Key)).Append('\t').Append(b.Hidden ? 1 : 0).Append('\t')
@@ -98,7 +99,7 @@ namespace Infragistics.Win.UltraWinGrid
                 foreach (UltraGridColumn c in b.Columns)
                     sb.Append("C\t").Append(Esc(c.Key)).Append('\t').Append(Esc(c.Header.Caption)).Append('\t')
                       .Append(c.Hidden ? 1 : 0).Append('\t').Append(c.Width).Append('\t')
-                      .Append(c.Header.VisiblePosition).Append('\t').Append(Esc(c.Format)).Append('\n');
+                      .Append(c.Header.VisiblePosition).Append('\t').Append(Esc(c.Format)).Append('\t').Append((int)c.CellActivation).Append('\n');
                 if ((categories & PropertyCategories.SortedColumns) != 0)
                     foreach (UltraGridColumn c in b.SortedColumns)
                         sb.Append("S\t").Append(Esc(c.Key)).Append('\t').Append(c.SortIndicator == SortIndicator.Descending ? 1 : 0).Append('\n');
@@ -129,6 +130,7 @@ namespace Infragistics.Win.UltraWinGrid
                 switch (p[0])
                 {
                     case "A": _autoFit = (AutoFitStyle)int.Parse(p[1]); break;
+                    case "O": _override.CellClickAction = (CellClickAction)int.Parse(p[1]); _override.SelectTypeRow = (SelectType)int.Parse(p[2]); break;
                     case "B":
                         band = _bands.Exists(Unesc(p[1])) ? _bands[Unesc(p[1])] : null;
                         sortCleared = false;
@@ -143,6 +145,7 @@ namespace Infragistics.Win.UltraWinGrid
                         col.Width = int.Parse(p[4]);
                         positions.Add(new KeyValuePair<UltraGridColumn, int>(col, int.Parse(p[5])));
                         col.Format = Unesc(p[6]);
+                        if (p.Length > 7) col.CellActivation = (Activation)int.Parse(p[7]);
                         break;
                     case "S":
                         if (band == null || !band.Columns.Exists(Unesc(p[1]))) break;

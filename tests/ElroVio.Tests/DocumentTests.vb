@@ -514,6 +514,41 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>J43/J46: the document lists stay read-only after a restart. Closing the main window stores the list's
+    ''' layout (FListe_FormClosed: saveLayoutGrid and the settings), the next start builds the lists from it; a click on
+    ''' the selected row's customer cell opens no editor there, so typing changes no document.</summary>
+    <Fact>
+    Public Sub DocumentListStaysReadOnlyAfterRestart()
+        Dim klid = NewCustomer("Glaserei Neustart")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim fid = SavedDocument("SdsInvoiceGridR", klid, 40).BelegID
+                      ClickTool(Member(Stg.frmL, "SdsInvoiceGridR"), "resetLayout")
+                      CallByName(Member(Stg.frmL, "SdsInvoiceGridR"), "saveLayoutGrid", CallType.Method)
+                      CFG.User.SaveToExit()
+                      CFG.Client.speichern()
+                      EndProgram()
+                      StartBehindLicence()
+                      Dim cell = SelectRow("SdsInvoiceGridR", fid).Cells("Kunde")
+                      Dim kunde = CStr(cell.Value)
+                      Dim grid = ListGrid("SdsInvoiceGridR")
+                      XClick(grid, cell.GetUIElement().Rect)
+                      Threading.Thread.Sleep(SystemInformation.DoubleClickTime + 100)
+                      XClick(grid, cell.GetUIElement().Rect)
+                      XDo("type --delay 30 Falsch")
+                      XDo("key Return")
+                      grid.UpdateData()
+                      Assert.Equal(kunde, CStr(cell.Value))
+                      Assert.Equal(kunde, CStr(Query("SELECT Kunde FROM R WHERE FID=@p0", fid).Rows(0)(0)))
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Rules the document jobs rest on: a cancelled invoice can be neither cancelled again nor deleted; an offer
     ''' without positions is not converted; a collective invoice takes documents of one customer only; an open document
     ''' is not opened twice (list key Edit).</summary>
