@@ -234,6 +234,45 @@ Public Class PrintTests
                   End Try
               End Sub)
     End Sub
+    ''' <summary>J36/J40: the delivery note of a collective invoice (one chapter per offer) shows each chapter heading in
+    ''' the editor's standard font size (the template has no Position field), not twenty times as large.</summary>
+    <Fact>
+    Public Sub DeliveryNoteOfCollectiveInvoiceShowsChaptersInTextSize()
+        Dim klid = DocumentTests.NewCustomer("Bau Sammelkunde")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim p = CFG.Globale.getDefaultPrintingTemplates()
+                      p.Table.Select("id=" & CInt(sdsConfiguration.ParameterDruckVorlagen.TypDruckDokument.Lieferschein))(0)("Vorlage") = 6
+                      CFG.Globale.setDefaultPrintingTemplates(p.ParameterValue)
+                      Dim a1 = DocumentTests.SavedDocument("SdsInvoiceGridA", klid, 10).BelegID
+                      Dim a2 = DocumentTests.SavedDocument("SdsInvoiceGridA", klid, 20).BelegID
+                      For Each a In {a1, a2}
+                          DocumentTests.SelectRow("SdsInvoiceGridA", a)
+                          DocumentTests.ClickTool(Member(Stg.frmL, "SdsInvoiceGridA"), "multiCloneR")
+                      Next
+                      Answers.Enqueue(DialogResult.Yes)
+                      CType(Member(Application.OpenForms.OfType(Of dlgInvoiceMultiClone).Single(), "cmdCreate"), Object).PerformClick()
+                      Pump(300)
+                      Dim rfid = CLng(Query("SELECT FID FROM R WHERE KLID=@p0", klid).Rows(0)(0))
+                      Dim grid = Member(Stg.frmL, "SdsInvoiceGridR")
+                      ActivateRow(grid, rfid)
+                      DocumentTests.ClickTool(grid, "DruckenLS")
+                      Pump()
+                      Dim T = OpenDruck().Last.TextControl1
+                      Assert.Contains("Lieferschein zu", T.Text)
+                      For Each a In {a1, a2}
+                          T.Selection.Start = T.Text.IndexOf("Angebot " & a)
+                          T.Selection.Length = 1
+                          Assert.Equal(CInt(CFG.Globale.DefaultFormattings.TextEditorFont.Size), T.Selection.FontSize)
+                      Next
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J47/issue 4: a letter from the main ribbon (key dlgLetterTXT) shows the letter template with its placeholders filled and saves as RTF and PDF.</summary>
     <Fact>
     Public Sub LetterFromTemplateFilledAndSavedAsRtfAndPdf()

@@ -630,11 +630,11 @@ Public Module TxT
         Return dt
     End Function
 
-    ''' <summary>Schrift der Markierung (Name, Größe in Punkt, fett, kursiv, unterstrichen, Farbe).</summary>
+    ''' <summary>Schrift der Markierung (Name, Größe in Twips wie Selection.FontSize und die Editorschrift der Einstellungen, fett, kursiv, unterstrichen, Farbe).</summary>
     Friend Function getSelectionFont(ByVal S As TXTextControl.Selection) As txFont
         Dim f As New txFont
         Try
-            Dim size As Single = If(S.FontSize > 0, S.FontSize / 20.0F, 10.0F)
+            Dim size As Single = If(S.FontSize > 0, S.FontSize, 200.0F)
             Dim name As String = If(String.IsNullOrEmpty(S.FontName), "Arial", S.FontName)
             f.FontBase = New Font(name, size)
             f.FontBold = S.Bold
@@ -652,7 +652,7 @@ Public Module TxT
         Try
             If Not F.FontBase Is Nothing Then
                 S.FontName = F.FontBase.Name
-                S.FontSize = CInt(F.FontBase.SizeInPoints * 20)
+                S.FontSize = CInt(F.FontBase.Size)
             End If
             S.Bold = F.FontBold
             S.Italic = F.FontItalic
