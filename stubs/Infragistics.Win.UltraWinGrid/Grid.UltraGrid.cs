@@ -1056,12 +1056,9 @@ namespace Infragistics.Win.UltraWinGrid
             }
 
             // RowSelect or CellSelect (the column's, else its band's override, else the layout's): no click starts an edit
-            private bool SelectOnly(UltraGridColumn c)
-            {
-                var cca = c != null && c.CellClickAction != CellClickAction.Default ? c.CellClickAction
+            private bool SelectOnly(UltraGridColumn c) => ClickAction(c) == CellClickAction.RowSelect || ClickAction(c) == CellClickAction.CellSelect;
+            private CellClickAction ClickAction(UltraGridColumn c) => c != null && c.CellClickAction != CellClickAction.Default ? c.CellClickAction
                     : Band != null && Band.Override.CellClickAction != CellClickAction.Default ? Band.Override.CellClickAction : _owner.DisplayLayout.Override.CellClickAction;
-                return cca == CellClickAction.RowSelect || cca == CellClickAction.CellSelect;
-            }
 
             protected override void OnCellBeginEdit(DataGridViewCellCancelEventArgs e)
             {
@@ -1248,6 +1245,15 @@ namespace Infragistics.Win.UltraWinGrid
                 _enterForwarded = false;
                 if (e.Handled) return;
                 if (LineKey(e.KeyData)) { e.Handled = true; return; }
+                // a selected cell (CellSelect) that takes edits opens its editor by key, as in the library: F2, and F4 or
+                // Alt+Down with its list dropped down
+                if ((e.KeyCode == Keys.F2 || e.KeyCode == Keys.F4 || e.KeyData == (Keys.Alt | Keys.Down)) && !IsCurrentCellInEditMode && CurrentCell != null && ClickAction(ColumnAt(CurrentCell.ColumnIndex)) == CellClickAction.CellSelect)
+                {
+                    _owner.PerformAction(UltraGridAction.EnterEditMode);
+                    if (IsCurrentCellInEditMode && e.KeyCode != Keys.F2 && EditingControl is ComboBox cb) cb.DroppedDown = true;
+                    e.Handled = true;
+                    return;
+                }
                 if (e.KeyCode == Keys.Delete && !IsCurrentCellInEditMode)
                 {
                     _owner.UserDelete();

@@ -239,6 +239,37 @@ Public Class StartTests
         Assert.Equal(days.ToString, Query("select Wert from StmEinstellungen where K=@p0", CInt(CFG.clsConfiguration.typConfiguration.MahnVorlaufTage)).Rows(0)(0).ToString)
     End Sub
 
+    ''' <summary>J36/J09: the delivery note template is chosen in the settings (Drucken, Druckvorlagen): on the selected Vorlage cell
+    ''' of the Lieferschein row (the column selects its cell on a click) F4 drops the template list down, the typed name and
+    ''' Enter choose Lieferschein, and OK stores it for the delivery notes.</summary>
+    <Fact>
+    Public Sub DeliveryNoteTemplateChosenInSettings()
+        InProgram(Sub()
+                      Dim ls = sdsConfiguration.ParameterDruckVorlagen.TypDruckDokument.Lieferschein
+                      Dim p = CFG.Globale.getDefaultPrintingTemplates()
+                      p.Table.Select("id=" & CInt(ls))(0)("Vorlage") = DBNull.Value
+                      CFG.Globale.setDefaultPrintingTemplates(p.ParameterValue)
+                      WhenShownTyped(Of dlgEinstellungen)(Sub(d)
+                                                              Dim tabs = DirectCast(Member(d, "UltraTabControl1"), Infragistics.Win.UltraWinTabControl.UltraTabControl)
+                                                              tabs.SelectedTab = tabs.Tabs(5)
+                                                              Pump()
+                                                              Dim g As UltraGrid = Member(d, "GridPrintTemplates")
+                                                              Dim cell = g.Rows.Cast(Of UltraGridRow).SelectMany(Function(r) r.ChildBands(0).Rows.Cast(Of UltraGridRow)).First(Function(r) r.Cells("Ausdruck").Text = "Lieferschein").Cells("Vorlage")
+                                                              cell.Activate()
+                                                              DocumentTests.FindControls(Of DataGridView)(g).First(Function(v) v.CurrentCell IsNot Nothing AndAlso v.Columns(v.CurrentCell.ColumnIndex).Name = "Vorlage").Focus()
+                                                              Pump()
+                                                          End Sub,
+                                                          Sub(d)
+                                                              Dim ok As Control = Member(d, "cmdOK")
+                                                              XClick(ok, ok.ClientRectangle)
+                                                          End Sub,
+                                                          "key F4", "type Lieferschein", "key Return")
+                      ClickTool("Einstellungen")
+                      Answered()
+                      Assert.Equal(CLng(Query("select ID from StmVorlagen where Bezeichnung='Lieferschein'").Rows(0)(0)), CLng(CFG.Globale.DefaultPrintingTemplates.getVorlageID(ls)))
+                  End Sub)
+    End Sub
+
     ''' <summary>J09: the settings' info pane (txcInfo, AutoControlSize) grows to its text: the welcome text's first and last lines are in view together.</summary>
     <Fact>
     Public Sub SettingsInfoTextShownWhole()
