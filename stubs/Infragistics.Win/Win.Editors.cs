@@ -387,7 +387,7 @@ namespace Infragistics.Win.UltraWinEditors
             box.Leave += (s, e) => TakeText(true);
             box.KeyDown += (s, e) =>
             {
-                if (SpinButtonDisplayStyle == SpinButtonDisplayStyle.None || ReadOnly) return;
+                if (SpinButtonDisplayStyle == Infragistics.Win.ButtonDisplayStyle.Never || ReadOnly) return;
                 if (e.KeyCode == Keys.Up) { Spin(1); e.Handled = true; }
                 else if (e.KeyCode == Keys.Down) { Spin(-1); e.Handled = true; }
             };
@@ -402,7 +402,8 @@ namespace Infragistics.Win.UltraWinEditors
         public object MaskClipMode { get; set; }
         public object MaskDisplayMode { get; set; }
         public object TabNavigation { get; set; }
-        public SpinButtonDisplayStyle SpinButtonDisplayStyle { get; set; }
+        // the library's numeric editor takes a ButtonDisplayStyle here (Always is 0, None of SpinButtonDisplayStyle)
+        public Infragistics.Win.ButtonDisplayStyle SpinButtonDisplayStyle { get; set; } = Infragistics.Win.ButtonDisplayStyle.Never;
         public double SpinIncrement { get; set; } = 1;
         public bool SpinWrap { get; set; }
         public override bool ReadOnly { get => box.ReadOnly; set => box.ReadOnly = value; }

@@ -239,6 +239,28 @@ Public Class StartTests
         Assert.Equal(days.ToString, Query("select Wert from StmEinstellungen where K=@p0", CInt(CFG.clsConfiguration.typConfiguration.MahnVorlaufTage)).Rows(0)(0).ToString)
     End Sub
 
+    ''' <summary>J09: the dunning interest (Verzugszins, spin buttons Always) goes a step up with the Up key, and OK stores it.</summary>
+    <Fact>
+    Public Sub SettingsInterestSpunUp()
+        InProgram(Sub()
+                      CFG.Globale.MahnVerzugszins = 5.5
+                      WhenShown(Of dlgEinstellungen)(Sub(d)
+                                                         Dim tabs = DirectCast(Member(d, "UltraTabControl1"), Infragistics.Win.UltraWinTabControl.UltraTabControl)
+                                                         tabs.SelectedTab = tabs.Tabs(4)
+                                                         Pump()
+                                                         Dim z As Control = Member(d, "MZins")
+                                                         z.Focus()
+                                                         Pump()
+                                                         XDo("key Up")
+                                                         Pump()
+                                                         Click(d, "cmdOK")
+                                                     End Sub)
+                      ClickTool("Einstellungen")
+                      Answered()
+                  End Sub)
+        Assert.Equal("6.5", Query("select Wert from StmEinstellungen where K=@p0", CInt(CFG.clsConfiguration.typConfiguration.MahnVerzugszins)).Rows(0)(0).ToString)
+    End Sub
+
     ''' <summary>J36/J09: the delivery note template is chosen in the settings (Drucken, Druckvorlagen): on the selected Vorlage cell
     ''' of the Lieferschein row (the column selects its cell on a click) F4 drops the template list down, the typed name and
     ''' Enter choose Lieferschein, and OK stores it for the delivery notes.</summary>
