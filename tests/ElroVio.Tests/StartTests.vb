@@ -405,6 +405,28 @@ Public Class StartTests
                   End Sub)
     End Sub
 
+    ''' <summary>frmStamm, Sachkonten "Sonstige Konten": an account typed into the add line with its optional MWST left empty, Enter: it is stored, no data error.</summary>
+    <Fact>
+    Public Sub MasterDataAccountWithoutVatIsStored()
+        InProgram(Sub()
+                      Dim stored As DataTable = Nothing
+                      WhenShownTyped(Of frmStamm)(Sub(f)
+                                                      Dim header = DirectCast(Member(Member(f, "UltraTabControl1"), "Header"), ToolStrip)
+                                                      XClick(header, header.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = "Sachkonten").Bounds)
+                                                      CallByName(Member(f, "UltraOptionSK"), "CheckedIndex", CallType.Let, 1)
+                                                      Application.DoEvents()
+                                                      Dim v = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView).First(Function(c) c.Visible)
+                                                      XClick(v, v.GetCellDisplayRectangle(v.Columns("Konto").Index, v.RowCount - 1, False))
+                                                  End Sub,
+                                                  Sub(f) stored = Query("select MWST from StmKasseSK where Konto='6640' and Bezeichnung='Bewirtung'"),
+                                                  "type 6640", "key Tab", "type Bewirtung", "key Return")
+                      ClickTool("Stammdaten")
+                      Answered()
+                      Assert.Empty(Messages)
+                      Assert.Equal(1, stored.Rows.Count)
+                  End Sub)
+    End Sub
+
     ''' <summary>frmStamm: a value typed into one tab's add line (its editor still open) and a click on the next tab's add line: that line takes the keys and stores the new title.</summary>
     <Fact>
     Public Sub MasterDataAddLineOfNextTabTakesTheKeys()
