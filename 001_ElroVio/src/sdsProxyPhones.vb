@@ -183,7 +183,7 @@ Public Class sdsProxyPhones
                     End With
                 End If
             Else
-                Me.UltraTabControl1.Tabs.Item("Nummer").Selected = True
+                Me.UltraTabControl1.Tabs.Item("Internet").Selected = True
             End If
 
             Return False

@@ -1237,4 +1237,32 @@ Public Class AddressTests
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
+
+    ''' <summary>J20: the phone list's edit tool opens an e-mail entry on its address box, also when the entry edited before was an e-mail entry too.</summary>
+    <Fact>
+    Public Sub EditSecondMailEntryShowsItsAddress()
+        Dim klid = NewCompany("Zwei Mail Glas AG")
+        Query("INSERT INTO Verbindungen (KID, Typ, Internet) VALUES (@p0, 3, 'info@zwei-glas.de'), (@p0, 3, 'buero@zwei-glas.de')", klid)
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Pump()
+                      Dim tp As Control = Member(frm, "TemplatePhones1")
+                      Dim g As UltraGrid = Member(tp, "GridPhones")
+                      Dim shown As New List(Of String)
+                      For Each r In g.Rows.ToList
+                          g.ActiveRow = r
+                          WhenEditor(Of sdsProxyPhones)(Sub(p)
+                                                            Dim box As Control = Member(p, "Internet")
+                                                            shown.Add(If(box.Visible, box.Text, ""))
+                                                            If box.Visible Then DirectCast(Member(p, "cmdOK"), Control).GetType.GetMethod("PerformClick").Invoke(Member(p, "cmdOK"), Nothing) Else p.FindForm.Close()
+                                                        End Sub)
+                          DocumentTests.ClickTool(tp, "edit")
+                          Pump()
+                      Next
+                      Assert.Equal(g.Rows.Select(Function(r) r.Cells("Internet").Text), shown)
+                      Assert.Equal(2, CInt(Query("SELECT COUNT(*) FROM Verbindungen WHERE KID=@p0 AND Internet LIKE '%@zwei-glas.de' AND IFNULL(Nummer, '')=''", klid).Rows(0)(0)))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
 End Class
