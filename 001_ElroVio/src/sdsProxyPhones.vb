@@ -182,6 +182,7 @@ Public Class sdsProxyPhones
                         End If
                     End With
                 End If
+                Me.UltraTabControl1.Tabs.Item("Nummer").Selected = True
             Else
                 Me.UltraTabControl1.Tabs.Item("Internet").Selected = True
             End If

@@ -1265,4 +1265,34 @@ Public Class AddressTests
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
+
+    ''' <summary>J20: with the phone input mask on, an existing phone entry edited after a new one opens on its number, not on the empty mask box.</summary>
+    <Fact>
+    Public Sub EditPhoneAfterNewMaskedPhoneShowsItsNumber()
+        Dim klid = NewCompany("Masken Glas AG")
+        Query("INSERT INTO Verbindungen (KID, Typ, Nummer) VALUES (@p0, 0, '0221 4711')", klid)
+        InProgram(Sub()
+                      CFG.Globale.PhoneEditParamater = New CFG.clsPhoneEditParameter With {.UseMask = True, .MaskString = "#####/########"}
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Pump()
+                      WhenPhoneEditor("0221 5522")
+                      ClickTool(frm, "newPhone")
+                      Pump()
+                      Dim tp As Control = Member(frm, "TemplatePhones1")
+                      Dim g As UltraGrid = Member(tp, "GridPhones")
+                      g.ActiveRow = g.Rows.First(Function(r) r.Cells("Nummer").Text = "0221 4711")
+                      Dim shown As String = Nothing
+                      WhenEditor(Of sdsProxyPhones)(Sub(p)
+                                                        Dim box As Control = Member(p, "Nummer")
+                                                        shown = If(box.Visible, box.Text, "")
+                                                        p.FindForm.Close()
+                                                    End Sub)
+                      DocumentTests.ClickTool(tp, "edit")
+                      Pump()
+                      CFG.Globale.PhoneEditParamater = New CFG.clsPhoneEditParameter
+                      Assert.Equal("0221 4711", shown)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
 End Class
