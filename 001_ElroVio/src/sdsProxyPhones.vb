@@ -182,8 +182,9 @@ Public Class sdsProxyPhones
                         End If
                     End With
                 End If
-            Else
                 Me.UltraTabControl1.Tabs.Item("Nummer").Selected = True
+            Else
+                Me.UltraTabControl1.Tabs.Item("Internet").Selected = True
             End If
 
             Return False

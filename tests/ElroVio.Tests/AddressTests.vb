@@ -1237,4 +1237,62 @@ Public Class AddressTests
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
+
+    ''' <summary>J20: the phone list's edit tool opens an e-mail entry on its address box, also when the entry edited before was an e-mail entry too.</summary>
+    <Fact>
+    Public Sub EditSecondMailEntryShowsItsAddress()
+        Dim klid = NewCompany("Zwei Mail Glas AG")
+        Query("INSERT INTO Verbindungen (KID, Typ, Internet) VALUES (@p0, 3, 'info@zwei-glas.de'), (@p0, 3, 'buero@zwei-glas.de')", klid)
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Pump()
+                      Dim tp As Control = Member(frm, "TemplatePhones1")
+                      Dim g As UltraGrid = Member(tp, "GridPhones")
+                      Dim shown As New List(Of String)
+                      For Each r In g.Rows.ToList
+                          g.ActiveRow = r
+                          WhenEditor(Of sdsProxyPhones)(Sub(p)
+                                                            Dim box As Control = Member(p, "Internet")
+                                                            shown.Add(If(box.Visible, box.Text, ""))
+                                                            If box.Visible Then DirectCast(Member(p, "cmdOK"), Control).GetType.GetMethod("PerformClick").Invoke(Member(p, "cmdOK"), Nothing) Else p.FindForm.Close()
+                                                        End Sub)
+                          DocumentTests.ClickTool(tp, "edit")
+                          Pump()
+                      Next
+                      Assert.Equal(g.Rows.Select(Function(r) r.Cells("Internet").Text), shown)
+                      Assert.Equal(2, CInt(Query("SELECT COUNT(*) FROM Verbindungen WHERE KID=@p0 AND Internet LIKE '%@zwei-glas.de' AND IFNULL(Nummer, '')=''", klid).Rows(0)(0)))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J20: with the phone input mask on, an existing phone entry edited after a new one opens on its number, not on the empty mask box.</summary>
+    <Fact>
+    Public Sub EditPhoneAfterNewMaskedPhoneShowsItsNumber()
+        Dim klid = NewCompany("Masken Glas AG")
+        Query("INSERT INTO Verbindungen (KID, Typ, Nummer) VALUES (@p0, 0, '0221 4711')", klid)
+        InProgram(Sub()
+                      CFG.Globale.PhoneEditParamater = New CFG.clsPhoneEditParameter With {.UseMask = True, .MaskString = "#####/########"}
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Pump()
+                      WhenPhoneEditor("0221 5522")
+                      ClickTool(frm, "newPhone")
+                      Pump()
+                      Dim tp As Control = Member(frm, "TemplatePhones1")
+                      Dim g As UltraGrid = Member(tp, "GridPhones")
+                      g.ActiveRow = g.Rows.First(Function(r) r.Cells("Nummer").Text = "0221 4711")
+                      Dim shown As String = Nothing
+                      WhenEditor(Of sdsProxyPhones)(Sub(p)
+                                                        Dim box As Control = Member(p, "Nummer")
+                                                        shown = If(box.Visible, box.Text, "")
+                                                        p.FindForm.Close()
+                                                    End Sub)
+                      DocumentTests.ClickTool(tp, "edit")
+                      Pump()
+                      CFG.Globale.PhoneEditParamater = New CFG.clsPhoneEditParameter
+                      Assert.Equal("0221 4711", shown)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
 End Class
