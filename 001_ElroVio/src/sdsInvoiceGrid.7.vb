@@ -272,6 +272,9 @@ Partial Public Class sdsInvoiceGrid
                 Me.doProjectNrOperation(typeProjectOperation.PRIDRemove)
             ElseIf e.Tool.Key = "doZEARF" Then
                 Me.doProjectNrOperation(typeProjectOperation.ARFRefreshZE)
+            ElseIf e.Tool.Key = "letter" AndAlso Me.activeFID = 0 Then
+                ' With no document marked, LetterNew offers the blank letter form.
+                LetterNew()
 
 
             End If

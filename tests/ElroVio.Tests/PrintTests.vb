@@ -458,6 +458,33 @@ Public Class PrintTests
               End Sub)
     End Sub
 
+    ''' J47: the list's Brief key with no document marked asks whether to open the blank letter form and, answered
+    ''' with OK, opens the letter dialog and the letter from it.</summary>
+    <Fact>
+    Public Sub BlankLetterFromTheListWithNoDocumentMarked()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim grid = Member(Stg.frmL, "SdsInvoiceGridR")
+                      CType(Member(grid, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid).ActiveRow = Nothing
+                      Pump(100)
+                      Dim n = OpenDruck().Count
+                      SyncLock Answers
+                          Answers.Enqueue(DialogResult.OK)
+                      End SyncLock
+                      OnDialog(Of dlgLetter)(AddressOf FillLetterDialog)
+                      DocumentTests.ClickTool(grid, "letter")
+                      Pump()
+                      Assert.Contains(Messages, Function(m) m.Contains("blanco"))
+                      Assert.Equal(n + 1, OpenDruck().Count)
+                      Assert.Contains("Fensterstr. 3", OpenDruck().Last.TextControl1.Text)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>
     ''' J35/J56/issue 19: an invoice printed from its list with the copies popup (2 copies, original first) reaches the printer
     ''' as an original and a copy carrying the copy caption of the print settings ("Kopie") in the template's isCopy field.
