@@ -629,9 +629,12 @@ namespace Infragistics.Win.UltraWinGrid
             if (!row.DataChanged) return true;
             // a row typed into the add line with a Nullable.Disallow cell (a text or list editor; a number cell left empty
             // stays null, e.g. an account's optional MWST) left empty is refused: the cell is made active, the row stays unstored
-            var empty = row.fromAddLine ? row.band.VisibleColumnsOrdered().FirstOrDefault(c => c.Nullable == Nullable.Disallow && !c.ReadOnly &&
-                (c.DataType == typeof(string) || UltraGrid.BandView.KindOf(c) == "combo") &&
-                UltraGrid.BandView.KindOf(c) != "check" && UltraGrid.BandView.KindOf(c) != "button" && (row.GetCellValue(c) is DBNull || Equals(row.GetCellValue(c), ""))) : null;
+            var empty = row.fromAddLine ? row.band.VisibleColumnsOrdered().FirstOrDefault(c =>
+            {
+                var kind = UltraGrid.BandView.KindOf(c);
+                return c.Nullable == Nullable.Disallow && !c.ReadOnly && (kind == "combo" || c.DataType == typeof(string) && kind != "check" && kind != "button") &&
+                    (row.GetCellValue(c) is DBNull || Equals(row.GetCellValue(c), ""));
+            }) : null;
             if (empty != null && RefusedEmpty(row.Cells[empty])) { ActiveCell = row.Cells[empty]; Focus(); return false; }
             if (!RaiseBeforeRowUpdate(row)) return false;
             try

@@ -1033,7 +1033,7 @@ namespace Infragistics.Win.UltraWinGrid
                 if (e.Button != MouseButtons.Left || e.RowIndex < 0 || col == null || KindOf(col) != "combo" || !SelectOnly(col) ||
                     IsCurrentCellInEditMode || e.X < GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, false).Width - SystemInformation.VerticalScrollBarWidth) return;
                 // the cell's text goes into the list before the editor opens (not while it is open: Mono's list sync fails)
-                var shown = this[e.ColumnIndex, e.RowIndex].Value;
+                _ = this[e.ColumnIndex, e.RowIndex].Value;
                 _owner.programmaticEdit = true;
                 try { BeginEdit(false); } finally { _owner.programmaticEdit = false; }
                 BeginInvoke((MethodInvoker)(() => { if (EditingControl is ComboBox cb) cb.DroppedDown = true; }));
