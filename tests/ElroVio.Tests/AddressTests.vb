@@ -400,7 +400,8 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J22: mergeDuplicate on the kept contact, a double click on the duplicate, cmdMergeNext and cmdMerge move invoices, contact persons and phones to it and delete the duplicate.</summary>
+    ''' <summary>J22: mergeDuplicate on the kept contact, a double click on the duplicate, cmdMergeNext and cmdMerge move invoices, contact persons and phones to it and delete the duplicate; with only "Bankverbindungen
+    ''' übertragen" cleared the phones follow their own box "Angaben zu Telefon ... übertragen" and the bank account is deleted.</summary>
     <Fact>
     Public Sub MergeDuplicateContact()
         Dim keep = NewCompany("Doppel Glas GmbH")
@@ -409,32 +410,6 @@ Public Class AddressTests
         Query("INSERT INTO R (KLID, Kunde, Anschrift, ANR, ABNR, Datum) VALUES (@p0, 'Doppel Glas GmbH alt', 'Doppel Glas GmbH alt', 0, 0, NOW())", dup)
         Query("INSERT INTO vzkontakt (KID, RID, TypR) VALUES (@p0, @p1, 1)", kid, dup)
         Query("INSERT INTO Verbindungen (KID, Typ, Nummer) VALUES (@p0, 0, '0800 111')", dup)
-        InProgram(Sub()
-                      Dim frm = OpenAddressList()
-                      Grid(frm).ActiveRow = RowOf(frm, keep)
-                      ClickTool(frm, "mergeDuplicate")
-                      Pump()
-                      DoubleClickRow(Grid(frm), RowOf(frm, dup))
-                      Pump()
-                      DirectCast(Member(frm, "cmdMergeNext"), Infragistics.Win.Misc.UltraButton).PerformClick()
-                      DirectCast(Member(frm, "cmdMerge"), Infragistics.Win.Misc.UltraButton).PerformClick()
-                      Pump()
-                      Assert.Equal(0, CInt(Query("SELECT COUNT(*) FROM KL WHERE KLID=@p0", dup).Rows(0)(0)))
-                      Assert.Equal(keep, CLng(Query("SELECT KLID FROM R WHERE Kunde='Doppel Glas GmbH alt'").Rows(0)(0)))
-                      Assert.Equal(keep, CLng(Query("SELECT RID FROM vzkontakt WHERE KID=@p0", kid).Rows(0)(0)))
-                      Assert.Equal(keep, CLng(Query("SELECT KID FROM Verbindungen WHERE Nummer='0800 111'").Rows(0)(0)))
-                      Assert.Null(RowOf(frm, dup))
-                      Assert.Empty(Messages)
-                  End Sub)
-    End Sub
-
-    ''' <summary>J22: with only "Bankverbindungen übertragen" cleared, the duplicate's phone still moves to the kept contact
-    ''' (its own box "Angaben zu Telefon ... übertragen" is ticked) and its bank account is deleted with it.</summary>
-    <Fact>
-    Public Sub MergeMovesPhonesByTheirOwnBox()
-        Dim keep = NewCompany("Telefon Glas GmbH")
-        Dim dup = NewCompany("Telefon Glas GmbH alt")
-        Query("INSERT INTO Verbindungen (KID, Typ, Nummer) VALUES (@p0, 0, '0800 222')", dup)
         Query("INSERT INTO vzbank (KID, Bank) VALUES (@p0, 'Altbank')", dup)
         InProgram(Sub()
                       Dim frm = OpenAddressList()
@@ -444,12 +419,16 @@ Public Class AddressTests
                       DoubleClickRow(Grid(frm), RowOf(frm, dup))
                       Pump()
                       DirectCast(Member(frm, "cmdMergeNext"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      ' only "Bankverbindungen übertragen" cleared: the phone follows its own box, the bank account is deleted
                       DirectCast(Member(frm, "UltraCheckMergeBank"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = False
                       DirectCast(Member(frm, "cmdMerge"), Infragistics.Win.Misc.UltraButton).PerformClick()
                       Pump()
                       Assert.Equal(0, CInt(Query("SELECT COUNT(*) FROM KL WHERE KLID=@p0", dup).Rows(0)(0)))
-                      Assert.Equal(keep.ToString, String.Join(",", Query("SELECT KID FROM Verbindungen WHERE Nummer='0800 222'").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
+                      Assert.Equal(keep, CLng(Query("SELECT KLID FROM R WHERE Kunde='Doppel Glas GmbH alt'").Rows(0)(0)))
+                      Assert.Equal(keep, CLng(Query("SELECT RID FROM vzkontakt WHERE KID=@p0", kid).Rows(0)(0)))
+                      Assert.Equal(keep, CLng(Query("SELECT KID FROM Verbindungen WHERE Nummer='0800 111'").Rows(0)(0)))
                       Assert.Equal(0, CInt(Query("SELECT COUNT(*) FROM vzbank WHERE Bank='Altbank'").Rows(0)(0)))
+                      Assert.Null(RowOf(frm, dup))
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
