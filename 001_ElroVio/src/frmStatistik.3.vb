@@ -243,11 +243,11 @@ Partial Public Class frmStatistik
                 Case "printXLS"
                     Dim X As New InvoiceListExcelExporter
                     X.exportExcel(UltraGrid1, "Mappe1", True)
-                Case "intervallLY"
+                Case "intervallLY", "intervallRY"
                     SdsDateRangeEditor1.DateRangeType = sdsDateRangeEditor.TypeDateRange.Jahr
-                Case "intervallLQ"
+                Case "intervallLQ", "intervallRQ"
                     SdsDateRangeEditor1.DateRangeType = sdsDateRangeEditor.TypeDateRange.Quartal
-                Case "intervallLM"
+                Case "intervallLM", "intervallRM"
                     SdsDateRangeEditor1.DateRangeType = sdsDateRangeEditor.TypeDateRange.Monat
                 Case "intervallLR"
                     SdsDateRangeEditor1.DateRangeType = sdsDateRangeEditor.TypeDateRange.byDatum

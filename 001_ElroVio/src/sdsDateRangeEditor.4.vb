@@ -160,8 +160,8 @@ Partial Public Class sdsDateRangeEditor
                 FreeSpan.DatumVon = UltraDateTimeBis.Value
                 FreeSpan.DatumBis = UltraDateTimeVon.Value
                 ' und Editoren updaten
-                UltraDateTimeBis.Value = FreeSpan.DatumVon
-                UltraDateTimeVon.Value = FreeSpan.DatumBis
+                UltraDateTimeBis.Value = FreeSpan.DatumBis
+                UltraDateTimeVon.Value = FreeSpan.DatumVon
                 ' The ValueChanged handlers update the label only in edit mode, so this assignment
                 ' needs an explicit refresh.
                 ReadFreeSpanLabel()

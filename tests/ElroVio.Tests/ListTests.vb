@@ -142,6 +142,62 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 78.2: the Zeitintervall menu of the Berichte toolbar (Monat, key intervallRM) sets the window's one period
+    ''' editor to the month, and what is shown follows (the outgoing-payments list, shown for the year).</summary>
+    <Fact>
+    Public Sub ReportPeriodChosenFromIntervalMenu()
+        RunUI(Sub()
+                  Query("insert into Zahlungen (ErstDat, Betrag, Konto, Datum, RNR, Lieferant) values (@p0, 119, 2, @p0, 'ER-NEU', 'Glashütte Nord'), (@p0, 238, 2, @p1, 'ER-ALT', 'Glashütte Nord')", Today, New Date(Today.Year, If(Today.Month = 1, 2, 1), 1))
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFromRibbon(Of frmStatistik)("RAB")
+                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = CType(Member(f, "UltraExplorerListen"), Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
+                      CallMethod(f, "UltraExplorerListen_ItemClick", bar, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(bar.Groups("list").Items("Zahlungsausgang")))
+                      Assert.Contains("ER-ALT", ColumnValues(GridOf(f), "RNR"))
+                      ClickTool(f, "intervallRM")
+                      Assert.Empty(Messages)
+                      Assert.Equal(sdsDateRangeEditor.TypeDateRange.Monat, CType(Member(f, "SdsDateRangeEditor1"), sdsDateRangeEditor).DateRangeType)
+                      Dim rnr = ColumnValues(GridOf(f), "RNR")
+                      Assert.Contains("ER-NEU", rnr)
+                      Assert.DoesNotContain("ER-ALT", rnr)
+                  Finally
+                      Query("delete from Zahlungen where RNR in ('ER-NEU', 'ER-ALT')")
+                      CloseAll(Of frmStatistik)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 78.3: Von... bis... with Von after Bis (30.11. and 01.11.2026), OK: the period runs from 01.11. to 30.11.2026
+    ''' and the editors and their label show it so, Von 01.11.2026 and Bis 30.11.2026.</summary>
+    <Fact>
+    Public Sub PeriodFromAfterToShownInOrder()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFromRibbon(Of frmStatistik)("RAB")
+                      ClickTool(f, "intervallLR")
+                      Dim editor As sdsDateRangeEditor = CType(Member(f, "SdsDateRangeEditor1"), sdsDateRangeEditor)
+                      Dim von = Member(editor, "UltraDateTimeVon"), bis = Member(editor, "UltraDateTimeBis")
+                      von.Value = New Date(2026, 11, 30)
+                      bis.Value = New Date(2026, 11, 1)
+                      Dim ok As Control = Member(editor, "cmdFreeOK")
+                      XClick(ok, ok.ClientRectangle)
+                      Assert.Empty(Messages)
+                      Assert.Equal(New Date(2026, 11, 1), editor.activeDateSpan.DatumVon)
+                      Assert.Equal(New Date(2026, 11, 30), editor.activeDateSpan.DatumBis)
+                      Assert.Equal(New Date(2026, 11, 1), CDate(von.Value))
+                      Assert.Equal(New Date(2026, 11, 30), CDate(bis.Value))
+                      Assert.Equal("Sonntag 01. November 2026 - Montag 30. November 2026", CType(Member(editor, "LabelFreeRange"), Control).Text)
+                  Finally
+                      CloseAll(Of frmStatistik)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J68: the customer statistics (key Listen): invoice turnover and cancellations per customer, table and chart.</summary>
     <Fact>
     Public Sub CustomerStatisticShown()
