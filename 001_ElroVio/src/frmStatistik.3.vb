@@ -243,11 +243,11 @@ Partial Public Class frmStatistik
                 Case "printXLS"
                     Dim X As New InvoiceListExcelExporter
                     X.exportExcel(UltraGrid1, "Mappe1", True)
-                Case "intervallLY", "intervallRY"
+                Case "intervallLY", "intervallRY", "intervallSY"
                     SdsDateRangeEditor1.DateRangeType = sdsDateRangeEditor.TypeDateRange.Jahr
-                Case "intervallLQ", "intervallRQ"
+                Case "intervallLQ", "intervallRQ", "intervallSQ"
                     SdsDateRangeEditor1.DateRangeType = sdsDateRangeEditor.TypeDateRange.Quartal
-                Case "intervallLM", "intervallRM"
+                Case "intervallLM", "intervallRM", "intervallSM"
                     SdsDateRangeEditor1.DateRangeType = sdsDateRangeEditor.TypeDateRange.Monat
                 Case "intervallLR"
                     SdsDateRangeEditor1.DateRangeType = sdsDateRangeEditor.TypeDateRange.byDatum
