@@ -221,6 +221,7 @@ namespace Infragistics.Win.UltraWinGrid
         internal Dictionary<UltraGridColumn, object> unbound;
         internal Dictionary<UltraGridColumn, object> original;
         private Dictionary<UltraGridBand, RowsCollection> _children;
+        private bool _childrenUnstored;
         private CellsCollection _cells;
         private bool _hidden;
 
@@ -300,9 +301,14 @@ namespace Infragistics.Win.UltraWinGrid
             return col.DefaultCellValue ?? DBNull.Value;
         }
 
+        // a row not yet stored (the add row, a new DataRow) gets its key from the save (an identity): the child lists made
+        // before hold the rows of the empty key and are made anew once it is stored
+        private bool Unstored => isAddRow || listObject is DataRowView drv && (drv.IsNew || drv.Row.RowState == DataRowState.Added);
+
         internal RowsCollection ChildRows(UltraGridBand childBand)
         {
-            if (_children == null) _children = new Dictionary<UltraGridBand, RowsCollection>();
+            if (_childrenUnstored && !Unstored) ReleaseChildren();
+            if (_children == null) { _children = new Dictionary<UltraGridBand, RowsCollection>(); _childrenUnstored = Unstored; }
             if (!_children.TryGetValue(childBand, out var rc))
             {
                 IList list = null;

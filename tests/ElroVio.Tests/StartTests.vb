@@ -64,11 +64,12 @@ Public Class StartTests
     End Sub
 
     ''' <summary>
-    ''' Like WhenShown, with real keys (each one run of xdotool with these arguments, at a user's pace) that the dialog's own modal
-    ''' loop reads as it reads a user's (Pump's DoEvents hands a key to its control without the loop's dialog-key step): start runs
-    ''' first, then xdotool types while the loop runs, and answer runs from that loop once the keys are handled.
+    ''' Like WhenShown, with real keys (each one run of xdotool with these arguments, or with those a function gives at its turn,
+    ''' at a user's pace) that the dialog's own modal loop reads as it reads a user's (Pump's DoEvents hands a key to its control
+    ''' without the loop's dialog-key step): start runs first, then xdotool types while the loop runs, and answer runs from that
+    ''' loop once the keys are handled.
     ''' </summary>
-    Private Shared Sub WhenShownTyped(Of T As Form)(ByVal start As Action(Of T), ByVal answer As Action(Of T), ParamArray keys() As String)
+    Private Shared Sub WhenShownTyped(Of T As Form)(ByVal start As Action(Of T), ByVal answer As Action(Of T), ParamArray keys() As Object)
         answerError = Nothing
         Dim typing As Threading.Tasks.Task = Nothing
         Dim typed = False
@@ -83,7 +84,7 @@ Public Class StartTests
                                                start(f)
                                                typing = Threading.Tasks.Task.Run(Sub()
                                                                                      For Each k In keys
-                                                                                         Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", k) With {.UseShellExecute = False}).WaitForExit()
+                                                                                         Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", CStr(If(TypeOf k Is [Delegate], DirectCast(k, [Delegate]).DynamicInvoke(), k))) With {.UseShellExecute = False}).WaitForExit()
                                                                                          Threading.Thread.Sleep(200)
                                                                                      Next
                                                                                  End Sub)
@@ -473,6 +474,45 @@ Public Class StartTests
                       Answered()
                       Assert.Empty(Messages)
                       Assert.Equal("Fokustitel", stored.Rows(0)(0))
+                  End Sub)
+    End Sub
+
+    ''' <summary>Issue 77.3: frmStamm, Mahnverfahren: a new procedure typed into the add line, Tab (its levels' list shown while it is
+    ''' the add row), Enter, a click on it, then two levels typed into the levels' add line, each with Enter: both are stored under
+    ''' the new procedure and listed under it as they are added, the add line below them.</summary>
+    <Fact>
+    Public Sub MasterDataNewProcedureListsItsLevels()
+        InProgram(Sub()
+                      Dim shown As String = Nothing
+                      Dim stored As DataTable = Nothing
+                      Dim procedure, level As Drawing.Point
+                      WhenShownTyped(Of frmStamm)(Sub(f)
+                                                      Dim header = DirectCast(Member(Member(f, "UltraTabControl1"), "Header"), ToolStrip)
+                                                      XClick(header, header.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = "Mahnverfahren").Bounds)
+                                                      Dim views = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView)
+                                                      Dim v = views.First(Function(c) c.Visible AndAlso c.Dock = DockStyle.Fill)
+                                                      Dim d = views.First(Function(c) c.Visible AndAlso c.Dock = DockStyle.Bottom)
+                                                      ' the add line, where the new procedure stays once stored; the levels' first line, their add line under a procedure without any
+                                                      Dim r = v.GetCellDisplayRectangle(v.Columns("Mahnverfahren").Index, v.RowCount - 1, False)
+                                                      procedure = v.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+                                                      r = d.GetCellDisplayRectangle(d.Columns("Mahnstufe").Index, 0, False)
+                                                      level = d.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+                                                      XClick(v, v.GetCellDisplayRectangle(v.Columns("Mahnverfahren").Index, v.RowCount - 1, False))
+                                                  End Sub,
+                                                  Sub(f)
+                                                      Dim d = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView).First(Function(c) c.Visible AndAlso c.Dock = DockStyle.Bottom)
+                                                      shown = String.Join("|", Enumerable.Range(0, d.RowCount).Select(Function(i) CStr(d.Rows(i).Cells(d.Columns("Mahnstufe").Index).FormattedValue)))
+                                                      stored = Query("select Stufe, Mahnstufe from StmMahnStufen where MS=(select max(MS) from StmMahnverfahren where Mahnverfahren='Neues Verfahren M') order by Stufe")
+                                                  End Sub,
+                                                  "type --delay 20 ""Neues Verfahren M""", "key Tab", "key Return",
+                                                  Function() String.Format("mousemove {0} {1} click 1", procedure.X, procedure.Y),
+                                                  Function() String.Format("mousemove {0} {1} click 1", level.X, level.Y),
+                                                  "type --delay 20 ""Stufe eins M""", "key Return", "type --delay 20 ""Stufe zwei M""", "key Return")
+                      ClickTool("Stammdaten")
+                      Answered()
+                      Assert.Empty(Messages)
+                      Assert.Equal("1: Stufe eins M|2: Stufe zwei M", String.Join("|", stored.Rows.Cast(Of DataRow).Select(Function(x) x(0).ToString & ": " & x(1).ToString)))
+                      Assert.Equal("Stufe eins M|Stufe zwei M|", shown)
                   End Sub)
     End Sub
 
