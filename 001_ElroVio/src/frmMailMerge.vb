@@ -896,7 +896,8 @@ Public Class frmMailMerge
     Private Sub PD_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PD.PrintPage
         Try
             If Me.MailMergePage > 0 Then
-                TextControl2.Print(MailMergePage, e)
+                ' MailMergePage counts down the pages still to print; the letter goes out from page 1
+                TextControl2.Print(TextControl2.Pages - MailMergePage + 1, e)
                 MailMergePage -= 1
             End If
 

@@ -323,6 +323,38 @@ Public Class TextTests
               End Sub)
     End Sub
 
+    ''' <summary>J72: a merge letter of two pages is printed for each address in page order: page 1 with the address, then page 2
+    ''' with the letter's end (PrintMM, dlgMailMerge Drucken).</summary>
+    <Fact>
+    Public Sub MailMergeLetterOfTwoPagesPrintedInPageOrder()
+        Dim klid = DocumentTests.NewCustomer("Zweiseitenglas GmbH")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      DocumentTests.ClickTool(Stg.frmL, "MailMerge")
+                      Pump()
+                      Dim f = Application.OpenForms.OfType(Of frmMailMerge)().Last
+                      Dim T As TXTextControl.TextControl = Member(f, "TextControl1")
+                      DocumentTests.ClickTool(f, "address")
+                      T.Selection.Start = T.Text.Length
+                      T.Selection.Text = String.Concat(Enumerable.Range(1, 90).Select(Function(i) vbLf & "Zeile " & i)) & vbLf & "Briefende"
+                      Assert.Equal(2, T.Pages)
+                      AddMergeAddresses(f, klid)
+                      Dim since = Date.Now
+                      PrintTests.OnDialog(Of dlgMailMerge)(Sub(d) CType(Member(d, "cmdPrint"), Infragistics.Win.Misc.UltraButton).PerformClick())
+                      DocumentTests.ClickTool(f, "PrintMM")
+                      Pump()
+                      Dim pages = PrintedPdf(since, "Briefende").Split(Chr(12))
+                      Assert.Contains("Zweiseitenglas GmbH", pages(0))
+                      Assert.Contains("Briefende", pages(1))
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Takes these addresses into the mail merge's list, as the user does in the contact selection (ContactSingle, OK per address).</summary>
     Friend Shared Sub AddMergeAddresses(ByVal f As frmMailMerge, ParamArray klids() As Integer)
         PrintTests.OnDialog(Of dlgSelectContact)(Sub(dlg)
