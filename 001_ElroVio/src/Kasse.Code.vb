@@ -139,6 +139,22 @@ Partial Class Kasse
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Sachkonto und Buchungstext reichen bis an das MwSt-Feld (UltraPanel3) bzw. die Schaltfläche Buchen, nicht darunter. Ihre
+    ''' Breite folgt dem Panel hier wie bei Panel2: Die Verankerung des Buchungstexts rechnet mit der Anfangsbreite des Panels.
+    ''' </summary>
+    Private Sub Panel4_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Panel4.Resize
+        Try
+            Dim w As Integer = Panel4.Width - SK.Left - 6
+            If w > 60 Then
+                SK.Width = w
+                Buchungstext.Width = w
+            End If
+        Catch ex As Exception
+            Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
+        End Try
+    End Sub
 #End Region
 
 #Region "Zeitraum und Bestände"
@@ -859,6 +875,9 @@ Partial Class Kasse
                         setMultiLine()
                         UltraGrid1.DataSource = Nothing
                         loadGrid()
+                        ' Die Vorlagen zeigen die Spalte MwSt % wie die Buchungen gleich nach der Einstellung.
+                        UltraGrid2.DataSource = Nothing
+                        loadTemplates()
                     End If
                 Case "Schliessen"
                     Me.Close()

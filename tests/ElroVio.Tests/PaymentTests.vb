@@ -1243,4 +1243,54 @@ Public Class PaymentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 78.1: the cash book's Einstellungen (dlgConfKasse) with "Steueranteil" ticked, OK: the bookings and the templates
+    ''' grid show their MwSt % column at once (and hide it at once when cleared); Sachkonto and Buchungstext stand whole beside the
+    ''' MwSt panel, with the Sachkonto's drop-down button on top.</summary>
+    <Fact>
+    Public Sub CashBookTaxSettingShownAtOnce()
+        Clean()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  CFG.Globale.KasseUseTax = False
+                  Try
+                      Dim f = OpenForm(Of Kasse)("Kasse")
+                      Dim hidden = Function(g As String) CBool(Ctl(f, g).DisplayLayout.Bands(0).Columns("MWST").Hidden)
+                      Dim settings = Sub(tax As Boolean)
+                                         PrintTests.OnDialog(Of dlgConfKasse)(Sub(d)
+                                                                                 Ctl(d, "checkMWST").Checked = tax
+                                                                                 Ctl(d, "cmdOK").PerformClick()
+                                                                             End Sub)
+                                         ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "Einstellungen")
+                                         Pump()
+                                     End Sub
+                      Assert.True(hidden("UltraGrid1") AndAlso hidden("UltraGrid2"), "MwSt % hidden without tax")
+                      settings(True)
+                      Assert.False(hidden("UltraGrid1"), "Buchungen: MwSt % shown")
+                      Assert.False(hidden("UltraGrid2"), "Buchungsvorlagen: MwSt % shown")
+                      Dim panel As Control = Ctl(f, "Panel4")
+                      Dim sk As Control = Ctl(f, "SK")
+                      For Each c As Control In {sk, Ctl(f, "Buchungstext")}
+                          Assert.True(c.Right <= panel.ClientSize.Width, c.Name & " ends at " & c.Right & ", beside the MwSt panel at " & panel.ClientSize.Width)
+                      Next
+                      ' What a click on the Sachkonto's drop-down button reaches: the topmost control under it.
+                      Dim at = sk.PointToScreen(New Drawing.Point(sk.Width - 8, sk.Height \ 2))
+                      Dim hit As Control = f
+                      Do
+                          Dim c = hit.GetChildAtPoint(hit.PointToClient(at))
+                          If c Is Nothing Then Exit Do
+                          hit = c
+                      Loop
+                      Assert.True(hit Is sk OrElse sk.Contains(hit), "the Sachkonto's button is under " & If(hit.Name <> "", hit.Name, hit.Parent.Name))
+                      settings(False)
+                      Assert.True(hidden("UltraGrid1") AndAlso hidden("UltraGrid2"), "MwSt % hidden again")
+                      Assert.Empty(Messages)
+                  Finally
+                      CFG.Globale.KasseUseTax = False
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
