@@ -385,6 +385,8 @@ namespace Infragistics.Win.UltraWinGrid
                 Box.SelectionChangeCommitted += (s, e) => _owner.BoxSelectionChangedByUser();
                 Box.SelectedIndexChanged += (s, e) => { if (Box.Focused) _owner.BoxSelectionChangedByUser(); };
                 Box.TextUpdate += (s, e) => _owner.BoxTextChangedByUser();
+                // BackSpace, Delete and Ctrl+X raise no TextUpdate on Mono: after a key, text that differs from the combo's is taken as typed
+                Box.KeyUp += (s, e) => { if (Box.Text != _owner.Text) _owner.BoxTextChangedByUser(); };
                 Box.DropDown += (s, e) => { if (!_owner.BoxDropDown()) BeginInvoke((MethodInvoker)(() => Box.DroppedDown = false)); };
                 Box.DropDownClosed += (s, e) => _owner.BoxCloseUp();
                 // A click on the box gives it the focus, as a click on a control does (Mono's opens the list without it when the form holds none)

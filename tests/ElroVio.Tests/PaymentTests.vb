@@ -1243,4 +1243,70 @@ Public Class PaymentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Runs the xdotool commands one after another while the UI thread runs a real message loop (Application.Run) for the
+    ''' form, as the program's own loop takes keys and clicks (Mono's Application.DoEvents skips Tab); the loop ends after the last one.
+    ''' The form is the loop's main form: Mono posts the loop's end to the main form's thread (without one, to the thread that first
+    ''' made a window, an earlier test's).</summary>
+    Private Shared Sub InMessageLoop(ByVal form As Form, ParamArray commands() As String)
+        Dim loopContext As New ApplicationContext(form)
+        Dim typing = Threading.Tasks.Task.Run(Sub()
+                                                  For Each c In commands
+                                                      Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", c) With {.UseShellExecute = False}).WaitForExit()
+                                                      Threading.Thread.Sleep(300)
+                                                  Next
+                                              End Sub)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               If Not typing.IsCompleted Then Exit Sub
+                               t.Stop()
+                               loopContext.ExitThread()
+                           End Sub
+        t.Start()
+        Application.Run(loopContext)
+        t.Dispose()
+    End Sub
+
+    ''' <summary>Where a real click in the middle of the control lands: xdotool's mousemove and click.</summary>
+    Private Shared Function ClickOn(ByVal c As Control) As String
+        Dim p = c.PointToScreen(New Drawing.Point(c.Width \ 2, c.Height \ 2))
+        Return String.Format("mousemove {0} {1} click 1", p.X, p.Y)
+    End Function
+
+    ''' <summary>Issue 77.4: the cash book's Sachkonto box holding "Bürobedarf", emptied with real keys (a click into it, Ctrl+A,
+    ''' BackSpace, Tab), then Einnahme 12,00 and a click on "Buchen": the box shows empty and has no value, and the booking is
+    ''' stored without an account.</summary>
+    <Fact>
+    Public Sub CashBookEmptiedAccountBookedWithout()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of Kasse)("Kasse")
+                      Dim sk = CType(Ctl(f, "SK"), Infragistics.Win.UltraWinGrid.UltraCombo), einnahme As Control = Ctl(f, "Einnahme"), add As Control = Ctl(f, "cmdAdd")
+                      Ctl(f, "Datum").Value = Today
+                      sk.Value = Query("SELECT ID FROM StmKasseSK WHERE Konto='6815'").Rows(0)(0)
+                      Ctl(f, "Buchungstext").Text = "Kopierpapier"
+                      Pump()
+                      Assert.Equal("Bürobedarf", sk.Text)
+                      Dim changed = 0
+                      AddHandler sk.ValueChanged, Sub() changed += 1
+                      InMessageLoop(f, ClickOn(sk), "key ctrl+a", "key BackSpace", "key Tab", ClickOn(einnahme), "key ctrl+a", "type 12,00", "key Tab", ClickOn(add))
+                      Pump()
+                      Assert.Equal("", sk.Text)
+                      Assert.Null(sk.Value)
+                      Assert.Equal(1, changed)
+                      Dim k = Query("SELECT Einnahme, Konto FROM Kasse")
+                      Assert.Equal(1, k.Rows.Count)
+                      Assert.Equal(12.0, CDbl(k.Rows(0)("Einnahme")))
+                      Assert.True(IsDBNull(k.Rows(0)("Konto")), "stored without an account")
+                      Assert.Empty(Messages)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
