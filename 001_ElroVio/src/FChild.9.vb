@@ -241,7 +241,8 @@ Partial Public Class FChild
                 ' The perimeter is taken from the raw entered text. The area uses the edges after
                 ' KantenMass, so the two can differ for the same pane.
                 UmfangSt.Value = Fkts.calcUmfang(.Cells("Breite").GetText(UltraWinMaskedEdit.MaskMode.IncludeBoth), .Cells("Höhe").GetText(UltraWinMaskedEdit.MaskMode.IncludeBoth), 2)
-                UmfangGes.Value = Math.Round(UmfangSt.Value * .Cells("Anzahl").Value, 2)
+                Dim iAnzahl As Double = .Cells("Anzahl").GetText(UltraWinMaskedEdit.MaskMode.IncludeBoth)
+                UmfangGes.Value = Math.Round(UmfangSt.Value * iAnzahl, 2)
                 ' calcFläche returns several values; only the first is used as the area per pane.
                 FlächeSt.Value = Fkts.calcFläche(calcBreite.Value, calcHöhe.Value, 2)(0)
                 Dim Min As Double = SGrid.get_Cell_Double(rw, "BMin", UltraWinMaskedEdit.MaskMode.IncludeBoth, "", True)
@@ -249,7 +250,6 @@ Partial Public Class FChild
                 ' multiplying by the count, so 4 panes of 0.3 m² with BMin 0.5 give 2.00 m², not
                 ' 1.20.
                 If Min > 0 Then If FlächeSt.Value < Min Then FlächeSt.Value = Min Else
-                Dim iAnzahl As Double = .Cells("Anzahl").GetText(UltraWinMaskedEdit.MaskMode.IncludeBoth)
                 FlächeGes.Value = Math.Round(FlächeSt.Value * iAnzahl, 2)
                 InfoFläche.Text = Format(FlächeGes.Value, "n") + " m2"
                 InfoUmfang.Text = Format(UmfangGes.Value, "n") + " lfm"

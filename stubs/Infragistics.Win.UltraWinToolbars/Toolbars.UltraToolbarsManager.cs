@@ -572,7 +572,9 @@ namespace Infragistics.Win.UltraWinToolbars
             }
             else if (root is PopupMenuTool pm)
             {
-                ToolStripDropDownItem dd = barButton ? (ToolStripDropDownItem)new ToolStripDropDownButton() : new ToolStripMenuItem();
+                ToolStripDropDownItem dd = !barButton ? new ToolStripMenuItem()
+                    : pm.DropDownArrowStyle == DropDownArrowStyle.Segmented ? new ToolStripSplitButton() : (ToolStripDropDownItem)new ToolStripDropDownButton();
+                if (dd is ToolStripSplitButton split) split.ButtonClick += (s, e) => RaiseToolClick(inst); // a segmented tool's button part clicks the tool, its arrow drops the menu down
                 if (depth < 8) AddToolItems(dd.DropDownItems, (inst as PopupMenuTool ?? pm).EffectiveTools, false, false, scope, depth + 1);
                 if (dd.DropDownItems.Count == 0) dd.DropDownItems.Add(new ToolStripMenuItem(" ") { Enabled = false });
                 dd.DropDown.Opening += (s, e) => { if (!RaiseBeforeToolDropdown(inst)) e.Cancel = true; };

@@ -797,6 +797,61 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>J32: a real click on the button part of the ribbon's "Artikel-Zeile (F2)" (a segmented menu tool, its arrow
+    ''' holding "Artikel-Zeile einfügen") adds a position, as its tooltip says; it opened the menu only.</summary>
+    <Fact>
+    Public Sub ClickOnArticleLineButtonAddsPosition()
+        Dim klid = NewCustomer("Glaserei Zeilenknopf")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = NewDocument("SdsInvoiceGridR")
+                      f.setKunde(New clsAdress(klid, -1), True)
+                      ClickTool(f, "Speichern")
+                      Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(f, "UltraTabControl1")
+                      tabs.SelectedTab = tabs.Tabs(2)
+                      Pump(50)
+                      Dim item = ToolItems(f.MdiParent).Single(Function(i) i.Name = "addRowA" AndAlso i.Visible)
+                      XClick(item.Owner, New Drawing.Rectangle(item.Bounds.X, item.Bounds.Y, item.Bounds.Width \ 2, item.Bounds.Height))
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      Assert.Equal({"Neu"}, grid.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Bezeichnung").Value)).ToArray())
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J34: in the price info a pane of 100 x 50 cm whose Anzahl is changed to 2 shows 1 m² and 6 lfm (FChild.calcAufmass
+    ''' on the cell's change): the running metres took the Anzahl before the change (1).</summary>
+    <Fact>
+    Public Sub PriceInfoShowsPerimeterOfAllPanes()
+        RunUI(Sub()
+                  GermanCulture()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      ClickTool(Stg.frmL, "PI")
+                      Dim f = Application.OpenForms.OfType(Of FChild).Last
+                      ClickTool(f, "addRowA")
+                      ClickTool(f, "showAufmass")
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      Dim row = grid.Rows(0)
+                      TypeIntoCell(grid, row.Cells("Breite"), "100")
+                      TypeIntoCell(grid, row.Cells("Höhe"), "50")
+                      TypeIntoCell(grid, row.Cells("Anzahl"), "2")
+                      grid.UpdateData()
+                      Pump(50)
+                      Assert.Equal("1,00 m2", CType(Member(f, "InfoFläche"), Control).Text)
+                      Assert.Equal("6,00 lfm", CType(Member(f, "InfoUmfang"), Control).Text)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J34: in the price info's positions grid F3 typed while the new position's Anzahl is edited (as F2 leaves it) opens the
     ''' blank article (dlgEditA, FChild.UltraGrid1_KeyUp): the grid gets the key's KeyUp from the cell's editor.</summary>
     <Fact>
