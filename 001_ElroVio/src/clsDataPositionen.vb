@@ -915,10 +915,20 @@ Public Class clsDataPositionen
         Return ""
     End Function
 
-    ''' <summary>Die Mengen je Artikel (Anzahl, Fläche, Umfang) für den Volumen-Dialog</summary>
+    ''' <summary>
+    ''' Die Artikel (bei Gliederung mit ihren Positionen) für den Volumen-Dialog: ohne die Summenspalten,
+    ''' deren Relationen hier fehlen, mit vol und volsum (den Ausdruck setzt der Dialog) und keyuse (anrechnen).
+    ''' </summary>
     Public Function ToVolumeData() As DataSet
         Dim ds As New DataSet("Volume")
-        ds.Tables.Add(DataSet1.Tables("Artikel").Copy)
+        For Each t As String In If(_einfach, {"Artikel"}, {"Position", "Artikel"})
+            Dim src As DataTable = DataSet1.Tables(t)
+            ds.Tables.Add(New DataView(src).ToTable(t, False, src.Columns.Cast(Of DataColumn).Where(Function(c) c.Expression = "").Select(Function(c) c.ColumnName).ToArray))
+        Next
+        ds.Tables("Artikel").Columns.Add("vol", GetType(Double))
+        ds.Tables("Artikel").Columns.Add("volsum", GetType(Double))
+        ds.Tables("Artikel").Columns.Add(New DataColumn("keyuse", GetType(Boolean)) With {.DefaultValue = True})
+        If Not _einfach Then ds.Relations.Add("Artikel", ds.Tables("Position").Columns("PID"), ds.Tables("Artikel").Columns("PID"), False)
         Return ds
     End Function
 #End Region

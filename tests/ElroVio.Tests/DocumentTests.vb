@@ -852,6 +852,42 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>J32: the ribbon's Volumen (CalcVolume) opens dlgFChildVolume with the volume of a pane of the document, and its
+    ''' OK adds the volume article; the dialog's data (clsDataPositionen.ToVolumeData) failed with "Unbound reference in the
+    ''' aggregate expression" (the copied articles kept their sums over the surcharges).</summary>
+    <Fact>
+    Public Sub VolumeDialogAddsVolumeArticle()
+        Dim klid = NewCustomer("Glaserei Volumen")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 80)
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      With grid.Rows(0)
+                          .Cells("Breite").Value = 99
+                          .Cells("Höhe").Value = 48
+                          .Cells("Dicke").Value = 4
+                          .Cells("Anzahl").Value = 2
+                      End With
+                      grid.UpdateData()
+                      Dim vol As Double = 0
+                      OnDialog(Of dlgFChildVolume)(Sub(d)
+                                                       vol = CDbl(CType(Member(d, "Anzahl"), Object).Value)
+                                                       CType(Member(d, "cmdOK"), Object).PerformClick()
+                                                       CType(Member(d, "cmdClose"), Object).PerformClick()
+                                                   End Sub)
+                      ClickTool(f, "CalcVolume")
+                      Pump(200)
+                      Assert.True(vol > 0, "volume " & vol)
+                      Assert.Equal(2, grid.Rows.Count)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J34: in the price info's positions grid F3 typed while the new position's Anzahl is edited (as F2 leaves it) opens the
     ''' blank article (dlgEditA, FChild.UltraGrid1_KeyUp): the grid gets the key's KeyUp from the cell's editor.</summary>
     <Fact>
