@@ -700,6 +700,8 @@ namespace Infragistics.Win.UltraWinGrid
 
         internal UltraGridRow AddNewRow(UltraGridBand band, Action<UltraGridRow> fill = null)
         {
+            // the pending row (a new parent) is stored first: a child list taken before would hold the rows of its empty key
+            if (ActiveRow != null && ActiveRow.DataChanged) CommitRow(ActiveRow);
             RowsCollection target;
             if (band.ParentBand == null) target = Rows;
             else
@@ -711,7 +713,6 @@ namespace Infragistics.Win.UltraWinGrid
             }
             if (!(target.List is IBindingList bl) || !bl.AllowNew) return null;
             if (!RaiseBeforeRowInsert(band)) return null;
-            if (ActiveRow != null && ActiveRow.DataChanged) CommitRow(ActiveRow);
             object item;
             if (band.ParentBand == null && _cm != null) { _cmAddingNew = true; try { _cm.AddNew(); } finally { _cmAddingNew = false; } item = _cm.Current; }
             else item = bl.AddNew();

@@ -1291,6 +1291,8 @@ namespace Infragistics.Win.UltraWinGrid
                 // the grid selects and activates with the left button only: a right click (for the context menu) leaves the
                 // selection, the active row and edit mode as they are (Mono's DataGridView selects and edits on it)
                 if (e.Button != MouseButtons.Right) base.OnMouseDown(e);
+                // a click on a row's selector makes that row active too, as the library does (Mono's view only selects it)
+                if (e.Button == MouseButtons.Left && HitTest(e.X, e.Y) is var ht && ht.Type == DataGridViewHitTestType.RowHeader && RowAt(ht.RowIndex) is UltraGridRow row && _owner.ActiveRow != row) _owner.SetActiveRow(row, false);
                 _owner.OnMouseDown(Shift(e));
             }
             protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); _owner.OnMouseUp(Shift(e)); }

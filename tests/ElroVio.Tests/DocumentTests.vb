@@ -1024,4 +1024,64 @@ Public Class DocumentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>A real click on a position's row selector (the cell at the row's left end) selects that row and makes it the
+    ''' active row, as the library does: the active row (where paste, Nach oben/unten and Zuschlag/Rabatt act) stayed the old one.</summary>
+    <Fact>
+    Public Sub ClickOnRowSelectorActivatesRow()
+        Dim klid = NewCustomer("Glaserei Zeilenwahl")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 100, 50, 25)
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      grid.ActiveRow = grid.Rows(2)
+                      Pump(50)
+                      Dim v = FindControls(Of DataGridView)(grid).First(Function(c) c.Visible AndAlso c.Dock = DockStyle.Fill)
+                      XClick(v, v.GetCellDisplayRectangle(-1, 0, False))
+                      Assert.Equal({"Position 1"}, grid.Selected.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Bezeichnung").Value)).ToArray())
+                      Assert.Equal("Position 1", CStr(grid.ActiveRow.Cells("Bezeichnung").Value))
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>A surcharge (Zuschlag/Rabatt, dlgFZR) added to a position made in the same session is listed under that position at
+    ''' once (its child list was taken while the position's key was not yet given by the save).</summary>
+    <Fact>
+    Public Sub SurchargeOfNewPositionIsListedUnderIt()
+        Dim klid = NewCustomer("Glaserei Neuzuschlag")
+        RunUI(Sub()
+                  GermanCulture()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = NewDocument("SdsInvoiceGridR")
+                      f.setKunde(New clsAdress(klid, -1), True)
+                      ClickTool(f, "Speichern")
+                      AddArticle(f, "Floatglas 4 mm", 100)
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      OnDialog(Of dlgFZR)(Sub(d)
+                                              CType(Member(d, "Bezeichnung"), Object).Text = "Kantenschliff"
+                                              CType(Member(d, "Anzahl"), Object).Value = 2
+                                              CType(Member(d, "Stückpreis"), Object).Value = 5
+                                              CType(Member(d, "cmdOK"), Object).PerformClick()
+                                              If d.Visible Then d.Close()
+                                          End Sub)
+                      ClickTool(f, "addZA")
+                      Pump(200)
+                      Dim v = FindControls(Of DataGridView)(grid).First(Function(c) c.Visible AndAlso c.Dock = DockStyle.Bottom)
+                      Dim shown = Enumerable.Range(0, v.RowCount).Select(Function(i) CStr(v.Rows(i).Cells(v.Columns("Bezeichnung").Index).FormattedValue)).ToArray()
+                      Assert.Equal(1, CInt(Query("select count(*) from RZuAb where FNr=@p0", f.BelegID).Rows(0)(0)))
+                      Assert.Equal(1, shown.Length)
+                      Assert.StartsWith("Kantenschliff", shown(0))
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
