@@ -220,12 +220,25 @@ Public Class clsAdress
                 z.Add(txt(rw, "Strasse"))
             End If
             z.Add((txt(rw, "PLZ") & " " & txt(rw, "Ort")).Trim)
-            If txt(rw, "Land") <> "" Then z.Add(txt(rw, "Land"))
+            ' Land holds the StmLKZ ID (the contact dialog's combo): the country's name, none for the own (CFG.Globale.MyCountry)
+            If IsNumeric(txt(rw, "Land")) Then
+                If num(rw, "Land") <> CFG.Globale.MyCountry Then z.Add(countryName(txt(rw, "Land")))
+            ElseIf txt(rw, "Land") <> "" Then
+                z.Add(txt(rw, "Land"))
+            End If
             Return String.Join(vbCrLf, z.FindAll(Function(s) s <> "").ToArray)
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Anschrift")
             Return ""
         End Try
+    End Function
+
+    Private Function countryName(ByVal id As String) As String
+        If Not IsNothing(Stg.cdFaktura) AndAlso Stg.cdFaktura.DataSet1.Tables.Contains("StmLKZ") Then
+            Dim rws() As DataRow = Stg.cdFaktura.DataSet1.Tables("StmLKZ").Select("ID=" & CLng(id).ToString)
+            If rws.Length > 0 Then Return txt(rws(0), "Land")
+        End If
+        Return id
     End Function
 
     Private Function getAnredeText(ByVal r As DataRow) As String

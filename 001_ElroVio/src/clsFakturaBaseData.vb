@@ -166,8 +166,8 @@ Public Class clsFakturaBaseData
         End Get
     End Property
 
-    ''' <summary>Die Kunden (KNR>0) als Ansicht</summary>
-    Public Function Kunden(ByVal sort As String, Optional ByVal Firmen As Boolean = True, Optional ByVal Personen As Boolean = True, Optional ByVal Aktive As Boolean = True, Optional ByVal Inaktive As Boolean = False) As DataView
+    ''' <summary>Die Kunden (KNR>0) als Ansicht; ohne Angabe die aktiven Firmen (dlgSelectContact: Firmen, Personen)</summary>
+    Public Function Kunden(ByVal sort As String, Optional ByVal Firmen As Boolean = True, Optional ByVal Personen As Boolean = False, Optional ByVal Aktive As Boolean = True, Optional ByVal Inaktive As Boolean = False) As DataView
         Dim dv As DataView = item(sort, Firmen, Personen, Aktive, Inaktive)
         If dv.RowFilter = "" Then dv.RowFilter = "ISNULL(KNR,0)<>0" Else dv.RowFilter &= " and ISNULL(KNR,0)<>0"
         Return dv

@@ -1274,4 +1274,22 @@ Public Class AddressTests
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
+
+    ''' <summary>J15: the toolbar's Spalten opens the column chooser with every box Adressen fills it with (ID-Nr. to Status, and
+    ''' Autobreite) inside the popup, not at the chooser panel's designer size (its first two boxes only).</summary>
+    <Fact>
+    Public Sub ColumnChooserShowsEveryColumn()
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Dim item = Descendants(frm).OfType(Of ToolStrip).SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)).OfType(Of ToolStripDropDownItem).First(Function(i) i.Name = "popColumns")
+                      item.ShowDropDown()
+                      Pump()
+                      Dim panel As Panel = Member(frm, "PanelColumnChooser")
+                      Dim boxes = panel.Controls.OfType(Of Infragistics.Win.UltraWinEditors.UltraCheckEditor).ToList
+                      Assert.Equal(10, boxes.Count)
+                      Assert.True(panel.Visible AndAlso panel.ClientSize.Height >= boxes.Max(Function(b) b.Bottom), "panel " & panel.ClientSize.ToString & ", boxes to " & boxes.Max(Function(b) b.Bottom))
+                      item.HideDropDown()
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
 End Class

@@ -640,6 +640,35 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>J16/J49: the address of a new offer for a customer abroad ends with the country's name (KL.Land holds the StmLKZ
+    ''' ID that the contact dialog stores), not with the ID; a customer in the own country (Deutschland) gets no country line.</summary>
+    <Fact>
+    Public Sub DocumentAddressNamesTheCountry()
+        Dim abroad = NewCustomer("Glas Wien GmbH")
+        Query("UPDATE KL SET Land='2' WHERE KLID=@p0", abroad)
+        Dim home = NewCustomer("Glas Berlin GmbH")
+        Query("UPDATE KL SET Land='1' WHERE KLID=@p0", home)
+        Dim lastLines As New List(Of String)
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      For Each k In {abroad, home}
+                          Dim f = NewDocument("SdsInvoiceGridA")
+                          f.setKunde(New clsAdress(k, -1), True)
+                          ClickTool(f, "Speichern")
+                          lastLines.Add(CStr(Query("SELECT Anschrift FROM A WHERE FID=@p0", f.BelegID).Rows(0)(0)).Split(CChar(vbLf)).Last.Trim)
+                          f.Close()
+                          Pump(100)
+                      Next
+                      Assert.Equal({"Österreich", "12345 Glasstadt"}, lastLines.ToArray)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 30 / J16, J19: in a new offer's express customer the company "Glasbau Weber GmbH", then
     ''' "> Ansprechpartner", Herr "Weber, Jan" (Funktion Einkauf), OK: he is stored as the company's contact person
     ''' (vzkontakt row, no customer number, his salutation), the saved offer names both, and the express customer of

@@ -509,4 +509,34 @@ Public Class ProjectTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J48: the project dialog's Kunde, Kontakt auswählen (dlgSelectContact) lists the customers that are companies under
+    ''' Firmen, its first list; a customer who is a person is not among them.</summary>
+    <Fact>
+    Public Sub CustomerChoiceListsCompanies()
+        Dim firma = Customer(9, "Fassaden KG")
+        Query("INSERT INTO KL (KNR, KzFirma, Nachname, Vorname, Strasse, PLZ, Ort, KzAktiv) VALUES (-1, 0, 'Kunz', 'Karl', 'Weg 2', '12345', 'Ort', -1)")
+        Dim person = CInt(Query("SELECT MAX(KLID) FROM KL").Rows(0)(0))
+        Dim shown As List(Of Integer) = Nothing
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      ProjectMode()
+                      OnDialog(Of dlgProjekt)(Sub(d)
+                                                  OnDialog(Of dlgSelectContact)(Sub(sc)
+                                                                                    shown = DirectCast(Member(sc, "UltraGrid1"), UltraGrid).Rows.Cast(Of UltraGridRow).Select(Function(r) CInt(r.Cells("KLID").Value)).ToList()
+                                                                                    sc.Close()
+                                                                                End Sub)
+                                                  ClickMenuTool(d, "UltraToolbarsManager1", "menCustomer", "find")
+                                                  d.Close()
+                                              End Sub)
+                      ClickTool(Stg.frmL, "UltraToolbarsManager2", "Neu")
+                      Assert.Contains(firma, shown)
+                      Assert.DoesNotContain(person, shown)
+                  Finally
+                      Finish()
+                  End Try
+              End Sub)
+    End Sub
 End Class
