@@ -684,12 +684,13 @@ namespace Infragistics.Win.UltraWinToolbars
         /// <summary>A popup shows its control at the control's own size (Mono's host takes the size of the control's
         /// layout: 56x0 for dlgFChildRates' help container, whose AutoScroll panel then threw in ScrollableControl.Recalculate)
         /// and in the font it had on its form (the drop-down's menu font scaled the invoice list's AutoScaleMode.Font copies
-        /// dialog 1.5x, its Drucken button out of the popup); an AutoSize control at the size its layout asks for, as its parent's
-        /// layout gives it (Adressen's column chooser panel, filled by the program: 2 of its 10 boxes at its designer size).</summary>
+        /// dialog 1.5x, its Drucken button out of the popup); an AutoSize container at the size its children's layout asks for, as
+        /// its parent's layout gives it (Adressen's column chooser panel, filled by the program: 2 of its 10 boxes at its designer
+        /// size). A label sizes itself (Mono's PreferredSize of dlgFZR's wrapping help label was 33x629).</summary>
         private class PopupHost : ToolStripControlHost
         {
             public PopupHost(Control c, Font font) : base(c) { c.Font = font; }
-            public override Size GetPreferredSize(Size constrainingSize) { if (Control.AutoSize) Control.Size = Control.PreferredSize; return Control.Size; }
+            public override Size GetPreferredSize(Size constrainingSize) { if (Control.AutoSize && Control.HasChildren) Control.Size = Control.PreferredSize; return Control.Size; }
         }
 
         /// <summary>Closes an open popup on a mouse press outside it and on Escape pressed in it (in a menu, which holds the keyboard
