@@ -718,7 +718,8 @@ namespace Infragistics.Win.UltraWinGrid
                     gc.HeaderText = c.Header.Caption;
                     gc.ToolTipText = c.Header.ToolTipText;
                     gc.ReadOnly = c.ReadOnly || c.Style == ColumnStyle.Button;
-                    if (gc is DataGridViewComboBoxColumn cbc)
+                    // (not under an open editor of the column: Mono's editor loses its item as the column's items are cleared)
+                    if (gc is DataGridViewComboBoxColumn cbc && !(IsCurrentCellInEditMode && CurrentCell.ColumnIndex == i))
                     {
                         var texts = ValueListTexts(c.ValueListResolved);
                         if (!cbc.Items.Cast<object>().Select(o => o as string).SequenceEqual(texts))
@@ -1024,19 +1025,28 @@ namespace Infragistics.Win.UltraWinGrid
                 _owner.ClickCell?.Invoke(_owner, new ClickCellEventArgs(row.Cells[col]));
             }
 
-            // a click on the drop-down button of an editable list cell opens its list also where a click only selects
-            // (RowSelect, CellSelect), as the library does
+            // a click on the drop-down button of an editable list cell opens its editor with the list dropped down, whatever the
+            // click action (also where a click only selects: RowSelect, CellSelect), as the library does
             protected override void OnCellMouseClick(DataGridViewCellMouseEventArgs e)
             {
                 base.OnCellMouseClick(e);
                 var col = ColumnAt(e.ColumnIndex);
-                if (e.Button != MouseButtons.Left || e.RowIndex < 0 || col == null || KindOf(col) != "combo" || !SelectOnly(col) ||
+                if (e.Button != MouseButtons.Left || e.RowIndex < 0 || col == null || KindOf(col) != "combo" ||
                     IsCurrentCellInEditMode || e.X < GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, false).Width - SystemInformation.VerticalScrollBarWidth) return;
                 // the cell's text goes into the list before the editor opens (not while it is open: Mono's list sync fails)
                 _ = this[e.ColumnIndex, e.RowIndex].Value;
                 _owner.programmaticEdit = true;
                 try { BeginEdit(false); } finally { _owner.programmaticEdit = false; }
-                BeginInvoke((MethodInvoker)(() => { if (EditingControl is ComboBox cb) cb.DroppedDown = true; }));
+                BeginInvoke((MethodInvoker)(() => { if (EditingControl is ComboBox cb) DropList(cb, true); }));
+            }
+
+            // Mono's list takes the mouse (a click outside it closes it, the wheel scrolls it) only when a click on its box opened it:
+            // a list opened from here is given the mouse as that click gives it
+            private static readonly System.Reflection.FieldInfo monoList = typeof(ComboBox).GetField("listbox_ctrl", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
+            private static void DropList(ComboBox cb, bool open)
+            {
+                cb.DroppedDown = open;
+                if (open && cb.DroppedDown && monoList?.GetValue(cb) is Control list) list.Capture = true;
             }
 
             protected override void OnCellContentClick(DataGridViewCellEventArgs e)
@@ -1127,11 +1137,13 @@ namespace Infragistics.Win.UltraWinGrid
                 if (!(EditingControl is TextBoxBase)) _owner.CellChange?.Invoke(_owner, new CellEventArgs(row.Cells[col]));
             }
 
-            // the library raises CellChange on every keystroke of a text editor (read the editor's text through Cell.Text)
+            // the library raises CellChange on every keystroke of a text editor (read the editor's text through Cell.Text) and on
+            // every change of a list editor's item, typed or picked (Mono's list editor reports no change to the view)
             protected override void OnEditingControlShowing(DataGridViewEditingControlShowingEventArgs e)
             {
                 base.OnEditingControlShowing(e);
                 if (e.Control is TextBoxBase tb) { tb.TextChanged -= EditorTextChanged; tb.TextChanged += EditorTextChanged; }
+                if (e.Control is ComboBox cb) { cb.SelectedIndexChanged -= EditorItemChanged; cb.SelectedIndexChanged += EditorItemChanged; }
                 e.Control.MouseDown -= EditorMouseDown; e.Control.MouseDown += EditorMouseDown;
                 e.Control.KeyUp -= EditorKeyUp; e.Control.KeyUp += EditorKeyUp;
                 e.Control.KeyDown -= EditorKeyDown; e.Control.KeyDown += EditorKeyDown;
@@ -1162,11 +1174,23 @@ namespace Infragistics.Win.UltraWinGrid
                 _owner.OnKeyUp(e);
             }
 
-            // Mono's cell editor keeps Tab and Enter (its KeyDown): the grid's line takes them
+            // Mono's cell editor keeps Tab and Enter (its KeyDown): the grid's line takes them; F4 in a list editor that has the
+            // focus opens or closes its list (Mono's list takes Alt+Down only; keys sent on by the view go through its OnKeyDown)
             private void EditorKeyDown(object sender, KeyEventArgs e)
             {
                 if (LineKey(e.KeyData)) e.Handled = e.SuppressKeyPress = true;
+                else if (sender is ComboBox cb && cb.Focused && e.KeyCode == Keys.F4) { DropList(cb, !cb.DroppedDown); e.Handled = e.SuppressKeyPress = true; }
             }
+
+            // Up and Down in a list cell's editor move in its list, open or closed: the row stays (the library moves by them only
+            // outside edit mode; Mono's view moves the row after its list editor has taken the key)
+            protected override bool ProcessDataGridViewKey(KeyEventArgs e)
+            {
+                if (IsCurrentCellInEditMode && EditingControl is ComboBox && (e.KeyCode == Keys.Up || e.KeyCode == Keys.Down)) return true;
+                return base.ProcessDataGridViewKey(e);
+            }
+
+            private static bool DropKey(KeyEventArgs e) => e.KeyCode == Keys.F4 || e.KeyData == (Keys.Alt | Keys.Down);
 
             // in a line that takes edits Tab ends the cell's edit and goes to the line's next editable cell (from the add line's
             // last cell, with TabRepeat, to a new add line); Enter in the add line ends the edit and adds the row (an empty add
@@ -1192,6 +1216,18 @@ namespace Infragistics.Win.UltraWinGrid
                 var row = RowAt(CurrentCell.RowIndex);
                 var col = ColumnAt(CurrentCell.ColumnIndex);
                 if (row != null && col != null) _owner.CellChange?.Invoke(_owner, new CellEventArgs(row.Cells[col]));
+            }
+
+            // the item taken into the cell at once (as a check box's click), then CellChange; not the editor's own setting to the
+            // cell's value as it opens
+            private void EditorItemChanged(object sender, EventArgs e)
+            {
+                if (!IsCurrentCellInEditMode || CurrentCell == null || !ReferenceEquals(sender, EditingControl)) return;
+                var row = RowAt(CurrentCell.RowIndex);
+                var col = ColumnAt(CurrentCell.ColumnIndex);
+                if (row == null || col == null || ((ComboBox)sender).Text == FormatCellText(col, row.GetCellValue(col))) return;
+                CommitEdit(DataGridViewDataErrorContexts.Commit);
+                _owner.CellChange?.Invoke(_owner, new CellEventArgs(row.Cells[col]));
             }
 
             protected override void OnDataError(bool displayErrorDialogIfNoHandler, DataGridViewDataErrorEventArgs e)
@@ -1262,11 +1298,14 @@ namespace Infragistics.Win.UltraWinGrid
                 if (e.Handled) return;
                 if (LineKey(e.KeyData)) { e.Handled = true; return; }
                 // a selected cell (CellSelect) that takes edits opens its editor by key, as in the library: F2, and F4 or
-                // Alt+Down with its list dropped down
-                if ((e.KeyCode == Keys.F2 || e.KeyCode == Keys.F4 || e.KeyData == (Keys.Alt | Keys.Down)) && !IsCurrentCellInEditMode && CurrentCell != null && ClickAction(ColumnAt(CurrentCell.ColumnIndex)) == CellClickAction.CellSelect)
+                // Alt+Down with its list dropped down; F4 and Alt+Down open (or close) the list of any list cell that takes edits,
+                // its editor opened first (Mono's view opens the editor for them and sends F4 on to it, which ignores it)
+                var keyCol = CurrentCell != null ? ColumnAt(CurrentCell.ColumnIndex) : null;
+                bool listKey = DropKey(e) && keyCol != null && KindOf(keyCol) == "combo";
+                if (listKey || (e.KeyCode == Keys.F2 || DropKey(e)) && !IsCurrentCellInEditMode && keyCol != null && ClickAction(keyCol) == CellClickAction.CellSelect)
                 {
-                    _owner.PerformAction(UltraGridAction.EnterEditMode);
-                    if (IsCurrentCellInEditMode && e.KeyCode != Keys.F2 && EditingControl is ComboBox cb) cb.DroppedDown = true;
+                    if (!IsCurrentCellInEditMode) _owner.PerformAction(UltraGridAction.EnterEditMode);
+                    if (IsCurrentCellInEditMode && e.KeyCode != Keys.F2 && EditingControl is ComboBox cb) DropList(cb, !cb.DroppedDown);
                     e.Handled = true;
                     return;
                 }
@@ -1296,9 +1335,12 @@ namespace Infragistics.Win.UltraWinGrid
             protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); _owner.OnMouseUp(Shift(e)); }
             protected override void OnMouseMove(MouseEventArgs e) { base.OnMouseMove(e); _owner.OnMouseMove(Shift(e)); }
             protected override void OnMouseClick(MouseEventArgs e) { base.OnMouseClick(e); _owner.OnMouseClick(Shift(e)); }
-            // the wheel scrolls the rows, the system's lines a notch (Mono's DataGridView moves its bar; the first row shown is read back)
+            // the wheel scrolls the rows, the system's lines a notch (Mono's DataGridView moves its bar; the first row shown is read back);
+            // an open list of a cell's editor takes it and scrolls (Mono gives the wheel to the view, which has the focus)
+            private static readonly System.Reflection.MethodInfo onMouseWheel = typeof(Control).GetMethod("OnMouseWheel", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
             protected override void OnMouseWheel(MouseEventArgs e)
             {
+                if (IsCurrentCellInEditMode && EditingControl is ComboBox cb && cb.DroppedDown) { onMouseWheel.Invoke(cb, new object[] { e }); return; }
                 base.OnMouseWheel(e);
                 int shown = HitTest(2, (ColumnHeadersVisible ? ColumnHeadersHeight : 0) + 2).RowIndex;
                 if (shown < 0) return;

@@ -933,4 +933,98 @@ Public Class DocumentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Runs a message loop (Application.Run with the window of this control as its main form, as the program runs its main
+    ''' window) while the steps run in turn: a String is one run of xdotool with these arguments (at a user's pace), an Action runs on
+    ''' the UI thread between them. The loop's end is posted to its main form (Mono posts it to its first thread's window without one).</summary>
+    Friend Shared Sub UnderLoop(ByVal window As Control, ParamArray steps() As Object)
+        Dim ctx As New ApplicationContext(CType(window.TopLevelControl, Form))
+        Dim i = 0
+        Dim typing As Threading.Tasks.Task = Nothing
+        Dim err As Exception = Nothing
+        Dim t As New Timer With {.Interval = 150}
+        AddHandler t.Tick, Sub()
+                               If typing IsNot Nothing AndAlso Not typing.IsCompleted Then Exit Sub
+                               If i >= steps.Length OrElse err IsNot Nothing Then t.Stop() : ctx.ExitThread() : Exit Sub
+                               Dim s = steps(i)
+                               i += 1
+                               If TypeOf s Is String Then
+                                   typing = Threading.Tasks.Task.Run(Sub()
+                                                                         Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", CStr(s)) With {.UseShellExecute = False}).WaitForExit()
+                                                                         Threading.Thread.Sleep(300)
+                                                                     End Sub)
+                               Else
+                                   Try
+                                       CType(s, Action)()
+                                   Catch ex As Exception
+                                       err = ex
+                                   End Try
+                               End If
+                           End Sub
+        t.Start()
+        Application.Run(ctx)
+        If err IsNot Nothing Then Throw New Exception(err.Message, err)
+    End Sub
+
+    ''' <summary>xdotool's move to a point of a grid cell: dx from its left edge (its drop-down button lies at the right), half its height.</summary>
+    Friend Shared Function MoveToCell(ByVal grid As UltraGrid, ByVal cell As UltraGridCell, ByVal dx As Integer) As String
+        Dim r = cell.GetUIElement().Rect
+        Dim p = grid.PointToScreen(New Drawing.Point(r.X + If(dx < 0, r.Width + dx, dx), r.Y + r.Height \ 2))
+        Return String.Format("mousemove {0} {1}", p.X, p.Y)
+    End Function
+
+    ''' <summary>Issue 77.1: a position's MWST (a list cell the user edits, click action Default): a click on its drop-down button,
+    ''' F4 and Alt+Down each open its list; Up and Down in the open list move in the list and the row stays.</summary>
+    <Fact>
+    Public Sub VatListOpensByButtonF4AndAltDown()
+        Dim klid = NewCustomer("Glaserei MWST-Liste")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 10, 20)
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      Dim v = FindControls(Of DataGridView)(grid).First(Function(c) c.Visible)
+                      Dim first = grid.Rows(0)
+                      Dim seen As New List(Of String)
+                      Dim see = Function(tag As String) CType(Sub()
+                                                                 Dim cb = TryCast(v.EditingControl, ComboBox)
+                                                                 seen.Add(tag & ":" & (cb IsNot Nothing AndAlso cb.DroppedDown).ToString & "," & If(cb Is Nothing, "", cb.Text) & "," & grid.ActiveRow.Index)
+                                                             End Sub, Action)
+                      UnderLoop(grid, MoveToCell(grid, first.Cells("Bezeichnung"), 5), "click 1", "key Escape",
+                                MoveToCell(grid, first.Cells("MWSt"), -6), "click 1", see("button"), "key Up", see("up"), "key Down", see("down"),
+                                "key Escape", "key Escape", "key F4", see("F4"), "key Escape", "key Escape", "key alt+Down", see("altdown"), "key Escape", "key Escape")
+                      Assert.Equal({"button:True,19,00 %,0", "up:True,7,00 %,0", "down:True,19,00 %,0", "F4:True,19,00 %,0", "altdown:True,19,00 %,0"}, seen.ToArray())
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 77.2: a position's MWST changed by the user raises CellChange, so FChild recomputes its Brutto: Netto 10,00 at 19 %,
+    ''' "7" Tab gives 10,70, then F4, "0", Return gives 10,00, on screen and in RArtikel.</summary>
+    <Fact>
+    Public Sub VatPickRecomputesGross()
+        Dim klid = NewCustomer("Glaserei MWST-Brutto")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 10)
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      Dim pos = grid.Rows(0)
+                      Dim at7 As Object = Nothing
+                      UnderLoop(grid, MoveToCell(grid, pos.Cells("MWSt"), 5), "click 1", "type 7", "key Tab", CType(Sub() at7 = pos.Cells("Brutto").Value, Action),
+                                MoveToCell(grid, pos.Cells("MWSt"), 5), "click 1", "key Escape", "key F4", "type 0", "key Return")
+                      Assert.Equal(10.7, CDbl(at7), 2)
+                      Assert.Equal(0.0, CDbl(pos.Cells("MWSt").Value), 2)
+                      Assert.Equal(10.0, CDbl(pos.Cells("Brutto").Value), 2)
+                      Assert.Equal(10.0, CDbl(Query("SELECT Brutto FROM RArtikel WHERE FNr=@p0", f.BelegID).Rows(0)(0)), 2)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class

@@ -447,6 +447,55 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 77.1: the cash book's templates (tab Buchungsvorlagen), Konto (a list cell, EditAndSelectText): the first click on
+    ''' its drop-down button opens the list, the wheel over the open list scrolls it (it stays open), the next click on the button
+    ''' closes it; after "43" Down picks the next account and the row stays.</summary>
+    <Fact>
+    Public Sub CashTemplateAccountListTakesClicksWheelAndDown()
+        Clean()
+        Query("INSERT INTO KasseVorlagen (Buchungstext, Einnahme, Konto) VALUES ('Porto', 10, 9), ('Kfz', 30, 11)")
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of Kasse)("Kasse")
+                      Dim tabs = Member(Of Infragistics.Win.UltraWinTabControl.UltraTabControl)(f, "UltraTabControl2")
+                      tabs.SelectedTab = tabs.Tabs("Vorlagen")
+                      Pump()
+                      Dim g = Member(Of Infragistics.Win.UltraWinGrid.UltraGrid)(f, "UltraGrid2")
+                      Dim v = DocumentTests.FindControls(Of DataGridView)(g).First(Function(c) c.Visible)
+                      Dim konto = g.Rows(0).Cells("Konto")
+                      Dim r = konto.GetUIElement().Rect
+                      Dim list = g.RectangleToScreen(New Drawing.Rectangle(r.X, r.Bottom + 2, r.Width, 60))
+                      Dim dropped = Function() TypeOf v.EditingControl Is ComboBox AndAlso DirectCast(v.EditingControl, ComboBox).DroppedDown
+                      Dim seen As New List(Of String)
+                      Dim before As Drawing.Bitmap = Nothing
+                      Dim typed = ""
+                      Dim shot = Function()
+                                     Dim b As New Drawing.Bitmap(list.Width, list.Height)
+                                     Using gr = Drawing.Graphics.FromImage(b)
+                                         gr.CopyFromScreen(list.Location, Drawing.Point.Empty, list.Size)
+                                     End Using
+                                     Return b
+                                 End Function
+                      Dim differs = Function(a As Drawing.Bitmap, b As Drawing.Bitmap) Enumerable.Range(0, a.Height).Any(Function(y) Enumerable.Range(0, a.Width).Any(Function(x) a.GetPixel(x, y) <> b.GetPixel(x, y)))
+                      DocumentTests.UnderLoop(g, DocumentTests.MoveToCell(g, konto, -6), "click 1", CType(Sub()
+                                                                                                       seen.Add("click:" & dropped())
+                                                                                                       before = shot()
+                                                                                                   End Sub, Action),
+                                              String.Format("mousemove {0} {1}", list.X + 40, list.Y + 30), "click 4", CType(Sub() seen.Add("wheel:" & dropped() & "," & differs(before, shot())), Action),
+                                              DocumentTests.MoveToCell(g, konto, -6), "click 1", CType(Sub() seen.Add("again:" & dropped()), Action),
+                                              DocumentTests.MoveToCell(g, konto, 10), "click 1", "type 43", CType(Sub() typed = konto.Text, Action), "key Down", CType(Sub() seen.Add("down:" & g.ActiveRow.Index & "," & (konto.Text <> typed)), Action))
+                      Assert.Equal({"click:True", "wheel:True,True", "again:False", "down:0,True"}, seen.ToArray())
+                      Assert.Empty(Messages)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J67 templates: the input saved as a booking template (VNeu) is booked again with cmdTemplate.</summary>
     <Fact>
     Public Sub CashBookTemplateBooked()
