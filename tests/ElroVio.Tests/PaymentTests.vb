@@ -1343,29 +1343,6 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Runs the xdotool commands one after another while the UI thread runs a real message loop (Application.Run) for the
-    ''' form, as the program's own loop takes keys and clicks (Mono's Application.DoEvents skips Tab); the loop ends after the last one.
-    ''' The form is the loop's main form: Mono posts the loop's end to the main form's thread (without one, to the thread that first
-    ''' made a window, an earlier test's).</summary>
-    Private Shared Sub InMessageLoop(ByVal form As Form, ParamArray commands() As String)
-        Dim loopContext As New ApplicationContext(form)
-        Dim typing = Threading.Tasks.Task.Run(Sub()
-                                                  For Each c In commands
-                                                      Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", c) With {.UseShellExecute = False}).WaitForExit()
-                                                      Threading.Thread.Sleep(300)
-                                                  Next
-                                              End Sub)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               If Not typing.IsCompleted Then Exit Sub
-                               t.Stop()
-                               loopContext.ExitThread()
-                           End Sub
-        t.Start()
-        Application.Run(loopContext)
-        t.Dispose()
-    End Sub
-
     ''' <summary>Where a real click in the middle of the control lands: xdotool's mousemove and click.</summary>
     Private Shared Function ClickOn(ByVal c As Control) As String
         Dim p = c.PointToScreen(New Drawing.Point(c.Width \ 2, c.Height \ 2))
@@ -1392,7 +1369,7 @@ Public Class PaymentTests
                       Assert.Equal("Bürobedarf", sk.Text)
                       Dim changed = 0
                       AddHandler sk.ValueChanged, Sub() changed += 1
-                      InMessageLoop(f, ClickOn(sk), "key ctrl+a", "key BackSpace", "key Tab", ClickOn(einnahme), "key ctrl+a", "type 12,00", "key Tab", ClickOn(add))
+                      DocumentTests.UnderLoop(f, ClickOn(sk), "key ctrl+a", "key BackSpace", "key Tab", ClickOn(einnahme), "key ctrl+a", "type 12,00", "key Tab", ClickOn(add))
                       Pump()
                       Assert.Equal("", sk.Text)
                       Assert.Null(sk.Value)
