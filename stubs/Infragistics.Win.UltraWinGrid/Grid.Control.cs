@@ -486,7 +486,8 @@ namespace Infragistics.Win.UltraWinGrid
             if (vl != null)
             {
                 var t = ValueListText(vl, v);
-                if (t != null) return t;
+                // a list that shows pictures only (DisplayStyle Picture) shows no text for its items
+                if (t != null) return vl is ValueList pl && pl.DisplayStyle == ValueListDisplayStyle.Picture ? "" : t;
             }
             if (!string.IsNullOrEmpty(col.Format) && v is IFormattable f)
             {

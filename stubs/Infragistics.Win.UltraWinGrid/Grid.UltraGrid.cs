@@ -535,12 +535,18 @@ namespace Infragistics.Win.UltraWinGrid
             for (int i = 0; i < v.RowCount; i++) inView.Add(v.RowAt(i));
             var keep = items.Where(r => !inView.Contains(r) && r.band != v.Band).ToList();
             var now = v.SelectedRows.Cast<DataGridViewRow>().Select(r => v.RowAt(r.Index)).Where(r => r != null).OrderBy(r => v.RowIndexOf(r)).ToList();
+            // rows of other bands stay selected only where both bands take several rows (Single selects one row in the grid)
+            int kept = keep.Count;
+            if (now.Count > 0) keep.RemoveAll(r => !MultiRowSelect(v.Band) || !MultiRowSelect(r.band));
             bool changed = !items.SequenceEqual(keep.Concat(now));
             items.Clear();
             items.AddRange(keep);
             items.AddRange(now);
+            if (keep.Count < kept) SyncViewSelection();
             if (changed) AfterSelectChange?.Invoke(this, EventArgs.Empty);
         }
+
+        private bool MultiRowSelect(UltraGridBand b) => b != null && (RowSelectType(b) == SelectType.Extended || RowSelectType(b) == SelectType.ExtendedAutoDrag);
 
         private void UserDoubleClick(BandView v, int rowIndex, int colIndex)
         {

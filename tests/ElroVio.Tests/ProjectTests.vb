@@ -210,6 +210,54 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
+    ''' <summary>J48: the project list selects one row: a click on the participant (lower list), then one on the project leave
+    ''' the project alone selected; Del asks the program's own question and removes the project and its participants.</summary>
+    <Fact>
+    Public Sub DeleteAfterClickingParticipantAsksForTheProjectOnly()
+        Dim klid = Customer(7, "Bau AG")
+        Dim klid2 = Customer(8, "Architekt GmbH")
+        Dim prid = Project("Halle 4", klid)
+        Query("INSERT INTO vzclient (PRID, pid, kid) VALUES (@p0, @p1, @p2)", prid, klid, klid2)
+        RunUI(Sub()
+                  Dim ug = StartInProject(prid)
+                  Try
+                      Dim views = ug.Controls.OfType(Of DataGridView)().Where(Function(v) v.Visible).ToList()
+                      Dim upper = views.Single(Function(v) v.Dock = DockStyle.Fill)
+                      Dim lower = views.Single(Function(v) v.Dock = DockStyle.Bottom)
+                      Dim projectLine = upper.CurrentCell.RowIndex
+                      XClick(lower, lower.GetCellDisplayRectangle(lower.FirstDisplayedScrollingColumnIndex, 0, False))
+                      Assert.Equal(1, ug.ActiveRow.Band.Index)
+                      XClick(upper, upper.GetCellDisplayRectangle(upper.FirstDisplayedScrollingColumnIndex, projectLine, False))
+                      Assert.Equal(CLng(prid), CLng(ug.Selected.Rows.Cast(Of UltraGridRow).Single().Cells("ID").Value))
+
+                      ClearMessages()
+                      Answers.Enqueue(DialogResult.OK)
+                      ClickTool(Stg.frmL, "UltraToolbarsManager2", "Del")
+                      Assert.Contains("markierte Projekt", Messages.Single())
+                      Assert.Equal(0L, CLng(Query("SELECT COUNT(*) FROM Projekte WHERE ID=@p0", prid).Rows(0)(0)))
+                      Assert.Equal(0L, CLng(Query("SELECT COUNT(*) FROM vzclient WHERE PRID=@p0", prid).Rows(0)(0)))
+                  Finally
+                      Finish()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J48: the project list's Status column (value list valP, pictures only) shows no "0"/"1" as text.</summary>
+    <Fact>
+    Public Sub ProjectStatusShowsNoText()
+        Dim prid = Project("Halle 5", Customer(7, "Bau AG"))
+        Query("UPDATE Projekte SET Status=1 WHERE ID=@p0", prid)
+        RunUI(Sub()
+                  Dim ug = StartInProject(prid)
+                  Try
+                      Dim upper = ug.Controls.OfType(Of DataGridView)().Single(Function(v) v.Visible AndAlso v.Dock = DockStyle.Fill)
+                      Assert.Equal("", upper.Rows(upper.CurrentCell.RowIndex).Cells("Status").FormattedValue)
+                  Finally
+                      Finish()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J49: project mode lists the project's invoices, offers and orders; projectR opens a new invoice of the project.</summary>
     <Fact>
     Public Sub ProjectModeDocuments()
