@@ -447,6 +447,55 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 77.1: the cash book's templates (tab Buchungsvorlagen), Konto (a list cell, EditAndSelectText): the first click on
+    ''' its drop-down button opens the list, the wheel over the open list scrolls it (it stays open), the next click on the button
+    ''' closes it; after "43" Down picks the next account and the row stays.</summary>
+    <Fact>
+    Public Sub CashTemplateAccountListTakesClicksWheelAndDown()
+        Clean()
+        Query("INSERT INTO KasseVorlagen (Buchungstext, Einnahme, Konto) VALUES ('Porto', 10, 9), ('Kfz', 30, 11)")
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of Kasse)("Kasse")
+                      Dim tabs = Member(Of Infragistics.Win.UltraWinTabControl.UltraTabControl)(f, "UltraTabControl2")
+                      tabs.SelectedTab = tabs.Tabs("Vorlagen")
+                      Pump()
+                      Dim g = Member(Of Infragistics.Win.UltraWinGrid.UltraGrid)(f, "UltraGrid2")
+                      Dim v = DocumentTests.FindControls(Of DataGridView)(g).First(Function(c) c.Visible)
+                      Dim konto = g.Rows(0).Cells("Konto")
+                      Dim r = konto.GetUIElement().Rect
+                      Dim list = g.RectangleToScreen(New Drawing.Rectangle(r.X, r.Bottom + 2, r.Width, 60))
+                      Dim dropped = Function() TypeOf v.EditingControl Is ComboBox AndAlso DirectCast(v.EditingControl, ComboBox).DroppedDown
+                      Dim seen As New List(Of String)
+                      Dim before As Drawing.Bitmap = Nothing
+                      Dim typed = ""
+                      Dim shot = Function()
+                                     Dim b As New Drawing.Bitmap(list.Width, list.Height)
+                                     Using gr = Drawing.Graphics.FromImage(b)
+                                         gr.CopyFromScreen(list.Location, Drawing.Point.Empty, list.Size)
+                                     End Using
+                                     Return b
+                                 End Function
+                      Dim differs = Function(a As Drawing.Bitmap, b As Drawing.Bitmap) Enumerable.Range(0, a.Height).Any(Function(y) Enumerable.Range(0, a.Width).Any(Function(x) a.GetPixel(x, y) <> b.GetPixel(x, y)))
+                      DocumentTests.UnderLoop(g, DocumentTests.MoveToCell(g, konto, -6), "click 1", CType(Sub()
+                                                                                                       seen.Add("click:" & dropped())
+                                                                                                       before = shot()
+                                                                                                   End Sub, Action),
+                                              String.Format("mousemove {0} {1}", list.X + 40, list.Y + 30), "click 4", CType(Sub() seen.Add("wheel:" & dropped() & "," & differs(before, shot())), Action),
+                                              DocumentTests.MoveToCell(g, konto, -6), "click 1", CType(Sub() seen.Add("again:" & dropped()), Action),
+                                              DocumentTests.MoveToCell(g, konto, 10), "click 1", "type 43", CType(Sub() typed = konto.Text, Action), "key Down", CType(Sub() seen.Add("down:" & g.ActiveRow.Index & "," & (konto.Text <> typed)), Action))
+                      Assert.Equal({"click:True", "wheel:True,True", "again:False", "down:0,True"}, seen.ToArray())
+                      Assert.Empty(Messages)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J67 templates: the input saved as a booking template (VNeu) is booked again with cmdTemplate.</summary>
     <Fact>
     Public Sub CashBookTemplateBooked()
@@ -1294,29 +1343,6 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Runs the xdotool commands one after another while the UI thread runs a real message loop (Application.Run) for the
-    ''' form, as the program's own loop takes keys and clicks (Mono's Application.DoEvents skips Tab); the loop ends after the last one.
-    ''' The form is the loop's main form: Mono posts the loop's end to the main form's thread (without one, to the thread that first
-    ''' made a window, an earlier test's).</summary>
-    Private Shared Sub InMessageLoop(ByVal form As Form, ParamArray commands() As String)
-        Dim loopContext As New ApplicationContext(form)
-        Dim typing = Threading.Tasks.Task.Run(Sub()
-                                                  For Each c In commands
-                                                      Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", c) With {.UseShellExecute = False}).WaitForExit()
-                                                      Threading.Thread.Sleep(300)
-                                                  Next
-                                              End Sub)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               If Not typing.IsCompleted Then Exit Sub
-                               t.Stop()
-                               loopContext.ExitThread()
-                           End Sub
-        t.Start()
-        Application.Run(loopContext)
-        t.Dispose()
-    End Sub
-
     ''' <summary>Where a real click in the middle of the control lands: xdotool's mousemove and click.</summary>
     Private Shared Function ClickOn(ByVal c As Control) As String
         Dim p = c.PointToScreen(New Drawing.Point(c.Width \ 2, c.Height \ 2))
@@ -1343,7 +1369,7 @@ Public Class PaymentTests
                       Assert.Equal("Bürobedarf", sk.Text)
                       Dim changed = 0
                       AddHandler sk.ValueChanged, Sub() changed += 1
-                      InMessageLoop(f, ClickOn(sk), "key ctrl+a", "key BackSpace", "key Tab", ClickOn(einnahme), "key ctrl+a", "type 12,00", "key Tab", ClickOn(add))
+                      DocumentTests.UnderLoop(f, ClickOn(sk), "key ctrl+a", "key BackSpace", "key Tab", ClickOn(einnahme), "key ctrl+a", "type 12,00", "key Tab", ClickOn(add))
                       Pump()
                       Assert.Equal("", sk.Text)
                       Assert.Null(sk.Value)
