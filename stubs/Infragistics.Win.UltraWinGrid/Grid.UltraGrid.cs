@@ -386,6 +386,8 @@ namespace Infragistics.Win.UltraWinGrid
         {
             var cell = ActiveCell;
             if (cell == null) return false;
+            // a row just added is in the view only at its pending refresh: refresh it now
+            if (ViewOf(cell.Row) == null) RefreshView();
             var v = ViewOf(cell.Row);
             if (v == null) return false;
             SyncViewCurrentCell();

@@ -794,6 +794,42 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>J29: after a user's double-click on an article in the pane Preislisten the keys go to the new position's Anzahl,
+    ''' which newArtikelRow puts in edit (FChild.8); the price list's article keeps its name.</summary>
+    <Fact>
+    Public Sub DoubleClickOnPriceListArticleTypesIntoNewAnzahl()
+        Query("INSERT INTO Produkt (Produkt, `keyS`) VALUES ('Anzahl Bereich', 0)")
+        Dim proid = CInt(Query("SELECT MAX(ProID) FROM Produkt").Rows(0)(0))
+        Query("INSERT INTO Artikel (WgpID, ProID, Bezeichnung, ME, EK, VK, MWST, gelistet, keyZ, keyA, `keyS`, keyP, Datum) VALUES (1, @p0, 'Float 4 Anzahl', 'm²', 10, 20, 19, 1, 0, 0, 0, '0', CURDATE())", proid)
+        Dim klid = NewCustomer("Glaserei Anzahl")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = NewDocument("SdsInvoiceGridR")
+                      f.setKunde(New clsAdress(klid, -1), True)
+                      ClickTool(f, "Speichern")
+                      Dim ftabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(f, "UltraTabControl1")
+                      ftabs.SelectedTab = ftabs.Tabs(2)
+                      Dim m = Application.OpenForms.OfType(Of FMDI).Last()
+                      Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(m, "UltraTabControl1")
+                      tabs.SelectedTab = tabs.Tabs("Artikel")
+                      CType(Member(m, "ComboProdukt"), UltraCombo).Value = proid
+                      Pump(200)
+                      Dim g As UltraGrid = Member(m, "GridArtikel")
+                      Dim pos As UltraGrid = Member(f, "UltraGrid1")
+                      Dim anzahl As String = Nothing
+                      UnderLoop(g, MoveToCell(g, g.Rows(0).Cells("Bezeichnung"), 10), "click --repeat 2 --delay 150 1", "type 3",
+                                CType(Sub() anzahl = pos.Rows(0).Cells("Anzahl").Text, Action))
+                      Assert.Equal("Float 4 Anzahl", g.Rows(0).Cells("Bezeichnung").Text)
+                      Assert.Equal("3", anzahl)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 67.2: F2 typed in a position's cell while editing it ends the edit, keeping the text, and adds a new
     ''' position (FChild.UltraGrid1_KeyUp), as F2 on a cell not in edit does. Issue 68.5: the new position stands at once at its
     ''' place by Nr, after the position typed in.</summary>
