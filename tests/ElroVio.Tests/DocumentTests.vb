@@ -818,9 +818,9 @@ Public Class DocumentTests
                       Pump(200)
                       Dim g As UltraGrid = Member(m, "GridArtikel")
                       Dim pos As UltraGrid = Member(f, "UltraGrid1")
-                      Dim anzahl As String = Nothing
-                      UnderLoop(g, MoveToCell(g, g.Rows(0).Cells("Bezeichnung"), 10), "click --repeat 2 --delay 150 1", "type 3",
-                                CType(Sub() anzahl = pos.Rows(0).Cells("Anzahl").Text, Action))
+                      XDoubleClickLive(g, g.Rows(0).Cells("Bezeichnung").GetUIElement().Rect)
+                      XDo("type 3")
+                      Dim anzahl = pos.Rows(0).Cells("Anzahl").Text
                       Assert.Equal("Float 4 Anzahl", g.Rows(0).Cells("Bezeichnung").Text)
                       Assert.Equal("3", anzahl)
                       Assert.Empty(UnexpectedMessages())
