@@ -127,33 +127,30 @@ Partial Class Kasse
         End Try
     End Sub
 
-    Private Sub Panel2_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Panel2.Resize
+    ''' <summary>
+    ''' Die Eingabefelder reichen bis an den rechten Rand ihres Panels: Datum, Einnahme und Ausgabe in Panel2, Sachkonto und
+    ''' Buchungstext in Panel4 bis an das MwSt-Feld (UltraPanel3) bzw. die Schaltfläche Buchen, nicht darunter (die Verankerung
+    ''' des Buchungstexts rechnet mit der Anfangsbreite des Panels).
+    ''' </summary>
+    Private Sub Panel_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Panel2.Resize, Panel4.Resize
         Try
-            Dim w As Integer = Panel2.Width - Datum.Left - 6
-            If w > 60 Then
-                Datum.Width = w
-                Einnahme.Width = w
-                Ausgabe.Width = w
+            If sender Is Panel2 Then
+                fitToPanel(Panel2, Datum, Einnahme, Ausgabe)
+            Else
+                fitToPanel(Panel4, SK, Buchungstext)
             End If
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Sachkonto und Buchungstext reichen bis an das MwSt-Feld (UltraPanel3) bzw. die Schaltfläche Buchen, nicht darunter. Ihre
-    ''' Breite folgt dem Panel hier wie bei Panel2: Die Verankerung des Buchungstexts rechnet mit der Anfangsbreite des Panels.
-    ''' </summary>
-    Private Sub Panel4_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Panel4.Resize
-        Try
-            Dim w As Integer = Panel4.Width - SK.Left - 6
-            If w > 60 Then
-                SK.Width = w
-                Buchungstext.Width = w
-            End If
-        Catch ex As Exception
-            Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
-        End Try
+    Private Sub fitToPanel(ByVal p As Control, ByVal ParamArray boxes() As Control)
+        Dim w As Integer = p.Width - boxes(0).Left - 6
+        If w > 60 Then
+            For Each b As Control In boxes
+                b.Width = w
+            Next
+        End If
     End Sub
 #End Region
 

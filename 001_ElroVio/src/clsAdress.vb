@@ -234,19 +234,24 @@ Public Class clsAdress
     End Function
 
     Private Function countryName(ByVal id As String) As String
-        If Not IsNothing(Stg.cdFaktura) AndAlso Stg.cdFaktura.DataSet1.Tables.Contains("StmLKZ") Then
-            Dim rws() As DataRow = Stg.cdFaktura.DataSet1.Tables("StmLKZ").Select("ID=" & CLng(id).ToString)
-            If rws.Length > 0 Then Return txt(rws(0), "Land")
-        End If
-        Return id
+        Dim r As DataRow = stmRow("StmLKZ", "ID=" & CLng(id).ToString)
+        If IsNothing(r) Then Return id
+        Return txt(r, "Land")
     End Function
 
     Private Function getAnredeText(ByVal r As DataRow) As String
-        If Not IsNothing(Stg.cdFaktura) AndAlso Stg.cdFaktura.DataSet1.Tables.Contains("StmAnrede") Then
-            Dim rws() As DataRow = Stg.cdFaktura.DataSet1.Tables("StmAnrede").Select("AnrID=" & CInt(num(r, "AnrID")).ToString)
-            If rws.Length > 0 AndAlso modFaktura.toDouble(rws(0)("keyF")) = 0 Then Return rws(0)("Anrede").ToString & " "
-        End If
+        Dim a As DataRow = stmRow("StmAnrede", "AnrID=" & CInt(num(r, "AnrID")).ToString)
+        If Not IsNothing(a) AndAlso modFaktura.toDouble(a("keyF")) = 0 Then Return a("Anrede").ToString & " "
         Return ""
+    End Function
+
+    ''' <summary>Die erste Zeile der Stammdatentabelle zum Filter (Nothing, wenn die Stammdaten nicht geladen sind oder keine passt)</summary>
+    Private Function stmRow(ByVal table As String, ByVal filter As String) As DataRow
+        If Not IsNothing(Stg.cdFaktura) AndAlso Stg.cdFaktura.DataSet1.Tables.Contains(table) Then
+            Dim rws() As DataRow = Stg.cdFaktura.DataSet1.Tables(table).Select(filter)
+            If rws.Length > 0 Then Return rws(0)
+        End If
+        Return Nothing
     End Function
 
     Public ReadOnly Property toAdressCombination() As priveVio.sdsAdressen.AdressCombination

@@ -762,7 +762,8 @@ Public Class DocumentTests
     End Sub
 
     ''' <summary>Issue 67.1: a user's double-click on an article in the pane Preislisten adds it as a position of the
-    ''' open document (FMDI.GridArtikel_DoubleClickRow), also when the first click has opened the cell's editor.</summary>
+    ''' open document (FMDI.GridArtikel_DoubleClickRow), also when the first click has opened the cell's editor. J29: the keys
+    ''' then go to the new position's Anzahl, which newArtikelRow puts in edit (FChild.8); the price list's article keeps its name.</summary>
     <Fact>
     Public Sub DoubleClickOnPriceListArticleAddsPosition()
         Query("INSERT INTO Produkt (Produkt, `keyS`) VALUES ('Doppelklick Bereich', 0)")
@@ -787,42 +788,9 @@ Public Class DocumentTests
                       XDoubleClickLive(g, g.Rows(0).Cells("Bezeichnung").GetUIElement().Rect)
                       Dim pos As UltraGrid = Member(f, "UltraGrid1")
                       Assert.Equal({"Float 6 mm Doppelklick"}, pos.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Bezeichnung").Value)).ToArray())
-                      Assert.Empty(UnexpectedMessages())
-                  Finally
-                      EndProgram()
-                  End Try
-              End Sub)
-    End Sub
-
-    ''' <summary>J29: after a user's double-click on an article in the pane Preislisten the keys go to the new position's Anzahl,
-    ''' which newArtikelRow puts in edit (FChild.8); the price list's article keeps its name.</summary>
-    <Fact>
-    Public Sub DoubleClickOnPriceListArticleTypesIntoNewAnzahl()
-        Query("INSERT INTO Produkt (Produkt, `keyS`) VALUES ('Anzahl Bereich', 0)")
-        Dim proid = CInt(Query("SELECT MAX(ProID) FROM Produkt").Rows(0)(0))
-        Query("INSERT INTO Artikel (WgpID, ProID, Bezeichnung, ME, EK, VK, MWST, gelistet, keyZ, keyA, `keyS`, keyP, Datum) VALUES (1, @p0, 'Float 4 Anzahl', 'm²', 10, 20, 19, 1, 0, 0, 0, '0', CURDATE())", proid)
-        Dim klid = NewCustomer("Glaserei Anzahl")
-        RunUI(Sub()
-                  StartBehindLicence()
-                  ClearMessages()
-                  Try
-                      Dim f = NewDocument("SdsInvoiceGridR")
-                      f.setKunde(New clsAdress(klid, -1), True)
-                      ClickTool(f, "Speichern")
-                      Dim ftabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(f, "UltraTabControl1")
-                      ftabs.SelectedTab = ftabs.Tabs(2)
-                      Dim m = Application.OpenForms.OfType(Of FMDI).Last()
-                      Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(m, "UltraTabControl1")
-                      tabs.SelectedTab = tabs.Tabs("Artikel")
-                      CType(Member(m, "ComboProdukt"), UltraCombo).Value = proid
-                      Pump(200)
-                      Dim g As UltraGrid = Member(m, "GridArtikel")
-                      Dim pos As UltraGrid = Member(f, "UltraGrid1")
-                      XDoubleClickLive(g, g.Rows(0).Cells("Bezeichnung").GetUIElement().Rect)
                       XDo("type 3")
-                      Dim anzahl = pos.Rows(0).Cells("Anzahl").Text
-                      Assert.Equal("Float 4 Anzahl", g.Rows(0).Cells("Bezeichnung").Text)
-                      Assert.Equal("3", anzahl)
+                      Assert.Equal("3", pos.Rows(0).Cells("Anzahl").Text)
+                      Assert.Equal("Float 6 mm Doppelklick", g.Rows(0).Cells("Bezeichnung").Text)
                       Assert.Empty(UnexpectedMessages())
                   Finally
                       EndProgram()

@@ -482,10 +482,29 @@ Public Class StartTests
     ''' the new procedure and listed under it as they are added, the add line below them.</summary>
     <Fact>
     Public Sub MasterDataNewProcedureListsItsLevels()
+        NewProcedureWithLevels("Neues Verfahren M", "M", True)
+    End Sub
+
+    ''' <summary>frmStamm, Mahnverfahren: a new procedure typed into the add line, Tab, and then a click straight into its levels'
+    ''' add line (no Enter first) and two levels typed, each with Enter: the procedure is stored with both levels, listed under it
+    ''' as they are added (the levels' list was taken before the procedure was stored: only the add line, the second level unstored).</summary>
+    <Fact>
+    Public Sub MasterDataNewProcedureTakesLevelsWithoutEnter()
+        NewProcedureWithLevels("Verfahren ohne Enter", "O", False)
+    End Sub
+
+    ''' <summary>frmStamm, Mahnverfahren, with real keys and clicks in its modal loop: the procedure typed into the add line, Tab,
+    ''' (with enterFirst: Enter and a click on the stored procedure), a click into the levels' first line, levels "Stufe eins" and
+    ''' "Stufe zwei" (with the mark) typed, each with Enter; asserts both stored under the procedure and listed, the add line below.</summary>
+    Private Shared Sub NewProcedureWithLevels(ByVal name As String, ByVal mark As String, ByVal enterFirst As Boolean)
         InProgram(Sub()
                       Dim shown As String = Nothing
                       Dim stored As DataTable = Nothing
                       Dim procedure, level As Drawing.Point
+                      Dim keys As New List(Of Object) From {"type --delay 20 """ & name & """", "key Tab"}
+                      If enterFirst Then keys.AddRange({"key Return", CType(Function() String.Format("mousemove {0} {1} click 1", procedure.X, procedure.Y), Func(Of String))})
+                      keys.AddRange({CType(Function() String.Format("mousemove {0} {1} click 1", level.X, level.Y), Func(Of String)),
+                                     "type --delay 20 ""Stufe eins " & mark & """", "key Return", "type --delay 20 ""Stufe zwei " & mark & """", "key Return"})
                       WhenShownTyped(Of frmStamm)(Sub(f)
                                                       Dim header = DirectCast(Member(Member(f, "UltraTabControl1"), "Header"), ToolStrip)
                                                       XClick(header, header.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = "Mahnverfahren").Bounds)
@@ -502,53 +521,14 @@ Public Class StartTests
                                                   Sub(f)
                                                       Dim d = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView).First(Function(c) c.Visible AndAlso c.Dock = DockStyle.Bottom)
                                                       shown = String.Join("|", Enumerable.Range(0, d.RowCount).Select(Function(i) CStr(d.Rows(i).Cells(d.Columns("Mahnstufe").Index).FormattedValue)))
-                                                      stored = Query("select Stufe, Mahnstufe from StmMahnStufen where MS=(select max(MS) from StmMahnverfahren where Mahnverfahren='Neues Verfahren M') order by Stufe")
+                                                      stored = Query("select Stufe, Mahnstufe from StmMahnStufen where MS=(select max(MS) from StmMahnverfahren where Mahnverfahren=@p0) order by Stufe", name)
                                                   End Sub,
-                                                  "type --delay 20 ""Neues Verfahren M""", "key Tab", "key Return",
-                                                  Function() String.Format("mousemove {0} {1} click 1", procedure.X, procedure.Y),
-                                                  Function() String.Format("mousemove {0} {1} click 1", level.X, level.Y),
-                                                  "type --delay 20 ""Stufe eins M""", "key Return", "type --delay 20 ""Stufe zwei M""", "key Return")
+                                                  keys.ToArray())
                       ClickTool("Stammdaten")
                       Answered()
                       Assert.Empty(Messages)
-                      Assert.Equal("1: Stufe eins M|2: Stufe zwei M", String.Join("|", stored.Rows.Cast(Of DataRow).Select(Function(x) x(0).ToString & ": " & x(1).ToString)))
-                      Assert.Equal("Stufe eins M|Stufe zwei M|", shown)
-                  End Sub)
-    End Sub
-
-    ''' <summary>frmStamm, Mahnverfahren: a new procedure typed into the add line, Tab, and then a click straight into its levels'
-    ''' add line (no Enter first) and two levels typed, each with Enter: the procedure is stored with both levels, listed under it
-    ''' as they are added (the levels' list was taken before the procedure was stored: only the add line, the second level unstored).</summary>
-    <Fact>
-    Public Sub MasterDataNewProcedureTakesLevelsWithoutEnter()
-        InProgram(Sub()
-                      Dim shown As String = Nothing
-                      Dim stored As DataTable = Nothing
-                      Dim level As Drawing.Point
-                      WhenShownTyped(Of frmStamm)(Sub(f)
-                                                      Dim header = DirectCast(Member(Member(f, "UltraTabControl1"), "Header"), ToolStrip)
-                                                      XClick(header, header.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = "Mahnverfahren").Bounds)
-                                                      Dim views = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView)
-                                                      Dim v = views.First(Function(c) c.Visible AndAlso c.Dock = DockStyle.Fill)
-                                                      Dim d = views.First(Function(c) c.Visible AndAlso c.Dock = DockStyle.Bottom)
-                                                      ' the levels' first line: their add line under the new procedure
-                                                      Dim r = d.GetCellDisplayRectangle(d.Columns("Mahnstufe").Index, 0, False)
-                                                      level = d.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
-                                                      XClick(v, v.GetCellDisplayRectangle(v.Columns("Mahnverfahren").Index, v.RowCount - 1, False))
-                                                  End Sub,
-                                                  Sub(f)
-                                                      Dim d = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView).First(Function(c) c.Visible AndAlso c.Dock = DockStyle.Bottom)
-                                                      shown = String.Join("|", Enumerable.Range(0, d.RowCount).Select(Function(i) CStr(d.Rows(i).Cells(d.Columns("Mahnstufe").Index).FormattedValue)))
-                                                      stored = Query("select Stufe, Mahnstufe from StmMahnStufen where MS=(select max(MS) from StmMahnverfahren where Mahnverfahren='Verfahren ohne Enter') order by Stufe")
-                                                  End Sub,
-                                                  "type --delay 20 ""Verfahren ohne Enter""", "key Tab",
-                                                  Function() String.Format("mousemove {0} {1} click 1", level.X, level.Y),
-                                                  "type --delay 20 ""Stufe eins O""", "key Return", "type --delay 20 ""Stufe zwei O""", "key Return")
-                      ClickTool("Stammdaten")
-                      Answered()
-                      Assert.Empty(Messages)
-                      Assert.Equal("1: Stufe eins O|2: Stufe zwei O", String.Join("|", stored.Rows.Cast(Of DataRow).Select(Function(x) x(0).ToString & ": " & x(1).ToString)))
-                      Assert.Equal("Stufe eins O|Stufe zwei O|", shown)
+                      Assert.Equal("1: Stufe eins " & mark & "|2: Stufe zwei " & mark, String.Join("|", stored.Rows.Cast(Of DataRow).Select(Function(x) x(0).ToString & ": " & x(1).ToString)))
+                      Assert.Equal("Stufe eins " & mark & "|Stufe zwei " & mark & "|", shown)
                   End Sub)
     End Sub
 
