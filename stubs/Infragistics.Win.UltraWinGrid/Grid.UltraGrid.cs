@@ -1093,6 +1093,8 @@ namespace Infragistics.Win.UltraWinGrid
             private CellClickAction ClickAction(UltraGridColumn c) => c != null && c.CellClickAction != CellClickAction.Default ? c.CellClickAction
                     : Band != null && Band.Override.CellClickAction != CellClickAction.Default ? Band.Override.CellClickAction : _owner.DisplayLayout.Override.CellClickAction;
 
+            private string _editBegan;
+
             protected override void OnCellBeginEdit(DataGridViewCellCancelEventArgs e)
             {
                 base.OnCellBeginEdit(e);
@@ -1104,6 +1106,7 @@ namespace Infragistics.Win.UltraWinGrid
                 var ce = new CancelEventArgs();
                 _owner.BeforeEnterEditMode?.Invoke(_owner, ce);
                 if (ce.Cancel) { e.Cancel = true; return; }
+                _editBegan = RowAt(e.RowIndex) is UltraGridRow row && ColumnAt(e.ColumnIndex) is UltraGridColumn col ? FormatCellText(col, row.GetCellValue(col)) : null;
                 BeginInvoke((MethodInvoker)(() => _owner.AfterEnterEditMode?.Invoke(_owner, EventArgs.Empty)));
             }
 
@@ -1126,9 +1129,12 @@ namespace Infragistics.Win.UltraWinGrid
                 if (row != null && col != null && col.Nullable == Nullable.Disallow && Equals(e.FormattedValue, "") && FormatCellText(col, row.GetCellValue(col)) != "" && _owner.RefusedEmpty(row.Cells[col])) e.Cancel = true;
             }
 
-            // Esc outside a cell's edit in a row typed into the add line and not yet stored (refused): the row is dropped
+            // Esc in a list editor picks again the text the cell had as its edit began (a pick is in the cell at once): the cell and
+            // what the program computes from it (CellChange) go back, as in a text editor; Esc outside a cell's edit in a row typed
+            // into the add line and not yet stored (refused): the row is dropped
             protected override bool ProcessCmdKey(ref Message msg, Keys keyData)
             {
+                if (keyData == Keys.Escape && IsCurrentCellInEditMode && EditingControl is ComboBox cb && _editBegan != null && cb.Text != _editBegan) cb.SelectedIndex = cb.Items.IndexOf(_editBegan);
                 var row = CurrentCell != null ? RowAt(CurrentCell.RowIndex) : null;
                 if (keyData == Keys.Escape && !IsCurrentCellInEditMode && row != null && row.isAddRow && row.fromAddLine) { _owner.CancelRow(row); return true; }
                 return base.ProcessCmdKey(ref msg, keyData);

@@ -1152,6 +1152,35 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 81.2: Esc in a position's MWST list puts back the rate the cell had as its edit began, as in a text cell, and
+    ''' FChild recomputes from it: 19 %, a click on its button, Up (7 %: Brutto 10,70), Esc, Esc gives 19 % and 11,90 again, on
+    ''' screen and in RArtikel (stored as the next row is clicked).</summary>
+    <Fact>
+    Public Sub VatEscPutsBackRateAndGross()
+        Dim klid = NewCustomer("Glaserei MWST-Esc")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 10, 20)
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      Dim pos = grid.Rows(0)
+                      Dim at7 As Object = Nothing
+                      UnderLoop(grid, MoveToCell(grid, pos.Cells("MWSt"), -6), "click 1", "key Up", CType(Sub() at7 = pos.Cells("Brutto").Value, Action), "key Escape", "key Escape",
+                                MoveToCell(grid, grid.Rows(1).Cells("Bezeichnung"), 5), "click 1")
+                      Assert.Equal(10.7, CDbl(at7), 2)
+                      Assert.Equal("19,00 %", pos.Cells("MWSt").Text)
+                      Assert.Equal("11,90", pos.Cells("Brutto").Text)
+                      Dim stored = Query("SELECT MWSt, Brutto FROM RArtikel WHERE FNr=@p0 AND Bezeichnung='Position 1'", f.BelegID).Rows(0)
+                      Assert.Equal(19.0, CDbl(stored(0)), 2)
+                      Assert.Equal(11.9, CDbl(stored(1)), 2)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>A real click on a position's row selector (the cell at the row's left end) selects that row and makes it the
     ''' active row, as the library does: the active row (where paste, Nach oben/unten and Zuschlag/Rabatt act) stayed the old one.</summary>
     <Fact>
