@@ -222,6 +222,7 @@ namespace Infragistics.Win.UltraWinEditors
             c.DoubleClick += (s, e) => OnDoubleClick(e);
             c.GotFocus += (s, e) => { if (!inEdit) { inEdit = true; OnAfterEnterEditMode(EventArgs.Empty); } };
             c.LostFocus += (s, e) => { if (inEdit && !ContainsFocus) { inEdit = false; CommitText(); OnAfterExitEditMode(EventArgs.Empty); } };
+            MouseDown += (s, e) => { if (!c.ContainsFocus && c.CanFocus) c.Focus(); }; // a click on the editor's own area (below a one-line box) puts the caret into it
             Controls.Add(c);
             c.BringToFront();
         }

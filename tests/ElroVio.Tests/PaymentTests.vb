@@ -1385,4 +1385,36 @@ Public Class PaymentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 81.3: in the cash book, a real click into the white area below Buchungstext's one text line (focus in
+    ''' Sachkonto before), "Briefmarken" typed, Einnahme 12,00 and "Buchen": the text goes into Buchungstext, not into
+    ''' Sachkonto, and the booking is stored with it.</summary>
+    <Fact>
+    Public Sub CashBookClickBelowTextLineTypesIntoBuchungstext()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of Kasse)("Kasse")
+                      Dim sk As Control = Ctl(f, "SK"), text As Control = Ctl(f, "Buchungstext"), einnahme As Control = Ctl(f, "Einnahme")
+                      Ctl(f, "Datum").Value = Today
+                      Pump()
+                      Dim below = text.PointToScreen(New Drawing.Point(text.Width \ 2, text.Height - 6))
+                      DocumentTests.UnderLoop(f, ClickOn(sk), String.Format("mousemove {0} {1} click 1", below.X, below.Y), "type Briefmarken",
+                                              ClickOn(einnahme), "key ctrl+a", "type 12,00", "key Tab", ClickOn(Ctl(f, "cmdAdd")))
+                      Pump()
+                      Assert.Equal("", sk.Text)
+                      Dim k = Query("SELECT Einnahme, Buchungstext FROM Kasse")
+                      Assert.Equal(1, k.Rows.Count)
+                      Assert.Equal(12.0, CDbl(k.Rows(0)("Einnahme")))
+                      Assert.Equal("Briefmarken", CStr(k.Rows(0)("Buchungstext")))
+                      Assert.Empty(Messages)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
