@@ -336,7 +336,8 @@ namespace Infragistics.Win.UltraWinGrid
                 int i = row != null ? v.RowIndexOf(row) : -1;
                 try
                 {
-                    if (i < 0) { if (v.CurrentCell != null) v.CurrentCell = null; continue; }
+                    // (not the caret a user's click put into the band's add line: the active row is still the line's parent)
+                    if (i < 0) { if (v.CurrentCell != null && !(v.ContainsFocus && v.IsTemplateLine(v.CurrentCell.RowIndex))) v.CurrentCell = null; continue; }
                     int ci = 0;
                     if (ActiveCell != null && ActiveCell.Row == row) ci = Math.Max(0, v.ColumnIndexOf(ActiveCell.Column));
                     else if (v.CurrentCell != null && v.CurrentCell.RowIndex == i) ci = v.CurrentCell.ColumnIndex;
@@ -676,7 +677,7 @@ namespace Infragistics.Win.UltraWinGrid
                 return rows;
             }
 
-            private bool IsTemplateLine(int i) => i >= 0 && i < _rows.Count && _rows[i] == null;
+            internal bool IsTemplateLine(int i) => i >= 0 && i < _rows.Count && _rows[i] == null;
             private AllowAddNew AddNew => Band != null && Band.Override.AllowAddNew != AllowAddNew.Default ? Band.Override.AllowAddNew : _owner.DisplayLayout.Override.AllowAddNew;
 
             // an empty add line shows its TemplateAddRowPrompt (the band's, else the layout's) in red

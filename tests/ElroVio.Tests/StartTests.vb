@@ -493,15 +493,25 @@ Public Class StartTests
         NewProcedureWithLevels("Verfahren ohne Enter", "O", False)
     End Sub
 
+    ''' <summary>Issue 81.5: frmStamm, Mahnverfahren: a new procedure typed into the add line, Tab, "1" typed into "Zins ab" and, with
+    ''' that cell still open, one click into its levels' add line and two levels typed, each with Enter: the procedure is stored with
+    ''' both levels, listed under it (the refresh that closing the cell queues leaves the caret in the levels' add line).</summary>
+    <Fact>
+    Public Sub MasterDataNewProcedureTakesLevelsFromOpenInterestCell()
+        NewProcedureWithLevels("Verfahren mit Zins", "Z", False, "1")
+    End Sub
+
     ''' <summary>frmStamm, Mahnverfahren, with real keys and clicks in its modal loop: the procedure typed into the add line, Tab,
-    ''' (with enterFirst: Enter and a click on the stored procedure), a click into the levels' first line, levels "Stufe eins" and
-    ''' "Stufe zwei" (with the mark) typed, each with Enter; asserts both stored under the procedure and listed, the add line below.</summary>
-    Private Shared Sub NewProcedureWithLevels(ByVal name As String, ByVal mark As String, ByVal enterFirst As Boolean)
+    ''' (with zinsAb: that typed into "Zins ab", its cell left open; with enterFirst: Enter and a click on the stored procedure), a click
+    ''' into the levels' first line, levels "Stufe eins" and "Stufe zwei" (with the mark) typed, each with Enter; asserts both stored
+    ''' under the procedure and listed, the add line below.</summary>
+    Private Shared Sub NewProcedureWithLevels(ByVal name As String, ByVal mark As String, ByVal enterFirst As Boolean, Optional ByVal zinsAb As String = Nothing)
         InProgram(Sub()
                       Dim shown As String = Nothing
                       Dim stored As DataTable = Nothing
                       Dim procedure, level As Drawing.Point
                       Dim keys As New List(Of Object) From {"type --delay 20 """ & name & """", "key Tab"}
+                      If zinsAb IsNot Nothing Then keys.Add("type " & zinsAb)
                       If enterFirst Then keys.AddRange({"key Return", CType(Function() String.Format("mousemove {0} {1} click 1", procedure.X, procedure.Y), Func(Of String))})
                       keys.AddRange({CType(Function() String.Format("mousemove {0} {1} click 1", level.X, level.Y), Func(Of String)),
                                      "type --delay 20 ""Stufe eins " & mark & """", "key Return", "type --delay 20 ""Stufe zwei " & mark & """", "key Return"})
