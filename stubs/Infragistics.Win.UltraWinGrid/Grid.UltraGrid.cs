@@ -1297,6 +1297,7 @@ namespace Infragistics.Win.UltraWinGrid
             }
 
             private bool _enterForwarded;
+            private static readonly System.Reflection.PropertyInfo activeTracker = typeof(Control).GetProperty("ActiveTracker", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
 
             protected override void OnKeyDown(KeyEventArgs e)
             {
@@ -1312,6 +1313,10 @@ namespace Infragistics.Win.UltraWinGrid
                 bool listKey = DropKey(e) && keyCol != null && KindOf(keyCol) == "combo";
                 if (listKey || (e.KeyCode == Keys.F2 || DropKey(e)) && !IsCurrentCellInEditMode && keyCol != null && ClickAction(keyCol) == CellClickAction.CellSelect)
                 {
+                    // Mono's menu of the MDI frame (a maximized child) starts its keyboard navigation on the Alt of Alt+Down (Windows
+                    // only on Alt alone) and takes Up and Down from then on: the list's keys end it
+                    if (DropKey(e) && TopLevelControl != null && activeTracker?.GetValue(TopLevelControl) is object tracker)
+                        tracker.GetType().GetMethod("Deactivate", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic)?.Invoke(tracker, null);
                     if (!IsCurrentCellInEditMode) _owner.PerformAction(UltraGridAction.EnterEditMode);
                     if (IsCurrentCellInEditMode && e.KeyCode != Keys.F2 && EditingControl is ComboBox cb) DropList(cb, !cb.DroppedDown);
                     e.Handled = true;

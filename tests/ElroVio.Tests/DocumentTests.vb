@@ -1152,6 +1152,32 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 81.1: on a position's MWST selected by a click (not in edit), Alt+Down opens its list with the keys in it: Up, Up,
+    ''' Down move in the list (the row stays) and Return takes 7 %, so Netto 10,00 gives Brutto 10,70, on screen and in RArtikel.</summary>
+    <Fact>
+    Public Sub VatListKeysAfterAltDownOnSelectedCell()
+        Dim klid = NewCustomer("Glaserei MWST-Tasten")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 10, 20)
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      Dim pos = grid.Rows(0)
+                      Dim seen = ""
+                      UnderLoop(grid, MoveToCell(grid, pos.Cells("MWSt"), 5), "click 1", "key alt+Down", "key Up", "key Up", "key Down",
+                                CType(Sub() seen = pos.Cells("MWSt").Text & "," & grid.ActiveRow.Index, Action), "key Return")
+                      Assert.Equal("7,00 %,0", seen)
+                      Assert.Equal(7.0, CDbl(pos.Cells("MWSt").Value), 2)
+                      Assert.Equal(10.7, CDbl(pos.Cells("Brutto").Value), 2)
+                      Assert.Equal(10.7, CDbl(Query("SELECT Brutto FROM RArtikel WHERE FNr=@p0 AND Netto=10", f.BelegID).Rows(0)(0)), 2)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>A real click on a position's row selector (the cell at the row's left end) selects that row and makes it the
     ''' active row, as the library does: the active row (where paste, Nach oben/unten and Zuschlag/Rabatt act) stayed the old one.</summary>
     <Fact>
