@@ -495,7 +495,8 @@ namespace Infragistics.Win.UltraWinGrid
 
         protected override void OnEnabledChanged(EventArgs e) { base.OnEnabledChanged(e); }
 
-        protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); _main.Focus(); }
+        // the keys go to the list that shows the active row (a child band's row refused in its add line keeps them for Esc)
+        protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); (ViewOf(ActiveRow) ?? _main).Focus(); }
 
         protected override void OnLeave(EventArgs e)
         {

@@ -102,6 +102,12 @@ Public Class StartTests
         timer.Start()
     End Sub
 
+    ''' <summary>A real click on the tab of frmStamm that shows this text.</summary>
+    Private Shared Sub ClickTab(ByVal f As frmStamm, ByVal text As String)
+        Dim header = DirectCast(Member(Member(f, "UltraTabControl1"), "Header"), ToolStrip)
+        XClick(header, header.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = text).Bounds)
+    End Sub
+
     ''' <summary>Starts the program behind the licence check, runs the job, ends the program.</summary>
     Private Shared Sub InProgram(ByVal job As Action)
         RunUI(Sub()
@@ -491,6 +497,27 @@ Public Class StartTests
     <Fact>
     Public Sub MasterDataNewProcedureTakesLevelsWithoutEnter()
         NewProcedureWithLevels("Verfahren ohne Enter", "O", False)
+    End Sub
+
+    ''' <summary>Issue 81.4: frmStamm, Mahnverfahren: a level typed into the levels' add line with its Bezeichnung left empty
+    ''' (Tab, 3, Tab, 5, Enter) is refused once; Esc then drops it: nothing stored, closing shows no second message.</summary>
+    <Fact>
+    Public Sub MasterDataRefusedLevelIsDroppedByEscape()
+        InProgram(Sub()
+                      Dim stored As DataTable = Nothing
+                      WhenShownTyped(Of frmStamm)(Sub(f)
+                                                      ClickTab(f, "Mahnverfahren")
+                                                      Dim d = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView).First(Function(c) c.Visible AndAlso c.Dock = DockStyle.Bottom)
+                                                      XClick(d, d.GetCellDisplayRectangle(d.Columns("Mahnstufe").Index, d.RowCount - 1, False))
+                                                  End Sub,
+                                                  Sub(f) stored = Query("select ID from StmMahnStufen where Mahnstufe is null or Mahnstufe=''"),
+                                                  "key Tab", "type 3", "key Tab", "type 5", "key Return", "key Escape")
+                      ClickTool("Stammdaten")
+                      Answered()
+                      Assert.Equal(0, stored.Rows.Count)
+                      Assert.Equal(1, Messages.Count)
+                      Assert.Contains("Data Error", Messages(0))
+                  End Sub)
     End Sub
 
     ''' <summary>frmStamm, Mahnverfahren, with real keys and clicks in its modal loop: the procedure typed into the add line, Tab,
