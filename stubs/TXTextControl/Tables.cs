@@ -518,7 +518,8 @@ namespace TXTextControl
         public bool Add(int rows, int columns, int id)
         {
             if (rows < 1 || columns < 1) return false;
-            if (id == 0) { id = 10; while (Doc.TableById(id) != null) id++; }
+            bool ownId = id == 0;
+            if (ownId) { id = 10; while (Doc.TableById(id) != null) id++; }
             int pos = Doc.Box.SelectionStart;
             var inTable = Doc.TableAt(pos);
             if (inTable != null) pos = inTable.End0;
@@ -542,7 +543,9 @@ namespace TXTextControl
             Doc.TableList.Sort((a, b) => a.Start0.CompareTo(b.Start0));
             t.ApplyTabs();
             Doc.Box.Select(pos, 0);
-            if (Doc.Owner != null) Doc.Owner.RaiseTableCreated(t);
+            // Only a table without the program's ID is announced (its handler may renumber it); one added
+            // with an ID keeps it, as the program reads it back by that ID at once (GetItem(98)).
+            if (Doc.Owner != null && ownId) Doc.Owner.RaiseTableCreated(t);
             return true;
         }
 

@@ -571,6 +571,38 @@ Public Class PrintTests
               End Sub)
     End Sub
 
+    ''' <summary>J55: in a copy of the dunning template the table button (cmdTA, dlgVorlageMahn, layout "Mittel") puts the claim
+    ''' table 99 with its five lines into the template, stored with its layout (Zeilen 1) on Save.</summary>
+    <Fact>
+    Public Sub DunningTemplateTakesTheClaimTableOfTheChosenLayout()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenTemplate("Mahnung", 8)
+                      Dim T As TXTextControl.TextControl = Member(f, "TextControl1")
+                      DocumentTests.ClickTool(f, "VSaveTo")
+                      Dim id = CLng(Query("select max(ID) from StmVorlagen where Bezeichnung='Kopie von Mahnung'").Rows(0)(0))
+                      ActivateById(Member(f, "UltraGrid1"), id)
+                      OnDialog(Of dlgVorlageMahn)(Sub(d)
+                                                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = Member(d, "UltraExplorerBar1")
+                                                      bar.ActiveItem = bar.Groups(0).Items(1)
+                                                      CType(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                  End Sub)
+                      CType(Member(f, "cmdTA"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      Pump()
+                      Dim tbl = T.Tables.GetItem(99)
+                      Assert.NotNull(tbl)
+                      Assert.Equal("zuzüglich Verzugszinsen:", tbl.Cells.GetItem(4, 2).Text)
+                      DocumentTests.ClickTool(f, "Save")
+                      Assert.Equal("1", Query("select Zeilen from StmVorlagen where ID=@p0", id).Rows(0)(0).ToString)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J55: choosing a category in the template management shows its first template in the editor without a click.</summary>
     <Fact>
     Public Sub TemplateCategoryShowsItsFirstTemplate()
