@@ -1199,10 +1199,12 @@ namespace Infragistics.Win.UltraWinGrid
             }
 
             // Up and Down in a list cell's editor move in its list, open or closed: the row stays (the library moves by them only
-            // outside edit mode; Mono's view moves the row after its list editor has taken the key)
+            // outside edit mode; Mono's view moves the row after its list editor has taken the key); Esc in a cell's editor closes it
+            // and the keys stay with the view (Mono's CancelEdit takes the focused editor away and, unlike its EndEdit, focuses no control)
             protected override bool ProcessDataGridViewKey(KeyEventArgs e)
             {
                 if (IsCurrentCellInEditMode && EditingControl is ComboBox && (e.KeyCode == Keys.Up || e.KeyCode == Keys.Down)) return true;
+                if (e.KeyCode == Keys.Escape && IsCurrentCellInEditMode && base.ProcessDataGridViewKey(e)) { Focus(); return true; }
                 return base.ProcessDataGridViewKey(e);
             }
 

@@ -509,15 +509,33 @@ Public Class StartTests
     ''' (Tab, 3, Tab, 5, Enter) is refused once; Esc then drops it: nothing stored, closing shows no second message.</summary>
     <Fact>
     Public Sub MasterDataRefusedLevelIsDroppedByEscape()
+        RefusedLevelIsDropped(False)
+    End Sub
+
+    ''' <summary>Issue 81.4: as MasterDataRefusedLevelIsDroppedByEscape, with a click into the refused line first (its cell's editor
+    ''' opened): the first Esc closes the editor, the keys stay with the levels' list, the second Esc drops the line.</summary>
+    <Fact>
+    Public Sub MasterDataRefusedLevelIsDroppedByEscapeAfterClick()
+        RefusedLevelIsDropped(True)
+    End Sub
+
+    ''' <summary>frmStamm, Mahnverfahren: Tab, 3, Tab, 5, Enter in the levels' add line (Bezeichnung left empty, refused), with click
+    ''' a click into the refused line's Bezeichnung and Esc, then Esc; asserts nothing stored and the one refusal only.</summary>
+    Private Shared Sub RefusedLevelIsDropped(ByVal click As Boolean)
         InProgram(Sub()
                       Dim stored As DataTable = Nothing
+                      Dim cell As Drawing.Point
+                      Dim keys As New List(Of Object) From {"key Tab", "type 3", "key Tab", "type 5", "key Return", "key Escape"}
+                      If click Then keys.InsertRange(5, {CType(Function() String.Format("mousemove {0} {1} click 1", cell.X, cell.Y), Func(Of String)), "key Escape"})
                       WhenShownTyped(Of frmStamm)(Sub(f)
                                                       ClickTab(f, "Mahnverfahren")
                                                       Dim d = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView).First(Function(c) c.Visible AndAlso c.Dock = DockStyle.Bottom)
-                                                      XClick(d, d.GetCellDisplayRectangle(d.Columns("Mahnstufe").Index, d.RowCount - 1, False))
+                                                      Dim r = d.GetCellDisplayRectangle(d.Columns("Mahnstufe").Index, d.RowCount - 1, False)
+                                                      cell = d.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+                                                      XClick(d, r)
                                                   End Sub,
                                                   Sub(f) stored = Query("select ID from StmMahnStufen where Mahnstufe is null or Mahnstufe=''"),
-                                                  "key Tab", "type 3", "key Tab", "type 5", "key Return", "key Escape")
+                                                  keys.ToArray())
                       ClickTool("Stammdaten")
                       Answered()
                       Assert.Equal(0, stored.Rows.Count)
