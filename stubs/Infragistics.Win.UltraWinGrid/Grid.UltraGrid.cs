@@ -811,12 +811,15 @@ namespace Infragistics.Win.UltraWinGrid
                         for (int i = 0; i < _cols.Count; i++)
                         {
                             int w = i == _cols.Count - 1 ? avail - used : (int)(avail * Math.Max(5, _cols[i].Width) / total);
-                            if (_cols[i].MaxWidth > 0 && i < _cols.Count - 1) w = Math.Min(w, _cols[i].MaxWidth);
+                            if (_cols[i].MaxWidth > 0) w = Math.Min(w, _cols[i].MaxWidth);
                             if (_cols[i].MinWidth > 0) w = Math.Max(w, _cols[i].MinWidth);
                             w = Math.Max(5, w);
                             Columns[i].Width = w;
                             used += w;
                         }
+                        // what the columns' MaxWidth leaves over goes to the last column that may still grow
+                        var grow = Columns.Cast<DataGridViewColumn>().OrderBy(c => c.DisplayIndex).LastOrDefault(c => _cols[c.Index].MaxWidth <= 0 || c.Width < _cols[c.Index].MaxWidth);
+                        if (grow != null && used < avail) grow.Width = Math.Min(grow.Width + avail - used, _cols[grow.Index].MaxWidth > 0 ? _cols[grow.Index].MaxWidth : int.MaxValue);
                     }
                     else
                     {

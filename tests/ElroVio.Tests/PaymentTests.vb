@@ -386,6 +386,39 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>dlgZVOP's invoice list (ResizeAllColumns): the Status column keeps within its MaxWidth (30), the other columns fill the list.</summary>
+    <Fact>
+    Public Sub PaymentDialogInvoiceListStatusKeepsMaxWidth()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim fid = DueInvoice(238.0)
+                  Dim status = 0, free = -1
+                  Dim driver = Drive(Of dlgZVOP)(Sub(d)
+                                                     Pump()
+                                                     Ctl(d, "UltraOptionList").CheckedIndex = 2
+                                                     Pump()
+                                                     Dim v = DocumentTests.FindControls(Of DataGridView)(Ctl(d, "UltraGrid1")).First(Function(c) c.Visible)
+                                                     status = v.Columns("Status").Width
+                                                     free = v.ClientSize.Width - If(v.RowHeadersVisible, v.RowHeadersWidth, 0) - v.Columns.Cast(Of DataGridViewColumn).Sum(Function(c) c.Width)
+                                                     Ctl(d, "cmdExit").PerformClick()
+                                                 End Sub)
+                  Try
+                      ClickTool(Member(Of UltraToolbarsManager)(InvoiceListAt(fid), "UltraToolbarsManager1"), "ZE")
+                      Pump()
+                      Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgZVOP"))
+                      Assert.InRange(status, 25, 30)
+                      Assert.InRange(free, 0, 40)
+                  Finally
+                      driver.Stop()
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 48.2: an open cell edit in MW's open-items list (OPL; opened by EnterEditMode, as no click opens one in this
     ''' RowSelect list) is ended before Kundenstatus (kStatus) binds the list anew: no "Data Error" message.</summary>
     <Fact>
