@@ -663,9 +663,14 @@ namespace Infragistics.Win.UltraWinToolbars
 
             if (string.IsNullOrEmpty(item.Name)) item.Name = inst.Key;
             item.Tag = new ToolItemInfo { Tool = inst, OnBar = onBar };
+            item.MouseDown += (s, e) => { if (item.Owner != null) closeToolTip?.Invoke(item.Owner, new object[] { null }); };
             scope.Bind(sp, item);
             return item;
         }
+
+        /// <summary>Mono's ToolStrip keeps an item's tooltip timer running through a press on it (it stops it only when the pointer leaves
+        /// the item): a tool that opens a modal dialog got its tooltip shown later under the pointer over that dialog, where it took the next click.</summary>
+        private static readonly MethodInfo closeToolTip = typeof(ToolStrip).GetMethod("CloseToolTip", BindingFlags.Instance | BindingFlags.NonPublic);
 
         private ToolStripControlHost GetHost(ToolBase root, Control control)
         {

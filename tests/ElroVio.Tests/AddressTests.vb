@@ -1275,6 +1275,30 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
+    ''' <summary>J16: after a real click on "Neuer Kontakt" the pointer goes on to the dialog's Firma box and rests there a moment; the
+    ''' clicked tool's tooltip does not come up under it over the dialog and take the next click, into Zusatz just below.</summary>
+    <Fact>
+    Public Sub ToolTipOfClickedToolTakesNoClickInDialog()
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Dim typed As String = Nothing
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   Dim firma As Control = Member(d, "Firma")
+                                                   Dim zusatz As Control = Member(d, "Zusatz")
+                                                   XClick(firma, firma.ClientRectangle)
+                                                   Pump(1000)
+                                                   XClick(zusatz, New Drawing.Rectangle(firma.Width \ 2, 0, 1, 12))
+                                                   XDo("type Floatglas")
+                                                   typed = firma.Text & "|" & zusatz.Text
+                                                   d.Close()
+                                               End Sub)
+                      Dim item = DocumentTests.ToolItems(frm).First(Function(i) i.Name = "newKontakt" AndAlso i.Visible)
+                      XClick(item.GetCurrentParent, item.Bounds)
+                      Pump()
+                      Assert.Equal("|Floatglas", typed)
+                  End Sub)
+    End Sub
+
     ''' <summary>J15: the toolbar's Spalten opens the column chooser with every box Adressen fills it with (ID-Nr. to Status, and
     ''' Autobreite) inside the popup, not at the chooser panel's designer size (its first two boxes only).</summary>
     <Fact>
