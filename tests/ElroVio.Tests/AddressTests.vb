@@ -1010,8 +1010,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>A real click on the item of this tool key on a form's toolbars (not in a menu); then the pointer moves off,
-    ''' so the item's tooltip covers no next click.</summary>
+    ''' <summary>A real click on the item of this tool key on a form's toolbars (not in a menu); then the pointer moves off.</summary>
     Private Shared Sub XClickTool(ByVal frm As Form, ByVal key As String)
         Dim item = DocumentTests.ToolItems(frm).First(Function(i) i.Name = key AndAlso i.Visible)
         XClick(item.GetCurrentParent, item.Bounds)
