@@ -1010,8 +1010,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>A real click on the item of this tool key on a form's toolbars (not in a menu); then the pointer moves off,
-    ''' so the item's tooltip covers no next click.</summary>
+    ''' <summary>A real click on the item of this tool key on a form's toolbars (not in a menu); then the pointer moves off.</summary>
     Private Shared Sub XClickTool(ByVal frm As Form, ByVal key As String)
         Dim item = DocumentTests.ToolItems(frm).First(Function(i) i.Name = key AndAlso i.Visible)
         XClick(item.GetCurrentParent, item.Bounds)
@@ -1272,6 +1271,30 @@ Public Class AddressTests
                       CFG.Globale.PhoneEditParamater = New CFG.clsPhoneEditParameter
                       Assert.Equal("0221 4711", shown)
                       Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>J16: after a real click on "Neuer Kontakt" the pointer goes on to the dialog's Firma box and rests there a moment; the
+    ''' clicked tool's tooltip does not come up under it over the dialog and take the next click, into Zusatz just below.</summary>
+    <Fact>
+    Public Sub ToolTipOfClickedToolTakesNoClickInDialog()
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Dim typed As String = Nothing
+                      WhenShown(Of dlgKontakt)(Sub(d)
+                                                   Dim firma As Control = Member(d, "Firma")
+                                                   Dim zusatz As Control = Member(d, "Zusatz")
+                                                   XClick(firma, firma.ClientRectangle)
+                                                   Pump(1000)
+                                                   XClick(zusatz, New Drawing.Rectangle(firma.Width \ 2, 0, 1, 12))
+                                                   XDo("type Floatglas")
+                                                   typed = firma.Text & "|" & zusatz.Text
+                                                   d.Close()
+                                               End Sub)
+                      Dim item = DocumentTests.ToolItems(frm).First(Function(i) i.Name = "newKontakt" AndAlso i.Visible)
+                      XClick(item.GetCurrentParent, item.Bounds)
+                      Pump()
+                      Assert.Equal("|Floatglas", typed)
                   End Sub)
     End Sub
 
