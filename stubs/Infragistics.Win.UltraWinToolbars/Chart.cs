@@ -226,8 +226,10 @@ namespace Infragistics.Win.UltraWinChart
                 if (pageSettings != null) doc.DefaultPageSettings = pageSettings;
                 doc.PrintPage += (s, e) =>
                 {
-                    var r = e.MarginBounds;
-                    Render(e.Graphics, r);
+                    // Mono places a printer graphics' text in points whatever its unit: draw all of it in points
+                    e.Graphics.PageUnit = GraphicsUnit.Point;
+                    var m = e.MarginBounds;
+                    Render(e.Graphics, Rectangle.Round(new RectangleF(m.X * 0.72f, m.Y * 0.72f, m.Width * 0.72f, m.Height * 0.72f)));
                     e.HasMorePages = false;
                 };
                 doc.Print();

@@ -233,6 +233,30 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>J68: the customer statistics' chart printed (its toolbar's Drucken) carries its title and the customers' names.</summary>
+    <Fact>
+    Public Sub PrintedChartCarriesTitleAndCustomers()
+        Dim kunde = "Diagrammglas " & Now.Ticks.ToString
+        NewInvoice(NewKunde(kunde), kunde, 1190000, 190000, 1, 0)
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFromRibbon(Of frmStatistik)("Listen")
+                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = CType(Member(f, "UltraExplorerStatistik"), Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
+                      CallMethod(f, "UltraExplorerStatistik_ItemClick", bar, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(bar.Groups("customer").Items(CInt(frmStatistik.typStatistik.KundenRechnungsUmsatz).ToString)))
+                      Dim since = Date.Now
+                      ClickTool(Member(f, "TemplateUltraChart1"), "print")
+                      Dim page = PrintedPdf(since, kunde, "-raw")
+                      Assert.Contains("Rechnungsumsatz je Kunde " & Today.Year, page)
+                      Assert.Empty(Messages)
+                  Finally
+                      CloseAll(Of frmStatistik)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J57: the article manager opens the own article list.</summary>
     <Fact>
     Public Sub ArticleListOpens()
