@@ -1410,7 +1410,10 @@ namespace Infragistics.Win.UltraWinGrid
             var cols = band.VisibleColumnsOrdered().ToList();
             var rows = grid.Rows.Rows.Where(r => !r.HiddenResolved).ToList();
             var g = e.Graphics;
-            var area = e.MarginBounds;
+            // Mono places a printer graphics' text in points whatever its unit: lay the page out in points
+            g.PageUnit = GraphicsUnit.Point;
+            var m = e.MarginBounds;
+            var area = Rectangle.Round(new RectangleF(m.X * 0.72f, m.Y * 0.72f, m.Width * 0.72f, m.Height * 0.72f));
             using (var font = new Font("Arial", 8f))
             using (var bold = new Font("Arial", 8f, FontStyle.Bold))
             {

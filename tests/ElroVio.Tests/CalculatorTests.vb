@@ -74,6 +74,32 @@ Public Class CalculatorTests
               End Sub)
     End Sub
 
+    ''' <summary>J62: the adding machine's tape printed (Drucken) holds every line: 60 additions, the last result 60,00 on the printout too.</summary>
+    <Fact>
+    Public Sub PrintedTapeHoldsEveryLine()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      ClickTool(DirectCast(Member(Stg.frmL, "UltraToolbarsManager1"), UltraToolbarsManager), "calculator")
+                      Dim c = DirectCast(Member(Application.OpenForms.OfType(Of dlgCalculator).Single(), "SdsCalculator1"), sdsCalculator)
+                      Dim eingabe = DirectCast(Member(c, "UltraNumericEditor2"), UltraNumericEditor)
+                      For i = 1 To 60
+                          eingabe.Value = 1
+                          PressKey(eingabe, Keys.Add)
+                      Next
+                      Assert.Equal(60, DirectCast(Member(c, "UltraGrid1"), UltraGrid).Rows.Count)
+                      Dim since = Date.Now
+                      DirectCast(Member(c, "cmdPrint"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      Dim pages = PrintedPdf(since, "59,00 + 1,00")
+                      Assert.Contains("60,00", pages)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J62: in a position's dlgEditA (FChild addBlankoA) the calculator (cmdCalcPrice, 200 entered, OK) hands its result to
     ''' the unit price of the open tab: the gross price on the Brutto tab, the net price on the Netto tab; the other follows with the VAT.</summary>
     <Fact>
