@@ -238,6 +238,8 @@ namespace Infragistics.Win.UltraWinDock
         protected override void OnLayout(LayoutEventArgs levent)
         {
             base.OnLayout(levent);
+            // an area whose panes are all unpinned (their windows sit in the fly-out area) holds none and takes no room
+            if (Controls.Count == 0 && Dock != DockStyle.Fill && Dock != DockStyle.None) { if (Dock == DockStyle.Top || Dock == DockStyle.Bottom) Height = 0; else Width = 0; return; }
             var wins = new List<DockableWindow>();
             foreach (Control c in Controls) if (c is DockableWindow w && w.Visible) wins.Add(w);
             if (wins.Count != 1) return;

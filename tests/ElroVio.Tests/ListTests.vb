@@ -257,6 +257,28 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>J68: the customer statistics' chart takes its room right below its toolbar and the tab of its chart types,
+    ''' whose pane is unpinned (folded away): no empty docking area lies between.</summary>
+    <Fact>
+    Public Sub ChartTakesTheRoomOfItsFoldedChartTypes()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFromRibbon(Of frmStatistik)("Listen")
+                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = CType(Member(f, "UltraExplorerStatistik"), Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
+                      CallMethod(f, "UltraExplorerStatistik_ItemClick", bar, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(bar.Groups("customer").Items(CInt(frmStatistik.typStatistik.KundenRechnungsUmsatz).ToString)))
+                      Pump()
+                      Dim chart = Member(f, "TemplateUltraChart1")
+                      Assert.Equal(CType(Member(chart, "_templateUltraChartUnpinnedTabAreaTop"), Control).Bottom, CType(Member(chart, "UltraChart1"), Control).Parent.Top)
+                      Assert.Empty(Messages)
+                  Finally
+                      CloseAll(Of frmStatistik)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J57: the article manager opens the own article list.</summary>
     <Fact>
     Public Sub ArticleListOpens()
