@@ -1417,4 +1417,32 @@ Public Class PaymentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J67: "Monat abschließen" (a real click, the question answered OK) closes the cash book's month: the panel
+    ''' names it, the button goes grey, and a booking into it is refused.</summary>
+    <Fact>
+    Public Sub CashBookMonthClosed()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of Kasse)("Kasse")
+                      Book(f, "Einnahme", 50.0, "Einlage")
+                      Answers.Enqueue(DialogResult.OK)
+                      DocumentTests.UnderLoop(f, ClickOn(Ctl(f, "cmdFix")))
+                      Assert.Equal("Abgeschlossen bis einschließlich " & Format(Today, "MMMM.yyyy") & ".", CStr(Ctl(f, "UltraFormattedLinkLabel1").Value))
+                      Assert.False(CBool(Ctl(f, "cmdFix").Enabled))
+                      Book(f, "Einnahme", 10.0, "Porto")
+                      Assert.Equal(1, Query("SELECT * FROM Kasse").Rows.Count)
+                      Assert.Equal(2, Messages.Count)
+                      Assert.Contains("ist abgeschlossen", Messages(1))
+                  Finally
+                      Query("UPDATE StmEinstellungen SET Wert=NULL WHERE Bezeichnung='fixKasse'")
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
