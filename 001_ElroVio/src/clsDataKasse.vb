@@ -404,6 +404,10 @@ Public Class clsDataKasse
             If Not CFG.Globale.KasseBestandschecking = typBestandsprüfung.aus Then
                 cC.loadDaten("KasseA", SQLStrings.KasseBuchungsTage(Datum))
                 Dim tblKasseA As DataTable = cC.DataSet1.Tables("KasseA")
+                ' Der Buchungstag selbst wird zuerst geprüft, auch wenn an ihm noch nichts gebucht ist.
+                Dim rwTag As DataRow = tblKasseA.NewRow
+                rwTag("Datum") = Datum
+                tblKasseA.Rows.InsertAt(rwTag, 0)
                 If tblKasseA.Rows.Count > 0 Then
                     For i As Integer = 0 To tblKasseA.Rows.Count - 1
                         ' Hole vom Monat vor dem letzten geblüchten Tag den letzten Bestand

@@ -1445,4 +1445,30 @@ Public Class PaymentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J67: with the stock check set to "erzwingen", the day's first booking, an expense of 119,00 typed into an empty
+    ''' cash book with real keys and Enter, is refused (the balance would be negative) and not stored.</summary>
+    <Fact>
+    Public Sub CashBookExpenseBelowZeroRefused()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  CFG.Globale.KasseBestandschecking = typBestandsprüfung.erzwingen
+                  Try
+                      Dim f = OpenForm(Of Kasse)("Kasse")
+                      Ctl(f, "Datum").Value = Today
+                      Pump()
+                      DocumentTests.UnderLoop(f, ClickOn(Ctl(f, "Ausgabe")), "key ctrl+a", "type 119,00", "key Tab", ClickOn(Ctl(f, "Buchungstext")), "type Papier", "key Return", "sleep 3")
+                      Assert.Equal(0, Query("SELECT * FROM Kasse").Rows.Count)
+                      Assert.Single(Messages)
+                      Assert.Contains("Negativer Kassenbestand: -119,00", Messages(0))
+                  Finally
+                      CFG.Globale.KasseBestandschecking = typBestandsprüfung.aus
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
