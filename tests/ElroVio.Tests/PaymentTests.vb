@@ -1447,7 +1447,7 @@ Public Class PaymentTests
     End Sub
 
     ''' <summary>J67: with the stock check set to "erzwingen", the day's first booking, an expense of 119,00 typed into an empty
-    ''' cash book with real keys and Enter, is refused (the balance would be negative) and not stored.</summary>
+    ''' cash book with real keys and a click on "Buchen", is refused (the balance would be negative) and not stored.</summary>
     <Fact>
     Public Sub CashBookExpenseBelowZeroRefused()
         Clean()
@@ -1460,7 +1460,7 @@ Public Class PaymentTests
                       Dim f = OpenForm(Of Kasse)("Kasse")
                       Ctl(f, "Datum").Value = Today
                       Pump()
-                      DocumentTests.UnderLoop(f, ClickOn(Ctl(f, "Ausgabe")), "key ctrl+a", "type 119,00", "key Tab", ClickOn(Ctl(f, "Buchungstext")), "type Papier", "key Return", "sleep 3")
+                      DocumentTests.UnderLoop(f, ClickOn(Ctl(f, "Ausgabe")), "key ctrl+a", "type 119,00", "key Tab", ClickOn(Ctl(f, "Buchungstext")), "type Papier", ClickOn(Ctl(f, "cmdAdd")), "sleep 2")
                       Assert.Equal(0, Query("SELECT * FROM Kasse").Rows.Count)
                       Assert.Single(Messages)
                       Assert.Contains("Negativer Kassenbestand: -119,00", Messages(0))
