@@ -608,6 +608,7 @@ namespace Infragistics.Win.UltraWinGrid
                 return;
             }
             if (row.band.SortedColumns.Contains(col)) row.parentCollection.dirty = true; // its place by the new value (a new row's list tells no change)
+            if (!userEdit && IsCellInEditMode(cell)) RefreshEditor(cell); // the open editor shows the program's value, as in the library
             if (userEdit) RaiseAfterCellUpdate(cell);
             RowsLayoutChanged();
         }
@@ -877,6 +878,8 @@ namespace Infragistics.Win.UltraWinGrid
         /// <summary>The editor's text while the cell is being edited (the library's Cell.Text then shows it), else null.</summary>
         internal virtual string EditorText(UltraGridCell cell) => null;
         internal virtual void SelectAllInEditor(UltraGridCell cell) { }
+        /// <summary>The editor of the cell being edited takes the cell's value again (its edit's end would put back its old text).</summary>
+        internal virtual void RefreshEditor(UltraGridCell cell) { }
         internal virtual void ScrollRowIntoView(UltraGridRow row, bool toTop) { }
         internal virtual UltraGridRow FirstDisplayedRow() => null;
         internal virtual void AutoResizeColumns(UltraGridBand band) { }

@@ -414,6 +414,8 @@ namespace Infragistics.Win.UltraWinGrid
                    v.RowAt(v.CurrentCell.RowIndex) == cell.Row && v.ColumnAt(v.CurrentCell.ColumnIndex) == cell.Column;
         }
 
+        internal override void RefreshEditor(UltraGridCell cell) => ViewOf(cell.Row)?.RefreshEditor();
+
         internal override void SelectAllInEditor(UltraGridCell cell)
         {
             var v = ViewOf(cell.Row);
@@ -1228,9 +1230,12 @@ namespace Infragistics.Win.UltraWinGrid
                 return true;
             }
 
+            private bool _refreshingEditor;
+            internal void RefreshEditor() { _refreshingEditor = true; try { RefreshEdit(); } finally { _refreshingEditor = false; } }
+
             private void EditorTextChanged(object sender, EventArgs e)
             {
-                if (!IsCurrentCellInEditMode || CurrentCell == null || !ReferenceEquals(sender, EditingControl)) return;
+                if (_refreshingEditor || !IsCurrentCellInEditMode || CurrentCell == null || !ReferenceEquals(sender, EditingControl)) return;
                 var row = RowAt(CurrentCell.RowIndex);
                 var col = ColumnAt(CurrentCell.ColumnIndex);
                 if (row != null && col != null) _owner.CellChange?.Invoke(_owner, new CellEventArgs(row.Cells[col]));

@@ -1266,4 +1266,36 @@ Public Class DocumentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J32: a blank article (F3, dlgEditA) of 2 Stk. at 120,00 typed by the user is listed and stored with Anzahl 2 and Netto
+    ''' 240,00: FChild sets the values on the new row whose Anzahl editor newArtikelRow left open, and the edit's end put back 1.</summary>
+    <Fact>
+    Public Sub BlankArticleKeepsItsQuantity()
+        Dim klid = NewCustomer("Glaserei Blanko")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = SavedDocument("SdsInvoiceGridA", klid, 10)
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      Dim p = grid.PointToScreen(New Drawing.Point(200, grid.Height - 20))
+                      Dim at = Function(name As String) CType(Sub()
+                                                                  Dim c As Control = Member(Application.OpenForms.OfType(Of dlgEditA).Last, name)
+                                                                  Dim q = c.PointToScreen(New Drawing.Point(c.Width \ 2, c.Height \ 2))
+                                                                  Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", String.Format("mousemove {0} {1} click 1", q.X, q.Y)) With {.UseShellExecute = False}).WaitForExit()
+                                                              End Sub, Action)
+                      UnderLoop(grid, String.Format("mousemove {0} {1}", p.X, p.Y), "click 1", "key F3", at("SdsTemplateSimpleTX1"), "type 'Ganzglastuer 8 mm'",
+                                at("Anzahl"), "key ctrl+a", "type 2", at("pStückNetto"), "key ctrl+a", "type 120", "key Tab", at("cmdOK"))
+                      Dim row = grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CStr(r.Cells("Bezeichnung").Value) = "Ganzglastuer 8 mm")
+                      Assert.Equal("2,00", row.Cells("Anzahl").Text)
+                      Assert.Equal("240,00", row.Cells("Netto").Text)
+                      ClickTool(f, "Speichern")
+                      Dim a = Query("SELECT Anzahl, StückPreis, Netto FROM AArtikel WHERE FNr=@p0 AND Bezeichnung='Ganzglastuer 8 mm'", f.BelegID).Rows(0)
+                      Assert.Equal({2.0, 120.0, 240.0}, a.ItemArray.Select(Function(x) CDbl(x)).ToArray())
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
