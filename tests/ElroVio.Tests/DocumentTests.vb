@@ -1278,14 +1278,24 @@ Public Class DocumentTests
                   Try
                       Dim f = SavedDocument("SdsInvoiceGridA", klid, 10)
                       Dim grid As UltraGrid = Member(f, "UltraGrid1")
-                      Dim p = grid.PointToScreen(New Drawing.Point(200, grid.Height - 20))
-                      Dim at = Function(name As String) CType(Sub()
-                                                                  Dim c As Control = Member(Application.OpenForms.OfType(Of dlgEditA).Last, name)
-                                                                  Dim q = c.PointToScreen(New Drawing.Point(c.Width \ 2, c.Height \ 2))
-                                                                  Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", String.Format("mousemove {0} {1} click 1", q.X, q.Y)) With {.UseShellExecute = False}).WaitForExit()
-                                                              End Sub, Action)
-                      UnderLoop(grid, String.Format("mousemove {0} {1}", p.X, p.Y), "click 1", "key F3", at("SdsTemplateSimpleTX1"), "type 'Ganzglastuer 8 mm'",
-                                at("Anzahl"), "key ctrl+a", "type 2", at("pStückNetto"), "key ctrl+a", "type 120", "key Tab", at("cmdOK"))
+                      XClick(grid, New Drawing.Rectangle(200, grid.Height - 25, 10, 10))
+                      ' the dialog's own loop reads the keys: one step a tick while it is shown (a control's name: a click on it)
+                      Dim steps As New Queue(Of String)({"SdsTemplateSimpleTX1", "type 'Ganzglastuer 8 mm'", "Anzahl", "key ctrl+a", "type 2", "pStückNetto", "key ctrl+a", "type 120", "key Tab", "cmdOK"})
+                      Dim tm As New Windows.Forms.Timer With {.Interval = 400}
+                      AddHandler tm.Tick, Sub()
+                                              Dim d = Application.OpenForms.OfType(Of dlgEditA).FirstOrDefault(Function(x) x.Visible)
+                                              If d Is Nothing OrElse steps.Count = 0 Then Exit Sub
+                                              Dim s = steps.Dequeue()
+                                              If Not s.Contains(" ") Then
+                                                  Dim c As Control = Member(d, s)
+                                                  Dim q = c.PointToScreen(New Drawing.Point(c.Width \ 2, c.Height \ 2))
+                                                  s = String.Format("mousemove {0} {1} click 1", q.X, q.Y)
+                                              End If
+                                              Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", s) With {.UseShellExecute = False}).WaitForExit()
+                                          End Sub
+                      tm.Start()
+                      XDo("key F3")
+                      tm.Stop()
                       Dim row = grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CStr(r.Cells("Bezeichnung").Value) = "Ganzglastuer 8 mm")
                       Assert.Equal("2,00", row.Cells("Anzahl").Text)
                       Assert.Equal("240,00", row.Cells("Netto").Text)
