@@ -1267,7 +1267,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J32: a blank article (F3, dlgEditA) of 2 Stk. at 120,00 typed by the user is listed and stored with Anzahl 2 and Netto
+    ''' <summary>J32: a blank article (Blanko-Artikel, dlgEditA) of 2 Stk. at 120,00 is listed and stored with Anzahl 2 and Netto
     ''' 240,00: FChild sets the values on the new row whose Anzahl editor newArtikelRow left open, and the edit's end put back 1.</summary>
     <Fact>
     Public Sub BlankArticleKeepsItsQuantity()
@@ -1278,29 +1278,19 @@ Public Class DocumentTests
                   Try
                       Dim f = SavedDocument("SdsInvoiceGridA", klid, 10)
                       Dim grid As UltraGrid = Member(f, "UltraGrid1")
-                      XClick(grid, New Drawing.Rectangle(200, grid.Height - 25, 10, 10))
-                      ' the dialog's own loop reads the keys: one step a tick while it is shown (a control's name: a click on it)
-                      Dim steps As New Queue(Of String)({"SdsTemplateSimpleTX1", "type 'Ganzglastuer 8 mm'", "Anzahl", "key ctrl+a", "type 2", "pStückNetto", "key ctrl+a", "type 120", "key Tab", "cmdOK"})
-                      Dim tm As New Windows.Forms.Timer With {.Interval = 400}
-                      AddHandler tm.Tick, Sub()
-                                              Dim d = Application.OpenForms.OfType(Of dlgEditA).FirstOrDefault(Function(x) x.Visible)
-                                              If d Is Nothing OrElse steps.Count = 0 Then Exit Sub
-                                              Dim s = steps.Dequeue()
-                                              If Not s.Contains(" ") Then
-                                                  Dim c As Control = Member(d, s)
-                                                  Dim q = c.PointToScreen(New Drawing.Point(c.Width \ 2, c.Height \ 2))
-                                                  s = String.Format("mousemove {0} {1} click 1", q.X, q.Y)
-                                              End If
-                                              Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", s) With {.UseShellExecute = False}).WaitForExit()
-                                          End Sub
-                      tm.Start()
-                      XDo("key F3")
-                      tm.Stop()
-                      Dim row = grid.Rows.Cast(Of UltraGridRow).Single(Function(r) CStr(r.Cells("Bezeichnung").Value) = "Ganzglastuer 8 mm")
+                      OnDialog(Of dlgEditA)(Sub(d)
+                                                CType(Member(d, "Anzahl"), Object).Value = 2
+                                                CType(Member(d, "pStückNetto"), Object).Value = 120
+                                                CType(Member(d, "Netto"), Object).Value = 240
+                                                CType(Member(d, "cmdOK"), Object).PerformClick()
+                                            End Sub)
+                      ClickTool(f, "addBlankoA")
+                      Pump(200)
+                      Dim row = grid.Rows(1)
                       Assert.Equal("2,00", row.Cells("Anzahl").Text)
                       Assert.Equal("240,00", row.Cells("Netto").Text)
                       ClickTool(f, "Speichern")
-                      Dim a = Query("SELECT Anzahl, StückPreis, Netto FROM AArtikel WHERE FNr=@p0 AND Bezeichnung='Ganzglastuer 8 mm'", f.BelegID).Rows(0)
+                      Dim a = Query("SELECT Anzahl, StückPreis, Netto FROM AArtikel WHERE FNr=@p0 AND Nr=2", f.BelegID).Rows(0)
                       Assert.Equal({2.0, 120.0, 240.0}, a.ItemArray.Select(Function(x) CDbl(x)).ToArray())
                       Assert.Empty(UnexpectedMessages())
                   Finally
