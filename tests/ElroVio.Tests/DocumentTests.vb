@@ -1266,4 +1266,36 @@ Public Class DocumentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>J32: a blank article (Blanko-Artikel, dlgEditA) of 2 Stk. at 120,00 is listed and stored with Anzahl 2 and Netto
+    ''' 240,00: FChild sets the values on the new row whose Anzahl editor newArtikelRow left open, and the edit's end put back 1.</summary>
+    <Fact>
+    Public Sub BlankArticleKeepsItsQuantity()
+        Dim klid = NewCustomer("Glaserei Blanko")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = SavedDocument("SdsInvoiceGridA", klid, 10)
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      OnDialog(Of dlgEditA)(Sub(d)
+                                                CType(Member(d, "Anzahl"), Object).Value = 2
+                                                CType(Member(d, "pStückNetto"), Object).Value = 120
+                                                CType(Member(d, "Netto"), Object).Value = 240
+                                                CType(Member(d, "cmdOK"), Object).PerformClick()
+                                            End Sub)
+                      ClickTool(f, "addBlankoA")
+                      Pump(200)
+                      Dim row = grid.Rows(1)
+                      Assert.Equal("2,00", row.Cells("Anzahl").Text)
+                      Assert.Equal("240,00", row.Cells("Netto").Text)
+                      ClickTool(f, "Speichern")
+                      Dim a = Query("SELECT Anzahl, StückPreis, Netto FROM AArtikel WHERE FNr=@p0 AND Nr=2", f.BelegID).Rows(0)
+                      Assert.Equal({2.0, 120.0, 240.0}, a.ItemArray.Select(Function(x) CDbl(x)).ToArray())
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
