@@ -198,6 +198,12 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>Chooses a customer statistic in the window's explorer bar, as its item click does.</summary>
+    Private Shared Sub ShowStatistic(ByVal f As frmStatistik, ByVal st As frmStatistik.typStatistik)
+        Dim bar = CType(Member(f, "UltraExplorerStatistik"), Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
+        CallMethod(f, "UltraExplorerStatistik_ItemClick", bar, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(bar.Groups("customer").Items(CInt(st).ToString)))
+    End Sub
+
     ''' <summary>J68: the customer statistics (key Listen): invoice turnover and cancellations per customer, table and chart.</summary>
     <Fact>
     Public Sub CustomerStatisticShown()
@@ -207,14 +213,10 @@ Public Class ListTests
                   ClearMessages()
                   Try
                       Dim f = OpenFromRibbon(Of frmStatistik)("Listen")
-                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = CType(Member(f, "UltraExplorerStatistik"), Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
-                      Dim clickStat = Sub(st As frmStatistik.typStatistik)
-                                          CallMethod(f, "UltraExplorerStatistik_ItemClick", bar, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(bar.Groups("customer").Items(CInt(st).ToString)))
-                                      End Sub
                       ' net amounts, not in thousands
                       CType(Member(f, "OptionStatistikNetto"), Object).Value = True
                       CType(Member(f, "checkStatistikTE"), Object).Checked = False
-                      clickStat(frmStatistik.typStatistik.KundenRechnungsUmsatz)
+                      ShowStatistic(f, frmStatistik.typStatistik.KundenRechnungsUmsatz)
                       Assert.Empty(Messages)
                       Dim customer = Function() GridOf(f).Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells("ID").Value.ToString = SeedKLID.ToString)
                       Assert.Equal("Glas Meier", customer().Cells("Kunde").Value.ToString)
@@ -223,7 +225,7 @@ Public Class ListTests
                       Dim m = CType(Member(f, "UltraToolbarsManager1"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
                       RaiseToolClick(m, m.Tools("Netto"))
                       Assert.Equal(100.0, CDbl(customer().Cells("Gesamt").Value))
-                      clickStat(frmStatistik.typStatistik.KundenStorno)
+                      ShowStatistic(f, frmStatistik.typStatistik.KundenStorno)
                       Assert.Empty(Messages)
                       Assert.Equal(200.0, CDbl(customer().Cells("Gesamt").Value))
                   Finally
@@ -243,8 +245,7 @@ Public Class ListTests
                   ClearMessages()
                   Try
                       Dim f = OpenFromRibbon(Of frmStatistik)("Listen")
-                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = CType(Member(f, "UltraExplorerStatistik"), Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
-                      CallMethod(f, "UltraExplorerStatistik_ItemClick", bar, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(bar.Groups("customer").Items(CInt(frmStatistik.typStatistik.KundenRechnungsUmsatz).ToString)))
+                      ShowStatistic(f, frmStatistik.typStatistik.KundenRechnungsUmsatz)
                       Dim since = Date.Now
                       ClickTool(Member(f, "TemplateUltraChart1"), "print")
                       Dim page = PrintedPdf(since, kunde, "-raw")
@@ -266,8 +267,7 @@ Public Class ListTests
                   ClearMessages()
                   Try
                       Dim f = OpenFromRibbon(Of frmStatistik)("Listen")
-                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = CType(Member(f, "UltraExplorerStatistik"), Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
-                      CallMethod(f, "UltraExplorerStatistik_ItemClick", bar, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(bar.Groups("customer").Items(CInt(frmStatistik.typStatistik.KundenRechnungsUmsatz).ToString)))
+                      ShowStatistic(f, frmStatistik.typStatistik.KundenRechnungsUmsatz)
                       Pump()
                       Dim chart = Member(f, "TemplateUltraChart1")
                       Assert.Equal(CType(Member(chart, "_templateUltraChartUnpinnedTabAreaTop"), Control).Bottom, CType(Member(chart, "UltraChart1"), Control).Parent.Top)
@@ -669,15 +669,13 @@ Public Class ListTests
                   ClearMessages()
                   Try
                       Dim f = OpenFromRibbon(Of frmStatistik)("Listen")
-                      Dim bar As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar = CType(Member(f, "UltraExplorerStatistik"), Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar)
-                      Dim item = bar.Groups("customer").Items(CInt(frmStatistik.typStatistik.KundenRechnungsUmsatz).ToString)
                       Dim total = Function() CDbl(GridOf(f).Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells("ID").Value.ToString = klid.ToString).Cells("Gesamt").Value)
                       CType(Member(f, "checkStatistikTE"), Object).Checked = False
                       CType(Member(f, "OptionStatistikNetto"), Object).Value = False
-                      CallMethod(f, "UltraExplorerStatistik_ItemClick", bar, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(item))
+                      ShowStatistic(f, frmStatistik.typStatistik.KundenRechnungsUmsatz)
                       Assert.Equal(178.5, total(), 2)
                       CType(Member(f, "OptionStatistikNetto"), Object).Value = True
-                      CallMethod(f, "UltraExplorerStatistik_ItemClick", bar, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(item))
+                      ShowStatistic(f, frmStatistik.typStatistik.KundenRechnungsUmsatz)
                       Assert.Equal(150.0, total(), 2)
                       Assert.Empty(Messages)
                   Finally
