@@ -471,7 +471,7 @@ Public Class clsFakturaBaseData
 
 #Region "Nested: Kontaktstatus"
     ''' <summary>
-    ''' Die Kontaktstatus: Zeilen der StmEinstellungen mit K=ContactStaus (ID = Status, Wert = Text,
+    ''' Die Kontaktstatus: Zeilen der StmEinstellungen mit K=ContactStaus (ID = Status, Bezeichnung = Text,
     ''' BVal = Bild).
     ''' </summary>
     Public Class ContactStatusData
@@ -499,7 +499,7 @@ Public Class clsFakturaBaseData
                 cd.ensureStammdaten()
                 Dim t As DataTable = cd.DataSet1.Tables("StmEinstellungen")
                 t.Columns("K").DefaultValue = K
-                Return New DataView(t, "K=" & K.ToString, "Wert", DataViewRowState.CurrentRows)
+                Return New DataView(t, "K=" & K.ToString, "Bezeichnung", DataViewRowState.CurrentRows)
             End Get
         End Property
 
@@ -507,7 +507,7 @@ Public Class clsFakturaBaseData
             Try
                 uc.DataSource = ToView
                 uc.ValueMember = "ID"
-                uc.DisplayMember = "Wert"
+                uc.DisplayMember = "Bezeichnung"
             Catch ex As Exception
                 Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Kontaktstatus")
             End Try
@@ -520,7 +520,7 @@ Public Class clsFakturaBaseData
                 Dim mgr As Object = Tool.ToolbarsManager
                 Tool.Tools.Clear()
                 For Each drv As DataRowView In ToView
-                    addMenuTool(mgr, Tool, "S" & drv("ID").ToString, drv("Wert").ToString, Category)
+                    addMenuTool(mgr, Tool, "S" & drv("ID").ToString, drv("Bezeichnung").ToString, Category)
                 Next
                 addMenuTool(mgr, Tool, ResetKey, "Status zurücksetzen", Category)
             Catch ex As Exception
@@ -546,7 +546,7 @@ Public Class clsFakturaBaseData
                     If CLng(drv("ID")) = CLng(Status) Then
                         a.IsValid = True
                         a.GetStatus = CLng(Status)
-                        a.StatusCaption = drv("Wert").ToString
+                        a.StatusCaption = drv("Bezeichnung").ToString
                         If Not IsDBNull(drv("BVal")) Then
                             Using ms As New IO.MemoryStream(CType(drv("BVal"), Byte()))
                                 a.StatusImage = New Bitmap(Image.FromStream(ms))

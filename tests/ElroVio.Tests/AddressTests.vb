@@ -517,10 +517,7 @@ Public Class AddressTests
                       Grid(frm).ActiveRow = RowOf(frm, klid)
                       Dim captions As String = Nothing
                       WhenShown(Of dlgKontakt)(Sub(d)
-                                                   Dim tm As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager = Member(d, "UltraToolbarsManager1")
-                                                   Dim menu = tm.Tools("menStatus")
-                                                   d.GetType.GetMethod("UltraToolbarsManager1_BeforeToolDropdown", Flags).Invoke(d, New Object() {tm, New Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs(menu)})
-                                                   captions = String.Join("|", Enumerable.Cast(Of Infragistics.Win.UltraWinToolbars.ToolBase)(CType(CType(menu, Object).Tools, IEnumerable)).Select(Function(t) t.SharedProps.Caption))
+                                                   captions = StatusMenu(d)
                                                    ClickTool(d, "S2")
                                                    DirectCast(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
                                                End Sub)
@@ -530,6 +527,49 @@ Public Class AddressTests
                       Assert.Equal(2, CInt(Query("SELECT kStatus FROM KL WHERE KLID=@p0", klid).Rows(0)(0)))
                       Assert.Empty(Messages)
                   End Sub)
+    End Sub
+
+    ''' <summary>The captions of dlgKontakt's status menu menStatus as its opening fills it.</summary>
+    Private Shared Function StatusMenu(ByVal d As dlgKontakt) As String
+        Dim tm As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager = Member(d, "UltraToolbarsManager1")
+        Dim menu = tm.Tools("menStatus")
+        d.GetType.GetMethod("UltraToolbarsManager1_BeforeToolDropdown", Flags).Invoke(d, New Object() {tm, New Infragistics.Win.UltraWinToolbars.BeforeToolDropdownEventArgs(menu)})
+        Return String.Join("|", Enumerable.Cast(Of Infragistics.Win.UltraWinToolbars.ToolBase)(CType(CType(menu, Object).Tools, IEnumerable)).Select(Function(t) t.SharedProps.Caption))
+    End Function
+
+    ''' <summary>Issue 85.1: frmStamm's Status tab (FListe's button stmContactStatus) lists the contact states by their names; a state added
+    ''' there (stored with its name in Bezeichnung) is listed by that name in dlgKontakt's status menu.</summary>
+    <Fact>
+    Public Sub StatusAddedInMasterDataShownByName()
+        Dim klid = NewCompany("Barzahler Glas KG")
+        Try
+            InProgram(Sub()
+                          Dim listed As String = Nothing, captions As String = Nothing
+                          WhenShown(Of frmStamm)(Sub(f)
+                                                     Dim g = DirectCast(Member(f, "GridStamm"), UltraGrid)
+                                                     listed = String.Join("|", g.Rows.Cast(Of UltraGridRow).Select(Function(r) r.Cells("Bezeichnung").Text))
+                                                     Dim n = g.DisplayLayout.Bands(0).AddNew()
+                                                     n.Cells("Bezeichnung").Value = "Barzahler Probe"
+                                                     n.Update()
+                                                     f.Close()
+                                                 End Sub)
+                          DirectCast(Member(Stg.frmL, "stmContactStatus"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                          Pump()
+                          Dim frm = OpenAddressList()
+                          Grid(frm).ActiveRow = RowOf(frm, klid)
+                          WhenShown(Of dlgKontakt)(Sub(d)
+                                                       captions = StatusMenu(d)
+                                                       DirectCast(Member(d, "cmdClose"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                   End Sub)
+                          ClickTool(frm, "editKontakt")
+                          Pump()
+                          Assert.Equal("Aktiver Kunde|Gesperrt|Interessent", listed)
+                          Assert.Equal("Aktiver Kunde|Barzahler Probe|Gesperrt|Interessent|Status zurücksetzen", captions)
+                          Assert.Empty(Messages)
+                      End Sub)
+        Finally
+            Query("DELETE FROM StmEinstellungen WHERE K=10 AND Bezeichnung='Barzahler Probe'")
+        End Try
     End Sub
 
     ''' <summary>J21: "add contacts" (addFavContact) on a favourite list shows the contacts page (first tab) with the active addresses, without an error.</summary>
@@ -977,7 +1017,7 @@ Public Class AddressTests
                       ClickTool(frm, "editKontakt")
                       Pump()
                       Assert.Equal({True, False, True, False, True, False, True, False, True}, seen)
-                      Assert.Equal(CInt(Query("SELECT ID FROM StmEinstellungen WHERE K=10 AND Wert='Interessent'").Rows(0)(0)), CInt(status))
+                      Assert.Equal(CInt(Query("SELECT ID FROM StmEinstellungen WHERE K=10 AND Bezeichnung='Interessent'").Rows(0)(0)), CInt(status))
                       Assert.Empty(Messages)
                   End Sub)
     End Sub

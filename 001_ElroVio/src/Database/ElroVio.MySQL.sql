@@ -1025,15 +1025,15 @@ INSERT INTO `StmKasseSK` (`ID`, `Konto`, `Bezeichnung`, `MWST`, `aktiv`, `Vorgan
   (13, '4700', 'Erlösschmälerungen', 19, -1, NULL, 0);
 
 -- Settings (StmEinstellungen, column K = CFG.clsConfiguration.typConfiguration):
--- K=10 contact states (ID = KL.kStatus, Wert = caption), K=11 cost centres (IVal=-1 = default);
+-- K=10 contact states (ID = KL.kStatus, Bezeichnung = caption), K=11 cost centres (IVal=-1 = default);
 -- named cash book rows; K=128 the default print template per document type (ParameterDruckVorlagen's table as
 -- dlgEinstellungen stores it: its default rows plus ZahlungsverkehrAndere set to template 11 and
 -- AbschlagsrechnungARF, the progressive partial invoice, to template 18); single settings not
 -- listed here fall back to their defaults in CFG.
 INSERT INTO `StmEinstellungen` (`ID`, `K`, `Bezeichnung`, `Wert`, `IVal`, `SVal`, `DTVal`, `MVal`, `BVal`) VALUES
-  (1, 10, 'Kontaktstatus', 'Aktiver Kunde', 0, NULL, NULL, NULL, NULL),
-  (2, 10, 'Kontaktstatus', 'Interessent', 0, NULL, NULL, NULL, NULL),
-  (3, 10, 'Kontaktstatus', 'Gesperrt', 0, NULL, NULL, NULL, NULL),
+  (1, 10, 'Aktiver Kunde', NULL, 0, NULL, NULL, NULL, NULL),
+  (2, 10, 'Interessent', NULL, 0, NULL, NULL, NULL, NULL),
+  (3, 10, 'Gesperrt', NULL, 0, NULL, NULL, NULL, NULL),
   (4, 11, 'Kostenstelle', '100', -1, NULL, NULL, NULL, NULL),
   (5, 11, 'Kostenstelle', '200', 0, NULL, NULL, NULL, NULL),
   (6, 101, 'MWST', '19', NULL, NULL, NULL, NULL, NULL),
