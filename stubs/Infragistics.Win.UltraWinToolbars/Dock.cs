@@ -273,18 +273,88 @@ namespace Infragistics.Win.UltraWinDock
         protected override void OnResize(EventArgs eventargs) { base.OnResize(eventargs); PerformLayout(); }
     }
 
+    /// <summary>The strip of tabs of the unpinned panes docked on its side; a click on a tab flies its pane out.</summary>
     [ToolboxItem(false)]
     public class UnpinnedTabArea : Control
     {
+        public UnpinnedTabArea() { SetStyle(ControlStyles.ResizeRedraw, true); SetStyle(ControlStyles.Selectable, false); }
         public UltraDockManager Owner { get; set; }
+
+        private bool Across { get { return Dock == DockStyle.Top || Dock == DockStyle.Bottom; } }
+
+        /// <summary>The unpinned panes of this side, each with the bounds of its tab.</summary>
+        private List<KeyValuePair<DockableControlPane, Rectangle>> Tabs()
+        {
+            var tabs = new List<KeyValuePair<DockableControlPane, Rectangle>>();
+            var side = Dock == DockStyle.Left ? DockedLocation.DockedLeft : Dock == DockStyle.Right ? DockedLocation.DockedRight : Dock == DockStyle.Top ? DockedLocation.DockedTop : DockedLocation.DockedBottom;
+            int at = 0;
+            if (Owner != null)
+                foreach (var a in Owner.DockAreas)
+                    if (a.DockedLocation == side)
+                        foreach (var p in a.AllControlPanes())
+                            if (!p.Pinned && !p.Closed)
+                            {
+                                int len = TextRenderer.MeasureText(p.Text ?? "", Font).Width + 16;
+                                tabs.Add(new KeyValuePair<DockableControlPane, Rectangle>(p, Across ? new Rectangle(at, 0, len, Height - 1) : new Rectangle(0, at, Width - 1, len)));
+                                at += len + 2;
+                            }
+            return tabs;
+        }
+
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            base.OnPaint(e);
+            using (var format = new StringFormat { Alignment = StringAlignment.Center, LineAlignment = StringAlignment.Center, FormatFlags = Across ? 0 : StringFormatFlags.DirectionVertical })
+                foreach (var t in Tabs())
+                {
+                    e.Graphics.FillRectangle(SystemBrushes.ControlLightLight, t.Value);
+                    e.Graphics.DrawRectangle(SystemPens.ControlDark, t.Value);
+                    e.Graphics.DrawString(t.Key.Text, Font, SystemBrushes.ControlText, t.Value, format);
+                }
+        }
+
+        protected override void OnMouseDown(MouseEventArgs e)
+        {
+            base.OnMouseDown(e);
+            foreach (var t in Tabs())
+                if (t.Value.Contains(e.Location) && Parent != null)
+                    foreach (Control c in Parent.Controls)
+                        if (c is AutoHideControl fly && fly.Owner == Owner) fly.FlyOut(t.Key, this);
+        }
     }
 
-    /// <summary>The fly-out area of unpinned panes: the library shows it only while such a pane is flown out, which
-    /// this stand-in never does, so it stays hidden and covers nothing.</summary>
+    /// <summary>The fly-out area of unpinned panes: hidden until a pane's tab is clicked; then it shows that pane's window
+    /// beside the tab area, at the pane's FlyoutSize, over what lies there, and hides again when the focus leaves it.</summary>
     [ToolboxItem(false)]
     public class AutoHideControl : Control
     {
         public AutoHideControl() { Visible = false; }
         public UltraDockManager Owner { get; set; }
+
+        internal void FlyOut(DockableControlPane pane, UnpinnedTabArea tabs)
+        {
+            var win = pane.Control?.Parent as DockableWindow;
+            if (win == null || win.Parent != this) return;
+            var b = tabs.Bounds;
+            int depth = tabs.Dock == DockStyle.Top || tabs.Dock == DockStyle.Bottom ? pane.FlyoutSize.Height : pane.FlyoutSize.Width;
+            switch (tabs.Dock)
+            {
+                case DockStyle.Top: Bounds = new Rectangle(b.Left, b.Bottom, b.Width, depth); break;
+                case DockStyle.Bottom: Bounds = new Rectangle(b.Left, b.Top - depth, b.Width, depth); break;
+                case DockStyle.Left: Bounds = new Rectangle(b.Right, b.Top, depth, b.Height); break;
+                default: Bounds = new Rectangle(b.Left - depth, b.Top, depth, b.Height); break;
+            }
+            foreach (Control c in Controls) c.Visible = c == win;
+            win.Bounds = ClientRectangle;
+            Visible = true;
+            BringToFront();
+            if (!pane.Control.Focus()) Focus();
+        }
+
+        protected override void OnLeave(EventArgs e)
+        {
+            base.OnLeave(e);
+            Visible = false;
+        }
     }
 }

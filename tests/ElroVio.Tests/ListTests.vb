@@ -235,21 +235,17 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>J68: the customer statistics' chart printed (its toolbar's Drucken) carries its title and the customers' names.</summary>
-    <Fact>
-    Public Sub PrintedChartCarriesTitleAndCustomers()
-        Dim kunde = "Diagrammglas " & Now.Ticks.ToString
-        NewInvoice(NewKunde(kunde), kunde, 1190000, 190000, 1, 0)
+    ''' <summary>Opens the customer statistics' invoice turnover per customer (key Listen) and runs the check on its chart
+    ''' (TemplateUltraChart1); no message is shown.</summary>
+    Private Shared Sub WithCustomerChart(ByVal check As Action(Of Object))
         RunUI(Sub()
                   StartBehindLicence()
                   ClearMessages()
                   Try
                       Dim f = OpenFromRibbon(Of frmStatistik)("Listen")
                       ShowStatistic(f, frmStatistik.typStatistik.KundenRechnungsUmsatz)
-                      Dim since = Date.Now
-                      ClickTool(Member(f, "TemplateUltraChart1"), "print")
-                      Dim page = PrintedPdf(since, kunde, "-raw")
-                      Assert.Contains("Rechnungsumsatz je Kunde " & Today.Year, page)
+                      Pump()
+                      check(Member(f, "TemplateUltraChart1"))
                       Assert.Empty(Messages)
                   Finally
                       CloseAll(Of frmStatistik)()
@@ -258,25 +254,49 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>J68: the customer statistics' chart printed (its toolbar's Drucken) carries its title and the customers' names.</summary>
+    <Fact>
+    Public Sub PrintedChartCarriesTitleAndCustomers()
+        Dim kunde = "Diagrammglas " & Now.Ticks.ToString
+        NewInvoice(NewKunde(kunde), kunde, 1190000, 190000, 1, 0)
+        WithCustomerChart(Sub(chart)
+                              Dim since = Date.Now
+                              ClickTool(chart, "print")
+                              Dim page = PrintedPdf(since, kunde, "-raw")
+                              Assert.Contains("Rechnungsumsatz je Kunde " & Today.Year, page)
+                          End Sub)
+    End Sub
+
     ''' <summary>J68: the customer statistics' chart takes its room right below its toolbar and the tab of its chart types,
     ''' whose pane is unpinned (folded away): no empty docking area lies between.</summary>
     <Fact>
     Public Sub ChartTakesTheRoomOfItsFoldedChartTypes()
-        RunUI(Sub()
-                  StartBehindLicence()
-                  ClearMessages()
-                  Try
-                      Dim f = OpenFromRibbon(Of frmStatistik)("Listen")
-                      ShowStatistic(f, frmStatistik.typStatistik.KundenRechnungsUmsatz)
-                      Pump()
-                      Dim chart = Member(f, "TemplateUltraChart1")
-                      Assert.Equal(CType(Member(chart, "_templateUltraChartUnpinnedTabAreaTop"), Control).Bottom, CType(Member(chart, "UltraChart1"), Control).Parent.Top)
-                      Assert.Empty(Messages)
-                  Finally
-                      CloseAll(Of frmStatistik)()
-                      EndProgram()
-                  End Try
-              End Sub)
+        WithCustomerChart(Sub(chart) Assert.Equal(CType(Member(chart, "_templateUltraChartUnpinnedTabAreaTop"), Control).Bottom, CType(Member(chart, "UltraChart1"), Control).Parent.Top))
+    End Sub
+
+    ''' <summary>Issue 85.3: the tab of the customer statistics' unpinned chart types pane, clicked, flies the pane out over the chart
+    ''' at its FlyoutSize; a chart type chosen there changes the chart, and a click on the chart folds the pane again.</summary>
+    <Fact>
+    Public Sub ChartTypeChosenFromItsFlownOutPane()
+        NewInvoice(NewKunde("Diagrammtypen Glas"), "Diagrammtypen Glas", 119, 19, 1, 0)
+        WithCustomerChart(Sub(chart)
+                              Dim tabs As Control = Member(chart, "_templateUltraChartUnpinnedTabAreaTop")
+                              Dim pane As Control = Member(chart, "_templateUltraChartAutoHideControl")
+                              Dim diagram As Control = Member(chart, "UltraChart1")
+                              Dim button As Control = Member(chart, "UltraButton15")
+                              XClick(tabs, New Drawing.Rectangle(0, 0, 30, tabs.Height))
+                              Assert.True(pane.Visible AndAlso button.Visible)
+                              Assert.Equal(New Drawing.Rectangle(tabs.Left, tabs.Bottom, tabs.Width, 154), pane.Bounds)
+                              ' the chart type button lying topmost at the middle of UltraButton15
+                              Dim hit = button.Parent.GetChildAtPoint(New Drawing.Point(button.Left + button.Width \ 2, button.Top + button.Height \ 2))
+                              XClick(button, button.ClientRectangle)
+                              Assert.Equal(hit.Tag, CType(diagram, Infragistics.Win.UltraWinChart.UltraChart).ChartType)
+                              Assert.True(pane.Visible)
+                              ' a click on the chart below the pane
+                              Dim below = diagram.PointToClient(pane.PointToScreen(New Drawing.Point(0, pane.Height)))
+                              XClick(diagram, New Drawing.Rectangle(0, below.Y, diagram.Width, 20))
+                              Assert.False(pane.Visible)
+                          End Sub)
     End Sub
 
     ''' <summary>J57: the article manager opens the own article list.</summary>
