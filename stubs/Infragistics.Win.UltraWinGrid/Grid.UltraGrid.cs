@@ -1188,10 +1188,13 @@ namespace Infragistics.Win.UltraWinGrid
             }
 
             // a key's KeyUp in the cell's editor reaches the grid (F3 there opens the blank article); F2 first leaves edit
-            // mode (the library's toggle)
+            // mode (the library's toggle), not the F2 whose KeyDown opened the editor
+            private bool _f2Opened;
+
             private void EditorKeyUp(object sender, KeyEventArgs e)
             {
-                if (e.KeyCode == Keys.F2 && IsCurrentCellInEditMode) { try { EndEdit(); } catch { } Focus(); }
+                if (e.KeyCode == Keys.F2 && IsCurrentCellInEditMode && !_f2Opened) { try { EndEdit(); } catch { } Focus(); }
+                if (e.KeyCode == Keys.F2) _f2Opened = false;
                 _owner.OnKeyUp(e);
             }
 
@@ -1319,6 +1322,7 @@ namespace Infragistics.Win.UltraWinGrid
 
             protected override void OnKeyDown(KeyEventArgs e)
             {
+                if (e.KeyCode == Keys.F2) _f2Opened = !IsCurrentCellInEditMode;
                 if (e.KeyCode == Keys.Enter && _enterForwarded) _enterForwarded = false;
                 else _owner.OnKeyDown(e);
                 _enterForwarded = false;
@@ -1349,7 +1353,7 @@ namespace Infragistics.Win.UltraWinGrid
                 base.OnKeyDown(e);
             }
 
-            protected override void OnKeyUp(KeyEventArgs e) { _enterForwarded = false; _owner.OnKeyUp(e); if (!e.Handled) base.OnKeyUp(e); }
+            protected override void OnKeyUp(KeyEventArgs e) { _enterForwarded = _f2Opened = false; _owner.OnKeyUp(e); if (!e.Handled) base.OnKeyUp(e); }
             protected override void OnKeyPress(KeyPressEventArgs e) { _owner.OnKeyPress(e); if (!e.Handled) base.OnKeyPress(e); }
             private MouseEventArgs Shift(MouseEventArgs e) => new MouseEventArgs(e.Button, e.Clicks, e.X + Left, e.Y + Top, e.Delta);
             protected override void OnMouseDown(MouseEventArgs e)

@@ -481,6 +481,26 @@ Public Class StartTests
                   End Sub)
     End Sub
 
+    ''' <summary>Issue 84.3: frmStamm, Titel: a click on a stored title's cell, F2 (its editor opens with the caret and stays open
+    ''' as the key is let go), End, text typed, Enter and the dialog closed: the changed title is stored.</summary>
+    <Fact>
+    Public Sub MasterDataCellOpensByF2()
+        InProgram(Sub()
+                      WhenShownTyped(Of frmStamm)(Sub(f)
+                                                      ClickTab(f, "Titel")
+                                                      Dim v = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView).First(Function(c) c.Visible)
+                                                      Dim i = Enumerable.Range(0, v.RowCount).First(Function(x) CStr(v.Rows(x).Cells(v.Columns("Titel").Index).FormattedValue) = "Dipl.-Ing.")
+                                                      XClick(v, v.GetCellDisplayRectangle(v.Columns("Titel").Index, i, False))
+                                                  End Sub,
+                                                  Sub(f) f.Close(),
+                                                  "key F2", "key End", "type "" (FH)""", "key Return")
+                      ClickTool("Stammdaten")
+                      Answered()
+                      Assert.Empty(Messages)
+                      Assert.Equal("Dipl.-Ing. (FH)", Query("select Titel from StmTitel where Kurz='Dipl.-Ing.'").Rows(0)(0))
+                  End Sub)
+    End Sub
+
     ''' <summary>Issue 77.3: frmStamm, Mahnverfahren: a new procedure typed into the add line, Tab (its levels' list shown while it is
     ''' the add row), Enter, a click on it, then two levels typed into the levels' add line, each with Enter: both are stored under
     ''' the new procedure and listed under it as they are added, the add line below them.</summary>
