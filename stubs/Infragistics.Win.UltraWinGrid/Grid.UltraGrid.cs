@@ -1164,7 +1164,7 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 base.OnEditingControlShowing(e);
                 if (e.Control is TextBoxBase tb) { tb.TextChanged -= EditorTextChanged; tb.TextChanged += EditorTextChanged; }
-                if (e.Control is ComboBox cb) { cb.SelectedIndexChanged -= EditorItemChanged; cb.SelectedIndexChanged += EditorItemChanged; }
+                if (e.Control is ComboBox cb) { cb.SelectedIndexChanged -= EditorItemChanged; cb.SelectedIndexChanged += EditorItemChanged; _typed = ""; }
                 e.Control.MouseDown -= EditorMouseDown; e.Control.MouseDown += EditorMouseDown;
                 e.Control.KeyUp -= EditorKeyUp; e.Control.KeyUp += EditorKeyUp;
                 e.Control.KeyDown -= EditorKeyDown; e.Control.KeyDown += EditorKeyDown;
@@ -1214,6 +1214,20 @@ namespace Infragistics.Win.UltraWinGrid
             }
 
             private static bool DropKey(KeyEventArgs e) => e.KeyCode == Keys.F4 || e.KeyData == (Keys.Alt | Keys.Down);
+
+            // letters typed into a list editor pick the first item that begins with all letters typed so far (a pause starts anew),
+            // whatever the cell held (Mono's list takes each letter alone, on from the item it holds)
+            private string _typed = "";
+            private DateTime _typedAt;
+            protected override bool ProcessKeyPreview(ref Message m)
+            {
+                if (m.Msg != 0x102 || !IsCurrentCellInEditMode || !(EditingControl is ComboBox cb) || cb.DropDownStyle != ComboBoxStyle.DropDownList || char.IsControl((char)(int)m.WParam)) return base.ProcessKeyPreview(ref m);
+                _typed = ((DateTime.Now - _typedAt).TotalSeconds > 1 ? "" : _typed) + (char)(int)m.WParam;
+                _typedAt = DateTime.Now;
+                int i = cb.FindString(_typed);
+                if (i >= 0) cb.SelectedIndex = i;
+                return true;
+            }
 
             // in a line that takes edits Tab ends the cell's edit and goes to the line's next editable cell (from the add line's
             // last cell, with TabRepeat, to a new add line); Enter in the add line ends the edit and adds the row (an empty add

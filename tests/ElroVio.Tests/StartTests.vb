@@ -273,10 +273,24 @@ Public Class StartTests
     ''' Enter choose Lieferschein, and OK stores it for the delivery notes.</summary>
     <Fact>
     Public Sub DeliveryNoteTemplateChosenInSettings()
+        Assert.Equal("Lieferschein", TemplateTypedInSettings(DBNull.Value))
+    End Sub
+
+    ''' <summary>J09: letters typed into the list cell that already holds a template find the first template that begins with all
+    ''' letters typed so far, as from an empty cell (each letter jumped on from the item held: "Lieferschein" gave Scheck).</summary>
+    <Fact>
+    Public Sub TemplateTypedOverTheOneHeld()
+        Assert.Equal("Lieferschein", TemplateTypedInSettings(6))
+    End Sub
+
+    ''' <summary>The Lieferschein row's Vorlage cell (holding this template) in the settings: F4, "Lieferschein" typed, Enter and
+    ''' OK; the name of the template then stored for the delivery notes.</summary>
+    Private Shared Function TemplateTypedInSettings(ByVal held As Object) As String
+        Dim stored = ""
         InProgram(Sub()
                       Dim ls = sdsConfiguration.ParameterDruckVorlagen.TypDruckDokument.Lieferschein
                       Dim p = CFG.Globale.getDefaultPrintingTemplates()
-                      p.Table.Select("id=" & CInt(ls))(0)("Vorlage") = DBNull.Value
+                      p.Table.Select("id=" & CInt(ls))(0)("Vorlage") = held
                       CFG.Globale.setDefaultPrintingTemplates(p.ParameterValue)
                       WhenShownTyped(Of dlgEinstellungen)(Sub(d)
                                                               Dim tabs = DirectCast(Member(d, "UltraTabControl1"), Infragistics.Win.UltraWinTabControl.UltraTabControl)
@@ -295,9 +309,10 @@ Public Class StartTests
                                                           "key F4", "type Lieferschein", "key Return")
                       ClickTool("Einstellungen")
                       Answered()
-                      Assert.Equal(CLng(Query("select ID from StmVorlagen where Bezeichnung='Lieferschein'").Rows(0)(0)), CLng(CFG.Globale.DefaultPrintingTemplates.getVorlageID(ls)))
+                      stored = CStr(Query("select Bezeichnung from StmVorlagen where ID=@p0", CLng(CFG.Globale.DefaultPrintingTemplates.getVorlageID(ls))).Rows(0)(0))
                   End Sub)
-    End Sub
+        Return stored
+    End Function
 
     ''' <summary>J09: the settings' info pane (txcInfo, AutoControlSize) grows to its text: the welcome text's first and last lines are in view together.</summary>
     <Fact>
