@@ -704,6 +704,8 @@ namespace Infragistics.Win.UltraWinGrid
             public int ColumnIndexOf(UltraGridColumn c) => _cols.IndexOf(c);
             public int FirstVisibleColumnIndex() => _cols.Count > 0 ? Columns.Cast<DataGridViewColumn>().OrderBy(c => c.DisplayIndex).First().Index : -1;
 
+            private bool _sortHeld;
+
             public void Rebuild()
             {
                 var rc = _source();
@@ -754,6 +756,8 @@ namespace Infragistics.Win.UltraWinGrid
                 MultiSelect = Band == null || _owner.RowSelectType(Band) == SelectType.Extended || _owner.RowSelectType(Band) == SelectType.ExtendedAutoDrag;
                 var rows = ViewRows(rc);
                 bool same = rows.Count == _rows.Count && rows.SequenceEqual(_rows);
+                // the same rows in a new order (a sort column's value edited) under an open editor keep their places until its end
+                if (!same && IsCurrentCellInEditMode && rows.Count == _rows.Count && !rows.Except(_rows).Any()) { rows = _rows; same = _sortHeld = true; }
                 // the rows change under an open editor: keep what the user typed (commit it to its row first)
                 if (!same && IsCurrentCellInEditMode) { try { EndEdit(); } catch { } }
                 _rows = rows;
@@ -1120,6 +1124,7 @@ namespace Infragistics.Win.UltraWinGrid
             protected override void OnCellEndEdit(DataGridViewCellEventArgs e)
             {
                 base.OnCellEndEdit(e);
+                if (_sortHeld) { _sortHeld = false; _owner.RowsLayoutChanged(); }
                 _owner.AfterExitEditMode?.Invoke(_owner, EventArgs.Empty);
             }
 

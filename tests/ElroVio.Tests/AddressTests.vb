@@ -849,6 +849,41 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
+    ''' <summary>Issue 84.2: dlgKontakt's phone list is sorted by Typ. A real double-click on a fax entry's Typ cell opens its list; Down, Down
+    ''' show "E-Mail:" and "Homepage:" (past the e-mail entry's place) while the row keeps its place and the edit stays open; Esc puts back
+    ''' "Fax:", and OK stores the entry as a fax.</summary>
+    <Fact>
+    Public Sub ContactDialogPhoneTypeEscPutsBackFax()
+        Dim klid = NewCompany("Fax Typ Glas GmbH")
+        Query("INSERT INTO Verbindungen (KID, Typ, Internet) VALUES (@p0, 3, 'info@faxtyp-glas.de')", klid)
+        Query("INSERT INTO Verbindungen (KID, Typ, Nummer) VALUES (@p0, 2, '0221 2222')", klid)
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Dim d As dlgKontakt = Nothing, v As DataGridView = Nothing, fax = "", seen As New List(Of String)
+                      Dim see = Function() As String
+                                    d.Invoke(Sub() seen.Add(If(v.EditingControl Is Nothing, "", v.EditingControl.Text) & "," & v.CurrentCell.RowIndex & "," & String.Join(";", Enumerable.Range(0, v.RowCount).Select(Function(i) v.Rows(i).Cells(v.CurrentCell.ColumnIndex).FormattedValue))))
+                                    Return "sleep 0.1"
+                                End Function
+                      StartTests.WhenShownTyped(Of dlgKontakt)(Sub(f)
+                                                                   d = f
+                                                                   Dim phones As UltraGrid = Member(d, "GridPhone")
+                                                                   v = DocumentTests.FindControls(Of DataGridView)(phones).First(Function(c) c.Visible)
+                                                                   fax = DocumentTests.MoveToCell(phones, phones.Rows.First(Function(r) r.Cells("Nummer").Text = "0221 2222").Cells("Typ"), 5) & " click --repeat 2 1"
+                                                               End Sub,
+                                                               Sub(f)
+                                                                   Dim ok As Control = Member(f, "cmdOK")
+                                                                   XClick(ok, ok.ClientRectangle)
+                                                               End Sub,
+                                                               Function() fax, see, "key Down", see, "key Down", see, "key Escape", see)
+                      ClickTool(frm, "editKontakt")
+                      StartTests.Answered()
+                      Assert.Equal({"Fax:,0,Fax:;E-Mail:", "E-Mail:,0,E-Mail:;E-Mail:", "Homepage:,0,Homepage:;E-Mail:", ",0,Fax:;E-Mail:"}, seen.ToArray)
+                      Assert.Equal("2", Query("SELECT Typ FROM Verbindungen WHERE KID=@p0 AND Nummer='0221 2222'", klid).Rows(0)(0).ToString)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
     ''' <summary>A click on the header of a group of dlgKontakt's details bar (a Listbar: it shows the selected group).</summary>
     Private Shared Sub OpenDetailsGroup(ByVal d As dlgKontakt, ByVal key As String)
         DocumentTests.FindControls(Of Button)(Member(d, "UltraExplorerBarDetails")).Single(Function(c) c.Name = "group_" & key).PerformClick()

@@ -59,7 +59,7 @@ Public Class StartTests
         AddHandler Application.Idle, h
     End Sub
 
-    Private Shared Sub Answered()
+    Friend Shared Sub Answered()
         If answerError IsNot Nothing Then Throw New Exception("dialog answer failed: " & answerError.Message, answerError)
     End Sub
 
@@ -69,7 +69,7 @@ Public Class StartTests
     ''' without the loop's dialog-key step): start runs first, then xdotool types while the loop runs, and answer runs from that
     ''' loop once the keys are handled.
     ''' </summary>
-    Private Shared Sub WhenShownTyped(Of T As Form)(ByVal start As Action(Of T), ByVal answer As Action(Of T), ParamArray keys() As Object)
+    Friend Shared Sub WhenShownTyped(Of T As Form)(ByVal start As Action(Of T), ByVal answer As Action(Of T), ParamArray keys() As Object)
         answerError = Nothing
         Dim typing As Threading.Tasks.Task = Nothing
         Dim typed = False
