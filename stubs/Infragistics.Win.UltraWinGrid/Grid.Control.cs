@@ -676,6 +676,7 @@ namespace Infragistics.Win.UltraWinGrid
                 try { eo.CancelEdit(); } catch { }
                 row.isAddRow = false;
                 row.parentCollection.dirty = true;
+                if (_activeRow == row) { _activeRow = row.ParentRow; _activeCell = null; } // the dropped row's parent is active again
             }
             else if (row.original != null)
             {

@@ -519,26 +519,50 @@ Public Class StartTests
         RefusedLevelIsDropped(True)
     End Sub
 
+    ''' <summary>Issue 84.1: as MasterDataRefusedLevelIsDroppedByEscape, then a named level typed into the levels' add line (it still
+    ''' holds the caret), Tab, 10, Tab, 7, Enter: it is stored under the procedure and listed (the dropped line's procedure is the
+    ''' active row again).</summary>
+    <Fact>
+    Public Sub MasterDataLevelTypedAfterEscapeIsStored()
+        RefusedLevelIsDropped(False, "Letzte Mahnung C15")
+    End Sub
+
     ''' <summary>frmStamm, Mahnverfahren: Tab, 3, Tab, 5, Enter in the levels' add line (Bezeichnung left empty, refused), with click
-    ''' a click into the refused line's Bezeichnung and Esc, then Esc; asserts nothing stored and the one refusal only.</summary>
-    Private Shared Sub RefusedLevelIsDropped(ByVal click As Boolean)
+    ''' a click into the refused line's Bezeichnung and Esc, then Esc; asserts nothing stored and the one refusal only; with level,
+    ''' that typed next (Tab, 10, Tab, 7, Enter), and asserts it stored under the procedure and listed.</summary>
+    Private Shared Sub RefusedLevelIsDropped(ByVal click As Boolean, Optional ByVal level As String = Nothing)
         InProgram(Sub()
                       Dim stored As DataTable = Nothing
+                      Dim added As DataTable = Nothing
+                      Dim shown As String = Nothing
+                      Dim ms As Object = Nothing
                       Dim cell As Drawing.Point
                       Dim keys As New List(Of Object) From {"key Tab", "type 3", "key Tab", "type 5", "key Return", "key Escape"}
                       If click Then keys.InsertRange(5, {CType(Function() String.Format("mousemove {0} {1} click 1", cell.X, cell.Y), Func(Of String)), "key Escape"})
+                      If level IsNot Nothing Then keys.AddRange({"type --delay 20 """ & level & """", "key Tab", "type 10", "key Tab", "type 7", "key Return"})
                       WhenShownTyped(Of frmStamm)(Sub(f)
                                                       ClickTab(f, "Mahnverfahren")
+                                                      ms = DirectCast(Member(f, "GridStamm"), UltraGrid).ActiveRow.Cells("MS").Value
                                                       Dim d = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView).First(Function(c) c.Visible AndAlso c.Dock = DockStyle.Bottom)
                                                       Dim r = d.GetCellDisplayRectangle(d.Columns("Mahnstufe").Index, d.RowCount - 1, False)
                                                       cell = d.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
                                                       XClick(d, r)
                                                   End Sub,
-                                                  Sub(f) stored = Query("select ID from StmMahnStufen where Mahnstufe is null or Mahnstufe=''"),
+                                                  Sub(f)
+                                                      Dim d = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView).First(Function(c) c.Visible AndAlso c.Dock = DockStyle.Bottom)
+                                                      shown = String.Join("|", Enumerable.Range(0, d.RowCount).Select(Function(i) CStr(d.Rows(i).Cells(d.Columns("Mahnstufe").Index).FormattedValue)))
+                                                      stored = Query("select ID from StmMahnStufen where Mahnstufe is null or Mahnstufe=''")
+                                                      added = Query("select MS, Betrag, Frist from StmMahnStufen where Mahnstufe=@p0", level)
+                                                  End Sub,
                                                   keys.ToArray())
                       ClickTool("Stammdaten")
                       Answered()
+                      If level IsNot Nothing Then Query("delete from StmMahnStufen where Mahnstufe=@p0", level) ' the procedure's levels as other tests expect them
                       Assert.Equal(0, stored.Rows.Count)
+                      If level IsNot Nothing Then
+                          Assert.Equal(ms.ToString & ": 10: 7", String.Join("|", added.Rows.Cast(Of DataRow).Select(Function(x) x(0).ToString & ": " & x(1).ToString & ": " & x(2).ToString)))
+                          Assert.Contains("|" & level & "|", "|" & shown)
+                      End If
                       Assert.Equal(1, Messages.Count)
                       Assert.Contains("Data Error", Messages(0))
                   End Sub)
