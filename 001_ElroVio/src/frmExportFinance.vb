@@ -123,9 +123,10 @@ Public Class frmExportFinance
             For Each r As DataRow In tR.Rows
                 Dim fid As Long = CLng(r("FID"))
                 Dim keyB As Integer = CInt(r("keyB"))
-                Dim sums As DataTable = modFaktura.tableParam("Summen", "select MWSt, sum(Brutto) as Brutto from RArtikel where FNr=@p0 group by MWSt", fid)
+                ' je MwSt-Satz der Gesamtpreis des Belegs: Artikel mit ihren Zuschlägen/Rabatten und die Gesamtpreisraten
+                Dim sums As DataTable = New clsDataPositionen(fid.ToString, typFaktura.Rechnung).GesamtPreiseInvoice.ToTableOnMWSTInvoice.Table
                 For Each s As DataRow In sums.Rows
-                    Dim mw As Double = modFaktura.toDouble(s("MWSt"))
+                    Dim mw As Double = modFaktura.toDouble(s("Satz"))
                     Dim brutto As Double = modFaktura.toDouble(s("Brutto"))
                     ' Rechnung: Debitor an Erlös (Soll); das Storno kehrt die Buchung zu seinem Datum um (Haben)
                     addBuchung(brutto, q(2), Debitor(r), ErloesKonto(accounts, keyB, mw), fid.ToString, r("Datum"), r("Kunde").ToString, mw, keyB)

@@ -377,6 +377,26 @@ Public Class ListTests
         Return tm
     End Function
 
+    ''' <summary>A saved invoice of the customer with one position (100,00) to which the glass extra charge (dlgFZR, FChild
+    ''' key addZA) adds 2 x 5,00 edge work; messages before the extra charge are cleared.</summary>
+    Private Shared Function InvoiceWithExtraCharge(ByVal klid As Integer) As FChild
+        Dim f = DocumentTests.NewDocument("SdsInvoiceGridR")
+        f.setKunde(New clsAdress(klid, -1), True)
+        DocumentTests.ClickTool(f, "Speichern")
+        DocumentTests.AddArticle(f, "Floatglas 4 mm", 100)
+        DocumentTests.ClickTool(f, "Speichern")
+        ClearMessages()
+        Dim tm = WhenShown(Of dlgFZR)(Sub(d)
+                                          CType(Member(d, "Bezeichnung"), Object).Text = "Kantenschliff"
+                                          CType(Member(d, "Anzahl"), Object).Value = 2
+                                          CType(Member(d, "Stückpreis"), Object).Value = 5
+                                          CType(Member(d, "cmdOK"), Object).PerformClick()
+                                      End Sub)
+        DocumentTests.ClickTool(f, "addZA")
+        tm.Stop()
+        Return f
+    End Function
+
     ''' <summary>J32 (dlgFZR): a glass extra charge (2 x 5.00 edge work) is added to an article position of an invoice.</summary>
     <Fact>
     Public Sub GlassExtraChargeAddedToPosition()
@@ -386,21 +406,7 @@ Public Class ListTests
                   StartBehindLicence()
                   ClearMessages()
                   Try
-                      Dim f = DocumentTests.NewDocument("SdsInvoiceGridR")
-                      f.setKunde(New clsAdress(klid, -1), True)
-                      DocumentTests.ClickTool(f, "Speichern")
-                      DocumentTests.AddArticle(f, "Floatglas 4 mm", 100)
-                      DocumentTests.ClickTool(f, "Speichern")
-                      Dim fid = f.BelegID
-                      ClearMessages()
-                      Dim tm = WhenShown(Of dlgFZR)(Sub(d)
-                                                        CType(Member(d, "Bezeichnung"), Object).Text = "Kantenschliff"
-                                                        CType(Member(d, "Anzahl"), Object).Value = 2
-                                                        CType(Member(d, "Stückpreis"), Object).Value = 5
-                                                        CType(Member(d, "cmdOK"), Object).PerformClick()
-                                                    End Sub)
-                      DocumentTests.ClickTool(f, "addZA")
-                      tm.Stop()
+                      Dim fid = InvoiceWithExtraCharge(klid).BelegID
                       Assert.Empty(Messages)
                       Dim z = Query("select Bezeichnung, Anzahl, Netto from RZuAb where FNr=@p0", fid)
                       Assert.Equal(1, z.Rows.Count)
@@ -556,16 +562,16 @@ Public Class ListTests
         Return amount & ";""" & sh & """;""EUR"";;;"""";" & konto.ToString & ";" & gegenkonto & ";""" & bu & """;" & datum.ToString("ddMM") & ";""" & beleg.ToString & """"
     End Function
 
-    ''' <summary>Makes the bookings (MakeBookings) for a new customer and hands their FIDs and the customer's debitor
+    ''' <summary>Makes the bookings (MakeBookings, or the given maker) for a new customer and hands their FIDs and the customer's debitor
     ''' (KLID + 10000) to the check; no message but the cancellation's question may show.</summary>
-    Private Shared Sub WithBookings(ByVal kunde As String, ByVal check As Action(Of Long(), Integer))
+    Private Shared Sub WithBookings(ByVal kunde As String, ByVal check As Action(Of Long(), Integer), Optional ByVal make As Func(Of Integer, Long()) = Nothing)
         Dim klid = DocumentTests.NewCustomer(kunde)
         RunUI(Sub()
                   DocumentTests.GermanCulture()
                   StartBehindLicence()
                   ClearMessages()
                   Try
-                      check(MakeBookings(klid), klid + 10000)
+                      check(If(make Is Nothing, MakeBookings(klid), make(klid)), klid + 10000)
                       Assert.Empty(Messages.Where(Function(m) Not m.Contains("stornieren?")))
                   Finally
                       CloseAll(Of frmExportFinance)()
@@ -593,6 +599,23 @@ Public Class ListTests
                                            Assert.Single(files(3).Where(Function(l) l.StartsWith(deb & ";""Glaserei Datev""")))
                                            Assert.DoesNotContain(ExportFinance()(3), Function(l) l.StartsWith(deb & ";"))
                                        End Sub)
+    End Sub
+
+    ''' <summary>J71: an invoice whose position carries a glass extra charge (dlgFZR, 2 x 5,00) is booked in the finance
+    ''' export with its whole gross total (130,90), as the invoice shows it, not with its articles' alone (119,00).</summary>
+    <Fact>
+    Public Sub FinanceExportBooksInvoiceWithItsExtraCharge()
+        WithBookings("Glaserei Datev Zuschlag", Sub(fid, deb)
+                                                    Assert.Equal(130.9, CDbl(Query("select GesamtPreis from R where FID=@p0", fid(0)).Rows(0)(0)), 2)
+                                                    Assert.Equal({Booking("130,90", "S", deb, "4400", "", Today, fid(0))}, ExportFinance()(1).Where(Function(l) l.Contains(";" & deb & ";")))
+                                                End Sub,
+                     Function(klid)
+                         Dim f = InvoiceWithExtraCharge(klid)
+                         ClickTool(f, "Speichern")
+                         Dim fid = CLng(f.BelegID)
+                         CloseAll(Of FChild)()
+                         Return {fid}
+                     End Function)
     End Sub
 
     ''' <summary>Issue 18 / J71: with cash-basis reporting ticked in the DATEV settings, the export books the payments
