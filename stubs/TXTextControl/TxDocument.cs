@@ -61,6 +61,9 @@ namespace TXTextControl
 
         internal int Length { get { return Box.TextLength; } }
 
+        /// <summary>The number of selected characters: Mono's SelectionLength counts each line break inside the selection twice (and a wrap once).</summary>
+        internal int SelLength { get { return Box.SelectionLength == 0 ? 0 : Norm(Box.SelectedText).Length; } }
+
         internal string Sub(int start0, int len)
         {
             string t = Text;
@@ -118,7 +121,17 @@ namespace TXTextControl
             {
                 if (ro) Box.ReadOnly = false;
                 Box.Select(start0, len);
+                // Mono puts the rest of the line behind the first paragraph of the RTF: the RTF goes onto an empty line of its own
+                string t = Text;
+                int eol = t.IndexOf('\n', start0 + len), at = start0;
+                bool tail = (eol < 0 ? t.Length : eol) > start0 + len, head = tail && ParagraphStart(start0) != start0;
+                if (tail) { Box.SelectedText = head ? "\n\n" : "\n"; if (head) at++; Box.Select(at, 0); }
                 Box.SelectedRtf = rtf;
+                if (tail)
+                {
+                    Box.Select(at + Length - (total - len) - (head ? 2 : 1), 1); Box.SelectedText = "";
+                    if (head) { Box.Select(start0, 1); Box.SelectedText = ""; }
+                }
             }
             finally
             {
@@ -126,7 +139,7 @@ namespace TXTextControl
                 Suppress--;
             }
             int inserted = Length - (total - len);
-            Shift(start0, len, inserted, null);
+            Shift(start0, len, inserted, null, Sub(start0, inserted).IndexOf('\n') >= 0);
             LastLen = Length;
             EndEdit();
             return inserted;
@@ -138,7 +151,7 @@ namespace TXTextControl
             foreach (var t in TableList) yield return t;
         }
 
-        internal void Shift(int pos, int removed, int inserted, TxAnchor self)
+        internal void Shift(int pos, int removed, int inserted, TxAnchor self, bool paragraphs = false)
         {
             int delta = inserted - removed;
             int end = pos + removed;
@@ -148,7 +161,8 @@ namespace TXTextControl
                 if (a == self) continue;
                 if (removed == 0)
                 {
-                    if (a.Start0 > pos || (a.Start0 == pos && !(a is Table))) a.Start0 += delta;   // text at a table's start goes into its first cell
+                    // text at a table's start goes into its first cell; paragraphs go before the table
+                    if (a.Start0 > pos || (a.Start0 == pos && (!(a is Table) || paragraphs))) a.Start0 += delta;
                     else if (a.End0 > pos) a.Len += delta;
                     continue;
                 }
@@ -320,7 +334,7 @@ namespace TXTextControl
         /// fails to read it with the selection on a wrapped line of the document's first paragraph.</summary>
         internal System.Windows.Forms.HorizontalAlignment AlignmentOf(int start0, int len)
         {
-            int ss = Box.SelectionStart, sl = Box.SelectionLength, ps = ParagraphStart(start0);
+            int ss = Box.SelectionStart, sl = SelLength, ps = ParagraphStart(start0);
             Suppress++;
             try { Box.Select(ps, start0 + len - ps); return Box.SelectionAlignment; }
             finally { Box.Select(ss, sl); Suppress--; }

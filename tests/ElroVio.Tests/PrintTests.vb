@@ -369,6 +369,20 @@ Public Class PrintTests
         Return f
     End Function
 
+    ''' <summary>Copies the active template (key VSaveTo) and makes the copy ("Kopie von " and its name) the active one; returns its ID.</summary>
+    Private Shared Function CopyTemplate(ByVal f As frmDruckvorlagen, ByVal name As String) As Long
+        DocumentTests.ClickTool(f, "VSaveTo")
+        Dim copy = CLng(Query("select max(ID) from StmVorlagen where Bezeichnung=@p0", "Kopie von " & name).Rows(0)(0))
+        ActivateById(Member(f, "UltraGrid1"), copy)
+        Return copy
+    End Function
+
+    ''' <summary>Ends the program and drops the template copy of this ID.</summary>
+    Private Shared Sub EndProgramDropping(ByVal copy As Long)
+        Query("DELETE FROM StmVorlagen WHERE ID=@p0", copy)
+        EndProgram()
+    End Sub
+
     ''' <summary>
     ''' J55/issue 9: in the template management (frmDruckvorlagen, key Druckvorlagen) the sample letter is
     ''' copied, the copy edited and saved; a new letter then uses the saved template.
@@ -603,6 +617,52 @@ Public Class PrintTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 85.2: a copy of the invoice template whose position table was made by the program's own button
+    ''' (cmdTA, the table wizard dlgDruckvorlagen: Netto - MWST - Brutto) and saved prints an invoice (preview and printer) with the table's
+    ''' header once, a row for each position and none of the template's rows (Z1, Sum).</summary>
+    <Fact>
+    Public Sub InvoicePrintedWithThePositionTableMadeInTheTemplate()
+        Dim copy As Long = 0
+        RunUI(Sub()
+                  StartBehindLicence()
+                  Try
+                      Dim f = OpenTemplate("Faktura", 2)
+                      copy = CopyTemplate(f, "Rechnung")
+                      Answers.Enqueue(DialogResult.OK)
+                      OnDialog(Of dlgDruckvorlagen)(Sub(d)
+                                                        CType(Member(d, "typGesamtpreis"), Infragistics.Win.UltraWinEditors.UltraComboEditor).Value = 3
+                                                        For i = 0 To 5
+                                                            CType(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                        Next
+                                                    End Sub)
+                      CType(Member(f, "cmdTA"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      DocumentTests.ClickTool(f, "Save")
+                      f.Close()
+                      ClearMessages()
+                      Dim kunde = "Tabellenvorlage " & (DateTime.Now.Ticks Mod 100000000).ToString
+                      Dim fid = NewDocument("R", kunde)
+                      Stg.cdFaktura.DataSet1.Tables("R").Select("FID=" & fid)(0)("V") = copy
+                      Dim grid = Member(Stg.frmL, "SdsInvoiceGridR")
+                      ActivateRow(grid, fid)
+                      DocumentTests.ClickTool(grid, "DruckenV")
+                      Pump()
+                      Dim since = Date.Now
+                      DocumentTests.ClickTool(OpenDruck().Last, "Drucken")
+                      Dim page = PrintedPdf(since, kunde)
+                      Assert.Empty(Messages)
+                      For Each doc In {OpenDruck().Last.TextControl1.Text, page}
+                          Assert.Equal(2, doc.Split({"Menge"}, StringSplitOptions.None).Length)
+                          Assert.Contains("Isolierglas", doc)
+                          Assert.Contains("Montage", doc)
+                          Assert.DoesNotContain("Z1 Z1 Z1", Words(doc))
+                          Assert.DoesNotContain("Sum", doc)
+                      Next
+                  Finally
+                      EndProgramDropping(copy)
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J55: choosing a category in the template management shows its first template in the editor without a click.</summary>
     <Fact>
     Public Sub TemplateCategoryShowsItsFirstTemplate()
@@ -659,9 +719,7 @@ Public Class PrintTests
                   Dim copy As Long = 0
                   Try
                       Dim f = OpenTemplate("Brief", 1)
-                      DocumentTests.ClickTool(f, "VSaveTo")
-                      copy = CLng(Query("select max(ID) from StmVorlagen where Bezeichnung='Kopie von Brief'").Rows(0)(0))
-                      ActivateById(Member(f, "UltraGrid1"), copy)
+                      copy = CopyTemplate(f, "Brief")
                       Dim T As TXTextControl.TextControl = Member(f, "TextControl1")
                       Dim p = T.GetPositionFromCharIndex(T.Text.IndexOf("Mit freundlichen"))
                       XClick(T, New Drawing.Rectangle(p.X + 1, p.Y + 4, 0, 0))
@@ -671,8 +729,7 @@ Public Class PrintTests
                       Assert.Equal(1, Query("select ID from StmVorlagen where ID=@p0 and Vorlage like '%TippenMit freundlichen%'", copy).Rows.Count)
                       Assert.Empty(Messages)
                   Finally
-                      Query("DELETE FROM StmVorlagen WHERE ID=@p0", copy)
-                      EndProgram()
+                      EndProgramDropping(copy)
                   End Try
               End Sub)
     End Sub
