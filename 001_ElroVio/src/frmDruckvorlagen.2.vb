@@ -102,8 +102,10 @@ Partial Public Class frmDruckvorlagen
                     If .Tables.GetItem(99) Is Nothing = False Then .Tables.Remove(99)
                 End If
                 ' Whichever of 98 or 99 existed, the result is always a new 2-row, 3-column table
-                ' with ID 98: headings in row 1 and "Z1" in every cell of row 2.
+                ' with ID 98: headings in row 1 and "Z1" in every cell of row 2. Its columns are the
+                ' delivery note's (n, mem, bha), named again in Spalten, which deleting 98 cleared.
                 .Tables.Add(2, 3, 98)
+                If Not UltraGrid1.ActiveRow Is Nothing Then UltraGrid1.ActiveRow.Cells("Spalten").Value = "n,mem,bha,"
             End With
             With TextControl1.Tables.GetItem(98)
                 .Cells.GetItem(1, 1).Text = "Nr."

@@ -622,6 +622,27 @@ Public Class PrintTests
     ''' header once, a row for each position and none of the template's rows (Z1, Sum).</summary>
     <Fact>
     Public Sub InvoicePrintedWithThePositionTableMadeInTheTemplate()
+        InvoicePrintedWithTableOfTemplateCopy(Sub(f)
+                                                  OnDialog(Of dlgDruckvorlagen)(Sub(d)
+                                                                                    CType(Member(d, "typGesamtpreis"), Infragistics.Win.UltraWinEditors.UltraComboEditor).Value = 3
+                                                                                    For i = 0 To 5
+                                                                                        CType(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                                                    Next
+                                                                                End Sub)
+                                                  CType(Member(f, "cmdTA"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                              End Sub)
+    End Sub
+
+    ''' <summary>Issue 85.2: the same with the table of the button "Artikelpositionen (Standardtabelle)" (cmdTL: Nr. - Menge - Bezeichnung),
+    ''' which replaces the template's position and sums tables.</summary>
+    <Fact>
+    Public Sub InvoicePrintedWithTheStandardPositionTableOfTheTemplate()
+        InvoicePrintedWithTableOfTemplateCopy(Sub(f) CType(Member(f, "cmdTL"), Infragistics.Win.Misc.UltraButton).PerformClick())
+    End Sub
+
+    ''' <summary>Copies the invoice template, makes its position table with makeTable (the question to replace the table answered OK),
+    ''' saves the copy and prints an invoice with it: preview and printer show the header once, each position and no template rows.</summary>
+    Private Shared Sub InvoicePrintedWithTableOfTemplateCopy(ByVal makeTable As Action(Of frmDruckvorlagen))
         Dim copy As Long = 0
         RunUI(Sub()
                   StartBehindLicence()
@@ -629,13 +650,7 @@ Public Class PrintTests
                       Dim f = OpenTemplate("Faktura", 2)
                       copy = CopyTemplate(f, "Rechnung")
                       Answers.Enqueue(DialogResult.OK)
-                      OnDialog(Of dlgDruckvorlagen)(Sub(d)
-                                                        CType(Member(d, "typGesamtpreis"), Infragistics.Win.UltraWinEditors.UltraComboEditor).Value = 3
-                                                        For i = 0 To 5
-                                                            CType(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
-                                                        Next
-                                                    End Sub)
-                      CType(Member(f, "cmdTA"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      makeTable(f)
                       DocumentTests.ClickTool(f, "Save")
                       f.Close()
                       ClearMessages()
