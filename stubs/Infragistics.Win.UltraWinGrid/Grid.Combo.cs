@@ -477,7 +477,9 @@ namespace Infragistics.Win.UltraWinGrid
                 f.MinimizeBox = DialogSettings.MinimizeBox;
                 f.ShowInTaskbar = false;
                 f.StartPosition = FormStartPosition.CenterParent;
-                f.ClientSize = size;
+                // a user control within has scaled its children from the designer's font (6 x 13 a character) to the one here: so does the dialog
+                var scaled = Controls.OfType<ContainerControl>().FirstOrDefault(c => c.AutoScaleMode == AutoScaleMode.Font)?.CurrentAutoScaleDimensions ?? new SizeF(6, 13);
+                f.ClientSize = Size.Round(new SizeF(size.Width * scaled.Width / 6, size.Height * scaled.Height / 13));
                 oldParent?.Controls.Remove(this);
                 Dock = DockStyle.Fill;
                 Visible = true;

@@ -189,7 +189,7 @@ namespace Infragistics.Win.UltraWinToolbars
                 d = popups[pc] = new ToolStripDropDown();
                 Control back = null;
                 ClosesAsPopups(d);
-                d.Opening += (s, e) => { if (!RaiseBeforeToolDropdown(pc)) e.Cancel = true; else pc.Control.Visible = true; };
+                d.Opening += (s, e) => { if (!RaiseBeforeToolDropdown(pc)) e.Cancel = true; else { pc.Control.Visible = true; pc.Control.PerformLayout(); } }; // laid out afresh: hidden till now, it may never have docked its children
                 d.Opened += (s, e) =>
                 {
                     pc.OpenDropDowns.Add(d); back = FocusedControl(dockWithinContainer?.FindForm()); d.Focus();

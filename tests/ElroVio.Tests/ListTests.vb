@@ -283,14 +283,12 @@ Public Class ListTests
                               Dim tabs As Control = Member(chart, "_templateUltraChartUnpinnedTabAreaTop")
                               Dim pane As Control = Member(chart, "_templateUltraChartAutoHideControl")
                               Dim diagram As Control = Member(chart, "UltraChart1")
-                              Dim button As Control = Member(chart, "UltraButton15")
+                              Dim button As Control = Member(chart, "UltraButton21")
                               XClick(tabs, New Drawing.Rectangle(0, 0, 30, tabs.Height))
                               Assert.True(pane.Visible AndAlso button.Visible)
                               Assert.Equal(New Drawing.Rectangle(tabs.Left, tabs.Bottom, tabs.Width, 154), pane.Bounds)
-                              ' the chart type button lying topmost at the middle of UltraButton15
-                              Dim hit = button.Parent.GetChildAtPoint(New Drawing.Point(button.Left + button.Width \ 2, button.Top + button.Height \ 2))
                               XClick(button, button.ClientRectangle)
-                              Assert.Equal(hit.Tag, CType(diagram, Infragistics.Win.UltraWinChart.UltraChart).ChartType)
+                              Assert.Equal(button.Tag, CType(diagram, Infragistics.Win.UltraWinChart.UltraChart).ChartType)
                               Assert.True(pane.Visible)
                               ' a click on the chart below the pane
                               Dim below = diagram.PointToClient(pane.PointToScreen(New Drawing.Point(0, pane.Height)))
@@ -308,6 +306,21 @@ Public Class ListTests
                               XClick(tabs, New Drawing.Rectangle(0, 0, 30, tabs.Height))
                               Dim row = {"UltraButton15", "UltraButton16", "UltraButton17"}.Select(Function(n) CType(Member(chart, n), Control)).ToList
                               Assert.Empty(From a In row From b In row Where a IsNot b AndAlso a.Bounds.IntersectsWith(b.Bounds) Select a.Name)
+                          End Sub)
+    End Sub
+
+    ''' <summary>The 20 favourite chart types, moved from their tab pages into the pane (F1's new ContainerControl), are flowed
+    ''' there as they come: each has a place of its own within the pane's width (UltraButton18, 25, 7 and 40 lay at one place).</summary>
+    <Fact>
+    Public Sub ChartTypeButtonsOfTheFlownOutPaneEachHaveTheirPlace()
+        WithCustomerChart(Sub(chart)
+                              Dim tabs As Control = Member(chart, "_templateUltraChartUnpinnedTabAreaTop")
+                              XClick(tabs, New Drawing.Rectangle(0, 0, 30, tabs.Height))
+                              Dim pane = CType(Member(chart, "UltraButton18"), Control).Parent
+                              Dim buttons = pane.Controls.Cast(Of Control).ToList
+                              Assert.Equal(20, buttons.Count)
+                              Assert.Empty(From a In buttons From b In buttons Where a IsNot b AndAlso a.Bounds.IntersectsWith(b.Bounds) Select a.Name & "/" & b.Name)
+                              Assert.Empty(From b In buttons Where b.Left < 0 OrElse b.Right > pane.ClientSize.Width Select b.Name)
                           End Sub)
     End Sub
 
