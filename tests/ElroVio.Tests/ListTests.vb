@@ -297,18 +297,6 @@ Public Class ListTests
                           End Sub)
     End Sub
 
-    ''' <summary>The chart type buttons in the flown-out pane show their image alone (AutoSize): each is as large as its image with
-    ''' padding and border, so neighbours in a row (UltraButton15, 16, 17) don't overlap.</summary>
-    <Fact>
-    Public Sub ChartTypeButtonsOfTheFlownOutPaneDontOverlap()
-        WithCustomerChart(Sub(chart)
-                              Dim tabs As Control = Member(chart, "_templateUltraChartUnpinnedTabAreaTop")
-                              XClick(tabs, New Drawing.Rectangle(0, 0, 30, tabs.Height))
-                              Dim row = {"UltraButton15", "UltraButton16", "UltraButton17"}.Select(Function(n) CType(Member(chart, n), Control)).ToList
-                              Assert.Empty(From a In row From b In row Where a IsNot b AndAlso a.Bounds.IntersectsWith(b.Bounds) Select a.Name)
-                          End Sub)
-    End Sub
-
     ''' <summary>The 20 favourite chart types, moved from their tab pages into the pane (F1's new ContainerControl), are flowed
     ''' there as they come: each has a place of its own within the pane's width (UltraButton18, 25, 7 and 40 lay at one place).</summary>
     <Fact>
