@@ -1349,6 +1349,41 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
+    ''' <summary>J20: with a mask chosen in the phone mask wizard (key CFGphone, "0049 (xxx) ..."), a new number typed into the phone
+    ''' editor stands in the mask's places after the international prefix and is stored with its literals, the empty extension left out.</summary>
+    <Fact>
+    Public Sub NewPhoneTypedIntoTheWizardsMask()
+        Dim klid = NewCompany("Maskenwahl Glas KG")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      Pump()
+                      WhenShown(Of dlgWizzard)(Sub(d)
+                                                   DirectCast(Member(d, "PhoneUseMask"), Infragistics.Win.UltraWinEditors.UltraCheckEditor).Checked = True
+                                                   Dim masks As UltraCombo = Member(d, "UltraComboMaskF")
+                                                   masks.SelectedRow = masks.Rows(1)
+                                                   DirectCast(Member(d, "UltraButton2"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                               End Sub)
+                      ClickTool(frm, "CFGphone")
+                      Pump()
+                      Dim shown As String = Nothing
+                      StartTests.WhenShownTyped(Of Form)(Sub(f)
+                                                         End Sub,
+                                                         Sub(f)
+                                                             Dim p = Descendants(f).OfType(Of sdsProxyPhones).First
+                                                             shown = DirectCast(Member(p, "NummerMask"), Infragistics.Win.UltraWinEditors.EditorButtonControlBase).InnerControl.Text
+                                                             DirectCast(Member(p, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                         End Sub, "type 2211234567")
+                      ClickTool(frm, "newPhone")
+                      Pump()
+                      CFG.Globale.PhoneEditParamater = New CFG.clsPhoneEditParameter
+                      StartTests.Answered()
+                      Assert.Equal("0049 (221) 1234567  -     ", shown)
+                      Assert.Equal("0049 (221) 1234567", Query("SELECT Nummer FROM Verbindungen WHERE KID=@p0", klid).Rows(0)(0))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
     ''' <summary>J16: after a real click on "Neuer Kontakt" the pointer goes on to the dialog's Firma box and rests there a moment; the
     ''' clicked tool's tooltip does not come up under it over the dialog and take the next click, into Zusatz just below.</summary>
     <Fact>
