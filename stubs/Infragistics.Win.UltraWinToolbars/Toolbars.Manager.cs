@@ -498,11 +498,11 @@ namespace Infragistics.Win.UltraWinToolbars
                 if (c is ToolStrip ts)
                 {
                     ts.AutoSize = false;
-                    ts.LayoutStyle = ToolStripLayoutStyle.HorizontalStackWithOverflow;
+                    ts.LayoutStyle = (ts.Tag as UltraToolbar)?.IsMainMenuBar == true ? ToolStripLayoutStyle.Flow : ToolStripLayoutStyle.HorizontalStackWithOverflow;
                 }
                 int h = c.GetPreferredSize(new Size(w, 0)).Height;
-                // a ribbon group holding a control (frmDruckvorlagen's page size and margins, three rows) is as tall as it
-                if (c is ToolStrip s) h = Math.Max(Math.Min(Math.Max(h, 25), 40), s.Items.OfType<ToolStripControlHost>().Where(i => i.Tag is ToolItemInfo t && t.Tool.Root is ControlContainerTool).Select(i => i.Control.Height + i.Margin.Vertical + s.Padding.Vertical).DefaultIfEmpty(0).Max());
+                // a ribbon group holding a control (frmDruckvorlagen's page size and margins, three rows) is as tall as it; a main menu bar as its rows
+                if (c is ToolStrip s) h = Math.Max(Math.Min(Math.Max(h, 25), s.LayoutStyle == ToolStripLayoutStyle.Flow ? int.MaxValue : 40), s.Items.OfType<ToolStripControlHost>().Where(i => i.Tag is ToolItemInfo t && t.Tool.Root is ControlContainerTool).Select(i => i.Control.Height + i.Margin.Vertical + s.Padding.Vertical).DefaultIfEmpty(0).Max());
                 c.SetBounds(0, y, w, h);
                 y += h;
             }

@@ -669,6 +669,26 @@ Public Class StartTests
                   End Sub)
     End Sub
 
+    ''' <summary>J12: FListe's main menu bar (Main, IsMainMenuBar) wraps its tools to a further row where the window is too narrow for
+    ''' one, as the library's main menu bar does: each of its shown tools lies whole on the shown bar, and a real click on Daten
+    ''' aktualisieren (dropped from the bar before) shows a new invoice.</summary>
+    <Fact>
+    Public Sub MainBarShowsEachToolAtTheWindowsWidth()
+        InProgram(Sub()
+                      Dim area = DirectCast(Member(Stg.frmL, "_MasterPanel_Toolbars_Dock_Area_Top"), Control)
+                      Dim bar = area.Controls.OfType(Of ToolStrip).Single(Function(s) s.Name = "toolbar_Main")
+                      Dim m = DirectCast(Member(Stg.frmL, "UltraToolbarsManager1"), UltraToolbarsManager)
+                      For Each t In m.Toolbars("Main").Tools.Cast(Of ToolBase).Where(Function(x) x.SharedProps.Visible)
+                          Dim item = bar.Items(t.Key)
+                          Assert.True(item.Visible AndAlso bar.ClientRectangle.Contains(item.Bounds) AndAlso area.ClientRectangle.Contains(bar.Bounds), t.Key & " " & item.Bounds.ToString & " " & bar.Bounds.ToString)
+                      Next
+                      NewInvoice("Neu über die Leiste")
+                      XClick(bar, bar.Items("Aktualisieren").Bounds)
+                      Assert.True(ListShows("R", "Neu über die Leiste"))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
     ''' <summary>J13: About shows the program's name and version.</summary>
     <Fact>
     Public Sub AboutShowsTheProgram()
