@@ -339,11 +339,11 @@ L0:     Stg.sdsMessage(Err.Description, MsgBoxStyle.OkOnly, "Belegaufbau einstel
                 If Not .IsNull("ABNR") Then Me.ABNR = .Item("ABNR")
                 If Not .IsNull("Ort") Then Me.Ort = .Item("Ort")
                 If Not .IsNull("ZZ") Then Me.ZZ.Value = .Item("ZZ")
-                If Not .IsNull("Lieferung") Then Me.Lieferung.Text = .Item("Lieferung") Else Me.Lieferung.Text = ""
+                If Not .IsNull("Lieferung") Then Me.Lieferung.Text = .Item("Lieferung") Else If Not .IsNull("FID") Then Me.Lieferung.Text = ""
                 Me.KLPID.Value = .Item("KLPID")
-                ' Any non-zero calcnetto means net calculation. A null value also falls back to
-                ' net.
-                If Not .IsNull("calcnetto") Then Me.optCalcNetto.Value = .Item("calcnetto") <> 0 Else Me.optCalcNetto.Value = True
+                ' Any non-zero calcnetto means net calculation. A null value of a stored document
+                ' falls back to net; a new document keeps the defaults FChild_Load set.
+                If Not .IsNull("calcnetto") Then Me.optCalcNetto.Value = .Item("calcnetto") <> 0 Else If Not .IsNull("FID") Then Me.optCalcNetto.Value = True
 
                 ' A document with no cost center gets the default only while it is unsaved. A
                 ' stored document with a null cost center keeps the combo as it is.

@@ -187,6 +187,38 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>J09: a new offer (key Neu) takes the settings' delivery text for offers and their net calculation switched
+    ''' off, and stores them; a new invoice shows the current month as its delivery.</summary>
+    <Fact>
+    Public Sub NewDocumentsTakeTheDeliveryAndNetDefaultsOfTheSettings()
+        Dim klid = NewCustomer("Glaserei Vorgabe")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim oldText = CFG.Globale.textLieferungAusführungAngebot
+                  Dim oldNetto = CFG.Globale.BelegCalcNetto
+                  Try
+                      CFG.Globale.textLieferungAusführungAngebot = "Lieferung in KW 12"
+                      CFG.Globale.BelegCalcNetto = False
+                      Dim a = NewDocument("SdsInvoiceGridA")
+                      Assert.Equal("Lieferung in KW 12", DirectCast(Member(a, "Lieferung"), Control).Text)
+                      Assert.False(CBool(Member(a, "optCalcNetto").Value))
+                      a.setKunde(New clsAdress(klid, -1), True)
+                      ClickTool(a, "Speichern")
+                      Dim row = Query("SELECT Lieferung, calcnetto FROM A WHERE FID=@p0", a.BelegID).Rows(0)
+                      Assert.Equal("Lieferung in KW 12", row("Lieferung"))
+                      Assert.Equal(0, CInt(row("calcnetto")))
+                      Dim r = NewDocument("SdsInvoiceGridR")
+                      Assert.Equal(Format(Today, "MMMM"), DirectCast(Member(r, "Lieferung"), Control).Text)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      CFG.Globale.textLieferungAusführungAngebot = oldText
+                      CFG.Globale.BelegCalcNetto = oldNetto
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J31: a double click on a row of the invoice list opens that invoice with its positions.</summary>
     <Fact>
     Public Sub DoubleClickOpensTheStoredInvoice()
@@ -965,6 +997,8 @@ Public Class DocumentTests
                   Try
                       Dim f = NewDocument("SdsInvoiceGridR")
                       Dim lief As Control = Member(f, "Lieferung")
+                      ' A new invoice shows the current month there; emptied, the double-click puts the day in alone.
+                      lief.Text = ""
                       XClick(lief, New Drawing.Rectangle(lief.Width - 10, 0, 10, lief.Height))
                       Pump()
                       Dim cal = DeliveryCalendar(f)
