@@ -247,6 +247,18 @@ namespace TXTextControl
             return null;
         }
 
+        /// <summary>Selects the text of the cell after (or before) the one at pos0, as Tab (Shift+Tab) in a table does; the first
+        /// and the last cell stay.</summary>
+        internal void SelectNextCell(int pos0, bool forward)
+        {
+            var cell = CellAt(pos0);
+            if (cell == null) return;
+            var cells = new List<TableCell>();
+            foreach (var r in RowList) cells.AddRange(r.CellList);
+            int i = cells.IndexOf(cell) + (forward ? 1 : -1);
+            if (i >= 0 && i < cells.Count) Doc.Box.Select(CellStart0(cells[i]), CellTextOf(cells[i].Value).Length);
+        }
+
         /// <summary>Takes over what was typed into the table when the text still has the table's shape.</summary>
         internal void SyncFromText()
         {

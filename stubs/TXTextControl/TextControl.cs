@@ -383,7 +383,15 @@ namespace TXTextControl
         internal TextFrame SelectedFrame { get; private set; }
         internal void SelectFrame(TextFrame f) { SelectedFrame = f; foreach (var v in _frameViews) v.Invalidate(); }
         protected override void OnMouseDown(MouseEventArgs e) { SelectFrame(null); base.OnMouseDown(e); }
-        protected override void OnKeyDown(KeyEventArgs e) { SelectFrame(null); base.OnKeyDown(e); }
+        protected override void OnKeyDown(KeyEventArgs e)
+        {
+            SelectFrame(null);
+            base.OnKeyDown(e);
+            var table = e.KeyCode == Keys.Tab && !e.Control && !e.Handled ? Doc.TableAt(SelectionStart) : null;
+            if (table == null) return;
+            e.Handled = e.SuppressKeyPress = true;   // Tab in a table goes to the next cell (Shift+Tab to the one before) and types no tab
+            table.SelectNextCell(SelectionStart, !e.Shift);
+        }
 
         protected override void OnVScroll(EventArgs e) { base.OnVScroll(e); ShowFrames(); }
         protected override void OnHScroll(EventArgs e) { base.OnHScroll(e); ShowFrames(); }

@@ -559,6 +559,37 @@ Public Class TextTests
               End Sub)
     End Sub
 
+    ''' <summary>J51: in a table of a new text document (key TXT) the key Tab goes from cell to cell: the texts typed into the
+    ''' cells of a row stay in their cells and are printed.</summary>
+    <Fact>
+    Public Sub TextTypedWithTabIntoTableCellsIsPrinted()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = NewTextWindow()
+                      Dim T = d.TextControl1
+                      T.Selection.Text = "Angebot Verglasung" & vbLf
+                      T.Tables.Add(2, 3)
+                      Dim tbl = T.Tables.GetItem()
+                      Dim p = T.GetPositionFromCharIndex(T.Selection.Start)
+                      XClick(T, New Drawing.Rectangle(p.X + 2, p.Y + 2, 2, 2))
+                      XDo("type Pos1")
+                      XDo("key Tab")
+                      XDo("type Floatglas")
+                      XDo("key Tab")
+                      XDo("type ""4 mm""")
+                      Assert.Equal("Pos1|Floatglas|4 mm", String.Join("|", Enumerable.Range(1, 3).Select(Function(c) tbl.Cells(1, c).Text)))
+                      Dim since = Date.Now
+                      DocumentTests.ClickTool(d, "Drucken")
+                      Assert.Contains("Pos1 Floatglas 4 mm", Words(PrintedPdf(since, "Angebot Verglasung")))
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 49.2: the items of every toolbar lie side by side, none over another, in the mail merge (frmMailMerge) once
     ''' laid out and after its size changes, and in the document editor (FChild).</summary>
     <Fact>
