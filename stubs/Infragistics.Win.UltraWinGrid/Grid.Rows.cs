@@ -63,6 +63,8 @@ namespace Infragistics.Win.UltraWinGrid
             if (e.ListChangedType != ListChangedType.ItemChanged || band.SortedColumns.Count > 0 || band.ColumnFilters.HasFilters)
                 dirty = true;
             grid.DataChangedInList(this, e);
+            // as the real grid, an added item gets its row (and InitializeRow) at once, with the values it has now
+            if (e.ListChangedType == ListChangedType.ItemAdded) EnsureRows();
         }
 
         internal static object KeyOf(object item, int index)

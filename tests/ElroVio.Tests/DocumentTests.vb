@@ -116,6 +116,28 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>J29/J31: the first save of a new invoice adds its row to the invoice list at once: the list's count
+    ''' label follows and the new row is the active one.</summary>
+    <Fact>
+    Public Sub SavedNewInvoiceIsCountedAndActiveInList()
+        Dim klid = NewCustomer("Glaserei Zaehlen")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  Try
+                      Dim g = ListGrid("SdsInvoiceGridR")
+                      Dim n = g.Rows.Count
+                      Dim f = NewDocument("SdsInvoiceGridR")
+                      f.setKunde(New clsAdress(klid, -1), True)
+                      ClickTool(f, "Speichern")
+                      Assert.Equal(n + 1, g.Rows.Count)
+                      Assert.StartsWith((n + 1).ToString & " ", Member(Member(Stg.frmL, "SdsInvoiceGridR"), "LabelAnzahl").Text)
+                      Assert.Equal(f.BelegID, CLng(g.ActiveRow.Cells("FID").Value))
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Makes a saved document of the list's type (grid SdsInvoiceGridA/AB/R) with positions of these net amounts.</summary>
     Friend Shared Function SavedDocument(ByVal gridName As String, ByVal klid As Integer, ParamArray netto() As Double) As FChild
         Dim f = NewDocument(gridName)
