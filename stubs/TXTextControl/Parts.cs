@@ -109,7 +109,7 @@ namespace TXTextControl
         public bool ConnectedToPrevious { get; set; }
         public string Text { get { return Doc.Text.Replace("\n", "\r\n"); } }
 
-        public void Activate() { if (_owner != null) _owner.RaiseHeaderFooterActivated(this); }
+        public void Activate() { if (_owner != null) { _owner.EditHeaderFooter(this); _owner.RaiseHeaderFooterActivated(this); } }
         public void Deactivate() { if (_owner != null) _owner.RaiseHeaderFooterDeactivated(this); }
     }
 
@@ -137,6 +137,7 @@ namespace TXTextControl
 
         public void Remove(HeaderFooterType type)
         {
+            foreach (var h in List) if ((type & h.Type) != 0 && h.Doc.Box.Parent != null) h.Doc.Box.Parent.Controls.Remove(h.Doc.Box);   // no longer edited
             List.RemoveAll(h => (type & h.Type) != 0);
         }
 

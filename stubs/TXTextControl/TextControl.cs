@@ -379,10 +379,37 @@ namespace TXTextControl
             }
         }
 
+        // ---- headers and footers on screen ---------------------------------------------
+        /// <summary>An activated header or footer is edited in its own text box, a header's at the page's top, a footer's at the
+        /// control's foot (as the frame view's box), until a click into the text deactivates it.</summary>
+        private HeaderFooter _editedHf;
+        internal void EditHeaderFooter(HeaderFooter hf)
+        {
+            if (_editedHf != null && _editedHf != hf) EndHeaderFooter();
+            var box = hf.Doc.Box;
+            if (box.Parent != this)
+            {
+                box.ScrollBars = RichTextBoxScrollBars.None;
+                box.TextChanged += (s, a) => { if (box.Visible) RaiseChanged(); };
+                Controls.Add(box);
+            }
+            if (!box.IsHandleCreated) { IntPtr h = box.Handle; }   // as the frame view's (TxFrameView.OnParentChanged)
+            _editedHf = hf;
+            Point o = GetPositionFromCharIndex(0);
+            int height = box.Font.Height * 3;
+            bool header = hf.Type == HeaderFooterType.Header || hf.Type == HeaderFooterType.FirstPageHeader;
+            box.Bounds = new Rectangle(o.X, header ? Math.Max(0, o.Y) : ClientSize.Height - height, ClientSize.Width - 2 * o.X, height);
+            box.Show();
+            box.BringToFront();
+            box.Focus();
+            box.Select(box.TextLength, 0);
+        }
+        private void EndHeaderFooter() { var hf = _editedHf; _editedHf = null; hf.Doc.Box.Hide(); hf.Deactivate(); }
+
         /// <summary>The frame clicked last (TextFrames.GetItem), until the input goes back to the text.</summary>
         internal TextFrame SelectedFrame { get; private set; }
         internal void SelectFrame(TextFrame f) { SelectedFrame = f; foreach (var v in _frameViews) v.Invalidate(); }
-        protected override void OnMouseDown(MouseEventArgs e) { SelectFrame(null); base.OnMouseDown(e); }
+        protected override void OnMouseDown(MouseEventArgs e) { SelectFrame(null); if (_editedHf != null) EndHeaderFooter(); base.OnMouseDown(e); }
         protected override void OnKeyDown(KeyEventArgs e)
         {
             SelectFrame(null);

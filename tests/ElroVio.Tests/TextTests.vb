@@ -769,6 +769,33 @@ Public Class TextTests
               End Sub)
     End Sub
 
+    ''' <summary>J51: after the tool Kopfzeile (Header) of a new text document the keys typed go into the header, not into the
+    ''' document's text, and the header is printed (Drucken) at the page's top, above the text.</summary>
+    <Fact>
+    Public Sub TextTypedIntoHeaderIsPrintedAtPageTop()
+        Dim mark = "Kopf" & (DateTime.Now.Ticks Mod 100000).ToString
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = NewTextWindow()
+                      Dim T = d.TextControl1
+                      T.Selection.Text = "Angebot Fassade" & vbLf
+                      DocumentTests.ClickTool(d, "Header")
+                      XDo("type --delay 20 " & mark)
+                      Assert.Equal(mark, T.HeadersAndFooters.GetItem(TXTextControl.HeaderFooterType.Header).Text)
+                      Assert.DoesNotContain(mark, T.Text)
+                      Dim since = DateTime.Now.AddSeconds(-1)
+                      DocumentTests.ClickTool(d, "Drucken")
+                      Assert.Contains("Angebot Fassade", PrintedPdf(since, mark))
+                      Assert.Equal(mark, PrintedPdf(since, mark, String.Format("-r 72 -x 0 -y 0 -W 595 -H {0}", CInt(T.PageMargins.Top * 0.72))).Trim)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 58.1: a text frame added (TXF) before a word of a typed line is printed (Drucken) in that line like one large
     ''' character: no word of the text lies in the frame's square, the word after it follows it on the line's foot, the line's
     ''' last word wraps below the frame.</summary>
