@@ -171,6 +171,37 @@ Public Class PrintTests
               End Sub)
     End Sub
 
+    ''' <summary>J30: a partial invoice made with the invoice list's addR tool "Teilrechnung" (addTR, keyB 6) is previewed
+    ''' titled with its type, "Teilrechnung Nr.", and without the final invoice's payments rows (abzüglich, Restbetrag).</summary>
+    <Fact>
+    Public Sub PartialInvoicePreviewedWithItsOwnTitle()
+        Dim klid = DocumentTests.NewCustomer("Glaserei Teil")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim grid = Member(Stg.frmL, "SdsInvoiceGridR")
+                      DocumentTests.ClickTool(grid, "addTR")
+                      Dim f = Application.OpenForms.OfType(Of FChild).Last()
+                      f.setKunde(New clsAdress(klid, -1), True)
+                      DocumentTests.ClickTool(f, "Speichern")
+                      DocumentTests.AddArticle(f, "Teilleistung Fenster", 500)
+                      DocumentTests.ClickTool(f, "Speichern")
+                      Assert.Equal(CInt(typeInvoice.Teilrechnung), CInt(Query("SELECT keyB FROM R WHERE FID=@p0", f.BelegID).Rows(0)(0)))
+                      ActivateRow(grid, f.BelegID)
+                      DocumentTests.ClickTool(grid, "DruckenV")
+                      Pump()
+                      Dim doc = OpenDruck().Last.TextControl1.Text
+                      Assert.Contains("Teilrechnung Nr. ", doc)
+                      Assert.DoesNotContain("Schlussrechnung", doc)
+                      Assert.DoesNotContain("Restbetrag", doc)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J56: in the settings' print page (cfgPrint) a real click on the drop-down button of a document type's template
     ''' cell (GridPrintTemplates, clicks select rows there) opens the template list; the template picked is stored (OK) as
     ''' that type's default.</summary>
