@@ -243,6 +243,11 @@ Partial Public Class frmStatistik
                 Case "printXLS"
                     Dim X As New InvoiceListExcelExporter
                     X.exportExcel(UltraGrid1, "Mappe1", True)
+                Case "printTXT"
+                    Dim V As New PrintingTemplates
+                    V.getTemplateBildschirmListe()
+                    TextDocumentNew(V.Vorlage)
+                    druckBildschirmListeTXT(UltraGrid1, CType(mdiText.ActiveMdiChild, Druck).TextControl1, LabelHead.Text, SdsDateRangeEditor1.DateRangeCaption.Text, False)
                 Case "intervallLY", "intervallRY", "intervallSY"
                     SdsDateRangeEditor1.DateRangeType = sdsDateRangeEditor.TypeDateRange.Jahr
                 Case "intervallLQ", "intervallRQ", "intervallSQ"

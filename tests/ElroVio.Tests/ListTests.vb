@@ -799,6 +799,29 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 89.2: a list shown in frmStatistik (invoice register, key printTXT) opens as a new document in the word processing window.</summary>
+    <Fact>
+    Public Sub ListExportedToTextWindow()
+        RunUI(Sub()
+                  SeedInvoices()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFromRibbon(Of frmStatistik)("RAB")
+                      ClickTool(f, "printTXT")
+                      Pump()
+                      Assert.Empty(Messages)
+                      Dim T = TextTests.TextWindows().Single.TextControl1
+                      Dim zeitraum = CType(Member(Member(f, "SdsDateRangeEditor1"), "DateRangeCaption"), Control).Text
+                      Assert.StartsWith(CType(Member(f, "LabelHead"), Control).Text & vbLf & zeitraum & vbLf, T.Text.Replace(vbCr, ""))
+                      Assert.Contains(SeedOpen.ToString, T.Text)
+                  Finally
+                      CloseAll(Of frmStatistik)()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 59.3: the statistics window's period popup shows its content whole: its OK button stands within the popup
     ''' and the screen, and a real click on it takes the year and closes the popup.</summary>
     <Fact>
