@@ -342,7 +342,7 @@ Partial Class Kasse
             rw("Einnahme") = dblE
             rw("Ausgabe") = dblA
             rw("Buchungstext") = Buchungstext.Text
-            If SK.Value IsNot Nothing AndAlso IsNumeric(SK.Value) Then rw("Konto") = CInt(SK.Value)
+            If SK.IsItemInList() Then rw("Konto") = CInt(SK.Value)
             setTaxToRow(rw, NumVal(MWST.Value))
             clsK.tblK.Rows.Add(rw)
             clsK.speichern("Kasse")
@@ -640,7 +640,7 @@ Partial Class Kasse
             dRow("Einnahme") = dblE
             dRow("Ausgabe") = dblA
             dRow("Buchungstext") = EditBuchungstext.Text
-            If EditSK.Value IsNot Nothing AndAlso IsNumeric(EditSK.Value) Then dRow("Konto") = CInt(EditSK.Value) Else dRow("Konto") = DBNull.Value
+            If EditSK.IsItemInList() Then dRow("Konto") = CInt(EditSK.Value) Else dRow("Konto") = DBNull.Value
             setTaxToRow(dRow, NumVal(EditMWST.Value))
             clsK.speichern("Kasse")
             ' Eine Buchung in einen anderen Monat verschwindet aus der Liste dieses Monats.
@@ -781,7 +781,7 @@ Partial Class Kasse
                     rw("Buchungstext") = Buchungstext.Text
                     rw("Einnahme") = NumVal(Einnahme.Value)
                     rw("Ausgabe") = NumVal(Ausgabe.Value)
-                    If SK.Value IsNot Nothing AndAlso IsNumeric(SK.Value) Then rw("Konto") = CInt(SK.Value)
+                    If SK.IsItemInList() Then rw("Konto") = CInt(SK.Value)
                     rw("MWST") = NumVal(MWST.Value)
                     tbl.Rows.Add(rw)
                     saveTemplates()

@@ -1419,6 +1419,33 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 89.1: "44" typed into the cash book's Sachkonto box (it names no account of the list), Tab, Ausgabe 5,00 and a
+    ''' click on "Buchen": the booking is stored without an account, as with an empty box, not with Konto 44.</summary>
+    <Fact>
+    Public Sub CashBookTypedNumberNamingNoAccountBookedWithout()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of Kasse)("Kasse")
+                      Ctl(f, "Datum").Value = Today
+                      Pump()
+                      DocumentTests.UnderLoop(f, ClickOn(Ctl(f, "SK")), "key ctrl+a", "type 44", "key Tab", ClickOn(Ctl(f, "Ausgabe")), "key ctrl+a", "type 5,00", "key Tab", ClickOn(Ctl(f, "cmdAdd")))
+                      Pump()
+                      Dim k = Query("SELECT Ausgabe, Konto FROM Kasse")
+                      Assert.Equal(1, k.Rows.Count)
+                      Assert.Equal(5.0, CDbl(k.Rows(0)("Ausgabe")))
+                      Assert.True(IsDBNull(k.Rows(0)("Konto")), "stored without an account, not " & k.Rows(0)("Konto").ToString)
+                      Assert.Empty(Messages)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 81.3: in the cash book, a real click into the white area below Buchungstext's one text line (focus in
     ''' Sachkonto before), "Briefmarken" typed, Einnahme 12,00 and "Buchen": the text goes into Buchungstext, not into
     ''' Sachkonto, and the booking is stored with it.</summary>
