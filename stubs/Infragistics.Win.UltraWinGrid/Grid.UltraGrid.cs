@@ -1193,15 +1193,18 @@ namespace Infragistics.Win.UltraWinGrid
             }
 
             // a key's KeyUp in the cell's editor reaches the grid (F3 there opens the blank article); F2 first leaves edit
-            // mode (the library's toggle), not the F2 whose KeyDown opened the editor
+            // mode (the library's toggle), not the F2 whose KeyDown opened the editor; so in the view, which keeps the focus
+            // of a list editor
             private bool _f2Opened;
 
             private void EditorKeyUp(object sender, KeyEventArgs e)
             {
-                if (e.KeyCode == Keys.F2 && IsCurrentCellInEditMode && !_f2Opened) { try { EndEdit(); } catch { } Focus(); }
+                EndByF2(e);
                 if (e.KeyCode == Keys.F2) _f2Opened = false;
                 _owner.OnKeyUp(e);
             }
+
+            private void EndByF2(KeyEventArgs e) { if (e.KeyCode == Keys.F2 && IsCurrentCellInEditMode && !_f2Opened) { try { EndEdit(); } catch { } Focus(); } }
 
             // Mono's cell editor keeps Tab and Enter (its KeyDown): the grid's line takes them; F4 in a list editor that has the
             // focus opens or closes its list (Mono's list takes Alt+Down only; keys sent on by the view go through its OnKeyDown)
@@ -1372,7 +1375,7 @@ namespace Infragistics.Win.UltraWinGrid
                 base.OnKeyDown(e);
             }
 
-            protected override void OnKeyUp(KeyEventArgs e) { _enterForwarded = _f2Opened = false; _owner.OnKeyUp(e); if (!e.Handled) base.OnKeyUp(e); }
+            protected override void OnKeyUp(KeyEventArgs e) { EndByF2(e); _enterForwarded = _f2Opened = false; _owner.OnKeyUp(e); if (!e.Handled) base.OnKeyUp(e); }
             protected override void OnKeyPress(KeyPressEventArgs e) { _owner.OnKeyPress(e); if (!e.Handled) base.OnKeyPress(e); }
             private MouseEventArgs Shift(MouseEventArgs e) => new MouseEventArgs(e.Button, e.Clicks, e.X + Left, e.Y + Top, e.Delta);
             protected override void OnMouseDown(MouseEventArgs e)

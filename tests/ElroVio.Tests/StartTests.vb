@@ -108,6 +108,15 @@ Public Class StartTests
         XClick(header, header.Items.Cast(Of ToolStripItem).First(Function(i) i.Text = text).Bounds)
     End Sub
 
+    ''' <summary>Real clicks on the tab of frmStamm that shows this text, then on the cell of column col in the row whose column
+    ''' byCol shows text.</summary>
+    Private Shared Sub ClickCell(ByVal f As frmStamm, ByVal tab As String, ByVal col As String, ByVal byCol As String, ByVal text As String)
+        ClickTab(f, tab)
+        Dim v = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView).First(Function(c) c.Visible)
+        Dim i = Enumerable.Range(0, v.RowCount).First(Function(x) CStr(v.Rows(x).Cells(v.Columns(byCol).Index).FormattedValue) = text)
+        XClick(v, v.GetCellDisplayRectangle(v.Columns(col).Index, i, False))
+    End Sub
+
     ''' <summary>Starts the program behind the licence check, runs the job, ends the program.</summary>
     Private Shared Sub InProgram(ByVal job As Action)
         RunUI(Sub()
@@ -501,18 +510,31 @@ Public Class StartTests
     <Fact>
     Public Sub MasterDataCellOpensByF2()
         InProgram(Sub()
-                      WhenShownTyped(Of frmStamm)(Sub(f)
-                                                      ClickTab(f, "Titel")
-                                                      Dim v = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView).First(Function(c) c.Visible)
-                                                      Dim i = Enumerable.Range(0, v.RowCount).First(Function(x) CStr(v.Rows(x).Cells(v.Columns("Titel").Index).FormattedValue) = "Dipl.-Ing.")
-                                                      XClick(v, v.GetCellDisplayRectangle(v.Columns("Titel").Index, i, False))
-                                                  End Sub,
+                      WhenShownTyped(Of frmStamm)(Sub(f) ClickCell(f, "Titel", "Titel", "Titel", "Dipl.-Ing."),
                                                   Sub(f) f.Close(),
                                                   "key F2", "key End", "type "" (FH)""", "key Return")
                       ClickTool("Stammdaten")
                       Answered()
                       Assert.Empty(Messages)
                       Assert.Equal("Dipl.-Ing. (FH)", Query("select Titel from StmTitel where Kurz='Dipl.-Ing.'").Rows(0)(0))
+                  End Sub)
+    End Sub
+
+    ''' <summary>Issue 88.1: frmStamm, Zahlungsziele: a click on a term's Zahlungsweise cell, F2 (its list editor opens), Down (the
+    ''' next item picked), F2 again and Down: the second F2 ends the edit with the picked item kept, as in a text cell, so the last
+    ''' Down moves to the next row and the term is stored with the item picked.</summary>
+    <Fact>
+    Public Sub MasterDataListCellClosedByF2()
+        Dim open As Boolean
+        InProgram(Sub()
+                      WhenShownTyped(Of frmStamm)(Sub(f) ClickCell(f, "Zahlungsgziele", "keyPM", "ZahlungszielText", "zahlbar sofort ohne Abzug"),
+                                                  Sub(f) open = DirectCast(Member(f, "GridStamm"), UltraGrid).ActiveCell.IsInEditMode,
+                                                  "key F2", "key Down", "key F2", "key Down")
+                      ClickTool("Stammdaten")
+                      Answered()
+                      Assert.Empty(Messages)
+                      Assert.False(open, "the list editor is closed")
+                      Assert.Equal(1, CInt(Query("select keyPM from StmZahlungsziel where ZahlungszielText='zahlbar sofort ohne Abzug'").Rows(0)(0)))
                   End Sub)
     End Sub
 
