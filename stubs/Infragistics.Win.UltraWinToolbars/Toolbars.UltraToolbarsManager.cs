@@ -664,6 +664,7 @@ namespace Infragistics.Win.UltraWinToolbars
             if (string.IsNullOrEmpty(item.Name)) item.Name = inst.Key;
             item.Tag = new ToolItemInfo { Tool = inst, OnBar = onBar };
             item.MouseDown += (s, e) => { if (item.Owner != null) closeToolTip?.Invoke(item.Owner, new object[] { null }); };
+            item.MouseEnter += (s, e) => { if (item.Owner != null) LetClicksThrough(item.Owner); };
             scope.Bind(sp, item);
             return item;
         }
@@ -671,6 +672,26 @@ namespace Infragistics.Win.UltraWinToolbars
         /// <summary>Mono's ToolStrip keeps an item's tooltip timer running through a press on it (it stops it only when the pointer leaves
         /// the item): a tool that opens a modal dialog got its tooltip shown later under the pointer over that dialog, where it took the next click.</summary>
         private static readonly MethodInfo closeToolTip = typeof(ToolStrip).GetMethod("CloseToolTip", BindingFlags.Instance | BindingFlags.NonPublic);
+
+        /// <summary>Mono shows a strip's tooltip as a window of its own just below the pointer, and that window took a press: FListe's main bar,
+        /// two rows at 1400 px, lost the first click on "Daten aktualisieren" under the tooltip of "Projekte" above it (the strip closes the tooltip
+        /// only once it sees the pointer leave its tool, after the press). As the pointer enters a tool, the tooltip's X window gets an empty input shape
+        /// (X SHAPE extension), so a press where it lies reaches the window under it, as a Windows tooltip lets it through.</summary>
+        private static void LetClicksThrough(ToolStrip strip)
+        {
+            if (toolTipWindow == null || tipWindow == null || hwndOf == null || xDisplay == null) return;
+            var tip = (Control)tipWindow.GetValue(toolTipWindow.GetValue(strip, null));
+            var hwnd = hwndOf.Invoke(null, new object[] { tip.Handle });
+            XShapeCombineRectangles((IntPtr)xDisplay.GetValue(null), (IntPtr)hwnd.GetType().GetProperty("WholeWindow").GetValue(hwnd, null), 2, 0, 0, IntPtr.Zero, 0, 0, 0); // ShapeInput, no rectangles, ShapeSet
+        }
+
+        private static readonly PropertyInfo toolTipWindow = typeof(ToolStrip).GetProperty("ToolTipWindow", BindingFlags.Instance | BindingFlags.NonPublic);
+        private static readonly FieldInfo tipWindow = typeof(ToolTip).GetField("tooltip_window", BindingFlags.Instance | BindingFlags.NonPublic);
+        private static readonly MethodInfo hwndOf = typeof(Control).Assembly.GetType("System.Windows.Forms.Hwnd")?.GetMethod("ObjectFromHandle", BindingFlags.Static | BindingFlags.Public | BindingFlags.NonPublic);
+        private static readonly FieldInfo xDisplay = typeof(Control).Assembly.GetType("System.Windows.Forms.XplatUIX11")?.GetField("DisplayHandle", BindingFlags.Static | BindingFlags.NonPublic);
+
+        [System.Runtime.InteropServices.DllImport("libXext.so.6")]
+        private static extern void XShapeCombineRectangles(IntPtr display, IntPtr window, int kind, int x, int y, IntPtr rectangles, int count, int op, int ordering);
 
         private ToolStripControlHost GetHost(ToolBase root, Control control)
         {

@@ -689,6 +689,26 @@ Public Class StartTests
                   End Sub)
     End Sub
 
+    ''' <summary>J12: at 1400x900 the main bar wraps into two rows; the tooltip of "Projekte", shown below the pointer over "Daten aktualisieren"
+    ''' in the second row, takes no click: the first real click there refreshes the list.</summary>
+    <Fact>
+    Public Sub ToolTipOverToolTakesNoClick()
+        InProgram(Sub()
+                      Stg.frmL.WindowState = FormWindowState.Normal
+                      Stg.frmL.Bounds = New Drawing.Rectangle(0, 0, 1400, 900)
+                      Pump()
+                      Dim bar = DirectCast(Member(Stg.frmL, "_MasterPanel_Toolbars_Dock_Area_Top"), Control).Controls.OfType(Of ToolStrip).Single(Function(s) s.Name = "toolbar_Main")
+                      Dim moveTo = Function(key As String)
+                                       Dim r = bar.Items(key).Bounds
+                                       Dim p = bar.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+                                       Return "mousemove " & p.X & " " & p.Y
+                                   End Function
+                      NewInvoice("Unter dem Tooltip")
+                      DocumentTests.UnderLoop(Stg.frmL, moveTo("showProjects"), "sleep 1", moveTo("Aktualisieren") & " click 1")
+                      Assert.True(ListShows("R", "Unter dem Tooltip"))
+                  End Sub)
+    End Sub
+
     ''' <summary>J13: About shows the program's name and version.</summary>
     <Fact>
     Public Sub AboutShowsTheProgram()
