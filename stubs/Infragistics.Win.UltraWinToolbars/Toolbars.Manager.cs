@@ -544,8 +544,16 @@ namespace Infragistics.Win.UltraWinToolbars
         protected override void OnControlAdded(ControlEventArgs e)
         {
             base.OnControlAdded(e);
-            if (e.Control is ToolStrip ts) ts.LayoutCompleted += (s, a) => { ts.LayoutEngine.Layout(ts, new LayoutEventArgs(ts, null)); PlaceItems(ts); };
+            if (!(e.Control is ToolStrip ts)) return;
+            ts.LayoutCompleted += (s, a) => { ts.LayoutEngine.Layout(ts, new LayoutEventArgs(ts, null)); PlaceItems(ts); };
+            bool mine = false;
+            ts.HandleCreated += (s, a) => { if (ts.RecreatingHandle && !mine) ts.BeginInvoke((Action)(() => { mine = true; recreateHandle.Invoke(ts, null); mine = false; })); };
         }
+
+        /// <summary>A strip made anew (its form made an MDI child after it was shown: text window's Druck) is made anew once more: Mono
+        /// left the old window of a control on it over the new strip (FontName's box, 150 px from x 718, over the Bearbeiten row's ▾,
+        /// which then took no click).</summary>
+        private static readonly MethodInfo recreateHandle = typeof(Control).GetMethod("RecreateHandle", BindingFlags.Instance | BindingFlags.NonPublic);
 
         private static readonly MethodInfo setBounds = typeof(ToolStripItem).GetMethod("SetBounds", BindingFlags.Instance | BindingFlags.NonPublic, null, new[] { typeof(Rectangle) }, null);
 

@@ -1075,4 +1075,33 @@ Public Class TextTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 88.4: at the text window's default size the Bearbeiten row's ▾ opens the list of its hidden tools under real
+    ''' clicks, and Fett there makes the marked word bold (Mono left the old window of the FontName box over the ▾: it took no click).</summary>
+    <Fact>
+    Public Sub HiddenToolClickedInOverflowList()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = NewTextWindow()
+                      Dim T = d.TextControl1
+                      T.Selection.Text = "Glasdach Nordseite"
+                      T.Focus()
+                      XDo("key ctrl+Home ctrl+shift+Right")
+                      Dim groups = DocumentTests.FindControls(Of ToolStrip)(d).Single(Function(s) s.Name = "ribbonGroups")
+                      Dim ob = groups.OverflowButton
+                      Dim bold = groups.Items("Bold")
+                      Assert.Equal(ToolStripItemPlacement.Overflow, bold.Placement)
+                      Dim at = Function(c As Control, r As Drawing.Rectangle) String.Format("mousemove {0} {1} click 1", c.PointToScreen(r.Location).X + r.Width \ 2, c.PointToScreen(r.Location).Y + r.Height \ 2)
+                      DocumentTests.UnderLoop(groups, at(groups, ob.Bounds))
+                      Assert.True(ob.DropDown.Visible, "list open")
+                      DocumentTests.UnderLoop(groups, at(ob.DropDown, bold.Bounds))
+                      Assert.True(T.Selection.Bold, "Fett")
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
