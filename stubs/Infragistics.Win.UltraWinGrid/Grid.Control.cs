@@ -380,7 +380,12 @@ namespace Infragistics.Win.UltraWinGrid
             band0.accessors = new PropertyDescriptor[0];
             used.Add(band0);
             if (props != null) BuildColumnsAndChildren(band0, list, props, used, 0);
-            else foreach (var c in band0.Columns.List.Where(c => c.IsBound).ToList()) band0.Columns.RemoveColumn(c);
+            else
+            {
+                // like the library, binding to nothing drops the layout: the bound columns and the summaries over them
+                foreach (var c in band0.Columns.List.Where(c => c.IsBound).ToList()) band0.Columns.RemoveColumn(c);
+                band0.Summaries.Clear();
+            }
             bands.RemoveAll(b => !used.Contains(b));
             bands.Sort((a, b) => used.IndexOf(a).CompareTo(used.IndexOf(b)));
         }

@@ -354,6 +354,45 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>J58: in dlgZVOP another invoice (its number typed into Rechnung Nr., with Return) is loaded; the sum line under its payments
+    ''' shows their amount and discount (the list is bound anew after DataSource Nothing).</summary>
+    <Fact>
+    Public Sub PaymentSumShownForInvoiceLoadedInDialog()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim fid1 = DueInvoice(595.0)
+                  Dim fid2 = DueInvoice(238.0)
+                  Query("UPDATE R SET Status=2 WHERE FID=@p0", fid2)
+                  Query("INSERT INTO OPZE (TZID, FID, Konto, Betrag, SK, Skonto, Datum, MWST, Vermerk, ErstDat) VALUES (4, @p0, 0, 100, 0, 2, @p1, 19, '', @p1)", fid2, Today)
+                  Dim sums As String = Nothing
+                  Dim driver = Drive(Of dlgZVOP)(Sub(d)
+                                                     Pump()
+                                                     Dim nr As Control = Ctl(d, "FID")
+                                                     XClick(nr, nr.ClientRectangle)
+                                                     XDo("key ctrl+a type " & fid2)
+                                                     XDo("key Return")
+                                                     Pump()
+                                                     sums = String.Join("|", DocumentTests.FindControls(Of Label)(Ctl(d, "UltraGrid3")).Where(Function(l) l.Visible).Select(Function(l) l.Text))
+                                                     Ctl(d, "cmdExit").PerformClick()
+                                                 End Sub)
+                  Try
+                      ClickTool(Member(Of UltraToolbarsManager)(InvoiceListAt(fid1), "UltraToolbarsManager1"), "ZE")
+                      Pump()
+                      Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgZVOP"))
+                      Assert.Empty(Unexpected)
+                      Assert.Contains(Format(100.0, "n"), sums)
+                      Assert.Contains(Format(2.0, "n"), sums)
+                  Finally
+                      driver.Stop()
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 40: dlgZVOP's head amounts (MinimumSize 100 wide) lie whole inside the head, each as wide as its text needs.</summary>
     <Fact>
     Public Sub PaymentDialogHeadAmountsShownWhole()
