@@ -1218,6 +1218,9 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 if (IsCurrentCellInEditMode && EditingControl is ComboBox && (e.KeyCode == Keys.Up || e.KeyCode == Keys.Down)) return true;
                 if (e.KeyCode == Keys.Escape && IsCurrentCellInEditMode && base.ProcessDataGridViewKey(e)) { Focus(); return true; }
+                // Enter in a cell's editor ends the edit and the row stays active (the library goes to no other row by it; Mono's view
+                // goes down a row, in a sorted list to the row below the edited one's old place before it takes its sorted place)
+                if (e.KeyData == Keys.Enter && IsCurrentCellInEditMode) { if (EndEdit()) Focus(); return true; }
                 return base.ProcessDataGridViewKey(e);
             }
 

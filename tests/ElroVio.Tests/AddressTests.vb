@@ -889,14 +889,20 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
+    ''' <summary>A new company with an e-mail entry (Typ 3) and a fax entry (Typ 2) in Verbindungen.</summary>
+    Private Shared Function CompanyWithMailAndFax(ByVal name As String, ByVal mail As String, ByVal fax As String) As Long
+        Dim klid = NewCompany(name)
+        Query("INSERT INTO Verbindungen (KID, Typ, Internet) VALUES (@p0, 3, @p1)", klid, mail)
+        Query("INSERT INTO Verbindungen (KID, Typ, Nummer) VALUES (@p0, 2, @p1)", klid, fax)
+        Return klid
+    End Function
+
     ''' <summary>Issue 84.2: dlgKontakt's phone list is sorted by Typ. A real double-click on a fax entry's Typ cell opens its list; Down, Down
     ''' show "E-Mail:" and "Homepage:" (past the e-mail entry's place) while the row keeps its place and the edit stays open; Esc puts back
     ''' "Fax:", and OK stores the entry as a fax.</summary>
     <Fact>
     Public Sub ContactDialogPhoneTypeEscPutsBackFax()
-        Dim klid = NewCompany("Fax Typ Glas GmbH")
-        Query("INSERT INTO Verbindungen (KID, Typ, Internet) VALUES (@p0, 3, 'info@faxtyp-glas.de')", klid)
-        Query("INSERT INTO Verbindungen (KID, Typ, Nummer) VALUES (@p0, 2, '0221 2222')", klid)
+        Dim klid = CompanyWithMailAndFax("Fax Typ Glas GmbH", "info@faxtyp-glas.de", "0221 2222")
         InProgram(Sub()
                       Dim frm = OpenAddressList()
                       Grid(frm).ActiveRow = RowOf(frm, klid)
@@ -920,6 +926,33 @@ Public Class AddressTests
                       StartTests.Answered()
                       Assert.Equal({"Fax:,0,Fax:;E-Mail:", "E-Mail:,0,E-Mail:;E-Mail:", "Homepage:,0,Homepage:;E-Mail:", ",0,Fax:;E-Mail:"}, seen.ToArray)
                       Assert.Equal("2", Query("SELECT Typ FROM Verbindungen WHERE KID=@p0 AND Nummer='0221 2222'", klid).Rows(0)(0).ToString)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>Issue 88.2: in dlgKontakt's phone list (sorted by Typ) a fax entry's Typ cell, Down, Down, Return: the entry, now "Homepage:",
+    ''' takes its sorted place below the e-mail entry and stays the active and selected row (a Bearbeiten or Löschen right after acts on it).</summary>
+    <Fact>
+    Public Sub ContactDialogPhoneTypeChangedRowStaysActive()
+        Dim fax = "", seen = ""
+        Dim klid = CompanyWithMailAndFax("Homepage Typ Glas GmbH", "info@hptyp-glas.de", "0221 3333")
+        InProgram(Sub()
+                      Dim frm = OpenAddressList()
+                      Grid(frm).ActiveRow = RowOf(frm, klid)
+                      StartTests.WhenShownTyped(Of dlgKontakt)(Sub(d)
+                                                                   Dim phones As UltraGrid = Member(d, "GridPhone")
+                                                                   fax = DocumentTests.MoveToCell(phones, phones.Rows.First(Function(r) r.Cells("Nummer").Text = "0221 3333").Cells("Typ"), 5) & " click --repeat 2 1"
+                                                               End Sub,
+                                                               Sub(d)
+                                                                   Dim phones As UltraGrid = Member(d, "GridPhone")
+                                                                   seen = phones.ActiveRow.Cells("Nummer").Text & "," & phones.ActiveRow.Index & "," & String.Join(";", phones.Selected.Rows.Cast(Of UltraGridRow).Select(Function(r) r.Cells("Nummer").Text))
+                                                                   Dim ok As Control = Member(d, "cmdOK")
+                                                                   XClick(ok, ok.ClientRectangle)
+                                                               End Sub,
+                                                               Function() fax, "key Down", "key Down", "key Return")
+                      ClickTool(frm, "editKontakt")
+                      StartTests.Answered()
+                      Assert.Equal("0221 3333,1,0221 3333", seen)
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
