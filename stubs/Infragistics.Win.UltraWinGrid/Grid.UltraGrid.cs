@@ -1300,7 +1300,9 @@ namespace Infragistics.Win.UltraWinGrid
                     _hoverCell = row.Cells[col];
                     var rowElem = new RowUIElement(main, RectOf(this, GetRowDisplayRectangle(e.RowIndex, false)), row);
                     var r = RectOf(this, GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, false));
-                    elem = KindOf(col) == "button" ? (UIElement)new CellButtonUIElement(new CellUIElement(rowElem, r, _hoverCell), r, _hoverCell)
+                    // an EditButton cell is its text with the button at its right end: over the text the text's element
+                    elem = OnEditButtonText(col, e.ColumnIndex, e.RowIndex, PointToClient(MousePosition).X) ? new EditorWithTextDisplayTextUIElement(new CellUIElement(rowElem, r, _hoverCell), _hoverCell.Text) { Rect = r }
+                         : KindOf(col) == "button" ? (UIElement)new CellButtonUIElement(new CellUIElement(rowElem, r, _hoverCell), r, _hoverCell)
                                                    : new CellUIElement(rowElem, r, _hoverCell);
                 }
                 else if (row != null)
@@ -1310,6 +1312,22 @@ namespace Infragistics.Win.UltraWinGrid
                 else return;
                 _hoverElement = elem;
                 _owner.MouseEnterElement?.Invoke(_owner, new UIElementEventArgs(elem));
+            }
+
+            private const int EditButtonWidth = 18;
+            private bool OnEditButtonText(UltraGridColumn col, int ci, int ri, int x) => col.Style == ColumnStyle.EditButton && x < GetCellDisplayRectangle(ci, ri, false).Right - EditButtonWidth;
+
+            // within an EditButton cell the mouse goes from its text to its button and back: each is entered as its own element
+            protected override void OnCellMouseMove(DataGridViewCellMouseEventArgs e)
+            {
+                base.OnCellMouseMove(e);
+                var col = ColumnAt(e.ColumnIndex);
+                if (_hoverElement == null || col == null || col.Style != ColumnStyle.EditButton) return;
+                int x = GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, false).X + e.X;
+                if (OnEditButtonText(col, e.ColumnIndex, e.RowIndex, x) == _hoverElement is EditorWithTextDisplayTextUIElement) return;
+                var cea = new DataGridViewCellEventArgs(e.ColumnIndex, e.RowIndex);
+                OnCellMouseLeave(cea);
+                OnCellMouseEnter(cea);
             }
 
             protected override void OnCellMouseLeave(DataGridViewCellEventArgs e)

@@ -780,6 +780,37 @@ Public Class PrintTests
               End Sub)
     End Sub
 
+    ''' <summary>J55: a double click (real mouse) on the name of a template in the template list opens its name and description
+    ''' (dlgInput); the ones changed there are stored. The name cell has an edit button at its right end; its text took no double click.</summary>
+    <Fact>
+    Public Sub TemplateNameDoubleClickedOpensItsNameAndDescription()
+        Dim copy As Long = 0
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenTemplate("Brief", 1)
+                      copy = CopyTemplate(f, "Brief")
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(f, "UltraGrid1")
+                      Pump()
+                      Dim r = g.ActiveRow.Cells("Bezeichnung").GetUIElement().Rect
+                      Dim p = g.PointToScreen(New Drawing.Point(r.X + 10, r.Y + r.Height \ 2))
+                      OnDialog(Of dlgInput)(Sub(d)
+                                                CType(Member(d, "Bezeichnung2"), Control).Text = "Brief Umbenannt"
+                                                CType(Member(d, "Beschreibung"), Control).Text = "Brief an Bauherren"
+                                                CType(Member(d, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                            End Sub)
+                      XDo(String.Format("mousemove {0} {1}", p.X, p.Y))
+                      XDo("click --repeat 2 1")
+                      Pump()
+                      Assert.Equal({"Brief Umbenannt", "Brief an Bauherren"}, Query("SELECT Bezeichnung, Beschreibung FROM StmVorlagen WHERE ID=@p0", copy).Rows(0).ItemArray)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgramDropping(copy)
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J55: the mouse over a group of the placeholder list (Allgemein) in the template management shows no message.</summary>
     <Fact>
     Public Sub PlaceholderGroupHoveredWithoutMessage()
