@@ -732,6 +732,7 @@ namespace Infragistics.Win.UltraWinGrid
                     gc.HeaderText = c.Header.Caption;
                     gc.ToolTipText = c.Header.ToolTipText;
                     gc.ReadOnly = c.ReadOnly || c.Style == ColumnStyle.Button;
+                    gc.DefaultCellStyle.WrapMode = c.CellMultiLine == DefaultableBoolean.True ? DataGridViewTriState.True : DataGridViewTriState.NotSet;
                     // (not under an open editor of the column: Mono's editor loses its item as the column's items are cleared)
                     if (gc is DataGridViewComboBoxColumn cbc && !(IsCurrentCellInEditMode && CurrentCell.ColumnIndex == i))
                     {
@@ -1169,6 +1170,7 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 base.OnEditingControlShowing(e);
                 if (e.Control is TextBoxBase tb) { tb.TextChanged -= EditorTextChanged; tb.TextChanged += EditorTextChanged; }
+                if (e.Control is TextBox mt) mt.Multiline = mt.AcceptsReturn = MultiLine();
                 if (e.Control is ComboBox cb) { cb.SelectedIndexChanged -= EditorItemChanged; cb.SelectedIndexChanged += EditorItemChanged; _typed = ""; }
                 e.Control.MouseDown -= EditorMouseDown; e.Control.MouseDown += EditorMouseDown;
                 e.Control.KeyUp -= EditorKeyUp; e.Control.KeyUp += EditorKeyUp;
@@ -1222,10 +1224,14 @@ namespace Infragistics.Win.UltraWinGrid
                 if (IsCurrentCellInEditMode && EditingControl is ComboBox && (e.KeyCode == Keys.Up || e.KeyCode == Keys.Down)) return true;
                 if (e.KeyCode == Keys.Escape && IsCurrentCellInEditMode && base.ProcessDataGridViewKey(e)) { Focus(); return true; }
                 // Enter in a cell's editor ends the edit and the row stays active (the library goes to no other row by it; Mono's view
-                // goes down a row, in a sorted list to the row below the edited one's old place before it takes its sorted place)
+                // goes down a row, in a sorted list to the row below the edited one's old place before it takes its sorted place);
+                // in a multi-line cell (CellMultiLine) Enter types a new line, as the library's editor does
+                if (e.KeyData == Keys.Enter && IsCurrentCellInEditMode && EditingControl is TextBox mt && MultiLine()) { mt.SelectedText = Environment.NewLine; return true; }
                 if (e.KeyData == Keys.Enter && IsCurrentCellInEditMode) { if (EndEdit()) Focus(); return true; }
                 return base.ProcessDataGridViewKey(e);
             }
+
+            private bool MultiLine() => CurrentCell != null && ColumnAt(CurrentCell.ColumnIndex)?.CellMultiLine == DefaultableBoolean.True;
 
             private static bool DropKey(KeyEventArgs e) => e.KeyCode == Keys.F4 || e.KeyData == (Keys.Alt | Keys.Down);
 
@@ -1245,10 +1251,10 @@ namespace Infragistics.Win.UltraWinGrid
 
             // in a line that takes edits Tab ends the cell's edit and goes to the line's next editable cell (from the add line's
             // last cell, with TabRepeat, to a new add line); Enter in the add line ends the edit and adds the row (an empty add
-            // line adds nothing); the add line is then ready for the next row
+            // line adds nothing; a multi-line cell's editor takes Enter as a new line); the add line is then ready for the next row
             private bool LineKey(Keys keyData)
             {
-                if (CurrentCell == null || keyData != Keys.Tab && keyData != Keys.Enter) return false;
+                if (CurrentCell == null || keyData != Keys.Tab && keyData != Keys.Enter || keyData == Keys.Enter && IsCurrentCellInEditMode && MultiLine()) return false;
                 int ri = CurrentCell.RowIndex;
                 bool addLine = IsTemplateLine(ri) || RowAt(ri)?.isAddRow == true;
                 var next = Columns.Cast<DataGridViewColumn>().Where(c => c.Visible && !c.ReadOnly && c.DisplayIndex > CurrentCell.OwningColumn.DisplayIndex).OrderBy(c => c.DisplayIndex).FirstOrDefault();

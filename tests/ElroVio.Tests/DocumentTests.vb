@@ -884,6 +884,30 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>J32: a position's text (Bezeichnung, a multi-line cell) typed with Enter between its lines keeps both lines, as the
+    ''' library's multi-line editor takes Enter: "Isolierglas", Enter, "Ug 1,1", Tab gives the two-line text, stored in RArtikel.</summary>
+    <Fact>
+    Public Sub PositionTextTakesEnterAsNewLine()
+        Dim klid = NewCustomer("Glaserei Zeilen")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 10)
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      Dim pos = grid.Rows(0)
+                      UnderLoop(grid, MoveToCell(grid, pos.Cells("Bezeichnung"), 5), "click 1", "type Isolierglas", "key Return", "type ""Ug 1,1""", "key Tab")
+                      ClickTool(f, "Speichern")
+                      Dim lines = Function(t As Object) CStr(t).Split({vbCrLf, vbLf}, StringSplitOptions.None)
+                      Assert.Equal({"Isolierglas", "Ug 1,1"}, lines(pos.Cells("Bezeichnung").Value))
+                      Assert.Equal({"Isolierglas", "Ug 1,1"}, lines(Query("SELECT Bezeichnung FROM RArtikel WHERE FNr=@p0", f.BelegID).Rows(0)(0)))
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J32: a real click on the button part of the ribbon's "Artikel-Zeile (F2)" (a segmented menu tool, its arrow
     ''' holding "Artikel-Zeile einfügen") adds a position, as its tooltip says; it opened the menu only.</summary>
     <Fact>
