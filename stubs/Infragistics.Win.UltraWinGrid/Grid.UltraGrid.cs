@@ -1249,18 +1249,21 @@ namespace Infragistics.Win.UltraWinGrid
                 return true;
             }
 
-            // in a line that takes edits Tab ends the cell's edit and goes to the line's next editable cell (from the add line's
-            // last cell, with TabRepeat, to a new add line); Enter in the add line ends the edit and adds the row (an empty add
-            // line adds nothing; a multi-line cell's editor takes Enter as a new line); the add line is then ready for the next row
+            // in a line that takes edits Tab ends the cell's edit and goes to the line's next editable cell, Shift+Tab to its previous
+            // one (from the add line's last cell, with TabRepeat, Tab goes to a new add line); Enter in the add line ends the edit and
+            // adds the row (an empty add line adds nothing; a multi-line cell's editor takes Enter as a new line); the add line is
+            // then ready for the next row
             private bool LineKey(Keys keyData)
             {
-                if (CurrentCell == null || keyData != Keys.Tab && keyData != Keys.Enter || keyData == Keys.Enter && IsCurrentCellInEditMode && MultiLine()) return false;
+                bool back = keyData == (Keys.Shift | Keys.Tab);
+                if (CurrentCell == null || keyData != Keys.Tab && !back && keyData != Keys.Enter || keyData == Keys.Enter && IsCurrentCellInEditMode && MultiLine()) return false;
                 int ri = CurrentCell.RowIndex;
                 bool addLine = IsTemplateLine(ri) || RowAt(ri)?.isAddRow == true;
-                var next = Columns.Cast<DataGridViewColumn>().Where(c => c.Visible && !c.ReadOnly && c.DisplayIndex > CurrentCell.OwningColumn.DisplayIndex).OrderBy(c => c.DisplayIndex).FirstOrDefault();
-                if (keyData == Keys.Enter ? !addLine : SelectOnly(ColumnAt(CurrentCell.ColumnIndex)) && !addLine || next == null && !(addLine && AddNew == AllowAddNew.TemplateOnTopWithTabRepeat)) return false;
+                int at = CurrentCell.OwningColumn.DisplayIndex;
+                var next = Columns.Cast<DataGridViewColumn>().Where(c => c.Visible && !c.ReadOnly && (back ? c.DisplayIndex < at : c.DisplayIndex > at)).OrderBy(c => back ? -c.DisplayIndex : c.DisplayIndex).FirstOrDefault();
+                if (keyData == Keys.Enter ? !addLine : SelectOnly(ColumnAt(CurrentCell.ColumnIndex)) && !addLine || next == null && !(addLine && !back && AddNew == AllowAddNew.TemplateOnTopWithTabRepeat)) return false;
                 if (IsCurrentCellInEditMode) { if (!EndEdit()) return true; Focus(); }
-                if (keyData == Keys.Tab && next != null) { CurrentCell = Rows[ri].Cells[next.Index]; return true; }
+                if (keyData != Keys.Enter && next != null) { CurrentCell = Rows[ri].Cells[next.Index]; return true; }
                 var row = RowAt(ri);
                 if (row != null && row.isAddRow && !_owner.CommitRow(row)) return true;
                 BeginInvoke((MethodInvoker)(() => { int t = _rows.IndexOf(null); if (t >= 0 && ColumnCount > 0) CurrentCell = Rows[t].Cells[FirstVisibleColumnIndex()]; }));

@@ -908,6 +908,28 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>J32: Shift+Tab in a position goes back to the previous cell that takes edits, as Tab goes on to the next: a new row's
+    ''' quantity typed into its open Anzahl editor (F2), Shift+Tab, Shift+Tab, its text typed into Bezeichnung; both are kept.</summary>
+    <Fact>
+    Public Sub ShiftTabGoesBackInPosition()
+        Dim klid = NewCustomer("Glaserei Zurueck")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 10)
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      UnderLoop(grid, MoveToCell(grid, grid.Rows(0).Cells("Bezeichnung"), 5), "click 1", "key F2", "type 3", "key shift+Tab", "key shift+Tab", "type Klarglas", "key Tab")
+                      Dim added = grid.Rows(1)
+                      Assert.Equal("Klarglas", CStr(added.Cells("Bezeichnung").Value))
+                      Assert.Equal(3.0, CDbl(added.Cells("Anzahl").Value), 2)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J32: a real click on the button part of the ribbon's "Artikel-Zeile (F2)" (a segmented menu tool, its arrow
     ''' holding "Artikel-Zeile einfügen") adds a position, as its tooltip says; it opened the menu only.</summary>
     <Fact>
