@@ -400,6 +400,8 @@ namespace Infragistics.Win.UltraWinSchedule
         }
 
         protected override void OnFontChanged(EventArgs e) { base.OnFontChanged(e); dtp.CalendarFont = Infragistics.Win.UltraWinEditors.CalendarFont.Fitting(Font); }
+        // the focus given to the combo (Focus) goes on to its date box, which takes the keys
+        protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); dtp.Focus(); }
 
         public bool AllowNull { get; set; } = true;
         public UltraCalendarInfo CalendarInfo { get; set; }

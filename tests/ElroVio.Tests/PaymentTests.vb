@@ -1517,6 +1517,33 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>J67: the list's row form opened by "Buchung bearbeiten" (Edit) takes the keys in its date at once: Tab goes on to
+    ''' Einnahme, 30,00 typed there, Tab and a click on "Übernehmen" store the booking as an income of 30,00 (its expense 5,00
+    ''' cleared); the first Tab went into the date box only and the amount was typed into the date.</summary>
+    <Fact>
+    Public Sub CashBookRowFormTakesTabbedAmount()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of Kasse)("Kasse")
+                      Book(f, "Ausgabe", 5, "Porto")
+                      Pump()
+                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "Edit")
+                      DocumentTests.UnderLoop(f, "key Tab", "key ctrl+a", "type 30,00", "key Tab", ClickOn(Ctl(f, "cmdOK")))
+                      Pump()
+                      Dim k = Query("SELECT Einnahme, Ausgabe FROM Kasse")
+                      Assert.Equal({30.0, 0.0}, k.Rows(0).ItemArray.Select(Function(x) CDbl(x)).ToArray())
+                      Assert.Empty(Messages)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J67: "Monat abschließen" (a real click, the question answered OK) closes the cash book's month: the panel
     ''' names it, the button goes grey, and a booking into it is refused.</summary>
     <Fact>
