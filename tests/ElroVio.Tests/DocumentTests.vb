@@ -770,6 +770,30 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>J29: the express customer's popup (Schnellkunde, popCustomerExpress) closed by its OK gives the keys back: after the
+    ''' document is saved and closed, Down in the offer list is taken by the list (the closed popup kept Mono's keyboard capture,
+    ''' and once disposed with the document every key in the main window failed with "Cannot access a disposed object").</summary>
+    <Fact>
+    Public Sub ExpressCustomerPopupGivesKeysBack()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = NewDocument("SdsInvoiceGridA")
+                      CType(Member(f, "cmdExpressCustomer"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      Member(Member(f, "TemplateCustomer"), "Firma").Text = "Glasbau Tasten GmbH"
+                      CType(Member(f, "cmdCustomerExpressOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      ClickTool(f, "Speichern")
+                      f.Close()
+                      Pump(200)
+                      UnderLoop(ListGrid("SdsInvoiceGridA"), "key Down")
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 36: in the document frame's pane Preislisten the article list (FMDI.GridArtikel) shows the chosen
     ''' product's articles by their name, the ID columns hidden.</summary>
     <Fact>
