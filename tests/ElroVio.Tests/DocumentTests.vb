@@ -772,7 +772,8 @@ Public Class DocumentTests
 
     ''' <summary>J29: the express customer's popup (Schnellkunde, popCustomerExpress) closed by its OK gives the keys back: after the
     ''' document is saved and closed, Down in the offer list is taken by the list (the closed popup kept Mono's keyboard capture,
-    ''' and once disposed with the document every key in the main window failed with "Cannot access a disposed object").</summary>
+    ''' and once disposed with the document every key in the main window failed with "Cannot access a disposed object"); so
+    ''' after a document closed with its popup still open.</summary>
     <Fact>
     Public Sub ExpressCustomerPopupGivesKeysBack()
         RunUI(Sub()
@@ -787,6 +788,11 @@ Public Class DocumentTests
                       f.Close()
                       Pump(200)
                       UnderLoop(ListGrid("SdsInvoiceGridA"), "key Down")
+                      f = NewDocument("SdsInvoiceGridA")
+                      CType(Member(f, "cmdExpressCustomer"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      f.Close()
+                      Pump(200)
+                      UnderLoop(ListGrid("SdsInvoiceGridA"), "key Up")
                       Assert.Empty(UnexpectedMessages())
                   Finally
                       EndProgram()
