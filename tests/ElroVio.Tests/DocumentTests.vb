@@ -770,6 +770,36 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>J29: the express customer's popup (Schnellkunde, popCustomerExpress) closed by its OK gives the keys back: after the
+    ''' document is saved and closed, Down in the offer list is taken by the list (the closed popup kept Mono's keyboard capture,
+    ''' and once disposed with the document every key in the main window failed with "Cannot access a disposed object"); so
+    ''' after a document closed with its popup still open.</summary>
+    <Fact>
+    Public Sub ExpressCustomerPopupGivesKeysBack()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = NewDocument("SdsInvoiceGridA")
+                      CType(Member(f, "cmdExpressCustomer"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      Member(Member(f, "TemplateCustomer"), "Firma").Text = "Glasbau Tasten GmbH"
+                      CType(Member(f, "cmdCustomerExpressOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      ClickTool(f, "Speichern")
+                      f.Close()
+                      Pump(200)
+                      UnderLoop(ListGrid("SdsInvoiceGridA"), "key Down")
+                      f = NewDocument("SdsInvoiceGridA")
+                      CType(Member(f, "cmdExpressCustomer"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                      f.Close()
+                      Pump(200)
+                      UnderLoop(ListGrid("SdsInvoiceGridA"), "key Up")
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 36: in the document frame's pane Preislisten the article list (FMDI.GridArtikel) shows the chosen
     ''' product's articles by their name, the ID columns hidden.</summary>
     <Fact>
@@ -877,6 +907,52 @@ Public Class DocumentTests
                       Assert.Equal(2, grid.Rows.Count)
                       Assert.Equal("Klarglas", CStr(typed.Cells("Bezeichnung").Value))
                       Assert.Equal({"Klarglas", "Neu"}, grid.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Bezeichnung").Value)).ToArray())
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J32: a position's text (Bezeichnung, a multi-line cell) typed with Enter between its lines keeps both lines, as the
+    ''' library's multi-line editor takes Enter: "Isolierglas", Enter, "Ug 1,1", Tab gives the two-line text, stored in RArtikel.</summary>
+    <Fact>
+    Public Sub PositionTextTakesEnterAsNewLine()
+        Dim klid = NewCustomer("Glaserei Zeilen")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 10)
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      Dim pos = grid.Rows(0)
+                      UnderLoop(grid, MoveToCell(grid, pos.Cells("Bezeichnung"), 5), "click 1", "type Isolierglas", "key Return", "type ""Ug 1,1""", "key Tab")
+                      ClickTool(f, "Speichern")
+                      Dim lines = Function(t As Object) CStr(t).Split({vbCrLf, vbLf}, StringSplitOptions.None)
+                      Assert.Equal({"Isolierglas", "Ug 1,1"}, lines(pos.Cells("Bezeichnung").Value))
+                      Assert.Equal({"Isolierglas", "Ug 1,1"}, lines(Query("SELECT Bezeichnung FROM RArtikel WHERE FNr=@p0", f.BelegID).Rows(0)(0)))
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>J32: Shift+Tab in a position goes back to the previous cell that takes edits, as Tab goes on to the next: a new row's
+    ''' quantity typed into its open Anzahl editor (F2), Shift+Tab, Shift+Tab, its text typed into Bezeichnung; both are kept.</summary>
+    <Fact>
+    Public Sub ShiftTabGoesBackInPosition()
+        Dim klid = NewCustomer("Glaserei Zurueck")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 10)
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      UnderLoop(grid, MoveToCell(grid, grid.Rows(0).Cells("Bezeichnung"), 5), "click 1", "key F2", "type 3", "key shift+Tab", "key shift+Tab", "type Klarglas", "key Tab")
+                      Dim added = grid.Rows(1)
+                      Assert.Equal("Klarglas", CStr(added.Cells("Bezeichnung").Value))
+                      Assert.Equal(3.0, CDbl(added.Cells("Anzahl").Value), 2)
                       Assert.Empty(UnexpectedMessages())
                   Finally
                       EndProgram()
