@@ -505,7 +505,14 @@ Public Class clsFakturaBaseData
 
         Public Sub BindDataSource(ByVal uc As Infragistics.Win.UltraWinGrid.UltraCombo)
             Try
-                uc.DataSource = ToView
+                ' A copy of the rows, headed by the null entry "- Standard -" (no status), so the shared table gets no row
+                Dim t As DataTable = ToView.ToTable
+                t.Columns("ID").AutoIncrement = False
+                t.Columns("ID").AllowDBNull = True
+                Dim rw As DataRow = t.NewRow
+                rw("Bezeichnung") = "- Standard -"
+                t.Rows.InsertAt(rw, 0)
+                uc.DataSource = t
                 uc.ValueMember = "ID"
                 uc.DisplayMember = "Bezeichnung"
             Catch ex As Exception

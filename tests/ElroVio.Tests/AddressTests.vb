@@ -572,6 +572,33 @@ Public Class AddressTests
         End Try
     End Sub
 
+    ''' <summary>The invoice list's kStatus opens dlgKontaktStatus for the invoice's contact; its list starts with the null entry
+    ''' "- Standard -": picked by real keys (Home in the opened list, Return) and OK, the contact has no status (KL.kStatus NULL).</summary>
+    <Fact>
+    Public Sub ContactStatusDialogStandardClearsStatus()
+        Dim klid = NewCompany("Standard Status KG")
+        Query("UPDATE KL SET kStatus=2 WHERE KLID=@p0", klid)
+        Query("INSERT INTO R (KLID, Kunde, Anschrift, ANR, ABNR, Datum) VALUES (@p0, 'Standard Status KG', 'Standard Status KG', 0, 0, NOW())", klid)
+        Dim fid = CLng(Query("SELECT MAX(FID) FROM R").Rows(0)(0))
+        InProgram(Sub()
+                      Stg.frmL.InvoiceDataRefresh(clsFakturaBaseData.TableFakturaModul.R)
+                      Pump()
+                      Dim grid As sdsInvoiceGrid = Member(Stg.frmL, "SdsInvoiceGridR")
+                      grid.activeFID = fid
+                      WhenShown(Of dlgKontaktStatus)(Sub(d)
+                                                         Dim uc As UltraCombo = Member(d, "UltraCombo1")
+                                                         XClick(uc, New Drawing.Rectangle(0, 0, uc.Width - 25, uc.Height))
+                                                         XDo("key Home Return")
+                                                         Dim ok As Control = Member(Member(d, "SdsButtonBarBottom1"), "cmdOK")
+                                                         XClick(ok, ok.ClientRectangle)
+                                                     End Sub)
+                      ClickTool(grid, "kStatus")
+                      Pump()
+                      Assert.IsType(Of DBNull)(Query("SELECT kStatus FROM KL WHERE KLID=@p0", klid).Rows(0)(0))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
     ''' <summary>J21: "add contacts" (addFavContact) on a favourite list shows the contacts page (first tab) with the active addresses, without an error.</summary>
     <Fact>
     Public Sub AddContactsToFavouriteListShowsTheContacts()
