@@ -1410,7 +1410,9 @@ Public Class AddressTests
     End Sub
 
     ''' <summary>J20: with a mask chosen in the phone mask wizard (key CFGphone, "0049 (xxx) ..."), a new number typed into the phone
-    ''' editor stands in the mask's places after the international prefix and is stored with its literals, the empty extension left out.</summary>
+    ''' editor stands in the mask's places after the international prefix and is stored with its literals, the empty extension left out.
+    ''' A click on the popup's label gives it the keyboard first, as a user does: after earlier dialogs Xvfb's missing window manager
+    ''' left it without the X focus in a class run.</summary>
     <Fact>
     Public Sub NewPhoneTypedIntoTheWizardsMask()
         Dim klid = NewCompany("Maskenwahl Glas KG")
@@ -1428,6 +1430,8 @@ Public Class AddressTests
                       Pump()
                       Dim shown As String = Nothing
                       StartTests.WhenShownTyped(Of Form)(Sub(f)
+                                                             Dim label As Control = Member(Descendants(f).OfType(Of sdsProxyPhones).First, "UltraLabel1")
+                                                             XClick(label, label.ClientRectangle)
                                                          End Sub,
                                                          Sub(f)
                                                              Dim p = Descendants(f).OfType(Of sdsProxyPhones).First
