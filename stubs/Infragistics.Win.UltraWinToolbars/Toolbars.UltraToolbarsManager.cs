@@ -746,10 +746,8 @@ namespace Infragistics.Win.UltraWinToolbars
         {
             var closer = new PopupCloser(d);
             d.Opened += (s, e) => Application.AddMessageFilter(closer);
-            d.Closed += (s, e) => { Application.RemoveMessageFilter(closer); keyboardActive?.SetValue(d, false); };
+            d.Closed += (s, e) => { Application.RemoveMessageFilter(closer); Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack(d); };
         }
-
-        private static readonly PropertyInfo keyboardActive = typeof(ToolStrip).GetProperty("KeyboardActive", BindingFlags.Instance | BindingFlags.NonPublic);
 
         private static Control FocusedControl(Control c)
         {
