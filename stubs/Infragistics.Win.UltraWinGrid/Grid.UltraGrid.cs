@@ -1315,8 +1315,11 @@ namespace Infragistics.Win.UltraWinGrid
                     _hoverCell = row.Cells[col];
                     var rowElem = new RowUIElement(main, RectOf(this, GetRowDisplayRectangle(e.RowIndex, false)), row);
                     var r = RectOf(this, GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, false));
-                    // an EditButton cell is its text with the button at its right end: over the text the text's element
+                    // an EditButton cell is its text with the button at its right end: over the text the text's element, over the button
+                    // the EditButtonUIElement (the image drawn on it, if it has one, its ImageUIElement); a Button cell is a CellButtonUIElement
                     elem = OnEditButtonText(col, e.ColumnIndex, e.RowIndex, PointToClient(MousePosition).X) ? new EditorWithTextDisplayTextUIElement(new CellUIElement(rowElem, r, _hoverCell), _hoverCell.Text) { Rect = r }
+                         : col.Style == ColumnStyle.EditButton ? (col.CellButtonAppearance?.Image is Image img ? new ImageUIElement(new EditButtonUIElement(new CellUIElement(rowElem, r, _hoverCell), r, _hoverCell), img) { Rect = r }
+                                                                                                              : (UIElement)new EditButtonUIElement(new CellUIElement(rowElem, r, _hoverCell), r, _hoverCell))
                          : KindOf(col) == "button" ? (UIElement)new CellButtonUIElement(new CellUIElement(rowElem, r, _hoverCell), r, _hoverCell)
                                                    : new CellUIElement(rowElem, r, _hoverCell);
                 }

@@ -811,6 +811,31 @@ Public Class PrintTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 92: the mouse (real) over the button at the right end of a template's name shows its name and description
+    ''' (popInfo); the stand-in gave the button the element of a Button column, which the form does not take.</summary>
+    <Fact>
+    Public Sub TemplateNameButtonHoveredShowsItsNameAndDescription()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenTemplate("Brief", 1)
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(f, "UltraGrid1")
+                      Pump()
+                      Dim r = g.ActiveRow.Cells("Bezeichnung").GetUIElement().Rect
+                      Dim p = g.PointToScreen(New Drawing.Point(r.Right - 6, r.Y + r.Height \ 2))
+                      XDo(String.Format("mousemove {0} {1}", p.X, p.Y))
+                      Pump(500)
+                      Dim m As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager = Member(f, "UltraToolbarsManager1")
+                      Assert.True(CType(m.Tools("popInfo"), Infragistics.Win.UltraWinToolbars.PopupControlContainerTool).IsOpen)
+                      Assert.Equal("Brief:" & vbNewLine & "Standard-Briefvorlage", CType(Member(f, "infoText"), Control).Text)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J55: the mouse over a group of the placeholder list (Allgemein) in the template management shows no message.</summary>
     <Fact>
     Public Sub PlaceholderGroupHoveredWithoutMessage()
