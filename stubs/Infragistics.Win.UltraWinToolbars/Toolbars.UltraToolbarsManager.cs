@@ -279,6 +279,7 @@ namespace Infragistics.Win.UltraWinToolbars
             var root = dockWithinContainer;
             if (root == null) return null;
             var top = root.FindForm() as Control ?? root;
+            while (!(top is Form) && top.Parent != null) top = top.Parent; // no form (a template in a popup): its outermost container
             foreach (var r in new[] { root, top })
             {
                 var found = r.Controls.Find(name, true);

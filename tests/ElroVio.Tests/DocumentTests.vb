@@ -800,6 +800,39 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 92.1: in the express customer popup of a new offer the contact template's tools "Konditionen" and "Details" open
+    ''' their groups (named by ControlName, they sit on the template, which has no form inside the popup); a status and a Land picked
+    ''' in Details by real clicks and keys are stored with the new contact on the popup's OK.</summary>
+    <Fact>
+    Public Sub ExpressCustomerDetailsStoredWithContact()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = NewDocument("SdsInvoiceGridA")
+                      Dim t As templateKontakt = Member(f, "TemplateCustomer")
+                      Dim at = Function(c As Control, r As Drawing.Rectangle) String.Format("mousemove {0} {1} click 1", c.PointToScreen(r.Location).X + r.Width \ 2, c.PointToScreen(r.Location).Y + r.Height \ 2)
+                      Dim btn As Control = Member(f, "cmdExpressCustomer"), firma As Control = Member(t, "Firma"), ok As Control = Member(f, "cmdCustomerExpressOK")
+                      Dim st As Control = Member(t, "kStatus"), land As Control = Member(t, "Land"), kond = ToolItems(t).First(Function(i) i.Text = "Konditionen"), details = ToolItems(t).First(Function(i) i.Text = "Details")
+                      Dim opened As New List(Of String), lists As New List(Of String)
+                      UnderLoop(f, at(btn, btn.ClientRectangle))
+                      ' the lists' places are known once Details is open; the next loop clicks them
+                      UnderLoop(f, at(firma, firma.ClientRectangle), "type ""Glasbau Details GmbH""", at(kond.Owner, kond.Bounds), CType(Sub() If CType(Member(t, "UltraGroupConditions"), Control).Visible Then opened.Add("Konditionen"), Action), "key Escape",
+                                at(details.Owner, details.Bounds), CType(Sub()
+                                                                           If CType(Member(t, "UltraGroupDetails"), Control).Visible Then opened.Add("Details")
+                                                                           lists.AddRange({at(st, New Drawing.Rectangle(0, 0, st.Width - 25, st.Height)), at(land, New Drawing.Rectangle(0, 0, land.Width - 25, land.Height))})
+                                                                       End Sub, Action), "key Escape")
+                      UnderLoop(f, at(details.Owner, details.Bounds), lists(0), "key End Return", lists(1), "key Home Down Return", at(ok, ok.ClientRectangle))
+                      Assert.Equal("Konditionen|Details", String.Join("|", opened))
+                      Dim kl = Query("SELECT S.Bezeichnung, L.Land FROM KL K LEFT JOIN StmEinstellungen S ON S.K=10 AND S.ID=K.kStatus LEFT JOIN StmLKZ L ON L.ID=K.Land WHERE K.Firma='Glasbau Details GmbH'").Rows(0)
+                      Assert.Equal("Interessent|Belgien", String.Join("|", kl.ItemArray))
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 36: in the document frame's pane Preislisten the article list (FMDI.GridArtikel) shows the chosen
     ''' product's articles by their name, the ID columns hidden.</summary>
     <Fact>
