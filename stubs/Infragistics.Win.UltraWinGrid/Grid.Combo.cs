@@ -389,6 +389,8 @@ namespace Infragistics.Win.UltraWinGrid
                 Box.KeyUp += (s, e) => { if (Box.Text != _owner.Text) _owner.BoxTextChangedByUser(); };
                 Box.DropDown += (s, e) => { if (!_owner.BoxDropDown()) BeginInvoke((MethodInvoker)(() => Box.DroppedDown = false)); };
                 Box.DropDownClosed += (s, e) => _owner.BoxCloseUp();
+                // A drop-down list with no row and a null value shows the combo's NullText in its edit area (display only; Text and Value stay empty)
+                Box.Paint += (s, e) => { if (Box.DropDownStyle == ComboBoxStyle.DropDownList && Box.SelectedIndex < 0 && _owner.Value == null && !string.IsNullOrEmpty(_owner.NullText)) TextRenderer.DrawText(e.Graphics, _owner.NullText, Box.Font, new Rectangle(3, 2, Box.Width - 22, Box.Height - 4), Box.Focused ? SystemColors.HighlightText : Box.ForeColor, TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis); };
                 // A click on the box gives it the focus, as a click on a control does (Mono's opens the list without it when the form holds none)
                 Box.MouseDown += (s, e) => { if (!Box.Focused) Box.Focus(); };
                 // Tab on the open list closes it and goes on to the next control, as on Windows (Mono keeps the list open and the focus)

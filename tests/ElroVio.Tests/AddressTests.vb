@@ -572,29 +572,54 @@ Public Class AddressTests
         End Try
     End Sub
 
+    ''' <summary>Opens dlgKontaktStatus from the invoice list's kStatus tool for an invoice of the contact; `answer` acts in the dialog.</summary>
+    Private Shared Sub InContactStatusDialog(ByVal klid As Long, ByVal answer As Action(Of dlgKontaktStatus))
+        Query("INSERT INTO R (KLID, Kunde, Anschrift, ANR, ABNR, Datum) VALUES (@p0, 'Status KG', 'Status KG', 0, 0, NOW())", klid)
+        Stg.frmL.InvoiceDataRefresh(clsFakturaBaseData.TableFakturaModul.R)
+        Pump()
+        Dim grid As sdsInvoiceGrid = Member(Stg.frmL, "SdsInvoiceGridR")
+        grid.activeFID = CLng(Query("SELECT MAX(FID) FROM R").Rows(0)(0))
+        WhenShown(answer)
+        ClickTool(grid, "kStatus")
+        Pump()
+    End Sub
+
     ''' <summary>The invoice list's kStatus opens dlgKontaktStatus for the invoice's contact; its list starts with the null entry
     ''' "- Standard -": picked by real keys (Home in the opened list, Return) and OK, the contact has no status (KL.kStatus NULL).</summary>
     <Fact>
     Public Sub ContactStatusDialogStandardClearsStatus()
         Dim klid = NewCompany("Standard Status KG")
         Query("UPDATE KL SET kStatus=2 WHERE KLID=@p0", klid)
-        Query("INSERT INTO R (KLID, Kunde, Anschrift, ANR, ABNR, Datum) VALUES (@p0, 'Standard Status KG', 'Standard Status KG', 0, 0, NOW())", klid)
-        Dim fid = CLng(Query("SELECT MAX(FID) FROM R").Rows(0)(0))
         InProgram(Sub()
-                      Stg.frmL.InvoiceDataRefresh(clsFakturaBaseData.TableFakturaModul.R)
-                      Pump()
-                      Dim grid As sdsInvoiceGrid = Member(Stg.frmL, "SdsInvoiceGridR")
-                      grid.activeFID = fid
-                      WhenShown(Of dlgKontaktStatus)(Sub(d)
-                                                         Dim uc As UltraCombo = Member(d, "UltraCombo1")
-                                                         XClick(uc, New Drawing.Rectangle(0, 0, uc.Width - 25, uc.Height))
-                                                         XDo("key Home Return")
-                                                         Dim ok As Control = Member(Member(d, "SdsButtonBarBottom1"), "cmdOK")
-                                                         XClick(ok, ok.ClientRectangle)
-                                                     End Sub)
-                      ClickTool(grid, "kStatus")
-                      Pump()
+                      InContactStatusDialog(klid, Sub(d)
+                                                      Dim uc As UltraCombo = Member(d, "UltraCombo1")
+                                                      XClick(uc, New Drawing.Rectangle(0, 0, uc.Width - 25, uc.Height))
+                                                      XDo("key Home Return")
+                                                      Dim ok As Control = Member(Member(d, "SdsButtonBarBottom1"), "cmdOK")
+                                                      XClick(ok, ok.ClientRectangle)
+                                                  End Sub)
                       Assert.IsType(Of DBNull)(Query("SELECT kStatus FROM KL WHERE KLID=@p0", klid).Rows(0)(0))
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
+
+    ''' <summary>Issue 92.2: dlgKontaktStatus for a contact without status (kStatus NULL) shows its combo's NullText "- Standard -":
+    ''' the combo's edit area (left of its button) holds drawn text, not only its background.</summary>
+    <Fact>
+    Public Sub ContactStatusDialogShowsStandardForNoStatus()
+        Dim klid = NewCompany("Ohne Status KG")
+        Dim drawn = -1
+        InProgram(Sub()
+                      InContactStatusDialog(klid, Sub(d)
+                                                      Dim box = DocumentTests.FindControls(Of ComboBox)(Member(d, "UltraCombo1")).Single
+                                                      Using bmp = Seen(box)
+                                                          Dim area = (From x In Enumerable.Range(5, box.Width - 30) From y In Enumerable.Range(5, box.Height - 10) Select bmp.GetPixel(x, y)).ToList
+                                                          Dim bg = area.GroupBy(Function(p) p).OrderByDescending(Function(g) g.Count).First.Key
+                                                          drawn = area.Where(Function(p) p <> bg).Count
+                                                      End Using
+                                                      d.Close()
+                                                  End Sub)
+                      Assert.True(drawn > 0, "text in the edit area: " & drawn)
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
