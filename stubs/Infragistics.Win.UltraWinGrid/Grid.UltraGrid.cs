@@ -1419,8 +1419,28 @@ namespace Infragistics.Win.UltraWinGrid
                 if (e.Button != MouseButtons.Right) base.OnMouseDown(e);
                 // a click on a row's selector makes that row active too, as the library does (Mono's view only selects it)
                 if (e.Button == MouseButtons.Left && HitTest(e.X, e.Y) is var ht && ht.Type == DataGridViewHitTestType.RowHeader && RowAt(ht.RowIndex) is UltraGridRow row && _owner.ActiveRow != row) _owner.SetActiveRow(row, false);
+                if (e.Button == MouseButtons.Left && e.Clicks == 1) EditOnClick(e.Location);
                 _owner.OnMouseDown(Shift(e));
             }
+
+            // one click on an editable text cell whose click action is Edit or EditAndSelectText opens its editor, as in the library
+            // (Mono's view opens one only on a click on its current cell): EditAndSelectText with the text selected, Edit with the
+            // caret where clicked
+            private void EditOnClick(Point p)
+            {
+                var ht = HitTest(p.X, p.Y);
+                var col = ColumnAt(ht.ColumnIndex);
+                if (ht.Type != DataGridViewHitTestType.Cell || col == null || IsCurrentCellInEditMode || CurrentCell == null || CurrentCell.RowIndex != ht.RowIndex ||
+                    CurrentCell.ColumnIndex != ht.ColumnIndex || CurrentCell.ReadOnly || KindOf(col) != "text") return;
+                var action = ClickAction(col);
+                if (action != CellClickAction.Edit && action != CellClickAction.EditAndSelectText) return;
+                if (!BeginEdit(action == CellClickAction.EditAndSelectText) || action == CellClickAction.EditAndSelectText || !(EditingControl is TextBox tb)) return;
+                var at = tb.PointToClient(PointToScreen(p));
+                int i = tb.GetCharIndexFromPosition(at);
+                if (i >= 0 && i == tb.TextLength - 1 && at.X > tb.GetPositionFromCharIndex(i).X + TextRenderer.MeasureText(tb.Text.Substring(i, 1), tb.Font).Width / 2) i++;
+                if (i >= 0) tb.Select(i, 0);
+            }
+
             protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); _owner.OnMouseUp(Shift(e)); }
             protected override void OnMouseMove(MouseEventArgs e) { base.OnMouseMove(e); _owner.OnMouseMove(Shift(e)); }
             protected override void OnMouseClick(MouseEventArgs e) { base.OnMouseClick(e); _owner.OnMouseClick(Shift(e)); }

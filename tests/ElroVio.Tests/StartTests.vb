@@ -505,14 +505,15 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 84.3: frmStamm, Titel: a click on a stored title's cell, F2 (its editor opens with the caret and stays open
-    ''' as the key is let go), End, text typed, Enter and the dialog closed: the changed title is stored.</summary>
+    ''' <summary>Issue 84.3: frmStamm, Titel: a click on a stored title's cell (its editor opens: click action Edit) and Esc (it
+    ''' closes), F2 (its editor opens with the caret and stays open as the key is let go), End, text typed, Enter and the dialog
+    ''' closed: the changed title is stored.</summary>
     <Fact>
     Public Sub MasterDataCellOpensByF2()
         InProgram(Sub()
                       WhenShownTyped(Of frmStamm)(Sub(f) ClickCell(f, "Titel", "Titel", "Titel", "Dipl.-Ing."),
                                                   Sub(f) f.Close(),
-                                                  "key F2", "key End", "type "" (FH)""", "key Return")
+                                                  "key Escape", "key F2", "key End", "type "" (FH)""", "key Return")
                       ClickTool("Stammdaten")
                       Answered()
                       Assert.Empty(Messages)
@@ -535,6 +536,21 @@ Public Class StartTests
                       Assert.Empty(Messages)
                       Assert.False(open, "the list editor is closed")
                       Assert.Equal(1, CInt(Query("select keyPM from StmZahlungsziel where ZahlungszielText='zahlbar sofort ohne Abzug'").Rows(0)(0)))
+                  End Sub)
+    End Sub
+
+    ''' <summary>Issue 92.3: frmStamm, Zahlungsziele (click action Edit): one click on the "Tage" cell (30) of a row that is not the
+    ''' active one opens its editor, so End and "5" go into its text, and Down (leaving the row) stores 305.</summary>
+    <Fact>
+    Public Sub MasterDataCellOpensByOneClick()
+        InProgram(Sub()
+                      WhenShownTyped(Of frmStamm)(Sub(f) ClickCell(f, "Zahlungsgziele", "Zahlungsziel", "ZahlungszielText", "zahlbar innerhalb von 30 Tagen ohne Abzug"),
+                                                  Sub(f) f.Close(),
+                                                  "key End", "type 5", "key Down")
+                      ClickTool("Stammdaten")
+                      Answered()
+                      Assert.Empty(Messages)
+                      Assert.Equal(305, CInt(Query("select Zahlungsziel from StmZahlungsziel where ZZID=2").Rows(0)(0)))
                   End Sub)
     End Sub
 
