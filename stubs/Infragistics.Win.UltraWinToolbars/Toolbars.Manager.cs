@@ -545,6 +545,7 @@ namespace Infragistics.Win.UltraWinToolbars
         {
             base.OnControlAdded(e);
             if (!(e.Control is ToolStrip ts)) return;
+            ts.OverflowButton.DropDown = new ScrollingOverflow(ts.OverflowButton);
             ts.LayoutCompleted += (s, a) => { ts.LayoutEngine.Layout(ts, new LayoutEventArgs(ts, null)); PlaceItems(ts); };
             bool mine = false;
             ts.HandleCreated += (s, a) => { if (ts.RecreatingHandle && !mine) ts.BeginInvoke((Action)(() => { mine = true; recreateHandle.Invoke(ts, null); mine = false; })); };
@@ -577,6 +578,64 @@ namespace Infragistics.Win.UltraWinToolbars
         private static void Move(ToolStripItem i, int dx, int dw)
         {
             if (dx != 0 || dw != 0) setBounds.Invoke(i, new object[] { new Rectangle(i.Bounds.X + dx, i.Bounds.Y, i.Bounds.Width + dw, i.Bounds.Height) });
+        }
+
+        /// <summary>A strip's ▾ list, no taller than the screen's working area (Mono's grew below the screen: at 1024x768 the text window's
+        /// Überschreiben and Steuerzeichen lay out of reach). Where its tools need more room it shows arrows at its top and bottom, as
+        /// the library does; a click on one scrolls the list by a row. Tools not wholly between the arrows lie outside the list.</summary>
+        private sealed class ScrollingOverflow : ToolStripOverflow
+        {
+            private const int Arrow = 16, Row = 25;
+            private int full, top;
+
+            public ScrollingOverflow(ToolStripItem owner) : base(owner) { DefaultDropDownDirection = ToolStripDropDownDirection.BelowLeft; } // opens as Mono's own overflow
+
+            private Rectangle Area { get { return Screen.FromControl(OwnerItem.Owner ?? (Control)this).WorkingArea; } }
+            private int MaxTop { get { return full > Height ? full - Height + 2 * Arrow : 0; } }
+
+            public override Size GetPreferredSize(Size constrainingSize)
+            {
+                var s = base.GetPreferredSize(constrainingSize);
+                full = s.Height;
+                return new Size(s.Width, Math.Min(s.Height, Area.Height));
+            }
+
+            protected override void OnLayout(LayoutEventArgs e)
+            {
+                base.OnLayout(e);
+                top = Math.Min(top, MaxTop);
+                if (MaxTop == 0) return;
+                foreach (ToolStripItem i in DisplayedItems)
+                {
+                    var r = i.Bounds;
+                    r.Y += Arrow - top;
+                    if (r.Top < Arrow) r.Y -= Arrow + r.Height; // above the list, in their order
+                    else if (r.Bottom > Height - Arrow) r.Y += Arrow + r.Height;
+                    setBounds.Invoke(i, new object[] { r });
+                }
+            }
+
+            protected override void OnOpening(CancelEventArgs e)
+            {
+                if (Bottom > Area.Bottom) Top = Math.Max(Area.Top, Area.Bottom - Height);
+                base.OnOpening(e);
+            }
+
+            protected override void OnMouseDown(MouseEventArgs e)
+            {
+                int d = MaxTop == 0 ? 0 : e.Y < Arrow ? -Row : e.Y >= Height - Arrow ? Row : 0;
+                if (d == 0) { base.OnMouseDown(e); return; }
+                top = Math.Max(0, top + d);
+                PerformLayout();
+            }
+
+            protected override void OnPaint(PaintEventArgs e)
+            {
+                base.OnPaint(e);
+                if (MaxTop == 0) return;
+                ControlPaint.DrawScrollButton(e.Graphics, 1, 1, Width - 2, Arrow - 1, ScrollButton.Up, top > 0 ? ButtonState.Flat : ButtonState.Flat | ButtonState.Inactive);
+                ControlPaint.DrawScrollButton(e.Graphics, 1, Height - Arrow, Width - 2, Arrow - 1, ScrollButton.Down, top < MaxTop ? ButtonState.Flat : ButtonState.Flat | ButtonState.Inactive);
+            }
         }
     }
 }

@@ -1104,4 +1104,40 @@ Public Class TextTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 93.3: on a 1024x768 screen the Bearbeiten row's ▾ list (866 px of tools at the window's default size) stays
+    ''' within the screen; its bottom arrow scrolls it to Steuerzeichen, whose click shows the control characters (the list reached
+    ''' 98 px below the screen). CI's Xvfb is 1280x1024, where the list fits: Mono's Screen (read once at the start) is given the
+    ''' working area of a 1024x768 screen for the test.</summary>
+    <Fact>
+    Public Sub OverflowListScrollsWithinTheScreen()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim area = GetType(Screen).GetField("workarea", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                  Dim was = area.GetValue(Screen.PrimaryScreen)
+                  Try
+                      Dim small As New Drawing.Rectangle(0, 0, 1024, 768)
+                      area.SetValue(Screen.PrimaryScreen, small)
+                      Dim d = NewTextWindow()
+                      Dim shown = d.TextControl1.ControlChars
+                      Dim groups = DocumentTests.FindControls(Of ToolStrip)(d).Single(Function(s) s.Name = "ribbonGroups")
+                      Dim ob = groups.OverflowButton, list = ob.DropDown, last = groups.Items("TABshow")
+                      Dim at = Function(c As Control, r As Drawing.Rectangle) String.Format("mousemove {0} {1} click 1", c.PointToScreen(r.Location).X + r.Width \ 2, c.PointToScreen(r.Location).Y + r.Height \ 2)
+                      DocumentTests.UnderLoop(groups, at(groups, ob.Bounds))
+                      Assert.True(list.Visible, "list open")
+                      Assert.True(small.Contains(list.Bounds), "list within the screen: " & list.Bounds.ToString)
+                      For n = 1 To 10
+                          If list.ClientRectangle.Contains(last.Bounds) Then Exit For
+                          DocumentTests.UnderLoop(groups, at(list, New Drawing.Rectangle(0, list.Height - 8, list.Width, 8)))
+                      Next
+                      DocumentTests.UnderLoop(groups, at(list, last.Bounds))
+                      Assert.NotEqual(shown, d.TextControl1.ControlChars)
+                      Assert.Empty(Messages)
+                  Finally
+                      area.SetValue(Screen.PrimaryScreen, was)
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
