@@ -622,6 +622,27 @@ namespace Infragistics.Win.UltraWinToolbars
                 cb.SelectedIndexChanged += (s, e) => fl.SetTextFromUser(cb.Text, inst);
                 cb.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter) fl.SetTextFromUser(cb.Text, inst); };
                 cb.Leave += (s, e) => fl.SetTextFromUser(cb.Text, inst);
+                // in the ▾ overflow, which holds the keyboard while open (the box saw no Return): Return or a pick from its list applies
+                // the font and closes the overflow; closed, it lets go of the keyboard and the focus goes back where it was
+                Control back = null;
+                var ret = new ReturnInBox(cb.ComboBox, () => { fl.SetTextFromUser(cb.Text, inst); cb.Owner?.OverflowButton.HideDropDown(); });
+                cb.ComboBox.SelectionChangeCommitted += (s, e) => { if (cb.IsOnOverflow) cb.ComboBox.BeginInvoke((MethodInvoker)(() => cb.Owner?.OverflowButton.HideDropDown())); }; // once its list has closed
+                EventHandler opened = (s, e) => { if (cb.IsOnOverflow) { back = FocusedControl(dockWithinContainer?.FindForm()); Application.AddMessageFilter(ret); } };
+                ToolStripDropDownClosedEventHandler closed = (s, e) =>
+                {
+                    Application.RemoveMessageFilter(ret);
+                    Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack((ToolStripDropDown)s);
+                    var now = back == null || back.IsDisposed ? null : FocusedControl(back.FindForm());
+                    if (back != null && !back.IsDisposed && (now == null || now != back && now.Contains(back))) back.Focus(); // Mono left it in the box or gave it to a container (after a pick)
+                    back = null;
+                };
+                cb.OwnerChanged += (s, e) =>
+                {
+                    var ovf = cb.Owner?.OverflowButton.DropDown;
+                    if (ovf == null) return;
+                    ovf.Opened -= opened; ovf.Opened += opened;
+                    ovf.Closed -= closed; ovf.Closed += closed;
+                };
                 GC.SuppressFinalize(cb); // as GetHost's hosts: a ribbon tab change leaves it undisposed, and Mono's finalizer disposed its combo at exit (GDI+ InvalidParameter)
                 item = cb;
             }
@@ -737,6 +758,22 @@ namespace Infragistics.Win.UltraWinToolbars
                 if (!d.Visible || (esc ? !(d is ToolStripDropDownMenu) && (c == null || (c != d && !d.Contains(c))) : c != null && c.FindForm() == null)) return false;
                 d.Close(esc ? ToolStripDropDownCloseReason.Keyboard : ToolStripDropDownCloseReason.AppClicked);
                 return esc;
+            }
+        }
+
+        /// <summary>Return pressed in this box (Control.FromChildHandle gives Mono's text box inside a combo) runs the action and goes no further.</summary>
+        private class ReturnInBox : IMessageFilter
+        {
+            private readonly Control box;
+            private readonly Action action;
+            public ReturnInBox(Control box, Action action) { this.box = box; this.action = action; }
+            public bool PreFilterMessage(ref Message m)
+            {
+                if (m.Msg != 0x100 || (Keys)(int)m.WParam != Keys.Enter) return false; // WM_KEYDOWN
+                var c = Control.FromChildHandle(m.HWnd);
+                if (c == null || (c != box && c.Parent != box)) return false;
+                action();
+                return true;
             }
         }
 

@@ -1104,4 +1104,35 @@ Public Class TextTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 93.1: at the default size a font typed into Schriftart in the Bearbeiten row's ▾ list and Return is applied to the
+    ''' marked word, the list closes and the next keys go into the text (the open list held the keyboard: Return never reached the box,
+    ''' and every later key went into the hidden box).</summary>
+    <Fact>
+    Public Sub FontTypedInOverflowListApplied()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = NewTextWindow()
+                      Dim T = d.TextControl1
+                      T.Selection.Text = "Glasdach Nordseite"
+                      Dim groups = DocumentTests.FindControls(Of ToolStrip)(d).Single(Function(s) s.Name = "ribbonGroups")
+                      Dim ob = groups.OverflowButton
+                      Dim box = CType(groups.Items("FontName"), ToolStripComboBox)
+                      Assert.Equal(ToolStripItemPlacement.Overflow, box.Placement)
+                      Dim at = Function(c As Control, r As Drawing.Rectangle) String.Format("mousemove {0} {1} click 1", c.PointToScreen(r.Location).X + r.Width \ 2, c.PointToScreen(r.Location).Y + r.Height \ 2)
+                      DocumentTests.UnderLoop(groups, at(T, New Drawing.Rectangle(40, 10, 20, 10)), "key ctrl+Home ctrl+shift+Right", at(groups, ob.Bounds))
+                      Dim applied = ""
+                      DocumentTests.UnderLoop(groups, at(ob.DropDown, New Drawing.Rectangle(box.Bounds.X, box.Bounds.Y, 30, box.Bounds.Height)), "key ctrl+a", "type 'DejaVu Serif'", "key Return",
+                                              New Action(Sub() applied = If(ob.DropDown.Visible, "list open", T.Selection.FontName)), "type Ende")
+                      Assert.Equal("DejaVu Serif", applied)
+                      Assert.StartsWith("Ende", T.Text)
+                      Assert.DoesNotContain("Ende", box.Text)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
