@@ -9,6 +9,7 @@ using System.ComponentModel;
 using System.Data;
 using System.Drawing;
 using System.Globalization;
+using System.Linq;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinEditors
@@ -384,7 +385,7 @@ namespace Infragistics.Win.UltraWinEditors
         public UltraNumericEditor()
         {
             SetInner(box);
-            box.TextChanged += (s, e) => { OnTextChanged(e); if (!updating) TakeText(false); };
+            box.TextChanged += (s, e) => { OnTextChanged(e); if (!updating) TakeText(false, true); };
             box.Leave += (s, e) => TakeText(true);
             box.KeyDown += (s, e) =>
             {
@@ -408,7 +409,8 @@ namespace Infragistics.Win.UltraWinEditors
         public double SpinIncrement { get; set; } = 1;
         public bool SpinWrap { get; set; }
         public override bool ReadOnly { get => box.ReadOnly; set => box.ReadOnly = value; }
-        public override bool IsInEditMode => box.Focused;
+        // as the library's: also while its drop-down (a list of values) is open, so a value picked there counts as the user's
+        public override bool IsInEditMode => box.Focused || ButtonsRight.Any(b => (b as DropDownEditorButton)?.IsDroppedDown == true);
         public double ValueDouble => value == null ? 0 : Convert.ToDouble(value);
         public int ValueInt => value == null ? 0 : Convert.ToInt32(value);
         public decimal ValueDecimal => value == null ? 0 : Convert.ToDecimal(value);
@@ -430,7 +432,7 @@ namespace Infragistics.Win.UltraWinEditors
         }
         public override string Text { get => box.Text; set { box.Text = value ?? ""; TakeText(true); } }
 
-        private object Coerce(object v)
+        private object Coerce(object v, bool clamp = true)
         {
             if (v == null || v is DBNull) return null;
             if (v is string s)
@@ -442,8 +444,8 @@ namespace Infragistics.Win.UltraWinEditors
             try
             {
                 decimal d = Convert.ToDecimal(v);
-                if (MinValue != null && !(MinValue is DBNull)) try { d = Math.Max(d, Convert.ToDecimal(MinValue)); } catch { }
-                if (MaxValue != null && !(MaxValue is DBNull)) try { d = Math.Min(d, Convert.ToDecimal(MaxValue)); } catch { }
+                if (clamp && MinValue != null && !(MinValue is DBNull)) try { d = Math.Max(d, Convert.ToDecimal(MinValue)); } catch { }
+                if (clamp && MaxValue != null && !(MaxValue is DBNull)) try { d = Math.Min(d, Convert.ToDecimal(MaxValue)); } catch { }
                 switch (numericType)
                 {
                     case NumericType.Integer: return (int)Math.Round(d);
@@ -488,11 +490,13 @@ namespace Infragistics.Win.UltraWinEditors
             try { box.Text = Format(value); } finally { updating = false; }
         }
         private bool EmptyText => box.Text.Trim().Length == 0 || box.Text == NullText;
-        private void TakeText(bool show)
+        /// <summary>While typing (as the library) a number outside MinValue..MaxValue is no value yet: the last valid one stays, without
+        /// ValueChanged ("1" on the way to "14" in a box from 6); leaving the box brings it into the range.</summary>
+        private void TakeText(bool show, bool typing = false)
         {
             object v;
             if (EmptyText) v = Nullable ? null : (box.Focused && !show ? value : Coerce(0));
-            else if (TryParse(box.Text, out decimal d)) v = Coerce(d);
+            else if (TryParse(box.Text, out decimal d)) { v = Coerce(d); if (typing && !ValueListItem.ValuesEqual(v, Coerce(d, false))) return; }
             else { if (show) ShowValue(); return; } // text that is no number: leaving shows the value again
             bool changed = !ValueListItem.ValuesEqual(v, value);
             value = v;

@@ -1076,6 +1076,20 @@ Public Class TextTests
               End Sub)
     End Sub
 
+    ''' <summary>A new text window holding "Glasdach Nordseite", its first word marked with real keys.</summary>
+    Private Shared Function WordMarkedInNewTextWindow() As Druck
+        Dim d = NewTextWindow()
+        d.TextControl1.Selection.Text = "Glasdach Nordseite"
+        d.TextControl1.Focus()
+        XDo("key ctrl+Home ctrl+shift+Right")
+        Return d
+    End Function
+
+    ''' <summary>xdotool's click in the middle of the area r of the control c.</summary>
+    Private Shared Function ClickAt(ByVal c As Control, ByVal r As Drawing.Rectangle) As String
+        Return String.Format("mousemove {0} {1} click 1", c.PointToScreen(r.Location).X + r.Width \ 2, c.PointToScreen(r.Location).Y + r.Height \ 2)
+    End Function
+
     ''' <summary>Issue 88.4: at the text window's default size the Bearbeiten row's ▾ opens the list of its hidden tools under real
     ''' clicks, and Fett there makes the marked word bold (Mono left the old window of the FontName box over the ▾: it took no click).</summary>
     <Fact>
@@ -1084,20 +1098,49 @@ Public Class TextTests
                   StartBehindLicence()
                   ClearMessages()
                   Try
-                      Dim d = NewTextWindow()
+                      Dim d = WordMarkedInNewTextWindow()
                       Dim T = d.TextControl1
-                      T.Selection.Text = "Glasdach Nordseite"
-                      T.Focus()
-                      XDo("key ctrl+Home ctrl+shift+Right")
                       Dim groups = DocumentTests.FindControls(Of ToolStrip)(d).Single(Function(s) s.Name = "ribbonGroups")
                       Dim ob = groups.OverflowButton
                       Dim bold = groups.Items("Bold")
                       Assert.Equal(ToolStripItemPlacement.Overflow, bold.Placement)
-                      Dim at = Function(c As Control, r As Drawing.Rectangle) String.Format("mousemove {0} {1} click 1", c.PointToScreen(r.Location).X + r.Width \ 2, c.PointToScreen(r.Location).Y + r.Height \ 2)
-                      DocumentTests.UnderLoop(groups, at(groups, ob.Bounds))
+                      DocumentTests.UnderLoop(groups, ClickAt(groups, ob.Bounds))
                       Assert.True(ob.DropDown.Visible, "list open")
-                      DocumentTests.UnderLoop(groups, at(ob.DropDown, bold.Bounds))
+                      DocumentTests.UnderLoop(groups, ClickAt(ob.DropDown, bold.Bounds))
                       Assert.True(T.Selection.Bold, "Fett")
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 93.2: Schriftgröße in the Bearbeiten row's ▾ list at the text window's default size: "14" typed and Return makes
+    ''' the marked word 14 pt (the box took the "1" as its minimum 6 and applied it before the "4"); 8 picked from the box's own list
+    ''' makes it 8 pt (with the list open the box counted as not in edit mode).</summary>
+    <Fact>
+    Public Sub FontSizeTypedAndPickedInOverflowList()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = WordMarkedInNewTextWindow()
+                      Dim size As Infragistics.Win.UltraWinEditors.UltraNumericEditor = Member(d, "UNumFontSize")
+                      Dim list As Infragistics.Win.UltraWinGrid.UltraGrid = Member(d, "GridFS")
+                      Dim groups = DocumentTests.FindControls(Of ToolStrip)(d).Single(Function(s) s.Name = "ribbonGroups")
+                      Dim wordSize = Function()
+                                         d.TextControl1.Selection.Start = 0 : d.TextControl1.Selection.Length = 8
+                                         Return d.TextControl1.Selection.FontSize \ 20
+                                     End Function
+                      DocumentTests.UnderLoop(groups, ClickAt(groups, groups.OverflowButton.Bounds))
+                      DocumentTests.UnderLoop(groups, ClickAt(size.InnerControl, size.InnerControl.ClientRectangle), "key ctrl+a", "type 14", "key Return")
+                      Assert.Equal(14, wordSize())
+                      If Not groups.OverflowButton.DropDown.Visible Then DocumentTests.UnderLoop(groups, ClickAt(groups, groups.OverflowButton.Bounds))
+                      Dim button As Control = Member(size.ButtonsRight(0), "ui")
+                      DocumentTests.UnderLoop(groups, ClickAt(button, button.ClientRectangle))
+                      Dim row8 = list.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CInt(r.Cells("FS").Value) = 8)
+                      DocumentTests.UnderLoop(groups, DocumentTests.MoveToCell(list, row8.Cells("FS"), 5) & " click 1")
+                      Assert.Equal(8, wordSize())
                       Assert.Empty(Messages)
                   Finally
                       EndProgram()
