@@ -590,7 +590,7 @@ namespace Infragistics.Win.UltraWinToolbars
 
             public ScrollingOverflow(ToolStripItem owner) : base(owner) { DefaultDropDownDirection = ToolStripDropDownDirection.BelowLeft; } // opens as Mono's own overflow
 
-            private Rectangle Area { get { return Screen.FromControl(OwnerItem.Owner ?? (Control)this).WorkingArea; } }
+            private Rectangle Area { get { return Screen.FromRectangle(Bounds).WorkingArea; } } // not FromControl: its PointToScreen during a strip's layout in a window being made an MDI child gave X errors
             private int MaxTop { get { return full > Height ? full - Height + 2 * Arrow : 0; } }
 
             public override Size GetPreferredSize(Size constrainingSize)
