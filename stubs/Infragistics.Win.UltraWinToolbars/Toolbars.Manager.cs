@@ -621,6 +621,23 @@ namespace Infragistics.Win.UltraWinToolbars
                 base.OnOpening(e);
             }
 
+            /// <summary>As the library's popups it closes when the program moves the focus from one control of its form to another while it
+            /// is open (Schriftgröße puts it into the text after a size picked: the list stayed open and held Mono's keyboard; Mono moves it to
+            /// the text's container as the list opens). A box of the list keeps it open until Return, which ends the entry and closes it as
+            /// in the Schriftart box (a size typed: the program put the focus into the text at once, and Return went to the list). Closed,
+            /// it lets go of the keyboard.</summary>
+            private Control last;
+            protected override void OnOpened(EventArgs e) { base.OnOpened(e); last = InForm; Application.Idle += FocusMoved; }
+            protected override void OnClosed(ToolStripDropDownClosedEventArgs e) { Application.Idle -= FocusMoved; Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack(this); base.OnClosed(e); }
+            private void FocusMoved(object s, EventArgs e) { var now = InForm; if (now != null && last != null && now != last && !now.Contains(last)) Close(ToolStripDropDownCloseReason.AppFocusChange); last = now; }
+            private Control InForm => UltraToolbarsManager.FocusedControl(OwnerItem?.Owner?.FindForm());
+            protected override bool ProcessDialogKey(Keys keyData)
+            {
+                if (base.ProcessDialogKey(keyData)) return true;
+                if (keyData == Keys.Enter) Close(ToolStripDropDownCloseReason.Keyboard);
+                return keyData == Keys.Enter;
+            }
+
             protected override void OnMouseDown(MouseEventArgs e)
             {
                 int d = MaxTop == 0 ? 0 : e.Y < Arrow ? -Row : e.Y >= Height - Arrow ? Row : 0;

@@ -632,7 +632,6 @@ namespace Infragistics.Win.UltraWinToolbars
                 ToolStripDropDownClosedEventHandler closed = (s, e) =>
                 {
                     Application.RemoveMessageFilter(ret);
-                    Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack((ToolStripDropDown)s);
                     var now = back == null || back.IsDisposed ? null : FocusedControl(back.FindForm());
                     if (back != null && !back.IsDisposed && (now == null || now != back && now.Contains(back))) back.Focus(); // Mono left it in the box or gave it to a container (after a pick)
                     back = null;
@@ -787,7 +786,7 @@ namespace Infragistics.Win.UltraWinToolbars
             d.Closed += (s, e) => { Application.RemoveMessageFilter(closer); Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack(d); };
         }
 
-        private static Control FocusedControl(Control c)
+        internal static Control FocusedControl(Control c)
         {
             if (c == null || c.Focused) return c;
             foreach (Control ch in c.Controls) if (ch.ContainsFocus) return FocusedControl(ch);

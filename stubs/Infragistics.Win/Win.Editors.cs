@@ -126,7 +126,7 @@ namespace Infragistics.Win.UltraWinEditors
             if (popup == null)
             {
                 popup = new ToolStripDropDown { AutoSize = true, Padding = Padding.Empty };
-                popup.Closed += (s, e) => Owner?.RaiseAfterEditorButtonCloseUp(this);
+                popup.Closed += (s, e) => { Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack(popup); Owner?.RaiseAfterEditorButtonCloseUp(this); }; // Mono's Close kept the keyboard (keys after a pick were lost)
             }
             Infragistics.Win.Misc.UltraPopupControlContainer.ShowHosted(popup, Control, () => popup.Show(Owner, new Point(0, Owner.Height)));
             PlaceOnScreen(popup, Owner);

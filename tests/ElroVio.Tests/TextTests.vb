@@ -1182,7 +1182,8 @@ Public Class TextTests
 
     ''' <summary>Issue 93.2: Schriftgröße in the Bearbeiten row's ▾ list at the text window's default size: "14" typed and Return makes
     ''' the marked word 14 pt (the box took the "1" as its minimum 6 and applied it before the "4"); 8 picked from the box's own list
-    ''' makes it 8 pt (with the list open the box counted as not in edit mode).</summary>
+    ''' makes it 8 pt (with the list open the box counted as not in edit mode). Issue 93.3: after either the list closes and the next keys
+    ''' go into the text (the open list, and the box's own list after a pick, held Mono's keyboard).</summary>
     <Fact>
     Public Sub FontSizeTypedAndPickedInOverflowList()
         RunUI(Sub()
@@ -1198,14 +1199,18 @@ Public Class TextTests
                                          Return d.TextControl1.Selection.FontSize \ 20
                                      End Function
                       DocumentTests.UnderLoop(groups, ClickAt(groups, groups.OverflowButton.Bounds))
-                      DocumentTests.UnderLoop(groups, ClickAt(size.InnerControl, size.InnerControl.ClientRectangle), "key ctrl+a", "type 14", "key Return")
+                      DocumentTests.UnderLoop(groups, ClickAt(size.InnerControl, size.InnerControl.ClientRectangle), "key ctrl+a", "type 14", "key Return", "key End", "type Ende")
                       Assert.Equal(14, wordSize())
+                      Assert.EndsWith("Ende", d.TextControl1.Text)
                       If Not groups.OverflowButton.DropDown.Visible Then DocumentTests.UnderLoop(groups, ClickAt(groups, groups.OverflowButton.Bounds))
                       Dim button As Control = Member(size.ButtonsRight(0), "ui")
                       DocumentTests.UnderLoop(groups, ClickAt(button, button.ClientRectangle))
                       Dim row8 = list.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CInt(r.Cells("FS").Value) = 8)
-                      DocumentTests.UnderLoop(groups, DocumentTests.MoveToCell(list, row8.Cells("FS"), 5) & " click 1")
-                      Assert.Equal(8, wordSize())
+                      Dim picked = 0
+                      DocumentTests.UnderLoop(groups, DocumentTests.MoveToCell(list, row8.Cells("FS"), 5) & " click 1", New Action(Sub() picked = wordSize()), "type Zwei")
+                      Assert.Equal(8, picked)
+                      Assert.False(groups.OverflowButton.DropDown.Visible, "list open")
+                      Assert.StartsWith("Zwei", d.TextControl1.Text)
                       Assert.Empty(Messages)
                   Finally
                       EndProgram()
