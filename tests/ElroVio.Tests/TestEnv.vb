@@ -130,6 +130,7 @@ Public Module TestEnv
         If Not Stg.openConn() Then Throw New Exception("no connection to the test database")
         Stg.frmL.Show()
         Pump()
+        XDo("windowfocus " & Stg.frmL.Handle.ToInt64) ' keys to the program, as a window manager gives them (Xvfb has none: they went to the window under the pointer, the root where a closed ▾ list had been)
         If Not Stg.startApplicationData() Then Throw New Exception("start failed: " & String.Join("; ", Messages))
         Pump()
         _started = True
