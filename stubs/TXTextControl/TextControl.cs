@@ -530,6 +530,18 @@ namespace TXTextControl
                 string t = Doc.Sub(SelectionStart, 1);
                 if (t != "\n") SelectionLength = 1;
             }
+            if (SelectionLength > 0 && !ReadOnly && !char.IsControl(e.KeyChar))
+            {
+                // the key typed over a selection takes the format of its first character: typed behind that character (into its run),
+                // which is then removed (Mono's box typed it into the empty run before the selection, and lost the runs behind it)
+                int s = SelectionStart, l = SelectionLength;
+                Select(s + 1, l - 1);
+                Selection.Text = e.KeyChar.ToString();
+                Select(s, 1);
+                Selection.Text = "";
+                Select(s + 1, 0);
+                e.Handled = true;
+            }
             base.OnKeyPress(e);
         }
     }

@@ -1180,6 +1180,36 @@ Public Class TextTests
               End Sub)
     End Sub
 
+    ''' <summary>A marked word set in DejaVu Serif in the Schriftart box and typed over: "Ende" is in DejaVu Serif as the word was, and
+    ''' the rest of the line keeps its font (Mono's box typed it into the empty run of the default font before the word, and then gave
+    ''' the word's font to the rest of the line).</summary>
+    <Fact>
+    Public Sub TextTypedOverMarkedWordTakesItsFont()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = NewTextWindow()
+                      Dim T = d.TextControl1
+                      T.Selection.Text = "Glasdach Nordseite"
+                      Dim groups = DocumentTests.FindControls(Of ToolStrip)(d).Single(Function(s) s.Name = "ribbonGroups")
+                      Dim box = CType(groups.Items("FontName"), ToolStripComboBox)
+                      Dim ob = groups.OverflowButton
+                      DocumentTests.UnderLoop(groups, ClickAt(T, T.ClientRectangle), "key ctrl+Home ctrl+shift+Right", ClickAt(groups, ob.Bounds))
+                      DocumentTests.UnderLoop(groups, ClickAt(ob.DropDown, New Drawing.Rectangle(box.Bounds.X, box.Bounds.Y, 30, box.Bounds.Height)), "key ctrl+a", "type 'DejaVu Serif'", "key Return", "type Ende")
+                      Dim fontOf = Function(start As Integer, length As Integer)
+                                       T.Selection.Start = start : T.Selection.Length = length
+                                       Return T.Selection.Text & " " & T.Selection.FontName
+                                   End Function
+                      Assert.Equal("Ende DejaVu Serif", fontOf(0, 4))
+                      Assert.NotEqual("Nordseite DejaVu Serif", fontOf(4, 9))
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 93.2: Schriftgröße in the Bearbeiten row's ▾ list at the text window's default size: "14" typed and Return makes
     ''' the marked word 14 pt (the box took the "1" as its minimum 6 and applied it before the "4"); 8 picked from the box's own list
     ''' makes it 8 pt (with the list open the box counted as not in edit mode).</summary>
