@@ -811,18 +811,17 @@ Public Class DocumentTests
                   Try
                       Dim f = NewDocument("SdsInvoiceGridA")
                       Dim t As templateKontakt = Member(f, "TemplateCustomer")
-                      Dim at = Function(c As Control, r As Drawing.Rectangle) String.Format("mousemove {0} {1} click 1", c.PointToScreen(r.Location).X + r.Width \ 2, c.PointToScreen(r.Location).Y + r.Height \ 2)
                       Dim btn As Control = Member(f, "cmdExpressCustomer"), firma As Control = Member(t, "Firma"), ok As Control = Member(f, "cmdCustomerExpressOK")
                       Dim st As Control = Member(t, "kStatus"), land As Control = Member(t, "Land"), kond = ToolItems(t).First(Function(i) i.Text = "Konditionen"), details = ToolItems(t).First(Function(i) i.Text = "Details")
                       Dim opened As New List(Of String), lists As New List(Of String)
-                      UnderLoop(f, at(btn, btn.ClientRectangle))
+                      UnderLoop(f, ClickAt(btn, btn.ClientRectangle))
                       ' the lists' places are known once Details is open; the next loop clicks them
-                      UnderLoop(f, at(firma, firma.ClientRectangle), "type ""Glasbau Details GmbH""", at(kond.Owner, kond.Bounds), CType(Sub() If CType(Member(t, "UltraGroupConditions"), Control).Visible Then opened.Add("Konditionen"), Action), "key Escape",
-                                at(details.Owner, details.Bounds), CType(Sub()
+                      UnderLoop(f, ClickAt(firma, firma.ClientRectangle), "type ""Glasbau Details GmbH""", ClickAt(kond.Owner, kond.Bounds), CType(Sub() If CType(Member(t, "UltraGroupConditions"), Control).Visible Then opened.Add("Konditionen"), Action), "key Escape",
+                                ClickAt(details.Owner, details.Bounds), CType(Sub()
                                                                            If CType(Member(t, "UltraGroupDetails"), Control).Visible Then opened.Add("Details")
-                                                                           lists.AddRange({at(st, New Drawing.Rectangle(0, 0, st.Width - 25, st.Height)), at(land, New Drawing.Rectangle(0, 0, land.Width - 25, land.Height))})
+                                                                           lists.AddRange({ClickAt(st, New Drawing.Rectangle(0, 0, st.Width - 25, st.Height)), ClickAt(land, New Drawing.Rectangle(0, 0, land.Width - 25, land.Height))})
                                                                        End Sub, Action), "key Escape")
-                      UnderLoop(f, at(details.Owner, details.Bounds), lists(0), "key End Return", lists(1), "key Home Down Return", at(ok, ok.ClientRectangle))
+                      UnderLoop(f, ClickAt(details.Owner, details.Bounds), lists(0), "key End Return", lists(1), "key Home Down Return", ClickAt(ok, ok.ClientRectangle))
                       Assert.Equal("Konditionen|Details", String.Join("|", opened))
                       Dim kl = Query("SELECT S.Bezeichnung, L.Land FROM KL K LEFT JOIN StmEinstellungen S ON S.K=10 AND S.ID=K.kStatus LEFT JOIN StmLKZ L ON L.ID=K.Land WHERE K.Firma='Glasbau Details GmbH'").Rows(0)
                       Assert.Equal("Interessent|Belgien", String.Join("|", kl.ItemArray))

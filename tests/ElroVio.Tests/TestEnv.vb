@@ -191,6 +191,11 @@ Public Module TestEnv
         XDo(String.Format("mousemove {0} {1} click --repeat {2} 1", p.X, p.Y, clicks))
     End Sub
 
+    ''' <summary>xdotool's click in the middle of the area r of the control c, as a step for DocumentTests.UnderLoop.</summary>
+    Public Function ClickAt(ByVal c As Control, ByVal r As Drawing.Rectangle) As String
+        Return String.Format("mousemove {0} {1} click 1", c.PointToScreen(r.Location).X + r.Width \ 2, c.PointToScreen(r.Location).Y + r.Height \ 2)
+    End Function
+
     ''' <summary>What the screen shows of the control.</summary>
     Public Function Seen(ByVal c As Control) As Drawing.Bitmap
         Pump()

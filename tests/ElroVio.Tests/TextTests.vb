@@ -1085,11 +1085,6 @@ Public Class TextTests
         Return d
     End Function
 
-    ''' <summary>xdotool's click in the middle of the area r of the control c.</summary>
-    Private Shared Function ClickAt(ByVal c As Control, ByVal r As Drawing.Rectangle) As String
-        Return String.Format("mousemove {0} {1} click 1", c.PointToScreen(r.Location).X + r.Width \ 2, c.PointToScreen(r.Location).Y + r.Height \ 2)
-    End Function
-
     ''' <summary>Issue 88.4: at the text window's default size the Bearbeiten row's ▾ opens the list of its hidden tools under real
     ''' clicks, and Fett there makes the marked word bold (Mono left the old window of the FontName box over the ▾: it took no click).</summary>
     <Fact>
