@@ -1417,27 +1417,28 @@ namespace Infragistics.Win.UltraWinGrid
                 // Mono's click selects the view but gives no focus while the form holds none (an editor that had it was closed
                 // by a rebind or another view's click): the view takes it, so the keys that follow reach it
                 if (!ContainsFocus) Focus();
+                bool editing = IsCurrentCellInEditMode;
                 // the grid selects and activates with the left button only: a right click (for the context menu) leaves the
                 // selection, the active row and edit mode as they are (Mono's DataGridView selects and edits on it)
                 if (e.Button != MouseButtons.Right) base.OnMouseDown(e);
                 // a click on a row's selector makes that row active too, as the library does (Mono's view only selects it)
                 if (e.Button == MouseButtons.Left && HitTest(e.X, e.Y) is var ht && ht.Type == DataGridViewHitTestType.RowHeader && RowAt(ht.RowIndex) is UltraGridRow row && _owner.ActiveRow != row) _owner.SetActiveRow(row, false);
-                if (e.Button == MouseButtons.Left && e.Clicks == 1) EditOnClick(e.Location);
+                if (e.Button == MouseButtons.Left && e.Clicks == 1) EditOnClick(e.Location, editing);
                 _owner.OnMouseDown(Shift(e));
             }
 
             // one click on an editable text cell whose click action is Edit or EditAndSelectText opens its editor, as in the library
-            // (Mono's view opens one only on a click on its current cell): EditAndSelectText with the text selected, Edit with the
-            // caret where clicked
-            private void EditOnClick(Point p)
+            // (Mono's view opens one only on a click on its current cell, with the text selected): EditAndSelectText with the text
+            // selected, Edit with the caret where clicked, whichever cell is clicked
+            private void EditOnClick(Point p, bool editing)
             {
                 var ht = HitTest(p.X, p.Y);
                 var col = ColumnAt(ht.ColumnIndex);
-                if (ht.Type != DataGridViewHitTestType.Cell || col == null || IsCurrentCellInEditMode || CurrentCell == null || CurrentCell.RowIndex != ht.RowIndex ||
+                if (ht.Type != DataGridViewHitTestType.Cell || col == null || editing && IsCurrentCellInEditMode || CurrentCell == null || CurrentCell.RowIndex != ht.RowIndex ||
                     CurrentCell.ColumnIndex != ht.ColumnIndex || CurrentCell.ReadOnly || KindOf(col) != "text") return;
                 var action = ClickAction(col);
                 if (action != CellClickAction.Edit && action != CellClickAction.EditAndSelectText) return;
-                if (!BeginEdit(action == CellClickAction.EditAndSelectText) || action == CellClickAction.EditAndSelectText || !(EditingControl is TextBox tb)) return;
+                if (!IsCurrentCellInEditMode && !BeginEdit(action == CellClickAction.EditAndSelectText) || action == CellClickAction.EditAndSelectText || !(EditingControl is TextBox tb)) return;
                 var at = tb.PointToClient(PointToScreen(p));
                 int i = tb.GetCharIndexFromPosition(at);
                 if (i >= 0 && i == tb.TextLength - 1 && at.X > tb.GetPositionFromCharIndex(i).X + TextRenderer.MeasureText(tb.Text.Substring(i, 1), tb.Font).Width / 2) i++;

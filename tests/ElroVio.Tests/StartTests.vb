@@ -110,12 +110,15 @@ Public Class StartTests
 
     ''' <summary>Real clicks on the tab of frmStamm that shows this text, then on the cell of column col in the row whose column
     ''' byCol shows text.</summary>
-    Private Shared Sub ClickCell(ByVal f As frmStamm, ByVal tab As String, ByVal col As String, ByVal byCol As String, ByVal text As String)
+    ''' <summary>Clicks the middle of the cell; gives the xdotool step that clicks it again behind its text (near its right edge).</summary>
+    Private Shared Function ClickCell(ByVal f As frmStamm, ByVal tab As String, ByVal col As String, ByVal byCol As String, ByVal text As String) As String
         ClickTab(f, tab)
         Dim v = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView).First(Function(c) c.Visible)
         Dim i = Enumerable.Range(0, v.RowCount).First(Function(x) CStr(v.Rows(x).Cells(v.Columns(byCol).Index).FormattedValue) = text)
-        XClick(v, v.GetCellDisplayRectangle(v.Columns(col).Index, i, False))
-    End Sub
+        Dim r = v.GetCellDisplayRectangle(v.Columns(col).Index, i, False)
+        XClick(v, r)
+        Return ClickAt(v, New Drawing.Rectangle(r.Right - 8, r.Y, 4, r.Height))
+    End Function
 
     ''' <summary>Starts the program behind the licence check, runs the job, ends the program.</summary>
     Private Shared Sub InProgram(ByVal job As Action)
@@ -551,6 +554,22 @@ Public Class StartTests
                       Answered()
                       Assert.Empty(Messages)
                       Assert.Equal(305, CInt(Query("select Zahlungsziel from StmZahlungsziel where ZZID=2").Rows(0)(0)))
+                  End Sub)
+    End Sub
+
+    ''' <summary>Issue 96.3: frmStamm, Zahlungsziele (click action Edit): a click on the "Tage" cell (14), Esc (the cell stays the
+    ''' current one, its editor closed), a click into it again behind its text: the caret is at the click, so "5" and Down store 145.</summary>
+    <Fact>
+    Public Sub MasterDataCurrentCellTakesCaretAtClick()
+        Dim behind As String = Nothing
+        InProgram(Sub()
+                      WhenShownTyped(Of frmStamm)(Sub(f) behind = ClickCell(f, "Zahlungsgziele", "Zahlungsziel", "ZahlungszielText", "zahlbar innerhalb von 14 Tagen ohne Abzug"),
+                                                  Sub(f) f.Close(),
+                                                  "key Escape", Function() behind, "type 5", "key Down")
+                      ClickTool("Stammdaten")
+                      Answered()
+                      Assert.Empty(Messages)
+                      Assert.Equal(145, CInt(Query("select Zahlungsziel from StmZahlungsziel where ZZID=1").Rows(0)(0)))
                   End Sub)
     End Sub
 
