@@ -109,8 +109,7 @@ Public Class StartTests
     End Sub
 
     ''' <summary>Real clicks on the tab of frmStamm that shows this text, then on the cell of column col in the row whose column
-    ''' byCol shows text.</summary>
-    ''' <summary>Clicks the middle of the cell; gives the xdotool step that clicks it again behind its text (near its right edge).</summary>
+    ''' byCol shows text (its middle); gives the xdotool step that clicks it again behind its text (near its right edge).</summary>
     Private Shared Function ClickCell(ByVal f As frmStamm, ByVal tab As String, ByVal col As String, ByVal byCol As String, ByVal text As String) As String
         ClickTab(f, tab)
         Dim v = DirectCast(Member(f, "GridStamm"), UltraGrid).Controls.OfType(Of DataGridView).First(Function(c) c.Visible)
