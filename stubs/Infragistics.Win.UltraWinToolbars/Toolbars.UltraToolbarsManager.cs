@@ -186,7 +186,7 @@ namespace Infragistics.Win.UltraWinToolbars
             if (host == null) return null;
             if (!popups.TryGetValue(pc, out var d) || d.IsDisposed)
             {
-                d = popups[pc] = new ToolStripDropDown();
+                d = popups[pc] = new Infragistics.Win.Misc.ControlDropDown();
                 Control back = null;
                 ClosesAsPopups(d);
                 d.Opening += (s, e) => { if (!RaiseBeforeToolDropdown(pc)) e.Cancel = true; else { pc.Control.Visible = true; pc.Control.PerformLayout(); } }; // laid out afresh: hidden till now, it may never have docked its children
