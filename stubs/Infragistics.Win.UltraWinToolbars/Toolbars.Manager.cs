@@ -624,12 +624,22 @@ namespace Infragistics.Win.UltraWinToolbars
             /// <summary>As the library's popups it closes when the program moves the focus from one control of its form to another while it
             /// is open (Schriftgröße puts it into the text after a size picked: the list stayed open and held Mono's keyboard; Mono moves it to
             /// the text's container as the list opens). A box of the list keeps it open until Return, which ends the entry and closes it as
-            /// in the Schriftart box (a size typed: the program put the focus into the text at once, and Return went to the list). Closed,
-            /// it lets go of the keyboard.</summary>
+            /// in the Schriftart box (a size typed: the program put the focus into the text at once, and Return went to the list). While a
+            /// drop-down of the list has the focus (Schriftgröße's size list, Sonderzeichen) the control before counts, so a pick there that
+            /// puts the focus into the text closes both, as a menu item does (the list stayed open). Closed, it lets go of the keyboard.</summary>
             private Control last;
             protected override void OnOpened(EventArgs e) { base.OnOpened(e); last = InForm; Application.Idle += FocusMoved; }
             protected override void OnClosed(ToolStripDropDownClosedEventArgs e) { Application.Idle -= FocusMoved; Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack(this); base.OnClosed(e); }
-            private void FocusMoved(object s, EventArgs e) { var now = InForm; if (now != null && last != null && now != last && !now.Contains(last)) Close(ToolStripDropDownCloseReason.AppFocusChange); last = now; }
+            private void FocusMoved(object s, EventArgs e)
+            {
+                var now = InForm;
+                if (now != null && last != null && now != last && !now.Contains(last))
+                {
+                    foreach (var i in DisplayedItems.OfType<ToolStripDropDownItem>()) if (i.DropDown.Visible) i.DropDown.Close(ToolStripDropDownCloseReason.AppFocusChange); // as a menu's
+                    Close(ToolStripDropDownCloseReason.AppFocusChange);
+                }
+                last = now ?? (ContainsFocus ? null : last ?? this); // in a box of the list: none; in a drop-down of it (Schriftgröße's size list, Sonderzeichen) the control before stays
+            }
             private Control InForm => UltraToolbarsManager.FocusedControl(OwnerItem?.Owner?.FindForm());
             protected override bool ProcessDialogKey(Keys keyData)
             {
