@@ -625,8 +625,9 @@ namespace Infragistics.Win.UltraWinToolbars
             /// is open (Schriftgröße puts it into the text after a size picked: the list stayed open and held Mono's keyboard; Mono moves it to
             /// the text's container as the list opens). A box of the list keeps it open until Return, which ends the entry and closes it as
             /// in the Schriftart box (a size typed: the program put the focus into the text at once, and Return went to the list). While a
-            /// drop-down of the list has the focus (Schriftgröße's size list, Sonderzeichen) the control before counts, so a pick there that
-            /// puts the focus into the text closes both, as a menu item does (the list stayed open). Closed, it lets go of the keyboard.</summary>
+            /// drop-down of the list has the focus (Schriftgröße's size list, Sonderzeichen; in FChild the focus leaves its form as the list
+            /// opens) the list counts as the focused control, so a pick there that puts the focus into the text closes both, as a menu item
+            /// does (the list stayed open: it saw no control, or the text before and after). Closed, it lets go of the keyboard.</summary>
             private Control last;
             protected override void OnOpened(EventArgs e) { base.OnOpened(e); last = InForm; Application.Idle += FocusMoved; }
             protected override void OnClosed(ToolStripDropDownClosedEventArgs e) { Application.Idle -= FocusMoved; Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack(this); base.OnClosed(e); }
@@ -638,7 +639,7 @@ namespace Infragistics.Win.UltraWinToolbars
                     foreach (var i in DisplayedItems.OfType<ToolStripDropDownItem>()) if (i.DropDown.Visible) i.DropDown.Close(ToolStripDropDownCloseReason.AppFocusChange); // as a menu's
                     Close(ToolStripDropDownCloseReason.AppFocusChange);
                 }
-                last = now ?? (ContainsFocus ? null : last ?? this); // in a box of the list: none; in a drop-down of it (Schriftgröße's size list, Sonderzeichen) the control before stays
+                last = now ?? (ContainsFocus ? null : this); // in a box of the list: none; in a drop-down of it (Schriftgröße's size list, Sonderzeichen): the list
             }
             private Control InForm => UltraToolbarsManager.FocusedControl(OwnerItem?.Owner?.FindForm());
             protected override bool ProcessDialogKey(Keys keyData)

@@ -1246,36 +1246,49 @@ Public Class TextTests
     ''' <summary>Issue 96.2: Schriftgröße's own list opened in the Bearbeiten row's ▾ list and clicked into (its current row, which
     ''' picks nothing), then 8 picked with the mouse: the ▾ list closes as after a typed size and Return, and the next keys go into the
     ''' text (the size list had the focus: the ▾ list saw no control of its form focused then, and missed the program's move of the
-    ''' focus into the text). Ø picked from Sonderzeichen in the ▾ list closes it and the Sonderzeichen list as a menu item does.</summary>
+    ''' focus into the text). The same in a document's Kopftext ▾ list (there the focus was in the text before and after). Ø picked
+    ''' from Sonderzeichen in the ▾ list closes it and the Sonderzeichen list as a menu item does.</summary>
     <Fact>
     Public Sub PickedSizeAndSpecialCharacterCloseTheOverflowList()
+        Dim klid = DocumentTests.NewCustomer("Glaserei Schriftgröße")
         RunUI(Sub()
                   StartBehindLicence()
                   ClearMessages()
                   Try
+                      Dim pick8 = Function(w As Form, T As TXTextControl.TextControl) As String
+                                      Dim size As Infragistics.Win.UltraWinEditors.UltraNumericEditor = Member(w, "UNumFontSize")
+                                      Dim list As Infragistics.Win.UltraWinGrid.UltraGrid = Member(w, "GridFS")
+                                      Dim groups = DocumentTests.FindControls(Of ToolStrip)(w).First(Function(s) s.Name = "ribbonGroups" AndAlso s.Items.OfType(Of ToolStripControlHost).Any(Function(h) h.Control Is size))
+                                      Dim button As Control = Member(size.ButtonsRight(0), "ui")
+                                      DocumentTests.UnderLoop(groups, ClickAt(groups, groups.OverflowButton.Bounds))
+                                      DocumentTests.UnderLoop(groups, ClickAt(button, button.ClientRectangle))
+                                      Dim row8 = list.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CInt(r.Cells("FS").Value) = 8)
+                                      Dim seen = ""
+                                      DocumentTests.UnderLoop(groups, DocumentTests.MoveToCell(list, list.ActiveRow.Cells("FS"), 5), "click 1", DocumentTests.MoveToCell(list, row8.Cells("FS"), 5), "click 1",
+                                                              New Action(Sub() seen = T.Selection.FontSize \ 20 & " " & groups.OverflowButton.DropDown.Visible), "type Zwei")
+                                      Return seen & " " & T.Text
+                                  End Function
                       Dim d = WordMarkedInNewTextWindow()
-                      Dim T = d.TextControl1
-                      Dim size As Infragistics.Win.UltraWinEditors.UltraNumericEditor = Member(d, "UNumFontSize")
-                      Dim list As Infragistics.Win.UltraWinGrid.UltraGrid = Member(d, "GridFS")
-                      Dim groups = DocumentTests.FindControls(Of ToolStrip)(d).Single(Function(s) s.Name = "ribbonGroups")
-                      Dim ob = groups.OverflowButton
-                      Dim button As Control = Member(size.ButtonsRight(0), "ui")
-                      DocumentTests.UnderLoop(groups, ClickAt(groups, ob.Bounds))
-                      DocumentTests.UnderLoop(groups, ClickAt(button, button.ClientRectangle))
-                      Dim row8 = list.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CInt(r.Cells("FS").Value) = 8)
-                      Dim seen = ""
-                      DocumentTests.UnderLoop(groups, DocumentTests.MoveToCell(list, list.ActiveRow.Cells("FS"), 5), "click 1", DocumentTests.MoveToCell(list, row8.Cells("FS"), 5), "click 1",
-                                              New Action(Sub() seen = T.Selection.FontSize \ 20 & " " & ob.DropDown.Visible), "type Zwei")
-                      Assert.Equal("8 False", seen)
-                      Assert.StartsWith("Zwei", T.Text)
+                      Assert.Equal("8 False ZweiNordseite", pick8(d, d.TextControl1))
+                      Dim row = DocumentTests.FindControls(Of ToolStrip)(d).Single(Function(s) s.Name = "ribbonGroups")
+                      Dim ob = row.OverflowButton
                       Dim selector As Control = Member(d, "SdsSpecialCharSelector1")
                       Dim diameter As Control = Member(selector, "cmdDurchmesser")
-                      DocumentTests.UnderLoop(groups, ClickAt(groups, ob.Bounds))
-                      DocumentTests.UnderLoop(groups, ClickAt(ob.DropDown, groups.Items("popSpecialChar").Bounds),
+                      Dim shown = ""
+                      DocumentTests.UnderLoop(row, ClickAt(row, ob.Bounds))
+                      DocumentTests.UnderLoop(row, ClickAt(ob.DropDown, row.Items("popSpecialChar").Bounds),
                                               New Action(Sub() XDo(ClickAt(diameter, diameter.ClientRectangle).Replace(" click 1", ""))), "click 1",
-                                              New Action(Sub() seen = ob.DropDown.Visible & " " & selector.Visible), "type Drei")
-                      Assert.Equal("False False", seen)
-                      Assert.StartsWith("ZweiØDrei", T.Text)
+                                              New Action(Sub() shown = ob.DropDown.Visible & " " & selector.Visible), "type Drei")
+                      Assert.Equal("False False", shown)
+                      Assert.StartsWith("ZweiØDrei", d.TextControl1.Text)
+                      Dim f = DocumentTests.SavedDocument("SdsInvoiceGridR", klid, 100)
+                      Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(f, "UltraTabControl1")
+                      tabs.SelectedTab = tabs.Tabs("KT")
+                      Dim kopf As TXTextControl.TextControl = Member(f, "Kopftext")
+                      kopf.Selection.Text = "Glasdach Nordseite"
+                      kopf.Focus()
+                      XDo("key ctrl+Home ctrl+shift+Right")
+                      Assert.Equal("8 False ZweiNordseite", pick8(f, kopf))
                       Assert.Empty(Messages)
                   Finally
                       EndProgram()
