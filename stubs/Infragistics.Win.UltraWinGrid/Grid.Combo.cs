@@ -287,6 +287,7 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 var r = FindRowByValue(_pendingValue);
                 if (r != null) { _pendingValue = null; selectedRow = r; }
+                else if (Rows.Count > 0) { if (_style != UltraComboStyle.DropDownList) _freeText = Convert.ToString(_pendingValue); _pendingValue = null; } // unmatched in the list: as the setter takes it
             }
             else if (selectedRow != null && (selectedRow.removed || !Rows.Contains(selectedRow)))
             {

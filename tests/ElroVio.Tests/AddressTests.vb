@@ -611,12 +611,7 @@ Public Class AddressTests
         Dim drawn = -1
         InProgram(Sub()
                       InContactStatusDialog(klid, Sub(d)
-                                                      Dim box = DocumentTests.FindControls(Of ComboBox)(Member(d, "UltraCombo1")).Single
-                                                      Using bmp = Seen(box)
-                                                          Dim area = (From x In Enumerable.Range(5, box.Width - 30) From y In Enumerable.Range(5, box.Height - 10) Select bmp.GetPixel(x, y)).ToList
-                                                          Dim bg = area.GroupBy(Function(p) p).OrderByDescending(Function(g) g.Count).First.Key
-                                                          drawn = area.Where(Function(p) p <> bg).Count
-                                                      End Using
+                                                      drawn = TextPixels(DocumentTests.FindControls(Of ComboBox)(Member(d, "UltraCombo1")).Single)
                                                       d.Close()
                                                   End Sub)
                       Assert.True(drawn > 0, "text in the edit area: " & drawn)

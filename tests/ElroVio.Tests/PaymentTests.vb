@@ -393,6 +393,35 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 96.4: dlgZVOP opened on an invoice (key ZE) shows the "Bank:" box's NullText ("- keine Angabe -") for its default 0,
+    ''' as it does after a booking.</summary>
+    <Fact>
+    Public Sub PaymentDialogBankBoxShowsNullTextOnOpening()
+        Clean()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim fid = DueInvoice(238.0)
+                  Dim drawn = -1
+                  Dim driver = Drive(Of dlgZVOP)(Sub(d)
+                                                     Pump()
+                                                     drawn = TextPixels(DocumentTests.FindControls(Of ComboBox)(Ctl(d, "Konto")).Single)
+                                                     Ctl(d, "cmdExit").PerformClick()
+                                                 End Sub)
+                  Try
+                      ClickTool(Member(Of UltraToolbarsManager)(InvoiceListAt(fid), "UltraToolbarsManager1"), "ZE")
+                      Pump()
+                      Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgZVOP"))
+                      Assert.True(drawn > 0, "text in the Bank box: " & drawn)
+                  Finally
+                      driver.Stop()
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 40: dlgZVOP's head amounts (MinimumSize 100 wide) lie whole inside the head, each as wide as its text needs.</summary>
     <Fact>
     Public Sub PaymentDialogHeadAmountsShownWhole()

@@ -206,6 +206,15 @@ Public Module TestEnv
         Return b
     End Function
 
+    ''' <summary>How many pixels of a box's edit area (left of its button) differ from the area's commonest colour: its text as seen.</summary>
+    Public Function TextPixels(ByVal box As Control) As Integer
+        Using bmp = Seen(box)
+            Dim area = (From x In Enumerable.Range(5, box.Width - 30) From y In Enumerable.Range(5, box.Height - 10) Select bmp.GetPixel(x, y)).ToList
+            Dim bg = area.GroupBy(Function(p) p).OrderByDescending(Function(g) g.Count).First.Key
+            Return area.Where(Function(p) p <> bg).Count
+        End Using
+    End Function
+
     ''' <summary>The words of a text with one space between them (pdftotext's line breaks and columns aside).</summary>
     Public Function Words(ByVal text As String) As String
         Return String.Join(" ", text.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries))
