@@ -1147,7 +1147,9 @@ Public Class TextTests
 
     ''' <summary>Issue 93.1: at the default size a font typed into Schriftart in the Bearbeiten row's ▾ list and Return is applied to the
     ''' marked word, the list closes and the next keys go into the text (the open list held the keyboard: Return never reached the box,
-    ''' and every later key went into the hidden box).</summary>
+    ''' and every later key went into the hidden box). "Ende" typed over the word is in DejaVu Serif as the word was, and the rest of
+    ''' the line keeps its font (Mono's box typed it into the empty run of the default font before the word, and then gave the word's
+    ''' font to the rest of the line).</summary>
     <Fact>
     Public Sub FontTypedInOverflowListApplied()
         RunUI(Sub()
@@ -1168,30 +1170,6 @@ Public Class TextTests
                       Assert.Equal("DejaVu Serif", applied)
                       Assert.StartsWith("Ende", T.Text)
                       Assert.DoesNotContain("Ende", box.Text)
-                      Assert.Empty(Messages)
-                  Finally
-                      EndProgram()
-                  End Try
-              End Sub)
-    End Sub
-
-    ''' <summary>A marked word set in DejaVu Serif in the Schriftart box and typed over: "Ende" is in DejaVu Serif as the word was, and
-    ''' the rest of the line keeps its font (Mono's box typed it into the empty run of the default font before the word, and then gave
-    ''' the word's font to the rest of the line).</summary>
-    <Fact>
-    Public Sub TextTypedOverMarkedWordTakesItsFont()
-        RunUI(Sub()
-                  StartBehindLicence()
-                  ClearMessages()
-                  Try
-                      Dim d = NewTextWindow()
-                      Dim T = d.TextControl1
-                      T.Selection.Text = "Glasdach Nordseite"
-                      Dim groups = DocumentTests.FindControls(Of ToolStrip)(d).Single(Function(s) s.Name = "ribbonGroups")
-                      Dim box = CType(groups.Items("FontName"), ToolStripComboBox)
-                      Dim ob = groups.OverflowButton
-                      DocumentTests.UnderLoop(groups, ClickAt(T, T.ClientRectangle), "key ctrl+Home ctrl+shift+Right", ClickAt(groups, ob.Bounds))
-                      DocumentTests.UnderLoop(groups, ClickAt(ob.DropDown, New Drawing.Rectangle(box.Bounds.X, box.Bounds.Y, 30, box.Bounds.Height)), "key ctrl+a", "type 'DejaVu Serif'", "key Return", "type Ende")
                       Dim fontOf = Function(start As Integer, length As Integer)
                                        T.Selection.Start = start : T.Selection.Length = length
                                        Return T.Selection.Text & " " & T.Selection.FontName
