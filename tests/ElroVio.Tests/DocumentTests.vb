@@ -803,7 +803,8 @@ Public Class DocumentTests
     ''' <summary>Issue 92.1: in the express customer popup of a new offer the contact template's tools "Konditionen" and "Details" open
     ''' their groups (named by ControlName, they sit on the template, which has no form inside the popup); a status and a Land picked
     ''' in Details by real clicks and keys are stored with the new contact on the popup's OK. Issue 96.1: Up/Down move in an open list
-    ''' there (Land: the second country; Zahlungsziel: two below the preset, in its list sorted by text descending).</summary>
+    ''' there (Land: the second country; Zahlungsziel: two below the preset, in its list sorted by text descending). Issue 99.3: Escape in
+    ''' an open list (Anrede on the Firma tab, Status in Details) closes only the list: the popup and the group stay open, the Firma typed is kept.</summary>
     <Fact>
     Public Sub ExpressCustomerDetailsStoredWithContact()
         RunUI(Sub()
@@ -813,19 +814,22 @@ Public Class DocumentTests
                       Dim f = NewDocument("SdsInvoiceGridA")
                       Dim t As templateKontakt = Member(f, "TemplateCustomer")
                       Dim btn As Control = Member(f, "cmdExpressCustomer"), firma As Control = Member(t, "Firma"), ok As Control = Member(f, "cmdCustomerExpressOK")
-                      Dim st As Control = Member(t, "kStatus"), land As Control = Member(t, "Land"), zz As Control = Member(t, "ZZID"), kond = ToolItems(t).First(Function(i) i.Text = "Konditionen"), details = ToolItems(t).First(Function(i) i.Text = "Details")
+                      Dim anr As UltraCombo = Member(t, "AnrID"), st As UltraCombo = Member(t, "kStatus"), land As Control = Member(t, "Land"), zz As Control = Member(t, "ZZID"), kond = ToolItems(t).First(Function(i) i.Text = "Konditionen"), details = ToolItems(t).First(Function(i) i.Text = "Details")
                       Dim opened As New List(Of String), lists As New List(Of String)
                       UnderLoop(f, ClickAt(btn, btn.ClientRectangle))
                       ' the lists' places are known once their groups are open; the next loop clicks them
-                      UnderLoop(f, ClickAt(firma, firma.ClientRectangle), "type ""Glasbau Details GmbH""", ClickAt(kond.Owner, kond.Bounds), CType(Sub() If CType(Member(t, "UltraGroupConditions"), Control).Visible Then opened.Add("Konditionen"), Action),
+                      ' Escape in an open list closes only the list (Anrede: in the popup's own area; Status: in a group), not the popup or group
+                      UnderLoop(f, ClickAt(firma, firma.ClientRectangle), "type ""Glasbau Details GmbH""", ClickAt(anr, New Drawing.Rectangle(0, 0, anr.Width - 25, anr.Height)), "key Escape",
+                                CType(Sub() If CType(Member(f, "popCustomerExpress"), Infragistics.Win.Misc.UltraPopupControlContainer).IsDisplayed AndAlso Not anr.IsDroppedDown Then opened.Add("Firma"), Action), ClickAt(kond.Owner, kond.Bounds), CType(Sub() If CType(Member(t, "UltraGroupConditions"), Control).Visible Then opened.Add("Konditionen"), Action),
                                 CType(Sub() lists.Add(ClickAt(zz, New Drawing.Rectangle(0, 0, zz.Width - 25, zz.Height))), Action), "key Escape",
                                 ClickAt(details.Owner, details.Bounds), CType(Sub()
                                                                            If CType(Member(t, "UltraGroupDetails"), Control).Visible Then opened.Add("Details")
                                                                            lists.AddRange({ClickAt(st, New Drawing.Rectangle(0, 0, st.Width - 25, st.Height)), ClickAt(land, New Drawing.Rectangle(0, 0, land.Width - 25, land.Height))})
                                                                        End Sub, Action), "key Escape")
                       UnderLoop(f, ClickAt(kond.Owner, kond.Bounds), lists(0), "key Down Down Return", "key Escape",
-                                ClickAt(details.Owner, details.Bounds), lists(1), "key End Return", lists(2), "key Home Down Return", ClickAt(ok, ok.ClientRectangle))
-                      Assert.Equal("Konditionen|Details", String.Join("|", opened))
+                                ClickAt(details.Owner, details.Bounds), lists(1), "key Escape",
+                                CType(Sub() If CType(Member(t, "UltraGroupDetails"), Control).Visible AndAlso Not st.IsDroppedDown Then opened.Add("Details"), Action), lists(1), "key End Return", lists(2), "key Home Down Return", ClickAt(ok, ok.ClientRectangle))
+                      Assert.Equal("Firma|Konditionen|Details|Details", String.Join("|", opened))
                       Dim kl = Query("SELECT S.Bezeichnung, L.Land, K.ZZID FROM KL K LEFT JOIN StmEinstellungen S ON S.K=10 AND S.ID=K.kStatus LEFT JOIN StmLKZ L ON L.ID=K.Land WHERE K.Firma='Glasbau Details GmbH'").Rows(0)
                       Assert.Equal("Interessent|Dänemark|5", String.Join("|", kl.ItemArray)) ' Barzahlung, below 14 Tage and 10 Tage Skonto
                       Assert.Empty(UnexpectedMessages())
