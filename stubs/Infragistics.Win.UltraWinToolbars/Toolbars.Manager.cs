@@ -583,7 +583,7 @@ namespace Infragistics.Win.UltraWinToolbars
         /// <summary>A strip's ▾ list, no taller than the screen's working area (Mono's grew below the screen: at 1024x768 the text window's
         /// Überschreiben and Steuerzeichen lay out of reach). Where its tools need more room it shows arrows at its top and bottom, as
         /// the library does; a click on one scrolls the list by a row. Tools not wholly between the arrows lie outside the list.</summary>
-        private sealed class ScrollingOverflow : ToolStripOverflow
+        private sealed class ScrollingOverflow : ToolStripOverflow, IMessageFilter
         {
             private const int Arrow = 16, Row = 25;
             private int full, top;
@@ -627,13 +627,26 @@ namespace Infragistics.Win.UltraWinToolbars
             /// in the Schriftart box (a size typed: the program put the focus into the text at once, and Return went to the list). While a
             /// drop-down of the list has the focus (Schriftgröße's size list, Sonderzeichen; in FChild the focus leaves its form as the list
             /// opens) the list counts as the focused control, so a pick there that puts the focus into the text closes both, as a menu item
-            /// does (the list stayed open: it saw no control, or the text before and after). Closed, it lets go of the keyboard.</summary>
+            /// does (the list stayed open: it saw no control, or the text before and after). So does a press that closes such a drop-down:
+            /// a size picked with one click gives the size list the focus and the program puts it back into the text within the press, unseen
+            /// at idle (the list stayed open). Closed, it lets go of the keyboard.</summary>
             private Control last;
-            protected override void OnOpened(EventArgs e) { base.OnOpened(e); last = InForm; Application.Idle += FocusMoved; }
-            protected override void OnClosed(ToolStripDropDownClosedEventArgs e) { Application.Idle -= FocusMoved; Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack(this); base.OnClosed(e); }
+            private ToolStripDropDown pressed;
+            protected override void OnOpened(EventArgs e) { base.OnOpened(e); last = InForm; Application.Idle += FocusMoved; Application.AddMessageFilter(this); }
+            protected override void OnClosed(ToolStripDropDownClosedEventArgs e) { Application.Idle -= FocusMoved; Application.RemoveMessageFilter(this); Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack(this); base.OnClosed(e); }
+            public bool PreFilterMessage(ref Message m)
+            {
+                if (m.Msg != 0x201) return false; // WM_LBUTTONDOWN: the drop-down pressed in, if any
+                var c = Control.FromHandle(m.HWnd);
+                while (c?.Parent != null) c = c.Parent;
+                pressed = c as ToolStripDropDown;
+                return false;
+            }
             private void FocusMoved(object s, EventArgs e)
             {
                 var now = InForm;
+                if (pressed != null && !pressed.Visible) last = this; // a pick there closed it
+                pressed = null;
                 if (now != null && last != null && now != last && !now.Contains(last))
                 {
                     foreach (var i in DisplayedItems.OfType<ToolStripDropDownItem>()) if (i.DropDown.Visible) i.DropDown.Close(ToolStripDropDownCloseReason.AppFocusChange); // as a menu's

@@ -1242,7 +1242,7 @@ Public Class TextTests
                                       DocumentTests.UnderLoop(groups, ClickAt(button, button.ClientRectangle))
                                       Dim row8 = list.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CInt(r.Cells("FS").Value) = 8)
                                       Dim seen = ""
-                                      DocumentTests.UnderLoop(groups, DocumentTests.MoveToCell(list, list.ActiveRow.Cells("FS"), 5), "click 1", DocumentTests.MoveToCell(list, row8.Cells("FS"), 5), "click 1",
+                                      DocumentTests.UnderLoop(groups, DocumentTests.MoveToCell(list, row8.Cells("FS"), 5), "click 1",
                                                               New Action(Sub() seen = T.Selection.FontSize \ 20 & " " & groups.OverflowButton.DropDown.Visible), "type Zwei")
                                       Return seen & " " & T.Text
                                   End Function
