@@ -178,7 +178,8 @@ namespace Infragistics.Win.UltraWinToolbars
         /// The one drop-down of a popup container tool, its toolbar buttons' and ShowPopup's alike. It takes the tool's
         /// control when the tool first has it (from then on the control is seen only in it). Open, it holds the focus;
         /// the focus moving to a control outside it, a mouse press outside it and Escape close it, as the library's popups do;
-        /// closed otherwise, it hands the focus back. It opens within the screen.
+        /// closed otherwise, it hands the focus back (holding it, to its window when no control there had it; a popup's group too). It
+        /// opens within the screen.
         /// </summary>
         private ToolStripDropDown PopupOf(PopupControlContainerTool pc)
         {
@@ -192,7 +193,7 @@ namespace Infragistics.Win.UltraWinToolbars
                 d.Opening += (s, e) => { if (!RaiseBeforeToolDropdown(pc)) e.Cancel = true; else { pc.Control.Visible = true; pc.Control.PerformLayout(); } }; // laid out afresh: hidden till now, it may never have docked its children
                 d.Opened += (s, e) =>
                 {
-                    pc.OpenDropDowns.Add(d); back = FocusedControl(dockWithinContainer?.FindForm()); d.Focus();
+                    pc.OpenDropDowns.Add(d); back = FocusedControl(dockWithinContainer?.FindForm() ?? dockWithinContainer?.TopLevelControl); d.Focus();
                     var a = Screen.FromControl(d).WorkingArea; // Mono placed it by its size before this layout (20 px past the right edge at first)
                     d.Location = new Point(Math.Max(a.Left, Math.Min(d.Left, a.Right - d.Width)), Math.Max(a.Top, Math.Min(d.Top, a.Bottom - d.Height)));
                 };
@@ -201,7 +202,8 @@ namespace Infragistics.Win.UltraWinToolbars
                 {
                     pc.OpenDropDowns.Remove(d);
                     (d.OwnerItem?.GetCurrentParent() as ToolStripDropDown)?.Close(); // the menu or overflow it was opened from
-                    if (back != null && !back.IsDisposed && back.FindForm()?.ContainsFocus == false) back.Focus();
+                    var to = back != null && !back.IsDisposed ? back : d.ContainsFocus ? dockWithinContainer?.FindForm() ?? dockWithinContainer?.TopLevelControl : null;
+                    if (to != null && (to.FindForm() ?? to.TopLevelControl)?.ContainsFocus == false) to.Focus();
                     AfterToolCloseup?.Invoke(this, new ToolDropdownEventArgs(pc));
                 };
             }

@@ -804,7 +804,8 @@ Public Class DocumentTests
     ''' their groups (named by ControlName, they sit on the template, which has no form inside the popup); a status and a Land picked
     ''' in Details by real clicks and keys are stored with the new contact on the popup's OK. Issue 96.1: Up/Down move in an open list
     ''' there (Land: the second country; Zahlungsziel: two below the preset, in its list sorted by text descending). Issue 99.3: Escape in
-    ''' an open list (Anrede on the Firma tab, Status in Details) closes only the list: the popup and the group stay open, the Firma typed is kept.</summary>
+    ''' an open list (Anrede on the Firma tab, Status in Details) closes only the list: the popup and the group stay open, the Firma typed is kept; a second Escape closes the
+    ''' group and hands the focus back into the popup.</summary>
     <Fact>
     Public Sub ExpressCustomerDetailsStoredWithContact()
         RunUI(Sub()
@@ -828,8 +829,9 @@ Public Class DocumentTests
                                                                        End Sub, Action), "key Escape")
                       UnderLoop(f, ClickAt(kond.Owner, kond.Bounds), lists(0), "key Down Down Return", "key Escape",
                                 ClickAt(details.Owner, details.Bounds), lists(1), "key Escape",
-                                CType(Sub() If CType(Member(t, "UltraGroupDetails"), Control).Visible AndAlso Not st.IsDroppedDown Then opened.Add("Details"), Action), lists(1), "key End Return", lists(2), "key Home Down Return", ClickAt(ok, ok.ClientRectangle))
-                      Assert.Equal("Firma|Konditionen|Details|Details", String.Join("|", opened))
+                                CType(Sub() If CType(Member(t, "UltraGroupDetails"), Control).Visible AndAlso Not st.IsDroppedDown Then opened.Add("Details"), Action), "key Escape",
+                                CType(Sub() If Not st.ContainsFocus Then opened.Add("back"), Action), ClickAt(details.Owner, details.Bounds), lists(1), "key End Return", lists(2), "key Home Down Return", ClickAt(ok, ok.ClientRectangle))
+                      Assert.Equal("Firma|Konditionen|Details|Details|back", String.Join("|", opened))
                       Dim kl = Query("SELECT S.Bezeichnung, L.Land, K.ZZID FROM KL K LEFT JOIN StmEinstellungen S ON S.K=10 AND S.ID=K.kStatus LEFT JOIN StmLKZ L ON L.ID=K.Land WHERE K.Firma='Glasbau Details GmbH'").Rows(0)
                       Assert.Equal("Interessent|Dänemark|5", String.Join("|", kl.ItemArray)) ' Barzahlung, below 14 Tage and 10 Tage Skonto
                       Assert.Empty(UnexpectedMessages())
