@@ -1225,7 +1225,8 @@ Public Class TextTests
     ''' picks nothing), then 8 picked with the mouse: the ▾ list closes as after a typed size and Return, and the next keys go into the
     ''' text (the size list had the focus: the ▾ list saw no control of its form focused then, and missed the program's move of the
     ''' focus into the text). The same in a document's Kopftext ▾ list (there the focus was in the text before and after). Ø picked
-    ''' from Sonderzeichen in the ▾ list closes it and the Sonderzeichen list as a menu item does.</summary>
+    ''' from Sonderzeichen in the ▾ list closes it and the Sonderzeichen list as a menu item does; in the Kopftext, where Sonderzeichen
+    ''' opens a popup of its own, Ø closes that popup too and the next keys go into the text (issue 99.2: it stayed open and took them).</summary>
     <Fact>
     Public Sub PickedSizeAndSpecialCharacterCloseTheOverflowList()
         Dim klid = DocumentTests.NewCustomer("Glaserei Schriftgröße")
@@ -1267,6 +1268,17 @@ Public Class TextTests
                       kopf.Focus()
                       XDo("key ctrl+Home ctrl+shift+Right")
                       Assert.Equal("8 False ZweiNordseite", pick8(f, kopf))
+                      row = DocumentTests.FindControls(Of ToolStrip)(f).First(Function(s) s.Name = "ribbonGroups" AndAlso s.Items.ContainsKey("popSonderzeichen"))
+                      ob = row.OverflowButton
+                      selector = Member(f, "SdsSpecialCharSelector1")
+                      diameter = Member(selector, "cmdDurchmesser")
+                      shown = ""
+                      DocumentTests.UnderLoop(row, ClickAt(row, ob.Bounds))
+                      DocumentTests.UnderLoop(row, ClickAt(ob.DropDown, row.Items("popSonderzeichen").Bounds),
+                                              New Action(Sub() XDo(ClickAt(diameter, diameter.ClientRectangle).Replace(" click 1", ""))), "click 1",
+                                              New Action(Sub() shown = ob.DropDown.Visible & " " & selector.Visible), "type ""20 mm""")
+                      Assert.Equal("False False", shown)
+                      Assert.StartsWith("ZweiØ20 mmNordseite", kopf.Text)
                       Assert.Empty(Messages)
                   Finally
                       EndProgram()
