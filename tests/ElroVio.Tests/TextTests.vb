@@ -1221,10 +1221,10 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 96.2: Schriftgröße's own list opened in the Bearbeiten row's ▾ list and clicked into (its current row, which
-    ''' picks nothing), then 8 picked with the mouse: the ▾ list closes as after a typed size and Return, and the next keys go into the
-    ''' text (the size list had the focus: the ▾ list saw no control of its form focused then, and missed the program's move of the
-    ''' focus into the text). The same in a document's Kopftext ▾ list (there the focus was in the text before and after). Ø picked
+    ''' <summary>Issue 96.2: Schriftgröße's own list opened in the Bearbeiten row's ▾ list, 8 picked in it with one click (issue 99.1):
+    ''' the ▾ list closes as after a typed size and Return, and the next keys go into the text (the size list had the focus: the ▾
+    ''' list saw no control of its form focused then, or none at all as the focus went into the size list and back into the text
+    ''' within the press). The same in a document's Kopftext ▾ list (there the focus was in the text before and after). Ø picked
     ''' from Sonderzeichen in the ▾ list closes it and the Sonderzeichen list as a menu item does; in the Kopftext, where Sonderzeichen
     ''' opens a popup of its own, Ø closes that popup too and the next keys go into the text (issue 99.2: it stayed open and took them).</summary>
     <Fact>
@@ -1247,18 +1247,21 @@ Public Class TextTests
                                                               New Action(Sub() seen = T.Selection.FontSize \ 20 & " " & groups.OverflowButton.DropDown.Visible), "type Zwei")
                                       Return seen & " " & T.Text
                                   End Function
+                      Dim pickDiameter = Function(w As Form, tool As String, typed As String) As String
+                                             Dim row = DocumentTests.FindControls(Of ToolStrip)(w).First(Function(s) s.Name = "ribbonGroups" AndAlso s.Items.ContainsKey(tool))
+                                             Dim ob = row.OverflowButton
+                                             Dim selector As Control = Member(w, "SdsSpecialCharSelector1")
+                                             Dim diameter As Control = Member(selector, "cmdDurchmesser")
+                                             Dim shown = ""
+                                             DocumentTests.UnderLoop(row, ClickAt(row, ob.Bounds))
+                                             DocumentTests.UnderLoop(row, ClickAt(ob.DropDown, row.Items(tool).Bounds),
+                                                                     New Action(Sub() XDo(ClickAt(diameter, diameter.ClientRectangle).Replace(" click 1", ""))), "click 1",
+                                                                     New Action(Sub() shown = ob.DropDown.Visible & " " & selector.Visible), "type " & typed)
+                                             Return shown
+                                         End Function
                       Dim d = WordMarkedInNewTextWindow()
                       Assert.Equal("8 False ZweiNordseite", pick8(d, d.TextControl1))
-                      Dim row = DocumentTests.FindControls(Of ToolStrip)(d).Single(Function(s) s.Name = "ribbonGroups")
-                      Dim ob = row.OverflowButton
-                      Dim selector As Control = Member(d, "SdsSpecialCharSelector1")
-                      Dim diameter As Control = Member(selector, "cmdDurchmesser")
-                      Dim shown = ""
-                      DocumentTests.UnderLoop(row, ClickAt(row, ob.Bounds))
-                      DocumentTests.UnderLoop(row, ClickAt(ob.DropDown, row.Items("popSpecialChar").Bounds),
-                                              New Action(Sub() XDo(ClickAt(diameter, diameter.ClientRectangle).Replace(" click 1", ""))), "click 1",
-                                              New Action(Sub() shown = ob.DropDown.Visible & " " & selector.Visible), "type Drei")
-                      Assert.Equal("False False", shown)
+                      Assert.Equal("False False", pickDiameter(d, "popSpecialChar", "Drei"))
                       Assert.StartsWith("ZweiØDrei", d.TextControl1.Text)
                       Dim f = DocumentTests.SavedDocument("SdsInvoiceGridR", klid, 100)
                       Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(f, "UltraTabControl1")
@@ -1268,16 +1271,7 @@ Public Class TextTests
                       kopf.Focus()
                       XDo("key ctrl+Home ctrl+shift+Right")
                       Assert.Equal("8 False ZweiNordseite", pick8(f, kopf))
-                      row = DocumentTests.FindControls(Of ToolStrip)(f).First(Function(s) s.Name = "ribbonGroups" AndAlso s.Items.ContainsKey("popSonderzeichen"))
-                      ob = row.OverflowButton
-                      selector = Member(f, "SdsSpecialCharSelector1")
-                      diameter = Member(selector, "cmdDurchmesser")
-                      shown = ""
-                      DocumentTests.UnderLoop(row, ClickAt(row, ob.Bounds))
-                      DocumentTests.UnderLoop(row, ClickAt(ob.DropDown, row.Items("popSonderzeichen").Bounds),
-                                              New Action(Sub() XDo(ClickAt(diameter, diameter.ClientRectangle).Replace(" click 1", ""))), "click 1",
-                                              New Action(Sub() shown = ob.DropDown.Visible & " " & selector.Visible), "type ""20 mm""")
-                      Assert.Equal("False False", shown)
+                      Assert.Equal("False False", pickDiameter(f, "popSonderzeichen", """20 mm"""))
                       Assert.StartsWith("ZweiØ20 mmNordseite", kopf.Text)
                       Assert.Empty(Messages)
                   Finally
