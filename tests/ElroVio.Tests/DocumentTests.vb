@@ -804,8 +804,8 @@ Public Class DocumentTests
     ''' their groups (named by ControlName, they sit on the template, which has no form inside the popup); a status and a Land picked
     ''' in Details by real clicks and keys are stored with the new contact on the popup's OK. Issue 96.1: Up/Down move in an open list
     ''' there (Land: the second country; Zahlungsziel: two below the preset, in its list sorted by text descending). Issue 99.3: Escape in
-    ''' an open list (Anrede on the Firma tab, Status in Details) closes only the list: the popup and the group stay open, the Firma typed is kept; a second Escape closes the
-    ''' group and hands the focus back into the popup.</summary>
+    ''' an open list (Anrede on the Firma tab, Status in Details) closes only the list: the popup and the group stay open, the Firma typed
+    ''' is kept; a second Escape closes the group and hands the focus back into the popup.</summary>
     <Fact>
     Public Sub ExpressCustomerDetailsStoredWithContact()
         RunUI(Sub()
