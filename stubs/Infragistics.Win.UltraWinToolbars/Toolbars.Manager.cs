@@ -637,9 +637,7 @@ namespace Infragistics.Win.UltraWinToolbars
             public bool PreFilterMessage(ref Message m)
             {
                 if (m.Msg != 0x201) return false; // WM_LBUTTONDOWN: the drop-down pressed in, if any
-                var c = Control.FromHandle(m.HWnd);
-                while (c?.Parent != null) c = c.Parent;
-                pressed = c as ToolStripDropDown;
+                pressed = Control.FromHandle(m.HWnd)?.TopLevelControl as ToolStripDropDown;
                 return false;
             }
             private void FocusMoved(object s, EventArgs e)
@@ -654,7 +652,7 @@ namespace Infragistics.Win.UltraWinToolbars
                 }
                 last = now ?? (ContainsFocus ? null : this); // in a box of the list: none; in a drop-down of it (Schriftgröße's size list, Sonderzeichen): the list
             }
-            private Control InForm => UltraToolbarsManager.FocusedControl(OwnerItem?.Owner?.FindForm());
+            private Control InForm => Infragistics.Win.Misc.UltraPopupControlContainer.FocusedControl(OwnerItem?.Owner?.FindForm());
             protected override bool ProcessDialogKey(Keys keyData)
             {
                 if (base.ProcessDialogKey(keyData)) return true;

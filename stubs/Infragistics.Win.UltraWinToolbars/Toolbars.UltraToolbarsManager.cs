@@ -193,7 +193,7 @@ namespace Infragistics.Win.UltraWinToolbars
                 d.Opening += (s, e) => { if (!RaiseBeforeToolDropdown(pc)) e.Cancel = true; else { pc.Control.Visible = true; pc.Control.PerformLayout(); } }; // laid out afresh: hidden till now, it may never have docked its children
                 d.Opened += (s, e) =>
                 {
-                    pc.OpenDropDowns.Add(d); back = FocusedControl(dockWithinContainer?.FindForm() ?? dockWithinContainer?.TopLevelControl); d.Focus();
+                    pc.OpenDropDowns.Add(d); back = Infragistics.Win.Misc.UltraPopupControlContainer.FocusedControl(dockWithinContainer?.FindForm() ?? dockWithinContainer?.TopLevelControl); d.Focus();
                     var a = Screen.FromControl(d).WorkingArea; // Mono placed it by its size before this layout (20 px past the right edge at first)
                     d.Location = new Point(Math.Max(a.Left, Math.Min(d.Left, a.Right - d.Width)), Math.Max(a.Top, Math.Min(d.Top, a.Bottom - d.Height)));
                 };
@@ -630,11 +630,11 @@ namespace Infragistics.Win.UltraWinToolbars
                 Control back = null;
                 var ret = new ReturnInBox(cb.ComboBox, () => { fl.SetTextFromUser(cb.Text, inst); cb.Owner?.OverflowButton.HideDropDown(); });
                 cb.ComboBox.SelectionChangeCommitted += (s, e) => { if (cb.IsOnOverflow) cb.ComboBox.BeginInvoke((MethodInvoker)(() => cb.Owner?.OverflowButton.HideDropDown())); }; // once its list has closed
-                EventHandler opened = (s, e) => { if (cb.IsOnOverflow) { back = FocusedControl(dockWithinContainer?.FindForm()); Application.AddMessageFilter(ret); } };
+                EventHandler opened = (s, e) => { if (cb.IsOnOverflow) { back = Infragistics.Win.Misc.UltraPopupControlContainer.FocusedControl(dockWithinContainer?.FindForm()); Application.AddMessageFilter(ret); } };
                 ToolStripDropDownClosedEventHandler closed = (s, e) =>
                 {
                     Application.RemoveMessageFilter(ret);
-                    var now = back == null || back.IsDisposed ? null : FocusedControl(back.FindForm());
+                    var now = back == null || back.IsDisposed ? null : Infragistics.Win.Misc.UltraPopupControlContainer.FocusedControl(back.FindForm());
                     if (back != null && !back.IsDisposed && (now == null || now != back && now.Contains(back))) back.Focus(); // Mono left it in the box or gave it to a container (after a pick)
                     back = null;
                 };
@@ -745,9 +745,9 @@ namespace Infragistics.Win.UltraWinToolbars
         }
 
         /// <summary>Closes an open popup on a mouse press outside it and on Escape pressed in it (in a menu, which holds the keyboard
-        /// while open: anywhere; not while a list in it is open: Escape closes that list), under any message loop (Mono's drop-down sees presses only in Application.Run's loop, not under
-        /// Application.DoEvents, and its Escape handed the keyboard to the overflow or menu it came from). A press in a window of
-        /// no form (the popup, a submenu, a combo's list) leaves it open.</summary>
+        /// while open: anywhere; not while a list in it is open: Escape closes that list), under any message loop (Mono's drop-down sees
+        /// presses only in Application.Run's loop, not under Application.DoEvents, and its Escape handed the keyboard to the overflow or
+        /// menu it came from). A press in a window of no form (the popup, a submenu, a combo's list) leaves it open.</summary>
         private class PopupCloser : IMessageFilter
         {
             private readonly ToolStripDropDown d;
@@ -788,12 +788,6 @@ namespace Infragistics.Win.UltraWinToolbars
             d.Closed += (s, e) => { Application.RemoveMessageFilter(closer); Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack(d); };
         }
 
-        internal static Control FocusedControl(Control c)
-        {
-            if (c == null || c.Focused) return c;
-            foreach (Control ch in c.Controls) if (ch.ContainsFocus) return FocusedControl(ch);
-            return null;
-        }
 
         private ContextMenuStrip CreateContextMenu(PopupMenuTool pm)
         {
