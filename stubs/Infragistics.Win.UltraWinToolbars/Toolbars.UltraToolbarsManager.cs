@@ -202,8 +202,7 @@ namespace Infragistics.Win.UltraWinToolbars
                 {
                     pc.OpenDropDowns.Remove(d);
                     (d.OwnerItem?.GetCurrentParent() as ToolStripDropDown)?.Close(); // the menu or overflow it was opened from
-                    var to = back != null && !back.IsDisposed ? back : d.ContainsFocus ? dockWithinContainer?.FindForm() ?? dockWithinContainer?.TopLevelControl : null;
-                    if (to != null && (to.FindForm() ?? to.TopLevelControl)?.ContainsFocus == false) to.Focus();
+                    Infragistics.Win.Misc.UltraPopupControlContainer.FocusBack(d, back, dockWithinContainer?.FindForm() ?? dockWithinContainer?.TopLevelControl);
                     AfterToolCloseup?.Invoke(this, new ToolDropdownEventArgs(pc));
                 };
             }

@@ -1279,4 +1279,25 @@ Public Class TextTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 102.2: the text-module popup (F3) closed by Return or Escape gives the focus back to the text: the next keys go
+    ''' into it and F3 opens the popup again (they went into the popup's hidden combo).</summary>
+    <Fact>
+    Public Sub KeysAfterTextModulePopupReachTheText()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim d = NewTextWindow()
+                      Dim shown = ""
+                      Dim see = New Action(Sub() shown &= CType(Member(d, "popComboTXB"), Infragistics.Win.Misc.UltraPopupControlContainer).IsDisplayed & " ")
+                      DocumentTests.UnderLoop(d, ClickAt(d.TextControl1, New Drawing.Rectangle(40, 10, 20, 10)), "key F3", see, "key Return", "type Ende", "key F3", see, "key Escape", "type 20", see)
+                      Assert.Equal("True True False ", shown)
+                      Assert.Empty(Messages)
+                      Assert.StartsWith("Ende20", d.TextControl1.Text)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
 End Class
