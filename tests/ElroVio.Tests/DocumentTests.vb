@@ -1164,7 +1164,7 @@ Public Class DocumentTests
     End Function
 
     ''' <summary>Where the calendar shows this area (for a date area: the day d), by its own hit test.</summary>
-    Private Shared Function CalendarArea(ByVal cal As MonthCalendar, ByVal area As MonthCalendar.HitArea, ByVal d As Date) As Drawing.Rectangle
+    Friend Shared Function CalendarArea(ByVal cal As MonthCalendar, ByVal area As MonthCalendar.HitArea, ByVal d As Date) As Drawing.Rectangle
         Dim c = (From x In Enumerable.Range(0, cal.Width) From y In Enumerable.Range(0, cal.Height) Let h = cal.HitTest(x, y)
                  Where h.HitArea = area AndAlso (area <> MonthCalendar.HitArea.Date OrElse h.Time.Date = d) Select x, y).ToList
         Return Drawing.Rectangle.FromLTRB(c.Min(Function(p) p.x), c.Min(Function(p) p.y), c.Max(Function(p) p.x) + 1, c.Max(Function(p) p.y) + 1)

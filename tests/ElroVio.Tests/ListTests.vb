@@ -853,6 +853,33 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 102.3: Von... bis... after a click on the list: real clicks on the span label and on Von's ▼ keep the popup
+    ''' open (it closed at once, the focus being in the window), and a day picked in Von's calendar stands in Von.</summary>
+    <Fact>
+    Public Sub FreeSpanPopupStaysOpenOnClicksThatPickNothing()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFromRibbon(Of frmStatistik)("RAB")
+                      XClick(GridOf(f), GridOf(f).ClientRectangle)
+                      ClickTool(f, "intervallLR")
+                      Dim editor = Member(f, "SdsDateRangeEditor1"), von = Member(editor, "UltraDateTimeVon")
+                      Dim label As Control = Member(editor, "LabelFreeRange"), button As Control = Member(Member(von, "UltraDateTimeEditor1").ButtonsRight(0), "ui")
+                      Dim cal = CType(Member(von, "UltraMonthViewMulti1"), Control).Controls.OfType(Of MonthCalendar).Single
+                      Dim shown = "", day As Date
+                      DocumentTests.UnderLoop(f, ClickAt(label, label.ClientRectangle), ClickAt(button, button.ClientRectangle),
+                                              New Action(Sub() day = cal.GetDisplayRange(True).Start.AddDays(9)),
+                                              New Action(Sub() XDo(ClickAt(cal, DocumentTests.CalendarArea(cal, MonthCalendar.HitArea.Date, day)).Replace(" click 1", ""))), "click 1",
+                                              New Action(Sub() shown = Member(editor, "UltraPopupControlSelector").IsDisplayed & " " & von.Value))
+                      Assert.Empty(Messages)
+                      Assert.Equal("True " & day, shown)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J34/issue 14.1: the price info's preview tab (Vorschau) shows the calculated position.</summary>
     <Fact>
     Public Sub PriceInfoShowsItsPreview()
