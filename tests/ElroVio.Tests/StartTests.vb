@@ -765,6 +765,39 @@ Public Class StartTests
                   End Sub)
     End Sub
 
+    ''' <summary>Issue 102.5: J12 with a period window of 3 months: after a real click on ▲ the period popup still shows its seven
+    ''' ranges and its ▼ bar whole, and a real click on a range picks it and reloads the lists for it.</summary>
+    <Fact>
+    Public Sub PeriodPopupShowsItsRangesAfterAStep()
+        Query("insert into StmEinstellungen (K, Wert) values (@p0, '3')", CInt(CFG.clsConfiguration.typConfiguration.ZeitraumFenster))
+        Try
+            InProgram(Sub()
+                          Dim editor = DirectCast(Member(Stg.frmL, "SdsDateRangeEditor1"), sdsDateRangeEditor)
+                          Dim drop As Control = Member(editor, "dropDownSelector"), up As Control = Member(editor, "rangeUp")
+                          XClick(drop, drop.ClientRectangle)
+                          XClick(up, up.ClientRectangle)
+                          For Each n In {"r0", "r1", "r2", "r3", "r4", "r5", "r6", "rangeDown"}
+                              Dim c As Control = Member(editor, n), r = c.RectangleToScreen(c.ClientRectangle), shown = r
+                              Dim p = c.Parent
+                              While p IsNot Nothing
+                                  shown.Intersect(p.RectangleToScreen(p.ClientRectangle))
+                                  p = p.Parent
+                              End While
+                              Assert.True(c.Visible AndAlso shown = r, n & " shows " & shown.ToString & " of " & r.ToString)
+                          Next
+                          Dim span = Member(editor, "collZR")(3), r3 As Control = Member(editor, "r3")
+                          Query("update R set Datum=@p0 where FID=@p1", span.DatumVon.AddDays(1), NewInvoice("Im gewählten Zeitraum"))
+                          XClick(r3, r3.ClientRectangle)
+                          Assert.False(Member(editor, "UltraPopupControlRange").IsDisplayed)
+                          Assert.Equal(span.DatumVon, editor.activeDateSpan.DatumVon)
+                          Assert.True(ListShows("R", "Im gewählten Zeitraum"))
+                          Assert.Empty(Messages)
+                      End Sub)
+        Finally
+            Query("delete from StmEinstellungen where K=@p0", CInt(CFG.clsConfiguration.typConfiguration.ZeitraumFenster))
+        End Try
+    End Sub
+
     ''' <summary>J13: About shows the program's name and version.</summary>
     <Fact>
     Public Sub AboutShowsTheProgram()
