@@ -382,13 +382,13 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 _owner = owner;
                 Box = new ComboBox { DropDownStyle = ComboBoxStyle.DropDown, IntegralHeight = false, MaxDropDownItems = 12 };
+                Box.DropDown += (s, e) => { if (!_owner.BoxDropDown()) BeginInvoke((MethodInvoker)(() => Box.DroppedDown = false)); };
                 SetInner(Box);
                 Box.SelectionChangeCommitted += (s, e) => _owner.BoxSelectionChangedByUser();
                 Box.SelectedIndexChanged += (s, e) => { if (Box.Focused) _owner.BoxSelectionChangedByUser(); };
                 Box.TextUpdate += (s, e) => _owner.BoxTextChangedByUser();
                 // BackSpace, Delete and Ctrl+X raise no TextUpdate on Mono: after a key, text that differs from the combo's is taken as typed
                 Box.KeyUp += (s, e) => { if (Box.Text != _owner.Text) _owner.BoxTextChangedByUser(); };
-                Box.DropDown += (s, e) => { if (!_owner.BoxDropDown()) BeginInvoke((MethodInvoker)(() => Box.DroppedDown = false)); };
                 Box.DropDownClosed += (s, e) => _owner.BoxCloseUp();
                 // A drop-down list with no row and a null value shows the combo's NullText in its edit area (display only; Text and Value stay empty)
                 Box.Paint += (s, e) => { if (Box.DropDownStyle == ComboBoxStyle.DropDownList && Box.SelectedIndex < 0 && _owner.Value == null && !string.IsNullOrEmpty(_owner.NullText)) TextRenderer.DrawText(e.Graphics, _owner.NullText, Box.Font, new Rectangle(3, 2, Box.Width - 22, Box.Height - 4), Box.Focused ? SystemColors.HighlightText : Box.ForeColor, TextFormatFlags.Left | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis); };

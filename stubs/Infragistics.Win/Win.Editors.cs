@@ -224,10 +224,22 @@ namespace Infragistics.Win.UltraWinEditors
             c.GotFocus += (s, e) => { if (!inEdit) { inEdit = true; OnAfterEnterEditMode(EventArgs.Empty); } };
             c.LostFocus += (s, e) => { if (inEdit && !ContainsFocus) { inEdit = false; CommitText(); OnAfterExitEditMode(EventArgs.Empty); } };
             MouseDown += (s, e) => { if (!c.ContainsFocus && c.CanFocus) c.Focus(); }; // a click on the editor's own area (below a one-line box) puts the caret into it
+            if (c is ComboBox cb) cb.DropDown += (s, e) => { listOpenedAt = cb.SelectedIndex; textAtOpen = cb.Text; };
             Controls.Add(c);
             c.BringToFront();
         }
         private bool inEdit;
+        private int listOpenedAt; private string textAtOpen;
+        /// <summary>Escape in a combo box's open list closes it and puts back the item (or text) it had as the list opened, with the
+        /// change events the moves raised, as Windows does (Mono kept the item moved to and passed Escape on to the form).</summary>
+        protected override bool ProcessCmdKey(ref Message msg, Keys keyData)
+        {
+            if (keyData != Keys.Escape || !(inner is ComboBox cb) || !cb.DroppedDown) return base.ProcessCmdKey(ref msg, keyData);
+            if (cb.SelectedIndex != listOpenedAt) cb.SelectedIndex = listOpenedAt;
+            if (listOpenedAt < 0 && cb.Text != textAtOpen) cb.Text = textAtOpen;
+            cb.DroppedDown = false;
+            return true;
+        }
         internal TextBox TextBox => inner as TextBox;
         public Control InnerControl => inner;
         public EditorButtonsCollection ButtonsLeft { get; }

@@ -279,6 +279,25 @@ Public Class StartTests
         Assert.Equal("6.5", Query("select Wert from StmEinstellungen where K=@p0", CInt(CFG.clsConfiguration.typConfiguration.MahnVerzugszins)).Rows(0)(0).ToString)
     End Sub
 
+    ''' <summary>Issue 102.4: Escape in the open list of the default payment term (Adressen) after Down puts back the item the list
+    ''' opened with, and OK stores that one.</summary>
+    <Fact>
+    Public Sub SettingsListEscapeKeepsItemHeld()
+        InProgram(Sub()
+                      CFG.Globale.kontaktDefaultZahlungsZiel = 3
+                      WhenShownTyped(Of dlgEinstellungen)(Sub(d)
+                                                              With DirectCast(Member(d, "UltraTabControl1"), Infragistics.Win.UltraWinTabControl.UltraTabControl)
+                                                                  .SelectedTab = .Tabs(3)
+                                                              End With
+                                                              DirectCast(Member(d, "adrZZ"), Control).Focus()
+                                                              Pump()
+                                                          End Sub, Sub(d) Click(d, "cmdOK"), "key alt+Down", "key Down", "key Escape")
+                      ClickTool("Einstellungen")
+                      Answered()
+                  End Sub)
+        Assert.Equal("3", Query("select Wert from StmEinstellungen where K=@p0", CInt(CFG.clsConfiguration.typConfiguration.kontaktDefaultZahlungsZiel)).Rows(0)(0).ToString)
+    End Sub
+
     ''' <summary>J36/J09: the delivery note template is chosen in the settings (Drucken, Druckvorlagen): on the selected Vorlage cell
     ''' of the Lieferschein row (the column selects its cell on a click) F4 drops the template list down, the typed name and
     ''' Enter choose Lieferschein, and OK stores it for the delivery notes.</summary>
