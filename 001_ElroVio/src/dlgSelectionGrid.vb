@@ -175,7 +175,7 @@ Public Class dlgSelectionGrid
         Try
             If typD = typSelectionGrid.MatchCodeAutoText Then
                 ' Cell Text is used, not Value, so the check sees the text being committed. A
-                ' duplicate cancels the update and leaves the row pending.
+                ' duplicate cancels the update, and the row gets its old code back.
                 If Not ValidateMatchCodeAutoText(CLng(e.Row.Cells("ID").Value), e.Row.Cells("MatchCode").Text) Then e.Cancel = True
             End If
         Catch ex As Exception

@@ -642,7 +642,7 @@ namespace Infragistics.Win.UltraWinGrid
                     (row.GetCellValue(c) is DBNull || Equals(row.GetCellValue(c), ""));
             }) : null;
             if (empty != null && RefusedEmpty(row.Cells[empty])) { ActiveCell = row.Cells[empty]; Focus(); return false; }
-            if (!RaiseBeforeRowUpdate(row)) return false;
+            if (!RaiseBeforeRowUpdate(row)) { CancelRow(row); return false; } // the library's RowUpdateCancelAction.CancelUpdate: the row's old values
             try
             {
                 if (row.isAddRow || (row.listObject is DataRowView drv && (drv.IsNew || drv.IsEdit)))

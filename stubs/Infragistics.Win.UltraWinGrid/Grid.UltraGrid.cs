@@ -1170,7 +1170,7 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 base.OnEditingControlShowing(e);
                 if (e.Control is TextBoxBase tb) { tb.TextChanged -= EditorTextChanged; tb.TextChanged += EditorTextChanged; }
-                if (e.Control is TextBox mt) mt.Multiline = mt.AcceptsReturn = MultiLine();
+                if (e.Control is TextBox mt) { mt.Multiline = mt.AcceptsReturn = MultiLine(); mt.MaxLength = MaxLength(); }
                 if (e.Control is ComboBox cb) { cb.SelectedIndexChanged -= EditorItemChanged; cb.SelectedIndexChanged += EditorItemChanged; _typed = ""; }
                 e.Control.MouseDown -= EditorMouseDown; e.Control.MouseDown += EditorMouseDown;
                 e.Control.KeyUp -= EditorKeyUp; e.Control.KeyUp += EditorKeyUp;
@@ -1232,6 +1232,7 @@ namespace Infragistics.Win.UltraWinGrid
             }
 
             private bool MultiLine() => CurrentCell != null && ColumnAt(CurrentCell.ColumnIndex)?.CellMultiLine == DefaultableBoolean.True;
+            private int MaxLength() => CurrentCell != null && ColumnAt(CurrentCell.ColumnIndex) is UltraGridColumn c && c.MaxLength > 0 ? c.MaxLength : 32767; // the column's MaxLength limits what is typed
 
             private static bool DropKey(KeyEventArgs e) => e.KeyCode == Keys.F4 || e.KeyData == (Keys.Alt | Keys.Down);
 

@@ -254,6 +254,40 @@ Public Class TextTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 102.1: text modules' match codes set in the Druckvorlagen window's Matchcodes dialog (dlgSelectionGrid,
+    ''' Speichern) are stored, a code used twice is refused and not stored by the next Speichern; in a new text window F3,
+    ''' the code typed and Return insert the module with its formatting.</summary>
+    <Fact>
+    Public Sub MatchCodeSetAndTypedAfterF3InsertsTheModule()
+        Dim name = "Vordach " & Now.Ticks.ToString
+        Query("INSERT INTO StmVorlagen (Bezeichnung, Typ, TypCopy, S, Beschreibung, Vorlage) VALUES (@p0, 4, 4, 0, '', @p1), (@p2, 5, 5, 0, '', 'Glas')", name, "{\rtf1\ansi\deff0{\fonttbl{\f0 Arial;}}\pard\f0\fs20 \b Vordach\b0  aus VSG\par}", name & "B")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      DocumentTests.ClickTool(Stg.frmL, "Druckvorlagen")
+                      PrintTests.OnDialog(Of dlgSelectionGrid)(Sub(dlg)
+                                                                   Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(dlg, "UltraGrid1")
+                                                                   For Each s In {(name, "VD1"), (name & "B", "VD1"), (name, "VD2")}   ' B's VD1 is refused
+                                                                       DocumentTests.TypeIntoCell(g, g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Bezeichnung").Value) = s.Item1).Cells("MatchCode"), s.Item2)
+                                                                       CType(Member(dlg, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                                                   Next
+                                                                   dlg.Close()
+                                                               End Sub)
+                      DocumentTests.ClickTool(Application.OpenForms.OfType(Of frmDruckvorlagen).Last, "Matchcodes")
+                      Assert.Equal("VD2|", String.Join("|", Query("select MatchCode from StmVorlagen where Bezeichnung like @p0 order by ID", name & "%").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
+                      Dim T = NewTextWindow().TextControl1
+                      DocumentTests.UnderLoop(T, ClickAt(T, T.ClientRectangle), "key F3", "type VD2", "key Return")
+                      Assert.Contains("Vordach aus VSG", T.Text)
+                      T.Select(T.Text.IndexOf("Vordach"), 7)
+                      Assert.True(T.Selection.Bold, "Vordach bold")
+                      Assert.Contains("Diesen Matchcode haben Sie bereits vergeben.", Assert.Single(Messages))
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>
     ''' J72: in the mail merge (key MailMerge) a letter is written with the address and salutation fields
     ''' (tools address, recepient), two addresses are taken from the contact selection (ContactSingle, OK),

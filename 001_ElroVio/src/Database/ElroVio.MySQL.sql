@@ -836,6 +836,7 @@ CREATE TABLE IF NOT EXISTS `StmVorlagen` (
   `Beschreibung`   LONGTEXT NULL,
   `Vorlage`        LONGTEXT NULL,  -- TX Text Control document
   `TmplData`       LONGBLOB NULL,  -- label raster
+  `MatchCode`      VARCHAR(10) NULL,  -- text module code: dlgSelectionGrid (Matchcodes), Druck's F3 popup
   PRIMARY KEY (`ID`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4 COLLATE=utf8mb4_general_ci;
 
