@@ -222,12 +222,19 @@ namespace Infragistics.Win.UltraWinEditors
             c.Click += (s, e) => OnClick(e);
             c.DoubleClick += (s, e) => OnDoubleClick(e);
             c.GotFocus += (s, e) => { if (!inEdit) { inEdit = true; OnAfterEnterEditMode(EventArgs.Empty); } };
-            c.LostFocus += (s, e) => { if (inEdit && !ContainsFocus) { inEdit = false; CommitText(); OnAfterExitEditMode(EventArgs.Empty); } };
+            // edit mode lasts while the focus is in a popup opened from it, as the library's, until a control of its window takes the focus
+            // (its return raised AfterEnterEditMode again: FChild's express popup opened again at once)
+            EventHandler exit = (s, e) => { if (inEdit && !ContainsFocus && !(FocusNow()?.TopLevelControl is ToolStripDropDown)) { inEdit = false; CommitText(); OnAfterExitEditMode(EventArgs.Empty); } };
+            c.LostFocus += exit;
+            c.Leave += (s, e) => { if (!c.Focused) exit(s, e); }; // the focus from such a popup into the window
             MouseDown += (s, e) => { if (!c.ContainsFocus && c.CanFocus) c.Focus(); }; // a click on the editor's own area (below a one-line box) puts the caret into it
             Controls.Add(c);
             c.BringToFront();
         }
         private bool inEdit;
+        /// <summary>The control that has the focus (on LostFocus: the one taking it).</summary>
+        private static Control FocusNow() => Control.FromHandle((IntPtr)(getFocus?.Invoke(null, null) ?? IntPtr.Zero));
+        private static readonly System.Reflection.MethodInfo getFocus = typeof(Control).Assembly.GetType("System.Windows.Forms.XplatUI")?.GetMethod("GetFocus", System.Reflection.BindingFlags.Static | System.Reflection.BindingFlags.NonPublic);
         internal TextBox TextBox => inner as TextBox;
         public Control InnerControl => inner;
         public EditorButtonsCollection ButtonsLeft { get; }

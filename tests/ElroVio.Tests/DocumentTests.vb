@@ -841,6 +841,31 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 102.2: the express popup that entering the empty Anschrift opens, closed by Escape, stays closed and the keys
+    ''' reach Anschrift; the editor stays in edit mode while the popup (F2) has the focus, and leaves it once for Datum.</summary>
+    <Fact>
+    Public Sub ExpressPopupClosedByEscapeFromEmptyAddress()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = NewDocument("SdsInvoiceGridA")
+                      f.MdiParent.Bounds = Screen.PrimaryScreen.Bounds ' Datum in sight (the popup covers Objekt)
+                      Dim a As Infragistics.Win.UltraWinEditors.UltraTextEditor = Member(f, "Anschrift"), d As Control = Member(f, "Datum"), pop As Infragistics.Win.Misc.UltraPopupControlContainer = Member(f, "popCustomerExpress")
+                      Dim shown = ""
+                      AddHandler a.AfterEnterEditMode, Sub() shown &= "in "
+                      AddHandler a.AfterExitEditMode, Sub() shown &= "out "
+                      Dim see = New Action(Sub() shown &= pop.IsDisplayed & " ")
+                      UnderLoop(f, ClickAt(a, a.ClientRectangle), see, "key Escape", see, "type Glas", see, "key F2", see, ClickAt(d, d.ClientRectangle), see)
+                      Assert.Empty(UnexpectedMessages())
+                      Assert.Equal("in True False False True out False ", shown)
+                      Assert.Equal("Glas", a.Text)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 36: in the document frame's pane Preislisten the article list (FMDI.GridArtikel) shows the chosen
     ''' product's articles by their name, the ID columns hidden.</summary>
     <Fact>
