@@ -787,7 +787,6 @@ namespace Infragistics.Win.UltraWinToolbars
             d.Closed += (s, e) => { Application.RemoveMessageFilter(closer); Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack(d); };
         }
 
-
         private ContextMenuStrip CreateContextMenu(PopupMenuTool pm)
         {
             var cms = new ContextMenuStrip();
