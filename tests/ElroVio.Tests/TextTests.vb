@@ -288,6 +288,26 @@ Public Class TextTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 105.1: Alt+A opens the text-module popup as F3 does: the code typed and Return insert the module and the next
+    ''' keys go into the text (the Alt+A's character reached Mono's menu key handling with the popup's window, no form, and ended the program).</summary>
+    <Fact>
+    Public Sub AltAOpensTextModulePopupAndInsertsTheModule()
+        Dim name = "Vordach " & Now.Ticks.ToString
+        Query("INSERT INTO StmVorlagen (Bezeichnung, Typ, TypCopy, S, Beschreibung, Vorlage, MatchCode) VALUES (@p0, 5, 5, 0, '', 'Vordach aus VSG', 'VD3')", name)
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim T = NewTextWindow().TextControl1
+                      DocumentTests.UnderLoop(T, ClickAt(T, New Drawing.Rectangle(40, 10, 20, 10)), "key alt+a", "type VD3", "key Return", "type Ende")
+                      Assert.Empty(Messages)
+                      Assert.StartsWith("Vordach aus VSGEnde", T.Text)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>
     ''' J72: in the mail merge (key MailMerge) a letter is written with the address and salutation fields
     ''' (tools address, recepient), two addresses are taken from the contact selection (ContactSingle, OK),
