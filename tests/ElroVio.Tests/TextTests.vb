@@ -254,6 +254,13 @@ Public Class TextTests
               End Sub)
     End Sub
 
+    ''' <summary>Opens Druckvorlagen, then its Matchcodes dialog (dlgSelectionGrid), and runs act on the dialog and its grid; act closes it.</summary>
+    Private Shared Sub InMatchcodesDialog(ByVal act As Action(Of dlgSelectionGrid, Infragistics.Win.UltraWinGrid.UltraGrid))
+        DocumentTests.ClickTool(Stg.frmL, "Druckvorlagen")
+        PrintTests.OnDialog(Of dlgSelectionGrid)(Sub(dlg) act(dlg, CType(Member(dlg, "UltraGrid1"), Infragistics.Win.UltraWinGrid.UltraGrid)))
+        DocumentTests.ClickTool(Application.OpenForms.OfType(Of frmDruckvorlagen).Last, "Matchcodes")
+    End Sub
+
     ''' <summary>Issue 102.1: text modules' match codes set in the Druckvorlagen window's Matchcodes dialog (dlgSelectionGrid,
     ''' Speichern) are stored, a code used twice is refused and not stored by the next Speichern; in a new text window F3,
     ''' the code typed and Return insert the module with its formatting.</summary>
@@ -265,16 +272,13 @@ Public Class TextTests
                   StartBehindLicence()
                   ClearMessages()
                   Try
-                      DocumentTests.ClickTool(Stg.frmL, "Druckvorlagen")
-                      PrintTests.OnDialog(Of dlgSelectionGrid)(Sub(dlg)
-                                                                   Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(dlg, "UltraGrid1")
-                                                                   For Each s In {(name, "VD1"), (name & "B", "VD1"), (name, "VD2")}   ' B's VD1 is refused
-                                                                       DocumentTests.TypeIntoCell(g, g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Bezeichnung").Value) = s.Item1).Cells("MatchCode"), s.Item2)
-                                                                       CType(Member(dlg, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
-                                                                   Next
-                                                                   dlg.Close()
-                                                               End Sub)
-                      DocumentTests.ClickTool(Application.OpenForms.OfType(Of frmDruckvorlagen).Last, "Matchcodes")
+                      InMatchcodesDialog(Sub(dlg, g)
+                                             For Each s In {(name, "VD1"), (name & "B", "VD1"), (name, "VD2")}   ' B's VD1 is refused
+                                                 DocumentTests.TypeIntoCell(g, g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Bezeichnung").Value) = s.Item1).Cells("MatchCode"), s.Item2)
+                                                 CType(Member(dlg, "cmdOK"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                             Next
+                                             dlg.Close()
+                                         End Sub)
                       Assert.Equal("VD2|", String.Join("|", Query("select MatchCode from StmVorlagen where Bezeichnung like @p0 order by ID", name & "%").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString)))
                       Dim T = NewTextWindow().TextControl1
                       DocumentTests.UnderLoop(T, ClickAt(T, T.ClientRectangle), "key F3", "type VD2", "key Return")
@@ -282,6 +286,37 @@ Public Class TextTests
                       T.Select(T.Text.IndexOf("Vordach"), 7)
                       Assert.True(T.Selection.Bold, "Vordach bold")
                       Assert.Contains("Diesen Matchcode haben Sie bereits vergeben.", Assert.Single(Messages))
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 105.4: a code used twice typed into the Matchcodes dialog and Speichern clicked (a real click): the
+    ''' message shown as the grid gives up the focus is answered; then one real click on a match code cell opens it.</summary>
+    <Fact>
+    Public Sub FirstClickAfterTheMessageFromSpeichernOpensTheCell()
+        Dim name = "Vordach " & Now.Ticks.ToString
+        Query("INSERT INTO StmVorlagen (Bezeichnung, Typ, TypCopy, S, Beschreibung, Vorlage, MatchCode) VALUES (@p0, 4, 4, 0, '', 'A', 'VA1'), (@p1, 4, 4, 0, '', 'B', 'VB1')", name & "A", name & "B")
+        Dim opened = False
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      InMatchcodesDialog(Sub(dlg, g)
+                                             Dim v = DocumentTests.FindControls(Of DataGridView)(g).First
+                                             Dim ok As Infragistics.Win.Misc.UltraButton = Member(dlg, "cmdOK")
+                                             DocumentTests.TypeIntoCell(g, g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Bezeichnung").Value) = name & "B").Cells("MatchCode"), "VA1")
+                                             XClick(ok, ok.ClientRectangle)
+                                             Pump(500)
+                                             Dim b = v.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(v.Columns("Bezeichnung").Index).Value) = name & "B").Index
+                                             XClick(v, v.GetCellDisplayRectangle(v.Columns("MatchCode").Index, b, False))
+                                             Pump(400)
+                                             opened = v.IsCurrentCellInEditMode
+                                             dlg.Close()
+                                         End Sub)
+                      Assert.Contains("Diesen Matchcode haben Sie bereits vergeben.", Assert.Single(Messages))
+                      Assert.True(opened, "the first click after the message opens the cell")
                   Finally
                       EndProgram()
                   End Try
