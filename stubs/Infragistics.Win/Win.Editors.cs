@@ -233,6 +233,9 @@ namespace Infragistics.Win.UltraWinEditors
             c.BringToFront();
         }
         private bool inEdit;
+        /// <summary>The focus called back to the editor closes its drop-downs, as the library's (a day picked in sdsDateEditor's calendar;
+        /// Mono leaves the focus in the box while a drop-down is shown).</summary>
+        public new bool Focus() { CloseEditorButtonDropDowns(); return base.Focus(); }
         private int listOpenedAt; private string textAtOpen;
         /// <summary>Escape in a combo box's open list closes it and puts back the item (or text) it had as the list opened, with the
         /// change events the moves raised, as Windows does (Mono kept the item moved to and passed Escape on to the form).</summary>
@@ -613,7 +616,7 @@ namespace Infragistics.Win.UltraWinEditors
         public object MinDate { get; set; }
         public object MaxDate { get; set; }
         public override bool ReadOnly { get => box.ReadOnly; set { box.ReadOnly = value; dropButton.Enabled = !value; } }
-        public override bool IsInEditMode => box.Focused;
+        public override bool IsInEditMode => box.Focused || ButtonsRight.Any(b => (b as DropDownEditorButton)?.IsDroppedDown == true); // its calendar's pick sets the value in edit mode
         public bool IsDateValid
         {
             get

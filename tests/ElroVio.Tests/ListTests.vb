@@ -853,6 +853,14 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>Rechnungsausgangsbuch, after a click on its list, with the free span (Zeitintervall, "Von... bis...") shown.</summary>
+    Private Shared Function OpenFreeSpan() As frmStatistik
+        Dim f = OpenFromRibbon(Of frmStatistik)("RAB")
+        XClick(GridOf(f), GridOf(f).ClientRectangle)
+        ClickTool(f, "intervallLR")
+        Return f
+    End Function
+
     ''' <summary>Issue 102.3: Von... bis... after a click on the list: real clicks on the span label and on Von's ▼ keep the popup
     ''' open (it closed at once, the focus being in the window), and a day picked in Von's calendar stands in Von.</summary>
     <Fact>
@@ -861,9 +869,7 @@ Public Class ListTests
                   StartBehindLicence()
                   ClearMessages()
                   Try
-                      Dim f = OpenFromRibbon(Of frmStatistik)("RAB")
-                      XClick(GridOf(f), GridOf(f).ClientRectangle)
-                      ClickTool(f, "intervallLR")
+                      Dim f = OpenFreeSpan()
                       Dim editor = Member(f, "SdsDateRangeEditor1"), von = Member(editor, "UltraDateTimeVon")
                       Dim label As Control = Member(editor, "LabelFreeRange"), button As Control = Member(Member(von, "UltraDateTimeEditor1").ButtonsRight(0), "ui")
                       Dim cal = CType(Member(von, "UltraMonthViewMulti1"), Control).Controls.OfType(Of MonthCalendar).Single
@@ -874,6 +880,42 @@ Public Class ListTests
                                               New Action(Sub() shown = Member(editor, "UltraPopupControlSelector").IsDisplayed & " " & von.Value))
                       Assert.Empty(Messages)
                       Assert.Equal("True " & day, shown)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 105.3: Von... bis...: a day clicked in Von's calendar closes it and the span label shows it at once; a day
+    ''' before it clicked in Bis's calendar does so too, and OK (no longer under Bis's calendar) swaps the two.</summary>
+    <Fact>
+    Public Sub FreeSpanDayPickedClosesCalendarAndShowsInLabel()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFreeSpan()
+                      Dim editor = Member(f, "SdsDateRangeEditor1"), von = Member(editor, "UltraDateTimeVon"), bis = Member(editor, "UltraDateTimeBis")
+                      Dim label As Control = Member(editor, "LabelFreeRange"), ok As Control = Member(editor, "cmdFreeOK")
+                      Dim vonDrop = Member(von, "UltraDateTimeEditor1").ButtonsRight(0), bisDrop = Member(bis, "UltraDateTimeEditor1").ButtonsRight(0)
+                      Dim vonButton As Control = Member(vonDrop, "ui"), bisButton As Control = Member(bisDrop, "ui")
+                      Dim vonCal = CType(Member(von, "UltraMonthViewMulti1"), Control).Controls.OfType(Of MonthCalendar).Single
+                      Dim bisCal = CType(Member(bis, "UltraMonthViewMulti1"), Control).Controls.OfType(Of MonthCalendar).Single
+                      Dim seen As New List(Of String), vonDay, bisDay, bisBefore As Date
+                      Dim pick = Function(cal As MonthCalendar, d As Date) New Action(Sub() XDo(ClickAt(cal, DocumentTests.CalendarArea(cal, MonthCalendar.HitArea.Date, d)).Replace(" click 1", "")))
+                      Dim look = New Action(Sub() seen.Add(vonDrop.IsDroppedDown & " " & bisDrop.IsDroppedDown & " " & label.Text))
+                      DocumentTests.UnderLoop(f, ClickAt(label, label.ClientRectangle), ClickAt(vonButton, vonButton.ClientRectangle),
+                                              New Action(Sub() vonDay = vonCal.GetDisplayRange(True).Start.AddDays(9)), New Action(Sub() bisBefore = CDate(bis.Value)),
+                                              New Action(Sub() pick(vonCal, vonDay)()), "click 1", look,
+                                              ClickAt(bisButton, bisButton.ClientRectangle),
+                                              New Action(Sub() bisDay = vonDay.AddDays(-7)),
+                                              New Action(Sub() pick(bisCal, bisDay)()), "click 1", look,
+                                              ClickAt(ok, ok.ClientRectangle), look)
+                      Dim shown = Function(d As Date) Format(d, "dddd") & " " & Format(d, "dd. MMMM yyyy")
+                      Assert.Empty(Messages)
+                      Assert.Equal({"False False " & shown(vonDay) & " - " & shown(bisBefore), "False False " & shown(vonDay) & " - " & shown(bisDay),
+                                    "False False " & shown(bisDay) & " - " & shown(vonDay)}, seen)
+                      Assert.False(Member(editor, "UltraPopupControlSelector").IsDisplayed)
                   Finally
                       EndProgram()
                   End Try
