@@ -886,6 +886,30 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 105.2: Von... bis... once Von's calendar has dropped down and Escape closed it: a real Escape closes the popup, and so
+    ''' does a real click on the list, Von as it was.</summary>
+    <Fact>
+    Public Sub FreeSpanPopupClosesOnEscapeAndOnAClickOutsideAfterACalendar()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFreeSpan()
+                      Dim editor = Member(f, "SdsDateRangeEditor1"), von = Member(editor, "UltraDateTimeVon"), grid = GridOf(f)
+                      Dim drop = Member(von, "UltraDateTimeEditor1").ButtonsRight(0), button As Control = Member(drop, "ui"), before = von.Value
+                      Dim seen As New List(Of String)
+                      Dim look = New Action(Sub() seen.Add(Member(editor, "UltraPopupControlSelector").IsDisplayed & " " & drop.IsDroppedDown & " " & von.Value))
+                      DocumentTests.UnderLoop(f, ClickAt(button, button.ClientRectangle), look, "key Escape", look, "key Escape", look,
+                                              New Action(Sub() ClickTool(f, "intervallLR")), ClickAt(button, button.ClientRectangle), "key Escape",
+                                              ClickAt(grid, New Drawing.Rectangle(grid.Width \ 2, grid.Height - 30, 2, 2)), look)
+                      Assert.Empty(Messages)
+                      Assert.Equal({"True True " & before, "True False " & before, "False False " & before, "False False " & before}, seen)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 105.3: Von... bis...: a day clicked in Von's calendar closes it and the span label shows it at once; a day
     ''' before it clicked in Bis's calendar does so too, and OK (no longer under Bis's calendar) swaps the two.</summary>
     <Fact>

@@ -784,22 +784,14 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>Runs the job in the started program with a period window of 3 months set (J12: the main window's period editor,
-    ''' whose ▾ shows the period popup).</summary>
-    Private Shared Sub InPeriodWindow(ByVal job As Action(Of sdsDateRangeEditor))
-        Query("insert into StmEinstellungen (K, Wert) values (@p0, '3')", CInt(CFG.clsConfiguration.typConfiguration.ZeitraumFenster))
-        Try
-            InProgram(Sub() job(DirectCast(Member(Stg.frmL, "SdsDateRangeEditor1"), sdsDateRangeEditor)))
-        Finally
-            Query("delete from StmEinstellungen where K=@p0", CInt(CFG.clsConfiguration.typConfiguration.ZeitraumFenster))
-        End Try
-    End Sub
-
     ''' <summary>Issue 102.5: J12 with a period window of 3 months: after a real click on ▲ the period popup still shows its seven
     ''' ranges and its ▼ bar whole, and a real click on a range picks it and reloads the lists for it.</summary>
     <Fact>
     Public Sub PeriodPopupShowsItsRangesAfterAStep()
-        InPeriodWindow(Sub(editor)
+        Query("insert into StmEinstellungen (K, Wert) values (@p0, '3')", CInt(CFG.clsConfiguration.typConfiguration.ZeitraumFenster))
+        Try
+            InProgram(Sub()
+                          Dim editor = DirectCast(Member(Stg.frmL, "SdsDateRangeEditor1"), sdsDateRangeEditor)
                           Dim drop As Control = Member(editor, "dropDownSelector"), up As Control = Member(editor, "rangeUp")
                           XClick(drop, drop.ClientRectangle)
                           XClick(up, up.ClientRectangle)
@@ -820,32 +812,9 @@ Public Class StartTests
                           Assert.True(ListShows("R", "Im gewählten Zeitraum"))
                           Assert.Empty(Messages)
                       End Sub)
-    End Sub
-
-    ''' <summary>Issue 105.2: the period popup (J12) closes on a real Escape and on a real click on the invoice list, the period as it was,
-    ''' also once a drop-down shown over it (as a date editor's calendar) has taken Mono's keyboard and given it up as it closed.</summary>
-    <Fact>
-    Public Sub PeriodPopupClosesOnEscapeAndOnAClickOutside()
-        InPeriodWindow(Sub(editor)
-                          Dim drop As Control = Member(editor, "dropDownSelector"), grid = ListGrid("R"), popup = Member(editor, "UltraPopupControlRange")
-                          Dim seen As New List(Of String)
-                          Dim state As Action = Sub() seen.Add(popup.IsDisplayed & " " & editor.activeDateSpan.DatumVon & "-" & editor.activeDateSpan.DatumBis)
-                          Dim over As New ToolStripDropDown
-                          over.Items.Add("Kalender")
-                          Dim overShownAndClosed As Action = Sub()
-                                                                 over.Show(drop.PointToScreen(New Drawing.Point(0, drop.Height)))
-                                                                 over.Close()
-                                                                 GetType(ToolStrip).GetProperty("KeyboardActive", Flags).SetValue(over, False)
-                                                                 state()
-                                                             End Sub
-                          state()
-                          DocumentTests.UnderLoop(Stg.frmL, ClickAt(drop, drop.ClientRectangle), overShownAndClosed, "key Escape", state,
-                                                  ClickAt(drop, drop.ClientRectangle), overShownAndClosed, ClickAt(grid, New Drawing.Rectangle(grid.Width \ 2, grid.Height - 30, 2, 2)), state)
-                          over.Dispose()
-                          Dim span = seen(0).Substring(seen(0).IndexOf(" "))
-                          Assert.Equal({"True" & span, "False" & span, "True" & span, "False" & span}, seen.Skip(1))
-                          Assert.Empty(Messages)
-                      End Sub)
+        Finally
+            Query("delete from StmEinstellungen where K=@p0", CInt(CFG.clsConfiguration.typConfiguration.ZeitraumFenster))
+        End Try
     End Sub
 
     ''' <summary>J13: About shows the program's name and version.</summary>
