@@ -17,19 +17,6 @@ Public Class DialogTests
         PrintTests.OnDialog(Of F)(act)
     End Sub
 
-    ''' <summary>The program's start with the document jobs' customer, the body, then the end.</summary>
-    Private Shared Sub InProgram(ByVal body As Action)
-        RunUI(Sub()
-                  StartBehindLicence()
-                  ClearMessages()
-                  Try
-                      body()
-                  Finally
-                      EndProgram()
-                  End Try
-              End Sub)
-    End Sub
-
     ''' <summary>FChild editNetto: the net total 100 is raised to 120 in dlgFChild; the difference is stored as a surcharge position.</summary>
     <Fact>
     Public Sub NetTotalRaisedBecomesSurcharge()

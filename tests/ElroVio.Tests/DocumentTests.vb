@@ -845,10 +845,7 @@ Public Class DocumentTests
     ''' reach Anschrift; the editor stays in edit mode while the popup (F2) has the focus, and leaves it once for Datum.</summary>
     <Fact>
     Public Sub ExpressPopupClosedByEscapeFromEmptyAddress()
-        RunUI(Sub()
-                  StartBehindLicence()
-                  ClearMessages()
-                  Try
+        InProgram(Sub()
                       Dim f = NewDocument("SdsInvoiceGridA")
                       f.MdiParent.Bounds = Screen.PrimaryScreen.Bounds ' Datum in sight (the popup covers Objekt)
                       Dim a As Infragistics.Win.UltraWinEditors.UltraTextEditor = Member(f, "Anschrift"), d As Control = Member(f, "Datum"), pop As Infragistics.Win.Misc.UltraPopupControlContainer = Member(f, "popCustomerExpress")
@@ -860,10 +857,7 @@ Public Class DocumentTests
                       Assert.Empty(UnexpectedMessages())
                       Assert.Equal("in True False False True out False ", shown)
                       Assert.Equal("Glas", a.Text)
-                  Finally
-                      EndProgram()
-                  End Try
-              End Sub)
+                  End Sub)
     End Sub
 
     ''' <summary>Issue 36: in the document frame's pane Preislisten the article list (FMDI.GridArtikel) shows the chosen

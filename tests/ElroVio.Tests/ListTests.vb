@@ -865,10 +865,7 @@ Public Class ListTests
     ''' open (it closed at once, the focus being in the window), and a day picked in Von's calendar stands in Von.</summary>
     <Fact>
     Public Sub FreeSpanPopupStaysOpenOnClicksThatPickNothing()
-        RunUI(Sub()
-                  StartBehindLicence()
-                  ClearMessages()
-                  Try
+        InProgram(Sub()
                       Dim f = OpenFreeSpan()
                       Dim editor = Member(f, "SdsDateRangeEditor1"), von = Member(editor, "UltraDateTimeVon")
                       Dim label As Control = Member(editor, "LabelFreeRange"), button As Control = Member(Member(von, "UltraDateTimeEditor1").ButtonsRight(0), "ui")
@@ -880,20 +877,14 @@ Public Class ListTests
                                               New Action(Sub() shown = Member(editor, "UltraPopupControlSelector").IsDisplayed & " " & von.Value))
                       Assert.Empty(Messages)
                       Assert.Equal("True " & day, shown)
-                  Finally
-                      EndProgram()
-                  End Try
-              End Sub)
+                  End Sub)
     End Sub
 
     ''' <summary>Issue 105.2: Von... bis... once Von's calendar has dropped down and Escape closed it: a real Escape closes the popup, and so
     ''' does a real click on the list, Von as it was.</summary>
     <Fact>
     Public Sub FreeSpanPopupClosesOnEscapeAndOnAClickOutsideAfterACalendar()
-        RunUI(Sub()
-                  StartBehindLicence()
-                  ClearMessages()
-                  Try
+        InProgram(Sub()
                       Dim f = OpenFreeSpan()
                       Dim editor = Member(f, "SdsDateRangeEditor1"), von = Member(editor, "UltraDateTimeVon"), grid = GridOf(f)
                       Dim drop = Member(von, "UltraDateTimeEditor1").ButtonsRight(0), button As Control = Member(drop, "ui"), before = von.Value
@@ -904,20 +895,14 @@ Public Class ListTests
                                               ClickAt(grid, New Drawing.Rectangle(grid.Width \ 2, grid.Height - 30, 2, 2)), look)
                       Assert.Empty(Messages)
                       Assert.Equal({"True True " & before, "True False " & before, "False False " & before, "False False " & before}, seen)
-                  Finally
-                      EndProgram()
-                  End Try
-              End Sub)
+                  End Sub)
     End Sub
 
     ''' <summary>Issue 105.3: Von... bis...: a day clicked in Von's calendar closes it and the span label shows it at once; a day
     ''' before it clicked in Bis's calendar does so too, and OK (no longer under Bis's calendar) swaps the two.</summary>
     <Fact>
     Public Sub FreeSpanDayPickedClosesCalendarAndShowsInLabel()
-        RunUI(Sub()
-                  StartBehindLicence()
-                  ClearMessages()
-                  Try
+        InProgram(Sub()
                       Dim f = OpenFreeSpan()
                       Dim editor = Member(f, "SdsDateRangeEditor1"), von = Member(editor, "UltraDateTimeVon"), bis = Member(editor, "UltraDateTimeBis")
                       Dim label As Control = Member(editor, "LabelFreeRange"), ok As Control = Member(editor, "cmdFreeOK")
@@ -940,10 +925,7 @@ Public Class ListTests
                       Assert.Equal({"False False " & shown(vonDay) & " - " & shown(bisBefore), "False False " & shown(vonDay) & " - " & shown(bisDay),
                                     "False False " & shown(bisDay) & " - " & shown(vonDay)}, seen)
                       Assert.False(Member(editor, "UltraPopupControlSelector").IsDisplayed)
-                  Finally
-                      EndProgram()
-                  End Try
-              End Sub)
+                  End Sub)
     End Sub
 
     ''' <summary>J34/issue 14.1: the price info's preview tab (Vorschau) shows the calculated position.</summary>

@@ -119,19 +119,6 @@ Public Class StartTests
         Return ClickAt(v, New Drawing.Rectangle(r.Right - 8, r.Y, 4, r.Height))
     End Function
 
-    ''' <summary>Starts the program behind the licence check, runs the job, ends the program.</summary>
-    Private Shared Sub InProgram(ByVal job As Action)
-        RunUI(Sub()
-                  StartBehindLicence()
-                  ClearMessages()
-                  Try
-                      job()
-                  Finally
-                      EndProgram()
-                  End Try
-              End Sub)
-    End Sub
-
     ''' <summary>An invoice row with the numbers, status, flags, kind and totals that FChild's save writes for a new one.</summary>
     Private Shared Function NewInvoice(ByVal kunde As String) As Integer
         Query("insert into R (ANR, ABNR, KLID, Kunde, Anschrift, Datum, Erstelldatum, ZZ, GesamtPreis, MWSTBetrag, Status, storniert, gebucht, M, ZAunsichtbar, KzGlp, keyB) values (0, 0, 0, @p0, @p0, @p1, now(), @p1, 119, 19, 1, 0, 0, -1, 0, 0, 0)", kunde, Today)

@@ -136,6 +136,19 @@ Public Module TestEnv
         _started = True
     End Sub
 
+    ''' <summary>Starts the program behind the licence check, runs the job, ends the program.</summary>
+    Public Sub InProgram(ByVal job As Action)
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      job()
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Ends the started program (main window closed, connection cleared).</summary>
     Public Sub EndProgram()
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()

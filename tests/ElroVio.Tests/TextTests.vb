@@ -268,10 +268,7 @@ Public Class TextTests
     Public Sub MatchCodeSetAndTypedAfterF3InsertsTheModule()
         Dim name = "Vordach " & Now.Ticks.ToString
         Query("INSERT INTO StmVorlagen (Bezeichnung, Typ, TypCopy, S, Beschreibung, Vorlage) VALUES (@p0, 4, 4, 0, '', @p1), (@p2, 5, 5, 0, '', 'Glas')", name, "{\rtf1\ansi\deff0{\fonttbl{\f0 Arial;}}\pard\f0\fs20 \b Vordach\b0  aus VSG\par}", name & "B")
-        RunUI(Sub()
-                  StartBehindLicence()
-                  ClearMessages()
-                  Try
+        InProgram(Sub()
                       InMatchcodesDialog(Sub(dlg, g)
                                              For Each s In {(name, "VD1"), (name & "B", "VD1"), (name, "VD2")}   ' B's VD1 is refused
                                                  DocumentTests.TypeIntoCell(g, g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Bezeichnung").Value) = s.Item1).Cells("MatchCode"), s.Item2)
@@ -286,10 +283,7 @@ Public Class TextTests
                       T.Select(T.Text.IndexOf("Vordach"), 7)
                       Assert.True(T.Selection.Bold, "Vordach bold")
                       Assert.Contains("Diesen Matchcode haben Sie bereits vergeben.", Assert.Single(Messages))
-                  Finally
-                      EndProgram()
-                  End Try
-              End Sub)
+                  End Sub)
     End Sub
 
     ''' <summary>Issue 105.1: Alt+A opens the text-module popup as F3 does: the code typed and Return insert the module and the next
@@ -298,18 +292,12 @@ Public Class TextTests
     Public Sub AltAOpensTextModulePopupAndInsertsTheModule()
         Dim name = "Vordach " & Now.Ticks.ToString
         Query("INSERT INTO StmVorlagen (Bezeichnung, Typ, TypCopy, S, Beschreibung, Vorlage, MatchCode) VALUES (@p0, 5, 5, 0, '', 'Vordach aus VSG', 'VD3')", name)
-        RunUI(Sub()
-                  StartBehindLicence()
-                  ClearMessages()
-                  Try
+        InProgram(Sub()
                       Dim T = NewTextWindow().TextControl1
                       DocumentTests.UnderLoop(T, ClickAt(T, New Drawing.Rectangle(40, 10, 20, 10)), "key alt+a", "type VD3", "key Return", "type Ende")
                       Assert.Empty(Messages)
                       Assert.StartsWith("Vordach aus VSGEnde", T.Text)
-                  Finally
-                      EndProgram()
-                  End Try
-              End Sub)
+                  End Sub)
     End Sub
 
     ''' <summary>Issue 105.4: a code used twice typed into the Matchcodes dialog and Speichern clicked (a real click): the
@@ -319,10 +307,7 @@ Public Class TextTests
         Dim name = "Vordach " & Now.Ticks.ToString
         Query("INSERT INTO StmVorlagen (Bezeichnung, Typ, TypCopy, S, Beschreibung, Vorlage, MatchCode) VALUES (@p0, 4, 4, 0, '', 'A', 'VA1'), (@p1, 4, 4, 0, '', 'B', 'VB1')", name & "A", name & "B")
         Dim opened = False
-        RunUI(Sub()
-                  StartBehindLicence()
-                  ClearMessages()
-                  Try
+        InProgram(Sub()
                       InMatchcodesDialog(Sub(dlg, g)
                                              Dim v = DocumentTests.FindControls(Of DataGridView)(g).First
                                              Dim ok As Infragistics.Win.Misc.UltraButton = Member(dlg, "cmdOK")
@@ -337,10 +322,7 @@ Public Class TextTests
                                          End Sub)
                       Assert.Contains("Diesen Matchcode haben Sie bereits vergeben.", Assert.Single(Messages))
                       Assert.True(opened, "the first click after the message opens the cell")
-                  Finally
-                      EndProgram()
-                  End Try
-              End Sub)
+                  End Sub)
     End Sub
 
     ''' <summary>
@@ -1373,10 +1355,7 @@ Public Class TextTests
     ''' into it and F3 opens the popup again (they went into the popup's hidden combo).</summary>
     <Fact>
     Public Sub KeysAfterTextModulePopupReachTheText()
-        RunUI(Sub()
-                  StartBehindLicence()
-                  ClearMessages()
-                  Try
+        InProgram(Sub()
                       Dim d = NewTextWindow()
                       Dim shown = ""
                       Dim see = New Action(Sub() shown &= CType(Member(d, "popComboTXB"), Infragistics.Win.Misc.UltraPopupControlContainer).IsDisplayed & " ")
@@ -1384,9 +1363,6 @@ Public Class TextTests
                       Assert.Equal("True True False ", shown)
                       Assert.Empty(Messages)
                       Assert.StartsWith("Ende20", d.TextControl1.Text)
-                  Finally
-                      EndProgram()
-                  End Try
-              End Sub)
+                  End Sub)
     End Sub
 End Class
