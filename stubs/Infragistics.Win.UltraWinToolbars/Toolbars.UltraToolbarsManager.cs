@@ -744,7 +744,8 @@ namespace Infragistics.Win.UltraWinToolbars
         }
 
         /// <summary>Closes an open popup on a mouse press outside it and on Escape pressed in it (in a menu, which holds the keyboard
-        /// while open: anywhere; not while a list in it is open: Escape closes that list), under any message loop (Mono's drop-down sees
+        /// while open: anywhere; not while a list in it is open nor while a drop-down over it holds the keyboard: Escape closes that list or
+        /// that drop-down, a date editor's calendar), under any message loop (Mono's drop-down sees
         /// presses only in Application.Run's loop, not under Application.DoEvents, and its Escape handed the keyboard to the overflow or
         /// menu it came from). A press in a window of no form (the popup, a submenu, a combo's list) leaves it open.</summary>
         private class PopupCloser : IMessageFilter
@@ -756,7 +757,7 @@ namespace Infragistics.Win.UltraWinToolbars
                 bool esc = m.Msg == 0x100 && (Keys)(int)m.WParam == Keys.Escape; // WM_KEYDOWN
                 if (!esc && m.Msg != 0x201 && m.Msg != 0x204 && m.Msg != 0x207) return false; // WM_L/R/MBUTTONDOWN
                 var c = Control.FromChildHandle(m.HWnd);
-                if (!d.Visible || (esc ? !(d is ToolStripDropDownMenu) && (c == null || (c != d && !d.Contains(c))) || Infragistics.Win.Misc.ControlDropDown.ListOpenIn(d) : c != null && c.FindForm() == null)) return false;
+                if (!d.Visible || (esc ? !(d is ToolStripDropDownMenu) && (c == null || (c != d && !d.Contains(c)) || Infragistics.Win.Misc.UltraPopupControlContainer.DropDownOver(d, c)) || Infragistics.Win.Misc.ControlDropDown.ListOpenIn(d) : c != null && c.FindForm() == null)) return false;
                 d.Close(esc ? ToolStripDropDownCloseReason.Keyboard : ToolStripDropDownCloseReason.AppClicked);
                 return esc;
             }

@@ -860,6 +860,26 @@ Public Class DocumentTests
                   End Sub)
     End Sub
 
+    ''' <summary>Issue 108.2c: in the express popup that a click into a new offer's empty Anschrift opens, on the Person tab, Details
+    ''' open and Geburtstag's calendar dropped by its ▼: Escape closes only the calendar (Details stayed with the calendar alone on
+    ''' screen), a second Escape closes Details, the popup stays.</summary>
+    <Fact>
+    Public Sub ExpressDetailsEscapeClosesBirthdayCalendarFirst()
+        InProgram(Sub()
+                      Dim f = NewDocument("SdsInvoiceGridA")
+                      Dim a As Control = Member(f, "Anschrift"), t As templateKontakt = Member(f, "TemplateCustomer"), group As Control = Member(t, "UltraGroupDetails")
+                      Dim items = ToolItems(t), person = items.First(Function(i) i.Text = "Person"), details = items.First(Function(i) i.Text = "Details")
+                      Dim g = Member(t, "Geburtstag"), drop As Control = Member(g, "dropButton"), pop As Infragistics.Win.Misc.UltraPopupControlContainer = Member(f, "popCustomerExpress")
+                      Dim seen As New List(Of String)
+                      Dim look = New Action(Sub() seen.Add(pop.IsDisplayed & " " & group.Visible & " " & (Member(g, "popup") IsNot Nothing AndAlso CType(Member(g, "popup"), Control).Visible)))
+                      UnderLoop(f, ClickAt(a, a.ClientRectangle)) ' the tools' places are known once the popup is open
+                      UnderLoop(f, ClickAt(person.Owner, person.Bounds), ClickAt(details.Owner, details.Bounds),
+                                New Action(Sub() XDo(ClickAt(drop, drop.ClientRectangle).Replace(" click 1", ""))), "click 1", look, "key Escape", look, "key Escape", look)
+                      Assert.Empty(UnexpectedMessages())
+                      Assert.Equal({"True True True", "True True False", "True False False"}, seen)
+                  End Sub)
+    End Sub
+
     ''' <summary>Issue 36: in the document frame's pane Preislisten the article list (FMDI.GridArtikel) shows the chosen
     ''' product's articles by their name, the ID columns hidden.</summary>
     <Fact>
