@@ -616,7 +616,7 @@ namespace Infragistics.Win.UltraWinEditors
         public object MinDate { get; set; }
         public object MaxDate { get; set; }
         public override bool ReadOnly { get => box.ReadOnly; set { box.ReadOnly = value; dropButton.Enabled = !value; } }
-        public override bool IsInEditMode => box.Focused || ButtonsRight.Any(b => (b as DropDownEditorButton)?.IsDroppedDown == true); // its calendar's pick sets the value in edit mode
+        public override bool IsInEditMode => box.Focused || popup?.Visible == true || ButtonsRight.Any(b => (b as DropDownEditorButton)?.IsDroppedDown == true); // a day picked in its calendar or its drop-down's sets the value in edit mode
         public bool IsDateValid
         {
             get

@@ -1250,6 +1250,26 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 108.2b: a new offer (Zahlungsziel 14 days): a day picked by real clicks in Datum's own calendar (its ▼) counts as
+    ''' the user's edit, as a typed date does: Fälligkeit (ZZ) follows, Datum plus the term's days (it stayed as it was).</summary>
+    <Fact>
+    Public Sub DueDateFollowsDayPickedInDatumCalendar()
+        InProgram(Sub()
+                      Dim f = NewDocument("SdsInvoiceGridA")
+                      f.MdiParent.Bounds = Screen.PrimaryScreen.Bounds ' Datum stands at the right of Kopfdaten, beyond the window's first size
+                      Pump()
+                      Dim datum As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor = Member(f, "Datum"), button As Control = Member(datum, "dropButton")
+                      Dim was = CDate(datum.Value), day = New Date(was.Year, was.Month, If(was.Day = 10, 12, 10))
+                      Dim cal = Function() CType(CType(CType(Member(datum, "popup"), ToolStripDropDown).Items(0), ToolStripControlHost).Control, MonthCalendar)
+                      UnderLoop(f, ClickAt(button, button.ClientRectangle),
+                                New Action(Sub() XDo(ClickAt(cal(), CalendarArea(cal(), MonthCalendar.HitArea.Date, day)).Replace(" click 1", ""))), "click 1")
+                      Dim days = CInt(CType(Member(f, "ZZID"), UltraCombo).ActiveRow.Cells("Zahlungsziel").Value)
+                      Assert.Equal(14, days)
+                      Assert.Equal(day & " " & day.AddDays(days), CStr(datum.Value) & " " & CStr(Member(Member(f, "ZZ"), "Value")))
+                      Assert.Empty(UnexpectedMessages())
+                  End Sub)
+    End Sub
+
     ''' <summary>Runs a message loop (Application.Run with the window of this control as its main form, as the program runs its main
     ''' window) while the steps run in turn: a String is one run of xdotool with these arguments (at a user's pace), an Action runs on
     ''' the UI thread between them. The loop's end is posted to its main form (Mono posts it to its first thread's window without one).</summary>
