@@ -127,6 +127,7 @@ namespace Infragistics.Win.UltraWinEditors
             {
                 popup = new ToolStripDropDown { AutoSize = true, Padding = Padding.Empty };
                 popup.Closed += (s, e) => { Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack(popup); Owner?.RaiseAfterEditorButtonCloseUp(this); }; // Mono's Close kept the keyboard (keys after a pick were lost)
+                Owner.Leave += (s, e) => CloseUp(); // the focus gone to a control outside it and its editor (left open, the editor stayed in edit mode)
             }
             Infragistics.Win.Misc.UltraPopupControlContainer.ShowHosted(popup, Control, () => popup.Show(Owner, new Point(0, Owner.Height)));
             PlaceOnScreen(popup, Owner);

@@ -1364,6 +1364,58 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>Opens dlgZVOP (key ZE) on the invoice fid from the invoice list, runs act on it once it shows, and closes it.</summary>
+    Private Shared Sub OnInvoicePayment(ByVal fid As Integer, ByVal act As Action(Of dlgZVOP))
+        Dim driver = Drive(Of dlgZVOP)(Sub(d)
+                                           Pump()
+                                           act(d)
+                                           Pump()
+                                           Ctl(d, "cmdExit").PerformClick()
+                                       End Sub)
+        Try
+            ClickTool(Member(Of UltraToolbarsManager)(InvoiceListAt(fid), "UltraToolbarsManager1"), "ZE")
+            Pump()
+        Finally
+            driver.Stop()
+        End Try
+        Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgZVOP"))
+    End Sub
+
+    ''' <summary>Issue 108.1: in dlgZVOP on an open invoice of 67,00, Skonto's ▼ drop-down "Skonto auf Teilbetrag" with Zahlung 10,00 and
+    ''' Skonto 0,50 typed and its OK clicked (real input) closes and sets the amount to 10,00; Übernehmen books 10,00 + 0,50 and the
+    ''' invoice stays open (Teilzahlung).</summary>
+    <Fact>
+    Public Sub PartPaymentWithDiscountBookedAsTyped()
+        Clean()
+        InProgram(Sub()
+                      Dim fid = DueInvoice(67.0)
+                      Dim ze As Object = Nothing, open As Boolean = True
+                      Try
+                          OnInvoicePayment(fid, Sub(d)
+                                                    Dim skonto As Control = Ctl(d, "Skonto")
+                                                    XClick(skonto, New Drawing.Rectangle(skonto.Width - 10, 0, 10, skonto.Height))
+                                                    For Each box In {"PayPartZE", "PayPartSkonto", "cmdPayPart"}
+                                                        XClick(Ctl(d, box), Ctl(d, box).ClientRectangle)
+                                                        If box <> "cmdPayPart" Then XDo("key ctrl+a " & If(box = "PayPartZE", "1 0 comma 0 0", "0 comma 5 0"))
+                                                    Next
+                                                    ze = Ctl(d, "ZE").Value
+                                                    open = Ctl(d, "Skonto").ButtonsRight(0).IsDroppedDown
+                                                    XClick(Ctl(d, "cmdZE"), Ctl(d, "cmdZE").ClientRectangle)
+                                                End Sub)
+                          Assert.Equal(10.0, CDbl(ze))
+                          Assert.False(open)
+                          Dim z = Query("SELECT Betrag, Skonto FROM OPZE WHERE FID=@p0", fid)
+                          Assert.Equal(1, z.Rows.Count)
+                          Assert.Equal(10.0, CDbl(z.Rows(0)("Betrag")))
+                          Assert.Equal(0.5, CDbl(z.Rows(0)("Skonto")))
+                          Assert.Equal(CInt(sdsDeclarations.StatusBeleg.Teilzahlung), CInt(Query("SELECT Status FROM R WHERE FID=@p0", fid).Rows(0)(0)))
+                          Assert.Empty(Unexpected)
+                      Finally
+                          CloseModules()
+                      End Try
+                  End Sub)
+    End Sub
+
     ''' <summary>The cash book's "Umsätze nach Steuersätzen" (UmsatzMWST) builds its table with the sum rows in bold, with no
     ''' message. Issue 69.2: exactly the rows the code selects are bold (headings, sums, balance), each wholly.</summary>
     <Fact>
