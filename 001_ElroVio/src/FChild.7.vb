@@ -308,11 +308,13 @@ Partial Public Class FChild
 
     Private Sub cmdCustomerExpressOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCustomerExpressOK.Click
         Try
-            ' The customer is saved first so that its ContactID exists for the contact person. If
-            ' only the customer is complete, it is saved alone. If neither is complete, nothing is
-            ' saved and the popup stays open.
+            ' The customer is saved first so that its ContactID exists for the contact person, who is
+            ' stored under it however the customer was saved or the tab reached. If only the customer
+            ' is complete, it is saved alone. If neither is complete, nothing is saved and the popup
+            ' stays open.
             If TemplateContactPerson.IsContactPersonReady And TemplateCustomer.IsContactMainReady Then
                 TemplateCustomer.speichern()
+                TemplateContactPerson.parentContactID = TemplateCustomer.ContactID
                 TemplateContactPerson.speichern()
                 Dim clsA As New clsAdress(TemplateCustomer.ContactID, TemplateContactPerson.ContactID)
 

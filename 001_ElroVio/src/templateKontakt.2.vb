@@ -439,7 +439,7 @@ Partial Public Class templateKontakt
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks>ParentID</remarks>
-    Private Property parentContactID() As Long
+    Friend Property parentContactID() As Long
         Get
             ' A Nothing return becomes 0 for a Long, the same value as "no parent".
             Try

@@ -860,6 +860,26 @@ Public Class DocumentTests
                   End Sub)
     End Sub
 
+    ''' <summary>Issue 109: in a new offer a click into the empty Anschrift opens the express popup; the company typed and saved by
+    ''' Return in Ort, then "> Ansprechpartner", Nachname "Sommer", Anrede "Frau" picked, OK: she is stored as the company's contact
+    ''' person (vzkontakt row, no Geburtstag), as through the button alone.</summary>
+    <Fact>
+    Public Sub ExpressContactPersonAfterReturnLinkedToCompany()
+        InProgram(Sub()
+                      Dim f = NewDocument("SdsInvoiceGridA")
+                      Dim a As Control = Member(f, "Anschrift"), tc As templateKontakt = Member(f, "TemplateCustomer"), tp As templateKontakt = Member(f, "TemplateContactPerson")
+                      Dim go As Control = Member(f, "cmdCustomerExpressGo"), ok As Control = Member(f, "cmdCustomerExpressOK"), anr As Control = Member(tp, "AnrID")
+                      Dim at = Function(c As Control) ClickAt(c, c.ClientRectangle)
+                      UnderLoop(f, at(a))
+                      UnderLoop(f, at(Member(tc, "Firma")), "type ""Glasbau Enter GmbH""", at(Member(tc, "Strasse")), "type ""Glasweg 1""", at(Member(tc, "PLZ")), "type 12345", at(Member(tc, "Ort")), "type Glasstadt", "key Return", at(go),
+                                CType(Function() at(Member(tp, "Nachname")), Func(Of String)), "type Sommer", CType(Function() ClickAt(anr, New Drawing.Rectangle(0, 0, anr.Width - 25, anr.Height)), Func(Of String)), "key Down Down Return", at(ok))
+                      Dim person = tp.ContactID, firm = tc.ContactID
+                      Assert.Equal("Sommer|3|", String.Join("|", Query("SELECT Nachname, AnrID, Geburtstag FROM KL WHERE KLID=@p0", person).Rows(0).ItemArray))
+                      Assert.Equal(1L, CLng(Query("SELECT COUNT(*) FROM vzkontakt WHERE KID=@p0 AND RID=@p1 AND TypR=1", person, firm).Rows(0)(0)))
+                      Assert.Empty(UnexpectedMessages())
+                  End Sub)
+    End Sub
+
     ''' <summary>Issue 36: in the document frame's pane Preislisten the article list (FMDI.GridArtikel) shows the chosen
     ''' product's articles by their name, the ID columns hidden.</summary>
     <Fact>
@@ -1251,8 +1271,9 @@ Public Class DocumentTests
     End Sub
 
     ''' <summary>Runs a message loop (Application.Run with the window of this control as its main form, as the program runs its main
-    ''' window) while the steps run in turn: a String is one run of xdotool with these arguments (at a user's pace), an Action runs on
-    ''' the UI thread between them. The loop's end is posted to its main form (Mono posts it to its first thread's window without one).</summary>
+    ''' window) while the steps run in turn: a String is one run of xdotool with these arguments (at a user's pace; a Func(Of String) gives
+    ''' them as its turn comes, for a control shown only by then), an Action runs on the UI thread between them. The loop's end is
+    ''' posted to its main form (Mono posts it to its first thread's window without one).</summary>
     Friend Shared Sub UnderLoop(ByVal window As Control, ParamArray steps() As Object)
         Dim ctx As New ApplicationContext(CType(window.TopLevelControl, Form))
         Dim i = 0
@@ -1264,6 +1285,7 @@ Public Class DocumentTests
                                If i >= steps.Length OrElse err IsNot Nothing Then t.Stop() : ctx.ExitThread() : Exit Sub
                                Dim s = steps(i)
                                i += 1
+                               If TypeOf s Is Func(Of String) Then s = CType(s, Func(Of String))()
                                If TypeOf s Is String Then
                                    typing = Threading.Tasks.Task.Run(Sub()
                                                                          Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", CStr(s)) With {.UseShellExecute = False}).WaitForExit()
