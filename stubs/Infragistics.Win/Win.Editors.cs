@@ -682,7 +682,8 @@ namespace Infragistics.Win.UltraWinEditors
             var calHost = new ToolStripControlHost(cal) { Margin = Padding.Empty, Padding = Padding.Empty };
             GC.SuppressFinalize(calHost); // Mono's finalizer would dispose the hosted control off the UI thread
             popup.Items.Add(calHost);
-            popup.Closed += (s, e) => RaiseAfterEditorButtonCloseUp(null);
+            var held = Infragistics.Win.Misc.UltraPopupControlContainer.KeyboardHolder; // a drop-down it opens in (the express popup's Details)
+            popup.Closed += (s, e) => { Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack((ToolStripDropDown)s, held); RaiseAfterEditorButtonCloseUp(null); }; // Mono's Close kept the keyboard (keys after a picked day were lost)
             popup.Show(this, new Point(0, Height));
             DropDownEditorButton.PlaceOnScreen(popup, this);
         }

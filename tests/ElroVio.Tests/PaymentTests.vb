@@ -1626,4 +1626,33 @@ Public Class PaymentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 108.2a: a day picked in the cash book's Datum calendar (a real click on its ▼ and on the day), then Ausgabe 5,00 typed,
+    ''' Buchungstext and "Buchen": the booking is stored with the day and 5,00 (the closed calendar kept the keyboard, the keys were lost).</summary>
+    <Fact>
+    Public Sub CashBookAmountTypedAfterPickedDayBooked()
+        Clean()
+        InProgram(Sub()
+                      Try
+                          Dim f = OpenForm(Of Kasse)("Kasse")
+                          Dim datum As Control = Ctl(f, "Datum")
+                          Dim day = New Date(Today.Year, Today.Month, If(Today.Day = 10, 20, 10))
+                          Dim pick = New Action(Sub()
+                                                    Dim cal = CType(CType(Member(Of ToolStripDropDown)(datum, "popup").Items(0), ToolStripControlHost).Control, MonthCalendar)
+                                                    XDo(ClickAt(cal, DocumentTests.CalendarArea(cal, MonthCalendar.HitArea.Date, day)).Replace(" click 1", ""))
+                                                End Sub)
+                          DocumentTests.UnderLoop(f, ClickAt(datum, New Drawing.Rectangle(datum.Width - 20, 0, 20, datum.Height)), pick, "click 1",
+                                                  ClickOn(Ctl(f, "Ausgabe")), "key ctrl+a", "type 5,00", "key Tab", ClickOn(Ctl(f, "Buchungstext")), "type Porto", ClickOn(Ctl(f, "cmdAdd")))
+                          Pump()
+                          Dim k = Query("SELECT Datum, Ausgabe, Buchungstext FROM Kasse")
+                          Assert.Empty(Messages)
+                          Assert.Equal(1, k.Rows.Count)
+                          Assert.Equal(day, CDate(k.Rows(0)("Datum")).Date)
+                          Assert.Equal(5.0, CDbl(k.Rows(0)("Ausgabe")))
+                          Assert.Equal("Porto", CStr(k.Rows(0)("Buchungstext")))
+                      Finally
+                          CloseModules()
+                      End Try
+                  End Sub)
+    End Sub
 End Class
