@@ -1222,6 +1222,17 @@ Public Class DocumentTests
         Return CType(Member(f, "UltraMonthViewMulti1"), Control).Controls.OfType(Of MonthCalendar).Single
     End Function
 
+    ''' <summary>An UnderLoop step that moves the mouse onto the day of the calendar, both read as its turn comes (the click is a step
+    ''' of its own, "click 1").</summary>
+    Friend Shared Function PointAtDay(ByVal cal As Func(Of MonthCalendar), ByVal day As Func(Of Date)) As Action
+        Return Sub() XDo(ClickAt(cal(), CalendarArea(cal(), MonthCalendar.HitArea.Date, day())).Replace(" click 1", ""))
+    End Function
+
+    ''' <summary>The calendar a date editor's own ▼ shows (while shown).</summary>
+    Friend Shared Function OwnCalendar(ByVal editor As Object) As MonthCalendar
+        Return CType(CType(CType(Member(editor, "popup"), ToolStripDropDown).Items(0), ToolStripControlHost).Control, MonthCalendar)
+    End Function
+
     ''' <summary>Where the calendar shows this area (for a date area: the day d), by its own hit test.</summary>
     Friend Shared Function CalendarArea(ByVal cal As MonthCalendar, ByVal area As MonthCalendar.HitArea, ByVal d As Date) As Drawing.Rectangle
         Dim c = (From x In Enumerable.Range(0, cal.Width) From y In Enumerable.Range(0, cal.Height) Let h = cal.HitTest(x, y)
@@ -1300,9 +1311,7 @@ Public Class DocumentTests
                       Pump()
                       Dim datum As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor = Member(f, "Datum"), button As Control = Member(datum, "dropButton")
                       Dim was = CDate(datum.Value), day = New Date(was.Year, was.Month, If(was.Day = 10, 12, 10))
-                      Dim cal = Function() CType(CType(CType(Member(datum, "popup"), ToolStripDropDown).Items(0), ToolStripControlHost).Control, MonthCalendar)
-                      UnderLoop(f, ClickAt(button, button.ClientRectangle),
-                                New Action(Sub() XDo(ClickAt(cal(), CalendarArea(cal(), MonthCalendar.HitArea.Date, day)).Replace(" click 1", ""))), "click 1")
+                      UnderLoop(f, ClickAt(button, button.ClientRectangle), PointAtDay(Function() OwnCalendar(datum), Function() day), "click 1")
                       Dim days = CInt(CType(Member(f, "ZZID"), UltraCombo).ActiveRow.Cells("Zahlungsziel").Value)
                       Assert.Equal(14, days)
                       Assert.Equal(day & " " & day.AddDays(days), CStr(datum.Value) & " " & CStr(Member(Member(f, "ZZ"), "Value")))

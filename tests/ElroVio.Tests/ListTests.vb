@@ -873,7 +873,7 @@ Public Class ListTests
                       Dim shown = "", day As Date
                       DocumentTests.UnderLoop(f, ClickAt(label, label.ClientRectangle), ClickAt(button, button.ClientRectangle),
                                               New Action(Sub() day = cal.GetDisplayRange(True).Start.AddDays(9)),
-                                              New Action(Sub() XDo(ClickAt(cal, DocumentTests.CalendarArea(cal, MonthCalendar.HitArea.Date, day)).Replace(" click 1", ""))), "click 1",
+                                              DocumentTests.PointAtDay(Function() cal, Function() day), "click 1",
                                               New Action(Sub() shown = Member(editor, "UltraPopupControlSelector").IsDisplayed & " " & von.Value))
                       Assert.Empty(Messages)
                       Assert.Equal("True " & day, shown)
@@ -911,14 +911,13 @@ Public Class ListTests
                       Dim vonCal = CType(Member(von, "UltraMonthViewMulti1"), Control).Controls.OfType(Of MonthCalendar).Single
                       Dim bisCal = CType(Member(bis, "UltraMonthViewMulti1"), Control).Controls.OfType(Of MonthCalendar).Single
                       Dim seen As New List(Of String), vonDay, bisDay, bisBefore As Date
-                      Dim pick = Function(cal As MonthCalendar, d As Date) New Action(Sub() XDo(ClickAt(cal, DocumentTests.CalendarArea(cal, MonthCalendar.HitArea.Date, d)).Replace(" click 1", "")))
                       Dim look = New Action(Sub() seen.Add(vonDrop.IsDroppedDown & " " & bisDrop.IsDroppedDown & " " & label.Text))
                       DocumentTests.UnderLoop(f, ClickAt(label, label.ClientRectangle), ClickAt(vonButton, vonButton.ClientRectangle),
                                               New Action(Sub() vonDay = vonCal.GetDisplayRange(True).Start.AddDays(9)), New Action(Sub() bisBefore = CDate(bis.Value)),
-                                              New Action(Sub() pick(vonCal, vonDay)()), "click 1", look,
+                                              DocumentTests.PointAtDay(Function() vonCal, Function() vonDay), "click 1", look,
                                               ClickAt(bisButton, bisButton.ClientRectangle),
                                               New Action(Sub() bisDay = vonDay.AddDays(-7)),
-                                              New Action(Sub() pick(bisCal, bisDay)()), "click 1", look,
+                                              DocumentTests.PointAtDay(Function() bisCal, Function() bisDay), "click 1", look,
                                               ClickAt(ok, ok.ClientRectangle), look)
                       Dim shown = Function(d As Date) Format(d, "dddd") & " " & Format(d, "dd. MMMM yyyy")
                       Assert.Empty(Messages)

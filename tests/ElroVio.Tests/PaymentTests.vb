@@ -1689,11 +1689,7 @@ Public Class PaymentTests
                           Dim f = OpenForm(Of Kasse)("Kasse")
                           Dim datum As Control = Ctl(f, "Datum")
                           Dim day = New Date(Today.Year, Today.Month, If(Today.Day = 10, 20, 10))
-                          Dim pick = New Action(Sub()
-                                                    Dim cal = CType(CType(Member(Of ToolStripDropDown)(datum, "popup").Items(0), ToolStripControlHost).Control, MonthCalendar)
-                                                    XDo(ClickAt(cal, DocumentTests.CalendarArea(cal, MonthCalendar.HitArea.Date, day)).Replace(" click 1", ""))
-                                                End Sub)
-                          DocumentTests.UnderLoop(f, ClickAt(datum, New Drawing.Rectangle(datum.Width - 20, 0, 20, datum.Height)), pick, "click 1",
+                          DocumentTests.UnderLoop(f, ClickAt(datum, New Drawing.Rectangle(datum.Width - 20, 0, 20, datum.Height)), DocumentTests.PointAtDay(Function() DocumentTests.OwnCalendar(datum), Function() day), "click 1",
                                                   ClickOn(Ctl(f, "Ausgabe")), "key ctrl+a", "type 5,00", "key Tab", ClickOn(Ctl(f, "Buchungstext")), "type Porto", ClickOn(Ctl(f, "cmdAdd")))
                           Pump()
                           Dim k = Query("SELECT Datum, Ausgabe, Buchungstext FROM Kasse")
