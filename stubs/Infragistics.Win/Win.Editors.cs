@@ -54,7 +54,7 @@ namespace Infragistics.Win.UltraWinEditors
         private bool visible = true; private string text;
         public string Key { get; set; }
         public object Tag { get; set; }
-        public string Text { get => text; set { text = value; if (ui != null) ui.Text = value ?? ""; } }
+        public string Text { get => text; set { text = value; ui?.Invalidate(); } }
         public bool Visible { get => visible; set { visible = value; if (ui != null) ui.Visible = value; } }
         public bool Enabled { get; set; } = true;
         public int Width { get; set; }
@@ -68,7 +68,7 @@ namespace Infragistics.Win.UltraWinEditors
         internal Button ui;
         internal virtual Button CreateUI()
         {
-            var b = new Button { Text = string.IsNullOrEmpty(Text) ? DefaultGlyph : Text, Width = Width > 0 ? Width : 22, Dock = DockStyle.Right, TabStop = false, Visible = Visible, FlatStyle = FlatStyle.System };
+            var b = new DropArrowButton { Glyph = () => string.IsNullOrEmpty(Text) ? DefaultGlyph : Text, Width = Width > 0 ? Width : 22, Dock = DockStyle.Right, TabStop = false, Visible = Visible, FlatStyle = FlatStyle.System };
             ui = b;
             return b;
         }
@@ -575,15 +575,17 @@ namespace Infragistics.Win.UltraWinEditors
         private static bool LineFits(Font t) => TextRenderer.MeasureText("0", t).Height <= t.Height;
     }
 
-    /// <summary>A drop-down button that draws its arrow: Mono leaves out a "▼" text taller than the button's text area.</summary>
+    /// <summary>A drop-down or editor button that draws its glyph (▼ as an arrow, else as text): Mono leaves out a text taller than the button's text area.</summary>
     internal class DropArrowButton : Button
     {
+        internal Func<string> Glyph = () => "▼";
         protected override void OnPaint(PaintEventArgs e)
         {
             base.OnPaint(e);
             int x = ClientSize.Width / 2, y = ClientSize.Height / 2;
             using (var b = new SolidBrush(Enabled ? ForeColor : SystemColors.GrayText))
-                e.Graphics.FillPolygon(b, new[] { new Point(x - 4, y - 2), new Point(x + 5, y - 2), new Point(x, y + 3) });
+                if (Glyph() == "▼") e.Graphics.FillPolygon(b, new[] { new Point(x - 4, y - 2), new Point(x + 5, y - 2), new Point(x, y + 3) });
+                else TextRenderer.DrawText(e.Graphics, Glyph(), Font, ClientRectangle, b.Color, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter);
         }
     }
 
