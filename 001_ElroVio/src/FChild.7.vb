@@ -263,6 +263,16 @@ Partial Public Class FChild
         End Try
     End Sub
 
+    Private Sub TemplateCustomer_clickedOK(ByVal e As clsKontakt) Handles TemplateCustomer.clickedOK
+        Try
+            ' However the customer was saved (Return, the button, OK), the contact person is stored
+            ' under it from then on.
+            TemplateContactPerson.parentContactID = e.ID
+        Catch ex As Exception
+            sdsMessage(ex.Message)
+        End Try
+    End Sub
+
 
     Private Sub cmdCustomerExpressGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCustomerExpressGo.Click
         Try

@@ -360,10 +360,11 @@ Partial Public Class templateKontakt
 
             End With
 
-            ' Only a new contact person gets a link row to the parent. An existing one just has
-            ' the note updated on its existing link row. If no such row exists, the edited note is
-            ' not stored.
-            If isNew = True Then
+            ' A contact person gets a link row to the parent once it has one (a person saved before
+            ' its parent gets it at the next save). An existing link row just has the note updated.
+            Dim dView As New DataView(Stg.cdFaktura.DataSet1.Tables("vzkontakt"))
+            dView.RowFilter = "KID=" & cK.ID.ToString & " and RID=" & ParentID.ToString & " and TypR=1"
+            If dView.Count = 0 And ParentID > 0 Then
 
                 Dim dT As DataTable = Stg.cdFaktura.DataSet1.Tables("vzkontakt")
                 Dim dRow As DataRow = dT.NewRow
@@ -374,14 +375,10 @@ Partial Public Class templateKontakt
                 dT.Rows.Add(dRow)
                 dT = Nothing
 
-                Me.TemplatePhones1.getPhoneList(cK.ID)
-            Else
-
-                Dim dView As New DataView(Stg.cdFaktura.DataSet1.Tables("vzkontakt"))
-                dView.RowFilter = "KID=" & cK.ID.ToString & " and RID=" & ParentID.ToString & " and TypR=1"
-                If dView.Count > 0 Then dView.Item(0).Item("Anmerkung") = Strasse.Text
-
+            ElseIf dView.Count > 0 Then
+                dView.Item(0).Item("Anmerkung") = Strasse.Text
             End If
+            If isNew = True Then Me.TemplatePhones1.getPhoneList(cK.ID)
             ' Writes the link rows added or changed above; the contact row itself was already
             ' saved by speichern.
             Stg.cdFaktura.speichernKontaktZuordnungen()
@@ -461,12 +458,13 @@ Partial Public Class templateKontakt
     End Sub
 
     ''' <summary>
-    ''' Enter picks the save routine by ParentID, while cmdOK_Click picks it by isMainContact.
+    ''' Enter picks the save routine by isMainContact, as cmdOK_Click does, so a contact person whose
+    ''' parent is not saved yet is still stored as a person.
     ''' </summary>
     Private Sub Editor_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Firma.KeyDown, Vorname.KeyDown, Strasse.KeyDown, Ort.KeyDown
         Try
             If e.KeyCode = Keys.Return Then
-                If ParentID = 0 Then
+                If isMainContact Then
                     storeData()
                 Else
                     storeDataAP()

@@ -886,19 +886,41 @@ Public Class DocumentTests
     <Fact>
     Public Sub ExpressContactPersonAfterReturnLinkedToCompany()
         InProgram(Sub()
-                      Dim f = NewDocument("SdsInvoiceGridA")
-                      Dim a As Control = Member(f, "Anschrift"), tc As templateKontakt = Member(f, "TemplateCustomer"), tp As templateKontakt = Member(f, "TemplateContactPerson")
-                      Dim go As Control = Member(f, "cmdCustomerExpressGo"), ok As Control = Member(f, "cmdCustomerExpressOK"), anr As Control = Member(tp, "AnrID")
-                      Dim at = Function(c As Control) ClickAt(c, c.ClientRectangle)
-                      UnderLoop(f, at(a))
-                      UnderLoop(f, at(Member(tc, "Firma")), "type ""Glasbau Enter GmbH""", at(Member(tc, "Strasse")), "type ""Glasweg 1""", at(Member(tc, "PLZ")), "type 12345", at(Member(tc, "Ort")), "type Glasstadt", "key Return", at(go),
-                                CType(Function() at(Member(tp, "Nachname")), Func(Of String)), "type Sommer", CType(Function() ClickAt(anr, New Drawing.Rectangle(0, 0, anr.Width - 25, anr.Height)), Func(Of String)), "key Down Down Return", at(ok))
-                      Dim person = tp.ContactID, firm = tc.ContactID
-                      Assert.Equal("Sommer|3|", String.Join("|", Query("SELECT Nachname, AnrID, Geburtstag FROM KL WHERE KLID=@p0", person).Rows(0).ItemArray))
-                      Assert.Equal(1L, CLng(Query("SELECT COUNT(*) FROM vzkontakt WHERE KID=@p0 AND RID=@p1 AND TypR=1", person, firm).Rows(0)(0)))
+                      Dim ids = ExpressPersonAfterReturnInOrt("Sommer", Nothing)
+                      Assert.Equal("Sommer|3|", String.Join("|", Query("SELECT Nachname, AnrID, Geburtstag FROM KL WHERE KLID=@p0", ids(0)).Rows(0).ItemArray))
+                      Assert.Equal(1L, CLng(Query("SELECT COUNT(*) FROM vzkontakt WHERE KID=@p0 AND RID=@p1 AND TypR=1", ids(0), ids(1)).Rows(0)(0)))
                       Assert.Empty(UnexpectedMessages())
                   End Sub)
     End Sub
+
+    ''' <summary>Issue 113: as above, but Vorname "Vera" typed and Return in Vorname (which saves her) before OK: she is stored as
+    ''' the company's contact person (vzkontakt row, no Geburtstag), not alone with today as Geburtstag.</summary>
+    <Fact>
+    Public Sub ExpressContactPersonSavedByReturnAfterReturnLinked()
+        InProgram(Sub()
+                      Dim ids = ExpressPersonAfterReturnInOrt("Ruder", "Vera")
+                      Assert.Equal("Ruder|Vera|", String.Join("|", Query("SELECT Nachname, Vorname, Geburtstag FROM KL WHERE KLID=@p0", ids(0)).Rows(0).ItemArray))
+                      Assert.Equal(1L, CLng(Query("SELECT COUNT(*) FROM vzkontakt WHERE KID=@p0 AND RID=@p1 AND TypR=1", ids(0), ids(1)).Rows(0)(0)))
+                      Assert.Empty(UnexpectedMessages())
+                  End Sub)
+    End Sub
+
+    ''' <summary>In a new offer a click into the empty Anschrift opens the express popup; the company typed and saved by Return in Ort,
+    ''' then "> Ansprechpartner", the Nachname typed, Anrede "Frau" picked, the Vorname (if any) typed and Return in it, OK. Gives
+    ''' the IDs of the person and the company.</summary>
+    Private Shared Function ExpressPersonAfterReturnInOrt(ByVal nachname As String, ByVal vorname As String) As Long()
+        Dim f = NewDocument("SdsInvoiceGridA")
+        Dim a As Control = Member(f, "Anschrift"), tc As templateKontakt = Member(f, "TemplateCustomer"), tp As templateKontakt = Member(f, "TemplateContactPerson")
+        Dim go As Control = Member(f, "cmdCustomerExpressGo"), ok As Control = Member(f, "cmdCustomerExpressOK"), anr As Control = Member(tp, "AnrID")
+        Dim at = Function(c As Control) ClickAt(c, c.ClientRectangle)
+        UnderLoop(f, at(a))
+        Dim steps As New List(Of Object) From {at(Member(tc, "Firma")), "type ""Glasbau Enter GmbH""", at(Member(tc, "Strasse")), "type ""Glasweg 1""", at(Member(tc, "PLZ")), "type 12345", at(Member(tc, "Ort")), "type Glasstadt", "key Return", at(go),
+                                               CType(Function() at(Member(tp, "Nachname")), Func(Of String)), "type " & nachname, CType(Function() ClickAt(anr, New Drawing.Rectangle(0, 0, anr.Width - 25, anr.Height)), Func(Of String)), "key Down Down Return"}
+        If vorname IsNot Nothing Then steps.AddRange({CType(Function() at(Member(tp, "Vorname")), Func(Of String)), "type " & vorname, "key Return"})
+        steps.Add(at(ok))
+        UnderLoop(f, steps.ToArray())
+        Return {tp.ContactID, tc.ContactID}
+    End Function
 
     ''' <summary>Issue 36: in the document frame's pane Preislisten the article list (FMDI.GridArtikel) shows the chosen
     ''' product's articles by their name, the ID columns hidden.</summary>
