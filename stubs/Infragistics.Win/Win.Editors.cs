@@ -126,7 +126,7 @@ namespace Infragistics.Win.UltraWinEditors
             if (popup == null)
             {
                 popup = new ToolStripDropDown { AutoSize = true, Padding = Padding.Empty };
-                popup.Closed += (s, e) => { Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack(popup); Owner?.RaiseAfterEditorButtonCloseUp(this); }; // Mono's Close kept the keyboard (keys after a pick were lost)
+                popup.Closed += (s, e) => { Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack(popup); if (Owner?.IsHandleCreated == true) Owner.BeginInvoke((MethodInvoker)(() => { if (popup.ContainsFocus || Owner.ContainsFocus) Owner.Focus(); })); Owner?.RaiseAfterEditorButtonCloseUp(this); }; // Mono's Close kept the keyboard, the focus the picked button (keys after a pick were lost); once handled: a focus moved away by the program closed it
                 Owner.Leave += (s, e) => CloseUp(); // the focus gone to a control outside it and its editor (left open, the editor stayed in edit mode)
             }
             Infragistics.Win.Misc.UltraPopupControlContainer.ShowHosted(popup, Control, () => popup.Show(Owner, new Point(0, Owner.Height)));
@@ -684,7 +684,7 @@ namespace Infragistics.Win.UltraWinEditors
             GC.SuppressFinalize(calHost); // Mono's finalizer would dispose the hosted control off the UI thread
             popup.Items.Add(calHost);
             var held = Infragistics.Win.Misc.UltraPopupControlContainer.KeyboardHolder; // a drop-down it opens in (the express popup's Details)
-            popup.Closed += (s, e) => { Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack((ToolStripDropDown)s, held); RaiseAfterEditorButtonCloseUp(null); }; // Mono's Close kept the keyboard (keys after a picked day were lost)
+            popup.Closed += (s, e) => { Infragistics.Win.Misc.UltraPopupControlContainer.GiveKeyboardBack((ToolStripDropDown)s, held); if ((FindForm() ?? TopLevelControl)?.ContainsFocus == true) box.Focus(); RaiseAfterEditorButtonCloseUp(null); }; // Mono's Close kept the keyboard, its ▼ the focus (keys after a picked day were lost)
             popup.Show(this, new Point(0, Height));
             DropDownEditorButton.PlaceOnScreen(popup, this);
         }

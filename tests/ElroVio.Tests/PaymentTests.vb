@@ -1703,4 +1703,23 @@ Public Class PaymentTests
                       End Try
                   End Sub)
     End Sub
+
+    ''' <summary>Issue 112.2: a day picked in the cash book's Datum calendar (real clicks on its ▼ and on the day), then Ctrl+A, another
+    ''' date and Tab typed with real keys: Datum takes the typed date (the focus stayed on the ▼ button, the keys were lost).</summary>
+    <Fact>
+    Public Sub CashBookDateTypedAfterPickedDayTaken()
+        InProgram(Sub()
+                      Try
+                          Dim f = OpenForm(Of Kasse)("Kasse")
+                          Dim datum As Control = Ctl(f, "Datum")
+                          Dim day = New Date(Today.Year, Today.Month, If(Today.Day = 10, 20, 10)), typed = day.AddDays(3)
+                          DocumentTests.UnderLoop(f, ClickAt(datum, New Drawing.Rectangle(datum.Width - 20, 0, 20, datum.Height)), DocumentTests.PointAtDay(Function() DocumentTests.OwnCalendar(datum), Function() day), "click 1",
+                                                  "key ctrl+a", "type " & typed.ToString("dd.MM.yyyy"), "key Tab")
+                          Assert.Equal(typed, CDate(Ctl(f, "Datum").Value).Date)
+                          Assert.Empty(Messages)
+                      Finally
+                          CloseModules()
+                      End Try
+                  End Sub)
+    End Sub
 End Class
