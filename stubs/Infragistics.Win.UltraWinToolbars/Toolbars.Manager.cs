@@ -446,6 +446,7 @@ namespace Infragistics.Win.UltraWinToolbars
         public UltraToolbarsDockArea()
         {
             SetStyle(ControlStyles.SupportsTransparentBackColor, true);
+            SetStyle(ControlStyles.Selectable, false); // Tab passes it by, as the library's
             SetDockFromPosition();
         }
 

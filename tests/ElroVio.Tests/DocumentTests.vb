@@ -900,6 +900,20 @@ Public Class DocumentTests
                   End Sub)
     End Sub
 
+    ''' <summary>Issue 112.1: in the express popup that a click into a new offer's empty Anschrift opens, Firma, Tab, Zusatz, Tab, Strasse, Tab,
+    ''' PLZ, Tab, Ort typed with real keys, OK: each text is stored in its own field (the popup holding Mono's keyboard ate each Tab, Firma took all).</summary>
+    <Fact>
+    Public Sub ExpressPopupTabMovesAmongItsFields()
+        InProgram(Sub()
+                      Dim f = NewDocument("SdsInvoiceGridA")
+                      Dim a As Control = Member(f, "Anschrift"), firma As Control = Member(Member(f, "TemplateCustomer"), "Firma"), ok As Control = Member(f, "cmdCustomerExpressOK")
+                      UnderLoop(f, ClickAt(a, a.ClientRectangle))
+                      UnderLoop(f, ClickAt(firma, firma.ClientRectangle), "type ""Glaserei Tab Eins""", "key Tab", "type Hof", "key Tab", "type ""Tabweg 1""", "key Tab", "type 99084", "key Tab", "type Erfurt", ClickAt(ok, ok.ClientRectangle))
+                      Assert.Equal("Glaserei Tab Eins|Hof|Tabweg 1|99084|Erfurt", String.Join("|", Query("SELECT Firma, Zusatz, Strasse, PLZ, Ort FROM KL WHERE Firma LIKE 'Glaserei Tab Eins%'").Rows(0).ItemArray))
+                      Assert.Empty(UnexpectedMessages())
+                  End Sub)
+    End Sub
+
     ''' <summary>Issue 36: in the document frame's pane Preislisten the article list (FMDI.GridArtikel) shows the chosen
     ''' product's articles by their name, the ID columns hidden.</summary>
     <Fact>
