@@ -144,7 +144,8 @@ namespace Infragistics.Win.UltraWinEditors
         internal override void OnUIClick()
         {
             if (IsDroppedDown) { CloseUp(); return; }
-            if (Control != null) DropDown(); else base.OnUIClick();
+            if (Control != null) DropDown();
+            if (Control == null || IsDroppedDown) base.OnUIClick(); // as the library's, once shown (dlgZVOP's Skonto puts the cursor in it)
         }
     }
 

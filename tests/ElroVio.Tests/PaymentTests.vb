@@ -1416,6 +1416,29 @@ Public Class PaymentTests
                   End Sub)
     End Sub
 
+    ''' <summary>Issue 117.4: in dlgZVOP a real click on Skonto's ▼ puts the cursor in its drop-down (EditorButtonClick): "0,50" typed
+    ''' at once with real keys lands in its Skonto box.</summary>
+    <Fact>
+    Public Sub PartPaymentDiscountTypedAtOnceAfterDropDown()
+        Clean()
+        InProgram(Sub()
+                      Dim fid = DueInvoice(67.0)
+                      Dim typed As String = Nothing
+                      Try
+                          OnInvoicePayment(fid, Sub(d)
+                                                    Dim skonto As Control = Ctl(d, "Skonto")
+                                                    XClick(skonto, New Drawing.Rectangle(skonto.Width - 10, 0, 10, skonto.Height))
+                                                    XDo("key 0 comma 5 0")
+                                                    typed = CType(Ctl(d, "PayPartSkonto"), Control).Text
+                                                End Sub)
+                          Assert.Empty(Unexpected)
+                          Assert.Equal("0,50", typed)
+                      Finally
+                          CloseModules()
+                      End Try
+                  End Sub)
+    End Sub
+
     ''' <summary>The cash book's "Umsätze nach Steuersätzen" (UmsatzMWST) builds its table with the sum rows in bold, with no
     ''' message. Issue 69.2: exactly the rows the code selects are bold (headings, sums, balance), each wholly.</summary>
     <Fact>
