@@ -10,6 +10,7 @@ using System.Data;
 using System.Drawing;
 using System.Globalization;
 using System.Linq;
+using System.Text.RegularExpressions;
 using System.Windows.Forms;
 
 namespace Infragistics.Win.UltraWinEditors
@@ -654,9 +655,15 @@ namespace Infragistics.Win.UltraWinEditors
             if (!string.IsNullOrEmpty(FormatString) && !box.Focused) try { return d.ToString(FormatString, CultureInfo.CurrentCulture); } catch { }
             return UsesTime ? d.ToString("g", CultureInfo.CurrentCulture) : d.ToString("d", CultureInfo.CurrentCulture);
         }
-        private static bool TryParse(string s, out DateTime d)
-            => DateTime.TryParse(s, CultureInfo.CurrentCulture, DateTimeStyles.None, out d)
-               || DateTime.TryParse(s, CultureInfo.GetCultureInfo("de-DE"), DateTimeStyles.None, out d);
+        /// <summary>Text the library's date mask takes: day, month and year in digits with the date separator (and a time where the mask has one); TryParse alone read "2,50" as 2 May.</summary>
+        private bool TryParse(string s, out DateTime d)
+        {
+            d = default(DateTime);
+            foreach (var c in new[] { CultureInfo.CurrentCulture, CultureInfo.GetCultureInfo("de-DE") })
+                if (Regex.IsMatch(s.Trim(), string.Format(@"^\d{{1,2}}{0}\d{{1,2}}{0}(\d\d|\d{{4}})({1})?$", Regex.Escape(c.DateTimeFormat.DateSeparator), UsesTime ? @" \d{1,2}:\d\d(:\d\d)?" : ""))
+                    && DateTime.TryParse(s, c, DateTimeStyles.None, out d)) return true;
+            return false;
+        }
         private void ShowValue() { updating = true; try { box.Text = Format(value); } finally { updating = false; } }
         private void TakeText(bool show)
         {

@@ -1704,22 +1704,39 @@ Public Class PaymentTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 112.2: a day picked in the cash book's Datum calendar (real clicks on its ▼ and on the day), then Ctrl+A, another
-    ''' date and Tab typed with real keys: Datum takes the typed date (the focus stayed on the ▼ button, the keys were lost).</summary>
-    <Fact>
-    Public Sub CashBookDateTypedAfterPickedDayTaken()
+    ''' <summary>Opens the cash book, picks day in its Datum calendar (real clicks on the ▼ and on the day), types keys (real keys) and hands the form to check.</summary>
+    Private Shared Sub KeysAfterPickedDay(ByVal day As Date, ByVal check As Action(Of Kasse), ParamArray keys() As Object)
         InProgram(Sub()
                       Try
                           Dim f = OpenForm(Of Kasse)("Kasse")
                           Dim datum As Control = Ctl(f, "Datum")
-                          Dim day = New Date(Today.Year, Today.Month, If(Today.Day = 10, 20, 10)), typed = day.AddDays(3)
-                          DocumentTests.UnderLoop(f, ClickAt(datum, New Drawing.Rectangle(datum.Width - 20, 0, 20, datum.Height)), DocumentTests.PointAtDay(Function() DocumentTests.OwnCalendar(datum), Function() day), "click 1",
-                                                  "key ctrl+a", "type " & typed.ToString("dd.MM.yyyy"), "key Tab")
-                          Assert.Equal(typed, CDate(Ctl(f, "Datum").Value).Date)
-                          Assert.Empty(Messages)
+                          DocumentTests.UnderLoop(f, New Object() {ClickAt(datum, New Drawing.Rectangle(datum.Width - 20, 0, 20, datum.Height)), DocumentTests.PointAtDay(Function() DocumentTests.OwnCalendar(datum), Function() day), "click 1"}.Concat(keys).ToArray())
+                          check(f)
                       Finally
                           CloseModules()
                       End Try
                   End Sub)
+    End Sub
+
+    ''' <summary>Issue 112.2: a day picked in the cash book's Datum calendar (real clicks on its ▼ and on the day), then Ctrl+A, another
+    ''' date and Tab typed with real keys: Datum takes the typed date (the focus stayed on the ▼ button, the keys were lost).</summary>
+    <Fact>
+    Public Sub CashBookDateTypedAfterPickedDayTaken()
+        Dim day = New Date(Today.Year, Today.Month, If(Today.Day = 10, 20, 10)), typed = day.AddDays(3)
+        KeysAfterPickedDay(day, Sub(f)
+                                    Assert.Equal(typed, CDate(Ctl(f, "Datum").Value).Date)
+                                    Assert.Empty(Messages)
+                                End Sub, "key ctrl+a", "type " & typed.ToString("dd.MM.yyyy"), "key Tab")
+    End Sub
+
+    ''' <summary>Issue 117.5: a day picked in the cash book's Datum calendar, then "2,50" (meant for Ausgabe) and Tab typed with real keys:
+    ''' Datum keeps the picked day and shows it again (the comma was read as a date separator: 02.05.).</summary>
+    <Fact>
+    Public Sub CashBookAmountTypedIntoDateNoDate()
+        Dim day = New Date(Today.Year, Today.Month, If(Today.Day = 10, 20, 10))
+        KeysAfterPickedDay(day, Sub(f)
+                                    Assert.Equal(day, CDate(Ctl(f, "Datum").Value).Date)
+                                    Assert.Equal(day.ToString("dd.MM.yyyy"), Ctl(f, "Datum").Text)
+                                End Sub, "type 2,50", "key Tab")
     End Sub
 End Class
