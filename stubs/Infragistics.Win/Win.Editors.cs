@@ -603,7 +603,7 @@ namespace Infragistics.Win.UltraWinEditors
             box.BringToFront();
             dropButton.Click += (s, e) => ToggleCalendar();
             box.TextChanged += (s, e) => { OnTextChanged(e); if (!updating) TakeText(false); };
-            box.Leave += (s, e) => ShowValue();
+            box.LostFocus += (s, e) => ShowValue(); // not Leave: Mono raises none as the focus moves inside a drop-down (Tab or a click in the express popup's Details)
             value = DateTime.Today;
             ShowValue();
         }

@@ -927,6 +927,21 @@ Public Class ListTests
                   End Sub)
     End Sub
 
+    ''' <summary>Issue 117.2: Von... bis...: a click into Von, a date typed, Tab, Shift+Tab, another date typed with real keys: Von holds
+    ''' the second date (the box reached by Tab had kept its caret: "03.12.205.12.2026026").</summary>
+    <Fact>
+    Public Sub FreeSpanBoxReachedByTabHasItsTextSelected()
+        InProgram(Sub()
+                      Dim f = OpenFreeSpan()
+                      Dim editor = Member(f, "SdsDateRangeEditor1"), von = Member(editor, "UltraDateTimeVon"), label As Control = Member(editor, "LabelFreeRange")
+                      Dim box As Control = Member(Member(von, "UltraDateTimeEditor1"), "box"), shown = ""
+                      DocumentTests.UnderLoop(f, ClickAt(label, label.ClientRectangle), ClickAt(box, box.ClientRectangle), "type 03.12.2026", "key Tab", "key shift+Tab",
+                                              "type 05.12.2026", New Action(Sub() shown = box.Text & " " & von.Value))
+                      Assert.Empty(Messages)
+                      Assert.Equal("05.12.2026 " & #12/5/2026#, shown)
+                  End Sub)
+    End Sub
+
     ''' <summary>J34/issue 14.1: the price info's preview tab (Vorschau) shows the calculated position.</summary>
     <Fact>
     Public Sub PriceInfoShowsItsPreview()
