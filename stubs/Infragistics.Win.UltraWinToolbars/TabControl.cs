@@ -455,6 +455,7 @@ namespace Infragistics.Win.UltraWinTabControl
                 }
                 Header.ResumeLayout();
                 Header.Visible = HeaderShown;
+                SetStyle(ControlStyles.Selectable, HeaderShown); // no headers (Wizard): nothing to show the focus on, Tab passes it by
             }
             finally { rebuildingHeaders = false; }
             PerformLayout();

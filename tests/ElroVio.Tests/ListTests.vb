@@ -927,6 +927,20 @@ Public Class ListTests
                   End Sub)
     End Sub
 
+    ''' <summary>Issue 117.1 and 117.3: Von... bis... by keys only: Von typed, Tab, Bis typed, Tab (past the headerless tab control
+    ''' UltraTabControl2) to OK, Return presses OK: the popup closes and the caption shows the span (Return did nothing).</summary>
+    <Fact>
+    Public Sub FreeSpanByKeysOnly()
+        InProgram(Sub()
+                      Dim f = OpenFreeSpan()
+                      Dim editor = Member(f, "SdsDateRangeEditor1"), box As Control = Member(Member(editor, "UltraDateTimeVon"), "UltraDateTimeEditor1")
+                      DocumentTests.UnderLoop(f, ClickAt(box, New Drawing.Rectangle(5, 5, 10, 10)), "key End shift+Home", "type 03.12.2026", "key Tab", "type 05.12.2026", "key Tab", "key Return")
+                      Assert.Empty(Messages)
+                      Assert.False(Member(editor, "UltraPopupControlSelector").IsDisplayed)
+                      Assert.Equal("03.12 2026 - 05.12 2026", CType(Member(editor, "DateRangeCaption"), Control).Text)
+                  End Sub)
+    End Sub
+
     ''' <summary>J34/issue 14.1: the price info's preview tab (Vorschau) shows the calculated position.</summary>
     <Fact>
     Public Sub PriceInfoShowsItsPreview()
