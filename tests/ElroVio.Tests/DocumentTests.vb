@@ -1365,8 +1365,11 @@ Public Class DocumentTests
         Dim typing As Threading.Tasks.Task = Nothing
         Dim err As Exception = Nothing
         Dim t As New Timer With {.Interval = 150}
+        Dim modalBefore = Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
         AddHandler t.Tick, Sub()
                                If typing IsNot Nothing AndAlso Not typing.IsCompleted Then Exit Sub
+                               ' a message that the last step opened late (a loaded machine) would take the exit in its own loop, and this one would wait for ever
+                               If i >= steps.Length AndAlso Application.OpenForms.Cast(Of Form).Any(Function(x) x.Modal AndAlso Not modalBefore.Contains(x)) Then Exit Sub
                                If i >= steps.Length OrElse err IsNot Nothing Then t.Stop() : ctx.ExitThread() : Exit Sub
                                Dim s = steps(i)
                                i += 1
