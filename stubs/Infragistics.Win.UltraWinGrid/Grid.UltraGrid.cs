@@ -1069,6 +1069,25 @@ namespace Infragistics.Win.UltraWinGrid
                 if (open && cb.DroppedDown && monoList?.GetValue(cb) is Control list) list.Capture = true;
             }
 
+            // Mono hands the open list a button-up that was queued before the list took the mouse, with the coordinates of the window where
+            // it happened: on a busy machine the click that opened a list editor picked the item under the cell's coordinates (a double
+            // click on a phone's Typ cell gave "Telefon:"). Such a button-up, on an item by its coordinates but with the pointer off the
+            // list, closes the list unpicked, as one that comes in time does.
+            private sealed class StaleListUp : IMessageFilter
+            {
+                private static readonly StaleListUp instance = new StaleListUp();
+                private ComboBox editor;
+                internal static void Watch(ComboBox cb) { instance.editor = cb; Application.RemoveMessageFilter(instance); Application.AddMessageFilter(instance); }
+                public bool PreFilterMessage(ref Message m)
+                {
+                    if (m.Msg != 0x202 || editor == null || editor.IsDisposed || !editor.DroppedDown || !(monoList?.GetValue(editor) is Control list) || !list.IsHandleCreated || m.HWnd != list.Handle) return false;
+                    var at = new Point(unchecked((short)(long)m.LParam), unchecked((short)((long)m.LParam >> 16)));
+                    if (!list.ClientRectangle.Contains(at) || list.RectangleToScreen(list.ClientRectangle).Contains(Control.MousePosition)) return false;
+                    editor.DroppedDown = false;
+                    return true;
+                }
+            }
+
             protected override void OnCellContentClick(DataGridViewCellEventArgs e)
             {
                 base.OnCellContentClick(e);
@@ -1171,7 +1190,7 @@ namespace Infragistics.Win.UltraWinGrid
                 base.OnEditingControlShowing(e);
                 if (e.Control is TextBoxBase tb) { tb.TextChanged -= EditorTextChanged; tb.TextChanged += EditorTextChanged; }
                 if (e.Control is TextBox mt) { mt.Multiline = mt.AcceptsReturn = MultiLine(); mt.MaxLength = MaxLength(); }
-                if (e.Control is ComboBox cb) { cb.SelectedIndexChanged -= EditorItemChanged; cb.SelectedIndexChanged += EditorItemChanged; _typed = ""; }
+                if (e.Control is ComboBox cb) { cb.SelectedIndexChanged -= EditorItemChanged; cb.SelectedIndexChanged += EditorItemChanged; _typed = ""; StaleListUp.Watch(cb); }
                 e.Control.MouseDown -= EditorMouseDown; e.Control.MouseDown += EditorMouseDown;
                 e.Control.KeyUp -= EditorKeyUp; e.Control.KeyUp += EditorKeyUp;
                 e.Control.KeyDown -= EditorKeyDown; e.Control.KeyDown += EditorKeyDown;

@@ -946,7 +946,8 @@ Public Class AddressTests
 
     ''' <summary>Issue 84.2: dlgKontakt's phone list is sorted by Typ. A real double-click on a fax entry's Typ cell opens its list; Down, Down
     ''' show "E-Mail:" and "Homepage:" (past the e-mail entry's place) while the row keeps its place and the edit stays open; Esc puts back
-    ''' "Fax:", and OK stores the entry as a fax.</summary>
+    ''' "Fax:", and OK stores the entry as a fax. The double-click comes while the dialog is busy (as on a loaded machine): its clicks wait in
+    ''' the queue, and the one that opens the list picks no item (it picked "Telefon:").</summary>
     <Fact>
     Public Sub ContactDialogPhoneTypeEscPutsBackFax()
         Dim klid = CompanyWithMailAndFax("Fax Typ Glas GmbH", "info@faxtyp-glas.de", "0221 2222")
@@ -963,12 +964,13 @@ Public Class AddressTests
                                                                    Dim phones As UltraGrid = Member(d, "GridPhone")
                                                                    v = DocumentTests.FindControls(Of DataGridView)(phones).First(Function(c) c.Visible)
                                                                    fax = DocumentTests.MoveToCell(phones, phones.Rows.First(Function(r) r.Cells("Nummer").Text = "0221 2222").Cells("Typ"), 5) & " click --repeat 2 1"
+                                                                   Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", fax) With {.UseShellExecute = False}).WaitForExit()
                                                                End Sub,
                                                                Sub(f)
                                                                    Dim ok As Control = Member(f, "cmdOK")
                                                                    XClick(ok, ok.ClientRectangle)
                                                                End Sub,
-                                                               Function() fax, see, "key Down", see, "key Down", see, "key Escape", see)
+                                                               "sleep 0.5", see, "key Down", see, "key Down", see, "key Escape", see)
                       ClickTool(frm, "editKontakt")
                       StartTests.Answered()
                       Assert.Equal({"Fax:,0,Fax:;E-Mail:", "E-Mail:,0,E-Mail:;E-Mail:", "Homepage:,0,Homepage:;E-Mail:", ",0,Fax:;E-Mail:"}, seen.ToArray)
