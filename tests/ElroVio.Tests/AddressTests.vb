@@ -954,7 +954,7 @@ Public Class AddressTests
         InProgram(Sub()
                       Dim frm = OpenAddressList()
                       Grid(frm).ActiveRow = RowOf(frm, klid)
-                      Dim d As dlgKontakt = Nothing, v As DataGridView = Nothing, fax = "", seen As New List(Of String)
+                      Dim d As dlgKontakt = Nothing, v As DataGridView = Nothing, seen As New List(Of String)
                       Dim see = Function() As String
                                     d.Invoke(Sub() seen.Add(If(v.EditingControl Is Nothing, "", v.EditingControl.Text) & "," & v.CurrentCell.RowIndex & "," & String.Join(";", Enumerable.Range(0, v.RowCount).Select(Function(i) v.Rows(i).Cells(v.CurrentCell.ColumnIndex).FormattedValue))))
                                     Return "sleep 0.1"
@@ -963,7 +963,7 @@ Public Class AddressTests
                                                                    d = f
                                                                    Dim phones As UltraGrid = Member(d, "GridPhone")
                                                                    v = DocumentTests.FindControls(Of DataGridView)(phones).First(Function(c) c.Visible)
-                                                                   fax = DocumentTests.MoveToCell(phones, phones.Rows.First(Function(r) r.Cells("Nummer").Text = "0221 2222").Cells("Typ"), 5) & " click --repeat 2 1"
+                                                                   Dim fax = DocumentTests.MoveToCell(phones, phones.Rows.First(Function(r) r.Cells("Nummer").Text = "0221 2222").Cells("Typ"), 5) & " click --repeat 2 1"
                                                                    Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("xdotool", fax) With {.UseShellExecute = False}).WaitForExit()
                                                                End Sub,
                                                                Sub(f)
