@@ -1198,16 +1198,18 @@ namespace Infragistics.Win.UltraWinGrid
 
             // a click on a cell opens its editor under the mouse: the second click of a double-click lands in the editor
             // (not the view, which then sees no double-click), and is the row's double-click all the same; so is a
-            // double-click on an editor left open (its own second click)
+            // double-click on an editor left open (its own second click); the view's own press, which Mono hands on to a list editor
+            // that it shows again, is not the editor's
             private DateTime _cellDownAt;
             private Point _cellDownPos;
+            private bool _viewDown;
 
             private void EditorMouseDown(object sender, MouseEventArgs e)
             {
                 var p = ((Control)sender).PointToScreen(e.Location);
                 var box = new Rectangle(_cellDownPos, Size.Empty);
                 box.Inflate(SystemInformation.DoubleClickSize);
-                if (e.Button != MouseButtons.Left || CurrentCell == null || e.Clicks < 2 && (!box.Contains(p) ||
+                if (e.Button != MouseButtons.Left || _viewDown || CurrentCell == null || e.Clicks < 2 && (!box.Contains(p) ||
                     (DateTime.Now - _cellDownAt).TotalMilliseconds > SystemInformation.DoubleClickTime)) return;
                 _cellDownAt = DateTime.MinValue;
                 _owner.UserDoubleClick(this, CurrentCell.RowIndex, CurrentCell.ColumnIndex);
@@ -1440,7 +1442,7 @@ namespace Infragistics.Win.UltraWinGrid
                 bool editing = IsCurrentCellInEditMode;
                 // the grid selects and activates with the left button only: a right click (for the context menu) leaves the
                 // selection, the active row and edit mode as they are (Mono's DataGridView selects and edits on it)
-                if (e.Button != MouseButtons.Right) base.OnMouseDown(e);
+                if (e.Button != MouseButtons.Right) { _viewDown = true; try { base.OnMouseDown(e); } finally { _viewDown = false; } }
                 // a click on a row's selector makes that row active too, as the library does (Mono's view only selects it)
                 if (e.Button == MouseButtons.Left && HitTest(e.X, e.Y) is var ht && ht.Type == DataGridViewHitTestType.RowHeader && RowAt(ht.RowIndex) is UltraGridRow row && _owner.ActiveRow != row) _owner.SetActiveRow(row, false);
                 if (e.Button == MouseButtons.Left && e.Clicks == 1) EditOnClick(e.Location, editing);

@@ -1509,6 +1509,47 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 120.1: one click is never a double click. A click on position 2's MWST cell, one on its drop-down button, 7 %
+    ''' picked by a click (the editor stays open), then one click in the middle of position 1's MWST cell: that row is active, no
+    ''' position dialog (dlgEditA) opens and none of these clicks raises DoubleClickRow (Mono hands the view's press on to a list
+    ''' editor that it shows, which took it as a double click's second press).</summary>
+    <Fact>
+    Public Sub VatPickThenOneClickOnOtherRowOpensNoDialog()
+        Dim klid = NewCustomer("Glaserei MWST-Klick")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 10, 20)
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      Dim v = FindControls(Of DataGridView)(grid).First(Function(c) c.Visible)
+                      Dim first = grid.Rows(0).Cells("MWSt")
+                      Dim doubles = 0, opened = False
+                      AddHandler grid.DoubleClickRow, Sub() doubles += 1
+                      Dim seven = Function() As String
+                                      Dim cb = CType(v.EditingControl, ComboBox)
+                                      Dim p = cb.PointToScreen(New Drawing.Point(10, cb.Height + cb.ItemHeight * 3 \ 2))
+                                      Return String.Format("mousemove {0} {1} click 1", p.X, p.Y)
+                                  End Function
+                      UnderLoop(grid, MoveToCell(grid, grid.Rows(1).Cells("MWSt"), 5), "click 1", MoveToCell(grid, grid.Rows(1).Cells("MWSt"), -6), "click 1",
+                                CType(seven, Func(Of String)), MoveToCell(grid, first, first.GetUIElement().Rect.Width \ 2), "click 1",
+                                CType(Sub()
+                                          For Each d In Application.OpenForms.OfType(Of dlgEditA).ToList
+                                              opened = True
+                                              d.Close()
+                                          Next
+                                      End Sub, Action))
+                      Assert.False(opened, "dlgEditA")
+                      Assert.Equal(0, doubles)
+                      Assert.Equal(7.0, CDbl(grid.Rows(1).Cells("MWSt").Value), 2)
+                      Assert.Equal(0, grid.ActiveRow.Index)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>A real click on a position's row selector (the cell at the row's left end) selects that row and makes it the
     ''' active row, as the library does: the active row (where paste, Nach oben/unten and Zuschlag/Rabatt act) stayed the old one.</summary>
     <Fact>

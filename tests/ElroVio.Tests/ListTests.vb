@@ -1079,6 +1079,32 @@ Public Class ListTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 120.2: J57, the Lieferant's "neu" (the contact popup, grown to hold its children once shown) stands within the
+    ''' screen's working area at its first opening (Mono placed it by its size before it grew), also with the window moved down so
+    ''' far that only the popup's designer size fits below the button.</summary>
+    <Fact>
+    Public Sub SupplierNewPopupWithinScreenAtFirstOpening()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenFromRibbon(Of mdiArtikel)("Artikel").MdiChildren.OfType(Of frmArtikel).First
+                      Dim neu As Control = Member(CType(Member(f, "Lieferant"), Object).ButtonsRight(0), "ui")
+                      ' the window moved down so far that the popup at its designer size just fits below the button
+                      Dim main = CType(f.TopLevelControl, Form)
+                      main.Top += Screen.FromControl(neu).WorkingArea.Bottom - CType(Member(f, "UltraGroupBoxLFNR"), Control).Height - 10 - neu.RectangleToScreen(neu.ClientRectangle).Bottom
+                      Pump()
+                      XClick(neu, neu.ClientRectangle)
+                      Dim popup As ToolStripDropDown = Member(Member(f, "UltraPopupControlContainer1"), "popup")
+                      Assert.True(popup.Visible)
+                      Assert.True(Screen.FromControl(popup).WorkingArea.Contains(popup.Bounds), popup.Bounds.ToString())
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J57: choosing a product group in the own article list shows the group's first article in the article fields.</summary>
     <Fact>
     Public Sub ProductGroupShowsItsFirstArticle()
