@@ -194,8 +194,7 @@ namespace Infragistics.Win.UltraWinToolbars
                 d.Opened += (s, e) =>
                 {
                     pc.OpenDropDowns.Add(d); back = Infragistics.Win.Misc.UltraPopupControlContainer.FocusedControl(dockWithinContainer?.FindForm() ?? dockWithinContainer?.TopLevelControl); d.Focus();
-                    var a = Screen.FromControl(d).WorkingArea; // Mono placed it by its size before this layout (20 px past the right edge at first)
-                    d.Location = new Point(Math.Max(a.Left, Math.Min(d.Left, a.Right - d.Width)), Math.Max(a.Top, Math.Min(d.Top, a.Bottom - d.Height)));
+                    Infragistics.Win.Misc.UltraPopupControlContainer.WithinScreen(d); // Mono placed it by its size before this layout (20 px past the right edge at first)
                 };
                 d.LostFocus += (s, e) => d.BeginInvoke((MethodInvoker)(() => { if (d.Visible && !d.ContainsFocus) d.Close(); }));
                 d.Closed += (s, e) =>

@@ -1526,13 +1526,13 @@ Public Class DocumentTests
                       Dim first = grid.Rows(0).Cells("MWSt")
                       Dim doubles = 0, opened = False
                       AddHandler grid.DoubleClickRow, Sub() doubles += 1
-                      Dim seven = Function() As String
+                      Dim seven As Func(Of String) = Function() As String
                                       Dim cb = CType(v.EditingControl, ComboBox)
                                       Dim p = cb.PointToScreen(New Drawing.Point(10, cb.Height + cb.ItemHeight * 3 \ 2))
                                       Return String.Format("mousemove {0} {1} click 1", p.X, p.Y)
                                   End Function
                       UnderLoop(grid, MoveToCell(grid, grid.Rows(1).Cells("MWSt"), 5), "click 1", MoveToCell(grid, grid.Rows(1).Cells("MWSt"), -6), "click 1",
-                                CType(seven, Func(Of String)), MoveToCell(grid, first, first.GetUIElement().Rect.Width \ 2), "click 1",
+                                seven, MoveToCell(grid, first, first.GetUIElement().Rect.Width \ 2), "click 1",
                                 CType(Sub()
                                           For Each d In Application.OpenForms.OfType(Of dlgEditA).ToList
                                               opened = True
