@@ -1486,7 +1486,22 @@ namespace Infragistics.Win.UltraWinGrid
             }
             protected override void OnMouseDoubleClick(MouseEventArgs e) { base.OnMouseDoubleClick(e); _owner.OnMouseDoubleClick(Shift(e)); }
             protected override void OnClick(EventArgs e) { base.OnClick(e); _owner.OnClick(e); }
-            protected override void OnDoubleClick(EventArgs e) { base.OnDoubleClick(e); _owner.OnDoubleClick(e); }
+            // a double click on a row's selector is the row's double click too (Mono's view raises CellDoubleClick for cells only)
+            protected override void OnDoubleClick(EventArgs e)
+            {
+                base.OnDoubleClick(e);
+                var ht = HitTest(PointToClient(MousePosition).X, PointToClient(MousePosition).Y);
+                if (ht.Type == DataGridViewHitTestType.RowHeader) _owner.UserDoubleClick(this, ht.RowIndex, -1);
+                _owner.OnDoubleClick(e);
+            }
+            // Mono counts a double click's second press up and sets the count back at its button-up only: when that button-up went to
+            // the list that the first press dropped, the view's next plain press still counted 2 and its button-up raised DoubleClickRow
+            private static readonly System.Reflection.FieldInfo monoClicks = typeof(Control).GetField("mouse_clicks", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
+            protected override void WndProc(ref Message m)
+            {
+                if (m.Msg == 0x0201) monoClicks?.SetValue(this, 1);
+                base.WndProc(ref m);
+            }
             protected override void OnMouseEnter(EventArgs e) { base.OnMouseEnter(e); _owner.OnMouseEnter(e); }
             protected override void OnMouseLeave(EventArgs e) { base.OnMouseLeave(e); _owner.OnMouseLeave(e); }
             protected override void OnDragEnter(DragEventArgs e) { base.OnDragEnter(e); _owner.OnDragEnter(e); }

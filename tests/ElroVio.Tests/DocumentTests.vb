@@ -1509,10 +1509,12 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 120.1: one click is never a double click. A click on position 2's MWST cell, one on its drop-down button, 7 %
-    ''' picked by a click (the editor stays open), then one click in the middle of position 1's MWST cell: that row is active, no
-    ''' position dialog (dlgEditA) opens and none of these clicks raises DoubleClickRow (Mono hands the view's press on to a list
-    ''' editor that it shows, which took it as a double click's second press).</summary>
+    ''' <summary>Issues 120.1 and 123.1: one click is never a double click. A click on position 2's MWST cell, one on its drop-down
+    ''' button, 7 % picked by a click (the editor stays open), then one click in the middle of position 1's MWST cell; then a double
+    ''' click on position 2's MWST cell (its list opens), 19 % picked, and again one click on position 1's MWST cell: that row is
+    ''' active, no position dialog (dlgEditA) opens and none of the single clicks raises DoubleClickRow (Mono hands the view's press
+    ''' on to a list editor that it shows, which took it as a double click's second press; and the double click's button-up went to
+    ''' the list, so Mono counted the view's next press as a double click's too).</summary>
     <Fact>
     Public Sub VatPickThenOneClickOnOtherRowOpensNoDialog()
         Dim klid = NewCustomer("Glaserei MWST-Klick")
@@ -1523,26 +1525,55 @@ Public Class DocumentTests
                       Dim f = SavedDocument("SdsInvoiceGridR", klid, 10, 20)
                       Dim grid As UltraGrid = Member(f, "UltraGrid1")
                       Dim v = FindControls(Of DataGridView)(grid).First(Function(c) c.Visible)
-                      Dim first = grid.Rows(0).Cells("MWSt")
-                      Dim doubles = 0, opened = False
-                      AddHandler grid.DoubleClickRow, Sub() doubles += 1
-                      Dim seven As Func(Of String) = Function() As String
-                                      Dim cb = CType(v.EditingControl, ComboBox)
-                                      Dim p = cb.PointToScreen(New Drawing.Point(10, cb.Height + cb.ItemHeight * 3 \ 2))
-                                      Return String.Format("mousemove {0} {1} click 1", p.X, p.Y)
-                                  End Function
-                      UnderLoop(grid, MoveToCell(grid, grid.Rows(1).Cells("MWSt"), 5), "click 1", MoveToCell(grid, grid.Rows(1).Cells("MWSt"), -6), "click 1",
-                                seven, MoveToCell(grid, first, first.GetUIElement().Rect.Width \ 2), "click 1",
-                                CType(Sub()
-                                          For Each d In Application.OpenForms.OfType(Of dlgEditA).ToList
-                                              opened = True
-                                              d.Close()
-                                          Next
-                                      End Sub, Action))
+                      Dim first = grid.Rows(0).Cells("MWSt"), second = grid.Rows(1).Cells("MWSt")
+                      Dim doubles = 0, opened = False, counted = True
+                      AddHandler grid.DoubleClickRow, Sub() If counted Then doubles += 1
+                      Dim pick = Function(item As Integer) CType(Function() As String
+                                                                     Dim cb = CType(v.EditingControl, ComboBox)
+                                                                     Dim p = cb.PointToScreen(New Drawing.Point(10, cb.Height + cb.ItemHeight * (2 * item + 1) \ 2))
+                                                                     Return String.Format("mousemove {0} {1} click 1", p.X, p.Y)
+                                                                 End Function, Func(Of String))
+                      Dim closeOpened As Action = Sub()
+                                                      For Each d In Application.OpenForms.OfType(Of dlgEditA).ToList
+                                                          opened = True
+                                                          d.Close()
+                                                      Next
+                                                  End Sub
+                      Dim middle = MoveToCell(grid, first, first.GetUIElement().Rect.Width \ 2)
+                      UnderLoop(grid, MoveToCell(grid, second, 5), "click 1", MoveToCell(grid, second, -6), "click 1", pick(1), middle, "click 1", closeOpened,
+                                CType(Sub() counted = False, Action), MoveToCell(grid, second, 5), "click --repeat 2 --delay 80 1", pick(2),
+                                CType(Sub() counted = True, Action), middle, "click 1", closeOpened)
                       Assert.False(opened, "dlgEditA")
                       Assert.Equal(0, doubles)
-                      Assert.Equal(7.0, CDbl(grid.Rows(1).Cells("MWSt").Value), 2)
+                      Assert.Equal(19.0, CDbl(second.Value), 2)
                       Assert.Equal(0, grid.ActiveRow.Index)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 123.2: a real double click on a position's row selector (the cell at the row's left end) opens that position's
+    ''' dialog (dlgEditA), as a double click on one of its cells does (the row's DoubleClickRow, area RowSelector).</summary>
+    <Fact>
+    Public Sub DoubleClickOnRowSelectorOpensPosition()
+        Dim klid = NewCustomer("Glaserei Zeilenkopf")
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 100, 50)
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      Dim v = FindControls(Of DataGridView)(grid).First(Function(c) c.Visible AndAlso c.Dock = DockStyle.Fill)
+                      Dim shown As String = Nothing
+                      OnDialog(Of dlgEditA)(Sub(d)
+                                                shown = CStr(CType(Member(d, "rwEdit"), UltraGridRow).Cells("Bezeichnung").Value)
+                                                d.Close()
+                                            End Sub)
+                      XClick(v, v.GetCellDisplayRectangle(-1, 1, False), 2)
+                      Pump(300)
+                      Assert.Equal("Position 2", shown)
                       Assert.Empty(UnexpectedMessages())
                   Finally
                       EndProgram()
