@@ -1490,7 +1490,8 @@ namespace Infragistics.Win.UltraWinGrid
             protected override void OnDoubleClick(EventArgs e)
             {
                 base.OnDoubleClick(e);
-                var ht = HitTest(PointToClient(MousePosition).X, PointToClient(MousePosition).Y);
+                var at = PointToClient(MousePosition);
+                var ht = HitTest(at.X, at.Y);
                 if (ht.Type == DataGridViewHitTestType.RowHeader) _owner.UserDoubleClick(this, ht.RowIndex, -1);
                 _owner.OnDoubleClick(e);
             }
