@@ -1325,9 +1325,10 @@ namespace Infragistics.Win.UltraWinGrid
                 _owner.OnError(ee);
             }
 
+            // a row's selector (column -1) is entered and left by OnMouseMove: Mono's view has no cell there
             protected override void OnCellMouseEnter(DataGridViewCellEventArgs e)
             {
-                base.OnCellMouseEnter(e);
+                if (e.ColumnIndex >= 0) base.OnCellMouseEnter(e);
                 var row = RowAt(e.RowIndex);
                 var col = ColumnAt(e.ColumnIndex);
                 UIElement elem;
@@ -1372,7 +1373,7 @@ namespace Infragistics.Win.UltraWinGrid
 
             protected override void OnCellMouseLeave(DataGridViewCellEventArgs e)
             {
-                base.OnCellMouseLeave(e);
+                if (e.ColumnIndex >= 0) base.OnCellMouseLeave(e);
                 if (_hoverElement == null) return;
                 var elem = _hoverElement;
                 _hoverElement = null;
@@ -1468,7 +1469,20 @@ namespace Infragistics.Win.UltraWinGrid
             }
 
             protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); _owner.OnMouseUp(Shift(e)); }
-            protected override void OnMouseMove(MouseEventArgs e) { base.OnMouseMove(e); _owner.OnMouseMove(Shift(e)); }
+            // Mono enters and leaves cells only (over a row's selector it sets the header cell): the selector is entered here as a cell
+            // is, and left when the mouse goes on to anything else
+            protected override void OnMouseMove(MouseEventArgs e)
+            {
+                base.OnMouseMove(e);
+                var ht = HitTest(e.X, e.Y);
+                var onSelector = ht.Type == DataGridViewHitTestType.RowHeader ? RowAt(ht.RowIndex) : null;
+                if (_hoverElement is RowSelectorUIElement sel ? sel.Row != onSelector : onSelector != null)
+                {
+                    OnCellMouseLeave(new DataGridViewCellEventArgs(-1, -1));
+                    if (ht.Type == DataGridViewHitTestType.RowHeader || ht.Type == DataGridViewHitTestType.Cell) OnCellMouseEnter(new DataGridViewCellEventArgs(ht.ColumnIndex, ht.RowIndex));
+                }
+                _owner.OnMouseMove(Shift(e));
+            }
             protected override void OnMouseClick(MouseEventArgs e) { base.OnMouseClick(e); _owner.OnMouseClick(Shift(e)); }
             // the wheel scrolls the rows, the system's lines a notch (Mono's DataGridView moves its bar; the first row shown is read back);
             // an open list of a cell's editor takes it and scrolls (Mono gives the wheel to the view, which has the focus)
@@ -1504,7 +1518,12 @@ namespace Infragistics.Win.UltraWinGrid
                 base.WndProc(ref m);
             }
             protected override void OnMouseEnter(EventArgs e) { base.OnMouseEnter(e); _owner.OnMouseEnter(e); }
-            protected override void OnMouseLeave(EventArgs e) { base.OnMouseLeave(e); _owner.OnMouseLeave(e); }
+            protected override void OnMouseLeave(EventArgs e)
+            {
+                base.OnMouseLeave(e);
+                if (_hoverElement != null) OnCellMouseLeave(new DataGridViewCellEventArgs(-1, -1));
+                _owner.OnMouseLeave(e);
+            }
             protected override void OnDragEnter(DragEventArgs e) { base.OnDragEnter(e); _owner.OnDragEnter(e); }
             protected override void OnDragOver(DragEventArgs e) { base.OnDragOver(e); _owner.OnDragOver(e); }
             protected override void OnDragDrop(DragEventArgs e) { base.OnDragDrop(e); _owner.OnDragDrop(e); }

@@ -811,6 +811,36 @@ Public Class PrintTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 126: a double click (real mouse) on a template's row selector opens its name and description (dlgInput), as one
+    ''' on its name does; the grid raised no MouseEnterElement for a row selector, and the form acted on nothing.</summary>
+    <Fact>
+    Public Sub TemplateRowSelectorDoubleClickedOpensItsNameAndDescription()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenTemplate("Faktura")
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(f, "UltraGrid1")
+                      Dim v = DocumentTests.FindControls(Of DataGridView)(g).First(Function(c) c.Visible AndAlso c.Dock = DockStyle.Fill)
+                      Dim shown As String = Nothing
+                      OnDialog(Of dlgInput)(Sub(d)
+                                                shown = CType(Member(d, "Bezeichnung2"), Control).Text
+                                                CType(Member(d, "cmdCancel"), Infragistics.Win.Misc.UltraButton).PerformClick()
+                                            End Sub)
+                      ' the window is larger than the test's screen: it is moved until the selector is seen
+                      Dim r = v.RectangleToScreen(v.GetCellDisplayRectangle(-1, 1, False))
+                      f.Location += New Drawing.Size(10 - r.X, Screen.PrimaryScreen.WorkingArea.Bottom - 10 - r.Bottom)
+                      Pump()
+                      XClick(v, v.GetCellDisplayRectangle(-1, 1, False), 2)
+                      Pump(300)
+                      Assert.Equal(CStr(g.Rows(1).Cells("Bezeichnung").Value), shown)
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>Issue 92: the mouse (real) over the button at the right end of a template's name shows its name and description
     ''' (popInfo); the stand-in gave the button the element of a Button column, which the form does not take.</summary>
     <Fact>
