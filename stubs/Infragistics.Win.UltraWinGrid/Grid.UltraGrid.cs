@@ -1325,10 +1325,12 @@ namespace Infragistics.Win.UltraWinGrid
                 _owner.OnError(ee);
             }
 
-            // a row's selector (column -1) is entered and left by OnMouseMove: Mono's view has no cell there
+            // a row's selector (column -1) is entered and left by OnMouseMove: Mono's view has no cell there, and enters a cell
+            // from it without leaving it; an element still entered is left first
             protected override void OnCellMouseEnter(DataGridViewCellEventArgs e)
             {
                 if (e.ColumnIndex >= 0) base.OnCellMouseEnter(e);
+                if (_hoverElement != null) OnCellMouseLeave(new DataGridViewCellEventArgs(-1, -1));
                 var row = RowAt(e.RowIndex);
                 var col = ColumnAt(e.ColumnIndex);
                 UIElement elem;
@@ -1478,8 +1480,8 @@ namespace Infragistics.Win.UltraWinGrid
                 var onSelector = ht.Type == DataGridViewHitTestType.RowHeader ? RowAt(ht.RowIndex) : null;
                 if (_hoverElement is RowSelectorUIElement sel ? sel.Row != onSelector : onSelector != null)
                 {
-                    OnCellMouseLeave(new DataGridViewCellEventArgs(-1, -1));
                     if (ht.Type == DataGridViewHitTestType.RowHeader || ht.Type == DataGridViewHitTestType.Cell) OnCellMouseEnter(new DataGridViewCellEventArgs(ht.ColumnIndex, ht.RowIndex));
+                    else OnCellMouseLeave(new DataGridViewCellEventArgs(-1, -1));
                 }
                 _owner.OnMouseMove(Shift(e));
             }
