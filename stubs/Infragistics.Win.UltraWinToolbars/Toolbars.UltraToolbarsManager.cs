@@ -148,7 +148,8 @@ namespace Infragistics.Win.UltraWinToolbars
             return l.ToArray();
         }
 
-        public void ShowPopup(string key) { ShowPopup(key, Cursor.Position); }
+        // by the pointer, not under it: a list it opened over lost the mouse to it (FMDI's popInfo closes as the mouse leaves the row)
+        public void ShowPopup(string key) { ShowPopup(key, Cursor.Position + new Size(1, 1)); }
 
         public void ShowPopup(string key, Control owner)
         {
@@ -170,7 +171,17 @@ namespace Infragistics.Win.UltraWinToolbars
             {
                 var dd = PopupOf(pc);
                 if (dd == null) return;
-                if (dd.Visible) dd.Location = screenLocation; else dd.Show(screenLocation);
+                if (dd.Visible) { dd.Location = screenLocation; return; }
+                // placed as laid out, before Mono shows it (over the pointer even for a moment, the list under it lost the mouse): within the screen,
+                // and where the screen's edge moves it back over the pointer, on the pointer's other side
+                CancelEventHandler place = (s, e) =>
+                {
+                    dd.Location = screenLocation; Infragistics.Win.Misc.UltraPopupControlContainer.WithinScreen(dd);
+                    var p = Cursor.Position;
+                    if (dd.Bounds.Contains(p)) dd.Location = new Point(dd.Left < screenLocation.X ? p.X - dd.Width : dd.Left, dd.Top < screenLocation.Y ? p.Y - dd.Height : dd.Top);
+                };
+                dd.Opening += place;
+                try { dd.Show(screenLocation); } finally { dd.Opening -= place; }
             }
         }
 

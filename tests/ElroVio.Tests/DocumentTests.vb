@@ -936,6 +936,16 @@ Public Class DocumentTests
         Return {tp.ContactID, tc.ContactID}
     End Function
 
+    ''' <summary>The document frame's pane Preislisten (FMDI) showing the product's articles: its article list (GridArtikel).</summary>
+    Private Shared Function PriceListPane(ByVal proid As Integer) As UltraGrid
+        Dim m = Application.OpenForms.OfType(Of FMDI).Last()
+        Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(m, "UltraTabControl1")
+        tabs.SelectedTab = tabs.Tabs("Artikel")
+        CType(Member(m, "ComboProdukt"), UltraCombo).Value = proid
+        Pump(200)
+        Return Member(m, "GridArtikel")
+    End Function
+
     ''' <summary>Issue 36: in the document frame's pane Preislisten the article list (FMDI.GridArtikel) shows the chosen
     ''' product's articles by their name, the ID columns hidden.</summary>
     <Fact>
@@ -948,12 +958,7 @@ Public Class DocumentTests
                   ClearMessages()
                   Try
                       NewDocument("SdsInvoiceGridR")
-                      Dim m = Application.OpenForms.OfType(Of FMDI).Last()
-                      Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(m, "UltraTabControl1")
-                      tabs.SelectedTab = tabs.Tabs("Artikel")
-                      CType(Member(m, "ComboProdukt"), UltraCombo).Value = proid
-                      Pump(200)
-                      Dim g As UltraGrid = Member(m, "GridArtikel")
+                      Dim g = PriceListPane(proid)
                       Dim shown = g.DisplayLayout.Bands(0).Columns.Cast(Of UltraGridColumn).Where(Function(c) Not c.Hidden).Select(Function(c) c.Key).ToList()
                       Assert.Equal("Bezeichnung", shown.First())
                       Assert.DoesNotContain("AID", shown)
@@ -999,18 +1004,47 @@ Public Class DocumentTests
                       ClickTool(f, "Speichern")
                       Dim ftabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(f, "UltraTabControl1")
                       ftabs.SelectedTab = ftabs.Tabs(2)
-                      Dim m = Application.OpenForms.OfType(Of FMDI).Last()
-                      Dim tabs As Infragistics.Win.UltraWinTabControl.UltraTabControl = Member(m, "UltraTabControl1")
-                      tabs.SelectedTab = tabs.Tabs("Artikel")
-                      CType(Member(m, "ComboProdukt"), UltraCombo).Value = proid
-                      Pump(200)
-                      Dim g As UltraGrid = Member(m, "GridArtikel")
+                      Dim g = PriceListPane(proid)
                       XDoubleClickLive(g, g.Rows(0).Cells("Bezeichnung").GetUIElement().Rect)
                       Dim pos As UltraGrid = Member(f, "UltraGrid1")
                       Assert.Equal({"Float 6 mm Doppelklick"}, pos.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Bezeichnung").Value)).ToArray())
                       XDo("type 3")
                       Assert.Equal("3", pos.Rows(0).Cells("Anzahl").Text)
                       Assert.Equal("Float 6 mm Doppelklick", g.Rows(0).Cells("Bezeichnung").Text)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 129.2: the mouse (real) resting on an article of the pane Preislisten shows its info (popInfo, after the delay
+    ''' set under Extras) by the pointer; it stays open while the mouse rests there and closes as the mouse goes to the next article.</summary>
+    <Fact>
+    Public Sub PriceListArticleRestedOnShowsInfoTillMouseMoves()
+        Query("INSERT INTO Produkt (Produkt, `keyS`) VALUES ('Info Bereich', 0)")
+        Dim proid = CInt(Query("SELECT MAX(ProID) FROM Produkt").Rows(0)(0))
+        For Each n In {"Hover Floatglas 4 mm", "Hover Floatglas 6 mm"}
+            Query("INSERT INTO Artikel (WgpID, ProID, Bezeichnung, ME, EK, VK, MWST, gelistet, keyZ, keyA, `keyS`, keyP, Datum) VALUES (1, @p0, @p1, 'm²', 10, 20, 19, 1, 0, 0, 0, '0', CURDATE())", proid, n)
+        Next
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      NewDocument("SdsInvoiceGridR")
+                      Dim m = Application.OpenForms.OfType(Of FMDI).Last()
+                      Dim g = PriceListPane(proid)
+                      Dim at = Function(i As Integer) g.RectangleToScreen(g.Rows(i).Cells("Bezeichnung").GetUIElement().Rect)
+                      ' the window may be larger than the test's screen: it is moved until the articles are seen
+                      m.Location += New Drawing.Size(Math.Min(0, Screen.PrimaryScreen.WorkingArea.Right - 10 - at(1).Right), Math.Min(0, Screen.PrimaryScreen.WorkingArea.Bottom - 10 - at(1).Bottom))
+                      Pump()
+                      Dim pop As Infragistics.Win.UltraWinToolbars.PopupControlContainerTool = CType(Member(m, "UltraToolbarsManager1"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).Tools("popInfo")
+                      XDo(String.Format("mousemove {0} {1}", at(0).X + 20, at(0).Y + at(0).Height \ 2))
+                      Pump(3000)
+                      Assert.True(pop.IsOpen)
+                      Assert.StartsWith("Hover Floatglas 4 mm", CType(Member(m, "infoLabel"), Control).Text)
+                      XDo(String.Format("mousemove {0} {1}", at(1).X + 20, at(1).Y + at(1).Height \ 2))
+                      Assert.False(pop.IsOpen)
                       Assert.Empty(UnexpectedMessages())
                   Finally
                       EndProgram()
