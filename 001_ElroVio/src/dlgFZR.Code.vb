@@ -203,6 +203,7 @@ Partial Public Class dlgFZR
         If e.Element Is Uie Then
             Timer1.Stop()
             Uie = Nothing
+            CType(UltraToolbarsManager1.Tools("popInfo"), Infragistics.Win.UltraWinToolbars.PopupControlContainerTool).ClosePopup()
         End If
     End Sub
 

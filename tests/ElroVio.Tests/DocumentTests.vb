@@ -1675,6 +1675,52 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 129.3: in dlgFZR the mouse (real) resting on the selector of a listed surcharge with a remark shows the remark
+    ''' (popInfo) by the pointer, over the rows below; it closes as the mouse leaves that row, so a double click on the next row's
+    ''' selector picks that row.</summary>
+    <Fact>
+    Public Sub SurchargeRemarkClosesAsMouseLeavesItsRow()
+        Query("INSERT INTO ZuAbschlag (Bezeichnung, Bemerkung, Betrag, keyz) VALUES ('Bemerkt Facette', 'Facette bis 10 mm', 5, 0), ('Bemerkt Kantenschliff', '', 7, 0)")
+        Dim klid = NewCustomer("Glaserei Bemerkung")
+        RunUI(Sub()
+                  GermanCulture()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = NewDocument("SdsInvoiceGridR")
+                      f.setKunde(New clsAdress(klid, -1), True)
+                      ClickTool(f, "Speichern")
+                      AddArticle(f, "Floatglas 4 mm", 100)
+                      Dim picked As String = Nothing, opened As Boolean, open As Boolean = True
+                      OnDialog(Of dlgFZR)(Sub(d)
+                                              Dim g As UltraGrid = Member(d, "UltraGrid1")
+                                              Dim v = FindControls(Of DataGridView)(g).First(Function(c) c.Visible AndAlso c.Dock = DockStyle.Fill)
+                                              Dim i = g.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("Bezeichnung").Value) = "Bemerkt Facette").Index
+                                              ' the window may be larger than the test's screen: it is moved until the rows are seen
+                                              Dim sel = Function(n As Integer) v.RectangleToScreen(v.GetCellDisplayRectangle(-1, n, False))
+                                              d.Location += New Drawing.Size(Math.Max(0, 10 - sel(i).X), Math.Min(0, Screen.PrimaryScreen.WorkingArea.Bottom - 10 - sel(i + 1).Bottom))
+                                              Pump()
+                                              XDo(String.Format("mousemove {0} {1}", sel(i).X + 3, sel(i).Y + sel(i).Height \ 2))
+                                              Pump(1500)
+                                              Dim pop As Infragistics.Win.UltraWinToolbars.PopupControlContainerTool = CType(Member(d, "UltraToolbarsManager1"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).Tools("popInfo")
+                                              opened = pop.IsOpen
+                                              XDo(String.Format("mousemove {0} {1}", sel(i + 1).X + sel(i + 1).Width \ 2, sel(i + 1).Y + sel(i + 1).Height \ 2))
+                                              open = pop.IsOpen
+                                              XClick(v, v.GetCellDisplayRectangle(-1, i + 1, False), 2)
+                                              picked = CType(Member(d, "Bezeichnung"), Control).Text
+                                              d.Close()
+                                          End Sub)
+                      ClickTool(f, "addZA")
+                      Assert.True(opened)
+                      Assert.False(open)
+                      Assert.Equal("Bemerkt Kantenschliff", picked)
+                      Assert.Empty(UnexpectedMessages())
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J32: a blank article (Blanko-Artikel, dlgEditA) of 2 Stk. at 120,00 is listed and stored with Anzahl 2 and Netto
     ''' 240,00: FChild sets the values on the new row whose Anzahl editor newArtikelRow left open, and the edit's end put back 1.</summary>
     <Fact>
