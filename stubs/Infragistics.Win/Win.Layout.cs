@@ -53,12 +53,19 @@ namespace Infragistics.Win.FormattedLinkLabel
         private string value;
         public UltraFormattedLinkLabel() { TabStop = false; Size = new Size(100, 23); }
         public event LinkClickedEventHandler LinkClicked;
-        public object Value { get => value; set { this.value = Convert.ToString(value); base.Text = Plain(this.value); Invalidate(); } }
+        public object Value { get => value; set { this.value = Convert.ToString(value); base.Text = Plain(this.value); Fit(); } }
         public new Size Padding { get; set; }
         public Appearance Appearance { get; set; } = new Appearance();
         public UIElementBorderStyle BorderStyle { get; set; }
         public bool WrapText { get; set; } = true;
-        public override string Text { get => base.Text; set { this.value = value; base.Text = Plain(value); Invalidate(); } }
+        public override string Text { get => base.Text; set { this.value = value; base.Text = Plain(value); Fit(); } }
+        // AutoSize: as large as its text (wrapped within MaximumSize's width) and its padding
+        private void Fit() { if (AutoSize) Size = PreferredSize; Invalidate(); }
+        public override Size GetPreferredSize(Size proposedSize)
+        {
+            var t = TextRenderer.MeasureText(Text, Font, new Size(MaximumSize.Width > 0 ? MaximumSize.Width - 2 * Padding.Width - 2 : int.MaxValue, int.MaxValue), TextFormatFlags.NoPrefix | (WrapText ? TextFormatFlags.WordBreak : TextFormatFlags.SingleLine));
+            return new Size(Math.Max(MinimumSize.Width, t.Width + 2 * Padding.Width + 2), Math.Max(MinimumSize.Height, t.Height + 2 * Padding.Height + 2));
+        }
         private static string Plain(string s)
         {
             if (string.IsNullOrEmpty(s)) return "";
