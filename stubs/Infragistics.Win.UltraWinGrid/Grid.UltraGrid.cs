@@ -637,7 +637,7 @@ namespace Infragistics.Win.UltraWinGrid
                 BorderStyle = BorderStyle.None;
                 ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.AutoSize;
                 StandardTab = true;
-                ShowCellToolTips = true;
+                MouseMove += (s, e) => TipMoved(e.Location);
             }
 
             // Mono's DataGridView reads Columns[0] for its scroll bars when the view is narrower than its
@@ -730,7 +730,6 @@ namespace Infragistics.Win.UltraWinGrid
                     var c = _cols[i];
                     var gc = Columns[i];
                     gc.HeaderText = c.Header.Caption;
-                    gc.ToolTipText = c.Header.ToolTipText;
                     gc.ReadOnly = c.ReadOnly || c.Style == ColumnStyle.Button;
                     gc.DefaultCellStyle.WrapMode = c.CellMultiLine == DefaultableBoolean.True ? DataGridViewTriState.True : DataGridViewTriState.NotSet;
                     // (not under an open editor of the column: Mono's editor loses its item as the column's items are cleared)
@@ -981,8 +980,6 @@ namespace Infragistics.Win.UltraWinGrid
                     ApplyAppearance(e.CellStyle, col.CellAppearance);
                     ApplyAppearance(e.CellStyle, row.Appearance);
                     ApplyAppearance(e.CellStyle, a);
-                    var tip = row.Cells[col].ToolTipText ?? row.ToolTipText;
-                    if (!string.IsNullOrEmpty(tip)) Rows[e.RowIndex].Cells[e.ColumnIndex].ToolTipText = tip;
                 }
                 catch { }
             }
@@ -1373,6 +1370,33 @@ namespace Infragistics.Win.UltraWinGrid
                 OnCellMouseEnter(cea);
             }
 
+            // Mono's view shows no ToolTipText of its cells: the mouse resting on a cell shows its UltraGridCell's (else its row's), on a
+            // row's selector the row's, on a column header the header's, as they are then (MouseEnterElement handlers set them), just below
+            // the pointer (a window under it would take the mouse from the view); it goes when the mouse goes on to another part or leaves
+            private readonly ToolTip _tip = new ToolTip();
+            private HitTestInfo _tipAt = HitTestInfo.Nowhere;
+            protected override void OnMouseHover(EventArgs e)
+            {
+                base.OnMouseHover(e);
+                var at = PointToClient(MousePosition);
+                var ht = HitTest(at.X, at.Y);
+                var row = RowAt(ht.RowIndex);
+                var col = ColumnAt(ht.ColumnIndex);
+                var text = ht.Type == DataGridViewHitTestType.Cell && row != null && col != null ? row.Cells[col].ToolTipText ?? row.ToolTipText
+                         : ht.Type == DataGridViewHitTestType.RowHeader ? row?.ToolTipText : ht.Type == DataGridViewHitTestType.ColumnHeader ? col?.Header.ToolTipText : null;
+                if (!string.IsNullOrEmpty(text)) _tip.Show(text, this, at.X, at.Y + SystemInformation.CursorSize.Height);
+            }
+            // Mono raises MouseHover once after the mouse entered the view: going on to another part arms it again for the next
+            private static readonly System.Reflection.MethodInfo resetHover = typeof(Control).Assembly.GetType("System.Windows.Forms.XplatUI")?.GetMethod("ResetMouseHover", System.Reflection.BindingFlags.Static | System.Reflection.BindingFlags.NonPublic);
+            private void TipMoved(Point p)
+            {
+                var ht = HitTest(p.X, p.Y);
+                if (ht.Equals(_tipAt)) return;
+                _tipAt = ht;
+                _tip.Hide(this);
+                resetHover?.Invoke(null, new object[] { Handle });
+            }
+
             protected override void OnCellMouseLeave(DataGridViewCellEventArgs e)
             {
                 if (e.ColumnIndex >= 0) base.OnCellMouseLeave(e);
@@ -1523,6 +1547,7 @@ namespace Infragistics.Win.UltraWinGrid
             protected override void OnMouseLeave(EventArgs e)
             {
                 base.OnMouseLeave(e);
+                _tip.Hide(this);
                 if (_hoverElement != null) OnCellMouseLeave(new DataGridViewCellEventArgs(-1, -1));
                 _owner.OnMouseLeave(e);
             }

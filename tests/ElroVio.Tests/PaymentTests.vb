@@ -765,6 +765,38 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 129.1: the mouse (real) resting on a cell of a payment without invoice in the payments module shows, just below the pointer,
+    ''' the tooltip that the form sets as the row is entered ("Zahlungseingang nicht auf Rechnung."); Mono's grid showed no cell's tooltip.</summary>
+    <Fact>
+    Public Sub PaymentWithoutInvoiceShowsItsTooltip()
+        Clean()
+        Query("INSERT INTO OPZE (TZID, FID, Skonto, ErstDat, Betrag, Konto, Datum, Vermerk, MWST) VALUES (0, 0, 0, @p0, 250, 2, @p0, 'Zinsgutschrift', 0)", Today)
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim f = OpenForm(Of ZV)("ZV")
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Ctl(f, "UltraGrid1")
+                      Dim r = g.Rows(0).Cells("Betrag").GetUIElement().Rect
+                      Dim p = g.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+                      XDo(String.Format("mousemove {0} {1}", p.X, p.Y))
+                      Pump(1500)
+                      Dim below As New Drawing.Bitmap(60, 40)
+                      Using gr = Drawing.Graphics.FromImage(below)
+                          gr.CopyFromScreen(p + New Drawing.Size(0, 20), Drawing.Point.Empty, below.Size)
+                      End Using
+                      Dim info = (From x In Enumerable.Range(0, below.Width) From y In Enumerable.Range(0, below.Height) Where below.GetPixel(x, y).ToArgb = Drawing.SystemColors.Info.ToArgb).Count
+                      Assert.True(info > 300, "tooltip pixels below the pointer: " & info)
+                      Assert.Equal("Zahlungseingang nicht auf Rechnung.", g.Rows(0).ToolTipText)
+                      Assert.Empty(Messages)
+                  Finally
+                      CloseModules()
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J65: the invoice active in the dunning proposals is dunned alone (MW key doMLE, question answered OK).</summary>
     <Fact>
     Public Sub SingleInvoiceDunned()
