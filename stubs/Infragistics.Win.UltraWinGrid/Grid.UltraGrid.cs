@@ -1472,13 +1472,15 @@ namespace Infragistics.Win.UltraWinGrid
 
             protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); _owner.OnMouseUp(Shift(e)); }
             // Mono enters and leaves cells only (over a row's selector it sets the header cell): the selector is entered here as a cell
-            // is, and left when the mouse goes on to anything else
+            // is, and left when the mouse goes on to anything else; Mono keeps its hovered cell over the headers and does not enter it
+            // again on the way back (selector, header, that cell): a cell not entered is entered here, one left behind is left
             protected override void OnMouseMove(MouseEventArgs e)
             {
                 base.OnMouseMove(e);
                 var ht = HitTest(e.X, e.Y);
                 var onSelector = ht.Type == DataGridViewHitTestType.RowHeader ? RowAt(ht.RowIndex) : null;
-                if (_hoverElement is RowSelectorUIElement sel ? sel.Row != onSelector : onSelector != null)
+                var onCell = ht.Type == DataGridViewHitTestType.Cell && ColumnAt(ht.ColumnIndex) is UltraGridColumn c ? RowAt(ht.RowIndex)?.Cells[c] : null;
+                if ((_hoverElement is RowSelectorUIElement sel ? sel.Row != onSelector : onSelector != null) || onCell != _hoverCell)
                 {
                     if (ht.Type == DataGridViewHitTestType.RowHeader || ht.Type == DataGridViewHitTestType.Cell) OnCellMouseEnter(new DataGridViewCellEventArgs(ht.ColumnIndex, ht.RowIndex));
                     else OnCellMouseLeave(new DataGridViewCellEventArgs(-1, -1));

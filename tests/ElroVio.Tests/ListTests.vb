@@ -1469,4 +1469,28 @@ Public Class ListTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 129.4: in the invoice list the mouse (real) goes from row 2's Kunde cell to its selector, over the column
+    ''' headers and back to that cell: the cell is entered again (Mono still counted it hovered and entered nothing).</summary>
+    <Fact>
+    Public Sub InvoiceCellEnteredAgainFromSelectorOverHeaders()
+        NewInvoice(NewKunde("Eintritt Eins"), "Eintritt Eins", 119, 19, 1, 0)
+        NewInvoice(NewKunde("Eintritt Zwei"), "Eintritt Zwei", 238, 38, 1, 0)
+        InProgram(Sub()
+                      Stg.frmL.Bounds = Screen.PrimaryScreen.WorkingArea
+                      Pump()
+                      Dim g = DocumentTests.ListGrid("SdsInvoiceGridR")
+                      Dim view = DocumentTests.FindControls(Of DataGridView)(g).First(Function(v) v.Visible)
+                      Dim k = view.Columns("Kunde").Index
+                      Dim entered As String = Nothing
+                      AddHandler g.MouseEnterElement, Sub(s, e) entered = CType(e.Element.GetContext(GetType(Infragistics.Win.UltraWinGrid.UltraGridCell)), Infragistics.Win.UltraWinGrid.UltraGridCell)?.Text
+                      For Each r In {view.GetCellDisplayRectangle(k, 1, False), view.GetCellDisplayRectangle(-1, 1, False), view.GetCellDisplayRectangle(k, -1, False), view.GetCellDisplayRectangle(k, 1, False)}
+                          entered = Nothing
+                          Dim p = view.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + 8))
+                          XDo(String.Format("mousemove {0} {1}", p.X, p.Y))
+                      Next
+                      Assert.Equal(CStr(view.Rows(1).Cells(k).Value), entered)
+                      Assert.Empty(Messages)
+                  End Sub)
+    End Sub
 End Class
