@@ -637,7 +637,6 @@ namespace Infragistics.Win.UltraWinGrid
                 BorderStyle = BorderStyle.None;
                 ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.AutoSize;
                 StandardTab = true;
-                MouseMove += (s, e) => TipMoved(e.Location);
             }
 
             // Mono's DataGridView reads Columns[0] for its scroll bars when the view is narrower than its
@@ -1509,6 +1508,7 @@ namespace Infragistics.Win.UltraWinGrid
                     if (ht.Type == DataGridViewHitTestType.RowHeader || ht.Type == DataGridViewHitTestType.Cell) OnCellMouseEnter(new DataGridViewCellEventArgs(ht.ColumnIndex, ht.RowIndex));
                     else OnCellMouseLeave(new DataGridViewCellEventArgs(-1, -1));
                 }
+                TipMoved(e.Location);
                 _owner.OnMouseMove(Shift(e));
             }
             protected override void OnMouseClick(MouseEventArgs e) { base.OnMouseClick(e); _owner.OnMouseClick(Shift(e)); }
