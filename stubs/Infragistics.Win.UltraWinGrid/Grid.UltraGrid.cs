@@ -1387,9 +1387,8 @@ namespace Infragistics.Win.UltraWinGrid
             }
             // Mono raises MouseHover once after the mouse entered the view: going on to another part arms it again for the next
             private static readonly System.Reflection.MethodInfo resetHover = typeof(Control).Assembly.GetType("System.Windows.Forms.XplatUI")?.GetMethod("ResetMouseHover", System.Reflection.BindingFlags.Static | System.Reflection.BindingFlags.NonPublic);
-            private void TipMoved(Point p)
+            private void TipMoved(HitTestInfo ht)
             {
-                var ht = HitTest(p.X, p.Y);
                 if (ht.Equals(_tipAt)) return;
                 _tipAt = ht;
                 _tip.Hide(this);
@@ -1508,7 +1507,7 @@ namespace Infragistics.Win.UltraWinGrid
                     if (ht.Type == DataGridViewHitTestType.RowHeader || ht.Type == DataGridViewHitTestType.Cell) OnCellMouseEnter(new DataGridViewCellEventArgs(ht.ColumnIndex, ht.RowIndex));
                     else OnCellMouseLeave(new DataGridViewCellEventArgs(-1, -1));
                 }
-                TipMoved(e.Location);
+                TipMoved(ht);
                 _owner.OnMouseMove(Shift(e));
             }
             protected override void OnMouseClick(MouseEventArgs e) { base.OnMouseClick(e); _owner.OnMouseClick(Shift(e)); }
