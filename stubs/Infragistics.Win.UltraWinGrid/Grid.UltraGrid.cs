@@ -1383,8 +1383,14 @@ namespace Infragistics.Win.UltraWinGrid
                 var col = ColumnAt(ht.ColumnIndex);
                 var text = ht.Type == DataGridViewHitTestType.Cell && row != null && col != null ? row.Cells[col].ToolTipText ?? row.ToolTipText
                          : ht.Type == DataGridViewHitTestType.RowHeader ? row?.ToolTipText : ht.Type == DataGridViewHitTestType.ColumnHeader ? col?.Header.ToolTipText : null;
-                if (!string.IsNullOrEmpty(text)) _tip.Show(text, this, at.X, at.Y + SystemInformation.CursorSize.Height);
+                if (string.IsNullOrEmpty(text)) return;
+                _tip.Show(text, this, at.X, at.Y + SystemInformation.CursorSize.Height);
+                // Mono leaves it where it was put: it is moved left into the screen's working area, and at the bottom above the pointer
+                if (!(tipWindow?.GetValue(_tip) is Control w)) return;
+                var a = Screen.FromControl(this).WorkingArea;
+                w.Location = new Point(Math.Max(a.Left, Math.Min(w.Left, a.Right - w.Width)), w.Bottom > a.Bottom ? PointToScreen(at).Y - w.Height : w.Top);
             }
+            private static readonly System.Reflection.FieldInfo tipWindow = typeof(ToolTip).GetField("tooltip_window", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
             // Mono raises MouseHover once after the mouse entered the view: going on to another part arms it again for the next
             private static readonly System.Reflection.MethodInfo resetHover = typeof(Control).Assembly.GetType("System.Windows.Forms.XplatUI")?.GetMethod("ResetMouseHover", System.Reflection.BindingFlags.Static | System.Reflection.BindingFlags.NonPublic);
             private void TipMoved(HitTestInfo ht)

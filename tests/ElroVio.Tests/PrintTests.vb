@@ -885,6 +885,40 @@ Public Class PrintTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 132.2: the mouse (real) resting on the right end of a placeholder (Telefonverbindungen, group Adresse) in the
+    ''' screen's bottom right corner shows its hint wholly on the screen, above the pointer; Mono left the tooltip below the pointer and cut
+    ''' it at the screen's edge.</summary>
+    <Fact>
+    Public Sub PlaceholderHintShownWithinTheScreen()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Member(OpenTemplate("Faktura"), "UltraGrid2")
+                      g.Rows(1).Activate()
+                      Pump()
+                      Dim r = g.Rows(1).ChildBands(0).Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(x) x.Cells("Feld").Text = "PhoneList").Cells("Bezeichnung").GetUIElement().Rect
+                      Dim a = Screen.PrimaryScreen.Bounds
+                      Dim at = Function() g.PointToScreen(New Drawing.Point(r.Right - 3, r.Y + r.Height \ 2))
+                      g.FindForm().Location += New Drawing.Size(a.Right - 4 - at().X, a.Bottom - 4 - at().Y)
+                      Pump()
+                      Dim p = at()
+                      XDo(String.Format("mousemove {0} {1}", p.X, p.Y))
+                      Pump(1500)
+                      Assert.Empty(Messages)
+                      Dim shot As New Drawing.Bitmap(a.Width, a.Height)
+                      Using gr = Drawing.Graphics.FromImage(shot)
+                          gr.CopyFromScreen(a.Location, Drawing.Point.Empty, a.Size)
+                      End Using
+                      Dim info = (From x In Enumerable.Range(a.Width - 400, 400) From y In Enumerable.Range(a.Height - 100, 100) Where shot.GetPixel(x, y).ToArgb = Drawing.SystemColors.Info.ToArgb Select New Drawing.Point(x, y)).ToList
+                      Assert.True(info.Count > 1000, "tooltip pixels: " & info.Count)
+                      Assert.True(info.Max(Function(x) x.X) < a.Right - 1 AndAlso info.Max(Function(x) x.Y) < p.Y - 1, "tooltip within the screen, above the pointer: " & info.Max(Function(x) x.X) & "," & info.Max(Function(x) x.Y))
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J55: the Seite tab of the template management shows its page size and margin editors whole (their panels
     ''' hold three rows; Breite and Links stand in the top one). Issue 74: every label and option of both panels is shown
     ''' whole inside its panel (the "(mm)" row and Quer were cut) and its text fits its box ("Breite" ran into its editor).</summary>
