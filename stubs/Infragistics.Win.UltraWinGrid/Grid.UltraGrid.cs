@@ -1371,7 +1371,8 @@ namespace Infragistics.Win.UltraWinGrid
 
             // Mono's view shows no ToolTipText of its cells: the mouse resting on a cell shows its UltraGridCell's (else its row's), on a
             // row's selector the row's, on a column header the header's, as they are then (MouseEnterElement handlers set them), just below
-            // the pointer (a window under it would take the mouse from the view); it goes when the mouse goes on to another part or leaves
+            // the pointer (a window under it would take the mouse from the view); it goes when the mouse goes on to another part, leaves
+            // or presses (not shown again before the mouse goes on: a dialog the click opens comes up without it)
             private readonly ToolTip _tip = new ToolTip();
             private HitTestInfo _tipAt = HitTestInfo.Nowhere;
             protected override void OnMouseHover(EventArgs e)
@@ -1461,6 +1462,7 @@ namespace Infragistics.Win.UltraWinGrid
             protected override void OnMouseDown(MouseEventArgs e)
             {
                 if (e.Button == MouseButtons.Left && e.Clicks == 1) { _cellDownAt = DateTime.Now; _cellDownPos = PointToScreen(e.Location); }
+                _tip.Hide(this);
                 // Mono's click selects the view but gives no focus while the form holds none (an editor that had it was closed
                 // by a rebind or another view's click): the view takes it, so the keys that follow reach it
                 if (!ContainsFocus) Focus();

@@ -765,12 +765,26 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
+    ''' <summary>One incoming payment without invoice (FID 0) of 250,00.</summary>
+    Private Shared Sub PaymentWithoutInvoice()
+        Clean()
+        Query("INSERT INTO OPZE (TZID, FID, Skonto, ErstDat, Betrag, Konto, Datum, Vermerk, MWST) VALUES (0, 0, 0, @p0, 250, 2, @p0, 'Zinsgutschrift', 0)", Today)
+    End Sub
+
+    ''' <summary>How many pixels in tooltip colour the screen shows just below the pointer at p.</summary>
+    Private Shared Function TipPixels(ByVal p As Drawing.Point) As Integer
+        Dim below As New Drawing.Bitmap(60, 40)
+        Using gr = Drawing.Graphics.FromImage(below)
+            gr.CopyFromScreen(p + New Drawing.Size(0, 20), Drawing.Point.Empty, below.Size)
+        End Using
+        Return (From x In Enumerable.Range(0, below.Width) From y In Enumerable.Range(0, below.Height) Where below.GetPixel(x, y).ToArgb = Drawing.SystemColors.Info.ToArgb).Count
+    End Function
+
     ''' <summary>Issue 129.1: the mouse (real) resting on a cell of a payment without invoice in the payments module shows, just below the pointer,
     ''' the tooltip that the form sets as the row is entered ("Zahlungseingang nicht auf Rechnung."); Mono's grid showed no cell's tooltip.</summary>
     <Fact>
     Public Sub PaymentWithoutInvoiceShowsItsTooltip()
-        Clean()
-        Query("INSERT INTO OPZE (TZID, FID, Skonto, ErstDat, Betrag, Konto, Datum, Vermerk, MWST) VALUES (0, 0, 0, @p0, 250, 2, @p0, 'Zinsgutschrift', 0)", Today)
+        PaymentWithoutInvoice()
         RunUI(Sub()
                   ClearMessages()
                   StartBehindLicence()
@@ -782,11 +796,7 @@ Public Class PaymentTests
                       Dim p = g.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
                       XDo(String.Format("mousemove {0} {1}", p.X, p.Y))
                       Pump(1500)
-                      Dim below As New Drawing.Bitmap(60, 40)
-                      Using gr = Drawing.Graphics.FromImage(below)
-                          gr.CopyFromScreen(p + New Drawing.Size(0, 20), Drawing.Point.Empty, below.Size)
-                      End Using
-                      Dim info = (From x In Enumerable.Range(0, below.Width) From y In Enumerable.Range(0, below.Height) Where below.GetPixel(x, y).ToArgb = Drawing.SystemColors.Info.ToArgb).Count
+                      Dim info = TipPixels(p)
                       Assert.True(info > 300, "tooltip pixels below the pointer: " & info)
                       Assert.Equal("Zahlungseingang nicht auf Rechnung.", g.Rows(0).ToolTipText)
                       Assert.Empty(Messages)
@@ -794,6 +804,44 @@ Public Class PaymentTests
                       CloseModules()
                       EndProgram()
                   End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 132.1: a real double click on the row selector of a payment without invoice, its tooltip shown, hides the tooltip with
+    ''' the press: it stayed on the screen the whole time dlgZV (opened by the double click) was open.</summary>
+    <Fact>
+    Public Sub PaymentTooltipGoneWhileItsDialogIsOpen()
+        PaymentWithoutInvoice()
+        RunUI(Sub()
+                  ClearMessages()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim p As Drawing.Point
+                  Dim open = -1
+                  Using driver = Drive(Of dlgZV)(Sub(d)
+                                                     d.Top = p.Y + 60 ' off the place below the pointer (at 640x480 it covers it)
+                                                     Pump(500)
+                                                     open = TipPixels(p)
+                                                     d.Close()
+                                                 End Sub)
+                      Try
+                          Dim f = OpenForm(Of ZV)("ZV")
+                          Dim g As Infragistics.Win.UltraWinGrid.UltraGrid = Ctl(f, "UltraGrid1")
+                          Dim r = g.Rows(0).Cells("Betrag").GetUIElement().Parent.Rect
+                          p = g.PointToScreen(New Drawing.Point(r.X + 6, r.Y + r.Height \ 2)) ' the row's selector, at its left end
+                          XDo(String.Format("mousemove {0} {1}", p.X, p.Y))
+                          Pump(1500)
+                          Assert.True(TipPixels(p) > 300, "tooltip pixels below the pointer before the double click: " & TipPixels(p))
+                          XDo("click --repeat 2 1")
+                          Pump()
+                          Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgZV"))
+                          Assert.Equal(0, open)
+                          Assert.Empty(Unexpected)
+                      Finally
+                          CloseModules()
+                          EndProgram()
+                      End Try
+                  End Using
               End Sub)
     End Sub
 
