@@ -983,6 +983,33 @@ namespace Infragistics.Win.UltraWinGrid
                 catch { }
             }
 
+            // a value list with pictures (DisplayStyle Picture, …AndPicture) draws the item's image (none where the item has
+            // none) and, for the latter, its display text or data value after it, placed by the column's ImageHAlign
+            protected override void OnCellPainting(DataGridViewCellPaintingEventArgs e)
+            {
+                base.OnCellPainting(e);
+                var row = RowAt(e.RowIndex);
+                var col = ColumnAt(e.ColumnIndex);
+                if (e.Handled || row == null || col == null || !(col.ValueListResolved is ValueList vl) || vl.DisplayStyle < ValueListDisplayStyle.DisplayTextAndPicture) return;
+                ValueListItem item;
+                try { item = vl.FindByDataValue(row.GetCellValue(col)); } catch { return; }
+                var img = item?.Appearance.Image as Image;
+                var text = vl.DisplayStyle == ValueListDisplayStyle.Picture ? "" : vl.DisplayStyle == ValueListDisplayStyle.DataValueAndPicture && item != null ? Convert.ToString(item.DataValue) : e.FormattedValue as string ?? "";
+                e.Paint(e.ClipBounds, e.PaintParts & ~DataGridViewPaintParts.ContentForeground);
+                var r = e.CellBounds;
+                var flags = TextFormatFlags.NoPadding | TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis;
+                int iw = img == null ? 0 : img.Width + (text == "" ? 0 : 2), w = iw + (text == "" ? 0 : TextRenderer.MeasureText(e.Graphics, text, e.CellStyle.Font, r.Size, flags).Width);
+                var ha = col.CellAppearance.ImageHAlign;
+                int x = Math.Max(r.X + 1, ha == HAlign.Center ? r.X + (r.Width - w) / 2 : ha == HAlign.Right ? r.Right - w - 2 : r.X + 2);
+                var state = e.Graphics.Save();
+                e.Graphics.IntersectClip(r);
+                if (img != null) e.Graphics.DrawImage(img, x, r.Y + (r.Height - img.Height) / 2, img.Width, img.Height);
+                bool sel = (e.State & DataGridViewElementStates.Selected) != 0;
+                if (text != "") TextRenderer.DrawText(e.Graphics, text, e.CellStyle.Font, new Rectangle(x + iw, r.Y, r.Right - x - iw, r.Height), sel ? e.CellStyle.SelectionForeColor : e.CellStyle.ForeColor, flags);
+                e.Graphics.Restore(state);
+                e.Handled = true;
+            }
+
             private void ApplyAppearance(DataGridViewCellStyle style, AppearanceBase a)
             {
                 if (a == null) return;

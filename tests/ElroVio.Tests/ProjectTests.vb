@@ -508,6 +508,46 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 132.4: the projects list's Status (value list valP, DisplayStyle Picture) shows a done project's picture
+    ''' (ImageList1's first) without its value "1" and an open project's cell empty, not "0".</summary>
+    <Fact>
+    Public Sub ProjectStatusShowsPicture()
+        Query("DELETE FROM Projekte") ' the two projects below are all the list holds
+        Dim klid = Customer(7, "Bau AG")
+        Dim done = Project("Halle 3", klid)
+        Query("UPDATE Projekte SET Status = 1 WHERE ID = @p0", done)
+        Dim open = Project("Halle 4", klid)
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Try
+                      ' the art is a blank placeholder: a red picture in its place
+                      Dim il As ImageList = Member(Stg.frmL, "ImageList1")
+                      Using red As New Drawing.Bitmap(16, 16)
+                          Drawing.Graphics.FromImage(red).Clear(Drawing.Color.Red)
+                          il.Images(0) = red
+                      End Using
+                      Dim redArgb = CType(il.Images(0), Drawing.Bitmap).GetPixel(8, 8).ToArgb
+                      ProjectMode()
+                      Dim ug As UltraGrid = Member(Stg.frmL, "UGridProjekte")
+                      Dim inner = Function(id As Integer)
+                                      Dim r = ug.Rows.Single(Function(x) x.Cells("ID").Value = id).Cells("Status").GetUIElement().Rect
+                                      r.Inflate(-2, -2)
+                                      Using b = Seen(ug)
+                                          Return (From x In Enumerable.Range(r.X, r.Width) From y In Enumerable.Range(r.Y, r.Height) Select b.GetPixel(x, y).ToArgb).ToList
+                                      End Using
+                                  End Function
+                      Dim donePx = inner(done), openPx = inner(open)
+                      Assert.Empty(Messages)
+                      Assert.True(donePx.Where(Function(p) p = redArgb).Count >= 16 * 12, "picture seen")
+                      Assert.True(donePx.Where(Function(p) p <> redArgb).Distinct.Count <= 1, "no text beside the picture")
+                      Assert.Single(openPx.Distinct)
+                  Finally
+                      Finish()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J49: project mode on and off in a large window (1300x850). The project's four offers fit the offer list's
     ''' height only without its horizontal bar and its columns the width only without the vertical bar: the old grid
     ''' stand-in then showed and hid both bars in turn inside OnPaint and the switch never returned.</summary>
