@@ -148,8 +148,9 @@ namespace Infragistics.Win.UltraWinToolbars
             return l.ToArray();
         }
 
-        // by the pointer, not under it: a list it opened over lost the mouse to it (FMDI's popInfo closes as the mouse leaves the row)
-        public void ShowPopup(string key) { ShowPopup(key, Cursor.Position + new Size(1, 1)); }
+        // by the pointer, not under it: a list it opened over lost the mouse to it (FMDI's popInfo closes as the mouse leaves the row);
+        // a container a cursor's height below it, as the grid's tooltip, so the mouse moving on along the row stays off it
+        public void ShowPopup(string key) { ShowPopup(key, Cursor.Position + (Tools.Find(key) is PopupMenuTool ? new Size(1, 1) : new Size(0, SystemInformation.CursorSize.Height))); }
 
         public void ShowPopup(string key, Control owner)
         {

@@ -1018,38 +1018,58 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 129.2: these articles (a new product's) in the pane Preislisten of a new invoice, the window moved until they are seen,
+    ''' and the mouse (real) resting on the first till its info (popInfo, after the delay set under Extras) has opened. Gives the document
+    ''' frame, its popInfo and where each article's name is on the screen.</summary>
+    Private Shared Function PriceListInfoOpened(ByVal ParamArray names As String()) As (m As FMDI, pop As Infragistics.Win.UltraWinToolbars.PopupControlContainerTool, at As Func(Of Integer, Drawing.Rectangle))
+        Query("INSERT INTO Produkt (Produkt, `keyS`) VALUES ('Info Bereich', 0)")
+        Dim proid = CInt(Query("SELECT MAX(ProID) FROM Produkt").Rows(0)(0))
+        For Each n In names
+            Query("INSERT INTO Artikel (WgpID, ProID, Bezeichnung, ME, EK, VK, MWST, gelistet, keyZ, keyA, `keyS`, keyP, Datum) VALUES (1, @p0, @p1, 'm²', 10, 20, 19, 1, 0, 0, 0, '0', CURDATE())", proid, n)
+        Next
+        NewDocument("SdsInvoiceGridR")
+        Dim m = Application.OpenForms.OfType(Of FMDI).Last()
+        Dim g = PriceListPane(proid)
+        Dim at = Function(i As Integer) g.RectangleToScreen(g.Rows(i).Cells("Bezeichnung").GetUIElement().Rect)
+        ' the window may be larger than the test's screen: it is moved until the articles are seen
+        Dim last = at(names.Length - 1)
+        m.Location += New Drawing.Size(Math.Min(0, Screen.PrimaryScreen.WorkingArea.Right - 10 - last.Right), Math.Min(0, Screen.PrimaryScreen.WorkingArea.Bottom - 10 - last.Bottom))
+        Pump()
+        XDo(String.Format("mousemove {0} {1}", at(0).X + 20, at(0).Y + at(0).Height \ 2))
+        Pump(3000)
+        Return (m, CType(Member(m, "UltraToolbarsManager1"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).Tools("popInfo"), at)
+    End Function
+
     ''' <summary>Issue 129.2: the mouse (real) resting on an article of the pane Preislisten shows its info (popInfo, after the delay
     ''' set under Extras) by the pointer; it stays open while the mouse rests there and closes as the mouse goes to the next article.</summary>
     <Fact>
     Public Sub PriceListArticleRestedOnShowsInfoTillMouseMoves()
-        Query("INSERT INTO Produkt (Produkt, `keyS`) VALUES ('Info Bereich', 0)")
-        Dim proid = CInt(Query("SELECT MAX(ProID) FROM Produkt").Rows(0)(0))
-        For Each n In {"Hover Floatglas 4 mm", "Hover Floatglas 6 mm"}
-            Query("INSERT INTO Artikel (WgpID, ProID, Bezeichnung, ME, EK, VK, MWST, gelistet, keyZ, keyA, `keyS`, keyP, Datum) VALUES (1, @p0, @p1, 'm²', 10, 20, 19, 1, 0, 0, 0, '0', CURDATE())", proid, n)
-        Next
-        RunUI(Sub()
-                  StartBehindLicence()
-                  ClearMessages()
-                  Try
-                      NewDocument("SdsInvoiceGridR")
-                      Dim m = Application.OpenForms.OfType(Of FMDI).Last()
-                      Dim g = PriceListPane(proid)
-                      Dim at = Function(i As Integer) g.RectangleToScreen(g.Rows(i).Cells("Bezeichnung").GetUIElement().Rect)
-                      ' the window may be larger than the test's screen: it is moved until the articles are seen
-                      m.Location += New Drawing.Size(Math.Min(0, Screen.PrimaryScreen.WorkingArea.Right - 10 - at(1).Right), Math.Min(0, Screen.PrimaryScreen.WorkingArea.Bottom - 10 - at(1).Bottom))
-                      Pump()
-                      Dim pop As Infragistics.Win.UltraWinToolbars.PopupControlContainerTool = CType(Member(m, "UltraToolbarsManager1"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).Tools("popInfo")
-                      XDo(String.Format("mousemove {0} {1}", at(0).X + 20, at(0).Y + at(0).Height \ 2))
-                      Pump(3000)
-                      Assert.True(pop.IsOpen)
-                      Assert.StartsWith("Hover Floatglas 4 mm", CType(Member(m, "infoLabel"), Control).Text)
-                      XDo(String.Format("mousemove {0} {1}", at(1).X + 20, at(1).Y + at(1).Height \ 2))
-                      Assert.False(pop.IsOpen)
+        InProgram(Sub()
+                      Dim p = PriceListInfoOpened("Hover Floatglas 4 mm", "Hover Floatglas 6 mm")
+                      Assert.True(p.pop.IsOpen)
+                      Assert.StartsWith("Hover Floatglas 4 mm", CType(Member(p.m, "infoLabel"), Control).Text)
+                      XDo(String.Format("mousemove {0} {1}", p.at(1).X + 20, p.at(1).Y + p.at(1).Height \ 2))
+                      Assert.False(p.pop.IsOpen)
                       Assert.Empty(UnexpectedMessages())
-                  Finally
-                      EndProgram()
-                  End Try
-              End Sub)
+                  End Sub)
+    End Sub
+
+    ''' <summary>Issue 132.3: the info of an article of the pane Preislisten, opened by the mouse (real) resting on it, stays open while
+    ''' the mouse moves a little right and down within its cell: it opens a cursor's height below the pointer, not in its way.</summary>
+    <Fact>
+    Public Sub PriceListInfoStaysAsMouseMovesWithinArticle()
+        InProgram(Sub()
+                      Dim p = PriceListInfoOpened("Weg Floatglas 4 mm")
+                      Assert.True(p.pop.IsOpen)
+                      XDo(String.Format("mousemove {0} {1}", p.at(0).X + 50, p.at(0).Y + p.at(0).Height \ 2 + 3))
+                      Dim stayed = p.pop.IsOpen
+                      For n = 1 To 20
+                          Pump(100)
+                          stayed = stayed AndAlso p.pop.IsOpen
+                      Next
+                      Assert.True(stayed)
+                      Assert.Empty(UnexpectedMessages())
+                  End Sub)
     End Sub
 
     ''' <summary>Issue 67.2: F2 typed in a position's cell while editing it ends the edit, keeping the text, and adds a new
