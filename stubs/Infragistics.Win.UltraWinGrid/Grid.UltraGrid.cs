@@ -1415,8 +1415,8 @@ namespace Infragistics.Win.UltraWinGrid
                 _tip.Show(text, this, at.X, at.Y + SystemInformation.CursorSize.Height);
                 // Mono leaves it where it was put: it is moved left into the screen's working area, and at the bottom above the pointer
                 if (!(tipWindow?.GetValue(_tip) is Control w)) return;
-                var a = Screen.FromControl(this).WorkingArea;
-                w.Location = new Point(Math.Max(a.Left, Math.Min(w.Left, a.Right - w.Width)), w.Bottom > a.Bottom ? PointToScreen(at).Y - w.Height : w.Top);
+                if (w.Bottom > Screen.FromControl(w).WorkingArea.Bottom) w.Top = PointToScreen(at).Y - w.Height;
+                Infragistics.Win.Misc.UltraPopupControlContainer.WithinScreen(w);
             }
             private static readonly System.Reflection.FieldInfo tipWindow = typeof(ToolTip).GetField("tooltip_window", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
             // Mono raises MouseHover once after the mouse entered the view: going on to another part arms it again for the next
