@@ -265,7 +265,7 @@ Public Class clsDataPositionen
         If _typ = typFaktura.Preisinfo Then lFID = "-1"
         Try
             modFaktura.fillParam(DataSet1, "Position", "select * from " & prefix & "Position where RID=@p0 order by Nr", CLng(lFID))
-            modFaktura.fillParam(DataSet1, "Artikel", "select * from " & prefix & "Artikel where FNr=@p0 order by PID, Nr", CLng(lFID))
+            modFaktura.fillParam(DataSet1, "Artikel", "select * from " & prefix & "Artikel left join qryimg" & prefix & " on " & prefix & "Artikel.AID=qryimg" & prefix & ".refa where FNr=@p0 order by PID, Nr", CLng(lFID))
             modFaktura.fillParam(DataSet1, "ZuAb", "select * from " & prefix & "ZuAb where FNr=@p0 order by ZAID", CLng(lFID))
             modFaktura.fillParam(DataSet1, "IVCRates", "select * from IVCRate where FID=@p0 and TPIVC=@p1 order by ID", CLng(lFID), CInt(_typ))
             modFaktura.fillParam(DataSet1, "Bilder", "select id, refa from img" & prefix & " where refa in (select AID from " & prefix & "Artikel where FNr=@p0)", CLng(lFID))

@@ -1772,4 +1772,36 @@ Public Class DocumentTests
                   End Try
               End Sub)
     End Sub
+
+    ''' <summary>Issue 136.1: a picture added to an article position (row tool "Grafik hinzufügen", frmPIC: Öffnen, a PNG, OK) is stored
+    ''' in imgR and shows in the Bild column at once, with no message; "Grafik löschen" removes it from imgR and hides the column again
+    ''' (the positions' article rows carry Bild, the number of their pictures, as the clipboard's rows do).</summary>
+    <Fact>
+    Public Sub PictureOfPositionIsAddedAndDeleted()
+        Dim klid = NewCustomer("Glaserei Bild")
+        Dim png = IO.Path.Combine(IO.Path.GetTempPath, "position136.png")
+        Using b As New Drawing.Bitmap(40, 30)
+            b.Save(png, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        InProgram(Sub()
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 100, 50)
+                      Dim grid As UltraGrid = Member(f, "UltraGrid1")
+                      grid.ActiveRow = grid.Rows(0)
+                      Dim aid = CLng(grid.ActiveRow.Cells("AID").Value)
+                      OnDialog(Of frmPIC)(Sub(d)
+                                              TextTests.OnFileDialog(png)
+                                              CType(Member(d, "cmd3"), Object).PerformClick()
+                                              Pump()
+                                              CType(Member(d, "cmd1"), Object).PerformClick()
+                                          End Sub)
+                      ClickTool(f, "addPicA")
+                      Pump(200)
+                      Assert.Equal(1L, CLng(Query("SELECT COUNT(*) FROM imgR WHERE refa=@p0", aid).Rows(0)(0)))
+                      Assert.False(grid.DisplayLayout.Bands("Artikel").Columns("Img").Hidden)
+                      ClickTool(f, "delPicA")
+                      Assert.Equal(0L, CLng(Query("SELECT COUNT(*) FROM imgR WHERE refa=@p0", aid).Rows(0)(0)))
+                      Assert.True(grid.DisplayLayout.Bands("Artikel").Columns("Img").Hidden)
+                      Assert.Empty(UnexpectedMessages())
+                  End Sub)
+    End Sub
 End Class
