@@ -1402,9 +1402,11 @@ namespace Infragistics.Win.UltraWinGrid
             // or presses (not shown again before the mouse goes on: a dialog the click opens comes up without it)
             private readonly ToolTip _tip = new ToolTip();
             private HitTestInfo _tipAt = HitTestInfo.Nowhere;
+            private bool _tipPressed; // pressed on this part: the hover Mono armed as the mouse came (it still comes after a quick press) shows nothing
             protected override void OnMouseHover(EventArgs e)
             {
                 base.OnMouseHover(e);
+                if (_tipPressed) return;
                 var at = PointToClient(MousePosition);
                 var ht = HitTest(at.X, at.Y);
                 var row = RowAt(ht.RowIndex);
@@ -1425,6 +1427,7 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 if (ht.Equals(_tipAt)) return;
                 _tipAt = ht;
+                _tipPressed = false;
                 _tip.Hide(this);
                 resetHover?.Invoke(null, new object[] { Handle });
             }
@@ -1496,6 +1499,7 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 if (e.Button == MouseButtons.Left && e.Clicks == 1) { _cellDownAt = DateTime.Now; _cellDownPos = PointToScreen(e.Location); }
                 _tip.Hide(this);
+                _tipPressed = true;
                 // Mono's click selects the view but gives no focus while the form holds none (an editor that had it was closed
                 // by a rebind or another view's click): the view takes it, so the keys that follow reach it
                 if (!ContainsFocus) Focus();
@@ -1584,6 +1588,7 @@ namespace Infragistics.Win.UltraWinGrid
             {
                 base.OnMouseLeave(e);
                 _tip.Hide(this);
+                _tipPressed = false;
                 if (_hoverElement != null) OnCellMouseLeave(new DataGridViewCellEventArgs(-1, -1));
                 _owner.OnMouseLeave(e);
             }

@@ -772,7 +772,7 @@ Public Class PaymentTests
     End Sub
 
     ''' <summary>How many pixels in tooltip colour the screen shows just below the pointer at p.</summary>
-    Private Shared Function TipPixels(ByVal p As Drawing.Point) As Integer
+    Friend Shared Function TipPixels(ByVal p As Drawing.Point) As Integer
         Dim below As New Drawing.Bitmap(60, 40)
         Using gr = Drawing.Graphics.FromImage(below)
             gr.CopyFromScreen(p + New Drawing.Size(0, 20), Drawing.Point.Empty, below.Size)

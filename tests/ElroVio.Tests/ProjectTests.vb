@@ -548,6 +548,41 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 136.2: a real quick double click on a project's Projekt cell, the mouse just arrived (before Mono's hover),
+    ''' opens dlgProjekt without the row's tooltip; it showed half a second later beside the dialog (the hover armed as the mouse
+    ''' arrived came after the press). Going on to another cell and resting there shows it again.</summary>
+    <Fact>
+    Public Sub NoTooltipAfterQuickDoubleClick()
+        Dim prid = Project("Halle 5", Customer(7, "Bau AG"))
+        Dim p As Drawing.Point
+        Dim open = -1
+        RunUI(Sub()
+                  Dim ug = StartInProject(prid)
+                  Try
+                      OnDialog(Of dlgProjekt)(Sub(d)
+                                                  d.Top = p.Y + 60 ' off the place below the pointer
+                                                  Pump(1000)
+                                                  open = PaymentTests.TipPixels(p)
+                                                  d.Close()
+                                              End Sub)
+                      Dim r = ug.ActiveRow.Cells("Projekt").GetUIElement().Rect
+                      p = ug.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+                      XDo("mousemove 0 0")
+                      XDo(String.Format("mousemove {0} {1} click --repeat 2 1", p.X, p.Y))
+                      Pump()
+                      Assert.Equal(0, open)
+                      r = ug.ActiveRow.Cells("ID").GetUIElement().Rect
+                      p = ug.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+                      XDo(String.Format("mousemove {0} {1}", p.X, p.Y))
+                      Pump(1500)
+                      Assert.True(PaymentTests.TipPixels(p) > 300, "tooltip pixels below the pointer on another cell: " & PaymentTests.TipPixels(p))
+                      Assert.Empty(Messages)
+                  Finally
+                      Finish()
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J49: project mode on and off in a large window (1300x850). The project's four offers fit the offer list's
     ''' height only without its horizontal bar and its columns the width only without the vertical bar: the old grid
     ''' stand-in then showed and hid both bars in turn inside OnPaint and the switch never returned.</summary>
