@@ -1413,9 +1413,9 @@ namespace Infragistics.Win.UltraWinGrid
                          : ht.Type == DataGridViewHitTestType.RowHeader ? row?.ToolTipText : ht.Type == DataGridViewHitTestType.ColumnHeader ? col?.Header.ToolTipText : null;
                 if (string.IsNullOrEmpty(text)) return;
                 _tip.Show(text, this, at.X, at.Y + SystemInformation.CursorSize.Height);
-                // Mono leaves it where it was put: it is moved left into the screen's working area, and at the bottom above the pointer
+                // Mono leaves it where it was put: it is moved left into the screen's working area, and at the bottom 4 px above the pointer (off a small move up)
                 if (!(tipWindow?.GetValue(_tip) is Control w)) return;
-                if (w.Bottom > Screen.FromControl(w).WorkingArea.Bottom) w.Top = PointToScreen(at).Y - w.Height;
+                if (w.Bottom > Screen.FromControl(w).WorkingArea.Bottom) w.Top = PointToScreen(at).Y - w.Height - 4;
                 Infragistics.Win.Misc.UltraPopupControlContainer.WithinScreen(w);
             }
             private static readonly System.Reflection.FieldInfo tipWindow = typeof(ToolTip).GetField("tooltip_window", System.Reflection.BindingFlags.Instance | System.Reflection.BindingFlags.NonPublic);
@@ -1423,7 +1423,7 @@ namespace Infragistics.Win.UltraWinGrid
             private static readonly System.Reflection.MethodInfo resetHover = typeof(Control).Assembly.GetType("System.Windows.Forms.XplatUI")?.GetMethod("ResetMouseHover", System.Reflection.BindingFlags.Static | System.Reflection.BindingFlags.NonPublic);
             private void TipMoved(HitTestInfo ht)
             {
-                if (ht.Equals(_tipAt)) return;
+                if (ht.Type == _tipAt.Type && ht.RowIndex == _tipAt.RowIndex && ht.ColumnIndex == _tipAt.ColumnIndex) return; // the same part (Mono's Equals also compares the pointer's x and y)
                 _tipAt = ht;
                 _tip.Hide(this);
                 resetHover?.Invoke(null, new object[] { Handle });

@@ -174,12 +174,12 @@ namespace Infragistics.Win.UltraWinToolbars
                 if (dd == null) return;
                 if (dd.Visible) { dd.Location = screenLocation; return; }
                 // placed as laid out, before Mono shows it (over the pointer even for a moment, the list under it lost the mouse): within the screen,
-                // and where the screen's edge moves it back over the pointer, on the pointer's other side
+                // and where the screen's edge moves it back over the pointer, on the pointer's other side (above it 4 px off, off a small move up)
                 CancelEventHandler place = (s, e) =>
                 {
                     dd.Location = screenLocation; Infragistics.Win.Misc.UltraPopupControlContainer.WithinScreen(dd);
                     var p = Cursor.Position;
-                    if (dd.Bounds.Contains(p)) dd.Location = new Point(dd.Left < screenLocation.X ? p.X - dd.Width : dd.Left, dd.Top < screenLocation.Y ? p.Y - dd.Height : dd.Top);
+                    if (dd.Bounds.Contains(p)) dd.Location = new Point(dd.Left < screenLocation.X ? p.X - dd.Width : dd.Left, dd.Top < screenLocation.Y ? p.Y - dd.Height - 4 : dd.Top);
                 };
                 dd.Opening += place;
                 try { dd.Show(screenLocation); } finally { dd.Opening -= place; }
