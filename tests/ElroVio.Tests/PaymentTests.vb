@@ -271,12 +271,13 @@ Public Class PaymentTests
                       Dim f = OpenForm(Of MW)("MW")
                       Assert.Empty(Unexpected)
                       Assert.False(f.IsDisposed, "MW disposed after open")
-                      ' The harness's watcher may cancel the start question before Answer sees it; then the run is started again.
-                      For attempt = 1 To 3
-                          ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "doML")
-                          Pump()
-                          If CInt(Query("SELECT COUNT(*) FROM OPMahn").Rows(0)(0)) > 0 Then Exit For
-                      Next
+                      ' The harness's watcher may see the start question before Answer does (at times Answer's timer stays still during
+                      ' the question's loop): it answers it OK as well.
+                      SyncLock Answers
+                          Answers.Enqueue(DialogResult.OK)
+                      End SyncLock
+                      ClickTool(Member(Of UltraToolbarsManager)(f, "UltraToolbarsManager1"), "doML")
+                      Pump()
                       Assert.Empty(Unexpected("Der Mahnlauf ist beendet.", "Mahnlauf jetzt starten"))
                       Dim m = Query("SELECT FID, Stufe, OP, MKey FROM OPMahn")
                       Assert.Equal(1, m.Rows.Count)
