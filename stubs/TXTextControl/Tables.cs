@@ -238,11 +238,12 @@ namespace TXTextControl
         internal TableCell CellAt(int pos0)
         {
             SyncFromText();
+            int cs = Start0;   // each cell's start, as CellStart0 counts it
             foreach (var row in RowList)
                 foreach (var c in row.CellList)
                 {
-                    int cs = CellStart0(c);
                     if (pos0 >= cs && pos0 <= cs + (c.Value ?? "").Length) return c;
+                    cs += CellTextOf(c.Value).Length + 1;
                 }
             return null;
         }
@@ -262,7 +263,7 @@ namespace TXTextControl
         /// <summary>Takes over what was typed into the table when the text still has the table's shape.</summary>
         internal void SyncFromText()
         {
-            if (Doc == null || Len <= 0) return;
+            if (Doc == null || Len <= 0 || _setting) return;
             string block = Doc.Sub(Start0, Len);
             if (block == Render()) return;
             if (!block.EndsWith("\n")) return;
@@ -278,14 +279,17 @@ namespace TXTextControl
                 for (int c = 0; c < parts[i].Length; c++) RowList[i].CellList[c].Value = parts[i][c];
         }
 
+        private bool _setting;   // while a cell's text is written (SetCellText)
         internal void SetCellText(TableCell cell, string value)
         {
             value = (value ?? "").Replace("\r\n", "\n").Replace('\r', '\n');
             if (Doc == null) { cell.Value = value; return; }
             SyncFromText();
             int s = CellStart0(cell);
-            int old = CellTextOf(cell.Value).Length;
-            int n = Doc.Replace(s, old, value, this);
+            int old = CellTextOf(cell.Value).Length, n;
+            _setting = true;   // the Changed handlers' reads find the table as it was (its range follows once the text is in)
+            try { n = Doc.Replace(s, old, value, this); }
+            finally { _setting = false; }
             Len += n - old;
             cell.Value = value;
         }

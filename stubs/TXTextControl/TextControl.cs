@@ -217,10 +217,15 @@ namespace TXTextControl
         private TxLayoutResult _layout;
         private string _layoutKey;
         private int _keying;   // > 0 while a key of the user is handled
-        private Timer _pageTimer;
+        private Timer _pageTimer, _editTimer;
+        private int _changing;   // > 0 while Changed is handled
+        private bool _reselect;   // Changed raised: its first read selects the box anew as a layout does (TxLayout.Extract; Mono failed reading the format after some edits)
+        private TxLayoutResult _edited;   // the layout read by Changed handlers while the program's edits go on (OnEditsPaused)
         /// <summary>The pages as laid out for printing, made anew only when the text, its format, the page format, a frame or a table
         /// changed since the last read (a layout of a few pages takes most of a second). While a key is handled the last layout is
-        /// read (a layout per key made the typing lag behind the keys) and laid out anew once the typing pauses (OnPageTimer).</summary>
+        /// read (a layout per key made the typing lag behind the keys) and laid out anew once the typing pauses (OnPageTimer). So are
+        /// the Changed handlers' reads after the first one while the program goes on editing (a layout per table cell made a list of
+        /// some hundred rows take an hour), laid out anew once the program's edits pause (OnEditsPaused).</summary>
         internal TxLayoutResult PageLayout
         {
             get
@@ -232,14 +237,36 @@ namespace TXTextControl
                     _pageTimer.Start();
                     return _layout;
                 }
+                if (_changing > 0 && _edited != null)
+                {
+                    if (_reselect) { _reselect = false; Doc.Suppress++; try { Select(SelectionStart, SelectionLength); } finally { Doc.Suppress--; } }
+                    return _edited = _layout;
+                }
                 var f = Doc.Format;
                 var key = new System.Text.StringBuilder(Rtf).Append('|').Append(f.PageSize).Append(' ').Append(f.PageMargins.Left).Append(' ')
                     .Append(f.PageMargins.Top).Append(' ').Append(f.PageMargins.Right).Append(' ').Append(f.PageMargins.Bottom);
                 foreach (var fr in Doc.FrameList) key.Append('|').Append(fr.TextPosition).Append(fr.Location).Append(fr.Page).Append(fr.Size);
                 foreach (var t in Doc.TableList) { key.Append('|').Append(t.Start0).Append(' ').Append(t.Len); foreach (var c in t.ColumnList) key.Append(' ').Append(c.W); }
                 if (_layout == null || key.ToString() != _layoutKey) { _layout = TxLayout.Build(this); _layoutKey = key.ToString(); }
+                if (_changing > 0)
+                {
+                    if (_editTimer == null) { _editTimer = new Timer { Interval = 1 }; _editTimer.Tick += OnEditsPaused; }
+                    _editTimer.Start();
+                    _edited = _layout;
+                    _reselect = false;
+                }
                 return _layout;
             }
+        }
+
+        /// <summary>The program's edits paused: Changed once more when the page count or the caret's page read by the Changed handlers
+        /// while it edited are no longer so.</summary>
+        private void OnEditsPaused(object sender, EventArgs e)
+        {
+            _editTimer.Stop();
+            var read = _edited;
+            _edited = null;
+            if (!IsDisposed && (Pages != read.Pages.Count || InputPosition.Page != read.PageOf(SelectionStart))) RaiseChanged();
         }
 
         /// <summary>The typing paused: PageChanged when the caret's page or the page count read while typing are no longer so.</summary>
@@ -482,7 +509,15 @@ namespace TXTextControl
             if (h != null) h(this, e);
         }
 
-        internal void RaiseChanged() { var h = Changed; if (h != null) h(this, EventArgs.Empty); }
+        internal void RaiseChanged()
+        {
+            var h = Changed;
+            if (h == null) return;
+            _reselect = true;
+            _changing++;
+            try { h(this, EventArgs.Empty); }
+            finally { _changing--; }
+        }
 
         protected override void OnSelectionChanged(EventArgs e)
         {

@@ -119,16 +119,17 @@ namespace TXTextControl
                     {
                         var t = tables[ti];
                         var tb = new TxTableBlock { Table = t };
+                        int cs = t.Start0;   // each cell's start, as CellStart0 counts it
                         foreach (var row in t.RowList)
                         {
                             var cells = new List<List<TxPara>>();
                             foreach (var cell in row.CellList)
                             {
-                                int cs = t.CellStart0(cell);
                                 int cl = (cell.Value ?? "").Length;
-                                var paras = ReadParagraphs(doc, text, cs, cs + cl);
+                                var paras = ReadParagraphs(doc, text, cs, cs + cl, true);
                                 foreach (var p in paras) p.Align = cell.Fmt.TextAlignment;
                                 cells.Add(paras);
+                                cs += cl + 1;
                             }
                             tb.Rows.Add(cells);
                         }
@@ -172,8 +173,8 @@ namespace TXTextControl
             return null;
         }
 
-        /// <summary>Paragraphs of the range [start, end) (split at line breaks).</summary>
-        static List<TxPara> ReadParagraphs(TxDocument doc, string text, int start, int end)
+        /// <summary>Paragraphs of the range [start, end) (split at line breaks), of a table cell where cell is set.</summary>
+        static List<TxPara> ReadParagraphs(TxDocument doc, string text, int start, int end, bool cell = false)
         {
             var list = new List<TxPara>();
             var box = doc.Box;
@@ -183,15 +184,21 @@ namespace TXTextControl
                 int e = text.IndexOf('\n', p);
                 if (e < 0 || e > end) e = end;
                 var para = new TxPara();
-                box.Select(p, 0);
-                switch (box.SelectionAlignment)
+                // a cell's paragraph has the cell's alignment and (in Mono's box) no bullet or indent: it is selected in the box only
+                // where its empty font shows (no text, a line break, trailing spaces; BreakLines), as a selection per cell took most of
+                // a long list's layout
+                if (!cell || e == p || text[e - 1] == ' ' || text.IndexOf('\v', p, e - p) >= 0)
                 {
-                    case System.Windows.Forms.HorizontalAlignment.Right: para.Align = HorizontalAlignment.Right; break;
-                    case System.Windows.Forms.HorizontalAlignment.Center: para.Align = HorizontalAlignment.Center; break;
-                    default: para.Align = doc.Justified ? HorizontalAlignment.Justify : HorizontalAlignment.Left; break;
+                    box.Select(p, 0);
+                    switch (box.SelectionAlignment)
+                    {
+                        case System.Windows.Forms.HorizontalAlignment.Right: para.Align = HorizontalAlignment.Right; break;
+                        case System.Windows.Forms.HorizontalAlignment.Center: para.Align = HorizontalAlignment.Center; break;
+                        default: para.Align = doc.Justified ? HorizontalAlignment.Justify : HorizontalAlignment.Left; break;
+                    }
+                    try { para.Bullet = box.SelectionBullet; para.Indent = box.SelectionIndent * 0.75f; } catch { }
+                    para.EmptyFont = box.SelectionFont ?? box.Font;
                 }
-                try { para.Bullet = box.SelectionBullet; para.Indent = box.SelectionIndent * 0.75f; } catch { }
-                para.EmptyFont = box.SelectionFont ?? box.Font;
                 TxRun run = null;
                 var fieldEnds = new HashSet<int>();
                 foreach (var f in doc.Fields) if (f is PageNumberField) { fieldEnds.Add(f.Start0); fieldEnds.Add(f.End0); }
