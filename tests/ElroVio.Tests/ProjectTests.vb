@@ -575,7 +575,8 @@ Public Class ProjectTests
                       p = ug.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
                       XDo(String.Format("mousemove {0} {1}", p.X, p.Y))
                       Pump(1500)
-                      Assert.True(PaymentTests.TipPixels(p) > 300, "tooltip pixels below the pointer on another cell: " & PaymentTests.TipPixels(p))
+                      Dim tip = PaymentTests.TipPixels(p)
+                      Assert.True(tip > 300, "tooltip pixels below the pointer on another cell: " & tip)
                       Assert.Empty(Messages)
                   Finally
                       Finish()
