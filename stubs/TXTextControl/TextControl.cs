@@ -221,6 +221,7 @@ namespace TXTextControl
         private int _changing;   // > 0 while Changed is handled
         private bool _reselect;   // Changed raised: its first read selects the box anew as a layout does (TxLayout.Extract; Mono failed reading the format after some edits)
         private TxLayoutResult _edited;   // the layout read by Changed handlers while the program's edits go on (OnEditsPaused)
+        private TxLayoutResult _typed;   // the layout read while a key was handled (OnPageTimer)
         /// <summary>The pages as laid out for printing, made anew only when the text, its format, the page format, a frame or a table
         /// changed since the last read (a layout of a few pages takes most of a second). While a key is handled the last layout is
         /// read (a layout per key made the typing lag behind the keys) and laid out anew once the typing pauses (OnPageTimer). So are
@@ -235,7 +236,7 @@ namespace TXTextControl
                     if (_pageTimer == null) { _pageTimer = new Timer { Interval = 300 }; _pageTimer.Tick += OnPageTimer; }
                     _pageTimer.Stop();
                     _pageTimer.Start();
-                    return _layout;
+                    return _typed = _layout;
                 }
                 if (_changing > 0 && _edited != null)
                 {
@@ -269,14 +270,17 @@ namespace TXTextControl
             if (!IsDisposed && (Pages != read.Pages.Count || InputPosition.Page != read.PageOf(SelectionStart))) RaiseChanged();
         }
 
-        /// <summary>The typing paused: PageChanged when the caret's page or the page count read while typing are no longer so.</summary>
+        /// <summary>The typing paused: PageChanged and Changed once more when the caret's page or the page count read while typing
+        /// are no longer so.</summary>
         private void OnPageTimer(object sender, EventArgs e)
         {
             _pageTimer.Stop();
             if (IsDisposed) return;
-            int page = LastPage, pages = _layout.Pages.Count;
+            int page = LastPage, pages = _typed.Pages.Count;
+            if (InputPosition.Page == page && Pages == pages) return;
             var pc = PageChanged;
-            if (pc != null && (InputPosition.Page != page || Pages != pages)) pc(this, EventArgs.Empty);
+            if (pc != null) pc(this, EventArgs.Empty);
+            RaiseChanged();
         }
 
         protected override void WndProc(ref Message m)

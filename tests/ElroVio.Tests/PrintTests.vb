@@ -616,6 +616,37 @@ Public Class PrintTests
               End Sub)
     End Sub
 
+    ''' <summary>Issue 139.2: a copy of the invoice template typed by real keys past the end of page 1 and back: once the typing
+    ''' pauses, its page field "Seite" reads the template's page count (Changed once more).</summary>
+    <Fact>
+    Public Sub TemplatePageFieldFollowsTheTyping()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim copy As Long
+                  Try
+                      Dim f = OpenTemplate("Faktura", 2)
+                      Dim T As TXTextControl.TextControl = Member(f, "TextControl1")
+                      copy = CopyTemplate(f, "Rechnung")
+                      T.Focus()
+                      XDo("key ctrl+End")
+                      While T.Pages = 1
+                          XDo("key Return")
+                      End While
+                      Pump(1000)
+                      Assert.Equal("2", TxT.PlatzhalterRead(T, "Seite"))
+                      While T.Pages = 2
+                          XDo("key BackSpace")
+                      End While
+                      Pump(1000)
+                      Assert.Equal("1", TxT.PlatzhalterRead(T, "Seite"))
+                      Assert.Empty(Messages)
+                  Finally
+                      EndProgramDropping(copy)
+                  End Try
+              End Sub)
+    End Sub
+
     ''' <summary>J55: in a copy of the dunning template the table button (cmdTA, dlgVorlageMahn, layout "Mittel") puts the claim
     ''' table 99 with its five lines into the template, stored with its layout (Zeilen 1) on Save.</summary>
     <Fact>
