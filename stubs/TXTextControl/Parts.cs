@@ -244,6 +244,7 @@ namespace TXTextControl
         }
         internal System.Drawing.Image Picture;
         internal byte[] Data;
+        internal int TextPosition = -1;   // the character it stands at, where added at a text position
 
         // a file that imports TXTextControl and means System.Drawing.Image by "Image" gets the picture through these
         public static implicit operator System.Drawing.Image(Image i) { return i == null ? null : i.Load(); }
@@ -281,6 +282,7 @@ namespace TXTextControl
             if (image == null) return false;
             image.InsertionMode = insertionMode;
             if (location is Point) image.Location = (Point)location;
+            else if (location is int) image.TextPosition = (int)location;
             image.Load();
             _doc.ImageList.Add(image);
             return true;

@@ -246,6 +246,7 @@ namespace TXTextControl
                 var key = new System.Text.StringBuilder(Rtf).Append('|').Append(f.PageSize).Append(' ').Append(f.PageMargins.Left).Append(' ')
                     .Append(f.PageMargins.Top).Append(' ').Append(f.PageMargins.Right).Append(' ').Append(f.PageMargins.Bottom);
                 foreach (var fr in Doc.FrameList) key.Append('|').Append(fr.TextPosition).Append(fr.Location).Append(fr.Page).Append(fr.Size);
+                foreach (var im in Doc.ImageList) key.Append('|').Append(im.TextPosition).Append(im.Location).Append(im.Page).Append(im.Size);
                 foreach (var t in Doc.TableList) { key.Append('|').Append(t.Start0).Append(' ').Append(t.Len); foreach (var c in t.ColumnList) key.Append(' ').Append(c.W); }
                 if (_layout == null || key.ToString() != _layoutKey) { _layout = TxLayout.Build(this); _layoutKey = key.ToString(); }
                 if (_changing > 0)

@@ -194,8 +194,9 @@ namespace TXTextControl
                 else if (a is Table) { TableList.Remove((Table)a); if (Owner != null) Owner.RaiseTableDeleted((Table)a); }
                 a.Doc = null;
             }
-            // a frame added at a text position keeps to its character
+            // a frame or an image added at a text position keeps to its character
             foreach (var fr in FrameList) if (fr.TextPosition > pos) fr.TextPosition = Math.Max(pos, fr.TextPosition + delta);
+            foreach (var im in ImageList) if (im.TextPosition > pos) im.TextPosition = Math.Max(pos, im.TextPosition + delta);
             if (FrameList.Count > 0) FramesChanged();
         }
 

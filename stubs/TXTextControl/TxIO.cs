@@ -373,16 +373,6 @@ namespace TXTextControl
                         }
                         finally { hf.Doc.Suppress--; }
                     }
-                foreach (var im in doc.ImageList)
-                {
-                    var ix = new XElement("image", new XAttribute("page", im.Page), new XAttribute("x", im.Location.X), new XAttribute("y", im.Location.Y),
-                        new XAttribute("mode", (int)im.InsertionMode), new XAttribute("align", (int)im.Alignment), new XAttribute("id", im.ID),
-                        new XAttribute("file", im.FileName ?? ""), new XAttribute("hs", im.HorizontalScaling), new XAttribute("vs", im.VerticalScaling),
-                        new XAttribute("save", (int)im.SaveMode));
-                    if (im.Data == null) im.Load();
-                    if (im.Data != null && im.SaveMode != ImageSaveMode.Linked) ix.Add(new XElement("data", Convert.ToBase64String(im.Data)));
-                    x.Add(ix);
-                }
                 foreach (var fr in doc.FrameList)
                 {
                     x.Add(new XElement("frame", new XAttribute("page", fr.Page), new XAttribute("x", fr.Location.X), new XAttribute("y", fr.Location.Y),
@@ -390,6 +380,19 @@ namespace TXTextControl
                         new XAttribute("border", fr.BorderWidth), new XAttribute("id", fr.ID), new XAttribute("name", fr.Name ?? ""),
                         new XElement("rtf", ToRtf(fr.Doc, false))));
                 }
+            }
+            // an image at a text position comes with its text (its position relative to it), the others with the whole document
+            foreach (var im in doc.ImageList)
+            {
+                if (im.TextPosition < 0 ? s != 0 || l != doc.Length : im.TextPosition < s || im.TextPosition > e) continue;
+                var ix = new XElement("image", new XAttribute("page", im.Page), new XAttribute("x", im.Location.X), new XAttribute("y", im.Location.Y),
+                    new XAttribute("mode", (int)im.InsertionMode), new XAttribute("align", (int)im.Alignment), new XAttribute("id", im.ID),
+                    new XAttribute("file", im.FileName ?? ""), new XAttribute("hs", im.HorizontalScaling), new XAttribute("vs", im.VerticalScaling),
+                    new XAttribute("save", (int)im.SaveMode), new XAttribute("pos", im.TextPosition < 0 ? -1 : im.TextPosition - s));
+                if (im.Data == null) im.Load();
+                if (im.Data == null && im.Picture != null) using (var ms = new MemoryStream()) { im.Picture.Save(ms, System.Drawing.Imaging.ImageFormat.Png); im.Data = ms.ToArray(); }   // added as a picture
+                if (im.Data != null && im.SaveMode != ImageSaveMode.Linked) ix.Add(new XElement("data", Convert.ToBase64String(im.Data)));
+                x.Add(ix);
             }
             return x;
         }
@@ -512,22 +515,6 @@ namespace TXTextControl
                         if (r != null) LoadRtf(hf.Doc, r.Value, null, false);
                     }
                 }
-                foreach (var ix in x.Elements("image"))
-                {
-                    var im = new Image();
-                    im.Page = I(ix, "page", 1);
-                    im.Location = new System.Drawing.Point(I(ix, "x"), I(ix, "y"));
-                    im.InsertionMode = (ImageInsertionMode)I(ix, "mode");
-                    im.Alignment = (HorizontalAlignment)I(ix, "align");
-                    im.ID = I(ix, "id");
-                    im.FileName = S(ix, "file");
-                    im.HorizontalScaling = I(ix, "hs", 100);
-                    im.VerticalScaling = I(ix, "vs", 100);
-                    im.SaveMode = (ImageSaveMode)I(ix, "save");
-                    var d = ix.Element("data");
-                    if (d != null) im.Data = Convert.FromBase64String(d.Value);
-                    doc.ImageList.Add(im);
-                }
                 foreach (var fx in x.Elements("frame"))
                 {
                     var fr = new TextFrame(new System.Drawing.Size(I(fx, "w", 2880), I(fx, "h", 1440)));
@@ -542,6 +529,25 @@ namespace TXTextControl
                     doc.FrameList.Add(fr);
                 }
                 doc.FramesChanged();
+            }
+            foreach (var ix in x.Elements("image"))
+            {
+                int pos = I(ix, "pos", -1);
+                if (pos < 0 && !whole) continue;
+                var im = new Image();
+                im.TextPosition = pos < 0 ? -1 : offset + pos;
+                im.Page = I(ix, "page", 1);
+                im.Location = new System.Drawing.Point(I(ix, "x"), I(ix, "y"));
+                im.InsertionMode = (ImageInsertionMode)I(ix, "mode");
+                im.Alignment = (HorizontalAlignment)I(ix, "align");
+                im.ID = I(ix, "id");
+                im.FileName = S(ix, "file");
+                im.HorizontalScaling = I(ix, "hs", 100);
+                im.VerticalScaling = I(ix, "vs", 100);
+                im.SaveMode = (ImageSaveMode)I(ix, "save");
+                var d = ix.Element("data");
+                if (d != null) im.Data = Convert.FromBase64String(d.Value);
+                doc.ImageList.Add(im);
             }
         }
     }

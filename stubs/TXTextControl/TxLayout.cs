@@ -248,17 +248,13 @@ namespace TXTextControl
                 float y = top;
                 int charPos = 0;
                 page.FirstChar = 0;
-                var inline = new HashSet<TextFrame>();   // frames added at a text position: placed in their line like one large character
+                var inline = new HashSet<object>();   // frames and images added at a text position: placed in their line like one large character
                 foreach (var b in blocks)
                 {
                     var para = b as TxPara;
                     if (para != null)
                     {
-                        var frames = new List<KeyValuePair<int, TextFrame>>();
-                        foreach (var fr in doc.FrameList)
-                            if (fr.Location.IsEmpty && fr.TextPosition >= charPos && fr.TextPosition <= charPos + para.PlainText.Length && inline.Add(fr))
-                                frames.Add(new KeyValuePair<int, TextFrame>(fr.TextPosition - charPos, fr));
-                        foreach (var line in BreakLines(para, right - left - para.Indent, measure, frames))
+                        foreach (var line in BreakLines(para, right - left - para.Indent, measure, InlineAt(doc, charPos, para.PlainText.Length, inline)))
                         {
                             if (y + line.Height > bottom && y > top)
                             {
@@ -283,12 +279,13 @@ namespace TXTextControl
                         // measure the row
                         var cellLines = new List<List<TxLine>>();
                         float rowH = 0;
+                        int at = charPos;   // the start of each cell's paragraph
                         for (int c = 0; c < tb.Rows[r].Count; c++)
                         {
                             var fm = row.CellList[c].Fmt;
                             float w = (c < t.ColumnList.Count ? t.ColumnList[c].W / 20f : 72f) * scale - (fm.LeftTextDistance + fm.RightTextDistance) / 20f;
                             var lines = new List<TxLine>();
-                            foreach (var cp in tb.Rows[r][c]) lines.AddRange(BreakLines(cp, Math.Max(10, w), measure));
+                            foreach (var cp in tb.Rows[r][c]) { lines.AddRange(BreakLines(cp, Math.Max(10, w), measure, InlineAt(doc, at, cp.PlainText.Length, inline))); at += cp.PlainText.Length + 1; }
                             float h = (fm.TopTextDistance + fm.BottomTextDistance) / 20f + 2;
                             foreach (var l in lines) h += l.Height;
                             rowH = Math.Max(rowH, h);
@@ -327,7 +324,7 @@ namespace TXTextControl
                 foreach (var im in doc.ImageList)
                 {
                     var sz = im.Size;
-                    if (sz.IsEmpty) continue;
+                    if (sz.IsEmpty || inline.Contains(im)) continue;
                     int pg = Math.Max(1, Math.Min(im.Page, res.Pages.Count));
                     float ix = im.Location.X / 20f, iy = im.Location.Y / 20f;
                     if (im.InsertionMode != ImageInsertionMode.InlineWithText || (ix == 0 && iy == 0)) { if (ix == 0) ix = left; if (iy == 0) iy = top; }
@@ -414,6 +411,23 @@ namespace TXTextControl
             }
         }
 
+        /// <summary>The frames and images added at a text position in a paragraph's text at charPos (its end included), each in one
+        /// paragraph only, by their offset in it.</summary>
+        static List<KeyValuePair<int, object>> InlineAt(TxDocument doc, int charPos, int len, HashSet<object> inline)
+        {
+            var list = new List<KeyValuePair<int, object>>();
+            foreach (var fr in doc.FrameList)
+                if (fr.Location.IsEmpty && fr.TextPosition >= charPos && fr.TextPosition <= charPos + len && inline.Add(fr))
+                    list.Add(new KeyValuePair<int, object>(fr.TextPosition - charPos, fr));
+            foreach (var im in doc.ImageList)
+                if (im.TextPosition >= charPos && im.TextPosition <= charPos + len && inline.Add(im))
+                    list.Add(new KeyValuePair<int, object>(im.TextPosition - charPos, im));
+            return list;
+        }
+
+        /// <summary>The size in twips of a frame or an image.</summary>
+        static Size SizeOf(object o) { var f = o as TextFrame; return f != null ? f.Size : ((Image)o).Size; }
+
         static HorizontalAlignment cellAlign(TxTableBlock tb, int r, int c)
         {
             var ps = tb.Rows[r][c];
@@ -438,20 +452,20 @@ namespace TXTextControl
         }
 
         // ------------------------------------------------------------------ lines
-        internal sealed class TxPiece { internal string Text; internal TxRun Run; internal float Width; internal bool IsTab; internal bool IsSpace; internal TextFrame Frame; }
+        internal sealed class TxPiece { internal string Text; internal TxRun Run; internal float Width; internal bool IsTab; internal bool IsSpace; internal object Frame; }   // Frame: a text frame or an image
         internal sealed class TxLine { internal readonly List<TxPiece> Pieces = new List<TxPiece>(); internal float Height; internal float Ascent; internal float Width; }
 
         static float LineHeight(Font f) { return f.SizeInPoints * 1.2f; }
 
-        /// <summary>The lines of a paragraph; frames (at their offset in it) stand in the text like one large character.</summary>
-        internal static List<TxLine> BreakLines(TxPara para, float width, ITxMeasure m, List<KeyValuePair<int, TextFrame>> frames = null)
+        /// <summary>The lines of a paragraph; frames and images (at their offset in it) stand in the text like one large character.</summary>
+        internal static List<TxLine> BreakLines(TxPara para, float width, ITxMeasure m, List<KeyValuePair<int, object>> frames = null)
         {
             var lines = new List<TxLine>();
             // split runs into words, spaces and tabs
             var pieces = new List<TxPiece>();
             if (para.Bullet) pieces.Add(new TxPiece { Text = "\u2022 ", Run = new TxRun { Text = "\u2022 ", Font = para.EmptyFont, Color = Color.Black } });
             int at = 0;   // offset of the run in the paragraph
-            Action<int> framesAt = k => { if (frames != null) foreach (var f in frames) if (f.Key == k) pieces.Add(new TxPiece { Text = "", Frame = f.Value, Width = f.Value.Size.Width / 20f }); };
+            Action<int> framesAt = k => { if (frames != null) foreach (var f in frames) if (f.Key == k) pieces.Add(new TxPiece { Text = "", Frame = f.Value, Width = SizeOf(f.Value).Width / 20f }); };
             foreach (var r in para.Runs)
             {
                 int i = 0;
@@ -514,7 +528,7 @@ namespace TXTextControl
             return lines;
         }
 
-        static bool FrameAt(List<KeyValuePair<int, TextFrame>> frames, int k)
+        static bool FrameAt(List<KeyValuePair<int, object>> frames, int k)
         {
             if (frames != null) foreach (var f in frames) if (f.Key == k) return true;
             return false;
@@ -523,7 +537,7 @@ namespace TXTextControl
         static void Finish(TxLine line, TxPara para)
         {
             float h = 0, w = 0;
-            foreach (var p in line.Pieces) { h = Math.Max(h, p.Frame != null ? p.Frame.Size.Height / 20f : LineHeight(p.Run.Font)); }
+            foreach (var p in line.Pieces) { h = Math.Max(h, p.Frame != null ? SizeOf(p.Frame).Height / 20f : LineHeight(p.Run.Font)); }
             if (h == 0) h = LineHeight(para.EmptyFont ?? new Font("Arial", 10f));
             // width without trailing spaces
             int last = line.Pieces.Count - 1;
@@ -541,8 +555,10 @@ namespace TXTextControl
             else if (align == HorizontalAlignment.Center) x = left + (right - left - line.Width) / 2;
             foreach (var p in line.Pieces)
             {
-                // a frame stands on the line's foot like a character
-                if (p.Frame != null) PlaceFrame(page, p.Frame, x + dx, y + line.Height - p.Frame.Size.Height / 20f + dy, m);
+                // a frame or an image stands on the line's foot like a character
+                var sz = p.Frame == null ? Size.Empty : SizeOf(p.Frame);
+                if (p.Frame is TextFrame) PlaceFrame(page, (TextFrame)p.Frame, x + dx, y + line.Height - sz.Height / 20f + dy, m);
+                else if (p.Frame != null) page.Items.Add(new TxImageItem { Rect = new RectangleF(x + dx, y + line.Height - sz.Height / 20f + dy, sz.Width / 20f, sz.Height / 20f), Image = (Image)p.Frame });
                 if (!p.IsTab && !p.IsSpace && p.Text.Length > 0)
                 {
                     // bottom-align runs of different sizes on the line

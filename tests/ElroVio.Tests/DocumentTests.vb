@@ -1773,6 +1773,21 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
+    ''' <summary>Adds the picture file png to the document's first position as the user does: row tool "Grafik hinzufügen" (addPicA),
+    ''' frmPIC: Öffnen, the file, OK.</summary>
+    Private Shared Sub AddPictureToFirstPosition(ByVal f As FChild, ByVal png As String)
+        Dim grid As UltraGrid = Member(f, "UltraGrid1")
+        grid.ActiveRow = grid.Rows(0)
+        OnDialog(Of frmPIC)(Sub(d)
+                                TextTests.OnFileDialog(png)
+                                CType(Member(d, "cmd3"), Object).PerformClick()
+                                Pump()
+                                CType(Member(d, "cmd1"), Object).PerformClick()
+                            End Sub)
+        ClickTool(f, "addPicA")
+        Pump(200)
+    End Sub
+
     ''' <summary>Issue 136.1: a picture added to an article position (row tool "Grafik hinzufügen", frmPIC: Öffnen, a PNG, OK) is stored
     ''' in imgR and shows in the Bild column at once, with no message; "Grafik löschen" removes it from imgR and hides the column again
     ''' (the positions' article rows carry Bild, the number of their pictures, as the clipboard's rows do).</summary>
@@ -1786,21 +1801,46 @@ Public Class DocumentTests
         InProgram(Sub()
                       Dim f = SavedDocument("SdsInvoiceGridR", klid, 100, 50)
                       Dim grid As UltraGrid = Member(f, "UltraGrid1")
-                      grid.ActiveRow = grid.Rows(0)
+                      AddPictureToFirstPosition(f, png)
                       Dim aid = CLng(grid.ActiveRow.Cells("AID").Value)
-                      OnDialog(Of frmPIC)(Sub(d)
-                                              TextTests.OnFileDialog(png)
-                                              CType(Member(d, "cmd3"), Object).PerformClick()
-                                              Pump()
-                                              CType(Member(d, "cmd1"), Object).PerformClick()
-                                          End Sub)
-                      ClickTool(f, "addPicA")
-                      Pump(200)
                       Assert.Equal(1L, CLng(Query("SELECT COUNT(*) FROM imgR WHERE refa=@p0", aid).Rows(0)(0)))
                       Assert.False(grid.DisplayLayout.Bands("Artikel").Columns("Img").Hidden)
                       ClickTool(f, "delPicA")
                       Assert.Equal(0L, CLng(Query("SELECT COUNT(*) FROM imgR WHERE refa=@p0", aid).Rows(0)(0)))
                       Assert.True(grid.DisplayLayout.Bands("Artikel").Columns("Img").Hidden)
+                      Assert.Empty(UnexpectedMessages())
+                  End Sub)
+    End Sub
+
+    ''' <summary>Issue 139.1: an invoice whose position 1 has a picture (Grafik hinzufügen) prints from the list's Drucken with the
+    ''' picture in position 1's row: below its text and above position 2's (the print puts it at the end of the row's cell).</summary>
+    <Fact>
+    Public Sub PictureOfPositionIsPrintedInItsRow()
+        Dim kunde = "Bilddruck " & (DateTime.Now.Ticks Mod 100000000).ToString
+        Dim klid = NewCustomer(kunde)
+        Dim png = IO.Path.Combine(IO.Path.GetTempPath, "position139.png")
+        Using b As New Drawing.Bitmap(40, 30), g = Drawing.Graphics.FromImage(b)
+            g.Clear(Drawing.Color.Red)
+            b.Save(png, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        InProgram(Sub()
+                      Dim f = SavedDocument("SdsInvoiceGridR", klid, 100, 50)
+                      AddPictureToFirstPosition(f, png)
+                      Dim list = Member(Stg.frmL, "SdsInvoiceGridR")
+                      PrintTests.ActivateRow(list, f.BelegID)
+                      Dim since = Date.Now.AddSeconds(-1)
+                      ClickTool(list, "Drucken")
+                      Assert.Contains("Position 2", PrintedPdf(since, kunde))
+                      Dim xml = New IO.DirectoryInfo(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= since).Select(
+                          Function(x)
+                              Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftohtml", "-xml -stdout -zoom 1 """ & x.FullName & """ """ & IO.Path.Combine(IO.Path.GetTempPath, "position139") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                                  Return p.StandardOutput.ReadToEnd()
+                              End Using
+                          End Function).First(Function(x) x.Contains(kunde))
+                      Dim top = Function(word As String) CInt(Text.RegularExpressions.Regex.Match(xml, "<text top=""(\d+)""[^>]*>" & word).Groups(1).Value)
+                      Dim img = Text.RegularExpressions.Regex.Match(xml, "<image top=""(\d+)"" left=""\d+"" width=""\d+"" height=""(\d+)""")
+                      Assert.True(img.Success, "picture printed")
+                      Assert.InRange(CInt(img.Groups(1).Value), top("Position 1") + 1, top("Position 2") - CInt(img.Groups(2).Value))
                       Assert.Empty(UnexpectedMessages())
                   End Sub)
     End Sub
