@@ -1831,12 +1831,7 @@ Public Class DocumentTests
                       Dim since = Date.Now.AddSeconds(-1)
                       ClickTool(list, "Drucken")
                       Assert.Contains("Position 2", PrintedPdf(since, kunde))
-                      Dim xml = New IO.DirectoryInfo(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= since).Select(
-                          Function(x)
-                              Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftohtml", "-xml -stdout -zoom 1 """ & x.FullName & """ """ & IO.Path.Combine(IO.Path.GetTempPath, "position139") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                                  Return p.StandardOutput.ReadToEnd()
-                              End Using
-                          End Function).First(Function(x) x.Contains(kunde))
+                      Dim xml = PrintedPdfXml(since, kunde)
                       Dim top = Function(word As String) CInt(Text.RegularExpressions.Regex.Match(xml, "<text top=""(\d+)""[^>]*>" & word).Groups(1).Value)
                       Dim img = Text.RegularExpressions.Regex.Match(xml, "<image top=""(\d+)"" left=""\d+"" width=""\d+"" height=""(\d+)""")
                       Assert.True(img.Success, "picture printed")

@@ -266,6 +266,18 @@ Public Module TestEnv
         Return pages
     End Function
 
+    ''' <summary>The layout (pdftohtml -xml at zoom 1, with `options` such as -i, which leaves the pictures out) of the print job
+    ''' since `since` whose text holds `mark` (call after PrintedPdf has waited for it); pictures are written beside the temp
+    ''' folder's "printed-pdf".</summary>
+    Public Function PrintedPdfXml(ByVal since As Date, ByVal mark As String, Optional ByVal options As String = "") As String
+        Return New DirectoryInfo(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= since).Select(
+            Function(x)
+                Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftohtml", "-xml -stdout " & options & " -zoom 1 """ & x.FullName & """ """ & Path.Combine(Path.GetTempPath, "printed-pdf") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    Return p.StandardOutput.ReadToEnd()
+                End Using
+            End Function).First(Function(x) x.Contains(mark))
+    End Function
+
     ''' <summary>Runs a query on the test database (for checks and set-up only).</summary>
     Public Function Query(ByVal sql As String, ParamArray args() As Object) As DataTable
         Using con As New MySql.Data.MySqlClient.MySqlConnection(String.Format("Server=127.0.0.1;Port={0};Database={1};Uid=root;Pwd=;", DbPort, DbName))

@@ -984,12 +984,7 @@ Public Class TextTests
                       Dim since = DateTime.Now.AddSeconds(-1)
                       DocumentTests.ClickTool(d, "Drucken")
                       Assert.Contains(mark, PrintedPdf(since, mark))
-                      Dim xml = New DirectoryInfo(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")).GetFiles("*.pdf").Where(Function(x) x.LastWriteTime >= since).Select(
-                          Function(x)
-                              Using p = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftohtml", "-xml -stdout -i -zoom 1 """ & x.FullName & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                                  Return p.StandardOutput.ReadToEnd()
-                              End Using
-                          End Function).First(Function(x) x.Contains(mark))
+                      Dim xml = PrintedPdfXml(since, mark, "-i")
                       Dim sizes = Text.RegularExpressions.Regex.Matches(xml, "fontspec id=""\d+"" size=""(\d+)""").Cast(Of Text.RegularExpressions.Match).Select(Function(m) CInt(m.Groups(1).Value)).Distinct
                       Assert.Equal({size}, sizes)
                       Assert.Empty(Messages)
