@@ -271,6 +271,13 @@ namespace TXTextControl
             if (!IsDisposed && (Pages != read.Pages.Count || InputPosition.Page != read.PageOf(SelectionStart))) RaiseChanged();
         }
 
+        /// <summary>A document loaded whole: the Changed handlers that follow read it anew, not the layout read before the load.</summary>
+        internal void ReadAnew()
+        {
+            if (_editTimer != null) _editTimer.Stop();
+            _edited = null;
+        }
+
         /// <summary>The typing paused: PageChanged and Changed once more when the caret's page or the page count read while typing
         /// are no longer so.</summary>
         private void OnPageTimer(object sender, EventArgs e)

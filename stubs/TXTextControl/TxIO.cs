@@ -130,7 +130,11 @@ namespace TXTextControl
                 int n = doc.Replace(s, doc.Box.SelectionLength, text);
                 doc.Box.Select(s + n, 0);
             }
-            else doc.SetPlainText(text);
+            else
+            {
+                if (doc.Owner != null) doc.Owner.ReadAnew();
+                doc.SetPlainText(text);
+            }
         }
 
         static void LoadRtf(TxDocument doc, string rtf, LoadSettings ls, bool sel)
@@ -155,6 +159,7 @@ namespace TXTextControl
                 try { doc.SetRtf(rtf); doc.TrimTo(savedLen); } finally { doc.Suppress--; }
                 if (model != null) ApplyModel(doc, model, 0, true);
                 doc.Box.Select(0, 0);
+                if (doc.Owner != null) doc.Owner.ReadAnew();
                 doc.ChangedPending = true; doc.EndEdit();
                 if (doc.Owner != null) doc.Owner.OnPageFormatChanged(EventArgs.Empty);
             }

@@ -408,6 +408,18 @@ Public Class PrintTests
         Return copy
     End Function
 
+    ''' <summary>Copies the active template, Rechnung (as CopyTemplate), and types Return at its end by real keys until it has two
+    ''' pages; returns the copy's ID.</summary>
+    Private Shared Function CopyTypedToTwoPages(ByVal f As frmDruckvorlagen, ByVal T As TXTextControl.TextControl) As Long
+        Dim copy = CopyTemplate(f, "Rechnung")
+        T.Focus()
+        XDo("key ctrl+End")
+        While T.Pages = 1
+            XDo("key Return")
+        End While
+        Return copy
+    End Function
+
     ''' <summary>Ends the program and drops the template copy of this ID.</summary>
     Private Shared Sub EndProgramDropping(ByVal copy As Long)
         Query("DELETE FROM StmVorlagen WHERE ID=@p0", copy)
@@ -627,12 +639,7 @@ Public Class PrintTests
                   Try
                       Dim f = OpenTemplate("Faktura", 2)
                       Dim T As TXTextControl.TextControl = Member(f, "TextControl1")
-                      copy = CopyTemplate(f, "Rechnung")
-                      T.Focus()
-                      XDo("key ctrl+End")
-                      While T.Pages = 1
-                          XDo("key Return")
-                      End While
+                      copy = CopyTypedToTwoPages(f, T)
                       Pump(1000)
                       Assert.Equal("2", TxT.PlatzhalterRead(T, "Seite"))
                       While T.Pages = 2
@@ -641,6 +648,33 @@ Public Class PrintTests
                       Pump(1000)
                       Assert.Equal("1", TxT.PlatzhalterRead(T, "Seite"))
                       Assert.Empty(Messages)
+                  Finally
+                      EndProgramDropping(copy)
+                  End Try
+              End Sub)
+    End Sub
+
+    ''' <summary>Issue 142: a copy of the invoice template made two pages long and saved, picked again in the list without an edit:
+    ''' its page field "Seite" reads 2 at once, and the window closes without asking to save.</summary>
+    <Fact>
+    Public Sub TwoPageTemplatePickedIsNotChanged()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  ClearMessages()
+                  Dim copy As Long
+                  Try
+                      Dim f = OpenTemplate("Faktura", 2)
+                      Dim T As TXTextControl.TextControl = Member(f, "TextControl1")
+                      copy = CopyTypedToTwoPages(f, T)
+                      DocumentTests.ClickTool(f, "Save")
+                      ActivateById(Member(f, "UltraGrid1"), 2)
+                      ActivateById(Member(f, "UltraGrid1"), copy)
+                      Assert.Equal("2", TxT.PlatzhalterRead(T, "Seite"))
+                      Pump(1000)
+                      f.Close()
+                      Pump()
+                      Assert.Empty(Messages)
+                      Assert.True(f.IsDisposed)
                   Finally
                       EndProgramDropping(copy)
                   End Try
