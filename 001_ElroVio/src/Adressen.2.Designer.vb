@@ -1488,7 +1488,7 @@ Partial Class Adressen
         UltraStatusPanel2.MarqueeInfo.MarqueeStyle = Infragistics.Win.UltraWinStatusBar.MarqueeStyle.Continuous
         UltraStatusPanel2.Padding = New System.Drawing.Size(6, 0)
         UltraStatusPanel2.SizingMode = Infragistics.Win.UltraWinStatusBar.PanelSizingMode.Spring
-        UltraStatusPanel2.Style = Infragistics.Win.UltraWinStatusBar.PanelStyle.DateTime
+        UltraStatusPanel2.Style = Infragistics.Win.UltraWinStatusBar.PanelStyle.Marquee
         UltraStatusPanel2.Text = "gefiltert"
         UltraStatusPanel2.Visible = False
         UltraStatusPanel3.SizingMode = Infragistics.Win.UltraWinStatusBar.PanelSizingMode.Automatic
