@@ -96,10 +96,10 @@ Partial Public Class Adressen
     Private Sub gotoFirstRowGrid1()
         Try
             With UltraGrid1
-                ' With a single row nothing is activated. The filter row at index 0 is skipped.
-                If .Rows.Count > 1 Then
+                ' With no rows nothing is activated. The filter row at index 0 is skipped.
+                If .Rows.Count > 0 Then
                     If .Rows(0).IsFilterRow Then
-                        .ActiveRow = .Rows(1)
+                        If .Rows.Count > 1 Then .ActiveRow = .Rows(1)
                     Else
                         .ActiveRow = .Rows(0)
                     End If
