@@ -74,8 +74,9 @@ Partial Public Class Adressen
                         ' counts the same as none.
                         druckBildschirmListe(UltraGrid1, activeListName, "", UltraGrid1.Selected.Rows.Count > 1)
                     ElseIf e.Tool.Key = "CFGphone" Then
-                        Dim dlg As New dlgWizzard(dlgWizzard.typFrmDialog.PhoneInpuMask)
-                        dlg.ShowDialog(Me)
+                        Using dlg As New dlgWizzard(dlgWizzard.typFrmDialog.PhoneInpuMask)
+                            dlg.ShowDialog(Me)
+                        End Using
                     End If
             End Select
 
