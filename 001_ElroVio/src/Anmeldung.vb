@@ -122,14 +122,23 @@ Public Class Anmeldung
             DBS = Me.DBMode.Value
 
             If DBS = typDatenbank.MySQL Then
-                con = "Data Source=" & Me.Srv.Text & ";DATABASE=" & Me.dbName.Text & ";User ID=" & Me.User.Text & ";Password=" & Me.PWD.Text
+                Dim _myb As New MySql.Data.MySqlClient.MySqlConnectionStringBuilder("Data Source=" & Me.Srv.Text)
+                _myb.Database = Me.dbName.Text
+                _myb.UserID = Me.User.Text
+                _myb.Password = Me.PWD.Text
+                con = _myb.ConnectionString
                 Dim _myc As New MySql.Data.MySqlClient.MySqlConnection(con)
                 _myc.Open()
                 _myc.Close()
                 _myc = Nothing
                 Return True
             ElseIf DBS = typDatenbank.MSSQL Then
-                con = "user id=" & Me.User.Text & ";password=" & Me.PWD.Text & ";initial catalog=" & Me.dbName.Text & ";data source=" & Me.Srv.Text & ";Connect Timeout=30"
+                Dim _sb As New SqlConnectionStringBuilder("data source=" & Me.Srv.Text)
+                _sb.UserID = Me.User.Text
+                _sb.Password = Me.PWD.Text
+                _sb.InitialCatalog = Me.dbName.Text
+                _sb.ConnectTimeout = 30
+                con = _sb.ConnectionString
                 Dim _conn As SqlConnection
                 _conn = New SqlClient.SqlConnection(con)
                 _conn.Open()
@@ -246,7 +255,7 @@ Public Class Anmeldung
             With Me.OpenFileDialog1
                 If Not (Me.dbPfadAcc.Text = "") Then
                     Dim dir As New FileInfo(Me.dbPfadAcc.Text)
-                    If dir.Exists Then .InitialDirectory = Me.dbPfadAcc.Text
+                    If dir.Exists Then .InitialDirectory = dir.DirectoryName
                 End If
                 .Filter = "MS Access-Datenbank (*.mdb)|*.mdb"
                 .FilterIndex = 1
@@ -375,7 +384,11 @@ Public Class Anmeldung
         Try
             Dim sqlStr As String = ""
             ' No initial catalog is given, so only the administrator login is checked.
-            sqlStr = "user id=" & Me.msAdmin.Text & ";password=" & Me.msAdminPWD.Text & ";data source=" & Me.msSrv.Text & ";Connect Timeout=30"
+            Dim _sb As New SqlConnectionStringBuilder("data source=" & Me.msSrv.Text)
+            _sb.UserID = Me.msAdmin.Text
+            _sb.Password = Me.msAdminPWD.Text
+            _sb.ConnectTimeout = 30
+            sqlStr = _sb.ConnectionString
             Dim _conn As SqlConnection
             _conn = New SqlClient.SqlConnection(sqlStr)
             _conn.Open()
