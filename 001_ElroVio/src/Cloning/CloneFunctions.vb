@@ -194,7 +194,7 @@ Public Module CloneFunctions
                 cdFaktura.speichern(vonTabelle.ToString)
             End If
 
-            Fkts.CursorCurrentWait()
+            System.Windows.Forms.Cursor.Current = Cursors.Default
 
             If Not Pan Is Nothing Then
                 Pan.ProgressBarInfo.Value = 0
