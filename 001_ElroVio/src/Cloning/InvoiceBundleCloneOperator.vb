@@ -323,9 +323,10 @@ Public Class InvoiceBundleCloneOperator
 						For i As Integer = 0 To fromRate.Rows.Count - 1
 							Dim newI As DataRow = .NewRow
 							For Each rc As DataColumn In fromRate.Columns
-								' AID and FNr are rekeyed to the new article and invoice. All
-								' other columns are copied as they are.
-								If rc.ColumnName = "AID" Then
+								' AID and FNr are rekeyed to the new article and invoice. ZAID is
+								' left to the new row. All other columns are copied as they are.
+								If rc.ColumnName = "ZAID" Then
+								ElseIf rc.ColumnName = "AID" Then
 									newI(rc.ColumnName) = newAID
 								ElseIf rc.ColumnName = "FNr" Then
 									newI(rc.ColumnName) = NewR
