@@ -144,7 +144,7 @@ Partial Public Class Druck
                     TextControl1.Selection.Bold = stl.Checked
                 ElseIf stl.Key = "ULined" Then
                     If stl.Checked Then
-                        TextControl1.Selection.Underline = TXTextControl.FontUnderlineStyle.Bold
+                        TextControl1.Selection.Underline = TXTextControl.FontUnderlineStyle.Single
                     Else
                         TextControl1.Selection.Underline = TXTextControl.FontUnderlineStyle.None
                     End If
@@ -268,12 +268,14 @@ Partial Public Class Druck
                 btn = UltraToolbarsManager1.Tools.Item("ULined")
                 If .IsCommonValueSelected(TXTextControl.Selection.Attribute.Underline) Then
                     ' Any underline style other than None or Double counts as a single underline.
-                    ' With mixed underlines this button keeps its previous state.
+                    ' With mixed underlines this button is cleared.
                     If .Underline = TXTextControl.FontUnderlineStyle.None Or .Underline = TXTextControl.FontUnderlineStyle.Double Then
                         btn.Checked = False
                     Else
                         btn.Checked = True
                     End If
+                Else
+                    btn.Checked = False
                 End If
                 btn = UltraToolbarsManager1.Tools.Item("ULineDouble")
 
