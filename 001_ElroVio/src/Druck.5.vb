@@ -75,13 +75,15 @@ Partial Public Class Druck
                         End If
                     End If
                 End With
+                wizTbl.Dispose()
 
                 'Textfeld/Marke
             ElseIf e.Tool.Key = "PLH" Then
                 Dim wizDlg As New dlgWizzard(dlgWizzard.typFrmDialog.TextField)
                 wizDlg.obj = Me
+                wizDlg.ActiveControl = wizDlg.strName
                 wizDlg.ShowDialog(Me)
-                wizDlg.strName.Focus()
+                wizDlg.Dispose()
             ElseIf e.Tool.Key = "delPLH" Then
                 ' GetItem returns Nothing when the caret is not inside a text field, so the user
                 ' is told to click into one.
