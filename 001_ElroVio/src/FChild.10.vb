@@ -218,7 +218,7 @@ Partial Public Class FChild
 
     ''' <summary>
     ''' Copies a clipboard row into a new grid row of the given band and returns the new row's key
-    ''' (PID, AID or ZAID) for use as the children's parent. Returns "" on error. Columns are
+    ''' (PID, AID or ZAID) for use as the children's parent. An error is passed on. Columns are
     ''' matched by index, so the clipboard table and the band must share column order. Column 0 is
     ''' skipped, as are read-only and null source values. The parent link column is set afterwards.
     ''' </summary>
@@ -285,8 +285,7 @@ Partial Public Class FChild
                 End With
             End If
         Catch ex As Exception
-            Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Zeile anfügen")
-            Return ""
+            Throw
         End Try
     End Function
 
@@ -315,7 +314,7 @@ Partial Public Class FChild
                     strRteNewID = Me.newZeile(dvC(i).Row, CStr(NrStart + i), "Artikel", ID)
                     If Not dsC.Tables("ZuAb") Is Nothing Then
                         Dim dvSub As New DataView(dsC.Tables("ZuAb"))
-                        dvSub.RowFilter = "AID=" & CStr(dsC.Tables("Artikel").Rows(i).Item("AID"))
+                        dvSub.RowFilter = "AID=" & CStr(dvC(i).Row.Item("AID"))
                         If dvSub.Count > 0 Then
                             Me.insertEbene(UGrid, dsC, 1, "ZuAb", dvSub, strRteNewID)
                         End If
@@ -342,7 +341,7 @@ Partial Public Class FChild
                 Next
             End If
         Catch ex As Exception
-            Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Zeilen einfügen")
+            Throw
         End Try
     End Sub
 
