@@ -236,7 +236,8 @@ Partial Public Class FChild
     Public Sub editGridRow(ByVal rw As UltraGridRow)
         Try
             If rw.Band.Key = "Position" Then
-                With New dlgEditP(rw)
+                Using dlgP As New dlgEditP(rw)
+                With dlgP
                     If .ShowDialog(Me) = DialogResult.OK Then
                         ' Only the caption or body that was actually changed is written back
                         ' before the row is committed.
@@ -245,14 +246,18 @@ Partial Public Class FChild
                         rw.Update()
                     End If
                 End With
+                End Using
 
             ElseIf rw.Band.Key = "Artikel" Then
-                With New dlgEditA(Fkts.changeBool(Me.hideAufmass), rw, False)
+                Using dlgA As New dlgEditA(Fkts.changeBool(Me.hideAufmass), rw, False)
+                With dlgA
                     ' A new dialog is created on each call, so the handler is attached to that
                     ' instance only.
                     AddHandler .ClickedOK, AddressOf dlgEditA_clickedOK
                     .ShowDialog(Me)
+                    RemoveHandler .ClickedOK, AddressOf dlgEditA_clickedOK
                 End With
+                End Using
             End If
 
         Catch ex As Exception
