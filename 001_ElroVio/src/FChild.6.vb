@@ -330,8 +330,9 @@ Partial Public Class FChild
                 ' The cash dialog opens for every payment mode except Credit, and only for a
                 ' customer with ID above 0.
                 If pMode <> ElroVio.priveVio.sdsZahlungsverkehr.TypePaymentMode.Credit Then
-                  Dim dC As New dlgCash(Me.rwBeleg, clsP, pMode, cA)
-                  dC.ShowDialog(Me)
+                  Using dC As New dlgCash(Me.rwBeleg, clsP, pMode, cA)
+                    dC.ShowDialog(Me)
+                  End Using
                 End If
               End If
             End With
