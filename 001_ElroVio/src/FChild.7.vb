@@ -164,7 +164,7 @@ Partial Public Class FChild
     Private Sub Datum_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Datum.ValueChanged
         ' Only edits made in the date editor recalculate here. The due date is the invoice date
         ' plus the term's days, for example 14 days after the 1st gives the 15th.
-        If Datum.IsInEditMode Then
+        If Datum.IsInEditMode AndAlso Not IsNothing(ZZID.ActiveRow) Then
             ZZ.Value = DateAdd(DateInterval.Day, ZZID.ActiveRow.Cells("Zahlungsziel").Value, Datum.Value)
         End If
     End Sub
