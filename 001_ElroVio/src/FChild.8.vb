@@ -221,6 +221,8 @@ Partial Public Class FChild
 
             If Me.UltraTabControl1.SelectedTab.Index <> 2 Then
                 Beep()
+                isLoading = False
+                isAddingNew = False
                 Return Nothing
             End If
 
@@ -357,6 +359,8 @@ Partial Public Class FChild
             End If
 
             dlg.ShowDialog(Me)
+            RemoveHandler dlg.ClickedOK, AddressOf Me.dlgEditA_clickedOK
+            dlg.Dispose()
             dlg = Nothing
         Catch ex As Exception
             sdsMessage(ex.Message, title:="Blanko-Artikel erstellen")
