@@ -58,8 +58,10 @@ Partial Public Class FListe
             ' Only the grid belonging to the cloned table is refreshed.
             If e.CloneTable = clsFakturaBaseData.TableFakturaModul.AB Then
                 SdsInvoiceGridAB.showBelegInfo()
-            Else
+            ElseIf e.CloneTable = clsFakturaBaseData.TableFakturaModul.R Then
                 SdsInvoiceGridR.showBelegInfo()
+            Else
+                SdsInvoiceGridA.showBelegInfo()
             End If
         Catch ex As Exception
             Cursor.Current = Cursors.Default
@@ -160,7 +162,7 @@ Partial Public Class FListe
                     MSG.showMessage("Auf Stornos und Gutschriften sind keine Zahlungen möglich.", MsgBoxStyle.Exclamation)
                 Else
                     If e.IsBruttoPositiv Then
-                        Dim dopz As New dlgZVOP(e.CustomerID, "0", e.ID)
+                        Using dopz As New dlgZVOP(e.CustomerID, "0", e.ID)
                         ' The dialog raises ZahlungsStatusChanged while open, so the grid row
                         ' status is updated before the dialog closes.
                         AddHandler dopz.ZahlungsStatusChanged, AddressOf dopz_ZahlungsStatusChanged
@@ -175,6 +177,7 @@ Partial Public Class FListe
                                 Me.Cursor = Fkts.crEnd
                             End If
                         End If
+                        End Using
                     ElseIf e.IsBruttoNegativ Then
                         ' A negative gross amount opens no payment dialog; the user may only mark
                         ' the credit note as done.
@@ -196,7 +199,7 @@ Partial Public Class FListe
     Private Sub SdsInvoiceGridR_RegulationClicked(ByVal sender As Object, ByVal e As sdsInvoiceGrid.InvoiceRegulationEventArgs) Handles SdsInvoiceGridR.RegulationClicked
         Try
             If e.GridRows.Count > 0 Then
-                Dim DLG As New dlgFBelegStatus(e.GridRows.Count, dlgFBelegStatus.typDLG.Zahlung)
+                Using DLG As New dlgFBelegStatus(e.GridRows.Count, dlgFBelegStatus.typDLG.Zahlung)
                 If DLG.ShowDialog(Me) = DialogResult.OK Then
                     Cursor.Current = Cursors.WaitCursor
                     For Each GRow As UltraGridRow In e.GridRows
@@ -217,6 +220,7 @@ Partial Public Class FListe
                     SdsInvoiceGridR.showBelegInfo()
                     Cursor.Current = Cursors.Default
                 End If
+                End Using
             End If
         Catch ex As Exception
             MSG.showMessage(ex.Message)
