@@ -377,13 +377,15 @@ Partial Public Class FMDI
                         End If
                     Next
                 End If
-                Dim b As Infragistics.Win.UltraWinGrid.UltraGridBand = .Bands("AP")
-                ' The check keeps KID from being added to the sort twice when the layout is
-                ' initialized again. The sort is ascending without grouping.
-                If Not b.SortedColumns.Exists("KID") Then
-                    b.SortedColumns.Add("KID", False, False)
+                If .Bands.Count > 1 Then
+                    Dim b As Infragistics.Win.UltraWinGrid.UltraGridBand = .Bands("AP")
+                    ' The check keeps KID from being added to the sort twice when the layout is
+                    ' initialized again. The sort is ascending without grouping.
+                    If Not b.SortedColumns.Exists("KID") Then
+                        b.SortedColumns.Add("KID", False, False)
+                    End If
+                    b = Nothing
                 End If
-                b = Nothing
             End With
             ' The count label is refreshed after each new layout as well as after each filter
             ' change.
@@ -407,7 +409,9 @@ Partial Public Class FMDI
                             Dim row As Infragistics.Win.UltraWinGrid.UltraGridRow = CType(elem.GetContext(GetType(Infragistics.Win.UltraWinGrid.UltraGridRow)), Infragistics.Win.UltraWinGrid.UltraGridRow)
                             ' The grid row object itself is the drag data, so the drop target has
                             ' to read an UltraGridRow.
-                            .DoDragDrop(row, DragDropEffects.Copy)
+                            If Not row Is Nothing Then
+                                .DoDragDrop(row, DragDropEffects.Copy)
+                            End If
                         End If
                     End If
                 End With
