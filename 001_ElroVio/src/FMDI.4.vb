@@ -261,7 +261,7 @@ Partial Public Class FMDI
 
                 R_A.Update()
 
-                frmA.activeArtikelPos = New clsArtikelPosBase(CType(ComboWGP.SelectedRow.Cells("WgpID").Value, Long), CType(ComboWGP.SelectedRow.Cells("tp").Value, typPreisliste), CType(ComboWGP.SelectedRow.Cells("Version").Value, Integer), clsArtikelPosBase.typArtikelParameter.GlasIsoKombination, CLng(da!AID))
+                frmA.activeArtikelPos = New clsArtikelPosBase(CType(ComboWGP.SelectedRow.Cells("WgpID").Value, Long), CType(ComboWGP.SelectedRow.Cells("tp").Value, typPreisliste), CType(ComboWGP.SelectedRow, UltraGridRow).get_Cell_Integer("Version"), clsArtikelPosBase.typArtikelParameter.GlasIsoKombination, CLng(da!AID))
                 ' The same bytes written to aData are read back into the position object, so both
                 ' describe the same combination.
                 frmA.activeArtikelPos.readArtikelParameter(.ElmeliaIsolierglasKombination)
@@ -359,7 +359,7 @@ Partial Public Class FMDI
 
               R_A.Update()
 
-              frmA.activeArtikelPos = New clsArtikelPosBase(CType(ComboWGP.SelectedRow.Cells("WgpID").Value, Long), CType(ComboWGP.SelectedRow.Cells("tp").Value, typPreisliste), CType(ComboWGP.SelectedRow.Cells("Version").Value, Int32), clsArtikelPosBase.typArtikelParameter.GlasIsoKombination, 0)
+              frmA.activeArtikelPos = New clsArtikelPosBase(CType(ComboWGP.SelectedRow.Cells("WgpID").Value, Long), CType(ComboWGP.SelectedRow.Cells("tp").Value, typPreisliste), CType(ComboWGP.SelectedRow, UltraGridRow).get_Cell_Integer("Version"), clsArtikelPosBase.typArtikelParameter.GlasIsoKombination, 0)
               frmA.activeArtikelPos.readArtikelParameter(.GothaerIsolierglasKombination)
             End If
           End If
