@@ -99,7 +99,7 @@ Public Class GridLayoutBuffer
         Try
             ' On an empty buffer this throws and Nothing is returned.
             M.Position = 0
-            Dim A(M.Length) As Byte
+            Dim A(M.Length - 1) As Byte
             M.Read(A, 0, M.Length)
             ' Leaves the stream at the start for LoadLayoutFromBuffer.
             M.Position = 0
