@@ -352,7 +352,7 @@ Partial Public Class MW
                         ' Otherwise the raw number columns keep their place and only get the
                         ' zero-filling format.
                         .Columns("FID").Format = fnrFID.ZeroFillingFormatString
-                        StandardColFilterEndsWith(.Columns("FIDF"))
+                        StandardColFilterEndsWith(.Columns("FID"))
                         If .Columns.Exists("RNR") And CFG.Globale.showRechnungsNrIntern Then
                             .Columns("RNR").Format = fnrFID.ZeroFillingFormatString
                             StandardColFilterEndsWith(.Columns("RNR"))
