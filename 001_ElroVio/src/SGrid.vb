@@ -540,11 +540,10 @@ Module SGrid
             With dataC
                 .ValueMember = strVal
                 .DisplayMember = cdFaktura.DataSet1.Tables(strTabelle).Columns(iText).ToString
-                ' The value is taken from the table's first row, not from the filtered view. That
-                ' row may not match strFilter.
-                If cdFaktura.DataSet1.Tables(strTabelle).Rows.Count > 0 Then
-                    Dim Rw As DataRow = cdFaktura.DataSet1.Tables(strTabelle).Rows(0)
-                    .Value = Rw.Item(strVal)
+                ' The value is taken from the first row of the filtered view, so it matches
+                ' strFilter.
+                If dView.Count > 0 Then
+                    .Value = dView(0)(strVal)
                 End If
             End With
         Catch ex As Exception
@@ -1701,7 +1700,7 @@ gehtNICHT:
                 If canEdit Then
                     Return True
                 Else
-                    sdsMessage("Bitte markieren Sie eine Zeile.", MsgBoxStyle.Exclamation)
+                    If showMessage Then sdsMessage("Bitte markieren Sie eine Zeile.", MsgBoxStyle.Exclamation)
                     Return False
                 End If
 
