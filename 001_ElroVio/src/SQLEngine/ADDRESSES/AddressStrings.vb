@@ -23,7 +23,7 @@ Module AddressStrings
 
         Else
             ' concat returns null if any argument is null, so the optional parts go through if().
-            Return "select KLID, concat(Firma, char(10), if(Zusatz is not null,concat(Zusatz,char(10)),'') ,if(PF is not null,concat('Postfach ',PF),''),char(10),concat(PLZ,space(1),Ort),if(Land is not null,concat(char(10),Land),'')) as Firmenkunden, Firma, Zusatz from KL where KzFirma<>0 and KNR>0 order by Firma"
+            Return "select KLID, concat(Firma, char(10), if(Zusatz is not null,concat(Zusatz,char(10)),'') ,if(ifnull(PF,'')<>'',concat('Postfach ',PF),ifnull(Strasse,'')),char(10),concat(PLZ,space(1),Ort),if(Land is not null,concat(char(10),Land),'')) as Firmenkunden, Firma, Zusatz from KL where KzFirma<>0 and KNR>0 order by Firma"
 
         End If
     End Function
