@@ -17,13 +17,13 @@ Module modColumnExpressions
         Try
             If byBreak Then
                 If ColorsName = "White" Then
-                    Return "'<span style=" & Chr(34) & "color:White;" & Chr(34) & "><span style=" & Chr(34) & "font-weight:bold;" & Chr(34) & ">' + iif(isnull(Bezeichnung,'')='',trim(iif([Typ]>2 ,[Internet] ,[Nummer])),trim(iif([Typ]>2 ,[Internet] ,[Nummer])) + '</span><br/>' + Bezeichnung + '</span>')"
+                    Return "'<span style=" & Chr(34) & "color:White;" & Chr(34) & "><span style=" & Chr(34) & "font-weight:bold;" & Chr(34) & ">' + iif(isnull(Bezeichnung,'')='',trim(iif([Typ]>2 ,[Internet] ,[Nummer])) + '</span></span>',trim(iif([Typ]>2 ,[Internet] ,[Nummer])) + '</span><br/>' + Bezeichnung + '</span>')"
                 Else
                     Return "iif(isnull(Bezeichnung,'')='',trim(iif([Typ]>2 ,[Internet] ,[Nummer])),trim(iif([Typ]>2 ,[Internet] ,[Nummer])) +  '<br/><span style=" & Chr(34) & "color:" & ColorsName & ";" & Chr(34) & ">' + Bezeichnung + '</span>')"
                 End If
             Else
                 If ColorsName = "White" Then
-                    Return "'<span style=" & Chr(34) & "color:White;" & Chr(34) & "><span style=" & Chr(34) & "font-weight:bold;" & Chr(34) & ">' + iif(isnull(Bezeichnung,'')='',trim(iif([Typ]>2 ,[Internet] ,[Nummer])),trim(iif([Typ]>2 ,[Internet] ,[Nummer])) + '</span>' + ' ' + Bezeichnung + '</span>')"
+                    Return "'<span style=" & Chr(34) & "color:White;" & Chr(34) & "><span style=" & Chr(34) & "font-weight:bold;" & Chr(34) & ">' + iif(isnull(Bezeichnung,'')='',trim(iif([Typ]>2 ,[Internet] ,[Nummer])) + '</span></span>',trim(iif([Typ]>2 ,[Internet] ,[Nummer])) + '</span>' + ' ' + Bezeichnung + '</span>')"
                 Else
                     Return "iif(isnull(Bezeichnung,'')='',trim(iif([Typ]>2 ,[Internet] ,[Nummer])),trim(iif([Typ]>2 ,[Internet] ,[Nummer]) + ' ' + '<span style=" & Chr(34) & "color:" & ColorsName & ";" & Chr(34) & ">' + Bezeichnung + '</span>'))"
                 End If
