@@ -308,10 +308,10 @@ Namespace SQLEngine.DATEV
 
 					If CFG.Globale.CreditorUseContactList Then
 						If .CreditorNumberType = sdsConfiguration.ParameterFinanceDataExport.TypeFinancePersonAccount.DATEV Then
-							' Here Brutto keeps the sign of Betrag. The other branches pass
-							' abs(Betrag) and carry the direction only in SH.
+							' Like the other branches, this one passes abs(Betrag) and carries
+							' the direction only in SH.
 							Return _
-													  "select RNR, " & BDatum & ", LFNR as LNR, LFNR + " & CFG.Globale.FinanceDataExportSettings.DatevCreditorStartNumber & " as Kreditor, Lieferant, Betrag as Brutto, " & MwSt & ", Vermerk, SK, ncost, " & SH & " from Zahlungen where Betrag<>0 and Betrag<>MWST and SK is not null and  " & Zeitraum & " order by Datum, Beleg"
+													  "select RNR, " & BDatum & ", LFNR as LNR, LFNR + " & CFG.Globale.FinanceDataExportSettings.DatevCreditorStartNumber & " as Kreditor, Lieferant, abs(Betrag) as Brutto, " & MwSt & ", Vermerk, SK, ncost, " & SH & " from Zahlungen where Betrag<>0 and Betrag<>MWST and SK is not null and  " & Zeitraum & " order by Datum, Beleg"
 
 						ElseIf .CreditorNumberType = sdsConfiguration.ParameterFinanceDataExport.TypeFinancePersonAccount.UserInput Then
 							Dim InnerJoinKL As String
@@ -438,9 +438,10 @@ Namespace SQLEngine.DATEV
 			Try
 				' The creditor account is KLID plus the creditor start number. Without LoadAll,
 				' only contacts whose datevcred is null are listed.
-				If LoadAll Then Return "select distinct KL.KLID, KL.KLID + " & CFG.Globale.FinanceDataExportSettings.DatevCreditorStartNumber & " as Kred, KzFirma, Firma, Nachname, Vorname, Strasse, KL.Ort from KL inner join R on KL.KLID=R.KLID order by Nachname, Vorname, KL.Ort, Strasse"
+				Dim LfnrKLID As String = If(CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL, "convert(bigint,Zahlungen.LFNR)", If(CFG.Client.MainDB.DBSystem = typDatenbank.MySQL, "cast(Zahlungen.LFNR as signed)", "clng(Zahlungen.LFNR)"))
+				If LoadAll Then Return "select distinct KL.KLID, KL.KLID + " & CFG.Globale.FinanceDataExportSettings.DatevCreditorStartNumber & " as Kred, KzFirma, Firma, Nachname, Vorname, Strasse, KL.Ort from KL inner join Zahlungen on KL.KLID=" & LfnrKLID & " order by Nachname, Vorname, KL.Ort, Strasse"
 				Return _
-					"select distinct KL.KLID, KL.KLID + " & CFG.Globale.FinanceDataExportSettings.DatevCreditorStartNumber & " as Kred, KzFirma, Firma, Nachname, Vorname, Strasse, KL.Ort from KL inner join R on KL.KLID=R.KLID where datevcred is null order by Nachname, Vorname, KL.Ort, Strasse"
+					"select distinct KL.KLID, KL.KLID + " & CFG.Globale.FinanceDataExportSettings.DatevCreditorStartNumber & " as Kred, KzFirma, Firma, Nachname, Vorname, Strasse, KL.Ort from KL inner join Zahlungen on KL.KLID=" & LfnrKLID & " where datevcred is null order by Nachname, Vorname, KL.Ort, Strasse"
 			Catch ex As Exception
 				Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
 				Return String.Empty
