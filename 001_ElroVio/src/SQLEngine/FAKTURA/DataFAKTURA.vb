@@ -220,7 +220,7 @@ Namespace SQLEngine.FAKTURA
                         "union select R.FID as  NR, R.RNR as iRNR, R.YNR as JNR, R.KLID as KNR, Debitor, Kunde, " & Anschrift & BruttoMWST & _
                         " R.Datum, ZZ as Fällig, RStorno.Datum as Storniert, keyB  from (((R inner join RStorno on R.FID=RStorno.FID) left join KL on R.KLID=KL.KLID) " & _
                         "left join (select WID, max(ID) as maxID from R " & _
-                        "left join (select FID as ID, WorkflowID as WID from R )as SUBQ on (R.WorkflowID=SUBQ.WID and R.FID > ID) group by WID) as RPREV on R.WorkflowID=RPREV.WID) " & _
+                        "left join (select FID as ID, WorkflowID as WID from R )as SUBQ on (R.WorkflowID=SUBQ.WID and R.FID > ID) group by WID) as RPREV on (R.WorkflowID=RPREV.WID and R.FID>RPREV.maxID)) " & _
                         "left join (select FID as F, GesamtPreis as PBRUTTO, MWSTBetrag as PMWST from R) as PB on RPREV.maxID=PB.F " & _
                         "where " & Datum & " and storniert <> 0 and WorkflowID is not null"
             Catch ex As Exception
