@@ -19,7 +19,7 @@ Module DataIARF
         ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
             Return "select ZID, TZID, R.FID, " & LastRNR & " as RNR, OPZE.Datum, R.Datum as RDatum, Betrag as ZE, Betrag + ifnull(Skonto,0) as Betrag, OPZE.MWST, Skonto from OPZE inner join R on OPZE.ARFID=R.FID where OPZE.FID=" & LastFID & " and OPZE.Datum<'" & Format(DateINV, "yyyy-MM-dd HH:mm:ss") & "' order by OPZE.Datum, OPZE.MWST"
         Else 'MSSQL
-            Return "select ZID, TZID, R.FID,  " & LastRNR & " as RNR, OPZE.Datum, R.Datum as RDatum, Betrag as ZE, Betrag + isnull(Skonto ,0) as Betrag, OPZE.MWST, Skonto from OPZE inner join R on OPZE.ARFID=R.FID where OPZE.FID=" & LastFID & " and OPZE.Datum<'" & DateINV & "' order by OPZE.Datum, OPZE.MWST"
+            Return "select ZID, TZID, R.FID,  " & LastRNR & " as RNR, OPZE.Datum, R.Datum as RDatum, Betrag as ZE, Betrag + isnull(Skonto ,0) as Betrag, OPZE.MWST, Skonto from OPZE inner join R on OPZE.ARFID=R.FID where OPZE.FID=" & LastFID & " and OPZE.Datum<'" & DateINV.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' order by OPZE.Datum, OPZE.MWST"
         End If
     End Function
 
@@ -33,7 +33,7 @@ Module DataIARF
         ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
             Return "select sum(Betrag + ifnull(Skonto,0)) as Betrag, OPZE.MWST from OPZE inner join R on OPZE.ARFID=R.FID where OPZE.FID=" & LastFID & " and OPZE.Datum<'" & Format(DateINV, "yyyy-MM-dd HH:mm:ss") & "' group by OPZE.MWST"
         Else 'MSSQL
-            Return "select sum(Betrag + isnull(Skonto ,0)) as Betrag, OPZE.MWST from OPZE inner join R on OPZE.ARFID=R.FID where OPZE.FID=" & LastFID & " and OPZE.Datum<'" & DateINV & "' group by OPZE.MWST"
+            Return "select sum(Betrag + isnull(Skonto ,0)) as Betrag, OPZE.MWST from OPZE inner join R on OPZE.ARFID=R.FID where OPZE.FID=" & LastFID & " and OPZE.Datum<'" & DateINV.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' group by OPZE.MWST"
         End If
     End Function
 
@@ -93,9 +93,9 @@ Module DataIARF
             Dim ExcludeSKZ As String
             ExcludeSKZ = ""
             If CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
-                ExcludeSKZ = " iif(Geb is null,0,Geb) + iif(Zins is null,0,Zins) as MK"
+                ExcludeSKZ = " iif(Geb is null,0,Geb) + iif(Zins is null,0,Zins)"
             Else 'MSSQL
-                ExcludeSKZ = " ISNULL(Geb,0) + ISNULL(Zins,0) as MK"
+                ExcludeSKZ = " ISNULL(Geb,0) + ISNULL(Zins,0)"
             End If
             If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then ExcludeSKZ = ExcludeSKZ.Replace("ISNULL(", "IFNULL(")
 
