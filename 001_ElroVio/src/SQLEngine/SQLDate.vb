@@ -32,7 +32,7 @@ Namespace SQLEngine
                         ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
                             ' Between is inclusive at both ends. dtVon keeps its own time, while
                             ' dtBis is stretched to 23:59:59.
-                            Zeitraum = strFeld & " between '" & dtVon & "' and '" & New Date(dtBis.Year, dtBis.Month, dtBis.Day, 23, 59, 59) & "' "
+                            Zeitraum = strFeld & " between '" & dtVon.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & New Date(dtBis.Year, dtBis.Month, dtBis.Day, 23, 59, 59).ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' "
 
                         End If
                 End Select
@@ -74,12 +74,12 @@ Namespace SQLEngine
                             Return Feld & convertTypVergleich(typV) & " '" & Format(D, "yyyy-MM-dd") & " 23:59:59'"
 
                         ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
-                            ' The Access literal is month/day/year without a time, so this branch
-                            ' matches the one under Case Else.
-                            Return Feld & convertTypVergleich(typV) & "#" & DatePart(DateInterval.Month, D).ToString & "/" & DatePart(DateInterval.Day, D).ToString & "/" & DatePart(DateInterval.Year, D).ToString & "#"
+                            ' The Access literal is month/day/year with the time 23:59:59, so rows
+                            ' later on that day still match.
+                            Return Feld & convertTypVergleich(typV) & AccessConvertDateTimeSQL(New Date(D.Year, D.Month, D.Day, 23, 59, 59))
 
                         ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
-                            Return Feld & convertTypVergleich(typV) & "'" & New Date(D.Year, D.Month, D.Day, 23, 59, 59) & "' "
+                            Return Feld & convertTypVergleich(typV) & "'" & New Date(D.Year, D.Month, D.Day, 23, 59, 59).ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' "
 
                         Else
                             sdsMessage("Syntax ist für diese Anwendung nicht verfügbar. Wenden Sie sich bitte an den Hersteller.", MsgBoxStyle.Exclamation, "Achtung: Datumsvergleich")
@@ -95,7 +95,7 @@ Namespace SQLEngine
                             Return Feld & convertTypVergleich(typV) & "#" & DatePart(DateInterval.Month, D).ToString & "/" & DatePart(DateInterval.Day, D).ToString & "/" & DatePart(DateInterval.Year, D).ToString & "#"
 
                         ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
-                            Return Feld & convertTypVergleich(typV) & "'" & D & "'"
+                            Return Feld & convertTypVergleich(typV) & "'" & D.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
 
                         Else
                             sdsMessage("Syntax ist für diese Anwendung nicht verfügbar. Wenden Sie sich bitte an den Hersteller.", MsgBoxStyle.Exclamation, "Achtung: Datumsvergleich")
