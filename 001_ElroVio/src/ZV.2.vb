@@ -156,7 +156,7 @@ Partial Public Class ZV
                                 infoZVText.Text = .ActiveRow.Cells("Vermerk").Text
                                 ' FID greater than 0 marks an incoming payment booked on an
                                 ' invoice.
-                                If .ActiveRow.Cells("FID").Value > 0 Then
+                                If IsNumeric(.ActiveRow.Cells("FID").Value) AndAlso .ActiveRow.Cells("FID").Value > 0 Then
                                     infoZETyp.Text = "Zahlung auf Rechnung"
                                 Else
                                     infoZETyp.Text = "Zahlung nicht auf Rechnung"
