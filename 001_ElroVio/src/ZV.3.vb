@@ -260,9 +260,9 @@ Partial Public Class ZV
                     End With
                 End If
             End With
-            ' Totals are always placed on UltraGrid1, whichever band was passed in. The Count = 0
+            ' Totals are placed on the layout of the band that was passed in. The Count = 0
             ' check adds the sumZE/sumM/sumN keys only once.
-            With UltraGrid1.DisplayLayout
+            With bnd.Layout
                 If .Bands(0).Summaries.Count = 0 Then
                     .Override.SummaryDisplayArea = Infragistics.Win.UltraWinGrid.SummaryDisplayAreas.BottomFixed
                     .Override.SummaryFooterCaptionVisible = Infragistics.Win.DefaultableBoolean.False
@@ -349,7 +349,7 @@ Partial Public Class ZV
                         If CFG.Globale.showFakturaYearIndex Then
                             .Columns("YNR").Hidden = False
                             .Columns("YNR").Format = nrFormat.ZeroFillingFormatString
-                            .Columns("YNR").Header.Caption = "i-RNr."
+                            .Columns("YNR").Header.Caption = "Jahresindex"
                             StandardColFilterEndsWith(.Columns("YNR"))
                         Else
                             .Columns("YNR").Hidden = True
@@ -370,7 +370,7 @@ Partial Public Class ZV
 
                     If CFG.Globale.showFakturaYearIndex Then
                         .Columns("YNR").Hidden = False
-                        .Columns("YNR").Header.Caption = "i-RNr."
+                        .Columns("YNR").Header.Caption = "Jahresindex"
                     Else
                         .Columns("YNR").Hidden = True
                     End If
