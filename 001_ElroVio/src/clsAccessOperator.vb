@@ -110,6 +110,7 @@ Public Class clsAccessOperator
             Return True
         Catch ex As Exception
             sdsMessage(ex.Message, , "Daten abfragen")
+            closeConn()
             Return False
         End Try
 
@@ -188,6 +189,7 @@ Public Class clsAccessOperator
             Return True
         Catch ex As Exception
             sdsMessage(ex.Message)
+            closeConn()
             Return False
         End Try
     End Function
@@ -203,6 +205,7 @@ Public Class clsAccessOperator
         Catch ex As Exception
             ' The command text is added to the message so the failing statement can be seen.
             sdsMessage(ex.Message & " Befehls-Zeile: " & strCommand)
+            closeConn()
             Return False
         End Try
     End Function
@@ -218,6 +221,7 @@ Public Class clsAccessOperator
             Return returnval
         Catch ex As Exception
             sdsMessage(ex.Message)
+            closeConn()
             Return False
         End Try
     End Function
@@ -242,6 +246,7 @@ Public Class clsAccessOperator
 
         Catch ex As Exception
             sdsMessage(ex.Message)
+            closeConn()
             Return 0
         End Try
     End Function
@@ -299,6 +304,8 @@ Public Class clsAccessOperator
 
         Catch ex As Exception
             sdsMessage(ex.Message, , "Speichern neu")
+            e.Errors = ex
+            e.Status = UpdateStatus.ErrorsOccurred
         End Try
     End Sub
 
