@@ -6,6 +6,7 @@ Public Class clsClipBeleg
     Public CutExecuted As Boolean = False
     Public SouceBandKey As String = "Artikel"
     Public sourceForm As FChild = Nothing
+    Private rwCutRows As New List(Of Infragistics.Win.UltraWinGrid.UltraGridRow)
 
 
     ''' <summary>
@@ -75,7 +76,12 @@ Public Class clsClipBeleg
                     fillDataRowCopySelection(rwSource, ztbl)
                 End If
             End With
-            If cut = True Then rwCut = rwSource
+            If cut = True Then
+                rwCut = rwSource
+                For Each rwSel As Infragistics.Win.UltraWinGrid.UltraGridRow In rwSource
+                    rwCutRows.Add(rwSel)
+                Next
+            End If
         Catch ex As Exception
             sdsMessage(ex.Message, , "Zeilen kopieren")
         End Try
@@ -158,13 +164,12 @@ Public Class clsClipBeleg
             ' blCut is cleared even when nothing was deleted, so a second call deletes nothing.
             If blCut = True Then
                 If sourceForm IsNot Nothing And rwCut IsNot Nothing Then
-                    If rwCut.Count > 0 Then
+                    If rwCutRows.Count > 0 Then
                         sourceForm.isCutting = True
-                        ' The count is read once at loop start. Index 0 is deleted on each pass,
-                        ' which relies on each deleted row leaving the selection so the next row
-                        ' moves up to index 0.
-                        For i As Integer = 0 To rwCut.Count - 1
-                            rwCut(0).Delete()
+                        ' The rows selected at cut time are deleted one by one, independent of
+                        ' the grid's current selection.
+                        For Each rwDel As Infragistics.Win.UltraWinGrid.UltraGridRow In rwCutRows
+                            rwDel.Delete()
                         Next
                         sourceForm.isCutting = False
                         CutExecuted = True
