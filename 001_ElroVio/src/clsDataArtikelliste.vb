@@ -198,9 +198,9 @@ Public Class clsDataArtikelliste
 
                         ' The relation is created without constraints, so ZuAbschlag rows without
                         ' a matching TID do not make the add fail. It is added only when ElmeliaZR
-                        ' is first loaded. viewGothaerZuAbschlag uses the same relation name, and
-                        ' a DataSet holds each relation name only once.
-                        .Relations.Add("ZuAbschlag", .Tables("ElmeliaZR").Columns("TID"), .Tables("ZuAbschlag").Columns("TID"), False)
+                        ' is first loaded. viewGothaerZuAbschlag may have taken the name already,
+                        ' and a DataSet holds each relation name only once.
+                        .Relations.Add(If(.Relations.Contains("ZuAbschlag"), "ElmeliaZuAbschlag", "ZuAbschlag"), .Tables("ElmeliaZR").Columns("TID"), .Tables("ZuAbschlag").Columns("TID"), False)
                     End If
                 End With
                 Dim dv As New DataView(ds.Tables("ElmeliaZR"))
@@ -268,9 +268,9 @@ Public Class clsDataArtikelliste
                     If Not .Tables.Contains("GothZR") Then
                         loadDaten("GothZR")
 
-                        ' Same relation name as in viewElmeliaZuAbschlag, and it is added only on
-                        ' the first load of GothZR.
-                        .Relations.Add("ZuAbschlag", .Tables("GothZR").Columns("TID"), .Tables("ZuAbschlag").Columns("TID"), False)
+                        ' Same relation name as in viewElmeliaZuAbschlag unless that name is already
+                        ' taken, and it is added only on the first load of GothZR.
+                        .Relations.Add(If(.Relations.Contains("ZuAbschlag"), "GothZuAbschlag", "ZuAbschlag"), .Tables("GothZR").Columns("TID"), .Tables("ZuAbschlag").Columns("TID"), False)
                     End If
                 End With
                 Dim dv As New DataView(ds.Tables("GothZR"))
