@@ -792,7 +792,7 @@ Public Class clsDataEMail
     Public Sub loadIncomingMails()
         Try
             With DataSet1
-                If Not .Tables.Contains(MailTables(1)) Then
+                If Not .Tables.Contains("MailIn") Then
                     Dim SQL As String = "select id, absender, an, subject, body, bodytext, ishtml, isread, bdyenc, subenc, erstellt, gesendet, dn, archiv " & _
                         "from MailIn left join (select mid, first(eadress) as an from ToIn group by mid, cc  having cc=0) as MTO on MailIn.id=MTO.mid where archiv=0"
                     Me.loadDaten("MailIn", SQL)
