@@ -203,7 +203,10 @@ Public Class clsDataFBeleg
     End Sub
     Public Property Fällig() As Date
         Get
-            Return getRowValue("ZZ")
+            If rwR Is Nothing OrElse rwR.IsNull("ZZ") Then
+                Return Nothing
+            End If
+            Return CDate(rwR.Item("ZZ"))
         End Get
         Set(ByVal Value As Date)
             setRowValue("ZZ", Value)
@@ -211,7 +214,10 @@ Public Class clsDataFBeleg
     End Property
     Public Property BelegDatum() As Date
         Get
-            Return getRowValue("Datum")
+            If rwR Is Nothing OrElse rwR.IsNull("Datum") Then
+                Return Nothing
+            End If
+            Return CDate(rwR.Item("Datum"))
         End Get
         Set(ByVal Value As Date)
             setRowValue("Datum", Value)
@@ -321,7 +327,11 @@ Public Class clsDataFBeleg
     End Property
     Public Property KzGliederungsbeleg() As Integer
         Get
-            Return getRowValue("KzGlp")
+            Dim objRetVal As Object = getRowValue("KzGlp")
+            If IsNumeric(objRetVal) = False Then
+                Return 0
+            End If
+            Return CInt(objRetVal)
         End Get
         Set(ByVal Value As Integer)
             setRowValue("KzGlp", Value)
@@ -329,7 +339,11 @@ Public Class clsDataFBeleg
     End Property
     Public ReadOnly Property SkontoFrist() As Integer
         Get
-            Return getRowValue("ZZSFrist")
+            Dim objRetVal As Object = getRowValue("ZZSFrist")
+            If IsNumeric(objRetVal) = False Then
+                Return 0
+            End If
+            Return CInt(objRetVal)
         End Get
     End Property
     Public ReadOnly Property SkontoDatum() As Date
@@ -347,7 +361,11 @@ Public Class clsDataFBeleg
     End Property
     Public ReadOnly Property SkontoSatz() As Double
         Get
-            Return getRowValue("ZZSSatz")
+            Dim objRetVal As Object = getRowValue("ZZSSatz")
+            If IsNumeric(objRetVal) = False Then
+                Return 0
+            End If
+            Return CDbl(objRetVal)
         End Get
     End Property
     Public ReadOnly Property ZahlungsZielKurztext() As String
@@ -460,6 +478,9 @@ Public Class clsDataFBeleg
         Try
 
             ' Writes every loaded row of the table back. Errors are shown and reported as False.
+            If rwR IsNot Nothing AndAlso rwR.RowState = DataRowState.Detached Then
+                DataSet1.Tables(typTabelle.ToString).Rows.Add(rwR)
+            End If
             Return speichern(typTabelle.ToString)
 
         Catch ex As Exception
