@@ -119,7 +119,7 @@ Public Class clsDataListings
 
     Public Sub Dispose()
         Try
-            cd.Dispose()
+            If Not IsNothing(cd) Then cd.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
