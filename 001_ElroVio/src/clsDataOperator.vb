@@ -71,6 +71,7 @@ Public Class clsDataOperator
             If Not multiOperation Then Stg.closeConn()
             Return True
         Catch ex As Exception
+            If Not multiOperation Then Stg.closeConn()
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Daten abfragen")
             Return False
         End Try
@@ -140,6 +141,7 @@ Public Class clsDataOperator
 
             Return True
         Catch ex As Exception
+            If Not multiOperation Then Stg.closeConn()
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Daten abfragen")
             Return False
         End Try
@@ -324,9 +326,10 @@ Public Class clsDataOperator
                 Dim oleCmd As New MySqlCommand(strCommand, Stg.mysqlCon)
                 oleCmd.ExecuteScalar()
             End If
-            If Not multiOperation Then Stg.closeConn()
+            If closeCon AndAlso Not multiOperation Then Stg.closeConn()
             Return True
         Catch ex As Exception
+            If closeCon AndAlso Not multiOperation Then Stg.closeConn()
             Stg.sdsMessage(ex.Message)
             Return False
         End Try
@@ -349,6 +352,7 @@ Public Class clsDataOperator
             If Not multiOperation Then Stg.closeConn()
             executeCommandIgnoreError = String.Empty
         Catch ex As Exception
+            If Not multiOperation Then Stg.closeConn()
             Dim retVal As String = ex.Message
             Return retVal
         End Try
@@ -375,6 +379,7 @@ Public Class clsDataOperator
 
             Return mR
         Catch ex As Exception
+            If Not multiOperation Then Stg.closeConn()
             Stg.sdsMessage(ex.Message)
             Return False
         End Try
@@ -406,6 +411,7 @@ Public Class clsDataOperator
                 Return DefaultLong
             End If
         Catch ex As Exception
+            If closeCon Then Stg.closeConn()
             Stg.sdsMessage(ex.Message)
             Return Nothing
         End Try
@@ -583,6 +589,8 @@ Public Class clsDataOperator
             End If
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Speichern neu")
+            e.Errors = ex
+            e.Status = UpdateStatus.ErrorsOccurred
         End Try
     End Sub
 
@@ -604,6 +612,8 @@ Public Class clsDataOperator
             End If
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Speichern neu")
+            e.Errors = ex
+            e.Status = UpdateStatus.ErrorsOccurred
         End Try
     End Sub
 
@@ -625,6 +635,8 @@ Public Class clsDataOperator
             End If
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Speichern neu")
+            e.Errors = ex
+            e.Status = UpdateStatus.ErrorsOccurred
         End Try
     End Sub
 
@@ -757,6 +769,7 @@ Public Class clsDataOperator
             Stg.closeConn()
             Return True
         Catch ex As Exception
+            Stg.closeConn()
             Return False
         End Try
 
