@@ -350,7 +350,11 @@ Public Class clsDataZE
         Try
             Monat = datum.Month
             Jahr = datum.Year
-            Call loadZE()
+            If dR = sdsDeclarations.typDataRange.abMonat Then
+                Call loadZE(datum)
+            Else
+                Call loadZE()
+            End If
         Catch ex As Exception
 
             Stg.sdsMessage(ex.Message)
@@ -445,6 +449,7 @@ Public Class clsDataZE
             With DataSet1.Tables(strTBL)
                 ' When nothing was loaded, iAktuell = -1 marks rwR as a new detached row. Setters
                 ' can fill it, and speichernZE adds it to the table before saving.
+                Me.rwR = Nothing
                 If .Rows.Count = 0 Then
                     Me.iAktuell = -1
                     Me.rwR = .NewRow
@@ -455,6 +460,8 @@ Public Class clsDataZE
                             Exit For
                         End If
                     Next
+                Else
+                    Me.iAktuell = 0
                 End If
 
             End With
@@ -477,7 +484,10 @@ Public Class clsDataZE
             If alle = False Then
                 ' iAktuell = -1 means rwR is the new row from an empty load and is not yet in the
                 ' table.
-                If iAktuell = -1 Then DataSet1.Tables(strTBL).Rows.Add(Me.rwR)
+                If iAktuell = -1 Then
+                    DataSet1.Tables(strTBL).Rows.Add(Me.rwR)
+                    iAktuell = DataSet1.Tables(strTBL).Rows.IndexOf(Me.rwR)
+                End If
 
                 If Not rw Is Nothing Then
                     If rw.RowState = DataRowState.Detached Then DataSet1.Tables(strTBL).Rows.Add(rw)
