@@ -126,6 +126,7 @@ Public Class clsDbDataOperator
             Return True
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, , "Daten abfragen")
+            If Not multiOperation Then closeConn()
             Return False
         End Try
     End Function
@@ -180,6 +181,7 @@ Public Class clsDbDataOperator
             Return True
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, , "Daten abfragen")
+            If Not multiOperation Then closeConn()
             Return False
         End Try
     End Function
@@ -192,7 +194,7 @@ Public Class clsDbDataOperator
         Dim oleCommBuild As OleDb.OleDbCommandBuilder
         Dim mysqlCommBuild As MySql.Data.MySqlClient.MySqlCommandBuilder
         Try
-            openConn()
+            If Not openConn() Then Return False
             'DataAdapter füllen
             If thisDB.DBSystem = typDatenbank.Access Then
                 oleAdp = New OleDbDataAdapter("Select * from " & strTBL, oleCON)
@@ -228,7 +230,7 @@ Public Class clsDbDataOperator
         Dim oleCommBuild As OleDb.OleDbCommandBuilder
         Dim mysqlCommBuild As MySql.Data.MySqlClient.MySqlCommandBuilder
         Try
-            openConn()
+            If Not openConn() Then Return False
             'DataAdapter füllen
             idFeld = IDFeldName
             If thisDB.DBSystem = typDatenbank.Access Then
@@ -265,7 +267,7 @@ Public Class clsDbDataOperator
         Dim oleCommBuild As OleDb.OleDbCommandBuilder
         Dim mysqlCommBuild As MySql.Data.MySqlClient.MySqlCommandBuilder
         Try
-            openConn()
+            If Not openConn() Then Return False
             'DataAdapter füllen
             idFeld = IDFeldName
             If thisDB.DBSystem = typDatenbank.Access Then
@@ -329,10 +331,11 @@ Public Class clsDbDataOperator
                 mysqlcom = New MySqlCommand(strCommand, mysqlCon)
                 mysqlcom.ExecuteScalar()
             End If
-            If Not multiOperation Then closeConn()
+            If closeCon Then closeConn()
             Return True
         Catch ex As Exception
             Stg.sdsMessage(ex.Message)
+            If closeCon Then closeConn()
             Return False
         End Try
     End Function
@@ -360,7 +363,8 @@ Public Class clsDbDataOperator
             Return res
         Catch ex As Exception
             Stg.sdsMessage(ex.Message)
-            Return False
+            If Not multiOperation Then closeConn()
+            Return Nothing
         End Try
     End Function
 
@@ -429,6 +433,8 @@ Public Class clsDbDataOperator
             End If
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, , "Speichern neu")
+            e.Errors = ex
+            e.Status = UpdateStatus.ErrorsOccurred
         End Try
     End Sub
 
@@ -449,6 +455,8 @@ Public Class clsDbDataOperator
             End If
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, , "Speichern neu")
+            e.Errors = ex
+            e.Status = UpdateStatus.ErrorsOccurred
         End Try
     End Sub
 
@@ -469,6 +477,8 @@ Public Class clsDbDataOperator
             End If
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, , "Speichern neu")
+            e.Errors = ex
+            e.Status = UpdateStatus.ErrorsOccurred
         End Try
     End Sub
 
