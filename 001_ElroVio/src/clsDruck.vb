@@ -112,6 +112,7 @@ Public Class clsDruck
                 ' Restores the template in T2 for the next record and puts a form-feed character
                 ' at the end of T to separate the records.
                 TxT.loadTXT(T2, strV)
+                modDruck.fillStandardPLH(T2)
                 With T.Selection
                     .Start = T.Text.Length
                     .Text = ChrW(12)
