@@ -45,7 +45,7 @@ Public Class clsEditorPreis
             Else
                 ' Mehrwertsteuer entfernen
                 valMWST = 0
-                If BaseBrutto Then
+                If BaseBrutto OrElse changedBrutto Then
                     nNetto.Value = nBrutto.Value
                 Else
                     nBrutto.Value = nNetto.Value
