@@ -61,15 +61,15 @@ Public Class clsGothaer
             ' Breite 95 and Höhe 140 are priced from the row H = 150, B = 100.
             Dim dv As DataView = PreisListe.viewPreisstaffel(0, False)
             With dv
-                .RowFilter = "H >=" & Höhe.ToString
+                .RowFilter = "H >=" & Höhe.ToString(System.Globalization.CultureInfo.InvariantCulture)
                 .Sort = "H"
                 If .Count > 0 Then PreisH = .Item(0).Item("H")
 
-                .RowFilter = " B >=" & Breite.ToString
+                .RowFilter = " B >=" & Breite.ToString(System.Globalization.CultureInfo.InvariantCulture)
                 .Sort = "B"
                 If .Count > 0 Then PreisB = .Item(0).Item("B")
 
-                .RowFilter = " H =" & PreisH.ToString & " and B =" & PreisB.ToString
+                .RowFilter = " H =" & PreisH.ToString(System.Globalization.CultureInfo.InvariantCulture) & " and B =" & PreisB.ToString(System.Globalization.CultureInfo.InvariantCulture)
                 .Sort = "H, B desc"
 
                 ' No row exists for that pair, so the pane is tried turned by 90 degrees, width
@@ -77,15 +77,15 @@ Public Class clsGothaer
                 If .Count = 0 Then
                     PreisH = 0
                     PreisB = 0
-                    .RowFilter = "H >=" & Breite.ToString
+                    .RowFilter = "H >=" & Breite.ToString(System.Globalization.CultureInfo.InvariantCulture)
                     .Sort = "H"
                     If .Count > 0 Then PreisH = .Item(0).Item("H")
 
-                    .RowFilter = " B >=" & Höhe.ToString
+                    .RowFilter = " B >=" & Höhe.ToString(System.Globalization.CultureInfo.InvariantCulture)
                     .Sort = "B"
                     If .Count > 0 Then PreisB = .Item(0).Item("B")
 
-                    .RowFilter = " H =" & PreisH.ToString & " and B =" & PreisB.ToString
+                    .RowFilter = " H =" & PreisH.ToString(System.Globalization.CultureInfo.InvariantCulture) & " and B =" & PreisB.ToString(System.Globalization.CultureInfo.InvariantCulture)
                     .Sort = "H, B desc"
                 End If
 
@@ -168,7 +168,7 @@ Public Class clsGothaer
             ' prozMenge is a percentage. A value of 10 leaves 90% of the price, and 100 leaves 0.
             If prozMenge > 0 Then
                 arr.doubleVal = arr.doubleVal * (100 - prozMenge) / 100
-                arr.Bezeichnung = get_ZRText_Mengennachlass(prozMenge)
+                arr.Bezeichnung += get_ZRText_Mengennachlass(prozMenge)
             End If
 
             arr.doubleVal = Math.Round(arr.doubleVal, 2)
