@@ -42,6 +42,8 @@ Public Class clsInputPos
                         UGrid.ActiveRow = SelectedRow.ParentRow.ParentRow
                     ElseIf InStr(SelectedRow.Band.Key, "Artikel") > 0 Then
                         UGrid.ActiveRow = SelectedRow.ParentRow
+                    Else
+                        UGrid.ActiveRow = SelectedRow
                     End If
                     ' Pasted chapters follow the anchor, and later chapters move up by iCount.
                     ' Example: with anchor Nr 3 and two rows pasted, the new rows get 4 and 5, and
@@ -123,8 +125,10 @@ Public Class clsInputPos
                 End If
             End If
         Catch ex As Exception
-            ' On an exception Einfügbar keeps whatever value it had, so it may still be True.
-            Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "Einfügeposition")
+            ' On an exception Einfügbar is set to False, and the error becomes the message the
+            ' caller shows.
+            Einfügbar = False
+            strMeldung = ex.Message
         End Try
     End Sub
     Public Property Einfügbar() As Boolean
