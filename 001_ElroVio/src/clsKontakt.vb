@@ -568,7 +568,7 @@ Public Class clsKontakt
                 ' The address row is removed first, and then the bank rows, connections and
                 ' vzKontakt entries that refer to it by KID. This is not one transaction, so a
                 ' failure part way through leaves the rest in place.
-                Stg.cdFaktura.speichernAdressen()
+                If Not Stg.cdFaktura.speichernAdressen() Then Return False
                 Dim db As New clsDataOperator
                 db.executeCommand("delete from vzbank where KID=" & id.ToString, True)
                 db.executeCommand("delete from Verbindungen where KID=" & id.ToString, True)
@@ -594,9 +594,11 @@ Public Class clsKontakt
             Dim id As Int64 = Me.ID
             Dim db As New clsDataOperator
 
-            db.executeCommand("delete from vzbank where KID=" & id.ToString, True)
-            db.executeCommand("delete from Verbindungen where KID=" & id.ToString, True)
-            Stg.cdFaktura.removeVzKontaktFromKLID(id, True)
+            If id > 0 Then
+                db.executeCommand("delete from vzbank where KID=" & id.ToString, True)
+                db.executeCommand("delete from Verbindungen where KID=" & id.ToString, True)
+                Stg.cdFaktura.removeVzKontaktFromKLID(id, True)
+            End If
 
             If Not IsNothing(rw) Then
                 rw.Delete()
