@@ -177,13 +177,13 @@ Public Class clsArtikelPosBase
             Dim tmpVal As Object
             If Me.tpPl = typPreisliste.Zentral Then
                 If CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
-                    sqlStr = "select Preis from ArtikelVKS where AID=" & Me.AID.ToString & " and B <=" & Seite.ToString(New System.Globalization.CultureInfo("en-us")) & " order by K desc limit 0,1"
+                    sqlStr = "select Preis from ArtikelVKS where AID=" & Me.AID.ToString & " and B <=" & Seite.ToString(New System.Globalization.CultureInfo("en-us")) & " order by B desc limit 0,1"
                 Else
-                    sqlStr = "select TOP 1 Preis from (select Preis from ArtikelVKS where AID=" & Me.AID.ToString & " and B <=" & Seite.ToString(New System.Globalization.CultureInfo("en-us")) & " order by K desc)"
+                    sqlStr = "select TOP 1 Preis from (select Preis from ArtikelVKS where AID=" & Me.AID.ToString & " and B <=" & Seite.ToString(New System.Globalization.CultureInfo("en-us")) & " order by B desc)"
                 End If
                 tmpVal = cdZentral.getExecuteVal(sqlStr, True)
             Else
-                sqlStr = "select TOP 1 Preis from (select Preis from ArtikelVKS where AID=" & Me.AID.ToString & " and B <=" & Seite.ToString(New System.Globalization.CultureInfo("en-us")) & " order by K desc)"
+                sqlStr = "select TOP 1 Preis from (select Preis from ArtikelVKS where AID=" & Me.AID.ToString & " and B <=" & Seite.ToString(New System.Globalization.CultureInfo("en-us")) & " order by B desc)"
                 tmpVal = cdExtern.getExecuteVal(sqlStr, True)
             End If
 
