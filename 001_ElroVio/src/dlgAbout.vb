@@ -25,7 +25,7 @@ Public Class dlgAbout
 
                     ElseIf .ApplicationType = sdsFakturaModule.TypeSDSFaktura.Basic Then
 
-                        LabelApplication.Text = .ApplicationType.ToString & " Edition"
+                        LabelEdition.Text = .ApplicationType.ToString & " Edition"
 
                     End If
 
