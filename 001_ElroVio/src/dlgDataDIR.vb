@@ -46,6 +46,7 @@ Public Class dlgDataDIR
             ' exist.
             If Not dir.Exists And Not doChange Then
                 dir.Create()
+                dir.Refresh()
             ElseIf Not dir.Exists Then
                 sdsMessage("Das Verzeichnis konnte nicht gefunden werden.", MsgBoxStyle.Exclamation, Nothing)
                 Exit Sub
