@@ -4,6 +4,8 @@ Public Class dlgEMailConfirm
 
     Dim MailDetail As New ElroVio.clsDataEMail
 
+    Private noMailKonto As Boolean = False
+
     ''' <summary>
     ''' Fills subject, recipient, a dated message and the sender account for a read receipt on
     ''' incoming mail idMailIN.
@@ -68,6 +70,7 @@ Public Class dlgEMailConfirm
 
                     sdsMessage("Kein Konto für den Mail- Versand gefunden: Modul 'E-Mail' > 'Konten'", MsgBoxStyle.Exclamation, Nothing)
                     Me.DialogResult = Windows.Forms.DialogResult.Cancel
+                    noMailKonto = True
 
                 End If
 
@@ -192,6 +195,14 @@ Public Class dlgEMailConfirm
 
         End Try
 
+
+    End Sub
+
+    Private Sub dlgEMailConfirm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+
+        If noMailKonto Then
+            Me.DialogResult = Windows.Forms.DialogResult.Cancel
+        End If
 
     End Sub
 
