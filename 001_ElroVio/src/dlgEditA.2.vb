@@ -199,11 +199,10 @@ Partial Public Class dlgEditA
             ' are taken from the totals. Otherwise the surcharge is the per-unit total minus the
             ' unit price. Example: Netto 120, quantity 2 and pStückNetto 50 give a surcharge of 60
             ' - 50 = 10.
-            If pStückBrutto.Value = 0 Or pStückNetto.Value = 0 Or lockProzRevCalculating Then
+            If pStückBrutto.Value = 0 Or pStückNetto.Value = 0 Or lockProzRevCalculating Or menge() = 0 Then
                 pDiffBrutto.Value = 0
                 pDiffNetto.Value = 0
-                pStückNetto.Value = Math.Round(Netto.Value / menge(), 2)
-                pStückBrutto.Value = Math.Round(Brutto.Value / menge(), 2)
+                calcStückPreisRev()
             Else
                 pDiffNetto.Value = Math.Round(Netto.Value / menge(), 2) - pStückNetto.Value
                 pDiffBrutto.Value = Math.Round(Brutto.Value / menge(), 2) - pStückBrutto.Value
@@ -252,7 +251,7 @@ Partial Public Class dlgEditA
                 get_StückPreisNetto = 0 ' 0 Stück könnten nur "sammelpositionen" ohne menge sein..
             Else
                 If Netto.Value = 0 Then
-                    get_StückPreisNetto = Math.Round(pStückNetto.Value / menge(), 2)
+                    get_StückPreisNetto = pStückNetto.Value
                 Else
                     get_StückPreisNetto = Math.Round(Netto.Value / menge(), 2)
                 End If
