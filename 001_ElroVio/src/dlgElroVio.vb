@@ -30,10 +30,10 @@ Public Class dlgElroVio
         ByVal gesNetto As Double, ByVal WerkStattRabatt As Boolean)
         Try
             With Me
-                .lblHead.Text = HeadText
                 ' Selecting a different tab raises SelectedTabChanged, which sets lblHead from the
                 ' tab Tag.
                 .UltraTabControl1.Tabs("ElmeliaMW").Selected = True
+                .lblHead.Text = HeadText
                 Netto = gesNetto
                 ' Pre-selects the surcharges from the order value: up to and including 300 EUR
                 ' checks the travel-cost surcharge, and below 75 EUR checks the minimum order
