@@ -247,6 +247,7 @@ Public Class dlgFChildVolume
                 ' price.
                 If Anzahl.Value = 0 Then
                     pStückNetto.Value = Netto.Value
+                    Brutto.Value = calcNettoBrutto(MWST.Value, Netto.Value, 2)
                 Else
                     ' The unit price is rounded to two places, so Netto 100 at amount 3 gives
                     ' 33.33, and 33.33 × 3 no longer equals 100.
