@@ -32,10 +32,10 @@ Public Class dlgGlasModell
                     itm.Value = dvM(i)("Bezeichnung").ToString
 
                     ' K1 is a 1-based image number, e.g. K1 = 3 shows image index 2. Negative K1
-                    ' keeps the default image; a K1 above the image count throws and stops the
-                    ' loop, so later rows are not listed.
+                    ' keeps the default image; a K1 above the image count also keeps the default
+                    ' image.
                     j = dvM(i)("K1")
-                    If j > 0 Then
+                    If j > 0 AndAlso j <= Me.ImageGlasModelle.Images.Count Then
                         itm.Appearance.Image = Me.ImageGlasModelle.Images(j - 1)
                     End If
                     .Items.Add(itm)
@@ -73,14 +73,13 @@ Public Class dlgGlasModell
             With Me
                 ' The item key is the ID text from the load loop, converted back to a number here.
                 .ModellID = e.Item.Key
-                ' This replaces the "K1<>0" filter on the caller's DataView, so afterwards it
-                ' holds only the clicked row, which dvM(0) relies on. The view keeps this filter
-                ' after the dialog closes.
-                .dvM.RowFilter = "ID=" & e.Item.Key.ToString
+                ' A separate view on the same table holds only the clicked row, which dvSel(0)
+                ' relies on. The caller's DataView keeps its filter.
+                Dim dvSel As New DataView(.dvM.Table, "ID=" & e.Item.Key.ToString, "", DataViewRowState.CurrentRows)
                 ' K3 is the single glass percentage and K2 the insulating glass percentage.
-                .valEinfach = .dvM(0)("K3")
-                .valIso = .dvM(0)("K2")
-                .ModellName = .dvM(0)("Bezeichnung")
+                .valEinfach = dvSel(0)("K3")
+                .valIso = dvSel(0)("K2")
+                .ModellName = dvSel(0)("Bezeichnung")
                 If Me.showEinfach = True Then
                     .LabelVal.Text = .ModellName & " -  Einfachglas: " & .valEinfach.ToString & "%" & "  Isolierglas: " & .valIso.ToString & "%"
                 Else
