@@ -79,10 +79,10 @@ Public Class dlgMailMerge
                     Dim d As Integer = .MaxValue - .Value
                     Dim a As Integer = .Value - UltraNumericEditor1.Value + 1
 
-                    UltraNumericEditor1.Value = .Value + 1
                     If d = 0 Then
                         Me.Close()
                     Else
+                        UltraNumericEditor1.Value = .Value + 1
                         ' Clamp the new end so it never passes the total.
                         If d > a Then
                             .Value += a
