@@ -85,6 +85,7 @@ Partial Public Class dlgProjekt
                 ' Setting ID raises ID_ValueChanged, which shows the participant grid and hides
                 ' this label. LabelSaved must be True before that happens.
                 Me.ID.Value = rw("ID")
+                If rw.IsNull("ncost") = False Then Me.nCost.Value = rw.Item("ncost")
             End If
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
@@ -372,6 +373,7 @@ Partial Public Class dlgProjekt
                             Stg.cdFaktura.ProjectClients.AddNewData(Me.ID.Value, dlg.IdData)
                         End If
                     End If
+                    dlg.Dispose()
                 Case "find"
                     dlgFind = New dlgSelectContact
                     ' The selection dialog opens at the mouse X position, offset 20 px to the
@@ -388,6 +390,7 @@ Partial Public Class dlgProjekt
                     End If
 
                     dlgFind.ShowDialog(Me)
+                    dlgFind.Dispose()
                 Case "phone"
                     If e.Tool.OwningMenu.Key = "menCustomer" Then
                         If Me.KLID.Value = 0 Then
@@ -400,6 +403,7 @@ Partial Public Class dlgProjekt
                         ' The contact person is added only when one is set.
                         If Me.KLPID.Value > 0 Then dlgTel.addContact(Me.KLPID.Value)
                         dlgTel.ShowDialog(Me)
+                        dlgTel.Dispose()
                     Else
                         Dim it As AdressCombination = Me.ActiveProjectClient
                         ' Both IDs are 0 only when no grid row is active.
@@ -410,6 +414,7 @@ Partial Public Class dlgProjekt
                             dlgTel.addContact(it.ID)
                             dlgTel.addContact(it.AnsprechpartnerID)
                             dlgTel.ShowDialog(Me)
+                            dlgTel.Dispose()
                         End If
 
                     End If
