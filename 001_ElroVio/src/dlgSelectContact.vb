@@ -257,17 +257,17 @@ Public Class dlgSelectContact
                 Dim G As UltraGrid = UltraGrid1
                 RaiseEvent ContactSelectedAll(Me, New SelectContactAllEventArgs(UltraGrid1, False))
                 ' The event is raised first and the dialog closes only afterwards, and only when
-                ' the whole unfiltered list was taken: no selected rows and no row hidden by the
-                ' filter. With a selection or an active filter the dialog stays open, so the user
-                ' can take further sets.
-                If G.Selected.Rows.Count = 0 And G.Rows.FilteredInRowCount = G.Rows.Count Then
+                ' the whole unfiltered list was taken: at most one selected row and no row hidden
+                ' by the filter. With a selection or an active filter the dialog stays open, so the
+                ' user can take further sets.
+                If G.Selected.Rows.Count <= 1 And G.Rows.FilteredInRowCount = G.Rows.Count Then
                     Me.Close()
                 End If
             ElseIf e.Tool.Key = "SELECTAP" Then
                 Dim G As UltraGrid = UltraGrid1
                 ' This is the same as "SELECT", but it asks handlers to prefer contact persons.
                 RaiseEvent ContactSelectedAll(Me, New SelectContactAllEventArgs(UltraGrid1, True))
-                If G.Selected.Rows.Count = 0 And G.Rows.FilteredInRowCount = G.Rows.Count Then
+                If G.Selected.Rows.Count <= 1 And G.Rows.FilteredInRowCount = G.Rows.Count Then
                     Me.Close()
                 End If
             ElseIf e.Tool.Key = "Close" Then
