@@ -293,6 +293,7 @@ Public Class dlgSystem
                 ' e.g. "C:\Daten\db.mdb" becomes "C:\Daten\db.cmp". A file without an extension
                 ' just gets ".cmp" appended.
                 Dim sFileDst As String = sNewFileName.Substring(0, sNewFileName.Length - Len(sFileSrc.Extension)) & ".cmp"
+                If File.Exists(sFileDst) Then File.Delete(sFileDst)
 
                 Dim dbEngne As New JRO.JetEngine
 
@@ -313,15 +314,15 @@ Public Class dlgSystem
                 ' If no .cmp file was produced, the original database is left as it was. The
                 ' maintenance index below is still reset.
                 If cFile.Exists Then
-                    cFile.CopyTo(sNewFileName, True)
-                    Stg.AddFileAccess(sNewFileName, "Jeder", FileSystemRights.FullControl)
+                    ' The .bak file is a copy of the original database, made before the original
+                    ' is overwritten with the compacted .cmp file.
+                    Dim sBakFileName As String = sNewFileName.Substring(0, sNewFileName.Length - Len(sFileSrc.Extension)) & ".bak"
+                    sFileSrc.CopyTo(sBakFileName, True)
+                    Stg.AddFileAccess(sBakFileName, "Jeder", FileSystemRights.FullControl)
 
                     Me.UltraProgressBar1.Value = 75
                     Me.UltraProgressBar1.Refresh()
 
-                    ' The .bak file is a second copy of the compacted .cmp file, made after the
-                    ' original has already been overwritten.
-                    sNewFileName = sNewFileName.Substring(0, sNewFileName.Length - Len(sFileSrc.Extension)) & ".bak"
                     cFile.CopyTo(sNewFileName, True)
                     Stg.AddFileAccess(sNewFileName, "Jeder", FileSystemRights.FullControl)
 
@@ -355,6 +356,11 @@ Public Class dlgSystem
             End If
 
         Catch ex As Exception
+            Try
+                If Stg.oleCON.State = System.Data.ConnectionState.Closed Then Stg.oleCON.Open()
+            Catch exCon As Exception
+                Stg.sdsMessage(exCon.Message)
+            End Try
             ' A counter above 100 means maintenance has failed for a long time. Only then is
             ' ReturnText filled for the caller.
             If CFG.Globale.DbWartungsIndex > 100 Then
