@@ -5,6 +5,8 @@ Imports Infragistics.Win
 Partial Public Class dlgZV
     Inherits System.Windows.Forms.Form
 
+    Private loadedID As Long = 0
+
     Private Sub readRow(Optional doCopy As Boolean = False) 'doCopy: CopyCommand (Tabelle AnlagenZahlung)
         Try
             If ID > 0 Then
@@ -21,8 +23,9 @@ Partial Public Class dlgZV
                     LabelID.Text = "Zahlung (Beleg " & ID.ToString & ")"
                     If Not doCopy Then
                         rw = dv(0).Row
+                        loadedID = ID
                         ' Resetting ID to 0 while keeping rw means the save overwrites this row,
-                        ' and storedMoreRows then reports True for any saved ID above 0. In copy
+                        ' and storedMoreRows compares the saved ID with loadedID. In copy
                         ' mode rw stays Nothing, so the loaded values are saved as a new row.
                         ID = 0 'so dass Tabelle _ZA entsprechend geschrieben wird
                     Else
@@ -41,7 +44,7 @@ Partial Public Class dlgZV
                             If IsNothing(Lieferant.SelectedRow) Then LFNR.Value = DBNull.Value Else LFNR.Value = Lieferant.SelectedRow.Cells("Kreditor").Value
                         Else
                             LFNR.Value = dv(0).Item("LFNR")
-                            Lieferant.Text = dv(0).Item("Lieferant")
+                            Lieferant.Text = dv(0).Item("Lieferant").ToString
                         End If
                         MWST.Value = dv(0).Item("MWST")
                         ' Betrag and MWST must already be set, because the percentage is derived
@@ -209,7 +212,7 @@ Partial Public Class dlgZV
             Try
                 ' True only when a save produced an ID different from the one the dialog was
                 ' opened with.
-                If newID > 0 And newID <> ID Then
+                If newID > 0 And newID <> ID And newID <> loadedID Then
                     Return True
                 Else
                     Return False
@@ -342,6 +345,8 @@ Partial Public Class dlgZV
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If client IsNot Nothing Then client.Dispose()
         End Try
     End Sub
 
