@@ -34,6 +34,7 @@ Partial Public Class dlgZV
                     With Me.UltraGrid1.DisplayLayout.Override
                         If .FilterUIType = Infragistics.Win.UltraWinGrid.FilterUIType.FilterRow Then
                             .AllowRowFiltering = Infragistics.Win.DefaultableBoolean.False
+                            .FilterUIType = Infragistics.Win.UltraWinGrid.FilterUIType.Default
                         Else
                             .AllowRowFiltering = Infragistics.Win.DefaultableBoolean.True
                             .FilterUIType = Infragistics.Win.UltraWinGrid.FilterUIType.FilterRow
