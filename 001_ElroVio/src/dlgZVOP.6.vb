@@ -57,6 +57,7 @@ Partial Public Class dlgZVOP
 
             ZE.Value = PayPartZE.Value
             Skonto.Value = PayPartSkonto.Value
+            sumZV.Value = ZE.Value + Skonto.Value
 
             ' With either amount zero the rate is 0. Without this check, ZE 0 and Skonto 5 would
             ' give 100 %.
@@ -211,6 +212,7 @@ Partial Public Class dlgZVOP
                     If SkontoProz.Value > 0 Then
 
                         Skonto.Value = ElroVio.Prozent.val_ProzentWert(ZE.Value, SkontoProz.Value, 2)
+                        sumZV.Value = ZE.Value + Skonto.Value
                     End If
                 End If
             End With
