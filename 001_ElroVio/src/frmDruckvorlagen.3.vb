@@ -100,7 +100,8 @@ err_:
                     If Stg.sdsMessage("Wollen Sie die vorhandene Auflistung ersetzen?", MsgBoxStyle.OkCancel) = DialogResult.Cancel Then Exit Sub
                     If Not .Tables.GetItem(98) Is Nothing Then
                         .Tables.Remove(98)
-                    ElseIf Not .Tables.GetItem(99) Is Nothing Then
+                    End If
+                    If Not .Tables.GetItem(99) Is Nothing Then
                         .Tables.Remove(99)
                     End If
                 End If
@@ -353,6 +354,16 @@ err_:
                     ' The new grid row becomes the active row. Everything below writes to it.
                     UltraGrid1.DisplayLayout.Bands(0).AddNew()
                     Me.TextControl1.Load(sFile, TXTextControl.StreamType.InternalFormat, ls)
+                    If TextControl1.Tables.GetItem(111) Is Nothing Then
+                        Stg.sdsMessage("Die Vorlage, die Sie importieren möchten, gehört nicht zu dieser Rubrik.", MsgBoxStyle.Exclamation)
+                        UltraGrid1.ActiveRow.CancelUpdate()
+                        If UltraGrid1.Rows.Count > 0 Then
+                            UltraGrid1.ActiveRow = UltraGrid1.Rows(0)
+                        Else
+                            TextControl1.ResetContents()
+                        End If
+                        Exit Sub
+                    End If
                     With TextControl1.Tables.GetItem(111).Cells
                         ' Cell 7 holds the exported "TypCopy" value. A file is accepted only if it
                         ' matches the current category typV(0).
