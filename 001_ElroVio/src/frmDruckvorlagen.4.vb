@@ -28,9 +28,11 @@ Partial Public Class frmDruckvorlagen
                     ' The table with ID 111 is import metadata inside the file. Row 1, column 7
                     ' must equal the category type in typV(0), and column 9 can carry a
                     ' description for the grid row.
-                    Dim SearchTab As TXTextControl.TableCellCollection = TextControl1.Tables.GetItem(111).Cells
+                    Dim SearchTable As TXTextControl.Table = TextControl1.Tables.GetItem(111)
+                    Dim SearchTab As TXTextControl.TableCellCollection = Nothing
+                    If Not IsNothing(SearchTable) Then SearchTab = SearchTable.Cells
 
-                    If SearchTab.GetItem(1, 7).Text = typV(0) Then ' Typ vorhanden und passend?
+                    If Not IsNothing(SearchTab) AndAlso SearchTab.GetItem(1, 7).Text = typV(0) Then ' Typ vorhanden und passend?
 
                         'Seiten-Paramter retten
                         TextControl1.Selection.Start = 0
@@ -63,6 +65,7 @@ Partial Public Class frmDruckvorlagen
                                 loadTXT(TextControl1, UltraGrid1.ActiveRow.Cells("Vorlage").Value)
                             End If
                         End If
+                        blChange = False
 
                     End If
                     SearchTab = Nothing
@@ -168,7 +171,11 @@ Partial Public Class frmDruckvorlagen
             e.DisplayPromptMsg = False
             ' Typ 0 marks sample templates. Only an admin may delete them, and other users are
             ' refused before any confirmation is asked.
-            If e.Rows.Item(0).Cells("Typ").Value = 0 And Not blAdmin Then
+            Dim blMuster As Boolean = False
+            For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In e.Rows
+                If r.Cells("Typ").Value = 0 Then blMuster = True
+            Next
+            If blMuster And Not blAdmin Then
                 sdsMessage("Mustervorlagen können nicht gelöscht werden.", MsgBoxStyle.Exclamation)
                 e.Cancel = True
             ElseIf sdsMessage("Wollen Sie die markierte Vorlage endgültig löschen?", MsgBoxStyle.OkCancel) = DialogResult.Cancel Then
