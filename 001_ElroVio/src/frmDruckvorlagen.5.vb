@@ -64,6 +64,8 @@ Partial Public Class frmDruckvorlagen
                 result = sdsMessage("Wollen Sie Ihre letzten Änderungen speichern?", MsgBoxStyle.YesNoCancel, Nothing)
                 If result = Windows.Forms.DialogResult.Yes Then
                     speichern()
+                    ' A failed save leaves blChange set (speichern shows the error), so the form stays open.
+                    If blChange And Not UltraGrid1.ActiveRow Is Nothing Then e.Cancel = True
                 ElseIf result = Windows.Forms.DialogResult.Cancel Then
                     e.Cancel = True
                 End If
@@ -126,8 +128,9 @@ Partial Public Class frmDruckvorlagen
             ElseIf e.Tool.Key = "VExport" Then
                 export_Vorlage()
             ElseIf e.Tool.Key = "Matchcodes" Then
-                Dim l As New dlgSelectionGrid(dlgSelectionGrid.typSelectionGrid.MatchCodeAutoText, "")
-                l.ShowDialog(Me)
+                Using l As New dlgSelectionGrid(dlgSelectionGrid.typSelectionGrid.MatchCodeAutoText, "")
+                    l.ShowDialog(Me)
+                End Using
             Else
                 ' On a sample template, only tools in the "Datei" category get past this point.
                 ' All other tools stop here with a message.
@@ -152,7 +155,7 @@ Partial Public Class frmDruckvorlagen
                 ElseIf e.Tool.Key = "VReplace" Then
                     replace_Vorlage()
                 ElseIf e.Tool.Key = "TBL" Then
-                    Dim ttbl As New dlgWizzard(dlgWizzard.typFrmDialog.Tabelle)
+                    Using ttbl As New dlgWizzard(dlgWizzard.typFrmDialog.Tabelle)
                     With ttbl
                         If .ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                             ' The table ID is passed only when it is numeric. Otherwise the table
@@ -164,6 +167,7 @@ Partial Public Class frmDruckvorlagen
                             End If
                         End If
                     End With
+                    End Using
                 ElseIf e.Tool.Key = "PLHdel" Then
                     ' GetItem returns Nothing when the caret is not inside a text field.
                     If TextControl1.TextFields.GetItem Is Nothing = False Then
