@@ -401,6 +401,7 @@ Public Class frmLabelPrint
         Try
             PrintDoc.PrinterSettings.PrinterName = setPrinterName
             Dim lclPrintDoc As Drawing.Printing.PrintDocument = PrintDoc
+            iPS = 0
             For i As Integer = 0 To lclPrintDoc.PrinterSettings.PaperSources.Count - 1
                 If lclPrintDoc.PrinterSettings.PaperSources(i).SourceName = setPaperSourceName Then
                     iPS = i
