@@ -15,7 +15,7 @@ Public Class frmMailPreview
         ' The header table is built only when a '>' follows "<body" in the converted HTML.
         ' Otherwise the body is shown without a header.
         Dim found As Integer = body.IndexOf("<body")
-        found = body.IndexOf(">", found)
+        If found >= 0 Then found = body.IndexOf(">", found)
         If found > 0 Then
           Dim gesendet As String = ""
           Dim toRecipients As String = ""
@@ -76,7 +76,7 @@ Public Class frmMailPreview
         .HeaderGroupBox.Visible = False
         Dim body As String = .BodyToHTML((rw.Cells("body").Value).ToString)
         Dim found As Integer = body.IndexOf("<body")
-        found = body.IndexOf(">", found)
+        If found >= 0 Then found = body.IndexOf(">", found)
         If found > 0 Then
           Dim gesendet As String = ""
           Dim toRecipients As String = ""
