@@ -90,9 +90,9 @@ Partial Public Class frmMailinglist
                     ShowArchivingDialog()
                 Else
                     Dim di As New IO.DirectoryInfo(Stg.MailTransfer.MailDataLists.AttachmentDir)
-                    ' CInt keeps the folder size in Integer range. A larger value raises an
-                    ' exception that the Catch below reports, and no dialog is offered.
-                    If sdsCalculation.CalulationFunctions.ToMegaByte(CInt(sdsFile.FolderFunction.DirectorySize(di.FullName)), 1) > sender.MailDataLists.MaxAttachmentDirectorySize Then
+                    ' CLng keeps the folder size in Long range, so folders larger than 2 GB are
+                    ' measured as well.
+                    If sdsCalculation.CalulationFunctions.ToMegaByte(CLng(sdsFile.FolderFunction.DirectorySize(di.FullName)), 1) > sender.MailDataLists.MaxAttachmentDirectorySize Then
                         ShowArchivingDialog()
                     End If
                 End If
