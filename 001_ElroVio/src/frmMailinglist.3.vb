@@ -325,7 +325,7 @@ Partial Public Class frmMailinglist
                             End If
                         End If
 
-                        msg.MarkForDeletion()
+                        If oid > 0 Then msg.MarkForDeletion()
                     Next
 
                     Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
