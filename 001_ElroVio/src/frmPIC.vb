@@ -32,6 +32,8 @@ Public Class frmPIC
                 Dim ep As New Imaging.EncoderParameters(1)
                 ep.Param(0) = New Imaging.EncoderParameter(Imaging.Encoder.Quality, CLng(PicQuality.Value))
                 Dim encoder As Imaging.ImageCodecInfo = getPICEncoderInfo("image/jpeg")
+                If ImgSized IsNot Nothing Then ImgSized.Dispose()
+                sp.Dispose()
                 sp = New MemoryStream
                 ' Encode from the untouched original IMG each time, so the quality setting applies
                 ' once and does not stack across repeated adjustments.
@@ -99,7 +101,9 @@ Public Class frmPIC
             With fd
                 .Filter = "Bilddateien (*.BMP;*.JPG;*.GIF;*PNG)|*.BMP;*.JPG;*.GIF;*PNG"
                 If .ShowDialog = Windows.Forms.DialogResult.OK Then
-                    IMG = Image.FromFile(.FileName)
+                    Dim oldImg As Image = IMG
+                    IMG = PicGetImgFromByte(File.ReadAllBytes(.FileName))
+                    If oldImg IsNot Nothing Then oldImg.Dispose()
                     Call sizePicQuality()
                     If PicSize.Value > defaultImgSize Then sdsMessage("Die Bilddatei ist größer, als empfohlen. Sie sollten die Bildqualität reduzieren.", MsgBoxStyle.Exclamation)
 
