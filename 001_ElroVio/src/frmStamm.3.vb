@@ -100,7 +100,9 @@ Partial Public Class frmStamm
         Try
             ' A new calculation manager is attached to the grid each time this layout is applied.
             Dim CalcManager As New Infragistics.Win.UltraWinCalcManager.UltraCalcManager
+            Dim previousCalcManager As IDisposable = TryCast(GridStamm.CalcManager, IDisposable)
             GridStamm.CalcManager = CalcManager
+            If previousCalcManager IsNot Nothing AndAlso previousCalcManager IsNot CalcManager Then previousCalcManager.Dispose()
             Dim column As Infragistics.Win.UltraWinGrid.UltraGridColumn
             With e.Override
                 .AllowAddNew = Infragistics.Win.UltraWinGrid.AllowAddNew.TemplateOnTopWithTabRepeat
@@ -240,9 +242,10 @@ Partial Public Class frmStamm
 
             ' The label is refreshed only after every row has been rewritten and saved.
             ReadDefaultCostCenter()
-            AddHandler GridStamm.AfterRowUpdate, AddressOf GridStamm_AfterRowUpdate
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
+        Finally
+            AddHandler GridStamm.AfterRowUpdate, AddressOf GridStamm_AfterRowUpdate
         End Try
     End Sub
 #End Region
