@@ -227,7 +227,7 @@ Partial Module modDruck
                     End If
 
                     ' A single rate fills the template row. Several rates add dt.Rows.Count - 1
-                    ' rows and are written from StartRowIndex + 1 onward.
+                    ' rows and are written from StartRowIndex onward.
                     If dt.Rows.Count = 1 Then
 
                         table.Cells(ps.StartRowIndex, 1).Text = Format(dt.Rows.Item(0).Item("Satz"), "#,##0.00") & "% " & dt.Rows.Item(0).Item("Bezeichnung").ToString
@@ -237,8 +237,8 @@ Partial Module modDruck
                         Tx.Selection.Start = table.Cells(ps.StartRowIndex, 1).Start - 1
                         table.Rows.Add(TableAddPosition.After, dt.Rows.Count - 1)
                         For i As Integer = 0 To dt.Rows.Count - 1
-                            table.Cells(ps.StartRowIndex + i + 1, 1).Text = Format(dt.Rows.Item(i).Item("Satz"), "#,##0.00") & "% " & dt.Rows.Item(i).Item("Bezeichnung").ToString
-                            table.Cells(ps.StartRowIndex + i + 1, 2).Text = Format(dt.Rows.Item(i).Item("Betrag"), strFormat)
+                            table.Cells(ps.StartRowIndex + i, 1).Text = Format(dt.Rows.Item(i).Item("Satz"), "#,##0.00") & "% " & dt.Rows.Item(i).Item("Bezeichnung").ToString
+                            table.Cells(ps.StartRowIndex + i, 2).Text = Format(dt.Rows.Item(i).Item("Betrag"), strFormat)
                         Next
                     End If
 
