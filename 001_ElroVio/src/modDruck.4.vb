@@ -140,13 +140,14 @@ Partial Module modDruck
                     Z_TextAktuell = " aus Rechnung Nr. " & formRechAktuell
                     ' The existing last row takes the first remaining-amount line. Only the extra
                     ' VAT rates need new rows.
+                    Dim restLabel As String = FillT.Cells.GetItem(FillT.Rows.Count, 1).Text
                     If PT.Rows.Count > 1 Then TxT.txTableAddRow(Tx, FillT, FillT.Rows.Count, PT.Rows.Count - 1)
                     If PT.Rows.Count > 0 Then
                         For i = 0 To PT.Rows.Count - 1
                             ' i = 0 writes the last row, and later rates move upward.
                             cctr = FillT.Rows.Count - i
                             TxT.txFillTableLine(FillT, cctr, _
-                                                FillT.Cells.GetItem(FillT.Rows.Count, 1).Text & Z_TextAktuell, Format(PT.Rows(i).Item("OPNetto"), strFormat), (PT.Rows(i).Item("Satz") & " %"), Format(PT.Rows(i).Item("OPMWST"), strFormat), Format(PT.Rows(i).Item("OPBrutto"), strFormat))
+                                                restLabel & Z_TextAktuell, Format(PT.Rows(i).Item("OPNetto"), strFormat), (PT.Rows(i).Item("Satz") & " %"), Format(PT.Rows(i).Item("OPMWST"), strFormat), Format(PT.Rows(i).Item("OPBrutto"), strFormat))
                         Next
                     End If
                     '### Ermitteln der gesamten Zahlungseingänge aus ZE
