@@ -111,6 +111,7 @@ Partial Module modDruck
         ' MainCol must be identical with Primary Key Col
         Try
             If rw(MainCol) = 0 Then Return String.Empty
+            If Not UseFormatting Then Return CStr(rw(MainCol))
             ' Only CalcedColumn needs a date. An invalid parent date yields "-Fehler-" rather than
             ' a number built from the wrong date.
             If e.ListFormattingModel = sdsConfiguration.InvoiceNumberFormat.ListFormatting.CalcedColumn Then
