@@ -224,17 +224,17 @@ Partial Module modDruck
                     Else
                         cData.RowFilter = "Ausgabe > 0"
                     End If
-                    TL = TSK 'SchlussTbl
+                    TL = TLA 'SchlussTbl
                     cD.T.Selection.Start = TL.Cells.GetItem(2, 1).Start
 
                     If cData.Count > 0 Then
                         If CJL.PrintTax Then
-                            KassenJournalFillTax(cData, TSK, CDbl(SEin), showKontoBez, TblSK, "Ausgabe")
+                            KassenJournalFillTax(cData, TLA, CDbl(SAus), showKontoBez, TblSK, "Ausgabe")
                         Else
-                            KassenJournalFill(cData, TSK, CDbl(SEin), showKontoBez, TblSK, "Ausgabe")
+                            KassenJournalFill(cData, TLA, CDbl(SAus), showKontoBez, TblSK, "Ausgabe")
                         End If
                     Else
-                        KassenJournalClear(TSK)
+                        KassenJournalClear(TLA)
                     End If
 
                     TL = Nothing
@@ -376,11 +376,11 @@ Partial Module modDruck
                     .Cells.GetItem(p + 2, 1).Text = Format(cData(p).Item("Datum"), "d")
                     .Cells.GetItem(p + 2, 2).Text = CStr(cData(p).Item("Beleg"))
                     .Cells.GetItem(p + 2, 3).Text = Format(cData(p).Item(ColName), "N")
-                    ' Income rows show VST and expense rows show UST.
+                    ' Income rows show UST and expense rows show VST.
                     If ColName = "Einnahme" Then
-                        .Cells.GetItem(p + 2, 4).Text = Format(cData(p).Item("VST"), "N")
-                    Else
                         .Cells.GetItem(p + 2, 4).Text = Format(cData(p).Item("UST"), "N")
+                    Else
+                        .Cells.GetItem(p + 2, 4).Text = Format(cData(p).Item("VST"), "N")
                     End If
                     .Cells.GetItem(p + 2, 5).Text = Format(cData(p).Item("MWST"), "N") & "%"
                     .Cells.GetItem(p + 2, 6).Text = get_SachkontoFromID(get_DataRow_Long(cData(p).Row, "Konto"), KontoCaption, SK)
