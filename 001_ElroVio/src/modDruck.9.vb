@@ -59,6 +59,7 @@ Partial Module modDruck
             Try
                 ' Tries the template ID configured for letters first, then the default template
                 ' for that document type.
+                TemplateRow = Nothing
                 getTemplate(CFG.Globale.DefaultPrintingTemplates.getVorlageID(sdsConfiguration.ParameterDruckVorlagen.TypDruckDokument.Brief))
                 If Not Me.isTemplateLoaded Then Me.getDefaultTemplate(typDruckBeleg.Brief)
                 Return Me.isTemplateLoaded
@@ -69,6 +70,7 @@ Partial Module modDruck
 
         Public Function getTemplateBlanko() As Boolean
             Try
+                TemplateRow = Nothing
                 getTemplate(CFG.Globale.DefaultPrintingTemplates.getVorlageID(sdsConfiguration.ParameterDruckVorlagen.TypDruckDokument.Blanko))
                 If Not Me.isTemplateLoaded Then Me.getDefaultTemplate(typDruckBeleg.Blanko)
                 Return Me.isTemplateLoaded
@@ -79,6 +81,7 @@ Partial Module modDruck
 
         Public Function getTemplateBildschirmListe() As Boolean
             Try
+                TemplateRow = Nothing
                 getTemplate(CFG.Globale.DefaultPrintingTemplates.getVorlageID(sdsConfiguration.ParameterDruckVorlagen.TypDruckDokument.Bildschirmliste))
                 If Not Me.isTemplateLoaded Then Me.getDefaultTemplate(typDruckBeleg.Bildschirmliste)
                 Return Me.isTemplateLoaded
