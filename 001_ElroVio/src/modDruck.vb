@@ -200,6 +200,7 @@ Partial Module modDruck
                     PlatzhalterFill(T, "Von", cls_P.VonString, False, True)
                     PlatzhalterFill(T, "Bis", cls_P.BisString, False, True)
                 End If
+            End If
 
                 If TBL = "R" Then
                     ' The payments table (id 104) is only filled for progressive partial invoices
@@ -234,6 +235,7 @@ Partial Module modDruck
                                         listZahlungenARF(T, clsQReISO, GesPreisB.ToTableOnMWSTInvoice.Table, tmpTable, CLS.GesamtPreiseInvoice.GesamtBrutto, strFormat(1))
                                     End If
                                 Else
+                                    T.Tables.Remove(tableIndexZE)
                                 End If
                             Else
                                 T.Tables.Remove(tableIndexZE)
@@ -243,7 +245,6 @@ Partial Module modDruck
                         removePrintTable(T, PrintOut.TypeListingTable.FakturaZahlungenARF)
                     End If
                 End If
-            End If
 
             ' The distance is measured from the item table to whichever of the rate table (105) or
             ' the sums table (99) comes first. When there are no tax rates, it is measured to the
@@ -458,8 +459,10 @@ Partial Module modDruck
             ' template layout is discarded.
             T.Tables().GetItem(98).Select()
             T.Selection.Save(byteTableBody, TXTextControl.BinaryStreamType.InternalUnicodeFormat)
-            T.Tables().GetItem(99).Select()
-            T.Selection.Save(byteTableSummen, TXTextControl.BinaryStreamType.InternalUnicodeFormat)
+            If druGPT <> druckGesamtPreisTyp.keineSummen Then
+                T.Tables().GetItem(99).Select()
+                T.Selection.Save(byteTableSummen, TXTextControl.BinaryStreamType.InternalUnicodeFormat)
+            End If
 
             T.Text = ""
             With T.Selection
@@ -472,7 +475,9 @@ Partial Module modDruck
 
             T.Selection.Load(listArtikelpositionen(clsDP, TxPrintSupp, byteTableBody, strSpalte, strZeile, strFormat, "", ""), TXTextControl.BinaryStreamType.InternalUnicodeFormat)
             T.Selection.Text = vbNewLine & vbNewLine & vbNewLine
-            T.Selection.Load(listArtikelSumme(clsDP.GesamtPreiseExtended, TxPrintSupp.T, byteTableSummen, druGPT, strFormat(1)), TXTextControl.BinaryStreamType.InternalUnicodeFormat)
+            If druGPT <> druckGesamtPreisTyp.keineSummen Then
+                T.Selection.Load(listArtikelSumme(clsDP.GesamtPreiseExtended, TxPrintSupp.T, byteTableSummen, druGPT, strFormat(1)), TXTextControl.BinaryStreamType.InternalUnicodeFormat)
+            End If
             T.Selection.Start = 0
 
         Catch ex As Exception
