@@ -97,6 +97,7 @@ Namespace priveVio.PrintOut
 
             Catch ex As Exception
                 Stg.drabetroMessage(ex.Message)
+                LabelIndex = LabelData.Count
 
             End Try
         End Sub
