@@ -352,7 +352,7 @@ Namespace priveVio.PrintOut
                             .BorderWidth = FrameBorder
                             .Moveable = False
                             .Sizeable = False
-                            .InternalMargins = {cER.TextMarginRight * _ScaleFac, cER.TextMarginTop * _ScaleFac, cER.TextMarginLeft * _ScaleFac, cER.TextMarginBottom * _ScaleFac}
+                            .InternalMargins = {cER.TextMarginLeft * _ScaleFac, cER.TextMarginTop * _ScaleFac, cER.TextMarginRight * _ScaleFac, cER.TextMarginBottom * _ScaleFac}
                         End With
                         T.TextFrames.Add(tf, 1, New Point(_cLeft * _ScaleFac, _cTop * _ScaleFac), CType(3, TextFrameInsertionMode))
 
