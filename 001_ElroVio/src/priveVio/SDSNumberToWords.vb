@@ -19,13 +19,13 @@ Public Class SDSNumberToWords
             If iWholePart = Value Then
                 Return BetragInWorten(iWholePart)
             Else
-                ' Only two decimal places are read, as the last two characters of Value*100; 5.25
-                ' gives "525", so "25".
-                Dim Frac As String = Microsoft.VisualBasic.Right((Value * 100).ToString, 2)
+                ' Only two decimal places are read, as the fraction times 100 written with two
+                ' digits; 5.25 gives "25", 0.05 gives "05".
+                Dim Frac As String = Math.Truncate(Math.Abs(CDec(Value) - iWholePart) * 100).ToString("00")
 
                 ' Decimal digits are spoken one by one, not as a number: 5.25 becomes
                 ' "fünfkommazweifünf".
-                Return BetragInWorten(iWholePart) & DigitString & GetDecimalString(CInt(Frac.Substring(0, 1)), CInt(Frac.Substring(1, 1)))
+                Return If(Value < 0 AndAlso iWholePart = 0, "minus", "") & BetragInWorten(iWholePart) & DigitString & GetDecimalString(CInt(Frac.Substring(0, 1)), CInt(Frac.Substring(1, 1)))
             End If
         Catch ex As Exception
             Stg.sdsMessage(ex.Message)
@@ -54,7 +54,7 @@ Public Class SDSNumberToWords
 
         ' Left-padded to 12 digits so the text splits into four groups of three (milliarden,
         ' millionen, tausend, units); 1234567 becomes "000001234567".
-        lBetrag = New String("0"c, 12 - Len(Betrag.ToString)) & Betrag.ToString
+        lBetrag = New String("0"c, 12 - Len(Math.Abs(Betrag).ToString)) & Math.Abs(Betrag).ToString
 
         For ErsteGruppe = 1 To 4
             Gruppe = Mid(lBetrag, (ErsteGruppe - 1) * 3 + 1, 3)
@@ -75,7 +75,7 @@ Public Class SDSNumberToWords
         Next
         ' Groups left unset for "000" add nothing; 1234567 gives
         ' "einemillionzweihundertvierunddreißigtausendfünfhundertsiebenundsechzig".
-        Return Gruppen(1) & Gruppen(2) & Gruppen(3) & Gruppen(4)
+        Return If(Betrag < 0, "minus", "") & Gruppen(1) & Gruppen(2) & Gruppen(3) & Gruppen(4)
     End Function
 
     Private Function GetGruppe(ByVal Gruppe As String) As String
