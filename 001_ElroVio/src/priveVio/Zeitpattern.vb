@@ -149,9 +149,9 @@ Public Structure sdsDateSpan
 
                 ElseIf .DBSystem = typDatenbank.MSSQL Then
                     ' DatumVon keeps its own time part here. The end is rebuilt as the same day at
-                    ' 23:59:59, discarding any time in DatumBis. The text of both dates follows
-                    ' the culture the program runs under.
-                    strSQL = strFeld & " between '" & DatumVon & "' and '" & New DateTime(DatumBis.Year, DatumBis.Month, DatumBis.Day, 23, 59, 59) & "' "
+                    ' 23:59:59, discarding any time in DatumBis. Both dates are written in ISO 8601
+                    ' form, independent of the culture the program runs under.
+                    strSQL = strFeld & " between '" & DatumVon.ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & New DateTime(DatumBis.Year, DatumBis.Month, DatumBis.Day, 23, 59, 59).ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' "
                 ElseIf .DBSystem = typDatenbank.MySQL Then
                     ' yyyy-MM-dd does not depend on culture. DatumVon's time is dropped, so the
                     ' range starts at midnight.
@@ -187,9 +187,9 @@ Public Structure sdsDateSpan
                         " <=#" & convertDatumAccess(DatumBis) & " 23:59:59#"
                 ElseIf .DBSystem = typDatenbank.MSSQL Then
                     strSQL = vonFeld &
-                        " >= '" & DatumVon & "' and " &
+                        " >= '" & DatumVon.ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' and " &
                         bisFeld &
-                        "<='" & New DateTime(DatumBis.Year, DatumBis.Month, DatumBis.Day, 23, 59, 59) & "'"
+                        "<='" & New DateTime(DatumBis.Year, DatumBis.Month, DatumBis.Day, 23, 59, 59).ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
                 ElseIf .DBSystem = typDatenbank.MySQL Then
                     strSQL = vonFeld &
                         " >='" & Format(DatumVon, "yyyy-MM-dd") & "' and " &
