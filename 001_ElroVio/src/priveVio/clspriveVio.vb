@@ -74,14 +74,14 @@ Namespace priveVio
             Try
                 Dim CompNumber As New Collection(Of Integer)
                 fillArray(CompNumber, CompareToNumber)
-                ' The number of parts decides before any value does. Comparing "1.9" with "1.1.5"
-                ' gives older only because the second has more parts.
-                If CompNumber.Count > Num.Count Then Return typSDSVersionsVergleich.older
-                If CompNumber.Count < Num.Count Then Return typSDSVersionsVergleich.younger
-                For n As Integer = 0 To Num.Count - 1
+                ' The values decide first. The number of parts decides only when all shared
+                ' parts are equal.
+                For n As Integer = 0 To Math.Min(Num.Count, CompNumber.Count) - 1
                     If Num.Item(n) < CompNumber.Item(n) Then Return typSDSVersionsVergleich.older
                     If Num.Item(n) > CompNumber.Item(n) Then Return typSDSVersionsVergleich.younger
                 Next
+                If CompNumber.Count > Num.Count Then Return typSDSVersionsVergleich.older
+                If CompNumber.Count < Num.Count Then Return typSDSVersionsVergleich.younger
                 Return typSDSVersionsVergleich.equal
             Catch ex As Exception
                 Stg.sdsMessage(ex.Message, , "Versionsnummer")
@@ -174,6 +174,7 @@ Namespace priveVio
                 If typZR = typZeitraum.Monat Then
                     bisDatum = DateAdd("m", 1, bisDatum)
                     bisDatum = CDate("01." & Format(bisDatum, "MM.yyyy"))
+                    bisDatum = DateAdd("m", Interv, bisDatum)
                     vonDatum = DateAdd("m", -1, bisDatum)
                     bisDatum = DateAdd("d", -(1), bisDatum)
                 ElseIf typZR = typZeitraum.rollMonat Then
@@ -240,10 +241,9 @@ Namespace priveVio
                             ' are still matched.
                             sqlZR = strFeld & " >=#" & convertDatumAccess(vonDatum) & "# and " & strFeld & " <=#" & convertDatumAccess(bisDatum) & " 23:59:59#"
                         Case typDatenbank.MSSQL
-                            ' The dates become text through the current culture here, so the
-                            ' server must read that format. MySQL instead gets the fixed
-                            ' yyyy-MM-dd form.
-                            sqlZR = strFeld & " between '" & vonDatum & "' and '" & New Date(bisDatum.Year, bisDatum.Month, bisDatum.Day, 23, 59, 59) & "' "
+                            ' The dates are written in the fixed yyyyMMdd form here. MySQL
+                            ' instead gets the fixed yyyy-MM-dd form.
+                            sqlZR = strFeld & " between '" & Format(vonDatum, "yyyyMMdd") & "' and '" & Format(bisDatum, "yyyyMMdd") & " 23:59:59' "
                         Case typDatenbank.MySQL
                             sqlZR = strFeld & " between '" & Format(vonDatum, "yyyy-MM-dd") & "' and '" & Format(bisDatum, "yyyy-MM-dd") & " 23:59:59'"
                     End Select
@@ -276,7 +276,7 @@ Namespace priveVio
                         Case typDatenbank.Access
                             sqlZR = vonFeld & " >=#" & convertDatumAccess(vonDatum) & "# and " & bisFeld & " <=#" & convertDatumAccess(bisDatum) & " 23:59:59#"
                         Case typDatenbank.MSSQL
-                            sqlZR = vonFeld & " >= '" & vonDatum & "' and " & bisFeld & "<='" & New Date(bisDatum.Year, bisDatum.Month, bisDatum.Day, 23, 59, 59) & "'"
+                            sqlZR = vonFeld & " >= '" & Format(vonDatum, "yyyyMMdd") & "' and " & bisFeld & "<='" & Format(bisDatum, "yyyyMMdd") & " 23:59:59'"
                         Case typDatenbank.MySQL
                             sqlZR = vonFeld & " >='" & Format(vonDatum, "yyyy-MM-dd") & "' and " & bisFeld & " <= '" & Format(bisDatum, "yyyy-MM-dd") & " 23:59:59'"
                     End Select
@@ -309,14 +309,15 @@ Namespace priveVio
         End Function
 
         ''' <summary>
-        ''' For Monat and rollMonat this expects bisDatum to hold the first day of the month after
-        ''' the period, as the constructor leaves it, because the last day is found by subtracting
+        ''' For Monat and rollMonat bisDatum is first set to the first day of the month after the
+        ''' current month, and the last day is found by subtracting
         ''' one day from it. With ZeitraumFenster 3 and today in month 5, rollMonat gives the 1st of
         ''' month 2 to the last day of month 5.
         ''' </summary>
         Public Sub changeZR(ByVal range As typZeitraum)
             Try
                 typZR = range
+                bisDatum = DateAdd("m", 1, CDate("01." & Format(Now, "MM.yyyy")))
                 If typZR = typZeitraum.Monat Then
                     vonDatum = CDate("01." & Format(Now, "MM.yyyy"))
                     bisDatum = DateAdd("d", -(1), bisDatum)
