@@ -61,6 +61,16 @@ Namespace priveVio.drabetroMail
 
             Catch ex As Exception
                 drabetroMessage(ex.Message, , "Mail versenden")
+                RemoveHandler MPack.SendFinished, AddressOf SendFinished
+                SmtpCls.Remove(MPack)
+                If SmtpCls.Count = 0 Then
+                    isSendingMail = False
+                    DesktopInfo.CloseAll()
+                    If errText <> "" Then
+                        drabetroMessage("Es konnten nicht alle E-Mails versendet werden:" & vbCrLf & errText, MsgBoxStyle.Exclamation)
+                        errText = ""
+                    End If
+                End If
             End Try
 
         End Sub
@@ -82,6 +92,8 @@ Namespace priveVio.drabetroMail
                     MailDataLists.setMailSendingDate(ID)
                 End If
 
+                If Not IsNothing(sender.MailMsg) Then sender.MailMsg.Dispose()
+                If Not IsNothing(sender.SClient) Then sender.SClient.Dispose()
                 SmtpCls.Remove(sender)
                 sender = Nothing
                 ' After the last package, errors take precedence: if any send failed, the message
