@@ -303,7 +303,7 @@ Public Class sdsConfigurationSerializer
                 ValueCollection = bin.Deserialize(ms)
             Else
                 ValueCollection = New Collection(Of Object)
-                ValueCollection.Add(VersionIndex)
+                ValueCollection.Add(InitializeVersion())
             End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.OkOnly, "Parameter Einstellungen")
@@ -322,7 +322,7 @@ Public Class sdsConfigurationSerializer
                 ValueCollection = bin.Deserialize(ms)
             Else
                 ValueCollection = New Collection(Of Object)
-                ValueCollection.Add(VersionIndex)
+                ValueCollection.Add(InitializeVersion())
             End If
         Catch ex As Exception
             MsgBox(SpecialErrorMessage, MsgBoxStyle.OkOnly, "Parameter Einstellungen")
