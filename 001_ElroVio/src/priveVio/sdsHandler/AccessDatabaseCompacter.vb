@@ -25,10 +25,11 @@ Namespace priveVio.sdsHandler
 				If testDBInfo.Exists() = True Then
 
 					' ---> backup Version
-					Dim accessFileNameBak As String = accessFileName.Replace(testDBInfo.Extension, ".bak")
+					Dim accessFileNameBak As String = Path.ChangeExtension(accessFileName, ".bak")
 
 					' ---> compress Version
-					Dim accessFileNameCmp As String = accessFileName.Replace(testDBInfo.Extension, ".cmp")
+					Dim accessFileNameCmp As String = Path.ChangeExtension(accessFileName, ".cmp")
+					If File.Exists(accessFileNameCmp) Then File.Delete(accessFileNameCmp)
 
 					Dim jetEngine As New JRO.JetEngine()
 
@@ -77,10 +78,11 @@ Namespace priveVio.sdsHandler
 				If testDBInfo.Exists() = True Then
 
 					' ---> backup Version
-					Dim accessFileNameBak As String = accessFileName.Replace(testDBInfo.Extension, ".bak")
+					Dim accessFileNameBak As String = Path.ChangeExtension(accessFileName, ".bak")
 
 					' ---> compress Version
-					Dim accessFileNameCmp As String = accessFileName.Replace(testDBInfo.Extension, ".cmp")
+					Dim accessFileNameCmp As String = Path.ChangeExtension(accessFileName, ".cmp")
+					If File.Exists(accessFileNameCmp) Then File.Delete(accessFileNameCmp)
 
 					Dim jetEngine As New JRO.JetEngine()
 
@@ -125,10 +127,11 @@ Namespace priveVio.sdsHandler
 					SProgress.ProgressBarInfo.Value = 1
 
 					' ---> backup Version
-					Dim accessFileNameBak As String = accessFileName.Replace(testDBInfo.Extension, ".bak")
+					Dim accessFileNameBak As String = Path.ChangeExtension(accessFileName, ".bak")
 
 					' ---> compress Version
-					Dim accessFileNameCmp As String = accessFileName.Replace(testDBInfo.Extension, ".cmp")
+					Dim accessFileNameCmp As String = Path.ChangeExtension(accessFileName, ".cmp")
+					If File.Exists(accessFileNameCmp) Then File.Delete(accessFileNameCmp)
 					Dim jetEngine As New JRO.JetEngine()
 
 					If UseAce12 = True Then
@@ -180,10 +183,11 @@ Namespace priveVio.sdsHandler
 					SProgress.ProgressBarInfo.Value = 1
 
 					' ---> backup Version
-					Dim accessFileNameBak As String = accessFileName.Replace(testDBInfo.Extension, ".bak")
+					Dim accessFileNameBak As String = Path.ChangeExtension(accessFileName, ".bak")
 
 					' ---> compress Version
-					Dim accessFileNameCmp As String = accessFileName.Replace(testDBInfo.Extension, ".cmp")
+					Dim accessFileNameCmp As String = Path.ChangeExtension(accessFileName, ".cmp")
+					If File.Exists(accessFileNameCmp) Then File.Delete(accessFileNameCmp)
 					Dim jetEngine As New JRO.JetEngine()
 
 					If UseAce12 = True Then
@@ -236,10 +240,11 @@ Namespace priveVio.sdsHandler
 
 
 					' ---> backup Version
-					Dim accessFileNameBak As String = accessFileName.Replace(testDBInfo.Extension, ".bak")
+					Dim accessFileNameBak As String = Path.ChangeExtension(accessFileName, ".bak")
 
 					' ---> compress Version
-					Dim accessFileNameCmp As String = accessFileName.Replace(testDBInfo.Extension, ".cmp")
+					Dim accessFileNameCmp As String = Path.ChangeExtension(accessFileName, ".cmp")
+					If File.Exists(accessFileNameCmp) Then File.Delete(accessFileNameCmp)
 
 					Dim jetEngine As New JRO.JetEngine()
 
@@ -295,10 +300,11 @@ Namespace priveVio.sdsHandler
 
 
 					' ---> backup Version
-					Dim accessFileNameBak As String = accessFileName.Replace(testDBInfo.Extension, ".bak")
+					Dim accessFileNameBak As String = Path.ChangeExtension(accessFileName, ".bak")
 
 					' ---> compress Version
-					Dim accessFileNameCmp As String = accessFileName.Replace(testDBInfo.Extension, ".cmp")
+					Dim accessFileNameCmp As String = Path.ChangeExtension(accessFileName, ".cmp")
+					If File.Exists(accessFileNameCmp) Then File.Delete(accessFileNameCmp)
 
 					Dim jetEngine As New JRO.JetEngine()
 
@@ -335,11 +341,10 @@ Namespace priveVio.sdsHandler
 			Try
 				Cursor.Current = Cursors.WaitCursor
 				Dim testDBInfo As New FileInfo(accessFileName)
-				MsgBox(accessFileName)
 				If testDBInfo.Exists() = True Then
 
 					' ---> compress Version
-					Dim accessFileNameBak As String = accessFileName.Replace(testDBInfo.Extension, ".bak")
+					Dim accessFileNameBak As String = Path.ChangeExtension(accessFileName, ".bak")
 					Dim accessDBInfo As New FileInfo(accessFileNameBak)
 					' CompactDatabase fails when its target exists, so a .bak left from an earlier
 					' run is deleted first.
@@ -380,7 +385,7 @@ Namespace priveVio.sdsHandler
 				If testDBInfo.Exists() = True Then
 
 					' ---> compress Version
-					Dim accessFileNameBak As String = accessFileName.Replace(testDBInfo.Extension, ".bak")
+					Dim accessFileNameBak As String = Path.ChangeExtension(accessFileName, ".bak")
 					Dim accessDBInfo As New FileInfo(accessFileNameBak)
 					' CompactDatabase fails when its target exists, so a .bak left from an earlier
 					' run is deleted first.
@@ -428,7 +433,7 @@ Namespace priveVio.sdsHandler
 				If testDBInfo.Exists() = True Then
 
 					' ---> compress Version
-					Dim accessFileNameBak As String = accessFileName.Replace(testDBInfo.Extension, ".bak")
+					Dim accessFileNameBak As String = Path.ChangeExtension(accessFileName, ".bak")
 					Dim accessDBInfo As New FileInfo(accessFileNameBak)
 					If accessDBInfo.Exists Then accessDBInfo.Delete()
 					Progress.PerformStep()
@@ -476,7 +481,7 @@ Namespace priveVio.sdsHandler
 				If testDBInfo.Exists() = True Then
 
 					' ---> compress Version
-					Dim accessFileNameBak As String = accessFileName.Replace(testDBInfo.Extension, ".bak")
+					Dim accessFileNameBak As String = Path.ChangeExtension(accessFileName, ".bak")
 					Dim accessDBInfo As New FileInfo(accessFileNameBak)
 					Progress.PerformStep()
 					If accessDBInfo.Exists Then accessDBInfo.Delete()
