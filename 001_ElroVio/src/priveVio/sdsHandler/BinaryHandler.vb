@@ -9,8 +9,13 @@ Public Class BinaryHandler
     Public Function StreamToByte(ByVal strM As Stream) As Byte()
         Try
             strM.Position = 0
-            Dim ert(strM.Length) As Byte
-            strM.Read(ert, 0, strM.Length)
+            Dim ert(strM.Length - 1) As Byte
+            Dim offset As Integer = 0
+            Do While offset < ert.Length
+                Dim n As Integer = strM.Read(ert, offset, ert.Length - offset)
+                If n = 0 Then Exit Do
+                offset += n
+            Loop
             strM.Position = 0
             Return ert
         Catch ex As System.Exception
@@ -69,7 +74,7 @@ Public Class BinaryHandler
             Dim mStream As New MemoryStream
             gotten.Serialize(mStream, obj)
             mStream.Position = 0
-            Dim strByte(mStream.Length) As Byte
+            Dim strByte(mStream.Length - 1) As Byte
             mStream.Read(strByte, 0, mStream.Length)
             mStream.Position = 0
             mStream.Close()
@@ -87,7 +92,7 @@ Public Class BinaryHandler
     Public Function BinaryFileToByte(ByVal strFile As String) As Byte()
         Try
             Dim gotten As New FileStream(strFile, FileMode.Open)
-            Dim strByte(gotten.Length) As Byte
+            Dim strByte(gotten.Length - 1) As Byte
             gotten.Position = 0
             gotten.Read(strByte, 0, gotten.Length)
             gotten.Position = 0
@@ -111,11 +116,12 @@ Public Class BinaryHandler
                     fi.Delete()
                 End If
             End If
-            Dim gotten As New FileStream(strFile, FileMode.CreateNew)
-            gotten.Position = 0
-            gotten.Write(bt, 0, bt.Length - 1)
-            gotten.Position = 0
-            gotten.Close()
+            Using gotten As New FileStream(strFile, FileMode.CreateNew)
+                gotten.Position = 0
+                gotten.Write(bt, 0, bt.Length)
+                gotten.Position = 0
+                gotten.Close()
+            End Using
         Catch ex As System.Exception
             Stg.sdsMessage(ex.Message, , "Dateiverwaltung")
         End Try
