@@ -13,6 +13,7 @@ Namespace priveVio.sdsHandler
         Public Sub New(ByVal LabelContainer As System.Windows.Forms.Panel, Optional ByVal StartInt As Integer = 0)
             Try
                 Pan = LabelContainer
+                ValueInt = StartInt
                 ' Every child of the panel must be an UltraLabel. Any other control makes the cast
                 ' fail and ends setup with a message.
                 For Each l As Infragistics.Win.Misc.UltraLabel In LabelContainer.Controls
