@@ -181,7 +181,7 @@ errHand:
                 If PaperSourceNro >= 0 Then
                     Dim x As PaperSource = myPrintDocument.PrinterSettings.PaperSources(PaperSourceNro)
                     e.PageSettings.PaperSource = x
-                    If Not IsNothing(DefaultPaperSource) Then
+                    If IsNothing(x) AndAlso Not IsNothing(DefaultPaperSource) Then
                         e.PageSettings.PaperSource = DefaultPaperSource
                     End If
                 End If
@@ -202,13 +202,13 @@ errHand:
                     e.PageSettings.PaperSource = getPaperSourceFromName(SingleParameters.MainPaperSource)
                 End If
             ElseIf SingleParameters.UseSelectedMainPaperSource Then
-                e.PageSettings.PaperSource = getPaperSourceFromName(SingleParameters.UseSelectedMainPaperSource)
+                e.PageSettings.PaperSource = getPaperSourceFromName(SingleParameters.MainPaperSource)
             ElseIf IsNothing(DefaultPaperSource) Then
                 e.PageSettings.PaperSource = myPrintDocument.PrinterSettings.PaperSources(0)
             Else
                 e.PageSettings.PaperSource = DefaultPaperSource
             End If
-            If Not IsNothing(DefaultPaperSource) Then
+            If IsNothing(e.PageSettings.PaperSource) AndAlso Not IsNothing(DefaultPaperSource) Then
                 e.PageSettings.PaperSource = DefaultPaperSource
             End If
 
