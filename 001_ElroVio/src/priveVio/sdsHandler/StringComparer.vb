@@ -23,9 +23,9 @@ Namespace priveVio.sdsHandler
 			Try
 				If CompareOrdinal = False Then
 					For n As Integer = 0 To Me.sarr.Count - 1
-						Me.sarr(n) = Me.sarr(n).ToLower()
+						If Me.sarr(n).ToLower() = StringVal.ToLower() Then Return True
 					Next
-					Return Me.sarr.Contains(StringVal.ToLower())
+					Return False
 				Else
 					Return Me.sarr.Contains(StringVal)
 				End If
