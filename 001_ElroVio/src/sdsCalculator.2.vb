@@ -242,6 +242,7 @@ Partial Public Class sdsCalculator
                     NumFormat = "##,##0"
                     Me.UltraNumericEditor1.NumericType = Infragistics.Win.UltraWinEditors.NumericType.Integer
                     Me.UltraNumericEditor2.NumericType = Infragistics.Win.UltraWinEditors.NumericType.Integer
+                    UltraGrid1.DisplayLayout.Bands(0).Columns("Ergebnis").MaskInput = ""
                     UltraGrid1.DisplayLayout.Bands(0).Columns("Ergebnis").Style = Infragistics.Win.UltraWinGrid.ColumnStyle.Integer
                     UltraGrid1.DisplayLayout.Bands(0).Columns("Ergebnis").Format = "##,###,###0"
                 Else
