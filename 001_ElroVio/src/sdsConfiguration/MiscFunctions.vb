@@ -38,6 +38,7 @@ Public Class PhoneFavoriteHandler
     ''' phone-book list, and also when adding fails, since Nothing converts to 0 for Long.
     ''' </summary>
     Public Function AddGroup(ByVal GroupName As String) As Long
+        Dim DR As DataRow = Nothing
         Try
             Dim n As Long = CInt(CFG.listen.Telefonbuch)
             Dim s() As DataRow
@@ -49,7 +50,6 @@ Public Class PhoneFavoriteHandler
                 Return 0
             End If
 
-            Dim DR As DataRow
             DR = CFG.Globale.TBL.NewRow
             DR("K") = n
             DR("Bezeichnung") = GroupName
@@ -58,6 +58,7 @@ Public Class PhoneFavoriteHandler
             CFG.Globale.speichern()
             Return CLng(DR("ID"))
         Catch ex As Exception
+            If DR IsNot Nothing AndAlso DR.RowState = DataRowState.Added Then CFG.Globale.TBL.Rows.Remove(DR)
             Stg.sdsMessage(ex.Message)
             Return Nothing
         End Try
