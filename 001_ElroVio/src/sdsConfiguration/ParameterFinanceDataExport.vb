@@ -180,7 +180,7 @@ Public Class ParameterFinanceDataExport
                 Return CType(getLongValue("debnr", 0), TypeFinancePersonAccount)
             Catch ex As Exception
                 Stg.sdsMessage(ex.Message)
-                Return CType(4, TypeFinancePersonAccount)
+                Return TypeFinancePersonAccount.DATEV
             End Try
         End Get
         Set(ByVal value As TypeFinancePersonAccount)
@@ -205,7 +205,7 @@ Public Class ParameterFinanceDataExport
                 Return res
             Catch ex As Exception
                 Stg.sdsMessage(ex.Message)
-                Return CType(4, TypeFinancePersonAccount)
+                Return TypeFinancePersonAccount.UserInput
             End Try
         End Get
         Set(ByVal value As TypeFinancePersonAccount)
@@ -246,7 +246,7 @@ Public Class ParameterFinanceDataExport
                 Return CInt(getLongValue("credstartnr", 70000))
             Catch ex As Exception
                 Stg.sdsMessage(ex.Message)
-                Return 10000
+                Return 70000
             End Try
         End Get
         Set(ByVal value As Integer)
