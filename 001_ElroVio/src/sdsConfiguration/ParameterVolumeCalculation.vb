@@ -24,6 +24,7 @@ Public Class ParameterVolumeCalculation
             HS = New sdsHashTableSerializer(bt, True)
 
         Catch ex As Exception
+            HS = New sdsHashTableSerializer
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
 
         End Try
@@ -93,6 +94,7 @@ Public Class ParameterVolumeCalculation
                 Return HS.getDoubleValue("volw", 2.5)
             Catch ex As Exception
                 Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
+                Return 2.5
             End Try
         End Get
         Set(ByVal v As Double)
@@ -118,10 +120,10 @@ Public Class ParameterVolumeCalculation
     End Property
 
     Private Function ExpressionBreite() As String
-        ' When enabled, a size that is not a multiple of 3 is replaced by a larger multiple of 3.
-        ' A size already divisible by 3, for example 99, is used unchanged.
+        ' When enabled, a size that is not a multiple of 3 is replaced by the next multiple of 3;
+        ' convert rounds, so size/3-0.5 gives the whole part (101 gives 102). 99 stays unchanged.
         If UseCalc3 Then
-            Return "iif((Breite/3)<>convert(Breite/3,'System.Int64'),(convert(Breite/3,'System.Int64')+1)*3,Breite)"
+            Return "iif((Breite/3)<>convert(Breite/3,'System.Int64'),(convert(Breite/3-0.5,'System.Int64')+1)*3,Breite)"
         Else
             Return "Breite"
         End If
@@ -129,7 +131,7 @@ Public Class ParameterVolumeCalculation
 
     Private Function ExpressionHöhe() As String
         If UseCalc3 Then
-            Return "iif((Höhe/3)<>convert(Höhe/3,'System.Int64'),(convert(Höhe/3,'System.Int64')+1)*3,Höhe)"
+            Return "iif((Höhe/3)<>convert(Höhe/3,'System.Int64'),(convert(Höhe/3-0.5,'System.Int64')+1)*3,Höhe)"
         Else
             Return "Höhe"
         End If
