@@ -238,8 +238,8 @@ Namespace sdsConfiguration
 
                     zerofill = String.Empty
 
-                    ' Only lengths 4 to 8 get a padding expression. Any other length leaves
-                    ' zerofill empty, and the returned expression then ends in " + ". Example for
+                    ' Lengths 4 to 8 are written out below; longer lengths are built the same way
+                    ' in a loop. Example for
                     ' length 5 and a value of 42: it is over 9 but not over 99, so three '0'
                     ' literals are prepended.
                     If Me.ZeroFillingLength = 4 Then
@@ -252,6 +252,11 @@ Namespace sdsConfiguration
                         zerofill = "iif(" & NumberColumn & ">999999," & NumberColumn & ",iif(" & NumberColumn & ">99999,'0'+" & NumberColumn & ",iif(" & NumberColumn & ">9999,'0'+'0'+" & NumberColumn & ",iif(" & NumberColumn & ">999,'0'+'0'+'0'+" & NumberColumn & ",iif(" & NumberColumn & ">99,'0'+'0'+'0'+'0'+" & NumberColumn & ",iif(" & NumberColumn & ">9,'0'+'0'+'0'+'0'+'0'+" & NumberColumn & ",'0'+'0'+'0'+'0'+'0'+'0'+" & NumberColumn & "))))))"
                     ElseIf Me.ZeroFillingLength = 8 Then
                         zerofill = "iif(" & NumberColumn & ">9999999," & NumberColumn & ",iif(" & NumberColumn & ">999999,'0'+" & NumberColumn & ",iif(" & NumberColumn & ">99999,'0'+'0'+" & NumberColumn & ",iif(" & NumberColumn & ">9999,'0'+'0'+'0'+" & NumberColumn & ",iif(" & NumberColumn & ">999,'0'+'0'+'0'+'0'+" & NumberColumn & ",iif(" & NumberColumn & ">99,'0'+'0'+'0'+'0'+'0'+" & NumberColumn & ",iif(" & NumberColumn & ">9,'0'+'0'+'0'+'0'+'0'+'0'+" & NumberColumn & ",'0'+'0'+'0'+'0'+'0'+'0'+'0'+" & NumberColumn & ")))))))"
+                    Else
+                        zerofill = New String("0"c, CInt(Me.ZeroFillingLength - 1)).Replace("0", "'0'+") & NumberColumn
+                        For k As Integer = 1 To CInt(Me.ZeroFillingLength - 1)
+                            zerofill = "iif(" & NumberColumn & ">" & New String("9"c, k) & "," & New String("0"c, CInt(Me.ZeroFillingLength - 1 - k)).Replace("0", "'0'+") & NumberColumn & "," & zerofill & ")"
+                        Next
                     End If
 
                     ' An empty divider is left out entirely, so no '' literal goes into the
