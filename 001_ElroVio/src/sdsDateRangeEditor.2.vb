@@ -152,7 +152,7 @@ Partial Public Class sdsDateRangeEditor
 
     Private Sub showDropDownSelector()
         Try
-            Dim scrPoint As New Point(Me.PointToScreen(Me.Location))
+            Dim scrPoint As New Point(Me.PointToScreen(Point.Empty))
 
             If UseStatisticSequence Then
                 UltraPopupControlStatistic.Show(New Point(scrPoint.X, scrPoint.Y + Me.Height))
@@ -183,7 +183,7 @@ Partial Public Class sdsDateRangeEditor
 
     Private Sub showDropDownMouseWheel()
         Try
-            Dim scrPoint As New Point(Me.PointToScreen(Me.Location))
+            Dim scrPoint As New Point(Me.PointToScreen(Point.Empty))
 
 
             UltraPopupControlWheel.Show(New Point(scrPoint.X + 30, scrPoint.Y + Me.Height))
