@@ -400,15 +400,15 @@ Partial Public Class sdsDateRangeEditor
                 sqlString = strFeld & " >='" & aZR.DatumVon & "' and " & strFeld & " <'" & DateAdd(DateInterval.Day, 1, aZR.DatumBis) & "'"
             ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
                 ' The date literals are built by ConvertDatumToSQL in month/day/year order.
-                sqlString = strFeld & " >=#" & ConvertDatumToSQL(aZR.DatumVon) & "# and " & strFeld & " <=#" & ConvertDatumToSQL(aZR.DatumBis) & "#"
+                sqlString = strFeld & " >=#" & ConvertDatumToSQL(aZR.DatumVon) & "# and " & strFeld & " <#" & ConvertDatumToSQL(DateAdd(DateInterval.Day, 1, aZR.DatumBis)) & "#"
             ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
                 ' TO_DAYS reduces both sides to whole days, so both bounds are inclusive per day.
                 sqlString = " TO_DAYS(" & strFeld & ") between TO_DAYS('" & Format(aZR.DatumVon, "yyyy-MM-dd") & "') and TO_DAYS('" &
                     Format(aZR.DatumBis, "yyyy-MM-dd") & " 23:59:59')"
             ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
                 ' Ending at 23:59:59 takes in the whole last day up to that second. Both literals
-                ' use the current culture's Date-to-String conversion.
-                sqlString = strFeld & " between '" & aZR.DatumVon & "' and '" & New DateTime(aZR.DatumBis.Year, aZR.DatumBis.Month, aZR.DatumBis.Day, 23, 59, 59) & "' "
+                ' use the culture-independent ISO 8601 form.
+                sqlString = strFeld & " between '" & aZR.DatumVon.ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & New DateTime(aZR.DatumBis.Year, aZR.DatumBis.Month, aZR.DatumBis.Day, 23, 59, 59).ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' "
             End If
 
             ' If the database system is none of the three handled, an empty string is returned.
