@@ -119,7 +119,7 @@ Partial Public Class sdsDateRangeEditor
                         ' BETWEEN includes both ends. The upper end is rebuilt as 23:59:59 on
                         ' DatumBis's date, so any time part DatumBis already has is dropped.
                         ' DatumVon goes in with its own time part.
-                        sqlQuery = strFeld & " between '" & DatumVon & "' and '" & New DateTime(DatumBis.Year, DatumBis.Month, DatumBis.Day, 23, 59, 59) & "' "
+                        sqlQuery = strFeld & " between '" & DatumVon.ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' and '" & New DateTime(DatumBis.Year, DatumBis.Month, DatumBis.Day, 23, 59, 59).ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' "
                     ElseIf .DBSystem = typDatenbank.MySQL Then
                         ' The start is written as a bare date, so it means midnight. Only the end
                         ' gets the 23:59:59 suffix.
@@ -145,7 +145,7 @@ Partial Public Class sdsDateRangeEditor
                         ' record has to lie inside the period, not merely overlap it.
                         sqlQuery = vonFeld & " >=#" & convertDatumAccess(DatumVon) & "# and " & bisFeld & " <=#" & convertDatumAccess(DatumBis) & " 23:59:59#"
                     ElseIf .DBSystem = typDatenbank.MSSQL Then
-                        sqlQuery = vonFeld & " >= '" & DatumVon & "' and " & bisFeld & "<='" & New DateTime(DatumBis.Year, DatumBis.Month, DatumBis.Day, 23, 59, 59) & "'"
+                        sqlQuery = vonFeld & " >= '" & DatumVon.ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' and " & bisFeld & "<='" & New DateTime(DatumBis.Year, DatumBis.Month, DatumBis.Day, 23, 59, 59).ToString("yyyy-MM-dd'T'HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
                     ElseIf .DBSystem = typDatenbank.MySQL Then
                         sqlQuery = vonFeld & " >='" & Format(DatumVon, "yyyy-MM-dd") & "' and " & bisFeld & " <= '" & Format(DatumBis, "yyyy-MM-dd") & " 23:59:59'"
                     End If
@@ -370,7 +370,7 @@ Partial Public Class sdsDateRangeEditor
                 Dim index As Integer = list.IndexOf(e)
                 ' Stepping back from the first enabled type wraps round to the last. If no type is
                 ' enabled, the catch returns Monat.
-                If index = 0 Then
+                If index <= 0 Then
                     Return list(list.Count - 1)
                 Else
                     Return list(index - 1)
