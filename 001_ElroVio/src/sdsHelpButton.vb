@@ -21,6 +21,10 @@ Public Class sdsHelpButton
     ''' pixels below its top.
     ''' </summary>
     Private addY As Integer = 10
+    ''' <summary>
+    ''' Fonts created by the entry methods themselves; clearHelp disposes them.
+    ''' </summary>
+    Private entryFonts As New List(Of Font)
     Private HotTracking As Boolean = True
     ''' <summary>
     ''' -1 means no caption image, matching the hidden caption picture box from the designer.
@@ -336,6 +340,7 @@ Public Class sdsHelpButton
                 Else
                     lab.Font = New Font(Me.Label1.Font.FontFamily, 9)
                 End If
+                entryFonts.Add(lab.Font)
                 lab.Text = value
                 .Controls.Add(lab)
                 ' addY is the top of the next entry; every add method places its entry at addY and
@@ -372,6 +377,7 @@ Public Class sdsHelpButton
                 Else
                     lab.Font = New Font(Me.Label1.Font.FontFamily, 9)
                 End If
+                entryFonts.Add(lab.Font)
                 lab.Text = value
                 Dim pb As New PictureBox
                 pb.BorderStyle = BorderStyle.None
@@ -469,7 +475,21 @@ Public Class sdsHelpButton
             With GroupBoxExtendedContent
                 ' Returns the panel to its starting state, with no entries, addY at 10 and height
                 ' 131, so the next entry starts at the top.
+                Dim oldControls(.Controls.Count - 1) As Control
+                .Controls.CopyTo(oldControls, 0)
                 .Controls.Clear()
+                For Each c As Control In oldControls
+                    If TypeOf c Is PictureBox Then
+                        Dim img As Image = DirectCast(c, PictureBox).Image
+                        DirectCast(c, PictureBox).Image = Nothing
+                        If img IsNot Nothing Then img.Dispose()
+                    End If
+                    c.Dispose()
+                Next
+                For Each f As Font In entryFonts
+                    f.Dispose()
+                Next
+                entryFonts.Clear()
                 Me.addY = 10
                 GroupBoxExtendedBase.Size = New Size(300, 131)
             End With
