@@ -116,7 +116,7 @@ Partial Public Class sdsInvoiceGrid
                 Dim mITM As New priveVio.sdsAdressen.AdressCombination
                 With UltraGrid1.ActiveRow
 
-                    If .IsDataRow Then
+                    If Not UltraGrid1.ActiveRow Is Nothing AndAlso .IsDataRow Then
                         If Not IsDBNull(.Cells("KLID").Value) Then
                             mITM.ID = .Cells("KLID").Value
                         End If
@@ -203,7 +203,7 @@ Partial Public Class sdsInvoiceGrid
     Public ReadOnly Property ActiveSizingMode() As SizingMode
         Get
             Try
-                Dim mMySizingMode As Infragistics.Win.Misc.UltraTile = CType(MyBase.Parent, Infragistics.Win.Misc.UltraTile)
+                Dim mMySizingMode As Infragistics.Win.Misc.UltraTile = TryCast(MyBase.Parent, Infragistics.Win.Misc.UltraTile)
                 If Not IsNothing(mMySizingMode) Then
                     ' A large tile shows everything. A small tile is Middle while no tile of the
                     ' owner is large, and Collapsed while another tile is large.
