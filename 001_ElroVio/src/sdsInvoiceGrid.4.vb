@@ -188,15 +188,15 @@ Partial Public Class sdsInvoiceGrid
 
 #Region "Grid 1 RefreshGrid"
     ''' <summary>
-    ''' Does nothing unless there are at least two rows; with a single row the active row stays as
-    ''' it is. When the first row is the filter row, the row after it becomes active.
+    ''' Does nothing without rows. When the first row is the filter row, the row after it becomes
+    ''' active.
     ''' </summary>
     Private Sub gotoFirstRowGrid1()
         Try
             With UltraGrid1
-                If .Rows.Count > 1 Then
+                If .Rows.Count > 0 Then
                     If .Rows(0).IsFilterRow Then
-                        .ActiveRow = .Rows(1)
+                        If .Rows.Count > 1 Then .ActiveRow = .Rows(1)
                     Else
                         .ActiveRow = .Rows(0)
                     End If
@@ -423,11 +423,12 @@ Partial Public Class sdsInvoiceGrid
 
             With Me.UltraGrid1.Selected
                 ' With more than one row selected, BelegID is ignored and every selected row is
-                ' copied. The count in the message is the number of returned IDs.
+                ' copied. The count in the message is the number of new IDs.
                 If .Rows.Count > 1 Then
                     Dim IDs As New System.Collections.ObjectModel.Collection(Of Long)
                     For Each rw As UltraGridRow In .Rows
-                        IDs.Add(Cloning.CloneFunctions.CloneInvoice(CLng(rw.Cells("FID").Value), Me.TypeInvoiceTable, toBeleg, Nothing, "Wollen Sie eine Kopie des markierten Belegs erstellen?"))
+                        Dim cloneID As Long = Cloning.CloneFunctions.CloneInvoice(CLng(rw.Cells("FID").Value), Me.TypeInvoiceTable, toBeleg, Nothing, "Wollen Sie eine Kopie des markierten Belegs erstellen?")
+                        If cloneID > 0 Then IDs.Add(cloneID)
                     Next
                     Dim lCnt As Integer = IDs.Count
                     If Stg.sdsMessage(lCnt.ToString & " Belege wurden erstellt. Möchten Sie alle neuen Belege sofort zur weiteren Bearbeitung öffnen.", MsgBoxStyle.YesNo) = DialogResult.Yes Then
