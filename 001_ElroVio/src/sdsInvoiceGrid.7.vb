@@ -160,7 +160,7 @@ Partial Public Class sdsInvoiceGrid
                 IsBruttoPositiv = (cBrutto.Value > 0)
                 IsBruttoNegativ = (cBrutto.Value < 0)
             Catch ex As Exception
-                Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
+                Throw
             End Try
         End Sub
         Public Sub SetGutschriftStatusOK()
@@ -343,8 +343,9 @@ Partial Public Class sdsInvoiceGrid
                     ElseIf (e.Tool.Key = "Storno") Then
                         Storno()
                     ElseIf e.Tool.Key = "kStatus" Then
-                        Dim dlK As New dlgKontaktStatus(.Cells("KLID").Value)
-                        dlK.ShowDialog(Me)
+                        Using dlK As New dlgKontaktStatus(.Cells("KLID").Value)
+                            dlK.ShowDialog(Me)
+                        End Using
                     End If
 
                 End With
