@@ -228,6 +228,8 @@ Public Class sdsMailToTemplate
                 If e.KeyCode = Keys.Delete Then
                     If Not IsNothing(activeLabel) Then
                         Me.Panel1.Controls.Remove(activeLabel)
+                        activeLabel.Dispose()
+                        activeLabel = Nothing
                     End If
                 End If
 
@@ -245,6 +247,8 @@ Public Class sdsMailToTemplate
             If Not isLocked Then
                 If Not IsNothing(activeLabel) Then
                     Me.Panel1.Controls.Remove(activeLabel)
+                    activeLabel.Dispose()
+                    activeLabel = Nothing
                 End If
             End If
         Catch ex As Exception
@@ -256,7 +260,12 @@ Public Class sdsMailToTemplate
 
     Public Sub clear()
         Try
+            Dim removedLabels(Me.Panel1.Controls.Count - 1) As Control
+            Me.Panel1.Controls.CopyTo(removedLabels, 0)
             Me.Panel1.Controls.Clear()
+            For Each removedLabel As Control In removedLabels
+                removedLabel.Dispose()
+            Next
             ' Clears the selection so that a later delete cannot target a tag that has already
             ' been removed.
             activeLabel = Nothing
