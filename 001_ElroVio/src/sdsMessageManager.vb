@@ -27,7 +27,7 @@ Public Class sdsMessageManager
     Public Function showMessage(ByVal MessageObject As Object, Optional ByVal BoxButtons As MsgBoxStyle = MsgBoxStyle.OkOnly, Optional ByVal Title As Object = Nothing) As DialogResult
 
         Try
-            Dim Box As New dlgMessage
+            Using Box As New dlgMessage
             If IsNothing(Title) Then
 
                 Box.setMessage(MessageObject, BoxButtons, BoxTitle, Nothing)
@@ -36,6 +36,7 @@ Public Class sdsMessageManager
             End If
 
             Return Box.ShowDialog
+            End Using
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "SDS-Hinweisanzeige")
             ' Retry here means the dialog could not be shown, not that the user chose it.
@@ -48,9 +49,10 @@ Public Class sdsMessageManager
     ''' </summary>
     Public Function showApplicationwMessage(ByVal MessageObject As Object, Optional ByVal BoxButtons As MsgBoxStyle = MsgBoxStyle.OkOnly) As DialogResult
         Try
-            Dim Box As New dlgMessage
+            Using Box As New dlgMessage
             Box.setMessage(MessageObject, BoxButtons, Stg.ProgrammName, Nothing)
             Return Box.ShowDialog
+            End Using
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "SDS-Hinweisanzeige")
             Return Windows.Forms.DialogResult.Retry
