@@ -65,6 +65,8 @@ Public Class sdsPrintCopiesDialog
             Next pz
             Dim dv As New DataView(t)
             lockDataview(dv)
+            Dim dvMain As New DataView(t)
+            lockDataview(dvMain)
 
             With ComboFirstSource
                 .DataSource = dv
@@ -73,7 +75,7 @@ Public Class sdsPrintCopiesDialog
                 .PerformAction(Infragistics.Win.UltraWinGrid.UltraComboAction.FirstRow)
             End With
             With ComboSource
-                .DataSource = dv
+                .DataSource = dvMain
                 .DisplayMember = "Schacht"
                 .ValueMember = "Nummer"
                 .PerformAction(Infragistics.Win.UltraWinGrid.UltraComboAction.FirstRow)
