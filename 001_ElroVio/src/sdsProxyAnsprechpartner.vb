@@ -255,6 +255,9 @@ Public Class sdsProxyAnsprechpartner
                     ' The extra row links the same contact to the same parent record as StartRow.
                     rw.Cells("KID").Value = cK.ID
                     rw.Cells("RID").Value = ParentID
+                    'Weitere Speicherungen schreiben in diese Zeile
+                    StartRow = rw
+                    getNextRow = False
                 Else
                     ' An existing KID on the row is never replaced.
                     If IsDBNull(rw.Cells("KID").Value) Then
