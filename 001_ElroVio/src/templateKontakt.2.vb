@@ -204,9 +204,9 @@ Partial Public Class templateKontakt
         Get
             Try
 
-                ' True as soon as either the last name or the first name has text, so a first name
-                ' alone passes. Whitespace-only text also passes.
-                If (Not String.IsNullOrEmpty(Nachname.Text) Or Not String.IsNullOrEmpty(Vorname.Text)) Then
+                ' True as soon as the last name has text; the first name is optional.
+                ' Whitespace-only text also passes.
+                If (Not String.IsNullOrEmpty(Nachname.Text)) Then
                     Return True
                 Else
                     Return False
