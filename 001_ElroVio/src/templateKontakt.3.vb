@@ -257,10 +257,9 @@ Partial Public Class templateKontakt
                 With dRow
                     cK.istFirma = (UltraTabControl2.ActiveTab.Index = 0)
                     Dim rowHandler As clsRowValueHandler = RWH
-                    ' Clearing the other type's fields depends on IsCompany, which follows the
-                    ' loaded record or the last numeric salutation. It does not follow the active
-                    ' tab that sets istFirma just above.
-                    If IsCompany = True Then
+                    ' Clearing the other type's fields follows the active tab that sets istFirma
+                    ' just above.
+                    If cK.istFirma = True Then
                         Nachname.Text = ""
                         Vorname.Text = ""
                     Else
@@ -318,9 +317,9 @@ Partial Public Class templateKontakt
                     UltraTabPhones.PerformAction(UltraWinTabControl.UltraTabControlAction.FirstTab)
 
                     RaiseEvent clickedOK(cK)
-                End If
 
-                isChanged = False
+                    isChanged = False
+                End If
             End If
 
         Catch ex As Exception
