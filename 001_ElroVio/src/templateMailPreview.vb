@@ -51,14 +51,14 @@ Public Class templateMailPreview
                 If IncomingMail Then
                     Dim fi As New IO.FileInfo(AttmachmentHandler.getAttachmentInName(CLng(rw.Cells("id").Value), sDir))
                     If fi.Exists Then
-                        fi.CopyTo(DirectoryName & "\" & IO.Path.GetFileName(rw.Cells("aname").Value.ToString), True)
+                        fi.CopyTo(getFreeFileName(DirectoryName, IO.Path.GetFileName(rw.Cells("aname").Value.ToString)), True)
                     Else
                         Stg.sdsMessage("Die Datei konnte im Anlagenverzeichnis nicht gefunden werden.", MsgBoxStyle.Exclamation, Nothing)
                     End If
                 Else
                     Dim fi As New IO.FileInfo(AttmachmentHandler.getAttachmentOutName(CLng(rw.Cells("id").Value), sDir))
                     If fi.Exists Then
-                        fi.CopyTo(DirectoryName & "\" & IO.Path.GetFileName(rw.Cells("aname").Value.ToString), True)
+                        fi.CopyTo(getFreeFileName(DirectoryName, IO.Path.GetFileName(rw.Cells("aname").Value.ToString)), True)
                     Else
                         Stg.sdsMessage("Die Datei konnte im Anlagenverzeichnis nicht gefunden werden.", MsgBoxStyle.Exclamation, Nothing)
                     End If
@@ -69,6 +69,16 @@ Public Class templateMailPreview
         End Try
 
     End Sub
+
+    Private Function getFreeFileName(ByVal DirectoryName As String, ByVal FileName As String) As String
+        Dim sTarget As String = DirectoryName & "\" & FileName
+        Dim i As Integer = 1
+        While IO.File.Exists(sTarget)
+            sTarget = DirectoryName & "\" & IO.Path.GetFileNameWithoutExtension(FileName) & " (" & i.ToString & ")" & IO.Path.GetExtension(FileName)
+            i += 1
+        End While
+        Return sTarget
+    End Function
 
     Private Function exportAnlageOpen(ByVal rw As Infragistics.Win.UltraWinGrid.UltraGridRow) As String
 
@@ -448,7 +458,7 @@ Public Class templateMailPreview
                         Else
                             UltraTabControl1.Tabs(1).Selected = True
                             Dim bits As Byte()
-                            bits = System.Text.Encoding.Default.GetBytes(rw.Cells("body").Value.ToString)
+                            bits = System.Text.Encoding.Default.GetBytes(getBodyLoaded(rw.Cells("body").Value.ToString))
                             Dim bhl As New ElroVio.priveVio.sdsHandler.BinaryHandler
                             WebBrowser1.DocumentStream = bhl.MemoryStreamFromByte(bits)
                         End If
