@@ -557,6 +557,7 @@ Public Class templatePhones
                 With dlgContactPerson
                     .readPhone(GridRow)
                     .ShowDialog(Me)
+                    .Dispose()
                 End With
 
             Else
@@ -576,6 +577,7 @@ Public Class templatePhones
 
                     ' EndEdit closes the popup again once the proxy finishes editing.
                     AddHandler sdsProxyPhones.EndEdit, AddressOf SdsProxyPhones1_EndEdit
+                    popUpContainer.Control = sdsProxyPhones
 
                 Else
                     sdsProxyPhones = popUpContainer.Control
