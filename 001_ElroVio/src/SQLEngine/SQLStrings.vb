@@ -673,7 +673,7 @@ Namespace SQLEngine
                 ' balance at the start of that day. With no earlier bookings the sum is NULL.
                 Return "select (sum(Einnahme) - sum(Ausgabe)) as Betrag from Kasse where Datum<" & DateTarget
             ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
-                Return "select (sum(Einnahme) - sum(Ausgabe)) as Betrag from Kasse where Datum<'" & VorDatum & "'"
+                Return "select (sum(Einnahme) - sum(Ausgabe)) as Betrag from Kasse where Datum<'" & VorDatum.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "'"
             ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
                 ' MySQL gets an ISO date literal, so the result does not depend on the regional
                 ' format.
@@ -689,7 +689,7 @@ Namespace SQLEngine
                 ' ">=" includes AbDatum itself. Grouping by Datum yields one row per booking day.
                 Return "select Datum from Kasse where Datum>=#" & Fkts.convertDatumSQL(AbDatum) & "# group by Datum"
             ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MSSQL Then
-                Return "select Datum from Kasse where Datum>='" & AbDatum & "' group by Datum"
+                Return "select Datum from Kasse where Datum>='" & AbDatum.ToString("yyyyMMdd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "' group by Datum"
             ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
                 Return "select Datum from Kasse where Datum>='" & Format(AbDatum, "yyyy-MM-dd") & "' group by Datum"
             Else
