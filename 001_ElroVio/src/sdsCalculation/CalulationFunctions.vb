@@ -4,7 +4,7 @@ Public Module CalulationFunctions
 
 #Region "Calculation Bytes"
     ' Umwandlung der Byte in Megabyte
-    Function ToMegaByte(ByVal ByteLength As Integer _
+    Function ToMegaByte(ByVal ByteLength As Long _
                         , Optional ByVal RoundTo As Integer = 1) As Double
         Try
             Return Math.Round(ByteLength / 1024 ^ 2, RoundTo)
