@@ -317,6 +317,7 @@ Partial Class FChild
                         End If
                     End If
                 End With
+                pTBL.Dispose()
 
             ElseIf e.Tool.Key = "txAZeit" Then
                 setArbeitsZeitAnteilText()
