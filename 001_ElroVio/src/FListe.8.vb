@@ -24,11 +24,10 @@ Partial Public Class FListe
             ElseIf e.Tool.Key = "first" Then
                 With UGridArchiv
                     ' Index 0 may be the filter row, so the first data row is then at index 1. The
-                    ' Count > 1 check keeps Rows(1) in range, and with a single row nothing is
-                    ' activated.
-                    If .Rows.Count > 1 Then
+                    ' Count > 1 check keeps Rows(1) in range; without rows nothing is activated.
+                    If .Rows.Count > 0 Then
                         If .Rows(0).IsFilterRow Then
-                            .ActiveRow = .Rows(1)
+                            If .Rows.Count > 1 Then .ActiveRow = .Rows(1)
                         Else
                             .ActiveRow = .Rows(0)
                         End If
