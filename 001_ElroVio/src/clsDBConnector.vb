@@ -278,15 +278,19 @@ Public Class clsDbConnector
                     End If
 
                 ElseIf Me.DBSystem = typDatenbank.MySQL Then
-                    Return "Data Source=" & Me.ServerName & ";DATABASE=" & Me.ServerDatenbank & ";User ID=" & Me.ServerUser _
-                                    & ";Password=" & Me.ServerPWD
+                    Dim _myb As New MySql.Data.MySqlClient.MySqlConnectionStringBuilder("Data Source=" & Me.ServerName)
+                    _myb.Database = Me.ServerDatenbank
+                    _myb.UserID = Me.ServerUser
+                    _myb.Password = Me.ServerPWD
+                    Return _myb.ConnectionString
 
                 ElseIf Me.DBSystem = typDatenbank.MSSQL Then
-                    Return "user id=" & Me.ServerUser & _
-                    ";password=" & Me.ServerPWD & _
-                    ";initial catalog=" & Me.ServerDatenbank & _
-                    ";data source=" & Me.ServerName & _
-                    ";Connect Timeout=30"
+                    Dim _sb As New System.Data.SqlClient.SqlConnectionStringBuilder("data source=" & Me.ServerName)
+                    _sb.UserID = Me.ServerUser
+                    _sb.Password = Me.ServerPWD
+                    _sb.InitialCatalog = Me.ServerDatenbank
+                    _sb.ConnectTimeout = 30
+                    Return _sb.ConnectionString
 
                 ElseIf Me.DBSystem = typDatenbank.XML Then
                     ' For XML the connection "string" is the file path itself.
