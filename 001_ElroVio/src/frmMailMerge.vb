@@ -799,6 +799,7 @@ Public Class frmMailMerge
                 If TDia.ShowDialog(Me) = System.Windows.Forms.DialogResult.OK Then
                     TextControl1.Tables.Add(TDia.tblRows.Value, TDia.tblCols.Value)
                 End If
+                TDia.Dispose()
             Else
                 If Not IsNothing(TextControl1.Tables.GetItem) Then
                     With TextControl1.Tables.GetItem
