@@ -138,6 +138,7 @@ Partial Public Class templateTextControl
                             End If
                         End If
                     End With
+                    wizTbl.Dispose()
                 Case "delPLH"
                     If TextControl1.TextFields.GetItem Is Nothing = False Then
                         TextControl1.TextFields.Remove(TextControl1.TextFields.GetItem)
