@@ -1207,7 +1207,8 @@ Public Class DocumentTests
 
     ''' <summary>J32: the ribbon's Volumen (CalcVolume) opens dlgFChildVolume with the volume of a pane of the document, and its
     ''' OK adds the volume article; the dialog's data (clsDataPositionen.ToVolumeData) failed with "Unbound reference in the
-    ''' aggregate expression" (the copied articles kept their sums over the surcharges).</summary>
+    ''' aggregate expression" (the copied articles kept their sums over the surcharges). With sizes rounded up to multiples of 3
+    ''' (UseCalc3) a height of 1001 counts as 1002 (it counted as 1005).</summary>
     <Fact>
     Public Sub VolumeDialogAddsVolumeArticle()
         Dim klid = NewCustomer("Glaserei Volumen")
@@ -1215,11 +1216,12 @@ Public Class DocumentTests
                   StartBehindLicence()
                   ClearMessages()
                   Try
+                      CFG.Globale.VolumeCalculation = New sdsConfiguration.ParameterVolumeCalculation With {.UseCalc3 = True}
                       Dim f = SavedDocument("SdsInvoiceGridR", klid, 80)
                       Dim grid As UltraGrid = Member(f, "UltraGrid1")
                       With grid.Rows(0)
-                          .Cells("Breite").Value = 99
-                          .Cells("Höhe").Value = 48
+                          .Cells("Breite").Value = 999
+                          .Cells("Höhe").Value = 1001
                           .Cells("Dicke").Value = 4
                           .Cells("Anzahl").Value = 2
                       End With
@@ -1232,10 +1234,11 @@ Public Class DocumentTests
                                                    End Sub)
                       ClickTool(f, "CalcVolume")
                       Pump(200)
-                      Assert.True(vol > 0, "volume " & vol)
+                      Assert.Equal(Math.Round(2 * 999 * 1002 * 4 * 2.5 / 1000000, 2), vol)
                       Assert.Equal(2, grid.Rows.Count)
                       Assert.Empty(UnexpectedMessages())
                   Finally
+                      CFG.Globale.VolumeCalculation = New sdsConfiguration.ParameterVolumeCalculation
                       EndProgram()
                   End Try
               End Sub)

@@ -89,11 +89,15 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>J70: the invoice register (key RAB) lists the invoices of the period; the cancellation list the cancelled one.</summary>
+    ''' <summary>J70: the invoice register (key RAB) lists the invoices of the period; the cancellation list the cancelled one,
+    ''' and of two cancelled invoices of one workflow the first with its own amount, the later one less the earlier.</summary>
     <Fact>
     Public Sub InvoiceRegisterShown()
         RunUI(Sub()
                   SeedInvoices()
+                  Dim first = NewInvoice(SeedKLID, "Glas Meier", 1000, 0, 5, -1)
+                  Dim second = NewInvoice(SeedKLID, "Glas Meier", 1500, 0, 5, -1, first)
+                  Query("insert into RStorno (FID, Datum) values (@p0, @p2), (@p1, @p2)", first, second, Today)
                   StartBehindLicence()
                   ClearMessages()
                   Try
@@ -107,6 +111,8 @@ Public Class ListTests
                       Dim st = ColumnValues(GridOf(f), "NR")
                       Assert.Contains(SeedStorno.ToString, st)
                       Assert.DoesNotContain(SeedOpen.ToString, st)
+                      Dim brutto = Function(fid As Integer) CDbl(GridOf(f).Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells("NR").Value.ToString = fid.ToString).Cells("Brutto").Value)
+                      Assert.Equal({1000.0, 500.0}, {brutto(first), brutto(second)})
                       CallMethod(f, "UltraExplorerListen_ItemClick", bar, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(bar.Groups("list").Items("Zahlungsausgang")))
                       Assert.Empty(Messages)
                       Assert.NotNull(GridOf(f).DataSource)

@@ -185,17 +185,22 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>J03: the connection dialog keeps the MySQL connection and restarts the program on it; the restart runs the licence check again, which locks the main window.</summary>
+    ''' <summary>J03: the connection dialog keeps the MySQL connection and restarts the program on it; the restart runs the licence check again, which locks the main window.
+    ''' The user's password holds a semicolon and an equals sign.</summary>
     <Fact>
     Public Sub DatabaseConnectionRestartsBehindTheLicenceCheck()
+        For Each host In {"localhost", "127.0.0.1"}
+            Query("create user if not exists 'elrovio_pw'@'" & host & "' identified by 'a;b=c'")
+            Query("grant all on " & DbName & ".* to 'elrovio_pw'@'" & host & "'")
+        Next
         InProgram(Sub()
                       Dim m = DirectCast(Member(Stg.frmL, "UltraToolbarsManager1"), UltraToolbarsManager)
                       Dim shownDb As String = Nothing
                       WhenShown(Of Anmeldung)(Sub(d)
                                                   shownDb = DirectCast(Member(d, "dbName"), Control).Text
                                                   DirectCast(Member(d, "Srv"), Control).Text = CFG.Client.MainDB.ServerName
-                                                  DirectCast(Member(d, "User"), Control).Text = "root"
-                                                  DirectCast(Member(d, "PWD"), Control).Text = ""
+                                                  DirectCast(Member(d, "User"), Control).Text = "elrovio_pw"
+                                                  DirectCast(Member(d, "PWD"), Control).Text = "a;b=c"
                                                   Click(d, "UltraButton1")
                                               End Sub)
                       ClickTool("confDB")
@@ -203,6 +208,7 @@ Public Class StartTests
                       Assert.Equal(DbName, shownDb)
                       Assert.Equal(typDatenbank.MySQL, CFG.Client.MainDB.DBSystem)
                       Assert.Equal(DbName, CFG.Client.MainDB.ServerDatenbank)
+                      Assert.Equal("elrovio_pw", CFG.Client.MainDB.ServerUser)
                       Assert.False(m.Tools("Adressen").SharedProps.Enabled)
                       Assert.Contains(Messages, Function(x) x.StartsWith("dlgSDSREG"))
                       Assert.DoesNotContain(Messages, Function(x) x.Contains("Verbindung konnte nicht"))
