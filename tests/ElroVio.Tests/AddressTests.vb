@@ -3,7 +3,7 @@ Imports ElroVio
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Addresses and CRM (jobs J15 to J27): the address list (Adressen, opened from FListe's ribbon),
+''' Addresses and CRM: the address list (Adressen, opened from FListe's ribbon),
 ''' the contact dialog (dlgKontakt) and the list's commands, run from the program's start.
 ''' </summary>
 Public Class AddressTests
@@ -183,7 +183,7 @@ Public Class AddressTests
     End Sub
 #End Region
 
-    ''' <summary>J15/issue 3: the ribbon's Adressen key opens the address list with the rows of KL.</summary>
+    ''' <summary>The ribbon's Adressen key opens the address list with the rows of KL.</summary>
     <Fact>
     Public Sub AddressListShowsRows()
         Dim klid = NewCompany("Glas Test GmbH")
@@ -194,7 +194,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J16/issue 3: a double click on a row opens that contact in dlgKontakt.</summary>
+    ''' <summary>A double click on a row opens that contact in dlgKontakt.</summary>
     <Fact>
     Public Sub DoubleClickOpensContact()
         Dim klid = NewCompany("Fenster Doppel KG")
@@ -211,7 +211,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 48.1: a real double-click (xdotool) on the active contact of the list (RowSelect) opens it in dlgKontakt
+    ''' <summary>A real double-click (xdotool) on the active contact of the list (RowSelect) opens it in dlgKontakt
     ''' and starts no cell edit.</summary>
     <Fact>
     Public Sub DoubleClickOnActiveRowOpensContact()
@@ -233,7 +233,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J16: newKontakt opens dlgKontakt; its OK saves a company with a customer flag into KL and the list shows it.</summary>
+    ''' <summary>newKontakt opens dlgKontakt; its OK saves a company with a customer flag into KL and the list shows it.</summary>
     <Fact>
     Public Sub CreateCompanyThroughTheDialog()
         InProgram(Sub()
@@ -255,7 +255,7 @@ Public Class AddressTests
                       Assert.Empty(Messages)
                   End Sub)
     End Sub
-    ''' <summary>J16: editKontakt opens the active contact; a changed street is saved by OK.</summary>
+    ''' <summary>editKontakt opens the active contact; a changed street is saved by OK.</summary>
     <Fact>
     Public Sub EditContactThroughTheDialog()
         Dim klid = NewCompany("Aender Glas KG")
@@ -273,7 +273,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J20: the Phone tool newPhone adds a phone number to the active contact through the phone edit template (Verbindungen).</summary>
+    ''' <summary>The Phone tool newPhone adds a phone number to the active contact through the phone edit template (Verbindungen).</summary>
     <Fact>
     Public Sub AddPhoneToContact()
         Dim klid = NewCompany("Telefon Glas GmbH")
@@ -292,7 +292,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J17: delKontakt asks, and after OK the contact is gone from KL and from the list.</summary>
+    ''' <summary>delKontakt asks, and after OK the contact is gone from KL and from the list.</summary>
     <Fact>
     Public Sub DeleteContact()
         Dim klid = NewCompany("Loesch Glas OHG")
@@ -309,7 +309,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J18: deaktivKontakt clears KzAktiv after OK; in the inactive list aktivKontakt sets it again.</summary>
+    ''' <summary>deaktivKontakt clears KzAktiv after OK; in the inactive list aktivKontakt sets it again.</summary>
     <Fact>
     Public Sub DeactivateAndReactivateContact()
         Dim klid = NewCompany("Ruhe Glas GmbH")
@@ -334,7 +334,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J19: addAP links a person to the active company through dlgSelectionGrid (row and note, cmdAP); GridAP shows it and cmdDelAP with Yes removes only the link.</summary>
+    ''' <summary>addAP links a person to the active company through dlgSelectionGrid (row and note, cmdAP); GridAP shows it and cmdDelAP with Yes removes only the link.</summary>
     <Fact>
     Public Sub AddAndRemoveContactPerson()
         Dim klid = NewCompany("Partner Glas AG")
@@ -387,7 +387,7 @@ Public Class AddressTests
         Return Application.OpenForms.OfType(Of Druck)().Last
     End Function
 
-    ''' <summary>J21: addFavGroup makes a favourite list (dlgInput); with FavEnabled a double click adds the contact; cmdFavPrint shows the phone list with it.</summary>
+    ''' <summary>addFavGroup makes a favourite list (dlgInput); with FavEnabled a double click adds the contact; cmdFavPrint shows the phone list with it.</summary>
     <Fact>
     Public Sub PhoneFavouriteListAddContactAndPrint()
         Dim klid = NewCompany("Favorit Glas KG")
@@ -400,7 +400,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J22: mergeDuplicate on the kept contact, a double click on the duplicate, cmdMergeNext and cmdMerge move invoices, contact persons and phones to it and delete the duplicate; with only "Bankverbindungen
+    ''' <summary>mergeDuplicate on the kept contact, a double click on the duplicate, cmdMergeNext and cmdMerge move invoices, contact persons and phones to it and delete the duplicate; with only "Bankverbindungen
     ''' übertragen" cleared the phones follow their own box "Angaben zu Telefon ... übertragen" and the bank account is deleted.</summary>
     <Fact>
     Public Sub MergeDuplicateContact()
@@ -433,7 +433,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J23: exportXLS writes the shown address list to the .xls file chosen in the save dialog; printList shows it as a printable list.</summary>
+    ''' <summary>exportXLS writes the shown address list to the .xls file chosen in the save dialog; printList shows it as a printable list.</summary>
     <Fact>
     Public Sub ExportAndPrintAddressList()
         Dim klid = NewCompany("Export Glas AG")
@@ -456,7 +456,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J24: the key letter writes a letter to the active contact from the letter template, its address filled in.</summary>
+    ''' <summary>The key letter writes a letter to the active contact from the letter template, its address filled in.</summary>
     <Fact>
     Public Sub LetterToContact()
         Dim klid = NewCompany("Brief Glas GmbH")
@@ -477,7 +477,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J25: printlabel opens the label printer for the active contact; with a label layout added (dlgLabel) a double click on a label puts the address on it.</summary>
+    ''' <summary>Printlabel opens the label printer for the active contact; with a label layout added (dlgLabel) a double click on a label puts the address on it.</summary>
     <Fact>
     Public Sub PrintAddressLabel()
         Dim klid = NewCompany("Etikett Glas OHG")
@@ -508,7 +508,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J26: in the contact dialog (editKontakt) the status menu menStatus lists the contact states; a chosen state is saved to KL.kStatus by OK.</summary>
+    ''' <summary>In the contact dialog (editKontakt) the status menu menStatus lists the contact states; a chosen state is saved to KL.kStatus by OK.</summary>
     <Fact>
     Public Sub ChangeCustomerStatus()
         Dim klid = NewCompany("Status Glas KG")
@@ -537,7 +537,7 @@ Public Class AddressTests
         Return String.Join("|", Enumerable.Cast(Of Infragistics.Win.UltraWinToolbars.ToolBase)(CType(CType(menu, Object).Tools, IEnumerable)).Select(Function(t) t.SharedProps.Caption))
     End Function
 
-    ''' <summary>Issue 85.1: frmStamm's Status tab (FListe's button stmContactStatus) lists the contact states by their names; a state added
+    ''' <summary>frmStamm's Status tab (FListe's button stmContactStatus) lists the contact states by their names; a state added
     ''' there (stored with its name in Bezeichnung) is listed by that name in dlgKontakt's status menu.</summary>
     <Fact>
     Public Sub StatusAddedInMasterDataShownByName()
@@ -603,7 +603,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 92.2: dlgKontaktStatus for a contact without status (kStatus NULL) shows its combo's NullText "- Standard -":
+    ''' <summary>dlgKontaktStatus for a contact without status (kStatus NULL) shows its combo's NullText "- Standard -":
     ''' the combo's edit area (left of its button) holds drawn text, not only its background.</summary>
     <Fact>
     Public Sub ContactStatusDialogShowsStandardForNoStatus()
@@ -619,7 +619,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J21: "add contacts" (addFavContact) on a favourite list shows the contacts page (first tab) with the active addresses, without an error.</summary>
+    ''' <summary>"add contacts" (addFavContact) on a favourite list shows the contacts page (first tab) with the active addresses, without an error.</summary>
     <Fact>
     Public Sub AddContactsToFavouriteListShowsTheContacts()
         InProgram(Sub()
@@ -633,7 +633,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J21/issue 14.5: in the phone list of two favourites each row holds its contact's name over its place.</summary>
+    ''' <summary>In the phone list of two favourites each row holds its contact's name over its place.</summary>
     <Fact>
     Public Sub PhoneListShowsEveryFavouriteInItsRow()
         Dim first = NewCompany("Erste Glas KG")
@@ -648,7 +648,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J21: with no favourite list yet, a double click with FavEnabled asks to make one; the list named in dlgInput
+    ''' <summary>With no favourite list yet, a double click with FavEnabled asks to make one; the list named in dlgInput
     ''' is chosen and takes the contact, without an error (the contact went to no list: "Object reference not set").</summary>
     <Fact>
     Public Sub FirstFavouriteListMadeOnDoubleClickTakesTheContact()
@@ -673,7 +673,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J19: a company's linked contact person shows in GridAP's AP column with its note (GridConverterAP), not "-Fehler-".</summary>
+    ''' <summary>A company's linked contact person shows in GridAP's AP column with its note (GridConverterAP), not "-Fehler-".</summary>
     <Fact>
     Public Sub ContactPersonShowsItsNote()
         Dim klid = NewCompany("Anzeige Glas AG")
@@ -692,7 +692,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J19: newAP creates a contact person in the edit template; cmdEditAP on the same row opens it again with its name.</summary>
+    ''' <summary>newAP creates a contact person in the edit template; cmdEditAP on the same row opens it again with its name.</summary>
     <Fact>
     Public Sub EditContactPersonAfterCreating()
         Dim klid = NewCompany("Vorlage Glas GmbH")
@@ -718,7 +718,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J15: the address list keeps its filter row when it is closed and opened again (its layout is saved on closing and loaded on opening).</summary>
+    ''' <summary>The address list keeps its filter row when it is closed and opened again (its layout is saved on closing and loaded on opening).</summary>
     <Fact>
     Public Sub FilterRowAfterReopen()
         InProgram(Sub()
@@ -733,7 +733,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J18/issue 25.1: deactivating a company chosen in the list (selected row) removes its contact-person links from vzkontakt.</summary>
+    ''' <summary>Deactivating a company chosen in the list (selected row) removes its contact-person links from vzkontakt.</summary>
     <Fact>
     Public Sub DeactivateSelectedContactRemovesContactPersons()
         Dim klid = NewCompany("Ruhe Partner Glas KG")
@@ -753,7 +753,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J16/J19: a new person (dlgKontakt's person tab, newAP's contact person) without a birthday keeps Geburtstag empty (NULL), not today.</summary>
+    ''' <summary>A new person (dlgKontakt's person tab, newAP's contact person) without a birthday keeps Geburtstag empty (NULL), not today.</summary>
     <Fact>
     Public Sub NewPersonsHaveNoBirthday()
         Dim klid = NewCompany("Geburt Glas GmbH")
@@ -784,7 +784,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J19/issue 30.2: in dlgKontakt (editKontakt on a company) addAP lists the persons and links the chosen one; newAP stores a new person linked to the company (a cancelled newAP leaves nothing) and editVzK shows it again; no link without a person is stored.</summary>
+    ''' <summary>In dlgKontakt (editKontakt on a company) addAP lists the persons and links the chosen one; newAP stores a new person linked to the company (a cancelled newAP leaves nothing) and editVzK shows it again; no link without a person is stored.</summary>
     <Fact>
     Public Sub ContactDialogContactPersonTools()
         Dim klid = NewCompany("Dialog Partner Glas KG")
@@ -829,7 +829,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J20/issue 30.2: dlgKontakt's phone and mail tools open the phone editor and store the entry in Verbindungen; its phone grid hides the raw ID and KID columns.</summary>
+    ''' <summary>dlgKontakt's phone and mail tools open the phone editor and store the entry in Verbindungen; its phone grid hides the raw ID and KID columns.</summary>
     <Fact>
     Public Sub ContactDialogPhoneAndMailTools()
         Dim klid = NewCompany("Dialog Telefon Glas GmbH")
@@ -855,7 +855,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J19/J20/issue 34.1: for a saved company dlgKontakt shows its phone and contact-person buttons (ddPhone, cmdAddAP); their menus' tools Fax and newAP store a fax number and a new contact person.</summary>
+    ''' <summary>For a saved company dlgKontakt shows its phone and contact-person buttons (ddPhone, cmdAddAP); their menus' tools Fax and newAP store a fax number and a new contact person.</summary>
     <Fact>
     Public Sub ContactDialogToolButtonsShow()
         Dim klid = NewCompany("Knopf Glas GmbH")
@@ -885,7 +885,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J19/issue 34.2: dlgKontakt's GridAP shows a contact person as Adressen's list does: the name with the note, no raw IDs.</summary>
+    ''' <summary>dlgKontakt's GridAP shows a contact person as Adressen's list does: the name with the note, no raw IDs.</summary>
     <Fact>
     Public Sub ContactDialogListsContactPersonNames()
         Dim klid = NewCompany("Namen Glas KG")
@@ -907,7 +907,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J20/issue 34.3: a phone entry deleted in dlgKontakt (ddPhone's del, Yes) is gone from Verbindungen at once.</summary>
+    ''' <summary>A phone entry deleted in dlgKontakt (ddPhone's del, Yes) is gone from Verbindungen at once.</summary>
     <Fact>
     Public Sub ContactDialogDeletesPhoneAtOnce()
         Dim klid = NewCompany("Weg Telefon Glas OHG")
@@ -944,7 +944,7 @@ Public Class AddressTests
         Return klid
     End Function
 
-    ''' <summary>Issue 84.2: dlgKontakt's phone list is sorted by Typ. A real double-click on a fax entry's Typ cell opens its list; Down, Down
+    ''' <summary>dlgKontakt's phone list is sorted by Typ. A real double-click on a fax entry's Typ cell opens its list; Down, Down
     ''' show "E-Mail:" and "Homepage:" (past the e-mail entry's place) while the row keeps its place and the edit stays open; Esc puts back
     ''' "Fax:", and OK stores the entry as a fax. The double-click comes while the dialog is busy (as on a loaded machine): its clicks wait in
     ''' the queue, and the one that opens the list picks no item (it picked "Telefon:").</summary>
@@ -979,7 +979,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 88.2: in dlgKontakt's phone list (sorted by Typ) a fax entry's Typ cell, Down, Down, Return: the entry, now "Homepage:",
+    ''' <summary>In dlgKontakt's phone list (sorted by Typ) a fax entry's Typ cell, Down, Down, Return: the entry, now "Homepage:",
     ''' takes its sorted place below the e-mail entry and stays the active and selected row (a Bearbeiten or Löschen right after acts on it).</summary>
     <Fact>
     Public Sub ContactDialogPhoneTypeChangedRowStaysActive()
@@ -1012,7 +1012,7 @@ Public Class AddressTests
         Pump()
     End Sub
 
-    ''' <summary>issue 39: in dlgKontakt (editKontakt on a company) GroupToolsBank's Neu opens templateGridRowBank (BLZ empty: it stays open, nothing stored), Bearbeiten edits the active account, Löschen deletes the selected one (Yes); each step is in vzbank at once, and the dialog opened again lists the account by its Bezeichnung.</summary>
+    ''' <summary>In dlgKontakt (editKontakt on a company) GroupToolsBank's Neu opens templateGridRowBank (BLZ empty: it stays open, nothing stored), Bearbeiten edits the active account, Löschen deletes the selected one (Yes); each step is in vzbank at once, and the dialog opened again lists the account by its Bezeichnung.</summary>
     <Fact>
     Public Sub ContactDialogBankAccounts()
         Dim klid = NewCompany("Konto Glas GmbH")
@@ -1067,7 +1067,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>issue 39: for a new contact (newKontakt) a click on each "save first" label stores the contact without closing dlgKontakt and shows the phone, contact-person and bank tools in place of the labels (cmdNext then starts the next new contact).</summary>
+    ''' <summary>For a new contact (newKontakt) a click on each "save first" label stores the contact without closing dlgKontakt and shows the phone, contact-person and bank tools in place of the labels (cmdNext then starts the next new contact).</summary>
     <Fact>
     Public Sub ContactDialogSaveLabelStoresNewContact()
         InProgram(Sub()
@@ -1092,7 +1092,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 49.1: dlgKontakt's Status menu (from its toolbar button StatusIMG) closes by Escape, by a press in the Firma box
+    ''' <summary>dlgKontakt's Status menu (from its toolbar button StatusIMG) closes by Escape, by a press in the Firma box
     ''' and by picking Interessent, each by real clicks and keys, and each time the next click on its button opens it again. Its other
     ''' button, the drop-down menStatus, opens it as well, filled on opening, without a rebuild of the toolbars (which crashed the program).</summary>
     <Fact>
@@ -1139,7 +1139,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 54.1: of dlgKontakt's contact types Firma and Person on its main menu bar the checked one is drawn framed (pressed):
+    ''' <summary>Of dlgKontakt's contact types Firma and Person on its main menu bar the checked one is drawn framed (pressed):
     ''' Firma for a company, Person after a real click on Person.</summary>
     <Fact>
     Public Sub ContactDialogShowsCheckedContactType()
@@ -1183,7 +1183,7 @@ Public Class AddressTests
         Return Framed(items.First(Function(i) i.Name = "STBF")) & ":" & Framed(items.First(Function(i) i.Name = "STBP")) & ":" & tabs.ActiveTab.Index
     End Function
 
-    ''' <summary>Issue 60: a person (Herr) opened by a real double-click in Adressen's Personen list shows Person checked, not Firma,
+    ''' <summary>A person (Herr) opened by a real double-click in Adressen's Personen list shows Person checked, not Firma,
     ''' on its person tab; a real click on Firma still switches to the company tab; the salutation stays.</summary>
     <Fact>
     Public Sub ContactDialogShowsPersonChecked()
@@ -1210,7 +1210,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 60: "Neuer Kontakt" (a real click) while Adressen shows its Personen list opens a new contact with Person
+    ''' <summary>"Neuer Kontakt" (a real click) while Adressen shows its Personen list opens a new contact with Person
     ''' checked, not Firma, on the person tab.</summary>
     <Fact>
     Public Sub NewContactFromPersonListShowsPersonChecked()
@@ -1228,7 +1228,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 65: "Neuer Kontakt" (real clicks) offers the salutation that a click on Person gives a new contact
+    ''' <summary>"Neuer Kontakt" (real clicks) offers the salutation that a click on Person gives a new contact
     ''' (Familie) from the Personen list, and OK stores it with the person; from the Firmen list it offers Firma.</summary>
     <Fact>
     Public Sub NewContactOffersSalutationOfItsList()
@@ -1252,7 +1252,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 68.3: a salutation added in frmStamm with Firma left unticked is stored with keyF 0 and
+    ''' <summary>A salutation added in frmStamm with Firma left unticked is stored with keyF 0 and
     ''' dlgKontakt's new contact person (newAP) offers it.</summary>
     <Fact>
     Public Sub NewSalutationIsOfferedForContactPersons()
@@ -1313,7 +1313,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 72.4: a new contact's Firma typed, then a real click on the "Details (Profil)" header and one on the
+    ''' <summary>A new contact's Firma typed, then a real click on the "Details (Profil)" header and one on the
     ''' category box (KatA): the opened list has the keys, Down picks the entry below Kunde (Lieferant, ID 2), Tab closes the list
     ''' and goes on, and a click on OK stores the category (a dialog still open after it is closed, so that the test ends).</summary>
     <Fact>
@@ -1352,7 +1352,7 @@ Public Class AddressTests
         End Using
     End Function
 
-    ''' <summary>J15: a tick in the list's Lieferant box (an editable check column on the numeric LFNr) stores -1, the value dlgKontakt
+    ''' <summary>A tick in the list's Lieferant box (an editable check column on the numeric LFNr) stores -1, the value dlgKontakt
     ''' and the rest of the program write for a ticked flag, not 1.</summary>
     <Fact>
     Public Sub TickSupplierInListStoresMinusOne()
@@ -1373,7 +1373,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J20: the phone list's edit tool opens an e-mail entry on its address box, also when the entry edited before was an e-mail entry too.</summary>
+    ''' <summary>The phone list's edit tool opens an e-mail entry on its address box, also when the entry edited before was an e-mail entry too.</summary>
     <Fact>
     Public Sub EditSecondMailEntryShowsItsAddress()
         Dim klid = NewCompany("Zwei Mail Glas AG")
@@ -1401,7 +1401,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J20: with the phone input mask on, an existing phone entry edited after a new one opens on its number, not on the empty mask box.</summary>
+    ''' <summary>With the phone input mask on, an existing phone entry edited after a new one opens on its number, not on the empty mask box.</summary>
     <Fact>
     Public Sub EditPhoneAfterNewMaskedPhoneShowsItsNumber()
         Dim klid = NewCompany("Masken Glas AG")
@@ -1431,7 +1431,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J20: with a mask chosen in the phone mask wizard (key CFGphone, "0049 (xxx) ..."), a new number typed into the phone
+    ''' <summary>With a mask chosen in the phone mask wizard (key CFGphone, "0049 (xxx) ..."), a new number typed into the phone
     ''' editor stands in the mask's places after the international prefix and is stored with its literals, the empty extension left out.
     ''' A click on the popup's label gives it the keyboard first, as a user does: after earlier dialogs Xvfb's missing window manager
     ''' left it without the X focus in a class run.</summary>
@@ -1470,7 +1470,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J16: after a real click on "Neuer Kontakt" the pointer goes on to the dialog's Firma box and rests there a moment; the
+    ''' <summary>After a real click on "Neuer Kontakt" the pointer goes on to the dialog's Firma box and rests there a moment; the
     ''' clicked tool's tooltip does not come up under it over the dialog and take the next click, into Zusatz just below.</summary>
     <Fact>
     Public Sub ToolTipOfClickedToolTakesNoClickInDialog()
@@ -1494,7 +1494,7 @@ Public Class AddressTests
                   End Sub)
     End Sub
 
-    ''' <summary>J15: the toolbar's Spalten opens the column chooser with every box Adressen fills it with (ID-Nr. to Status, and
+    ''' <summary>The toolbar's Spalten opens the column chooser with every box Adressen fills it with (ID-Nr. to Status, and
     ''' Autobreite) inside the popup, not at the chooser panel's designer size (its first two boxes only).</summary>
     <Fact>
     Public Sub ColumnChooserShowsEveryColumn()

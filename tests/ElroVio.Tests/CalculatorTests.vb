@@ -4,7 +4,7 @@ Imports Infragistics.Win.UltraWinEditors
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinToolbars
 
-''' <summary>J62: the main calculator (FListe's ribbon → Stg.openForm(Rechner) → dlgCalculator with sdsCalculator).</summary>
+''' <summary>The main calculator (FListe's ribbon → Stg.openForm(Rechner) → dlgCalculator with sdsCalculator).</summary>
 Public Class CalculatorTests
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
 
@@ -18,7 +18,7 @@ Public Class CalculatorTests
         GetType(Control).GetMethod("OnKeyDown", Flags).Invoke(c, New Object() {New KeyEventArgs(k)})
     End Sub
 
-    ''' <summary>J62: the adding machine adds and multiplies, keeps the running value and the tape (grid and printable protocol), previews the tape, resets.</summary>
+    ''' <summary>The adding machine adds and multiplies, keeps the running value and the tape (grid and printable protocol), previews the tape, resets.</summary>
     <Fact>
     Public Sub AddingMachineCalculatesAndKeepsTheTape()
         RunUI(Sub()
@@ -74,7 +74,7 @@ Public Class CalculatorTests
               End Sub)
     End Sub
 
-    ''' <summary>J62: the adding machine's tape printed (Drucken) holds every line: 60 additions, the last result 60,00 on the printout too.</summary>
+    ''' <summary>The adding machine's tape printed (Drucken) holds every line: 60 additions, the last result 60,00 on the printout too.</summary>
     <Fact>
     Public Sub PrintedTapeHoldsEveryLine()
         RunUI(Sub()
@@ -100,7 +100,7 @@ Public Class CalculatorTests
               End Sub)
     End Sub
 
-    ''' <summary>J62: in a position's dlgEditA (FChild addBlankoA) the calculator (cmdCalcPrice, 200 entered, OK) hands its result to
+    ''' <summary>In a position's dlgEditA (FChild addBlankoA) the calculator (cmdCalcPrice, 200 entered, OK) hands its result to
     ''' the unit price of the open tab: the gross price on the Brutto tab, the net price on the Netto tab; the other follows with the VAT.</summary>
     <Fact>
     Public Sub CalculatorResultTakenIntoThePriceOfItsTab()

@@ -3,7 +3,7 @@ Imports ElroVio
 Imports Infragistics.Win.UltraWinGrid
 
 ''' <summary>
-''' Issue 8: the program's dialogs and user controls, each opened where the program opens it and doing
+''' The program's dialogs and user controls, each opened where the program opens it and doing
 ''' its part of the job against MariaDB (dlgFChild, dlgEditP, dlgImportData, sdsHelpContainer,
 ''' sdsTemplateSimpleTX, sdsTextTemplateSelector, sdsDateFormatPicker, templateTaskList).
 ''' </summary>
@@ -74,7 +74,7 @@ Public Class DialogTests
                   End Sub)
     End Sub
 
-    ''' <summary>J11: frmStamm (Sachkonten, FListe's stmSK) exports the ledger accounts (its shown "Exportieren") to a .sk.dat file; after an account
+    ''' <summary>frmStamm (Sachkonten, FListe's stmSK) exports the ledger accounts (its shown "Exportieren") to a .sk.dat file; after an account
     ''' is lost, its import (Sonstige Konten, dlgImportData: file, OK) adds it again to StmKasseSK and the list shows it.</summary>
     <Fact>
     Public Sub LedgerAccountsAreExportedAndImportedAgain()
@@ -206,7 +206,7 @@ Public Class DialogTests
         Pump(200)
     End Sub
 
-    ''' <summary>J47: dlgLetter's sdsTextTemplateSelector lists the letter templates (the standard one preselected and one of
+    ''' <summary>dlgLetter's sdsTextTemplateSelector lists the letter templates (the standard one preselected and one of
     ''' the user's); a double click on the user's template makes the letter from it.</summary>
     <Fact>
     Public Sub LetterTemplateIsChosenInTheSelector()
@@ -235,7 +235,7 @@ Public Class DialogTests
         End Try
     End Sub
 
-    ''' <summary>J49: in FListe's project mode the project's letters (TSK) stand in the templateTaskList; renaming one
+    ''' <summary>In FListe's project mode the project's letters (TSK) stand in the templateTaskList; renaming one
     ''' there is stored, and a double click opens the letter in the text window.</summary>
     <Fact>
     Public Sub ProjectLettersAreListedRenamedAndOpened()
@@ -273,7 +273,7 @@ Public Class DialogTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 23/J11: tools that frmStamm (ribbon Stammdaten) shows while open take their place on the toolbar at once:
+    ''' <summary>Tools that frmStamm (ribbon Stammdaten) shows while open take their place on the toolbar at once:
     ''' "Exportieren" on the Sachkonten tab (a click there exports), "Daten importieren" on "Sonstige Konten" (a click opens the import).</summary>
     <Fact>
     Public Sub ToolsShownInOpenWindowAreOnTheToolbar()

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports ElroVio
 Imports Infragistics.Win.UltraWinGrid
 
-''' <summary>Offers, orders and invoices (jobs J28-J47): FListe's document lists and FChild, behind the licence check.</summary>
+''' <summary>Offers, orders and invoices: FListe's document lists and FChild, behind the licence check.</summary>
 Public Class DocumentTests
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
 
@@ -81,7 +81,7 @@ Public Class DocumentTests
         Return Member(Member(Stg.frmL, gridName), "UltraGrid1")
     End Function
 
-    ''' <summary>Issue 7 / J29: behind the licence check a new invoice with two positions is saved through FListe and
+    ''' <summary>Behind the licence check a new invoice with two positions is saved through FListe and
     ''' FChild, read back with its net, VAT and gross totals, and found in the invoice list FListe loads.</summary>
     <Fact>
     Public Sub InvoiceWithTwoPositionsIsStoredWithTotalsAndListed()
@@ -116,7 +116,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J29/J31: the first save of a new invoice adds its row to the invoice list at once: the list's count
+    ''' <summary>The first save of a new invoice adds its row to the invoice list at once: the list's count
     ''' label follows and the new row is the active one.</summary>
     <Fact>
     Public Sub SavedNewInvoiceIsCountedAndActiveInList()
@@ -161,7 +161,7 @@ Public Class DocumentTests
         Return row
     End Function
 
-    ''' <summary>J29: a new offer and a new order are stored with their position in A/AArtikel and AB/ABArtikel.</summary>
+    ''' <summary>A new offer and a new order are stored with their position in A/AArtikel and AB/ABArtikel.</summary>
     <Fact>
     Public Sub OfferAndOrderAreStoredWithTheirPositions()
         Dim klid = NewCustomer("Glaserei Angebot")
@@ -186,7 +186,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J30: the invoice list's addR tool "Abschlagsrechnung" (Tag 1) makes an invoice of type keyB 1.</summary>
+    ''' <summary>The invoice list's addR tool "Abschlagsrechnung" (Tag 1) makes an invoice of type keyB 1.</summary>
     <Fact>
     Public Sub DownPaymentInvoiceKeepsItsType()
         Dim klid = NewCustomer("Glaserei Abschlag")
@@ -209,7 +209,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J09: a new offer (key Neu) takes the settings' delivery text for offers and their net calculation switched
+    ''' <summary>A new offer (key Neu) takes the settings' delivery text for offers and their net calculation switched
     ''' off, and stores them; a new invoice shows the current month as its delivery.</summary>
     <Fact>
     Public Sub NewDocumentsTakeTheDeliveryAndNetDefaultsOfTheSettings()
@@ -241,7 +241,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J31: a double click on a row of the invoice list opens that invoice with its positions.</summary>
+    ''' <summary>A double click on a row of the invoice list opens that invoice with its positions.</summary>
     <Fact>
     Public Sub DoubleClickOpensTheStoredInvoice()
         Dim klid = NewCustomer("Glaserei Oeffnen")
@@ -270,7 +270,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J32: in a stored invoice a position's net amount is changed, one position deleted and one moved down
+    ''' <summary>In a stored invoice a position's net amount is changed, one position deleted and one moved down
     ''' (FChild keys Delete and Ab); after Speichern the rows and the invoice totals follow.</summary>
     <Fact>
     Public Sub EditedPositionsAndTotalsAreStored()
@@ -322,7 +322,7 @@ Public Class DocumentTests
         End SyncLock
     End Sub
 
-    ''' <summary>J39: an offer becomes an order (list key cloneA), the order an invoice (cloneR), the invoice is copied
+    ''' <summary>An offer becomes an order (list key cloneA), the order an invoice (cloneR), the invoice is copied
     ''' (copy); each new document keeps the customer and positions and links back to its source.</summary>
     <Fact>
     Public Sub OfferIsConvertedToOrderAndInvoiceAndCopied()
@@ -376,7 +376,7 @@ Public Class DocumentTests
         tm.Start()
     End Sub
 
-    ''' <summary>J41: two selected offers get the status Erledigt (4) through the list key Status and dlgFBelegStatus.</summary>
+    ''' <summary>Two selected offers get the status Erledigt (4) through the list key Status and dlgFBelegStatus.</summary>
     <Fact>
     Public Sub StatusOfSelectedOffersIsSet()
         Dim klid = NewCustomer("Glaserei Status")
@@ -406,7 +406,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J42: the list key Storno cancels an open invoice: status 5, storniert, and an RStorno row.</summary>
+    ''' <summary>The list key Storno cancels an open invoice: status 5, storniert, and an RStorno row.</summary>
     <Fact>
     Public Sub InvoiceIsCancelled()
         Dim klid = NewCustomer("Glaserei Storno")
@@ -429,7 +429,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J43: the list key del deletes an open invoice with its positions after the question.</summary>
+    ''' <summary>The list key del deletes an open invoice with its positions after the question.</summary>
     <Fact>
     Public Sub InvoiceIsDeletedWithItsPositions()
         Dim klid = NewCustomer("Glaserei Loeschen")
@@ -455,7 +455,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J40: two selected offers of one customer go through the list key multiCloneR into dlgInvoiceMultiClone,
+    ''' <summary>Two selected offers of one customer go through the list key multiCloneR into dlgInvoiceMultiClone,
     ''' which makes one invoice holding the positions of both, with its totals stored.</summary>
     <Fact>
     Public Sub CollectiveInvoiceCoversSeveralOffers()
@@ -493,7 +493,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J45: the invoice list's project tools: projectNrSet (dlgInput) assigns a project number, projectNrSearch
+    ''' <summary>The invoice list's project tools: projectNrSet (dlgInput) assigns a project number, projectNrSearch
     ''' (dlgSelectionGrid's project list) another one, projectNrRemove clears it; each lands in R.PRID.</summary>
     <Fact>
     Public Sub ProjectNumberIsAssignedFoundAndRemoved()
@@ -537,7 +537,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J46: the invoice list's exportXLS writes the list to the .xls file chosen in the save dialog, and
+    ''' <summary>The invoice list's exportXLS writes the list to the .xls file chosen in the save dialog, and
     ''' druckBLall shows it as a printable list.</summary>
     <Fact>
     Public Sub InvoiceListIsExportedAndPrinted()
@@ -568,7 +568,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J43/J46: the document lists stay read-only after a restart. Closing the main window stores the list's
+    ''' <summary>The document lists stay read-only after a restart. Closing the main window stores the list's
     ''' layout (FListe_FormClosed: saveLayoutGrid and the settings), the next start builds the lists from it; a click on
     ''' the selected row's customer cell opens no editor there, so typing changes no document.</summary>
     <Fact>
@@ -665,7 +665,7 @@ Public Class DocumentTests
         Return Member(f, "TextControl1")
     End Function
 
-    ''' <summary>J29, J31/issue 14.1: the preview tab of a new invoice shows its printout, and so does the preview of
+    ''' <summary>The preview tab of a new invoice shows its printout, and so does the preview of
     ''' the invoice opened again from the list (key Edit); the program lives on.</summary>
     <Fact>
     Public Sub NewAndOpenedInvoiceShowTheirPreview()
@@ -694,7 +694,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J16/J49: the address of a new offer for a customer abroad ends with the country's name (KL.Land holds the StmLKZ
+    ''' <summary>The address of a new offer for a customer abroad ends with the country's name (KL.Land holds the StmLKZ
     ''' ID that the contact dialog stores), not with the ID; a customer in the own country (Deutschland) gets no country line.</summary>
     <Fact>
     Public Sub DocumentAddressNamesTheCountry()
@@ -723,7 +723,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 30 / J16, J19: in a new offer's express customer the company "Glasbau Weber GmbH", then
+    ''' <summary>In a new offer's express customer the company "Glasbau Weber GmbH", then
     ''' "> Ansprechpartner", Herr "Weber, Jan" (Funktion Einkauf), OK: he is stored as the company's contact person
     ''' (vzkontakt row, no customer number, his salutation), the saved offer names both, and the express customer of
     ''' the offer opened again reads him as the company's contact person.</summary>
@@ -770,7 +770,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J29: the express customer's popup (Schnellkunde, popCustomerExpress) closed by its OK gives the keys back: after the
+    ''' <summary>The express customer's popup (Schnellkunde, popCustomerExpress) closed by its OK gives the keys back: after the
     ''' document is saved and closed, Down in the offer list is taken by the list (the closed popup kept Mono's keyboard capture,
     ''' and once disposed with the document every key in the main window failed with "Cannot access a disposed object"); so
     ''' after a document closed with its popup still open.</summary>
@@ -800,10 +800,10 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 92.1: in the express customer popup of a new offer the contact template's tools "Konditionen" and "Details" open
+    ''' <summary>In the express customer popup of a new offer the contact template's tools "Konditionen" and "Details" open
     ''' their groups (named by ControlName, they sit on the template, which has no form inside the popup); a status and a Land picked
-    ''' in Details by real clicks and keys are stored with the new contact on the popup's OK. Issue 96.1: Up/Down move in an open list
-    ''' there (Land: the second country; Zahlungsziel: two below the preset, in its list sorted by text descending). Issue 99.3: Escape in
+    ''' in Details by real clicks and keys are stored with the new contact on the popup's OK. Up/Down move in an open list
+    ''' there (Land: the second country; Zahlungsziel: two below the preset, in its list sorted by text descending). Escape in
     ''' an open list (Anrede on the Firma tab, Status in Details) closes only the list: the popup and the group stay open, the Firma typed
     ''' is kept; a second Escape closes the group and hands the focus back into the popup.</summary>
     <Fact>
@@ -841,7 +841,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 102.2: the express popup that entering the empty Anschrift opens, closed by Escape, stays closed and the keys
+    ''' <summary>The express popup that entering the empty Anschrift opens, closed by Escape, stays closed and the keys
     ''' reach Anschrift; the editor stays in edit mode while the popup (F2) has the focus, and leaves it once for Datum.</summary>
     <Fact>
     Public Sub ExpressPopupClosedByEscapeFromEmptyAddress()
@@ -860,7 +860,7 @@ Public Class DocumentTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 108.2c: in the express popup that a click into a new offer's empty Anschrift opens, on the Person tab, Details
+    ''' <summary>In the express popup that a click into a new offer's empty Anschrift opens, on the Person tab, Details
     ''' open and Geburtstag's calendar dropped by its ▼: Escape closes only the calendar (Details stayed with the calendar alone on
     ''' screen), a second Escape closes Details, the popup stays.</summary>
     <Fact>
@@ -880,7 +880,7 @@ Public Class DocumentTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 109: in a new offer a click into the empty Anschrift opens the express popup; the company typed and saved by
+    ''' <summary>In a new offer a click into the empty Anschrift opens the express popup; the company typed and saved by
     ''' Return in Ort, then "> Ansprechpartner", Nachname "Sommer", Anrede "Frau" picked, OK: she is stored as the company's contact
     ''' person (vzkontakt row, no Geburtstag), as through the button alone.</summary>
     <Fact>
@@ -893,7 +893,7 @@ Public Class DocumentTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 113: as above, but Vorname "Vera" typed and Return in Vorname (which saves her) before OK: she is stored as
+    ''' <summary>As above, but Vorname "Vera" typed and Return in Vorname (which saves her) before OK: she is stored as
     ''' the company's contact person (vzkontakt row, no Geburtstag), not alone with today as Geburtstag.</summary>
     <Fact>
     Public Sub ExpressContactPersonSavedByReturnAfterReturnLinked()
@@ -905,7 +905,7 @@ Public Class DocumentTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 112.1: in the express popup that a click into a new offer's empty Anschrift opens, Firma, Tab, Zusatz, Tab, Strasse, Tab,
+    ''' <summary>In the express popup that a click into a new offer's empty Anschrift opens, Firma, Tab, Zusatz, Tab, Strasse, Tab,
     ''' PLZ, Tab, Ort typed with real keys, OK: each text is stored in its own field (the popup holding Mono's keyboard ate each Tab, Firma took all).</summary>
     <Fact>
     Public Sub ExpressPopupTabMovesAmongItsFields()
@@ -946,7 +946,7 @@ Public Class DocumentTests
         Return Member(m, "GridArtikel")
     End Function
 
-    ''' <summary>Issue 36: in the document frame's pane Preislisten the article list (FMDI.GridArtikel) shows the chosen
+    ''' <summary>In the document frame's pane Preislisten the article list (FMDI.GridArtikel) shows the chosen
     ''' product's articles by their name, the ID columns hidden.</summary>
     <Fact>
     Public Sub PriceListPaneShowsArticlesByName()
@@ -986,8 +986,8 @@ Public Class DocumentTests
         Pump()
     End Sub
 
-    ''' <summary>Issue 67.1: a user's double-click on an article in the pane Preislisten adds it as a position of the
-    ''' open document (FMDI.GridArtikel_DoubleClickRow), also when the first click has opened the cell's editor. J29: the keys
+    ''' <summary>A user's double-click on an article in the pane Preislisten adds it as a position of the
+    ''' open document (FMDI.GridArtikel_DoubleClickRow), also when the first click has opened the cell's editor. The keys
     ''' then go to the new position's Anzahl, which newArtikelRow puts in edit (FChild.8); the price list's article keeps its name.</summary>
     <Fact>
     Public Sub DoubleClickOnPriceListArticleAddsPosition()
@@ -1018,7 +1018,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 129.2: these articles (a new product's) in the pane Preislisten of a new invoice, the window moved until they are seen,
+    ''' <summary>These articles (a new product's) in the pane Preislisten of a new invoice, the window moved until they are seen,
     ''' and the mouse (real) resting on the first till its info (popInfo, after the delay set under Extras) has opened. Gives the document
     ''' frame, its popInfo and where each article's name is on the screen.</summary>
     Private Shared Function PriceListInfoOpened(ByVal ParamArray names As String()) As (m As FMDI, pop As Infragistics.Win.UltraWinToolbars.PopupControlContainerTool, at As Func(Of Integer, Drawing.Rectangle))
@@ -1040,7 +1040,7 @@ Public Class DocumentTests
         Return (m, CType(Member(m, "UltraToolbarsManager1"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager).Tools("popInfo"), at)
     End Function
 
-    ''' <summary>Issue 129.2: the mouse (real) resting on an article of the pane Preislisten shows its info (popInfo, after the delay
+    ''' <summary>The mouse (real) resting on an article of the pane Preislisten shows its info (popInfo, after the delay
     ''' set under Extras) by the pointer; it stays open while the mouse rests there and closes as the mouse goes to the next article.</summary>
     <Fact>
     Public Sub PriceListArticleRestedOnShowsInfoTillMouseMoves()
@@ -1054,7 +1054,7 @@ Public Class DocumentTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 132.3: the info of an article of the pane Preislisten, opened by the mouse (real) resting on it, stays open while
+    ''' <summary>The info of an article of the pane Preislisten, opened by the mouse (real) resting on it, stays open while
     ''' the mouse moves a little right and down within its cell: it opens a cursor's height below the pointer, not in its way.</summary>
     <Fact>
     Public Sub PriceListInfoStaysAsMouseMovesWithinArticle()
@@ -1072,8 +1072,8 @@ Public Class DocumentTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 67.2: F2 typed in a position's cell while editing it ends the edit, keeping the text, and adds a new
-    ''' position (FChild.UltraGrid1_KeyUp), as F2 on a cell not in edit does. Issue 68.5: the new position stands at once at its
+    ''' <summary>F2 typed in a position's cell while editing it ends the edit, keeping the text, and adds a new
+    ''' position (FChild.UltraGrid1_KeyUp), as F2 on a cell not in edit does. The new position stands at once at its
     ''' place by Nr, after the position typed in.</summary>
     <Fact>
     Public Sub F2WhileTypingInPositionAddsRow()
@@ -1104,7 +1104,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J32: a position's text (Bezeichnung, a multi-line cell) typed with Enter between its lines keeps both lines, as the
+    ''' <summary>A position's text (Bezeichnung, a multi-line cell) typed with Enter between its lines keeps both lines, as the
     ''' library's multi-line editor takes Enter: "Isolierglas", Enter, "Ug 1,1", Tab gives the two-line text, stored in RArtikel.</summary>
     <Fact>
     Public Sub PositionTextTakesEnterAsNewLine()
@@ -1128,7 +1128,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J32: Shift+Tab in a position goes back to the previous cell that takes edits, as Tab goes on to the next: a new row's
+    ''' <summary>Shift+Tab in a position goes back to the previous cell that takes edits, as Tab goes on to the next: a new row's
     ''' quantity typed into its open Anzahl editor (F2), Shift+Tab, Shift+Tab, its text typed into Bezeichnung; both are kept.</summary>
     <Fact>
     Public Sub ShiftTabGoesBackInPosition()
@@ -1150,7 +1150,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J32: a real click on the button part of the ribbon's "Artikel-Zeile (F2)" (a segmented menu tool, its arrow
+    ''' <summary>A real click on the button part of the ribbon's "Artikel-Zeile (F2)" (a segmented menu tool, its arrow
     ''' holding "Artikel-Zeile einfügen") adds a position, as its tooltip says; it opened the menu only.</summary>
     <Fact>
     Public Sub ClickOnArticleLineButtonAddsPosition()
@@ -1176,7 +1176,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J34: in the price info a pane of 100 x 50 cm whose Anzahl is changed to 2 shows 1 m² and 6 lfm (FChild.calcAufmass
+    ''' <summary>In the price info a pane of 100 x 50 cm whose Anzahl is changed to 2 shows 1 m² and 6 lfm (FChild.calcAufmass
     ''' on the cell's change): the running metres took the Anzahl before the change (1).</summary>
     <Fact>
     Public Sub PriceInfoShowsPerimeterOfAllPanes()
@@ -1205,7 +1205,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J32: the ribbon's Volumen (CalcVolume) opens dlgFChildVolume with the volume of a pane of the document, and its
+    ''' <summary>The ribbon's Volumen (CalcVolume) opens dlgFChildVolume with the volume of a pane of the document, and its
     ''' OK adds the volume article; the dialog's data (clsDataPositionen.ToVolumeData) failed with "Unbound reference in the
     ''' aggregate expression" (the copied articles kept their sums over the surcharges). With sizes rounded up to multiples of 3
     ''' (UseCalc3) a height of 1001 counts as 1002 (it counted as 1005).</summary>
@@ -1244,7 +1244,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J34: in the price info's positions grid F3 typed while the new position's Anzahl is edited (as F2 leaves it) opens the
+    ''' <summary>In the price info's positions grid F3 typed while the new position's Anzahl is edited (as F2 leaves it) opens the
     ''' blank article (dlgEditA, FChild.UltraGrid1_KeyUp): the grid gets the key's KeyUp from the cell's editor.</summary>
     <Fact>
     Public Sub F3WhileTypingInPriceInfoOpensBlankArticle()
@@ -1278,7 +1278,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 59.1: the document editor's delivery-date popup (Lieferung) shows its whole month within the month view:
+    ''' <summary>The document editor's delivery-date popup (Lieferung) shows its whole month within the month view:
     ''' a real double-click on a Sunday inserts it, a click on the next-month arrow shows the next month.</summary>
     <Fact>
     Public Sub DeliveryCalendarShowsWholeMonth()
@@ -1333,7 +1333,7 @@ Public Class DocumentTests
         Return Drawing.Rectangle.FromLTRB(c.Min(Function(p) p.x), c.Min(Function(p) p.y), c.Max(Function(p) p.x) + 1, c.Max(Function(p) p.y) + 1)
     End Function
 
-    ''' <summary>Issue 63.1: the delivery-date popup shows its group (UGroupLieferung) whole: each shown control within its container,
+    ''' <summary>The delivery-date popup shows its group (UGroupLieferung) whole: each shown control within its container,
     ''' the OK row and all six format options; real clicks on "KW", on a day and on OK put "KW &lt;week&gt; &lt;year&gt;" into Lieferung,
     ''' and Speichern stores it.</summary>
     <Fact>
@@ -1370,7 +1370,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 66.1: with no room below its box (the program's window moved down until Lieferung ends 60 px above the
+    ''' <summary>With no room below its box (the program's window moved down until Lieferung ends 60 px above the
     ''' screen's foot), the delivery-date popup opens above the box, whole on the screen, as Windows drop-downs do.</summary>
     <Fact>
     Public Sub DeliveryPopupOpensAboveWithoutRoomBelow()
@@ -1394,7 +1394,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 108.2b: a new offer (Zahlungsziel 14 days): a day picked by real clicks in Datum's own calendar (its ▼) counts as
+    ''' <summary>A new offer (Zahlungsziel 14 days): a day picked by real clicks in Datum's own calendar (its ▼) counts as
     ''' the user's edit, as a typed date does: Fälligkeit (ZZ) follows, Datum plus the term's days (it stayed as it was).</summary>
     <Fact>
     Public Sub DueDateFollowsDayPickedInDatumCalendar()
@@ -1456,7 +1456,7 @@ Public Class DocumentTests
         Return String.Format("mousemove {0} {1}", p.X, p.Y)
     End Function
 
-    ''' <summary>Issue 77.1: a position's MWST (a list cell the user edits, click action Default): a click on its drop-down button,
+    ''' <summary>A position's MWST (a list cell the user edits, click action Default): a click on its drop-down button,
     ''' F4 and Alt+Down each open its list; Up and Down in the open list move in the list and the row stays.</summary>
     <Fact>
     Public Sub VatListOpensByButtonF4AndAltDown()
@@ -1485,7 +1485,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 77.2: a position's MWST changed by the user raises CellChange, so FChild recomputes its Brutto: Netto 10,00 at 19 %,
+    ''' <summary>A position's MWST changed by the user raises CellChange, so FChild recomputes its Brutto: Netto 10,00 at 19 %,
     ''' "7" Tab gives 10,70, then F4, "0", Return gives 10,00, on screen and in RArtikel.</summary>
     <Fact>
     Public Sub VatPickRecomputesGross()
@@ -1511,7 +1511,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 81.2: Esc in a position's MWST list puts back the rate the cell had as its edit began, as in a text cell, and
+    ''' <summary>Esc in a position's MWST list puts back the rate the cell had as its edit began, as in a text cell, and
     ''' FChild recomputes from it: 19 %, a click on its button, Up (7 %: Brutto 10,70), Esc, Esc gives 19 % and 11,90 again, on
     ''' screen and in RArtikel (stored as the next row is clicked).</summary>
     <Fact>
@@ -1540,7 +1540,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 81.1: on a position's MWST selected by a click (not in edit), Alt+Down opens its list with the keys in it: Up, Up,
+    ''' <summary>On a position's MWST selected by a click (not in edit), Alt+Down opens its list with the keys in it: Up, Up,
     ''' Down move in the list (the row stays) and Return takes 7 %, so Netto 10,00 gives Brutto 10,70, on screen and in RArtikel.</summary>
     <Fact>
     Public Sub VatListKeysAfterAltDownOnSelectedCell()
@@ -1566,7 +1566,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issues 120.1 and 123.1: one click is never a double click. A click on position 2's MWST cell, one on its drop-down
+    ''' <summary>One click is never a double click. A click on position 2's MWST cell, one on its drop-down
     ''' button, 7 % picked by a click (the editor stays open), then one click in the middle of position 1's MWST cell; then a double
     ''' click on position 2's MWST cell (its list opens), 19 % picked, and again one click on position 1's MWST cell: that row is
     ''' active, no position dialog (dlgEditA) opens and none of the single clicks raises DoubleClickRow (Mono hands the view's press
@@ -1611,7 +1611,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 123.2: a real double click on a position's row selector (the cell at the row's left end) opens that position's
+    ''' <summary>A real double click on a position's row selector (the cell at the row's left end) opens that position's
     ''' dialog (dlgEditA), as a double click on one of its cells does (the row's DoubleClickRow, area RowSelector).</summary>
     <Fact>
     Public Sub DoubleClickOnRowSelectorOpensPosition()
@@ -1698,7 +1698,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 129.3: in dlgFZR the mouse (real) resting on the selector of a listed surcharge with a remark shows the remark
+    ''' <summary>In dlgFZR the mouse (real) resting on the selector of a listed surcharge with a remark shows the remark
     ''' (popInfo) by the pointer, over the rows below; it closes as the mouse leaves that row, so a double click on the next row's
     ''' selector picks that row.</summary>
     <Fact>
@@ -1744,7 +1744,7 @@ Public Class DocumentTests
               End Sub)
     End Sub
 
-    ''' <summary>J32: a blank article (Blanko-Artikel, dlgEditA) of 2 Stk. at 120,00 is listed and stored with Anzahl 2 and Netto
+    ''' <summary>A blank article (Blanko-Artikel, dlgEditA) of 2 Stk. at 120,00 is listed and stored with Anzahl 2 and Netto
     ''' 240,00: FChild sets the values on the new row whose Anzahl editor newArtikelRow left open, and the edit's end put back 1.</summary>
     <Fact>
     Public Sub BlankArticleKeepsItsQuantity()
@@ -1791,7 +1791,7 @@ Public Class DocumentTests
         Pump(200)
     End Sub
 
-    ''' <summary>Issue 136.1: a picture added to an article position (row tool "Grafik hinzufügen", frmPIC: Öffnen, a PNG, OK) is stored
+    ''' <summary>A picture added to an article position (row tool "Grafik hinzufügen", frmPIC: Öffnen, a PNG, OK) is stored
     ''' in imgR and shows in the Bild column at once, with no message; "Grafik löschen" removes it from imgR and hides the column again
     ''' (the positions' article rows carry Bild, the number of their pictures, as the clipboard's rows do).</summary>
     <Fact>
@@ -1815,7 +1815,7 @@ Public Class DocumentTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 139.1: an invoice whose position 1 has a picture (Grafik hinzufügen) prints from the list's Drucken with the
+    ''' <summary>An invoice whose position 1 has a picture (Grafik hinzufügen) prints from the list's Drucken with the
     ''' picture in position 1's row: below its text and above position 2's (the print puts it at the end of the row's cell).</summary>
     <Fact>
     Public Sub PictureOfPositionIsPrintedInItsRow()

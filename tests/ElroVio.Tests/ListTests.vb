@@ -69,7 +69,7 @@ Public Class ListTests
         Return g.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) r.Cells(key).Value.ToString).ToList
     End Function
 
-    ''' <summary>J69: the open-items list (key OPL) shows the open invoice, not the cancelled one.</summary>
+    ''' <summary>The open-items list (key OPL) shows the open invoice, not the cancelled one.</summary>
     <Fact>
     Public Sub OpenItemsListShown()
         RunUI(Sub()
@@ -89,7 +89,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>J70: the invoice register (key RAB) lists the invoices of the period; the cancellation list the cancelled one,
+    ''' <summary>The invoice register (key RAB) lists the invoices of the period; the cancellation list the cancelled one,
     ''' and of two cancelled invoices of one workflow the first with its own amount, the later one less the earlier.</summary>
     <Fact>
     Public Sub InvoiceRegisterShown()
@@ -123,7 +123,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>J70: the lists' Zeitintervall menu (Monat) narrows the outgoing-payments list (shown for the year) to the month.</summary>
+    ''' <summary>The lists' Zeitintervall menu (Monat) narrows the outgoing-payments list (shown for the year) to the month.</summary>
     <Fact>
     Public Sub ListPeriodChosenFromIntervalMenu()
         RunUI(Sub()
@@ -148,7 +148,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 78.2: the Zeitintervall menu of the Berichte toolbar (Monat, key intervallRM) sets the window's one period
+    ''' <summary>The Zeitintervall menu of the Berichte toolbar (Monat, key intervallRM) sets the window's one period
     ''' editor to the month, and what is shown follows (the outgoing-payments list, shown for the year).</summary>
     <Fact>
     Public Sub ReportPeriodChosenFromIntervalMenu()
@@ -175,7 +175,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 78.3: Von... bis... with Von after Bis (30.11. and 01.11.2026), OK: the period runs from 01.11. to 30.11.2026
+    ''' <summary>Von... bis... with Von after Bis (30.11. and 01.11.2026), OK: the period runs from 01.11. to 30.11.2026
     ''' and the editors and their label show it so, Von 01.11.2026 and Bis 30.11.2026.</summary>
     <Fact>
     Public Sub PeriodFromAfterToShownInOrder()
@@ -210,7 +210,7 @@ Public Class ListTests
         CallMethod(f, "UltraExplorerStatistik_ItemClick", bar, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(bar.Groups("customer").Items(CInt(st).ToString)))
     End Sub
 
-    ''' <summary>J68: the customer statistics (key Listen): invoice turnover and cancellations per customer, table and chart.</summary>
+    ''' <summary>The customer statistics (key Listen): invoice turnover and cancellations per customer, table and chart.</summary>
     <Fact>
     Public Sub CustomerStatisticShown()
         RunUI(Sub()
@@ -227,7 +227,7 @@ Public Class ListTests
                       Dim customer = Function() GridOf(f).Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single(Function(r) r.Cells("ID").Value.ToString = SeedKLID.ToString)
                       Assert.Equal("Glas Meier", customer().Cells("Kunde").Value.ToString)
                       Assert.Equal(100.0, CDbl(customer().Cells("Gesamt").Value))
-                      ' issue 48: the column tool "Netto" (Ansicht, Optionale Spalten) leaves the statistics net
+                      ' The column tool "Netto" (Ansicht, Optionale Spalten) leaves the statistics net
                       Dim m = CType(Member(f, "UltraToolbarsManager1"), Infragistics.Win.UltraWinToolbars.UltraToolbarsManager)
                       RaiseToolClick(m, m.Tools("Netto"))
                       Assert.Equal(100.0, CDbl(customer().Cells("Gesamt").Value))
@@ -260,7 +260,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>J68: the customer statistics' chart printed (its toolbar's Drucken) carries its title and the customers' names.</summary>
+    ''' <summary>The customer statistics' chart printed (its toolbar's Drucken) carries its title and the customers' names.</summary>
     <Fact>
     Public Sub PrintedChartCarriesTitleAndCustomers()
         Dim kunde = "Diagrammglas " & Now.Ticks.ToString
@@ -273,14 +273,14 @@ Public Class ListTests
                           End Sub)
     End Sub
 
-    ''' <summary>J68: the customer statistics' chart takes its room right below its toolbar and the tab of its chart types,
+    ''' <summary>The customer statistics' chart takes its room right below its toolbar and the tab of its chart types,
     ''' whose pane is unpinned (folded away): no empty docking area lies between.</summary>
     <Fact>
     Public Sub ChartTakesTheRoomOfItsFoldedChartTypes()
         WithCustomerChart(Sub(chart) Assert.Equal(CType(Member(chart, "_templateUltraChartUnpinnedTabAreaTop"), Control).Bottom, CType(Member(chart, "UltraChart1"), Control).Parent.Top))
     End Sub
 
-    ''' <summary>Issue 85.3: the tab of the customer statistics' unpinned chart types pane, clicked, flies the pane out over the chart
+    ''' <summary>The tab of the customer statistics' unpinned chart types pane, clicked, flies the pane out over the chart
     ''' at its FlyoutSize; a chart type chosen there changes the chart, and a click on the chart folds the pane again.</summary>
     <Fact>
     Public Sub ChartTypeChosenFromItsFlownOutPane()
@@ -318,7 +318,7 @@ Public Class ListTests
                           End Sub)
     End Sub
 
-    ''' <summary>J57: the article manager opens the own article list.</summary>
+    ''' <summary>The article manager opens the own article list.</summary>
     <Fact>
     Public Sub ArticleListOpens()
         RunUI(Sub()
@@ -336,7 +336,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>J57: in the own article list a product group is added and an article saved, then edited.</summary>
+    ''' <summary>In the own article list a product group is added and an article saved, then edited.</summary>
     <Fact>
     Public Sub ArticleAddedAndEdited()
         RunUI(Sub()
@@ -416,7 +416,7 @@ Public Class ListTests
         Return f
     End Function
 
-    ''' <summary>J32 (dlgFZR): a glass extra charge (2 x 5.00 edge work) is added to an article position of an invoice.</summary>
+    ''' <summary>A glass extra charge (2 x 5.00 edge work) is added to an article position of an invoice.</summary>
     <Fact>
     Public Sub GlassExtraChargeAddedToPosition()
         Dim klid = DocumentTests.NewCustomer("Glaserei Zuschlag")
@@ -438,7 +438,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>J57 (frmPreislisten): the price lists are shown (openPL) and the chosen list opens in frmArtikel.</summary>
+    ''' <summary>The price lists are shown (openPL) and the chosen list opens in frmArtikel.</summary>
     <Fact>
     Public Sub PriceListChosenAndOpened()
         RunUI(Sub()
@@ -599,7 +599,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 18 / J71: the finance export books, each with its sign, account and date, the invoices, the cancellation
+    ''' <summary>The finance export books, each with its sign, account and date, the invoices, the cancellation
     ''' (reversed on its own date), the partial payment (received down payments 3272) with its Skonto (4736), the dunning fee (7100), the cash book and, in the
     ''' batch of incoming invoices, the outgoing payment on its invoice date; the debitor is listed once, and not again.</summary>
     <Fact>
@@ -620,7 +620,7 @@ Public Class ListTests
                                        End Sub)
     End Sub
 
-    ''' <summary>J71: an invoice whose position carries a glass extra charge (dlgFZR, 2 x 5,00) is booked in the finance
+    ''' <summary>An invoice whose position carries a glass extra charge (dlgFZR, 2 x 5,00) is booked in the finance
     ''' export with its whole gross total (130,90), as the invoice shows it, not with its articles' alone (119,00).</summary>
     <Fact>
     Public Sub FinanceExportBooksInvoiceWithItsExtraCharge()
@@ -637,7 +637,7 @@ Public Class ListTests
                      End Function)
     End Sub
 
-    ''' <summary>Issue 18 / J71: with cash-basis reporting ticked in the DATEV settings, the export books the payments
+    ''' <summary>With cash-basis reporting ticked in the DATEV settings, the export books the payments
     ''' received as revenue on their date instead of the invoices and the cancellation, and the outgoing payment on its
     ''' payment date.</summary>
     <Fact>
@@ -668,7 +668,7 @@ Public Class ListTests
                                      End Sub)
     End Sub
 
-    ''' <summary>J71 (dlgDatevCFG): the DATEV settings entered in the export's settings dialog are stored.</summary>
+    ''' <summary>The DATEV settings entered in the export's settings dialog are stored.</summary>
     <Fact>
     Public Sub DatevSettingsStored()
         RunUI(Sub()
@@ -695,7 +695,7 @@ Public Class ListTests
                   End Try
               End Sub)
     End Sub
-    ''' <summary>J34: the price info (key PI) opens a document of type Preisinfo for a quick calculation; nothing is saved.</summary>
+    ''' <summary>The price info (key PI) opens a document of type Preisinfo for a quick calculation; nothing is saved.</summary>
     <Fact>
     Public Sub PriceInfoQuickCalculation()
         RunUI(Sub()
@@ -747,7 +747,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>J57: "Preis-Staffel" (cmdStaffel) of an article priced by tiers opens the tier editor (dlgArtikelVKS) with the article's tiers.</summary>
+    ''' <summary>"Preis-Staffel" (cmdStaffel) of an article priced by tiers opens the tier editor (dlgArtikelVKS) with the article's tiers.</summary>
     <Fact>
     Public Sub PriceTiersOfArticleShown()
         Query("delete from ArtikelVKS")
@@ -778,7 +778,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>J46/J69/J70/issue 19: a list printed from frmStatistik (invoice register, key print) carries the list's title and period.</summary>
+    ''' <summary>A list printed from frmStatistik (invoice register, key print) carries the list's title and period.</summary>
     <Fact>
     Public Sub PrintedListCarriesTitleAndPeriod()
         RunUI(Sub()
@@ -805,7 +805,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 89.2: a list shown in frmStatistik (invoice register, key printTXT) opens as a new document in the word processing window.</summary>
+    ''' <summary>A list shown in frmStatistik (invoice register, key printTXT) opens as a new document in the word processing window.</summary>
     <Fact>
     Public Sub ListExportedToTextWindow()
         RunUI(Sub()
@@ -828,7 +828,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 59.3: the statistics window's period popup shows its content whole: its OK button stands within the popup
+    ''' <summary>The statistics window's period popup shows its content whole: its OK button stands within the popup
     ''' and the screen, and a real click on it takes the year and closes the popup.</summary>
     <Fact>
     Public Sub PeriodPopupShowsItsOkButtonWhole()
@@ -867,7 +867,7 @@ Public Class ListTests
         Return f
     End Function
 
-    ''' <summary>Issue 102.3: Von... bis... after a click on the list: real clicks on the span label and on Von's ▼ keep the popup
+    ''' <summary>Von... bis... after a click on the list: real clicks on the span label and on Von's ▼ keep the popup
     ''' open (it closed at once, the focus being in the window), and a day picked in Von's calendar stands in Von.</summary>
     <Fact>
     Public Sub FreeSpanPopupStaysOpenOnClicksThatPickNothing()
@@ -886,7 +886,7 @@ Public Class ListTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 105.2: Von... bis... once Von's calendar has dropped down and Escape closed it: a real Escape closes the popup, and so
+    ''' <summary>Von... bis... once Von's calendar has dropped down and Escape closed it: a real Escape closes the popup, and so
     ''' does a real click on the list, Von as it was.</summary>
     <Fact>
     Public Sub FreeSpanPopupClosesOnEscapeAndOnAClickOutsideAfterACalendar()
@@ -904,7 +904,7 @@ Public Class ListTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 105.3: Von... bis...: a day clicked in Von's calendar closes it and the span label shows it at once; a day
+    ''' <summary>Von... bis...: a day clicked in Von's calendar closes it and the span label shows it at once; a day
     ''' before it clicked in Bis's calendar does so too, and OK (no longer under Bis's calendar) swaps the two.</summary>
     <Fact>
     Public Sub FreeSpanDayPickedClosesCalendarAndShowsInLabel()
@@ -933,7 +933,7 @@ Public Class ListTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 117.2: Von... bis...: a click into Von, a date typed, Tab, Shift+Tab, another date typed with real keys: Von holds
+    ''' <summary>Von... bis...: a click into Von, a date typed, Tab, Shift+Tab, another date typed with real keys: Von holds
     ''' the second date (the box reached by Tab had kept its caret: "03.12.205.12.2026026").</summary>
     <Fact>
     Public Sub FreeSpanBoxReachedByTabHasItsTextSelected()
@@ -948,7 +948,7 @@ Public Class ListTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 117.1 and 117.3: Von... bis... by keys only: Von typed, Tab, Bis typed, Tab (past the headerless tab control
+    ''' <summary>Von... bis... by keys only: Von typed, Tab, Bis typed, Tab (past the headerless tab control
     ''' UltraTabControl2) to OK, Return presses OK: the popup closes and the caption shows the span (Return did nothing).</summary>
     <Fact>
     Public Sub FreeSpanByKeysOnly()
@@ -962,7 +962,7 @@ Public Class ListTests
                   End Sub)
     End Sub
 
-    ''' <summary>J34/issue 14.1: the price info's preview tab (Vorschau) shows the calculated position.</summary>
+    ''' <summary>The price info's preview tab (Vorschau) shows the calculated position.</summary>
     <Fact>
     Public Sub PriceInfoShowsItsPreview()
         RunUI(Sub()
@@ -982,7 +982,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>J57: an article copied with "Artikel kopieren" (real clicks) is counted in its product group's list at once.</summary>
+    ''' <summary>An article copied with "Artikel kopieren" (real clicks) is counted in its product group's list at once.</summary>
     <Fact>
     Public Sub CopiedArticleCountedInItsGroup()
         Query("insert into Produkt (Produkt, `keyS`) values ('Kopiergruppe', 0)")
@@ -1011,7 +1011,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>J57: a product group deleted with its articles moved to another group ("Produktgruppe löschen", replace)
+    ''' <summary>A product group deleted with its articles moved to another group ("Produktgruppe löschen", replace)
     ''' leaves the other group counting the moved articles.</summary>
     <Fact>
     Public Sub DeletedGroupsArticlesCountedInTheirNewGroup()
@@ -1042,7 +1042,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>J57/issue 72.2: "Neue Produktgruppen anlegen" (the product groups' menu, real clicks) shows the add row at the
+    ''' <summary>"Neue Produktgruppen anlegen" (the product groups' menu, real clicks) shows the add row at the
     ''' bottom of the groups' list; a group typed into it (real keys) and Enter is listed once, the add line is empty and takes
     ''' the next group; each is stored once, also when the user leaves the list.</summary>
     <Fact>
@@ -1085,7 +1085,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 120.2: J57, the Lieferant's "neu" (the contact popup, grown to hold its children once shown) stands within the
+    ''' <summary>The Lieferant's "neu" (the contact popup, grown to hold its children once shown) stands within the
     ''' screen's working area at its first opening (Mono placed it by its size before it grew), also with the window moved down so
     ''' far that only the popup's designer size fits below the button.</summary>
     <Fact>
@@ -1111,7 +1111,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>J57: choosing a product group in the own article list shows the group's first article in the article fields.</summary>
+    ''' <summary>Choosing a product group in the own article list shows the group's first article in the article fields.</summary>
     <Fact>
     Public Sub ProductGroupShowsItsFirstArticle()
         Query("insert into Produkt (Produkt, `keyS`) values ('Isolierglas', 0)")
@@ -1136,7 +1136,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>J61/J71/issue 26: an outgoing payment (ZV tab Zahlungsausgang, ZA) booked on a shipped expense account picked from
+    ''' <summary>An outgoing payment (ZV tab Zahlungsausgang, ZA) booked on a shipped expense account picked from
     ''' dlgZV's account list (Bürobedarf) is exported with that account in the batch of incoming invoices.</summary>
     <Fact>
     Public Sub OutgoingPaymentOnShippedExpenseAccountExported()
@@ -1174,7 +1174,7 @@ Public Class ListTests
                   End Try
               End Sub)
     End Sub
-    ''' <summary>J71/issue 25.3: with cash-basis reporting an invoice paid with 585,00 and 10,00 written off (dlgZVOP, types 4 and 7)
+    ''' <summary>With cash-basis reporting an invoice paid with 585,00 and 10,00 written off (dlgZVOP, types 4 and 7)
     ''' books 585,00 revenue on the customer's debitor: the write-off reduces no revenue, as none was booked for the invoice.</summary>
     <Fact>
     Public Sub FinanceExportCashBasisBooksWhatWasReceived()
@@ -1206,7 +1206,7 @@ Public Class ListTests
                   End Try
               End Sub)
     End Sub
-    ''' <summary>J61/J71, issue 31.1: a deduction of 5,00 at 19 % on an invoice (dlgZVOP, type 21) on the shipped deduction account
+    ''' <summary>A deduction of 5,00 at 19 % on an invoice (dlgZVOP, type 21) on the shipped deduction account
     ''' 4700 keeps its tax key in the finance export, and the payments window (ZV) names its account on the tab Ausbuchungen.</summary>
     <Fact>
     Public Sub DeductionKeepsTaxKeyAndAccountName()
@@ -1243,7 +1243,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 40.5: the main window's offer list (a small tile) shows the same columns, column headers and row selectors
+    ''' <summary>The main window's offer list (a small tile) shows the same columns, column headers and row selectors
     ''' at the start as after project mode is switched on and off again.</summary>
     <Fact>
     Public Sub OfferListColumnsSameAtStartAndAfterProjectMode()
@@ -1272,7 +1272,7 @@ Public Class ListTests
         Return DocumentTests.ToolItems(list).OfType(Of ToolStripDropDownItem).First(Function(i) i.Name = "popPrintCopies")
     End Function
 
-    ''' <summary>Issue 40.1: the invoice list's "Exemplare" popup (popPrintCopies), opened from its toolbar button, shows the
+    ''' <summary>The invoice list's "Exemplare" popup (popPrintCopies), opened from its toolbar button, shows the
     ''' copies box each time and closes when the focus leaves it (a click into the list's grid).</summary>
     <Fact>
     Public Sub PrintCopiesPopupClosesWhenGridIsClicked()
@@ -1300,7 +1300,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 44.1: the invoice list's "Exemplare" popup, opened by clicks in the main window spread over the screen, lies
+    ''' <summary>The invoice list's "Exemplare" popup, opened by clicks in the main window spread over the screen, lies
     ''' within the screen; a mouse press on the grid closes it while its copies box holds the focus, together with the overflow
     ''' list it was opened from; Escape closes it.</summary>
     <Fact>
@@ -1336,7 +1336,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 40.2: a popup container tool's control is seen only in its popup: the copies box (GroupBoxPrintCopies) of
+    ''' <summary>A popup container tool's control is seen only in its popup: the copies box (GroupBoxPrintCopies) of
     ''' the offer, order and invoice lists is not shown in the main window before its popup has opened.</summary>
     <Fact>
     Public Sub PrintCopiesBoxesAreNotShownInTheMainWindow()
@@ -1351,7 +1351,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 44.2: the copies dialog's printer choice in the invoice list's "Exemplare" popup lays "Standard" and
+    ''' <summary>The copies dialog's printer choice in the invoice list's "Exemplare" popup lays "Standard" and
     ''' "Auswählen" out one beside the other within the option set: each item whole in it, and a click at its caption's start
     ''' lands on that item.</summary>
     <Fact>
@@ -1375,7 +1375,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 53.1: in the main window a click on the state-change button (the right end of the header) of the offers' and
+    ''' <summary>In the main window a click on the state-change button (the right end of the header) of the offers' and
     ''' then the orders' tile makes that tile the large one and the large one normal; after each switch every list shows its
     ''' rows, and a double-click on a row of the large list opens that document.</summary>
     <Fact>
@@ -1417,7 +1417,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 66: the main window's invoice list shows its filter row under the column headers, above the rows: a real
+    ''' <summary>The main window's invoice list shows its filter row under the column headers, above the rows: a real
     ''' click in the Kunde column just above the first row lands in its filter cell, and the customer's name typed there leaves
     ''' that customer's invoice alone in the list.</summary>
     <Fact>
@@ -1476,7 +1476,7 @@ Public Class ListTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 129.4: in the invoice list the mouse (real) goes from row 2's Kunde cell to its selector, over the column
+    ''' <summary>In the invoice list the mouse (real) goes from row 2's Kunde cell to its selector, over the column
     ''' headers and back to that cell: the cell is entered again (Mono still counted it hovered and entered nothing).</summary>
     <Fact>
     Public Sub InvoiceCellEnteredAgainFromSelectorOverHeaders()

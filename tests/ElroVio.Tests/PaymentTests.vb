@@ -147,7 +147,7 @@ Public Class PaymentTests
         Return f
     End Function
 
-    ''' <summary>J67: the cash book opens, an entry is saved and totalled.</summary>
+    ''' <summary>The cash book opens, an entry is saved and totalled.</summary>
     <Fact>
     Public Sub CashBookEntrySavedAndTotalled()
         Clean()
@@ -178,7 +178,7 @@ Public Class PaymentTests
                       Assert.Equal(Format(119.0, "N"), Ctl(f, "MEnd").Text)
                       Assert.Equal(Format(119.0, "N"), Ctl(f, "KEnd").Text)
                       Assert.Equal(1, Ctl(f, "UltraGrid1").Rows.Count)
-                      ' issue 48: a filter that leaves one of two bookings reads "1 von 2" in the status bar
+                      ' A filter that leaves one of two bookings reads "1 von 2" in the status bar
                       Ctl(f, "Einnahme").Value = 10.0
                       Ctl(f, "Buchungstext").Text = "Porto"
                       Ctl(f, "cmdAdd").PerformClick()
@@ -198,7 +198,7 @@ Public Class PaymentTests
         Return (From x In Enumerable.Range(r.X, r.Width) From y In Enumerable.Range(r.Y, r.Height) Let p = b.GetPixel(x, y) Where CInt(p.R) + p.G + p.B < 384).Count
     End Function
 
-    ''' <summary>Issue 53.2: the cash book's Kalender pane shows the month's days and weekday names; a real click on a day
+    ''' <summary>The cash book's Kalender pane shows the month's days and weekday names; a real click on a day
     ''' makes it the active day.</summary>
     <Fact>
     Public Sub CashBookCalendarShowsItsDays()
@@ -228,7 +228,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 53.3: the cash book's status bar (no panels) shows its text and follows it: a booking puts
+    ''' <summary>The cash book's status bar (no panels) shows its text and follows it: a booking puts
     ''' "Buchungen: 1" before the month.</summary>
     <Fact>
     Public Sub CashBookStatusBarShowsItsText()
@@ -255,7 +255,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J64/J66: a dunning run from the MW ribbon writes a dunning notice for the due invoice and prints it (dlgMahnlauf OK).</summary>
+    ''' <summary>A dunning run from the MW ribbon writes a dunning notice for the due invoice and prints it (dlgMahnlauf OK).</summary>
     <Fact>
     Public Sub DunningRunMade()
         Clean()
@@ -320,7 +320,7 @@ Public Class PaymentTests
         Return tm
     End Function
 
-    ''' <summary>J58: a payment recorded on an invoice from the invoice list (key ZE, dlgZVOP) settles it.</summary>
+    ''' <summary>A payment recorded on an invoice from the invoice list (key ZE, dlgZVOP) settles it.</summary>
     <Fact>
     Public Sub PaymentRecordedOnInvoice()
         Clean()
@@ -355,7 +355,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J58: in dlgZVOP another invoice (its number typed into Rechnung Nr., with Return) is loaded; the sum line under its payments
+    ''' <summary>In dlgZVOP another invoice (its number typed into Rechnung Nr., with Return) is loaded; the sum line under its payments
     ''' shows their amount and discount (the list is bound anew after DataSource Nothing).</summary>
     <Fact>
     Public Sub PaymentSumShownForInvoiceLoadedInDialog()
@@ -394,7 +394,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 96.4: dlgZVOP opened on an invoice (key ZE) shows the "Bank:" box's NullText ("- keine Angabe -") for its default 0,
+    ''' <summary>dlgZVOP opened on an invoice (key ZE) shows the "Bank:" box's NullText ("- keine Angabe -") for its default 0,
     ''' as it does after a booking.</summary>
     <Fact>
     Public Sub PaymentDialogBankBoxShowsNullTextOnOpening()
@@ -423,7 +423,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 40: dlgZVOP's head amounts (MinimumSize 100 wide) lie whole inside the head, each as wide as its text needs.</summary>
+    ''' <summary>dlgZVOP's head amounts (MinimumSize 100 wide) lie whole inside the head, each as wide as its text needs.</summary>
     <Fact>
     Public Sub PaymentDialogHeadAmountsShownWhole()
         Clean()
@@ -488,7 +488,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 48.2: an open cell edit in MW's open-items list (OPL; opened by EnterEditMode, as no click opens one in this
+    ''' <summary>An open cell edit in MW's open-items list (OPL; opened by EnterEditMode, as no click opens one in this
     ''' RowSelect list) is ended before Kundenstatus (kStatus) binds the list anew: no "Data Error" message.</summary>
     <Fact>
     Public Sub OpenCellEditEndedWhenOpenItemsListIsRebound()
@@ -516,7 +516,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J63: dunning is suspended for the invoice active in the proposal list (MW key noM) and resumed (okM) from the suspended list (MLA).</summary>
+    ''' <summary>Dunning is suspended for the invoice active in the proposal list (MW key noM) and resumed (okM) from the suspended list (MLA).</summary>
     <Fact>
     Public Sub DunningSuspendedAndResumed()
         Clean()
@@ -549,7 +549,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 77.1: the cash book's templates (tab Buchungsvorlagen), Konto (a list cell, EditAndSelectText): the first click on
+    ''' <summary>The cash book's templates (tab Buchungsvorlagen), Konto (a list cell, EditAndSelectText): the first click on
     ''' its drop-down button opens the list, the wheel over the open list scrolls it (it stays open), the next click on the button
     ''' closes it; after "43" Down picks the next account and the row stays.</summary>
     <Fact>
@@ -598,7 +598,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J67 templates: the input saved as a booking template (VNeu) is booked again with cmdTemplate.</summary>
+    ''' <summary>The input saved as a booking template (VNeu) is booked again with cmdTemplate.</summary>
     <Fact>
     Public Sub CashBookTemplateBooked()
         Clean()
@@ -630,7 +630,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J59: the selected invoices are settled in full (grid key ZEComplete, dlgFBelegStatus OK).</summary>
+    ''' <summary>The selected invoices are settled in full (grid key ZEComplete, dlgFBelegStatus OK).</summary>
     <Fact>
     Public Sub SelectedInvoicesSettled()
         Clean()
@@ -667,7 +667,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J59: a real right click on one of the selected invoices (for the context menu with Ausgleich) keeps both selected.</summary>
+    ''' <summary>A real right click on one of the selected invoices (for the context menu with Ausgleich) keeps both selected.</summary>
     <Fact>
     Public Sub SelectedInvoicesStaySelectedOnRightClick()
         Clean()
@@ -696,7 +696,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J60: an invoice with the cash payment term is closed; dlgCash (OK) books its payment and marks it done.</summary>
+    ''' <summary>An invoice with the cash payment term is closed; dlgCash (OK) books its payment and marks it done.</summary>
     <Fact>
     Public Sub CashPaymentOnClosingInvoice()
         Clean()
@@ -731,7 +731,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J61: in the payments module (key ZV) a new incoming payment (ZE, dlgZV OK) is stored and listed.</summary>
+    ''' <summary>In the payments module (key ZV) a new incoming payment (ZE, dlgZV OK) is stored and listed.</summary>
     <Fact>
     Public Sub PaymentsModuleIncomingPaymentStored()
         Clean()
@@ -781,7 +781,7 @@ Public Class PaymentTests
         Return (From x In Enumerable.Range(0, below.Width) From y In Enumerable.Range(0, below.Height) Where below.GetPixel(x, y).ToArgb = Drawing.SystemColors.Info.ToArgb).Count
     End Function
 
-    ''' <summary>Issue 129.1: the mouse (real) resting on a cell of a payment without invoice in the payments module shows, just below the pointer,
+    ''' <summary>The mouse (real) resting on a cell of a payment without invoice in the payments module shows, just below the pointer,
     ''' the tooltip that the form sets as the row is entered ("Zahlungseingang nicht auf Rechnung."); Mono's grid showed no cell's tooltip.</summary>
     <Fact>
     Public Sub PaymentWithoutInvoiceShowsItsTooltip()
@@ -808,7 +808,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 132.1: a real double click on the row selector of a payment without invoice, its tooltip shown, hides the tooltip with
+    ''' <summary>A real double click on the row selector of a payment without invoice, its tooltip shown, hides the tooltip with
     ''' the press: it stayed on the screen the whole time dlgZV (opened by the double click) was open.</summary>
     <Fact>
     Public Sub PaymentTooltipGoneWhileItsDialogIsOpen()
@@ -846,7 +846,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J65: the invoice active in the dunning proposals is dunned alone (MW key doMLE, question answered OK).</summary>
+    ''' <summary>The invoice active in the dunning proposals is dunned alone (MW key doMLE, question answered OK).</summary>
     <Fact>
     Public Sub SingleInvoiceDunned()
         Clean()
@@ -879,7 +879,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J66: a dunning notice in the MW history is previewed with the default dunning template (cmdPreview),
+    ''' <summary>A dunning notice in the MW history is previewed with the default dunning template (cmdPreview),
     ''' edited (cmdEdit, dlgWizzard fees and interest; the notice then shows them) and deleted (cmdDelete, question answered OK).</summary>
     <Fact>
     Public Sub DunningNoticePreviewedEditedDeleted()
@@ -953,7 +953,7 @@ Public Class PaymentTests
         b.PerformClick()
     End Sub
 
-    ''' <summary>J62: the calculator in the amount field of a new payment (dlgZV, sdsCalculator) works a calculation
+    ''' <summary>The calculator in the amount field of a new payment (dlgZV, sdsCalculator) works a calculation
     ''' (120 * 3 - 10) and hands its result back (OK) to the amount, which is then stored.</summary>
     <Fact>
     Public Sub CalculatorResultHandedBack()
@@ -994,7 +994,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J61: on the outgoing tab of the payments module (ribbon tab Zahlungsausgang) a supplier payment (ZA, dlgZV OK)
+    ''' <summary>On the outgoing tab of the payments module (ribbon tab Zahlungsausgang) a supplier payment (ZA, dlgZV OK)
     ''' is stored in Zahlungen and listed with its net amount.</summary>
     <Fact>
     Public Sub PaymentsModuleOutgoingPaymentStored()
@@ -1032,7 +1032,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J63: the proposal list (MVL) leaves out an invoice whose dunning is suspended (M=0); the suspended list (MLA) shows only that one.</summary>
+    ''' <summary>The proposal list (MVL) leaves out an invoice whose dunning is suspended (M=0); the suspended list (MLA) shows only that one.</summary>
     <Fact>
     Public Sub SuspendedInvoiceOnlyInSuspendedList()
         Clean()
@@ -1060,7 +1060,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J61: "Zahlung zu Rechnung" (ZV key ZER) opens dlgZVOP without an invoice, with no error and with its defaults (date today, VAT rate).</summary>
+    ''' <summary>"Zahlung zu Rechnung" (ZV key ZER) opens dlgZVOP without an invoice, with no error and with its defaults (date today, VAT rate).</summary>
     <Fact>
     Public Sub PaymentToInvoiceOpensWithItsDefaults()
         Clean()
@@ -1090,7 +1090,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J67/issue 19: the cash journal (Kasse key Journal) lists the month's entries in the template's table 99, with period and totals.</summary>
+    ''' <summary>The cash journal (Kasse key Journal) lists the month's entries in the template's table 99, with period and totals.</summary>
     <Fact>
     Public Sub CashJournalPrinted()
         Clean()
@@ -1118,7 +1118,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 73.1: the cash book's "Kassenbeleg" (Beleg) of an income shows Einzahlung, its amount, Beleg and date, that
+    ''' <summary>The cash book's "Kassenbeleg" (Beleg) of an income shows Einzahlung, its amount, Beleg and date, that
     ''' of an expense Auszahlung and its amount, in the text window and on paper (Drucken).</summary>
     <Fact>
     Public Sub CashReceiptPrinted()
@@ -1151,7 +1151,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 73.2: the printed "Bildschirmliste" of the bookings (druckBL) shows each booking's Sachkonto as the grid
+    ''' <summary>The printed "Bildschirmliste" of the bookings (druckBL) shows each booking's Sachkonto as the grid
     ''' shows it ("4400 Erlöse 19 % USt"), not its ID.</summary>
     <Fact>
     Public Sub CashListPrintsTheAccount()
@@ -1178,7 +1178,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J67: the cash book's turnover by account (UmsatzKonten) is written in the editor's standard font of 11 pt (setting 220 twips), not twenty times as large.</summary>
+    ''' <summary>The cash book's turnover by account (UmsatzKonten) is written in the editor's standard font of 11 pt (setting 220 twips), not twenty times as large.</summary>
     <Fact>
     Public Sub CashTurnoverByAccountInStandardFont()
         Clean()
@@ -1201,7 +1201,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 48.3: the cash book's "Summen" (showSum) shows the sum line at once, follows a booking and goes when clicked again.</summary>
+    ''' <summary>The cash book's "Summen" (showSum) shows the sum line at once, follows a booking and goes when clicked again.</summary>
     <Fact>
     Public Sub CashBookSumsShown()
         Clean()
@@ -1240,7 +1240,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J61/issue 19: a payment on an invoice printed from the payments module (ZV key druckB) fills the shipped payment receipt.</summary>
+    ''' <summary>A payment on an invoice printed from the payments module (ZV key druckB) fills the shipped payment receipt.</summary>
     <Fact>
     Public Sub PaymentReceiptPrinted()
         Clean()
@@ -1272,7 +1272,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J61/issues 24.2, 26, 31.2-3: the receipts of an incoming and an outgoing payment not on an invoice (ZV, druckB, each on its
+    ''' <summary>The receipts of an incoming and an outgoing payment not on an invoice (ZV, druckB, each on its
     ''' own tab) fill the shipped template for other payments with their own values and show no field names; the outgoing one
     ''' prints its VAT rate of the net amount and its ledger account with number and name.</summary>
     <Fact>
@@ -1298,7 +1298,7 @@ Public Class PaymentTests
                       Assert.Equal("Zinsgutschrift", TxT.PlatzhalterRead(T, "Vermerk"))
                       Assert.DoesNotMatch(names, T.Text)
                       PrintTests.OpenDruck().Single.Close()
-                      ' The outgoing tab's payment, while the incoming tab's payment stays active in UltraGrid1 (issue 24.2).
+                      ' The outgoing tab's payment, while the incoming tab's payment stays active in UltraGrid1.
                       tools.Ribbon.SelectedTab = tools.Ribbon.Tabs("Zahlungsausgang")
                       Pump()
                       g = Ctl(f, "UltraGrid2")
@@ -1322,7 +1322,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J61: picking a supplier of an earlier outgoing payment in dlgZV (history list of the combo Lieferant)
+    ''' <summary>Picking a supplier of an earlier outgoing payment in dlgZV (history list of the combo Lieferant)
     ''' fills LFNR with that supplier's number and shows no message.</summary>
     <Fact>
     Public Sub OutgoingPaymentSupplierFromHistoryFillsNumber()
@@ -1351,7 +1351,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 49.3/59.3: dlgZVOP's drop-down "Rechnung Nr.:" shows its three number kinds in its popup, each whole and in the dialog's font; a real click on
+    ''' <summary>dlgZVOP's drop-down "Rechnung Nr.:" shows its three number kinds in its popup, each whole and in the dialog's font; a real click on
     ''' "Jahreskennziffer" there picks it: the dialog shows the year number (YNR) and names it on the button, the popup closes.</summary>
     <Fact>
     Public Sub PaymentDialogNumberKindPickedInPopup()
@@ -1401,8 +1401,8 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 63.3: in dlgZVOP the amount (ZE, 11,90) emptied with real keys (Ctrl+A, BackSpace) and left by a click into "Vermerk" takes
-    ''' 0 (ZE is not Nullable): a click on the booking button says that no amount was given and books nothing. Issue 66.2: so does
+    ''' <summary>In dlgZVOP the amount (ZE, 11,90) emptied with real keys (Ctrl+A, BackSpace) and left by a click into "Vermerk" takes
+    ''' 0 (ZE is not Nullable): a click on the booking button says that no amount was given and books nothing. So does
     ''' Enter in the box, typed 5 and emptied again while it keeps the focus.</summary>
     <Fact>
     Public Sub EmptiedPaymentAmountNotBooked()
@@ -1462,7 +1462,7 @@ Public Class PaymentTests
         Assert.Contains(Messages, Function(x) x.StartsWith("closed: dlgZVOP"))
     End Sub
 
-    ''' <summary>Issue 108.1: in dlgZVOP on an open invoice of 67,00, Skonto's ▼ drop-down "Skonto auf Teilbetrag" with Zahlung 10,00 and
+    ''' <summary>In dlgZVOP on an open invoice of 67,00, Skonto's ▼ drop-down "Skonto auf Teilbetrag" with Zahlung 10,00 and
     ''' Skonto 0,50 typed and its OK clicked (real input) closes and sets the amount to 10,00; Übernehmen books 10,00 + 0,50 and the
     ''' invoice stays open (Teilzahlung).</summary>
     <Fact>
@@ -1497,7 +1497,7 @@ Public Class PaymentTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 117.4: in dlgZVOP a real click on Skonto's ▼ puts the cursor in its drop-down (EditorButtonClick): "0,50" typed
+    ''' <summary>In dlgZVOP a real click on Skonto's ▼ puts the cursor in its drop-down (EditorButtonClick): "0,50" typed
     ''' at once with real keys lands in its Skonto box.</summary>
     <Fact>
     Public Sub PartPaymentDiscountTypedAtOnceAfterDropDown()
@@ -1521,7 +1521,7 @@ Public Class PaymentTests
     End Sub
 
     ''' <summary>The cash book's "Umsätze nach Steuersätzen" (UmsatzMWST) builds its table with the sum rows in bold, with no
-    ''' message. Issue 69.2: exactly the rows the code selects are bold (headings, sums, balance), each wholly.</summary>
+    ''' message. Exactly the rows the code selects are bold (headings, sums, balance), each wholly.</summary>
     <Fact>
     Public Sub CashTurnoverByTaxRateSumsInBold()
         Clean()
@@ -1550,7 +1550,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 78.1: the cash book's Einstellungen (dlgConfKasse) with "Steueranteil" ticked, OK: the bookings and the templates
+    ''' <summary>The cash book's Einstellungen (dlgConfKasse) with "Steueranteil" ticked, OK: the bookings and the templates
     ''' grid show their MwSt % column at once (and hide it at once when cleared); Sachkonto and Buchungstext stand whole beside the
     ''' MwSt panel, with the Sachkonto's drop-down button on top.</summary>
     <Fact>
@@ -1606,7 +1606,7 @@ Public Class PaymentTests
         Return String.Format("mousemove {0} {1} click 1", p.X, p.Y)
     End Function
 
-    ''' <summary>Issue 77.4: the cash book's Sachkonto box holding "Bürobedarf", emptied with real keys (a click into it, Ctrl+A,
+    ''' <summary>The cash book's Sachkonto box holding "Bürobedarf", emptied with real keys (a click into it, Ctrl+A,
     ''' BackSpace, Tab), then Einnahme 12,00 and a click on "Buchen": the box shows empty and has no value, and the booking is
     ''' stored without an account.</summary>
     <Fact>
@@ -1643,7 +1643,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 89.1: "44" typed into the cash book's Sachkonto box (it names no account of the list), Tab, Ausgabe 5,00 and a
+    ''' <summary>"44" typed into the cash book's Sachkonto box (it names no account of the list), Tab, Ausgabe 5,00 and a
     ''' click on "Buchen": the booking is stored without an account, as with an empty box, not with Konto 44.</summary>
     <Fact>
     Public Sub CashBookTypedNumberNamingNoAccountBookedWithout()
@@ -1670,7 +1670,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 81.3: in the cash book, a real click into the white area below Buchungstext's one text line (focus in
+    ''' <summary>In the cash book, a real click into the white area below Buchungstext's one text line (focus in
     ''' Sachkonto before), "Briefmarken" typed, Einnahme 12,00 and "Buchen": the text goes into Buchungstext, not into
     ''' Sachkonto, and the booking is stored with it.</summary>
     <Fact>
@@ -1702,7 +1702,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J67: the list's row form opened by "Buchung bearbeiten" (Edit) takes the keys in its date at once: Tab goes on to
+    ''' <summary>The list's row form opened by "Buchung bearbeiten" (Edit) takes the keys in its date at once: Tab goes on to
     ''' Einnahme, 30,00 typed there, Tab and a click on "Übernehmen" store the booking as an income of 30,00 (its expense 5,00
     ''' cleared); the first Tab went into the date box only and the amount was typed into the date.</summary>
     <Fact>
@@ -1729,7 +1729,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J67: "Monat abschließen" (a real click, the question answered OK) closes the cash book's month: the panel
+    ''' <summary>"Monat abschließen" (a real click, the question answered OK) closes the cash book's month: the panel
     ''' names it, the button goes grey, and a booking into it is refused.</summary>
     <Fact>
     Public Sub CashBookMonthClosed()
@@ -1757,7 +1757,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>J67: with the stock check set to "erzwingen", the day's first booking, an expense of 119,00 typed into an empty
+    ''' <summary>With the stock check set to "erzwingen", the day's first booking, an expense of 119,00 typed into an empty
     ''' cash book with real keys and a click on "Buchen", is refused (the balance would be negative) and not stored.</summary>
     <Fact>
     Public Sub CashBookExpenseBelowZeroRefused()
@@ -1783,7 +1783,7 @@ Public Class PaymentTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 108.2a: a day picked in the cash book's Datum calendar (a real click on its ▼ and on the day), then Ausgabe 5,00 typed,
+    ''' <summary>A day picked in the cash book's Datum calendar (a real click on its ▼ and on the day), then Ausgabe 5,00 typed,
     ''' Buchungstext and "Buchen": the booking is stored with the day and 5,00 (the closed calendar kept the keyboard, the keys were lost).</summary>
     <Fact>
     Public Sub CashBookAmountTypedAfterPickedDayBooked()
@@ -1822,7 +1822,7 @@ Public Class PaymentTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 112.2: a day picked in the cash book's Datum calendar (real clicks on its ▼ and on the day), then Ctrl+A, another
+    ''' <summary>A day picked in the cash book's Datum calendar (real clicks on its ▼ and on the day), then Ctrl+A, another
     ''' date and Tab typed with real keys: Datum takes the typed date (the focus stayed on the ▼ button, the keys were lost).</summary>
     <Fact>
     Public Sub CashBookDateTypedAfterPickedDayTaken()
@@ -1833,7 +1833,7 @@ Public Class PaymentTests
                                 End Sub, "key ctrl+a", "type " & typed.ToString("dd.MM.yyyy"), "key Tab")
     End Sub
 
-    ''' <summary>Issue 117.5: a day picked in the cash book's Datum calendar, then "2,50" (meant for Ausgabe) and Tab typed with real keys:
+    ''' <summary>A day picked in the cash book's Datum calendar, then "2,50" (meant for Ausgabe) and Tab typed with real keys:
     ''' Datum keeps the picked day and shows it again (the comma was read as a date separator: 02.05.).</summary>
     <Fact>
     Public Sub CashBookAmountTypedIntoDateNoDate()

@@ -79,7 +79,7 @@ Public Class PrintTests
         Return Application.OpenForms.OfType(Of Druck)().ToList()
     End Function
 
-    ''' <summary>Issue 40.4: the document window's side pane (a Listbar) shows the group its tool selects: Textbausteine
+    ''' <summary>The document window's side pane (a Listbar) shows the group its tool selects: Textbausteine
     ''' (key TXB) with the text module list, and after a click on the Vorlagen header the template list instead.</summary>
     <Fact>
     Public Sub DocumentSidePaneShowsTheSelectedGroup()
@@ -117,7 +117,7 @@ Public Class PrintTests
     End Sub
 
     ''' <summary>
-    ''' J35/J37: an invoice, offer or order printed from its list (preview key DruckenV) is filled from its
+    ''' An invoice, offer or order printed from its list (preview key DruckenV) is filled from its
     ''' default template, placeholders and positions table, saves as PDF and RTF and prints from the preview (Drucken).
     ''' </summary>
     <Theory>
@@ -171,7 +171,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>J30: a partial invoice made with the invoice list's addR tool "Teilrechnung" (addTR, keyB 6) is previewed
+    ''' <summary>A partial invoice made with the invoice list's addR tool "Teilrechnung" (addTR, keyB 6) is previewed
     ''' titled with its type, "Teilrechnung Nr.", and without the final invoice's payments rows (abzüglich, Restbetrag).</summary>
     <Fact>
     Public Sub PartialInvoicePreviewedWithItsOwnTitle()
@@ -202,7 +202,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>J56: in the settings' print page (cfgPrint) a real click on the drop-down button of a document type's template
+    ''' <summary>In the settings' print page (cfgPrint) a real click on the drop-down button of a document type's template
     ''' cell (GridPrintTemplates, clicks select rows there) opens the template list; the template picked is stored (OK) as
     ''' that type's default.</summary>
     <Fact>
@@ -242,7 +242,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>J36: a delivery note printed from the invoice list (key DruckenLS) with the template set in the settings, then from its preview (Drucken).</summary>
+    ''' <summary>A delivery note printed from the invoice list (key DruckenLS) with the template set in the settings, then from its preview (Drucken).</summary>
     <Fact>
     Public Sub DeliveryNotePrintedFromItsTemplate()
         RunUI(Sub()
@@ -305,7 +305,7 @@ Public Class PrintTests
                   End Try
               End Sub)
     End Sub
-    ''' <summary>J36/J40: the delivery note of a collective invoice (one chapter per offer) shows each chapter heading in
+    ''' <summary>The delivery note of a collective invoice (one chapter per offer) shows each chapter heading in
     ''' the editor's standard font size (the template has no Position field), not twenty times as large.</summary>
     <Fact>
     Public Sub DeliveryNoteOfCollectiveInvoiceShowsChaptersInTextSize()
@@ -344,7 +344,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>J47/issue 4: a letter from the main ribbon (key dlgLetterTXT) shows the letter template with its placeholders filled and saves as RTF and PDF.</summary>
+    ''' <summary>A letter from the main ribbon (key dlgLetterTXT) shows the letter template with its placeholders filled and saves as RTF and PDF.</summary>
     <Fact>
     Public Sub LetterFromTemplateFilledAndSavedAsRtfAndPdf()
         RunUI(Sub()
@@ -427,7 +427,7 @@ Public Class PrintTests
     End Sub
 
     ''' <summary>
-    ''' J55/issue 9: in the template management (frmDruckvorlagen, key Druckvorlagen) the sample letter is
+    ''' In the template management (frmDruckvorlagen, key Druckvorlagen) the sample letter is
     ''' copied, the copy edited and saved; a new letter then uses the saved template.
     ''' </summary>
     <Fact>
@@ -468,7 +468,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>J47/issue 19: a cheque and a bank transfer from the main ribbon (key dlgLetterTXT, selector cheque / trans)
+    ''' <summary>A cheque and a bank transfer from the main ribbon (key dlgLetterTXT, selector cheque / trans)
     ''' open their shipped template (Zahlungsträger) with the sv* fields filled from the dialog.</summary>
     <Fact>
     Public Sub ChequeAndBankTransferFilledFromTheirTemplates()
@@ -515,7 +515,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' J47: the list's Brief key with no document marked asks whether to open the blank letter form and, answered
+    ''' The list's Brief key with no document marked asks whether to open the blank letter form and, answered
     ''' with OK, opens the letter dialog and the letter from it.</summary>
     <Fact>
     Public Sub BlankLetterFromTheListWithNoDocumentMarked()
@@ -543,7 +543,7 @@ Public Class PrintTests
     End Sub
 
     ''' <summary>
-    ''' J35/J56/issue 19: an invoice printed from its list with the copies popup (2 copies, original first) reaches the printer
+    ''' An invoice printed from its list with the copies popup (2 copies, original first) reaches the printer
     ''' as an original and a copy carrying the copy caption of the print settings ("Kopie") in the template's isCopy field.
     ''' </summary>
     <Fact>
@@ -572,7 +572,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 43.2: after the document window's copies print (2 copies, original first) the document is unmarked
+    ''' <summary>After the document window's copies print (2 copies, original first) the document is unmarked
     ''' again: the window's own Drucken then prints it without the copy caption, so one of the three prints carries "Kopie".</summary>
     <Fact>
     Public Sub DocumentUnmarkedAfterCopiesPrint()
@@ -604,7 +604,7 @@ Public Class PrintTests
     End Sub
 
     ''' <summary>
-    ''' J55/issue 14.2: a copy of the invoice template (it holds the page field "Seite") opens in the
+    ''' A copy of the invoice template (it holds the page field "Seite") opens in the
     ''' template management: filling the page field on Changed raises no further Changed.
     ''' </summary>
     <Fact>
@@ -628,7 +628,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 139.2: a copy of the invoice template typed by real keys past the end of page 1 and back: once the typing
+    ''' <summary>A copy of the invoice template typed by real keys past the end of page 1 and back: once the typing
     ''' pauses, its page field "Seite" reads the template's page count (Changed once more).</summary>
     <Fact>
     Public Sub TemplatePageFieldFollowsTheTyping()
@@ -654,7 +654,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 142: a copy of the invoice template made two pages long and saved, picked again in the list without an edit:
+    ''' <summary>A copy of the invoice template made two pages long and saved, picked again in the list without an edit:
     ''' its page field "Seite" reads 2 at once, and the window closes without asking to save.</summary>
     <Fact>
     Public Sub TwoPageTemplatePickedIsNotChanged()
@@ -681,7 +681,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>J55: in a copy of the dunning template the table button (cmdTA, dlgVorlageMahn, layout "Mittel") puts the claim
+    ''' <summary>In a copy of the dunning template the table button (cmdTA, dlgVorlageMahn, layout "Mittel") puts the claim
     ''' table 99 with its five lines into the template, stored with its layout (Zeilen 1) on Save.</summary>
     <Fact>
     Public Sub DunningTemplateTakesTheClaimTableOfTheChosenLayout()
@@ -713,7 +713,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 85.2: a copy of the invoice template whose position table was made by the program's own button
+    ''' <summary>A copy of the invoice template whose position table was made by the program's own button
     ''' (cmdTA, the table wizard dlgDruckvorlagen: Netto - MWST - Brutto) and saved prints an invoice (preview and printer) with the table's
     ''' header once, a row for each position and none of the template's rows (Z1, Sum).</summary>
     <Fact>
@@ -729,7 +729,7 @@ Public Class PrintTests
                                               End Sub)
     End Sub
 
-    ''' <summary>Issue 85.2: the same with the table of the button "Artikelpositionen (Standardtabelle)" (cmdTL: Nr. - Menge - Bezeichnung),
+    ''' <summary>The same with the table of the button "Artikelpositionen (Standardtabelle)" (cmdTL: Nr. - Menge - Bezeichnung),
     ''' which replaces the template's position and sums tables.</summary>
     <Fact>
     Public Sub InvoicePrintedWithTheStandardPositionTableOfTheTemplate()
@@ -774,7 +774,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>J55: choosing a category in the template management shows its first template in the editor without a click.</summary>
+    ''' <summary>Choosing a category in the template management shows its first template in the editor without a click.</summary>
     <Fact>
     Public Sub TemplateCategoryShowsItsFirstTemplate()
         RunUI(Sub()
@@ -792,7 +792,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 23/J55: one click on a category in the template management shows its templates, also on a category visited before.</summary>
+    ''' <summary>One click on a category in the template management shows its templates, also on a category visited before.</summary>
     <Fact>
     Public Sub TemplateCategoryVisitedBeforeShowsOnOneClick()
         RunUI(Sub()
@@ -821,7 +821,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>J55: a copy of the sample letter takes the text a user types into it (real click and keys) and keeps it when saved.</summary>
+    ''' <summary>A copy of the sample letter takes the text a user types into it (real click and keys) and keeps it when saved.</summary>
     <Fact>
     Public Sub TemplateCopyTakesTypedText()
         RunUI(Sub()
@@ -845,7 +845,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>J55: a double click (real mouse) on the name of a template in the template list opens its name and description
+    ''' <summary>A double click (real mouse) on the name of a template in the template list opens its name and description
     ''' (dlgInput); the ones changed there are stored. The name cell has an edit button at its right end; its text took no double click.</summary>
     <Fact>
     Public Sub TemplateNameDoubleClickedOpensItsNameAndDescription()
@@ -876,7 +876,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 126: a double click (real mouse) on a template's row selector opens its name and description (dlgInput), as one
+    ''' <summary>A double click (real mouse) on a template's row selector opens its name and description (dlgInput), as one
     ''' on its name does; the grid raised no MouseEnterElement for a row selector, and the form acted on nothing.</summary>
     <Fact>
     Public Sub TemplateRowSelectorDoubleClickedOpensItsNameAndDescription()
@@ -906,7 +906,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 92: the mouse (real) over the button at the right end of a template's name shows its name and description
+    ''' <summary>The mouse (real) over the button at the right end of a template's name shows its name and description
     ''' (popInfo); the stand-in gave the button the element of a Button column, which the form does not take.</summary>
     <Fact>
     Public Sub TemplateNameButtonHoveredShowsItsNameAndDescription()
@@ -931,7 +931,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>J55: the mouse over a group of the placeholder list (Allgemein) in the template management shows no message.</summary>
+    ''' <summary>The mouse over a group of the placeholder list (Allgemein) in the template management shows no message.</summary>
     <Fact>
     Public Sub PlaceholderGroupHoveredWithoutMessage()
         RunUI(Sub()
@@ -950,7 +950,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 132.2: the mouse (real) resting on the right end of a placeholder (Telefonverbindungen, group Adresse) in the
+    ''' <summary>The mouse (real) resting on the right end of a placeholder (Telefonverbindungen, group Adresse) in the
     ''' screen's bottom right corner shows its hint wholly on the screen, above the pointer; Mono left the tooltip below the pointer and cut
     ''' it at the screen's edge.</summary>
     <Fact>
@@ -984,8 +984,8 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>J55: the Seite tab of the template management shows its page size and margin editors whole (their panels
-    ''' hold three rows; Breite and Links stand in the top one). Issue 74: every label and option of both panels is shown
+    ''' <summary>The Seite tab of the template management shows its page size and margin editors whole (their panels
+    ''' hold three rows; Breite and Links stand in the top one). Every label and option of both panels is shown
     ''' whole inside its panel (the "(mm)" row and Quer were cut) and its text fits its box ("Breite" ran into its editor).</summary>
     <Fact>
     Public Sub PageSizeAndMarginEditorsShownWhole()
@@ -1016,7 +1016,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 45: the label window (frmLabelPrint) of the invoice list's label tool (printLabel) for an invoice to a new
+    ''' <summary>The label window (frmLabelPrint) of the invoice list's label tool (printLabel) for an invoice to a new
     ''' contact `firma`, showing a label format added there (dlgLabel, named as the contact): margins 5/6 mm, 2 x 5 labels of 100 x 57 mm.</summary>
     Private Shared Function LabelSheet(ByVal firma As String) As frmLabelPrint
         Dim fid = NewDocument("R", firma)
@@ -1052,7 +1052,7 @@ Public Class PrintTests
         Return c
     End Function
 
-    ''' <summary>Issue 45/J25: one contact's address double-clicked into the third label of the sheet shown (2nd row, 1st column) and
+    ''' <summary>One contact's address double-clicked into the third label of the sheet shown (2nd row, 1st column) and
     ''' printed (print) stands in the third label's place on the page; the other labels are empty.</summary>
     <Fact>
     Public Sub AddressDoubleClickedIntoThirdLabelAndPrinted()
@@ -1079,7 +1079,7 @@ Public Class PrintTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 45: on a new sheet, zoomed out to 50 % (track bar), an address double-clicked into the sixth label (3rd row,
+    ''' <summary>On a new sheet, zoomed out to 50 % (track bar), an address double-clicked into the sixth label (3rd row,
     ''' 2nd column) lands in that label and is seen there at once; the other labels stay empty.</summary>
     <Fact>
     Public Sub AddressDoubleClickedIntoSixthLabelOfANewSheet()

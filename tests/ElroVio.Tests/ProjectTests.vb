@@ -3,7 +3,7 @@ Imports ElroVio
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinToolbars
 
-''' <summary>Projects (J48, J49, J44, J27), run from FListe's project pane as the program reaches them.</summary>
+''' <summary>Projects, run from FListe's project pane as the program reaches them.</summary>
 Public Class ProjectTests
 
     ''' <summary>Raises the manager's ToolClick for the tool with this key, as a click on the toolbar does.</summary>
@@ -137,7 +137,7 @@ Public Class ProjectTests
         EndProgram()
     End Sub
 
-    ''' <summary>J48: the project toolbar's Neu opens dlgProjekt; OK stores the project and the list shows it.</summary>
+    ''' <summary>The project toolbar's Neu opens dlgProjekt; OK stores the project and the list shows it.</summary>
     <Fact>
     Public Sub CreateProject()
         Dim klid = Customer(7, "Bau AG")
@@ -167,7 +167,7 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
-    ''' <summary>J48: Edit renames the project and adds a participant (find); Del removes the project and its participants.</summary>
+    ''' <summary>Edit renames the project and adds a participant (find); Del removes the project and its participants.</summary>
     <Fact>
     Public Sub EditAndDeleteProject()
         Dim klid = Customer(7, "Bau AG")
@@ -210,7 +210,7 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
-    ''' <summary>J48: the project list selects one row: a click on the participant (lower list), then one on the project leave
+    ''' <summary>The project list selects one row: a click on the participant (lower list), then one on the project leave
     ''' the project alone selected; Del asks the program's own question and removes the project and its participants.</summary>
     <Fact>
     Public Sub DeleteAfterClickingParticipantAsksForTheProjectOnly()
@@ -242,7 +242,7 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
-    ''' <summary>J49: project mode lists the project's invoices, offers and orders; projectR opens a new invoice of the project.</summary>
+    ''' <summary>Project mode lists the project's invoices, offers and orders; projectR opens a new invoice of the project.</summary>
     <Fact>
     Public Sub ProjectModeDocuments()
         Dim klid = Customer(7, "Bau AG")
@@ -272,7 +272,7 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
-    ''' <summary>J44: cloneTRK on a project invoice makes the next invoice of its workflow in the project.</summary>
+    ''' <summary>cloneTRK on a project invoice makes the next invoice of its workflow in the project.</summary>
     <Fact>
     Public Sub ProgressiveInvoice()
         Dim klid = Customer(7, "Bau AG")
@@ -300,7 +300,7 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
-    ''' <summary>J27: the project toolbar's InfoPhone shows the project customer's phone information.</summary>
+    ''' <summary>The project toolbar's InfoPhone shows the project customer's phone information.</summary>
     <Fact>
     Public Sub ProjectPhoneInfo()
         Dim klid = Customer(7, "Bau AG")
@@ -326,7 +326,7 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
-    ''' <summary>J49: project mode makes the newest project active and the invoice list shows its documents without a click.</summary>
+    ''' <summary>Project mode makes the newest project active and the invoice list shows its documents without a click.</summary>
     <Fact>
     Public Sub ProjectModeShowsFirstProjectsDocuments()
         Dim klid = Customer(7, "Bau AG")
@@ -349,7 +349,7 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
-    ''' <summary>J44/issue 24.1: a second part invoice of a progressive chain (ChangeToTRK, cloneTRK) is saved with the
+    ''' <summary>A second part invoice of a progressive chain (ChangeToTRK, cloneTRK) is saved with the
     ''' first one deducted (Brutto), its preview deducts it, the list shows its totals and doZEARF runs.</summary>
     <Fact>
     Public Sub SecondProgressivePartInvoiceIsSaved()
@@ -392,7 +392,7 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
-    ''' <summary>J44/issue 31.4: a payment on a part invoice (dlgZVOP, before the next part invoice exists) is deducted by
+    ''' <summary>A payment on a part invoice (dlgZVOP, before the next part invoice exists) is deducted by
     ''' the next part invoice after cloneTRK and doZEARF: its preview lists it for the paid invoice and its open amount counts it.</summary>
     <Fact>
     Public Sub PaymentOnPartInvoiceIsDeductedByTheNext()
@@ -423,7 +423,7 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
-    ''' <summary>J44/issue 35.2: the main ribbon's Rechnung → "Teilrechnung mit Fortschreibung" (cloneTRK) makes the next
+    ''' <summary>The main ribbon's Rechnung → "Teilrechnung mit Fortschreibung" (cloneTRK) makes the next
     ''' part invoice of the project's marked progressive invoice, as the invoice list's cloneTRK does.</summary>
     <Fact>
     Public Sub RibbonCloneTRKMakesTheNextPartInvoice()
@@ -446,7 +446,7 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
-    ''' <summary>J44/issue 35.1: a chain begun with the invoice list's addARF1 (a new progressive invoice) is refreshed by doZEARF
+    ''' <summary>A chain begun with the invoice list's addARF1 (a new progressive invoice) is refreshed by doZEARF
     ''' as one begun with ChangeToTRK: the payment on its first part is deducted by the next part, the first part is locked.</summary>
     <Fact>
     Public Sub ChainBegunWithAddARF1DeductsPayment()
@@ -470,7 +470,7 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
-    ''' <summary>J49: showProjects off after choosing a project leaves project mode and the three lists show all documents
+    ''' <summary>showProjects off after choosing a project leaves project mode and the three lists show all documents
     ''' again (in a window 1200 px wide, three offers were just too many for the offer list without its scroll bars: a hang).</summary>
     <Fact>
     Public Sub LeaveProjectModeShowsAllDocuments()
@@ -508,7 +508,7 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 132.4: the projects list's Status (value list valP, DisplayStyle Picture) shows a done project's picture
+    ''' <summary>The projects list's Status (value list valP, DisplayStyle Picture) shows a done project's picture
     ''' (ImageList1's first) without its value "1" and an open project's cell empty, not "0".</summary>
     <Fact>
     Public Sub ProjectStatusShowsPicture()
@@ -548,7 +548,7 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 136.2: a real quick double click on a project's Projekt cell, the mouse just arrived (before Mono's hover),
+    ''' <summary>A real quick double click on a project's Projekt cell, the mouse just arrived (before Mono's hover),
     ''' opens dlgProjekt without the row's tooltip; it showed half a second later beside the dialog (the hover armed as the mouse
     ''' arrived came after the press). Going on to another cell and resting there shows it again.</summary>
     <Fact>
@@ -584,7 +584,7 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
-    ''' <summary>J49: project mode on and off in a large window (1300x850). The project's four offers fit the offer list's
+    ''' <summary>Project mode on and off in a large window (1300x850). The project's four offers fit the offer list's
     ''' height only without its horizontal bar and its columns the width only without the vertical bar: the old grid
     ''' stand-in then showed and hid both bars in turn inside OnPaint and the switch never returned.</summary>
     <Fact>
@@ -618,7 +618,7 @@ Public Class ProjectTests
               End Sub)
     End Sub
 
-    ''' <summary>J48: the project dialog's Kunde, Kontakt auswählen (dlgSelectContact) lists the customers that are companies under
+    ''' <summary>The project dialog's Kunde, Kontakt auswählen (dlgSelectContact) lists the customers that are companies under
     ''' Firmen, its first list; a customer who is a person is not among them.</summary>
     <Fact>
     Public Sub CustomerChoiceListsCompanies()

@@ -5,7 +5,7 @@ Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinToolbars
 
 ''' <summary>
-''' The program's start and its administration jobs (J01-J03, J07-J14): the start behind the licence
+''' The program's start and its administration jobs: the start behind the licence
 ''' check, the licence check itself, connection, start values, settings, master data, refresh,
 ''' About and exit, each run from FListe as the user reaches it.
 ''' </summary>
@@ -132,7 +132,7 @@ Public Class StartTests
     End Function
 #End Region
 
-    ''' <summary>J01: behind the licence check the start loads the offer, order and invoice lists into FListe.</summary>
+    ''' <summary>Behind the licence check the start loads the offer, order and invoice lists into FListe.</summary>
     <Fact>
     Public Sub StartLoadsTheDocumentLists()
         For Each t In {"R", "A", "AB"}
@@ -155,7 +155,7 @@ Public Class StartTests
               End Sub)
     End Sub
 
-    ''' <summary>J07: the licence check refuses (the stand-in never accepts): the ribbon is locked but for exit and activation, the activation dialog opens, the licensed state stays as it was.</summary>
+    ''' <summary>The licence check refuses (the stand-in never accepts): the ribbon is locked but for exit and activation, the activation dialog opens, the licensed state stays as it was.</summary>
     <Fact>
     Public Sub LicenceCheckRefusesAndLocksTheMainWindow()
         InProgram(Sub()
@@ -173,7 +173,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>J07: the ribbon's activation opens dlgSDSREG; cancelling it leaves the licensed state unchanged.</summary>
+    ''' <summary>The ribbon's activation opens dlgSDSREG; cancelling it leaves the licensed state unchanged.</summary>
     <Fact>
     Public Sub ActivationDialogFromTheRibbon()
         InProgram(Sub()
@@ -185,7 +185,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>J03: the connection dialog keeps the MySQL connection and restarts the program on it; the restart runs the licence check again, which locks the main window.
+    ''' <summary>The connection dialog keeps the MySQL connection and restarts the program on it; the restart runs the licence check again, which locks the main window.
     ''' The user's password holds a semicolon and an equals sign.</summary>
     <Fact>
     Public Sub DatabaseConnectionRestartsBehindTheLicenceCheck()
@@ -215,7 +215,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>J08: start values: a new start value for the invoice numbers is the FID of the next invoice.</summary>
+    ''' <summary>Start values: a new start value for the invoice numbers is the FID of the next invoice.</summary>
     <Fact>
     Public Sub StartValueForInvoices()
         Dim startValue As Long = CLng(Query("select ifnull(max(FID),0) + 1000 from R").Rows(0)(0))
@@ -234,7 +234,7 @@ Public Class StartTests
         Assert.Equal(startValue, CLng(Query("select FID from R where Kunde='Startwert'").Rows(0)(0)))
     End Sub
 
-    ''' <summary>J09: program settings: OK stores a changed value (dunning lead days) in StmEinstellungen.</summary>
+    ''' <summary>Program settings: OK stores a changed value (dunning lead days) in StmEinstellungen.</summary>
     <Fact>
     Public Sub SettingsAreStored()
         Dim days = New Random().Next(3, 60)
@@ -250,7 +250,7 @@ Public Class StartTests
         Assert.Equal(days.ToString, Query("select Wert from StmEinstellungen where K=@p0", CInt(CFG.clsConfiguration.typConfiguration.MahnVorlaufTage)).Rows(0)(0).ToString)
     End Sub
 
-    ''' <summary>J09: the dunning interest (Verzugszins, spin buttons Always) goes a step up with the Up key, and OK stores it.</summary>
+    ''' <summary>The dunning interest (Verzugszins, spin buttons Always) goes a step up with the Up key, and OK stores it.</summary>
     <Fact>
     Public Sub SettingsInterestSpunUp()
         InProgram(Sub()
@@ -272,7 +272,7 @@ Public Class StartTests
         Assert.Equal("6.5", Query("select Wert from StmEinstellungen where K=@p0", CInt(CFG.clsConfiguration.typConfiguration.MahnVerzugszins)).Rows(0)(0).ToString)
     End Sub
 
-    ''' <summary>Issue 102.4: Escape in the open list of the default payment term (Adressen) after Down puts back the item the list
+    ''' <summary>Escape in the open list of the default payment term (Adressen) after Down puts back the item the list
     ''' opened with, and OK stores that one.</summary>
     <Fact>
     Public Sub SettingsListEscapeKeepsItemHeld()
@@ -291,7 +291,7 @@ Public Class StartTests
         Assert.Equal("3", Query("select Wert from StmEinstellungen where K=@p0", CInt(CFG.clsConfiguration.typConfiguration.kontaktDefaultZahlungsZiel)).Rows(0)(0).ToString)
     End Sub
 
-    ''' <summary>J36/J09: the delivery note template is chosen in the settings (Drucken, Druckvorlagen): on the selected Vorlage cell
+    ''' <summary>The delivery note template is chosen in the settings (Drucken, Druckvorlagen): on the selected Vorlage cell
     ''' of the Lieferschein row (the column selects its cell on a click) F4 drops the template list down, the typed name and
     ''' Enter choose Lieferschein, and OK stores it for the delivery notes.</summary>
     <Fact>
@@ -299,7 +299,7 @@ Public Class StartTests
         Assert.Equal("Lieferschein", TemplateTypedInSettings(DBNull.Value))
     End Sub
 
-    ''' <summary>J09: letters typed into the list cell that already holds a template find the first template that begins with all
+    ''' <summary>Letters typed into the list cell that already holds a template find the first template that begins with all
     ''' letters typed so far, as from an empty cell (each letter jumped on from the item held: "Lieferschein" gave Scheck).</summary>
     <Fact>
     Public Sub TemplateTypedOverTheOneHeld()
@@ -337,7 +337,7 @@ Public Class StartTests
         Return stored
     End Function
 
-    ''' <summary>J09: the settings' info pane (txcInfo, AutoControlSize) grows to its text: the welcome text's first and last lines are in view together.</summary>
+    ''' <summary>The settings' info pane (txcInfo, AutoControlSize) grows to its text: the welcome text's first and last lines are in view together.</summary>
     <Fact>
     Public Sub SettingsInfoTextShownWhole()
         InProgram(Sub()
@@ -354,7 +354,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>J09: the settings' tab captions of two lines ("Angebot - Auftrag -", "Rechnung") stand whole in the tab strip.</summary>
+    ''' <summary>The settings' tab captions of two lines ("Angebot - Auftrag -", "Rechnung") stand whole in the tab strip.</summary>
     <Fact>
     Public Sub SettingsTabCaptionsOfTwoLinesShownWhole()
         InProgram(Sub()
@@ -369,7 +369,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>J01: the start menu (ribbon tab Start, a real click) shows the activation label (AutoSize, docked at the top, WrapText) whole,
+    ''' <summary>The start menu (ribbon tab Start, a real click) shows the activation label (AutoSize, docked at the top, WrapText) whole,
     ''' its text wrapped in the label's width: 'Das Programm ist nicht aktiviert', not 'Das Programm ist nicht'.</summary>
     <Fact>
     Public Sub StartMenuActivationLabelShownWhole()
@@ -382,7 +382,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>J01: the start menu's tiles (image centred at the top) show the image above the caption and the caption on the tile's
+    ''' <summary>The start menu's tiles (image centred at the top) show the image above the caption and the caption on the tile's
     ''' whole width: 'Textverarbeitung' in one line, not broken inside the word beside the image ('Textverarbeitu-ng').</summary>
     <Fact>
     Public Sub StartMenuTileCaptionNotBroken()
@@ -396,7 +396,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>J10: master data: a salutation added in frmStamm's list is saved to StmAnrede.</summary>
+    ''' <summary>Master data: a salutation added in frmStamm's list is saved to StmAnrede.</summary>
     <Fact>
     Public Sub MasterDataRowIsSaved()
         InProgram(Sub()
@@ -414,7 +414,7 @@ Public Class StartTests
         Assert.Equal(1, Query("select count(*) from StmAnrede where Anrede='Frau Prof.'").Rows(0)(0))
     End Sub
 
-    ''' <summary>J10: a click on the tab Mahnverfahren shows each procedure with its dunning levels under it, no message.</summary>
+    ''' <summary>A click on the tab Mahnverfahren shows each procedure with its dunning levels under it, no message.</summary>
     <Fact>
     Public Sub DunningProcedureShowsItsLevels()
         InProgram(Sub()
@@ -431,7 +431,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 68.1/72.1: in frmStamm's add line (keys read by the dialog's modal loop) Tab goes to the next cell, Enter
+    ''' <summary>In frmStamm's add line (keys read by the dialog's modal loop) Tab goes to the next cell, Enter
     ''' stores the new salutation at once and the add line takes the next one; Enter on the empty add line adds nothing.</summary>
     <Fact>
     Public Sub MasterDataAddLineTakesTabAndEnter()
@@ -452,7 +452,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 72.3: frmStamm's add line with the Anrede left empty (Nullable.Disallow), Tab, Tab, a Brief-Anrede, Enter: the grid's data error message is shown and nothing is stored.</summary>
+    ''' <summary>frmStamm's add line with the Anrede left empty (Nullable.Disallow), Tab, Tab, a Brief-Anrede, Enter: the grid's data error message is shown and nothing is stored.</summary>
     <Fact>
     Public Sub MasterDataAddLineRefusesEmptySalutation()
         InProgram(Sub()
@@ -519,7 +519,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 84.3: frmStamm, Titel: a click on a stored title's cell (its editor opens: click action Edit) and Esc (it
+    ''' <summary>frmStamm, Titel: a click on a stored title's cell (its editor opens: click action Edit) and Esc (it
     ''' closes), F2 (its editor opens with the caret and stays open as the key is let go), End, text typed, Enter and the dialog
     ''' closed: the changed title is stored.</summary>
     <Fact>
@@ -535,7 +535,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 88.1: frmStamm, Zahlungsziele: a click on a term's Zahlungsweise cell, F2 (its list editor opens), Down (the
+    ''' <summary>frmStamm, Zahlungsziele: a click on a term's Zahlungsweise cell, F2 (its list editor opens), Down (the
     ''' next item picked), F2 again and Down: the second F2 ends the edit with the picked item kept, as in a text cell, so the last
     ''' Down moves to the next row and the term is stored with the item picked.</summary>
     <Fact>
@@ -553,7 +553,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 92.3: frmStamm, Zahlungsziele (click action Edit): one click on the "Tage" cell (30) of a row that is not the
+    ''' <summary>frmStamm, Zahlungsziele (click action Edit): one click on the "Tage" cell (30) of a row that is not the
     ''' active one opens its editor, so End and "5" go into its text, and Down (leaving the row) stores 305.</summary>
     <Fact>
     Public Sub MasterDataCellOpensByOneClick()
@@ -568,7 +568,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 96.3: frmStamm, Zahlungsziele (click action Edit): a click on the "Tage" cell (14), Esc (the cell stays the
+    ''' <summary>frmStamm, Zahlungsziele (click action Edit): a click on the "Tage" cell (14), Esc (the cell stays the
     ''' current one, its editor closed), a click into it again behind its text: the caret is at the click, so "5" and Down store 145.</summary>
     <Fact>
     Public Sub MasterDataCurrentCellTakesCaretAtClick()
@@ -584,7 +584,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 77.3: frmStamm, Mahnverfahren: a new procedure typed into the add line, Tab (its levels' list shown while it is
+    ''' <summary>frmStamm, Mahnverfahren: a new procedure typed into the add line, Tab (its levels' list shown while it is
     ''' the add row), Enter, a click on it, then two levels typed into the levels' add line, each with Enter: both are stored under
     ''' the new procedure and listed under it as they are added, the add line below them.</summary>
     <Fact>
@@ -600,7 +600,7 @@ Public Class StartTests
         NewProcedureWithLevels("Verfahren ohne Enter", "O", False)
     End Sub
 
-    ''' <summary>Issue 81.5: frmStamm, Mahnverfahren: a new procedure typed into the add line, Tab, "1" typed into "Zins ab" and, with
+    ''' <summary>frmStamm, Mahnverfahren: a new procedure typed into the add line, Tab, "1" typed into "Zins ab" and, with
     ''' that cell still open, one click into its levels' add line and two levels typed, each with Enter: the procedure is stored with
     ''' both levels, listed under it (the refresh that closing the cell queues leaves the caret in the levels' add line).</summary>
     <Fact>
@@ -608,21 +608,21 @@ Public Class StartTests
         NewProcedureWithLevels("Verfahren mit Zins", "Z", False, "1")
     End Sub
 
-    ''' <summary>Issue 81.4: frmStamm, Mahnverfahren: a level typed into the levels' add line with its Bezeichnung left empty
+    ''' <summary>frmStamm, Mahnverfahren: a level typed into the levels' add line with its Bezeichnung left empty
     ''' (Tab, 3, Tab, 5, Enter) is refused once; Esc then drops it: nothing stored, closing shows no second message.</summary>
     <Fact>
     Public Sub MasterDataRefusedLevelIsDroppedByEscape()
         RefusedLevelIsDropped(False)
     End Sub
 
-    ''' <summary>Issue 81.4: as MasterDataRefusedLevelIsDroppedByEscape, with a click into the refused line first (its cell's editor
+    ''' <summary>As MasterDataRefusedLevelIsDroppedByEscape, with a click into the refused line first (its cell's editor
     ''' opened): the first Esc closes the editor, the keys stay with the levels' list, the second Esc drops the line.</summary>
     <Fact>
     Public Sub MasterDataRefusedLevelIsDroppedByEscapeAfterClick()
         RefusedLevelIsDropped(True)
     End Sub
 
-    ''' <summary>Issue 84.1: as MasterDataRefusedLevelIsDroppedByEscape, then a named level typed into the levels' add line (it still
+    ''' <summary>As MasterDataRefusedLevelIsDroppedByEscape, then a named level typed into the levels' add line (it still
     ''' holds the caret), Tab, 10, Tab, 7, Enter: it is stored under the procedure and listed (the dropped line's procedure is the
     ''' active row again).</summary>
     <Fact>
@@ -711,7 +711,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>J12: refresh reloads the lists from the database (a new invoice appears).</summary>
+    ''' <summary>Refresh reloads the lists from the database (a new invoice appears).</summary>
     <Fact>
     Public Sub RefreshShowsNewInvoices()
         InProgram(Sub()
@@ -723,7 +723,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 43.1: after Aktualisieren the invoice the user had picked (not the list's first) is the active row again, no message.</summary>
+    ''' <summary>After Aktualisieren the invoice the user had picked (not the list's first) is the active row again, no message.</summary>
     <Fact>
     Public Sub RefreshKeepsThePickedInvoiceActive()
         Dim picked = NewInvoice("Gewählt vor Aktualisieren")
@@ -737,7 +737,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>J12: FListe's main menu bar (Main, IsMainMenuBar) wraps its tools to a further row where the window is too narrow for
+    ''' <summary>FListe's main menu bar (Main, IsMainMenuBar) wraps its tools to a further row where the window is too narrow for
     ''' one, as the library's main menu bar does: each of its shown tools lies whole on the shown bar, and a real click on Daten
     ''' aktualisieren (dropped from the bar before) shows a new invoice.</summary>
     <Fact>
@@ -757,7 +757,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>J12: at 1400x900 the main bar wraps into two rows; the tooltip of "Projekte", shown below the pointer over "Daten aktualisieren"
+    ''' <summary>At 1400x900 the main bar wraps into two rows; the tooltip of "Projekte", shown below the pointer over "Daten aktualisieren"
     ''' in the second row, takes no click: the first real click there refreshes the list.</summary>
     <Fact>
     Public Sub ToolTipOverToolTakesNoClick()
@@ -777,7 +777,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 102.5: J12 with a period window of 3 months: after a real click on ▲ the period popup still shows its seven
+    ''' <summary>With a period window of 3 months: after a real click on ▲ the period popup still shows its seven
     ''' ranges and its ▼ bar whole, and a real click on a range picks it and reloads the lists for it.</summary>
     <Fact>
     Public Sub PeriodPopupShowsItsRangesAfterAStep()
@@ -810,7 +810,7 @@ Public Class StartTests
         End Try
     End Sub
 
-    ''' <summary>J13: About shows the program's name and version.</summary>
+    ''' <summary>About shows the program's name and version.</summary>
     <Fact>
     Public Sub AboutShowsTheProgram()
         InProgram(Sub()
@@ -826,7 +826,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>J13: About's feature lines (AutoSize, MaximumSize width) wrap in that width and show whole: 'Angebot und Auftrag: … in' goes on with 'Aufträge oder Rechnungen'.</summary>
+    ''' <summary>About's feature lines (AutoSize, MaximumSize width) wrap in that width and show whole: 'Angebot und Auftrag: … in' goes on with 'Aufträge oder Rechnungen'.</summary>
     <Fact>
     Public Sub AboutFeatureTextShownWhole()
         InProgram(Sub()
@@ -838,7 +838,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>J13: About's image label (AutoSize, no text) is as wide as its image and leaves the copyright beside it whole ('Zaldato', not 'aldato').</summary>
+    ''' <summary>About's image label (AutoSize, no text) is as wide as its image and leaves the copyright beside it whole ('Zaldato', not 'aldato').</summary>
     <Fact>
     Public Sub AboutCopyrightNotCovered()
         InProgram(Sub()
@@ -853,7 +853,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>J14: exit through the ribbon closes the main window and writes the workstation settings (CFG7.xml).</summary>
+    ''' <summary>Exit through the ribbon closes the main window and writes the workstation settings (CFG7.xml).</summary>
     <Fact>
     Public Sub ExitWritesTheSettings()
         InProgram(Sub()
@@ -867,7 +867,7 @@ Public Class StartTests
                   End Sub)
     End Sub
 
-    ''' <summary>J02: the data folder is changed (cfgAppDataDIR, dlgDataDIR: a new folder, OK); at exit the settings (CFG7.xml) are written there.</summary>
+    ''' <summary>The data folder is changed (cfgAppDataDIR, dlgDataDIR: a new folder, OK); at exit the settings (CFG7.xml) are written there.</summary>
     <Fact>
     Public Sub ChangedDataFolderKeepsTheSettings()
         ' the program's My.Settings (ClientDataDirectory), which dlgDataDIR saves; the test restores it
@@ -893,7 +893,7 @@ Public Class StartTests
         End Try
     End Sub
 
-    ''' <summary>J02/issue 25.2: the data folder is changed twice; a setting changed in between (the cash book's Enter key, Kasse, Einstellungen, dlgConfKasse) is carried into the second new folder.</summary>
+    ''' <summary>The data folder is changed twice; a setting changed in between (the cash book's Enter key, Kasse, Einstellungen, dlgConfKasse) is carried into the second new folder.</summary>
     <Fact>
     Public Sub SecondDataFolderChangeKeepsTheChangedSetting()
         Dim settings = DirectCast(GetType(Stg).Assembly.GetType("ElroVio.My.MySettings").GetProperty("Default", Flags).GetValue(Nothing, Nothing), System.Configuration.ApplicationSettingsBase)

@@ -64,7 +64,7 @@ Public Class TextTests
         Return TextWindows().Last(Function(w) w IsNot d)
     End Function
 
-    ''' <summary>J51: a new document from the ribbon (key TXT) is typed, saved to a file (Speichern unter) and opened again (Öffnen).</summary>
+    ''' <summary>A new document from the ribbon (key TXT) is typed, saved to a file (Speichern unter) and opened again (Öffnen).</summary>
     <Fact>
     Public Sub NewDocumentTypedSavedAndOpenedAgain()
         RunUI(Sub()
@@ -88,7 +88,7 @@ Public Class TextTests
     End Sub
 
     ''' <summary>
-    ''' J52: with the archive switched on (Einstellungen), a letter from the archive toolbar (addLetter) is saved
+    ''' With the archive switched on (Einstellungen), a letter from the archive toolbar (addLetter) is saved
     ''' into the archive, listed there after a refresh and opened again with the "edit" tool.
     ''' </summary>
     <Fact>
@@ -149,7 +149,7 @@ Public Class TextTests
     End Sub
 
     ''' <summary>
-    ''' J54: text selected in a document is saved as a text module (key saveTXB, dlgInput) and inserted into a
+    ''' Text selected in a document is saved as a text module (key saveTXB, dlgInput) and inserted into a
     ''' new document from the text module list (key TXB, double click on the module).
     ''' </summary>
     <Fact>
@@ -212,7 +212,7 @@ Public Class TextTests
         Return f
     End Function
 
-    ''' <summary>J54: a text module double-clicked in the document window's list goes into the text area the user works in:
+    ''' <summary>A text module double-clicked in the document window's list goes into the text area the user works in:
     ''' with the Fußtext shown, into the Fußtext (not the Kopftext).</summary>
     <Fact>
     Public Sub TextModuleGoesIntoTheFootText()
@@ -231,7 +231,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>J54: a text module is inserted by each real double click on it in the document window's list, also by the
+    ''' <summary>A text module is inserted by each real double click on it in the document window's list, also by the
     ''' second one, which lands on the cell editor the first left open.</summary>
     <Fact>
     Public Sub TextModuleIsInsertedByEachDoubleClick()
@@ -261,7 +261,7 @@ Public Class TextTests
         DocumentTests.ClickTool(Application.OpenForms.OfType(Of frmDruckvorlagen).Last, "Matchcodes")
     End Sub
 
-    ''' <summary>Issue 102.1: text modules' match codes set in the Druckvorlagen window's Matchcodes dialog (dlgSelectionGrid,
+    ''' <summary>Text modules' match codes set in the Druckvorlagen window's Matchcodes dialog (dlgSelectionGrid,
     ''' Speichern) are stored, a code used twice is refused and not stored by the next Speichern; in a new text window F3,
     ''' the code typed and Return insert the module with its formatting.</summary>
     <Fact>
@@ -286,7 +286,7 @@ Public Class TextTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 105.1: Alt+A opens the text-module popup as F3 does: the code typed and Return insert the module and the next
+    ''' <summary>Alt+A opens the text-module popup as F3 does: the code typed and Return insert the module and the next
     ''' keys go into the text (the Alt+A's character reached Mono's menu key handling with the popup's window, no form, and ended the program).</summary>
     <Fact>
     Public Sub AltAOpensTextModulePopupAndInsertsTheModule()
@@ -300,7 +300,7 @@ Public Class TextTests
                   End Sub)
     End Sub
 
-    ''' <summary>Issue 105.4: a code used twice typed into the Matchcodes dialog and Speichern clicked (a real click): the
+    ''' <summary>A code used twice typed into the Matchcodes dialog and Speichern clicked (a real click): the
     ''' message shown as the grid gives up the focus is answered; then one real click on a match code cell opens it.</summary>
     <Fact>
     Public Sub FirstClickAfterTheMessageFromSpeichernOpensTheCell()
@@ -326,7 +326,7 @@ Public Class TextTests
     End Sub
 
     ''' <summary>
-    ''' J72: in the mail merge (key MailMerge) a letter is written with the address and salutation fields
+    ''' In the mail merge (key MailMerge) a letter is written with the address and salutation fields
     ''' (tools address, recepient), two addresses are taken from the contact selection (ContactSingle, OK),
     ''' the action saved to a file (SaveAs) and opened again in a new merge window (ProjectOpen), and printed (PrintMM).
     ''' </summary>
@@ -394,7 +394,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>J72: a merge letter of two pages is printed for each address in page order: page 1 with the address, then page 2
+    ''' <summary>A merge letter of two pages is printed for each address in page order: page 1 with the address, then page 2
     ''' with the letter's end (PrintMM, dlgMailMerge Drucken).</summary>
     <Fact>
     Public Sub MailMergeLetterOfTwoPagesPrintedInPageOrder()
@@ -441,7 +441,7 @@ Public Class TextTests
     End Sub
 
     ''' <summary>
-    ''' J73: labels for the merge's addresses (PrintLabels, frmLabelPrint): a new label format (add, dlgLabel)
+    ''' Labels for the merge's addresses (PrintLabels, frmLabelPrint): a new label format (add, dlgLabel)
     ''' is stored as a label template and laid out as frames; the addresses fill the sheet and the test print
     ''' shows the frames' borders; all labels are printed (Alles drucken).
     ''' </summary>
@@ -528,7 +528,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>J52: a letter deleted from the archive (archive toolbar del, question answered Yes) is gone; del, first and last
+    ''' <summary>A letter deleted from the archive (archive toolbar del, question answered Yes) is gone; del, first and last
     ''' ask for no row ("Bitte markieren Sie eine Zeile.").</summary>
     <Fact>
     Public Sub ArchiveDeleteFirstLastAskForNoRow()
@@ -584,7 +584,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>J51/issue 14.3: a paragraph typed key by key into a new text document wraps without a message.</summary>
+    ''' <summary>A paragraph typed key by key into a new text document wraps without a message.</summary>
     <Fact>
     Public Sub TypedParagraphWraps()
         RunUI(Sub()
@@ -607,7 +607,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>J51/issue 14.4: a title centred with the ribbon tool (alignC) comes back centred from the saved file.</summary>
+    ''' <summary>A title centred with the ribbon tool (alignC) comes back centred from the saved file.</summary>
     <Fact>
     Public Sub CentredTitleSavedAndOpenedAgain()
         RunUI(Sub()
@@ -630,7 +630,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>J51: in a table of a new text document (key TXT) the key Tab goes from cell to cell: the texts typed into the
+    ''' <summary>In a table of a new text document (key TXT) the key Tab goes from cell to cell: the texts typed into the
     ''' cells of a row stay in their cells and are printed.</summary>
     <Fact>
     Public Sub TextTypedWithTabIntoTableCellsIsPrinted()
@@ -661,7 +661,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 49.2: the items of every toolbar lie side by side, none over another, in the mail merge (frmMailMerge) once
+    ''' <summary>The items of every toolbar lie side by side, none over another, in the mail merge (frmMailMerge) once
     ''' laid out and after its size changes, and in the document editor (FChild).</summary>
     <Fact>
     Public Sub ToolbarItemsLieSideBySide()
@@ -693,7 +693,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 50: a text frame inserted into a new document (TXF) and clicked is formatted (formatTXF) in the frame dialog:
+    ''' <summary>A text frame inserted into a new document (TXF) and clicked is formatted (formatTXF) in the frame dialog:
     ''' Cancel leaves it as it was, OK makes it 3 x 2 cm with a 1 pt border, shown so and printed (Drucken) so: its words wrap
     ''' within the 3 cm from the page's left margin.</summary>
     <Fact>
@@ -734,7 +734,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 54.3: in the document editor (FChild) made narrower step by step no toolbar item lies under a shown overflow
+    ''' <summary>In the document editor (FChild) made narrower step by step no toolbar item lies under a shown overflow
     ''' button (at 405 px the ribbon row's Speichern lay under it).</summary>
     <Fact>
     Public Sub ToolbarItemsLeaveTheOverflowButtonFree()
@@ -762,7 +762,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 55.1: in the mail merge a text frame added (addTxFrame) on the line below the address field stands on screen
+    ''' <summary>In the mail merge a text frame added (addTxFrame) on the line below the address field stands on screen
     ''' where the input was; its border set to 3 pt in the frame dialog (double-click) is as wide on screen; in the merge print
     ''' (PrintMM) it stands below the filled address, not over it.</summary>
     <Fact>
@@ -809,7 +809,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 55.2: a click into a text frame of a new document (TXF) puts the input there: the keys typed go into the frame,
+    ''' <summary>A click into a text frame of a new document (TXF) puts the input there: the keys typed go into the frame,
     ''' not into the document's text; the frame's text is printed (Drucken) and saved and opened again with the document.</summary>
     <Fact>
     Public Sub TextTypedIntoClickedFrameIsPrintedAndSaved()
@@ -840,7 +840,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>J51: after the tool Kopfzeile (Header) of a new text document the keys typed go into the header, not into the
+    ''' <summary>After the tool Kopfzeile (Header) of a new text document the keys typed go into the header, not into the
     ''' document's text, and the header is printed (Drucken) at the page's top, above the text.</summary>
     <Fact>
     Public Sub TextTypedIntoHeaderIsPrintedAtPageTop()
@@ -867,7 +867,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 58.1: a text frame added (TXF) before a word of a typed line is printed (Drucken) in that line like one large
+    ''' <summary>A text frame added (TXF) before a word of a typed line is printed (Drucken) in that line like one large
     ''' character: no word of the text lies in the frame's square, the word after it follows it on the line's foot, the line's
     ''' last word wraps below the frame.</summary>
     <Fact>
@@ -904,7 +904,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 58.2: in a document opened with Öffnen (its window gets its MDI parent after it is shown) the saved frame
+    ''' <summary>In a document opened with Öffnen (its window gets its MDI parent after it is shown) the saved frame
     ''' is seen with its text and takes a click and the keys typed; so does a frame added there (TXF).</summary>
     <Fact>
     Public Sub FramesOfOpenedDocumentSeenAndTypedInto()
@@ -941,7 +941,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 58.3: a double-click in a text frame whose text is being edited opens the frame dialog (Textrahmen).</summary>
+    ''' <summary>A double-click in a text frame whose text is being edited opens the frame dialog (Textrahmen).</summary>
     <Fact>
     Public Sub DoubleClickInEditedFrameOpensFrameDialog()
         RunUI(Sub()
@@ -994,7 +994,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 64.1: in a document opened with Öffnen (its window gets its MDI parent after it is shown) a click on each ribbon tab
+    ''' <summary>In a document opened with Öffnen (its window gets its MDI parent after it is shown) a click on each ribbon tab
     ''' shows that tab's tools side by side; Fett (Bold) makes the marked word bold and Textframe erstellen (TXF) adds a frame.</summary>
     <Fact>
     Public Sub OpenedDocumentRibbonTabsShowTheirTools()
@@ -1029,7 +1029,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 64.2: in a two-page document the status bar shows the page of the caret as the keys move it (PageChanged).</summary>
+    ''' <summary>In a two-page document the status bar shows the page of the caret as the keys move it (PageChanged).</summary>
     <Fact>
     Public Sub StatusBarPageFollowsTheCaret()
         RunUI(Sub()
@@ -1053,8 +1053,8 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 69.1: in a document opened with Öffnen, Fett on a marked word and Textframe erstellen (TXF) change it as typed
-    ''' text does: closing the window asks to save, and Yes saves the bold word and the frame into the file. Issue 74.2: opened
+    ''' <summary>In a document opened with Öffnen, Fett on a marked word and Textframe erstellen (TXF) change it as typed
+    ''' text does: closing the window asks to save, and Yes saves the bold word and the frame into the file. Opened
     ''' again, the two-page document shows its page count in the status bar (Seite 1/2) as one saved without a format change does.</summary>
     <Fact>
     Public Sub BoldAndFrameOfOpenedDocumentAskedForAndSaved()
@@ -1094,7 +1094,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 69.3: a two-page document opened with Öffnen shows the caret's page in the status bar (Seite 1/2).</summary>
+    ''' <summary>A two-page document opened with Öffnen shows the caret's page in the status bar (Seite 1/2).</summary>
     <Fact>
     Public Sub OpenedDocumentStatusBarShowsTheCaretsPage()
         RunUI(Sub()
@@ -1151,7 +1151,7 @@ Public Class TextTests
         Return d
     End Function
 
-    ''' <summary>Issue 88.4: at the text window's default size the Bearbeiten row's ▾ opens the list of its hidden tools under real
+    ''' <summary>At the text window's default size the Bearbeiten row's ▾ opens the list of its hidden tools under real
     ''' clicks, and Fett there makes the marked word bold (Mono left the old window of the FontName box over the ▾: it took no click).</summary>
     <Fact>
     Public Sub HiddenToolClickedInOverflowList()
@@ -1176,7 +1176,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 93.3: on a 1024x768 screen the Bearbeiten row's ▾ list (866 px of tools at the window's default size) stays
+    ''' <summary>On a 1024x768 screen the Bearbeiten row's ▾ list (866 px of tools at the window's default size) stays
     ''' within the screen; its bottom arrow scrolls it to Steuerzeichen, whose click shows the control characters (the list reached
     ''' 98 px below the screen). CI's Xvfb is 1280x1024, where the list fits: Mono's Screen (read once at the start) is given the
     ''' working area of a 1024x768 screen for the test.</summary>
@@ -1211,7 +1211,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 93.1: at the default size a font typed into Schriftart in the Bearbeiten row's ▾ list and Return is applied to the
+    ''' <summary>At the default size a font typed into Schriftart in the Bearbeiten row's ▾ list and Return is applied to the
     ''' marked word, the list closes and the next keys go into the text (the open list held the keyboard: Return never reached the box,
     ''' and every later key went into the hidden box). "Ende" typed over the word is in DejaVu Serif as the word was, and the rest of
     ''' the line keeps its font (Mono's box typed it into the empty run of the default font before the word, and then gave the word's
@@ -1249,9 +1249,9 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 93.2: Schriftgröße in the Bearbeiten row's ▾ list at the text window's default size: "14" typed and Return makes
+    ''' <summary>Schriftgröße in the Bearbeiten row's ▾ list at the text window's default size: "14" typed and Return makes
     ''' the marked word 14 pt (the box took the "1" as its minimum 6 and applied it before the "4"); 8 picked from the box's own list
-    ''' makes it 8 pt (with the list open the box counted as not in edit mode). Issue 93.3: after either the list closes and the next keys
+    ''' makes it 8 pt (with the list open the box counted as not in edit mode). After either the list closes and the next keys
     ''' go into the text (the open list, and the box's own list after a pick, held Mono's keyboard).</summary>
     <Fact>
     Public Sub FontSizeTypedAndPickedInOverflowList()
@@ -1287,12 +1287,12 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 96.2: Schriftgröße's own list opened in the Bearbeiten row's ▾ list, 8 picked in it with one click (issue 99.1):
+    ''' <summary>Schriftgröße's own list opened in the Bearbeiten row's ▾ list, 8 picked in it with one click:
     ''' the ▾ list closes as after a typed size and Return, and the next keys go into the text (the size list had the focus: the ▾
     ''' list saw no control of its form focused then, or none at all as the focus went into the size list and back into the text
     ''' within the press). The same in a document's Kopftext ▾ list (there the focus was in the text before and after). Ø picked
     ''' from Sonderzeichen in the ▾ list closes it and the Sonderzeichen list as a menu item does; in the Kopftext, where Sonderzeichen
-    ''' opens a popup of its own, Ø closes that popup too and the next keys go into the text (issue 99.2: it stayed open and took them).</summary>
+    ''' opens a popup of its own, Ø closes that popup too and the next keys go into the text (It stayed open and took them).</summary>
     <Fact>
     Public Sub PickedSizeAndSpecialCharacterCloseTheOverflowList()
         Dim klid = DocumentTests.NewCustomer("Glaserei Schriftgröße")
@@ -1346,7 +1346,7 @@ Public Class TextTests
               End Sub)
     End Sub
 
-    ''' <summary>Issue 102.2: the text-module popup (F3) closed by Return or Escape gives the focus back to the text: the next keys go
+    ''' <summary>The text-module popup (F3) closed by Return or Escape gives the focus back to the text: the next keys go
     ''' into it and F3 opens the popup again (they went into the popup's hidden combo).</summary>
     <Fact>
     Public Sub KeysAfterTextModulePopupReachTheText()
