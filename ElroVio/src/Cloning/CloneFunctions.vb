@@ -194,7 +194,7 @@ Public Module CloneFunctions
                 cdFaktura.speichern(vonTabelle.ToString)
             End If
 
-            System.Windows.Forms.Cursor.Current = Cursors.Default
+            Fkts.CursorCurrentDefault()
 
             If Not Pan Is Nothing Then
                 Pan.ProgressBarInfo.Value = 0
