@@ -354,20 +354,13 @@ err_:
                     ' The new grid row becomes the active row. Everything below writes to it.
                     UltraGrid1.DisplayLayout.Bands(0).AddNew()
                     Me.TextControl1.Load(sFile, TXTextControl.StreamType.InternalFormat, ls)
-                    If TextControl1.Tables.GetItem(111) Is Nothing Then
-                        Stg.sdsMessage("Die Vorlage, die Sie importieren möchten, gehört nicht zu dieser Rubrik.", MsgBoxStyle.Exclamation)
-                        UltraGrid1.ActiveRow.CancelUpdate()
-                        If UltraGrid1.Rows.Count > 0 Then
-                            UltraGrid1.ActiveRow = UltraGrid1.Rows(0)
-                        Else
-                            TextControl1.ResetContents()
-                        End If
-                        Exit Sub
-                    End If
-                    With TextControl1.Tables.GetItem(111).Cells
+                    Dim SearchTable As TXTextControl.Table = TextControl1.Tables.GetItem(111)
+                    Dim SearchTab As TXTextControl.TableCellCollection = Nothing
+                    If Not IsNothing(SearchTable) Then SearchTab = SearchTable.Cells
+                    With SearchTab
                         ' Cell 7 holds the exported "TypCopy" value. A file is accepted only if it
-                        ' matches the current category typV(0).
-                        If .GetItem(1, 7).Text = typV(0) Then
+                        ' has table 111 and matches the current category typV(0).
+                        If Not IsNothing(SearchTab) AndAlso .GetItem(1, 7).Text = typV(0) Then
                             TextControl1.Selection.Start = 0
                             TextControl1.PageMargins = ls.PageMargins
                             TextControl1.PageSize = ls.PageSize
