@@ -106,6 +106,7 @@ Module Fkts
 
             ds.RemotingFormat = SerializationFormat.Binary
             myFormatter.Serialize(FS, ds)
+            FS.Close()
 
         Catch ex As Exception
             ElroVio.Stg.sdsMessage(ex.Message, , "Binärdaten")
@@ -119,6 +120,7 @@ Module Fkts
 
             T.RemotingFormat = SerializationFormat.Binary
             myFormatter.Serialize(FS, T)
+            FS.Close()
 
         Catch ex As Exception
             ElroVio.Stg.sdsMessage(ex.Message, , "Binärdaten")
@@ -1191,7 +1193,7 @@ Module Fkts
         Try
 
             Dim ds As New DataSet("XMLDaten")
-            Dim BY1() As Byte = System.Text.Encoding.Default.GetBytes(S)
+            Dim BY1() As Byte = System.Text.Encoding.UTF8.GetBytes(S)
             Dim MEM As New System.IO.MemoryStream
             MEM.Position = 0
             MEM.Write(BY1, 0, BY1.Length)
@@ -1218,11 +1220,11 @@ Module Fkts
             ds.WriteXml(MEM)
 
             MEM.Position = 0
-            ReDim BY1(MEM.Length)
+            ReDim BY1(MEM.Length - 1)
             MEM.Read(BY1, 0, MEM.Length)
             MEM.Position = 0
 
-            value = System.Text.Encoding.Default.GetString(BY1)
+            value = System.Text.Encoding.UTF8.GetString(BY1)
 
             Return value
         Catch ex As Exception
@@ -1329,6 +1331,7 @@ l0:
 
             Do While posOld < Len(strT)
                 pos = strT.IndexOf(strDevider, posOld)
+                If pos = -1 Then pos = Len(strT)
                 CNT = CNT + 1
                 posOld = pos + 1
             Loop
@@ -1340,6 +1343,7 @@ l0:
             With strT
                 Do While posOld < Len(strT)
                     pos = strT.IndexOf(strDevider, posOld)
+                    If pos = -1 Then pos = Len(strT)
                     arr.SetValue(strT.Substring(posOld, pos - posOld), CNT)
                     CNT = CNT + 1
                     posOld = pos + 1
@@ -1406,6 +1410,7 @@ l0:
 
                 Do While posOld < Len(strT)
                     pos = strT.IndexOf(strDevider, posOld)
+                    If pos = -1 Then pos = Len(strT)
                     CNT = CNT + 1
                     posOld = pos + 1
                 Loop
@@ -1417,6 +1422,7 @@ l0:
                 With strT
                     Do While posOld < Len(strT)
                         pos = strT.IndexOf(strDevider, posOld)
+                        If pos = -1 Then pos = Len(strT)
                         arr.SetValue(CLng(strT.Substring(posOld, pos - posOld)), CNT)
                         CNT = CNT + 1
                         posOld = pos + 1

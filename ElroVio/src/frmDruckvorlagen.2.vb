@@ -93,9 +93,8 @@ Partial Public Class frmDruckvorlagen
                 If .Tables.GetItem(99) Is Nothing = False Then blTable = True
                 If blTable = True Then
                     ' Tables 98 and 99 both count as the article position table. Cancel leaves the
-                    ' template unchanged and closes the whole form, not just the prompt.
+                    ' template unchanged and the editor open.
                     If sdsMessage("Es ist bereits eine Tabelle für die Artikelpositionen in der Vorlage vorhanden. Möchten Sie diese ersetzen?", MsgBoxStyle.OkCancel) = Windows.Forms.DialogResult.Cancel Then
-                        Me.Close()
                         Exit Sub
                     End If
                     If .Tables.GetItem(98) Is Nothing = False Then .Tables.Remove(98)

@@ -730,10 +730,37 @@ Public Class PrintTests
     End Sub
 
     ''' <summary>The same with the table of the button "Artikelpositionen (Standardtabelle)" (cmdTL: Nr. - Menge - Bezeichnung),
-    ''' which replaces the template's position and sums tables.</summary>
+    ''' which replaces the template's position and sums tables; Cancel on its question leaves the editor open.</summary>
     <Fact>
     Public Sub InvoicePrintedWithTheStandardPositionTableOfTheTemplate()
-        InvoicePrintedWithTableOfTemplateCopy(Sub(f) CType(Member(f, "cmdTL"), Infragistics.Win.Misc.UltraButton).PerformClick())
+        InvoicePrintedWithTableOfTemplateCopy(Sub(f)
+                                                  Dim button = CType(Member(f, "cmdTL"), Infragistics.Win.Misc.UltraButton)
+                                                  Answers.Clear()
+                                                  Answers.Enqueue(DialogResult.Cancel)
+                                                  button.PerformClick()
+                                                  Assert.False(f.IsDisposed)
+                                                  Answers.Enqueue(DialogResult.OK)
+                                                  button.PerformClick()
+                                              End Sub)
+    End Sub
+
+    ''' <summary>A template's column list (Spalten, read by Fkts.GetArrayFromString) and a "/" list of numbers
+    ''' (Fkts.getArrayLongFromString) are read to their last entry when they don't end in their divider.</summary>
+    <Fact>
+    Public Sub ListsWithoutClosingDividerAreSplit()
+        RunUI(Sub()
+                  StartBehindLicence()
+                  Try
+                      Dim fkts = GetType(Stg).Assembly.GetType("ElroVio.Fkts")
+                      Dim split = Threading.Tasks.Task.Run(Function() {fkts.GetMethod("GetArrayFromString").Invoke(Nothing, New Object() {"n,mem,bha", ","}),
+                                                                       fkts.GetMethod("getArrayLongFromString").Invoke(Nothing, New Object() {"0/1/5/7", "/"})})
+                      Assert.True(split.Wait(10000), "the lists are split")
+                      Assert.Equal({"n", "mem", "bha"}, CType(split.Result(0), String()))
+                      Assert.Equal({0L, 1L, 5L, 7L}, CType(split.Result(1), Long()))
+                  Finally
+                      EndProgram()
+                  End Try
+              End Sub)
     End Sub
 
     ''' <summary>Copies the invoice template, makes its position table with makeTable (the question to replace the table answered OK),
