@@ -227,8 +227,9 @@ Namespace SQLEngine
 
         Public Function join_R_ZE_Mahn() As String
             ' This join feeds OP(). Left joins keep invoices that have no payments or no dunning
-            ' rows, and their NULL amounts are turned into 0 by OP().
-            Return "((R left join OPZE on R.FID=OPZE.FID) left join OPMahn on R.FID=OPMahn.FID) left join KL on R.KLID=KL.KLID"
+            ' rows, and their NULL amounts are turned into 0 by OP(). Payments and dunning rows
+            ' are summed per invoice first, so neither repeats the rows of the other.
+            Return "((R left join (select FID, sum(Betrag) as Betrag, sum(Skonto) as Skonto from OPZE group by FID) as qryZE on R.FID=qryZE.FID) left join (select FID, sum(Zins) as Zins, sum(Geb) as Geb from OPMahn group by FID) as qryMahn on R.FID=qryMahn.FID) left join KL on R.KLID=KL.KLID"
         End Function
 
         Public Function group_R_ZE_Mahn() As String
@@ -711,7 +712,7 @@ Namespace SQLEngine
         Public Function KasseUserLogOut() As String
             Try
                 If CFG.Client.MainDB.DBSystem = typDatenbank.Access Then
-                    Return "DELETE KasseTop.uname, * FROM (SELECT TOP 1 KasseUser.uname FROM KasseUser) as KasseTop WHERE (kasseTop.uname='" & My.Computer.Name & "')"
+                    Return "DELETE KasseTop.uname, * FROM (SELECT TOP 1 KasseUser.uname FROM KasseUser WHERE (KasseUser.uname='" & My.Computer.Name & "')) as KasseTop"
                 ElseIf CFG.Client.MainDB.DBSystem = typDatenbank.MySQL Then
                     Return "DELETE from KasseUser where uname=@p0 LIMIT 1"
                 Else
