@@ -199,7 +199,8 @@ Public Module CFG
                     IsNew = True
                 End If
                 checkTables()
-                ' The connector's XML text ends with a NUL character; it is kept without it.
+                ' The connector's XML text is kept without a trailing NUL character, which the XML
+                ' reader rejects.
                 Dim conn As String = getValue("MainDB")
                 If Not IsNothing(conn) Then conn = conn.TrimEnd(ChrW(0))
                 If String.IsNullOrEmpty(conn) Then

@@ -334,7 +334,7 @@ Public Class clsDbConnector
             ' ] is doubled inside the bracketed name and ' inside the quoted path, so names with
             ' these characters stay inside their literal. WITH INIT overwrites earlier backup sets
             ' in the file. For example, C:\Sich plus database Firma gives C:\Sich\Firma.bak.
-            dt.executeCommand("BACKUP DATABASE  [" & Replace(Me.ServerDatenbank, "]", "]]") & "] TO DISK = '" & Replace(BackupDir & "\" & Me.ServerDatenbank, "'", "''") & ".bak'  WITH INIT", True)
+            If Not dt.executeCommand("BACKUP DATABASE  [" & Replace(Me.ServerDatenbank, "]", "]]") & "] TO DISK = '" & Replace(BackupDir & "\" & Me.ServerDatenbank, "'", "''") & ".bak'  WITH INIT", True) Then Return False
             Return True
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "SDS - SQL Server Sicherung")
@@ -349,7 +349,7 @@ Public Class clsDbConnector
             Dim FIL As String = BackupDir & "\" & Me.ServerDatenbank & ".bak"
             Dim dt As New clsDataOperator
             dt.executeCommand("ALTER DATABASE [" & Replace(Me.ServerDatenbank, "]", "]]") & "] SET RECOVERY SIMPLE", True)
-            dt.executeCommand("RESTORE DATABASE  [" & Replace(Me.ServerDatenbank, "]", "]]") & "] FROM DISK = '" & Replace(FIL, "'", "''") & "'  WITH FILE=1, RECOVERY", True)
+            If Not dt.executeCommand("RESTORE DATABASE  [" & Replace(Me.ServerDatenbank, "]", "]]") & "] FROM DISK = '" & Replace(FIL, "'", "''") & "'  WITH FILE=1, RECOVERY", True) Then Return False
 
 
             Return True
@@ -363,7 +363,7 @@ Public Class clsDbConnector
         Try
             Dim dt As New clsDataOperator
             dt.executeCommand("ALTER DATABASE [" & Replace(DataBaseName, "]", "]]") & "] SET RECOVERY SIMPLE", True)
-            dt.executeCommand("RESTORE DATABASE  [" & Replace(DataBaseName, "]", "]]") & "] FROM DISK = '" & Replace(BackUpFile, "'", "''") & "'  WITH FILE=1, RECOVERY", True)
+            If Not dt.executeCommand("RESTORE DATABASE  [" & Replace(DataBaseName, "]", "]]") & "] FROM DISK = '" & Replace(BackUpFile, "'", "''") & "'  WITH FILE=1, RECOVERY", True) Then Return False
             Return True
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "SDS - SQL Server Sicherung")
@@ -403,9 +403,8 @@ Public Class clsDbConnector
             ' while TBL belongs to ds.
             ds.WriteXml(MS, XmlWriteMode.WriteSchema)
             MS.Position = 0
-            ' MS.Length is the upper bound, so the array has one element more than the stream
-            ' holds.
-            Dim B(MS.Length) As Byte
+            ' MS.Length - 1 is the upper bound, so the array holds just the stream's bytes.
+            Dim B(MS.Length - 1) As Byte
             MS.Read(B, 0, MS.Length)
             MS.Position = 0
             SS = System.Text.Encoding.Default.GetString(B)
@@ -438,7 +437,7 @@ Public Class clsDbConnector
             MS.Position = 0
             ds.WriteXml(MS, XmlWriteMode.WriteSchema)
             MS.Position = 0
-            Dim B(MS.Length) As Byte
+            Dim B(MS.Length - 1) As Byte
             MS.Read(B, 0, MS.Length)
             MS.Position = 0
             Return (B)
