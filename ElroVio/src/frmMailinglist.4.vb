@@ -348,7 +348,7 @@ Partial Public Class frmMailinglist
                     If activeList = typMailingList.Eingang Then
                         'incoming
                         'lösche alle anlagen
-                        Dim Aliste As DataTable = EMData.MailOutAttachmentIdList(row.Cells("id").Value)
+                        Dim Aliste As DataTable = EMData.MailInAttachmentsPreview(row.Cells("id").Value).Table
                         If Aliste.Rows.Count > 0 Then
                             For i As Integer = 0 To Aliste.Rows.Count - 1
                                 AttachmentHandler.deleteAttachmentIncoming(Aliste.Rows(i).Item("id"))
