@@ -449,9 +449,9 @@ Partial Public Class sdsDateRangeEditor
                 Else
                     If Not goForward Then
 
-                        If mYear.Value > mYear.MinValue Then mYear.Value -= 1
+                        If statisticYear.Value > statisticYear.MinValue Then statisticYear.Value -= 1
                     Else
-                        If mYear.Value < mYear.MaxValue Then mYear.Value += 1
+                        If statisticYear.Value < statisticYear.MaxValue Then statisticYear.Value += 1
                     End If
 
                 End If
