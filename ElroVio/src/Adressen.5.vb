@@ -44,10 +44,11 @@ Partial Public Class Adressen
     Private Sub cmdMerge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMerge.Click
         Try
             Cursor.Current = Cursors.WaitCursor
-            ' Every listed contact is merged into MergeKLID in turn. If one of them throws, the
-            ' loop stops and the contacts after it are left unmerged.
+            ' Every listed contact is merged into MergeKLID in turn. If one of them fails, the
+            ' loop stops, the contacts after it are left unmerged and the merge stays set up for
+            ' another try.
             For i As Integer = 0 To MergeTBL.Rows.Count - 1
-                MergeContact(CLng(MergeTBL.Rows(i).Item("ID")))
+                If Not MergeContact(CLng(MergeTBL.Rows(i).Item("ID"))) Then Cursor.Current = Cursors.Default : Exit Sub
             Next
             ' The reset has to come after the loop, because MergeContact reads MergeKLID and the
             ' reset sets it to 0.
@@ -103,7 +104,7 @@ Partial Public Class Adressen
     End Sub
 #End Region
 
-    Private Sub MergeContact(ByVal KLID As Long)
+    Private Function MergeContact(ByVal KLID As Long) As Boolean
         Try
             '-----------------------------------------------------------------
             '-----------------------------------------------------------------
@@ -112,48 +113,48 @@ Partial Public Class Adressen
             ' Both KLID and KLPID columns are repointed to the target in each table. The KL row is
             ' changed only at the end, so references are moved before their record is deleted or
             ' deactivated.
-            DataOP.executeCommand("update A set KLID=" & MergeKLID.ToString & " where KLID=" & KLID.ToString, True)
-            DataOP.executeCommand("update A set KLPID=" & MergeKLID.ToString & " where KLPID=" & KLID.ToString, True)
-            DataOP.executeCommand("update AB set KLID=" & MergeKLID.ToString & " where KLID=" & KLID.ToString, True)
-            DataOP.executeCommand("update AB set KLPID=" & MergeKLID.ToString & " where KLPID=" & KLID.ToString, True)
-            DataOP.executeCommand("update R set KLID=" & MergeKLID.ToString & " where KLID=" & KLID.ToString, True)
-            DataOP.executeCommand("update R set KLPID=" & MergeKLID.ToString & " where KLPID=" & KLID.ToString, True)
-            DataOP.executeCommand("update Projekte set KLID=" & MergeKLID.ToString & " where KLID=" & KLID.ToString, True)
-            DataOP.executeCommand("update Projekte set KLPID=" & MergeKLID.ToString & " where KLPID=" & KLID.ToString, True)
-            DataOP.executeCommand("update vzclient set pid=" & MergeKLID.ToString & " where pid=" & KLID.ToString, True)
-            DataOP.executeCommand("update vzclient set kid=" & MergeKLID.ToString & " where kid=" & KLID.ToString, True)
+            If Not DataOP.executeCommand("update A set KLID=" & MergeKLID.ToString & " where KLID=" & KLID.ToString, True) Then Return False
+            If Not DataOP.executeCommand("update A set KLPID=" & MergeKLID.ToString & " where KLPID=" & KLID.ToString, True) Then Return False
+            If Not DataOP.executeCommand("update AB set KLID=" & MergeKLID.ToString & " where KLID=" & KLID.ToString, True) Then Return False
+            If Not DataOP.executeCommand("update AB set KLPID=" & MergeKLID.ToString & " where KLPID=" & KLID.ToString, True) Then Return False
+            If Not DataOP.executeCommand("update R set KLID=" & MergeKLID.ToString & " where KLID=" & KLID.ToString, True) Then Return False
+            If Not DataOP.executeCommand("update R set KLPID=" & MergeKLID.ToString & " where KLPID=" & KLID.ToString, True) Then Return False
+            If Not DataOP.executeCommand("update Projekte set KLID=" & MergeKLID.ToString & " where KLID=" & KLID.ToString, True) Then Return False
+            If Not DataOP.executeCommand("update Projekte set KLPID=" & MergeKLID.ToString & " where KLPID=" & KLID.ToString, True) Then Return False
+            If Not DataOP.executeCommand("update vzclient set pid=" & MergeKLID.ToString & " where pid=" & KLID.ToString, True) Then Return False
+            If Not DataOP.executeCommand("update vzclient set kid=" & MergeKLID.ToString & " where kid=" & KLID.ToString, True) Then Return False
             'VZTyp 5 = KommPerson
             Dim VZTyp As Integer = 5
-            DataOP.executeCommand("update TSK set IDVZ=" & MergeKLID.ToString & " where TPVZ=" & VZTyp.ToString & " and IDVZ=" & KLID.ToString, True)
+            If Not DataOP.executeCommand("update TSK set IDVZ=" & MergeKLID.ToString & " where TPVZ=" & VZTyp.ToString & " and IDVZ=" & KLID.ToString, True) Then Return False
 
             ' With the box checked, rows are moved to the target. Otherwise they are deleted in
             ' delete mode. In deactivate mode they stay on the deactivated record.
             If UltraCheckMergeAP.Checked Then
-                DataOP.executeCommand("update vzkontakt set KID=" & MergeKLID.ToString & " where KID=" & KLID.ToString, True)
-                DataOP.executeCommand("update vzkontakt set RID=" & MergeKLID.ToString & " where RID=" & KLID.ToString, True)
+                If Not DataOP.executeCommand("update vzkontakt set KID=" & MergeKLID.ToString & " where KID=" & KLID.ToString, True) Then Return False
+                If Not DataOP.executeCommand("update vzkontakt set RID=" & MergeKLID.ToString & " where RID=" & KLID.ToString, True) Then Return False
             ElseIf UltraOptionMergeDelete.Value = True Then
-                DataOP.executeCommand("delete from vzkontakt where KID=" & KLID.ToString, True)
-                DataOP.executeCommand("delete from vzkontakt where RID=" & KLID.ToString, True)
+                If Not DataOP.executeCommand("delete from vzkontakt where KID=" & KLID.ToString, True) Then Return False
+                If Not DataOP.executeCommand("delete from vzkontakt where RID=" & KLID.ToString, True) Then Return False
             End If
 
             If UltraCheckMergeBank.Checked Then
-                DataOP.executeCommand("update vzbank set KID=" & MergeKLID.ToString & " where KID=" & KLID.ToString, True)
+                If Not DataOP.executeCommand("update vzbank set KID=" & MergeKLID.ToString & " where KID=" & KLID.ToString, True) Then Return False
             ElseIf UltraOptionMergeDelete.Value = True Then
-                DataOP.executeCommand("delete from vzbank where KID=" & KLID.ToString, True)
+                If Not DataOP.executeCommand("delete from vzbank where KID=" & KLID.ToString, True) Then Return False
             End If
 
             ' Verbindungen (phone, e-mail, Internet) follows its own box UltraCheckMergeFON.
             If UltraCheckMergeFON.Checked Then
-                DataOP.executeCommand("update Verbindungen set KID=" & MergeKLID.ToString & " where KID=" & KLID.ToString, True)
+                If Not DataOP.executeCommand("update Verbindungen set KID=" & MergeKLID.ToString & " where KID=" & KLID.ToString, True) Then Return False
             ElseIf UltraOptionMergeDelete.Value = True Then
-                DataOP.executeCommand("delete from Verbindungen where KID=" & KLID.ToString, True)
+                If Not DataOP.executeCommand("delete from Verbindungen where KID=" & KLID.ToString, True) Then Return False
             End If
 
             ' True means delete. Any other value keeps the record but sets KzAktiv to 0.
             If UltraOptionMergeDelete.Value = True Then
-                DataOP.executeCommand("delete from KL where KLID=" & KLID.ToString, True)
+                If Not DataOP.executeCommand("delete from KL where KLID=" & KLID.ToString, True) Then Return False
             Else
-                DataOP.executeCommand("update KL set KzAktiv=0 where KLID=" & KLID.ToString, True)
+                If Not DataOP.executeCommand("update KL set KzAktiv=0 where KLID=" & KLID.ToString, True) Then Return False
             End If
 
 
@@ -162,11 +163,12 @@ Partial Public Class Adressen
             refreshData()
 
             Me.BringToFront()
-
+            Return True
         Catch ex As Exception
             sdsMessage(ex.Message)
+            Return False
         End Try
-    End Sub
+    End Function
 
 #End Region
 
