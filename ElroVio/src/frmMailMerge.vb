@@ -65,15 +65,13 @@ Public Class frmMailMerge
                     .Filter = "Archivdatei (*.dat)|*.dat"
                     If .ShowDialog(Me) = DialogResult.OK Then
                         ArchiveFileName = .FileName
-                        ArchiveToFile()
-                        Return True
+                        Return ArchiveToFile()
                     Else
                         Return False
                     End If
                 End With
             Else
-                ArchiveToFile()
-                Return True
+                Return ArchiveToFile()
             End If
         Catch ex As Exception
             sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
@@ -155,7 +153,7 @@ Public Class frmMailMerge
         End Function
     End Class
 
-    Private Sub ArchiveToFile()
+    Private Function ArchiveToFile() As Boolean
         Try
             With MailMergeDAT
                 .AdressTable = AdressList
@@ -163,12 +161,14 @@ Public Class frmMailMerge
                 TextControl1.Save(tmpValue, BinaryStreamType.InternalFormat)
                 .LetterValue = tmpValue
             End With
-            BN.BinaryFileFromByte(Me.ArchiveFileName, MailMergeDAT.ToByte, True)
+            If Not BN.BinaryFileFromByte(Me.ArchiveFileName, MailMergeDAT.ToByte, True) Then Return False
             MailMergeDataChanged = False
+            Return True
         Catch ex As Exception
             sdsMessage(ex.Message, MsgBoxStyle.OkOnly, Nothing)
+            Return False
         End Try
-    End Sub
+    End Function
 
 #End Region
 
@@ -991,6 +991,10 @@ Public Class frmMailMerge
             ElseIf e.Tool.Key = "close" Then
                 Me.Close()
             ElseIf e.Tool.Key = "ProjectOpen" Then
+                If Me.MailMergeDataChanged Then
+                    Dim tmpResult As DialogResult = sdsMessage("Möchten Sie die Änderungen an der Aktion speichern?", MsgBoxStyle.YesNoCancel, Nothing)
+                    If tmpResult = DialogResult.Cancel OrElse (tmpResult = DialogResult.Yes AndAlso Not SaveArchiv()) Then Exit Sub
+                End If
                 Dim LoadD As New System.Windows.Forms.OpenFileDialog
                 With LoadD
                     .Filter = "Archivdatei (*.dat)|*.dat"
@@ -1002,6 +1006,7 @@ Public Class frmMailMerge
                             TextControl1.Load(MailMergeDAT.LetterValue, BinaryStreamType.InternalFormat)
                             AdressList = MailMergeDAT.AdressTable
                             ReadAdressList()
+                            MailMergeDataChanged = False
                         End If
                     End If
                 End With

@@ -328,7 +328,8 @@ Public Class TextTests
     ''' <summary>
     ''' In the mail merge (key MailMerge) a letter is written with the address and salutation fields
     ''' (tools address, recepient), two addresses are taken from the contact selection (ContactSingle, OK),
-    ''' the action saved to a file (SaveAs) and opened again in a new merge window (ProjectOpen), and printed (PrintMM).
+    ''' the action saved to a file (SaveAs) and opened again in a new merge window (ProjectOpen), and printed (PrintMM);
+    ''' an edit is saved on the question before another action opens, and a save that fails keeps the window open.
     ''' </summary>
     <Fact>
     Public Sub MailMergeLetterWithAddressesSavedAndOpenedAgain()
@@ -388,6 +389,29 @@ Public Class TextTests
                       Assert.Contains("Sehr geehrte Damen und Herren,", page)
                       Assert.Contains("zum 1. Mai aendern sich unsere Glaspreise.", page)
                       Assert.Empty(Messages)
+
+                      ' Opening an action after an edit asks to save it first (Ja: saved, then opened again with the edit).
+                      T2.Selection.Start = T2.Text.Length
+                      T2.Selection.Text = " Gueltig bis 31. Mai."
+                      Answers.Enqueue(DialogResult.Yes)
+                      OnFileDialog(file)
+                      DocumentTests.ClickTool(f2, "ProjectOpen")
+                      Pump()
+                      Assert.Contains("Gueltig bis 31. Mai.", T2.Text)
+                      ' A save that can't be written (its folder is gone) keeps the window open on closing.
+                      Dim folder = Path.Combine(Path.GetTempPath, "wp-aktion-ordner")
+                      IO.Directory.CreateDirectory(folder)
+                      OnFileDialog(Path.Combine(folder, "aktion.dat"))
+                      DocumentTests.ClickTool(f2, "SaveAs")
+                      Pump()
+                      IO.Directory.Delete(folder, True)
+                      T2.Selection.Text = "."
+                      Answers.Enqueue(DialogResult.Yes)
+                      f2.Close()
+                      Pump()
+                      Assert.False(f2.IsDisposed)
+                      Answers.Enqueue(DialogResult.No)
+                      f2.Close()
                   Finally
                       EndProgram()
                   End Try

@@ -108,7 +108,7 @@ Public Class BinaryHandler
     ''' </summary>
     ''' <param name="strFile">Dateiname inkl. Pfad</param>
     ''' <param name="bt">Bytes</param>
-    Public Sub BinaryFileFromByte(ByVal strFile As String, ByVal bt() As Byte, Optional ByVal deleteExistant As Boolean = False)
+    Public Function BinaryFileFromByte(ByVal strFile As String, ByVal bt() As Byte, Optional ByVal deleteExistant As Boolean = False) As Boolean
         Try
             If deleteExistant Then
                 Dim fi As New FileInfo(strFile)
@@ -122,10 +122,12 @@ Public Class BinaryHandler
                 gotten.Position = 0
                 gotten.Close()
             End Using
+            Return True
         Catch ex As System.Exception
             Stg.sdsMessage(ex.Message, , "Dateiverwaltung")
+            Return False
         End Try
-    End Sub
+    End Function
 
 End Class
 End Namespace
