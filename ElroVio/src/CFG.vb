@@ -199,10 +199,7 @@ Public Module CFG
                     IsNew = True
                 End If
                 checkTables()
-                ' The connector's XML text is kept without a trailing NUL character, which the XML
-                ' reader rejects.
                 Dim conn As String = getValue("MainDB")
-                If Not IsNothing(conn) Then conn = conn.TrimEnd(ChrW(0))
                 If String.IsNullOrEmpty(conn) Then
                     _MainDB = New clsDbConnector("")
                 Else
@@ -275,7 +272,7 @@ Public Module CFG
         ''' </summary>
         Public Function speichern() As Boolean
             Try
-                setValue("MainDB", _MainDB.ConnectionDataString.TrimEnd(ChrW(0)))
+                setValue("MainDB", _MainDB.ConnectionDataString)
                 Dim di As New IO.DirectoryInfo(_Directory)
                 If Not di.Exists Then di.Create()
                 DS.AcceptChanges()

@@ -334,8 +334,7 @@ Public Class clsDbConnector
             ' ] is doubled inside the bracketed name and ' inside the quoted path, so names with
             ' these characters stay inside their literal. WITH INIT overwrites earlier backup sets
             ' in the file. For example, C:\Sich plus database Firma gives C:\Sich\Firma.bak.
-            If Not dt.executeCommand("BACKUP DATABASE  [" & Replace(Me.ServerDatenbank, "]", "]]") & "] TO DISK = '" & Replace(BackupDir & "\" & Me.ServerDatenbank, "'", "''") & ".bak'  WITH INIT", True) Then Return False
-            Return True
+            Return dt.executeCommand("BACKUP DATABASE  [" & Replace(Me.ServerDatenbank, "]", "]]") & "] TO DISK = '" & Replace(BackupDir & "\" & Me.ServerDatenbank, "'", "''") & ".bak'  WITH INIT", True)
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "SDS - SQL Server Sicherung")
             Return False
@@ -349,10 +348,7 @@ Public Class clsDbConnector
             Dim FIL As String = BackupDir & "\" & Me.ServerDatenbank & ".bak"
             Dim dt As New clsDataOperator
             dt.executeCommand("ALTER DATABASE [" & Replace(Me.ServerDatenbank, "]", "]]") & "] SET RECOVERY SIMPLE", True)
-            If Not dt.executeCommand("RESTORE DATABASE  [" & Replace(Me.ServerDatenbank, "]", "]]") & "] FROM DISK = '" & Replace(FIL, "'", "''") & "'  WITH FILE=1, RECOVERY", True) Then Return False
-
-
-            Return True
+            Return dt.executeCommand("RESTORE DATABASE  [" & Replace(Me.ServerDatenbank, "]", "]]") & "] FROM DISK = '" & Replace(FIL, "'", "''") & "'  WITH FILE=1, RECOVERY", True)
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "SDS - SQL Server Sicherung")
             Return False
@@ -363,8 +359,7 @@ Public Class clsDbConnector
         Try
             Dim dt As New clsDataOperator
             dt.executeCommand("ALTER DATABASE [" & Replace(DataBaseName, "]", "]]") & "] SET RECOVERY SIMPLE", True)
-            If Not dt.executeCommand("RESTORE DATABASE  [" & Replace(DataBaseName, "]", "]]") & "] FROM DISK = '" & Replace(BackUpFile, "'", "''") & "'  WITH FILE=1, RECOVERY", True) Then Return False
-            Return True
+            Return dt.executeCommand("RESTORE DATABASE  [" & Replace(DataBaseName, "]", "]]") & "] FROM DISK = '" & Replace(BackUpFile, "'", "''") & "'  WITH FILE=1, RECOVERY", True)
         Catch ex As Exception
             Stg.sdsMessage(ex.Message, MsgBoxStyle.OkOnly, "SDS - SQL Server Sicherung")
             Return False
