@@ -1028,6 +1028,8 @@ Module Fkts
             dCalWeek_FirstDay = CalendarWeek(1, dDate.Year + 1)
             If dDate >= dCalWeek_FirstDay Then
                 Return (dDate.Year + 1) & "01"
+            ElseIf dDate < dCalWeek Then
+                Return (dDate.Year - 1) & Format((((dDate.Subtract(CalendarWeek(1, dDate.Year - 1)).Days) \ 7) + 1), "00")
             Else
                 Return dDate.Year & Format((((dDate.Subtract(dCalWeek).Days) \ 7) + 1), "00")
             End If
